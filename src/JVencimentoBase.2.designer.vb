@@ -1,0 +1,50 @@
+Partial Public Class JVencimentoBase
+    Inherits MilaLia.Core.Web.FormBase
+
+    Friend WithEvents CmdGravar As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip
+    Friend WithEvents txtVencimento As Pessoal.TextBoxComVirgula
+    Friend WithEvents txtAlteracoesObrigFacult As Pessoal.TextBoxComVirgula
+    Friend WithEvents DGFaltasDescontar As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtRubrica As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDias As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtTempos As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtValor As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtValorTotal As Pessoal.TextBoxComVirgula
+    Friend WithEvents txtValorProcessar As Pessoal.TextBoxComVirgula
+    Friend WithEvents DGRetroactivosCorrenteAno As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtMes As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtVencimento As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtRetroactivos As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgbtAbrir As Gizmox.WebGUI.Forms.DataGridViewButtonColumn
+    Friend WithEvents dgtDescontado As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtA_Descontar As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDiferenca As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtRetroactivos As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtTotalDiferenca As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents msktxtDataEfeitoMes As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtNumeroMeses As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtValorMes As Pessoal.TextBoxComVirgula
+    Friend WithEvents txtTotalMeses As Pessoal.TextBoxComVirgula
+    Friend WithEvents msktxtDataEfeitoDia As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtNumeroDias As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtValorDias As Pessoal.TextBoxComVirgula
+    Friend WithEvents txtTotalDias As Pessoal.TextBoxComVirgula
+    Friend WithEvents txtTotalRetroactivosAnosEconomicoaAnteriores As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents GroupBox1 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents chkObrigatorias As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents chkFacultativas As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents dgtValorAlt As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtValorTotalAlteracoes As Pessoal.TextBoxComVirgula
+    Friend WithEvents txtValorProcessarAlteracoes As Pessoal.TextBoxComVirgula
+    Friend WithEvents txtRendimentosOutrasEscolas As Pessoal.TextBoxComVirgula
+    Friend WithEvents chkObrigatoriasR As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents txtAlteracoesObrigFacultR As Pessoal.TextBoxComVirgula
+    Friend WithEvents chkFacultativasR As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents txtNumDiasTrabalho As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents msktxtDataEfeitoAltRemunAA As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtValorMesAltPosRemunAA As Pessoal.TextBoxComVirgula
+End Class

@@ -1,0 +1,55 @@
+Partial Class MenuFuncionariosMunicipios
+    Inherits InovarMais.Core.Web.UserControlBase
+
+    Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip
+    Friend WithEvents Panel1 As Gizmox.WebGUI.Forms.Panel
+    Friend WithEvents chkTodos As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents DGFuncionarios As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtProcesso As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtNome As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtExpImp As Gizmox.WebGUI.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents btFerias As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents btListagemFaltas As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents txtDataFimOutros As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents btOk As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents txtDataInicioOutros As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents lblTotalFuncionariosAte As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents lblTotalFuncionarios As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents btFeriasCSV As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents dgtNumMunicipio As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btMedidata As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents btLORRIRIA As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents chkAbonados As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents chkInativos As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents GroupBox1 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents GroupBox3 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents GroupBox2 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents btListagemFaltasLORRIRIA As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Label2 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents Label1 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents txtDataFimLORRIRIA As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtDataInicioLORRIRIA As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents btAbonadosSim As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents btAbonadoNao As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents btLigacaoFaltasLORRIRIA As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents linkLMedidata As Gizmox.WebGUI.Forms.LinkLabel
+    Friend WithEvents linkLAIRC As Gizmox.WebGUI.Forms.LinkLabel
+    Friend WithEvents txtDataInicioMedidata As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtDataFimMedidata As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents Label4 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents Label3 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents btListagemFaltasMedidata As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents btImportarMedidata As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents OpenFileDialog1 As Gizmox.WebGUI.Forms.OpenFileDialog
+    Friend WithEvents GroupBox4 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents txtDataInicioElo As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtDataFimElo As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents Label7 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents Label8 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents btListagemFaltasElo As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents linkLElo As Gizmox.WebGUI.Forms.LinkLabel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents MaskedTextBox2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents chkAtualizaFaltasNormal As Gizmox.WebGUI.Forms.CheckBox
+End Class

@@ -1,0 +1,62 @@
+Partial Class MenuRequisicaoFundos
+    Inherits MilaLia.Core.Web.UserControlBase
+    Implements InovarServices.IConfigureAccess
+
+    Friend WithEvents DGRubricasReqFundos As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtRubrica As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtTotalRequisicao As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents DGRubricas_PlanoActividades As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtRubrica_PlanoActividade As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtRequisitadoAcumulado As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip
+    Friend WithEvents dgtTotal As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtNumeroRequisicao As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents dgtDispendidoAcumulado As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtEncargosMes As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgt As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtActiv190 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtActiv191 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtActiv192 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtActiv197 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtActiv198 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDataPag As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtTotalActiv198 As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtTotalActiv197 As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtTotalActiv192 As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtTotalActiv191 As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtTotalActiv190 As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents cmbMes As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents cmbAno As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents btGravar As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents btRecalcular As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents dgtActiv199 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtTotalActiv199 As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents Panel4 As Gizmox.WebGUI.Forms.Panel
+    Friend WithEvents txtTotalReqAcumulado As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtTotalDispAcumulado As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents TotalEncargosMes As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents btNovaRubrica As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents btApagarRubrica As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents lbLog As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents dgtReqAcumulado As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDispAcumulado As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtSaldoAnterior As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtFolhas As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtSaldoSeguinte As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel5 As Gizmox.WebGUI.Forms.Panel
+    Friend WithEvents txtSaldoSeguinte As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtFolhas As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtSaldoAnterior As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtDispAcumulado As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtReqAcumulado As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents txtObservacoes As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents btCorrigeSaldo As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents cmbFF As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents dgtActiv957 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtTotalActiv957 As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents dgtActiv519 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtTotalActiv519 As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents btFicheiro As Gizmox.WebGUI.Forms.Button
+End Class

@@ -1,0 +1,85 @@
+Imports InovarMais.Core.Web
+Imports InovarServices.Pessoal
+Imports Gizmox.WebGUI.Common
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core
+Imports InovarServices.CrystalReportsExtensions
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.CrystalReports.Engine
+Imports Gizmox.WebGUI.Common.Constants
+Imports Gizmox.WebGUI.Common.Interfaces
+Imports i9.Utilizadores
+
+''' <summary>
+''' Report button for the general list of permanent teaching staff. Its long and short names come
+''' from the tooltip and button text set in the designer.
+''' </summary>
+Public Class PE03
+    Inherits InovarMais.Core.Web.UserControlBase
+    Implements IAmReportButton
+
+#Region "Propriedades"
+    Public ReadOnly Property NomeExtensoRelatorio As String Implements IAmReportButton.NomeExtensoRelatorio
+        Get
+            Return ToolTip1.GetToolTip(cmdReport)
+        End Get
+    End Property
+
+    Public ReadOnly Property NomeReduzidoRelatorio As String Implements IAmReportButton.NomeReduzidoRelatorio
+        Get
+            Return cmdReport.Text
+        End Get
+    End Property
+
+    Public ReadOnly Property SensivelRGPD As Boolean Implements IAmReportButton.SensivelRGPD
+        Get
+            Return False
+        End Get
+    End Property
+
+    Public Sub Print() Implements IAmReportButton.Print
+        ' Print goes through the button's click, so Print and a user click run the same path.
+        cmdReport.PerformClick()
+    End Sub
+#End Region
+
+#Region "Impressões"
+    Private Sub cmdReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReport.Click
+        ImprimirMapa()
+    End Sub
+
+    Private Sub ImprimirMapa()
+        Me.Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
+
+        Dim controller As ImpressoesService = New ImpressoesService()
+        ' The second argument picks the list. PE04 calls the same service method with "PE04".
+        Dim dt As DataTable = controller.ImprimirMapa003(UserHelper.EscolaNomeEscola, "PE03")
+        ' The cursor is restored here because this early return skips the reset at the end.
+        If dt.Rows.Count = 0 Then
+            Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
+            Utils.MostraMessageBox("Impressões", "Não existem dados para imprimir.")
+            Return
+        End If
+
+        Using rpt As New PE003_Relacao_Geral_Professores_Quadro
+            rpt.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
+            ' Formula values are wrapped in single quotes so Crystal reads them as string
+            ' literals.
+            rpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            rpt.Database.Tables(0).SetDataSource(dt)
+            rpt.DataDefinition.FormulaFields("AnoLectivo").Text = "'" & UserHelper.AnoLectivoTexto & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE003" & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            ' The file name follows the button text, which gives "PE003.pdf".
+            SendFile(rpt.ExportToStream(DownloadContentType.PDF.ToCrystalFormat()), Me.NomeReduzidoRelatorio & ".pdf", DownloadContentType.PDF)
+        End Using
+
+        Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
+    End Sub
+
+#End Region
+
+End Class

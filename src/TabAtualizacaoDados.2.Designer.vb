@@ -1,0 +1,64 @@
+Partial Class TabAtualizacaoDados
+    Inherits Pessoal.UserControlWithAnoLectivo
+    Implements InovarServices.IConfigureAccess
+
+    Friend WithEvents PnlDadosPessoais As Gizmox.WebGUI.Forms.Panel
+    Friend WithEvents TxtEmail As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtTelemovel As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtTelefone As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents GroupBox4 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents TxtMorada As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtCPLocalidade As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtCP3 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtCP4 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents CmbFreguesia As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents CmbConcelho As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents CmbDistrito As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents TxtNumeroIdentificacao As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents CmbEstadoCivil As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents CmbTipoIdentificacao As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents Label15 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents ChkNaoAplicavel As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip
+    Friend WithEvents TxtDataValidade As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents TxtDataEmissao As Gizmox.WebGUI.Forms.MaskedTextBox
+    Friend WithEvents btProcurarLocalidade As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents GroupBox1 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents txtEmailInst As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtTelemovelInst As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents PnlPrincipal As Gizmox.WebGUI.Forms.Panel
+    Friend WithEvents gbIdentificacao As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents GroupBox3 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents gbFiscal As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents gbCurriculo As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents GroupBox2 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents cmbTipoRendimentoIRS As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents chkIsentoIRS As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents TxtTaxaIRS As TextBoxComVirgula
+    Friend WithEvents CmbDeclaranteDeficiente As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents lblEx As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents TxtNumeroTitulares As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents lblEx1 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents TxtNumeroDependentes As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtNumeroDependentesDeficientes As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TextBox3 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents GroupBox5 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents FlowLayoutPanel1 As Gizmox.WebGUI.Forms.FlowLayoutPanel
+    Friend WithEvents txtRendimento As TextBoxComVirgula
+    Friend WithEvents txtRendimento_Escalao As TextBoxComVirgula
+    Friend WithEvents TextBox18 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtEscalao As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents ckbGravidez As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents ckbRegimeMonoparental As Gizmox.WebGUI.Forms.CheckBox
+    Friend WithEvents DGDescendentes As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtDataNascimento As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtIdade As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtNomeDescendente As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgckbDeficiente As Gizmox.WebGUI.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgckbAbonar As Gizmox.WebGUI.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents txtPK_PessoalDescente As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblIBAN As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents txtIban As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtSwift As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents GBAccoesFormacao As Gizmox.WebGUI.Forms.GroupBox
+End Class

@@ -1,0 +1,60 @@
+Partial Class TabCurriculo
+    Inherits UserControlWithAnoLectivo
+
+    Friend WithEvents CmdAdicionarCargo As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents CmdRemoverCargo As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button19 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button20 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button21 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents DGCargos As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtAnoLectivo As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtCargos As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDataInicio As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDataTermo As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtHoras As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtReducao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CmdRemoverAccaoFormacao As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button2 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button3 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button4 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents CmdAdicionarAccaoFormacao As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents DGAccoesFormacao As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtAnoLectivoAccaoFormacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDesignacaoAccaoFormacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtHorasAccaoFormacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtPorUtilizar As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label1 As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents txtPK_CargosSituacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtPK_AccaoFormacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip
+    Friend WithEvents GBCargos As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents GBAccoesFormacao As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents dgtAnexosAccao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btMigrarCargos As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents CmdAdicionarAvaliacao As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button6 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button7 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button8 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents CmdRemoverAvaliacao As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents DGAvaliacao As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtAnoLetAvaliacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtAvaliacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDataAvaliacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GBAvaliacao As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents dgtchkArt8 As Gizmox.WebGUI.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgtchkArt9 As Gizmox.WebGUI.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgtClassificacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtIndice As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtAvalMobiliza As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGAulas As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtDataAula As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtIndiceAula As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtCkDispensadoAula As Gizmox.WebGUI.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgtMobilizaAula As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtObservacoesAula As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CmdAdicionarAula As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents CmdRemoverAula As Gizmox.WebGUI.Forms.Button
+
+End Class

@@ -1,0 +1,5 @@
+Partial Class TabGerais
+    Inherits Pessoal.UserControlWithAnoLectivo
+    Implements InovarServices.IConfigureAccess
+
+End Class

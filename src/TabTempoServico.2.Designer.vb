@@ -1,0 +1,64 @@
+Partial Class TabTempoServico
+    Inherits UserControlWithAnoLectivo
+    Implements InovarServices.IConfigureAccess
+
+    Friend WithEvents CmdRemoverTempoServico As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button21 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents CmdAdicionarTempoServico As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents DGTempoServico As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtAnoLectivoTempoServico As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDataInicio As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtAntiguidade As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtAposentacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtProgressao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtAntesProfissionalizacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDepoisProfissionalizacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TxtTempoTotalAntiguidade As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtTempoTotalAposentacao As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtTempoTotalProgressao As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtTempoTotalAntesProfissionalizacao As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents TxtTempoTotalDepoisProfissionalizacao As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtPK_PessoalTempoServico As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gbPercurso As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents DGVinculos As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents gbFaltas As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents gbFerias As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents dgtVinculo As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtGrupo As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDataDiarioRepublica As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtHorario As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtHorarioCompleto As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtEscola As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGFaltas As Gizmox.WebGUI.Forms.DataGridView
+    Friend WithEvents dgtTipoFalta As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDiasFalta As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtTemposFalta As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDiasDescontar As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblFeriasFaltas As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents lblFeriasGozadas As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents lblFeriasAcumuladas As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents lblFeriasConcedidas As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents Button1 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents Button2 As Gizmox.WebGUI.Forms.Button
+    Friend WithEvents dgtDataTermo As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDecorrido As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtDescontar As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip
+    Friend WithEvents dgtAvaliacao As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgtTotal As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtTotalConcurso As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents lblConcurso As Gizmox.WebGUI.Forms.Label
+    Friend WithEvents GroupBox1 As Gizmox.WebGUI.Forms.GroupBox
+    Friend WithEvents txtArt74 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtTrans As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtP2 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtP1 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents ContextMenu1 As Gizmox.WebGUI.Forms.ContextMenu
+    Friend WithEvents mnItemRegistoNormal As Gizmox.WebGUI.Forms.MenuItem
+    Friend WithEvents mnItemEntreDatas As Gizmox.WebGUI.Forms.MenuItem
+    Friend WithEvents txtTS_Calculo2 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents txtTS_Calculo1 As Gizmox.WebGUI.Forms.TextBox
+    Friend WithEvents CmbTS_Formacao As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents CmbTS_Beneficia As Gizmox.WebGUI.Forms.ComboBox
+    Friend WithEvents txtTS_Descongel As Gizmox.WebGUI.Forms.TextBox
+End Class

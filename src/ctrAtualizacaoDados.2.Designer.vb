@@ -1,0 +1,70 @@
+Imports Gizmox.WebGUI.Forms
+
+Partial Class ctrAtualizacaoDados
+    Inherits UserControlWithAnoLectivo
+
+    Friend WithEvents PnlDadosPessoais As Panel
+    Friend WithEvents TxtEmail As TextBox
+    Friend WithEvents TxtTelemovel As TextBox
+    Friend WithEvents TxtTelefone As TextBox
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents TxtMorada As TextBox
+    Friend WithEvents TxtCPLocalidade As TextBox
+    Friend WithEvents TxtCP3 As TextBox
+    Friend WithEvents TxtCP4 As TextBox
+    Friend WithEvents CmbFreguesia As ComboBox
+    Friend WithEvents CmbConcelho As ComboBox
+    Friend WithEvents CmbDistrito As ComboBox
+    Friend WithEvents TxtNumeroIdentificacao As TextBox
+    Friend WithEvents CmbEstadoCivil As ComboBox
+    Friend WithEvents CmbTipoIdentificacao As ComboBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents ChkNaoAplicavel As CheckBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents TxtDataValidade As MaskedTextBox
+    Friend WithEvents TxtDataEmissao As MaskedTextBox
+    Friend WithEvents btProcurarLocalidade As Button
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents txtEmailInst As TextBox
+    Friend WithEvents txtTelemovelInst As TextBox
+    Friend WithEvents PnlPrincipal As Panel
+    Friend WithEvents gbIdentificacao As GroupBox
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents gbFiscal As GroupBox
+    Friend WithEvents gbCurriculo As GroupBox
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents cmbTipoRendimentoIRS As ComboBox
+    Friend WithEvents chkIsentoIRS As CheckBox
+    Friend WithEvents TxtTaxaIRS As TextBoxComVirgula
+    Friend WithEvents CmbDeclaranteDeficiente As ComboBox
+    Friend WithEvents lblEx As Label
+    Friend WithEvents TxtNumeroTitulares As TextBox
+    Friend WithEvents lblEx1 As Label
+    Friend WithEvents TxtNumeroDependentes As TextBox
+    Friend WithEvents TxtNumeroDependentesDeficientes As TextBox
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
+    Friend WithEvents txtRendimento As TextBoxComVirgula
+    Friend WithEvents txtRendimento_Escalao As TextBoxComVirgula
+    Friend WithEvents TextBox18 As TextBox
+    Friend WithEvents txtEscalao As TextBox
+    Friend WithEvents ckbGravidez As CheckBox
+    Friend WithEvents ckbRegimeMonoparental As CheckBox
+    Friend WithEvents lblIBAN As Label
+    Friend WithEvents txtIban As TextBox
+    Friend WithEvents txtSwift As TextBox
+    Friend WithEvents GBAccoesFormacao As GroupBox
+    Friend WithEvents DGAccoesFormacao As DataGridView
+    Friend WithEvents dgtAnoLectivoAccaoFormacao As DataGridViewTextBoxColumn
+    Friend WithEvents dgtDesignacaoAccaoFormacao As DataGridViewTextBoxColumn
+    Friend WithEvents dgtAnexosAccao As DataGridViewTextBoxColumn
+    Friend WithEvents dgtHorasAccaoFormacao As DataGridViewTextBoxColumn
+    Friend WithEvents dgtCreditos As DataGridViewTextBoxColumn
+    Friend WithEvents txtPK_AccaoFormacao As DataGridViewTextBoxColumn
+    Friend WithEvents DGAnexos As DataGridView
+    Friend WithEvents dgtDescricaoAnexo As DataGridViewTextBoxColumn
+    Friend WithEvents dgtNomeAnexo As DataGridViewTextBoxColumn
+    Friend WithEvents txtObservacoesServicos As TextBox
+    Friend WithEvents gbObsAnexos As GroupBox
+End Class
