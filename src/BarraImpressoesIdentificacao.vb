@@ -1,9 +1,9 @@
-Imports GalmelioMais.Core
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOsPESSOAL
 Public Class BarraImpressoesIdentificacao
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
 #Region "Populate"
     ''' <summary>

@@ -1,7 +1,7 @@
 Imports System.ServiceModel.Description
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Web
 
 Public Class BarraImpressoesVencimentos
     Inherits UserControlBase

@@ -1,5 +1,5 @@
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web.Style
+Imports InovarMais.Core.Web.Style
 
 
 ''' <summary>

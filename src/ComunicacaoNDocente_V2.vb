@@ -1,8 +1,8 @@
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core
-Imports MilaLia.Utilizadores
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core
+Imports InovarMais.Utilizadores
 Imports InovarServices
 
 

@@ -3,11 +3,11 @@ Imports Gizmox.WebGUI.Forms
 Partial Public Class ctrAtualizacaoDados
     Inherits UserControlWithAnoLectivo
 
-    Public ServicoUtil As New GalmelioServices.GLOBAL_.UtilService
-    Private ServicoComboBox As New GalmelioServices.GLOBAL_.ComboBoxService
-    Private ServicoPessoal As New GalmelioServices.Pessoal.PessoalService
-    Private sAtualDados As New GalmelioServices.Pessoal.AtualizacaoDadosService
-    Private sImagens As New GalmelioServices.Pessoal.ImagensService
+    Public ServicoUtil As New InovarServices.GLOBAL_.UtilService
+    Private ServicoComboBox As New InovarServices.GLOBAL_.ComboBoxService
+    Private ServicoPessoal As New InovarServices.Pessoal.PessoalService
+    Private sAtualDados As New InovarServices.Pessoal.AtualizacaoDadosService
+    Private sImagens As New InovarServices.Pessoal.ImagensService
     ''' <summary>
     ''' Starts True and stays True until other code clears it.
     ''' </summary>
@@ -27,12 +27,12 @@ Partial Public Class ctrAtualizacaoDados
     ''' Created empty rather than Nothing, so it can be enumerated or cleared before any attachments
     ''' are loaded.
     ''' </summary>
-    Private _dtoAnexos As New List(Of GalmelioServices.DALDTOsPESSOAL.DTOAnexoFalta)
+    Private _dtoAnexos As New List(Of InovarServices.DALDTOsPESSOAL.DTOAnexoFalta)
     ''' <summary>
     ''' Unlike the attachment list above, this starts as Nothing, so every reader must check for
     ''' Nothing before using it.
     ''' </summary>
-    Private _dtoAnexoRegCrim As GalmelioServices.DALDTOsPESSOAL.DTOAnexoFalta = Nothing
+    Private _dtoAnexoRegCrim As InovarServices.DALDTOsPESSOAL.DTOAnexoFalta = Nothing
 
     ''' <summary>
     ''' Initialised to an empty string rather than Nothing, so it can be concatenated or compared
@@ -44,23 +44,23 @@ Partial Public Class ctrAtualizacaoDados
     ''' Created empty, so an unloaded request still gives an empty field list rather than a null
     ''' reference.
     ''' </summary>
-    Private _LdtoDetails As New List(Of GalmelioServices.Pessoal.AtualizacaoDadosService.DtoAtualizaDadosDetail)
+    Private _LdtoDetails As New List(Of InovarServices.Pessoal.AtualizacaoDadosService.DtoAtualizaDadosDetail)
 
     ''' <summary>
     ''' Created empty, so training attachments can be added to it without first creating the list.
     ''' </summary>
-    Private _LdtoAnexosFormacaoParaAceitar As List(Of GalmelioServices.DALDTOsPESSOAL.DTOAnexoFalta) = New List(Of GalmelioServices.DALDTOsPESSOAL.DTOAnexoFalta)
+    Private _LdtoAnexosFormacaoParaAceitar As List(Of InovarServices.DALDTOsPESSOAL.DTOAnexoFalta) = New List(Of InovarServices.DALDTOsPESSOAL.DTOAnexoFalta)
 
 
     ''' <summary>
     ''' These lookup lists start empty, so combo boxes bound to them before loading simply show no
     ''' items.
     ''' </summary>
-    Private _ListaEstadosCivis As New List(Of GalmelioServices.DALDTOs.DTOEstadosCivis)
-    Private _ListaTipoIdentificacao As New List(Of GalmelioServices.DALDTOs.DTOTipoIdentificacao)
-    Private _ListaDistritos As New List(Of GalmelioServices.DALDTOs.DTODistrito)
-    Private _ListaConcelhos As New List(Of GalmelioServices.DALDTOs.DTOConcelho)
-    Private _ListaFreguesias As New List(Of GalmelioServices.DALDTOs.DTOFreguesia)
+    Private _ListaEstadosCivis As New List(Of InovarServices.DALDTOs.DTOEstadosCivis)
+    Private _ListaTipoIdentificacao As New List(Of InovarServices.DALDTOs.DTOTipoIdentificacao)
+    Private _ListaDistritos As New List(Of InovarServices.DALDTOs.DTODistrito)
+    Private _ListaConcelhos As New List(Of InovarServices.DALDTOs.DTOConcelho)
+    Private _ListaFreguesias As New List(Of InovarServices.DALDTOs.DTOFreguesia)
 
     ''' <summary>
     ''' Defaults to True, so the screen is read-only until this is explicitly cleared.

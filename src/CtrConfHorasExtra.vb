@@ -373,7 +373,7 @@ Public Class CtrConfHorasExtra
         Next
 
         ' The month is not zero-padded in the file name: month 3 gives HorasExtras_<ano>_3.xls.
-        Me.SendFile(dt.ExportToNewByteArrayExcel(), "HorasExtras_" & anoAtual & "_" & _mes & ".xls", MilaLia.Core.Shared.DownloadContentType.Excel)
+        Me.SendFile(dt.ExportToNewByteArrayExcel(), "HorasExtras_" & anoAtual & "_" & _mes & ".xls", InovarMais.Core.Shared.DownloadContentType.Excel)
 
         Me.Cursor = Cursors.Default
     End Sub

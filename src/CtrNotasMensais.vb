@@ -1,7 +1,7 @@
 Imports InovarServices.Pessoal
 Imports InovarServices.DALDTOsPESSOAL
 Imports InovarServices.DALDTOs
-Imports MilaLia.Core.Extensions
+Imports InovarMais.Core.Extensions
 
 ''' <summary>
 ''' Lists the monthly notes of the session's school and civil year, filters them in memory, and
@@ -447,7 +447,7 @@ Public Class CtrNotasMensais
 
         Dim arrBytes As Byte() = UiExtensions.ExportToNewByteArrayExcel(dt)
 
-        MyBase.SendFile(arrBytes, "NotasMensais.xls", MilaLia.Core.Shared.DownloadContentType.excel)
+        MyBase.SendFile(arrBytes, "NotasMensais.xls", InovarMais.Core.Shared.DownloadContentType.excel)
 
         Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
 

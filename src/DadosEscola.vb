@@ -1,11 +1,11 @@
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.Pessoal
-Imports GalmelioDal.DALPESSOAL
+Imports InovarServices.GLOBAL_
+Imports InovarServices.Pessoal
+Imports InovarDal.DALPESSOAL
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class DadosEscola
     Inherits UserControlWithAnoLectivo
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
     ''' <summary>
     ''' InitializeComponent creates the controls, so every WithEvents field stays Nothing until it
@@ -50,7 +50,7 @@ Partial Public Class DadosEscola
     ''' <summary>
     ''' Nothing until assigned, so code that reads it before loading must handle Nothing.
     ''' </summary>
-    Dim escolaDados As GalmelioDal.DALPESSOAL.Escola
+    Dim escolaDados As InovarDal.DALPESSOAL.Escola
     ''' <summary>
     ''' Each instance of the control gets its own WarningOnDirty.
     ''' </summary>

@@ -3,9 +3,9 @@
 Imports System.Runtime.CompilerServices
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs.DTOFatorGeracao
-Imports GalmelioServices.Entidades.EntidadesHelper
+Imports InovarServices
+Imports InovarServices.DALDTOs.DTOFatorGeracao
+Imports InovarServices.Entidades.EntidadesHelper
 
 #End Region
 
@@ -34,7 +34,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
         dTable.AcceptChanges()
 
         Me._ListaVinculos = ServicoComboBox.DaListaVinculos(Me._ValorDocente, UserHelper.EscolaEscolaContinente, UserHelper.EscolaPortuguesaAngola).ToList
-        For Each TX As GalmelioServices.DALDTOs.DTOVinculo In _ListaVinculos
+        For Each TX As InovarServices.DALDTOs.DTOVinculo In _ListaVinculos
             Dim Texto As String = TX.Vinculo
             ' VB Trim returns "" for Nothing, so a missing MISI description is treated like a
             ' blank one.
@@ -62,7 +62,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
 
         Dim id As Integer = cmbVinculo.SelectedValue
 
-        Dim dto As GalmelioServices.DALDTOs.DTOVinculo = Me._ListaVinculos.FirstOrDefault(Function(v) v.PK_Vinculo = id)
+        Dim dto As InovarServices.DALDTOs.DTOVinculo = Me._ListaVinculos.FirstOrDefault(Function(v) v.PK_Vinculo = id)
 
         Return If(dto IsNot Nothing, dto._CodigoMISI, 0)
     End Function
@@ -84,9 +84,9 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
         End If
 
         'filtrar as categorias com base no tipo de escola e no vínculo
-        Dim lista As List(Of GalmelioServices.DALDTOs.DTOCategoriaProfissional) = ServicoComboBox.DaListaCategoriasProfissionais(Docente, UserHelper.EscolaEscolaContinente, UserHelper.EscolaPortuguesaAngola, IDVinculo, UserHelper.EscolaPortuguesaCaboVerde).ToList
+        Dim lista As List(Of InovarServices.DALDTOs.DTOCategoriaProfissional) = ServicoComboBox.DaListaCategoriasProfissionais(Docente, UserHelper.EscolaEscolaContinente, UserHelper.EscolaPortuguesaAngola, IDVinculo, UserHelper.EscolaPortuguesaCaboVerde).ToList
 
-        For Each TX As GalmelioServices.DALDTOs.DTOCategoriaProfissional In lista
+        For Each TX As InovarServices.DALDTOs.DTOCategoriaProfissional In lista
             dTable.Rows.Add(TX.PK_Categoria, TX.Categoria)
             dTable.AcceptChanges()
         Next
@@ -102,7 +102,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
         dTable.Columns.Add("Descricao", GetType(String))
         dTable.AcceptChanges()
 
-        For Each TX As GalmelioServices.DALDTOs.DTOGrupoDocencia In ServicoComboBox.DaListaCodigosGrupo
+        For Each TX As InovarServices.DALDTOs.DTOGrupoDocencia In ServicoComboBox.DaListaCodigosGrupo
             ' Groups are shown as "(code) description", for example "(110) X".
             dTable.Rows.Add(TX.PK_CodigoGrupo, "(" & TX.CodGrupo & ") " & TX.DescricaoGrupo)
             dTable.AcceptChanges()
@@ -207,7 +207,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
 
         dTable.Rows.Add("", "--")
 
-        For Each TX As GalmelioServices.DALDTOs.DTOUniversidades In Me.ServicoComboBox.DaListaUniversidades
+        For Each TX As InovarServices.DALDTOs.DTOUniversidades In Me.ServicoComboBox.DaListaUniversidades
             dTable.Rows.Add(TX.Codigo, TX.Universidade)
             dTable.AcceptChanges()
         Next
@@ -391,7 +391,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
             If (e.ColumnIndex = 5) OrElse (e.ColumnIndex = 3) OrElse (e.ColumnIndex = dgtVencimento.Index) Then
                 ' The row Tag holds the step DTO, which the edit callbacks write back, so it must
                 ' always be a DTOEscaloesPessoal.
-                Dim Escalao As GalmelioServices.DALDTOs.DTOEscaloesPessoal = DGTabelaRemuneratoria.CurrentRow.Tag
+                Dim Escalao As InovarServices.DALDTOs.DTOEscaloesPessoal = DGTabelaRemuneratoria.CurrentRow.Tag
                 ' Only docentes are checked against the IGEFE lock. Non-docentes can always open
                 ' the editors.
                 If Not ((Me._ValorDocente) AndAlso (CheckBloqueioIGEFE_Escaloes(Escalao))) Then
@@ -450,7 +450,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
     ''' This writes into CurrentRow, so the current row must still be the one that was
     ''' double-clicked when the editor reports back. Nothing changes unless GravouDados is True.
     ''' </summary>
-    Private Sub VerificaAlteracaoIndiceManual(ByVal Escalao As GalmelioServices.DALDTOs.DTOEscaloesPessoal, ByVal GravouDados As Boolean, ByVal IDCategoria As Integer)
+    Private Sub VerificaAlteracaoIndiceManual(ByVal Escalao As InovarServices.DALDTOs.DTOEscaloesPessoal, ByVal GravouDados As Boolean, ByVal IDCategoria As Integer)
 
         If GravouDados Then
             DGTabelaRemuneratoria.CurrentRow.Cells(1).Value = Escalao.Escalao
@@ -468,7 +468,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
         End If
     End Sub
 
-    Private Sub VerificaAlteracaoDataEscalao(ByVal Escalao As GalmelioServices.DALDTOs.DTOEscaloesPessoal)
+    Private Sub VerificaAlteracaoDataEscalao(ByVal Escalao As InovarServices.DALDTOs.DTOEscaloesPessoal)
 
         ' This is the reverse of the double-click mapping: an empty date from the editor is shown
         ' in the grid as the empty mask "__-__-____".

@@ -1,10 +1,10 @@
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.GLOBAL_
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarServices.GLOBAL_
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core
-Imports GalmelioMais.Core.Extensions
+Imports InovarMais.Core
+Imports InovarMais.Core.Extensions
 
 Partial Public Class DadosIrsPosicaoRemuneratoria
     Inherits Pessoal.UserControlWithAnoLectivo

@@ -1,13 +1,13 @@
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.Pessoal
+Imports InovarDal
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarServices.GLOBAL_
+Imports InovarServices.Pessoal
 Imports PE_101
-Imports GalmelioServices.DALDTOs
-Imports GalmelioMais.Core
+Imports InovarServices.DALDTOs
+Imports InovarMais.Core
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class DadosIrsPosicaoRemuneratoria
     Inherits UserControlWithAnoLectivo

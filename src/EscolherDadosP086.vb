@@ -1,6 +1,6 @@
-Imports MilaLia.Core.Web
-Imports TalroZo
-Imports TalroZo.DALDTOs
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarServices.DALDTOs
 Imports Gizmox.WebGUI.Forms
 
 Public Class EscolherDadosP086

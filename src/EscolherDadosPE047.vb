@@ -1,7 +1,7 @@
-Imports GalmelioServices
+Imports InovarServices
 
 Public Class EscolherDadosPE047
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     ''' <summary>
     ''' Fills one row per pay item used in the school's salary sheets for the year. The values
@@ -9,7 +9,7 @@ Public Class EscolherDadosPE047
     ''' </summary>
     Private Sub PreencheRubricas(Ano As Int32)
         Dim lrubricas As List(Of DALDTOs.DTOVencimentoAbono)
-        Dim BOLista As New GalmelioServices.Pessoal.UtilVencimentosFolhas
+        Dim BOLista As New InovarServices.Pessoal.UtilVencimentosFolhas
         lrubricas = BOLista.GetRubricasUsadasFolhasVencimentos(UserHelper.IDDaEscola, Ano)
         For Each Rubrica As DALDTOs.DTOVencimentoAbono In lrubricas
             DGListaProfessores.Rows.Add(New Object() {Rubrica.Classificacao_Economica, Rubrica.Nome_Abono, False})
@@ -31,12 +31,12 @@ Public Class EscolherDadosPE047
 
         ' Captions are rebuilt for the year, and for FF 123 also the month, replacing the designer
         ' text.
-        chkFF111.Text = "FF " & GalmelioServices.GLOBAL_.FFService.GetFF_111(Ano, "")
-        ToolTip1.SetToolTip(chkFF111, "Fonte Financiamento " & GalmelioServices.GLOBAL_.FFService.GetFF_111(Ano, ""))
-        chkFF123.Text = "FF " & GalmelioServices.GLOBAL_.FFService.GetFF_123(Ano, Mes, "")
-        ToolTip1.SetToolTip(chkFF123, "Fonte Financiamento " & GalmelioServices.GLOBAL_.FFService.GetFF_123(Ano, Mes, ""))
-        chkFF242.Text = "FF " & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(Ano)
-        ToolTip1.SetToolTip(chkFF242, "Fonte Financiamento " & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(Ano))
+        chkFF111.Text = "FF " & InovarServices.GLOBAL_.FFService.GetFF_111(Ano, "")
+        ToolTip1.SetToolTip(chkFF111, "Fonte Financiamento " & InovarServices.GLOBAL_.FFService.GetFF_111(Ano, ""))
+        chkFF123.Text = "FF " & InovarServices.GLOBAL_.FFService.GetFF_123(Ano, Mes, "")
+        ToolTip1.SetToolTip(chkFF123, "Fonte Financiamento " & InovarServices.GLOBAL_.FFService.GetFF_123(Ano, Mes, ""))
+        chkFF242.Text = "FF " & InovarServices.Pessoal.UtilVencimentosService.GetFF242(Ano)
+        ToolTip1.SetToolTip(chkFF242, "Fonte Financiamento " & InovarServices.Pessoal.UtilVencimentosService.GetFF242(Ano))
         Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
     End Sub
 
@@ -58,13 +58,13 @@ Public Class EscolherDadosPE047
 
         'Adicionar as Fontes de Financiamento
         If chkFF111.Checked Then
-            LF.Add(GalmelioServices.GLOBAL_.FFService.GetFF_111(_Ano, ""))
+            LF.Add(InovarServices.GLOBAL_.FFService.GetFF_111(_Ano, ""))
         End If
         If chkFF123.Checked Then
-            LF.Add(GalmelioServices.GLOBAL_.FFService.GetFF_123(_Ano, _Mes, ""))
+            LF.Add(InovarServices.GLOBAL_.FFService.GetFF_123(_Ano, _Mes, ""))
         End If
         If chkFF242.Checked Then
-            LF.Add(GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(_Ano))
+            LF.Add(InovarServices.Pessoal.UtilVencimentosService.GetFF242(_Ano))
         End If
         ' No items is reported before no funding sources.
         If LR.Count = 0 Then

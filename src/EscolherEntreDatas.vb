@@ -1,5 +1,5 @@
 Public Class EscolherEntreDatas
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Sub PopulateForm()
 

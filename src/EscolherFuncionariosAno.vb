@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports Gizmox.WebGUI.Forms
 Imports InovarServices.Pessoal
 Imports InovarServices.DALDTOs
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 
 Public Class EscolherFuncionariosAno
     Inherits FormBase

@@ -1,14 +1,14 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioMais.Core
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Utilizadores
+Imports InovarServices
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
+Imports InovarMais.Utilizadores
 
 Public Class EscolherFuncionariosP005
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     Public Event PodeImprimir(L As List(Of Int32), MostraProcesso As Boolean, ImpExcel As Boolean, P005IncluirAcoesFormacao As Boolean)
 
-    Dim ServicoPessoal As New GalmelioServices.Pessoal.PessoalService()
+    Dim ServicoPessoal As New InovarServices.Pessoal.PessoalService()
     Dim Inicio As Boolean = True
     Dim _idFuncionario As Integer
     Dim _MapaP007 As Boolean = False
@@ -32,7 +32,7 @@ Public Class EscolherFuncionariosP005
             Case UserHelper.TipoUtilizadorProgramaProfessor, UserHelper.TipoUtilizadorProgramaAuxiliarNaoDocente
                 ' ir buscar apenas o pessoal na base de dados
                 listaPessoal = ServicoPessoal.DaListaPessoalSoUmFuncionario(UserHelper.TipoIDUtilizadorProgramaPKPessoal)
-            Case Not UserHelper.TipoUtilizadorProgramaAdministrador And Not UserHelper.TipoUtilizadorProgramaGalmelio
+            Case Not UserHelper.TipoUtilizadorProgramaAdministrador And Not UserHelper.TipoUtilizadorProgramaInovar
                 'ir buscar o pessoal consoante se o utilizador é administrativo e se tem ou não PND
                 If UserHelper.EscolaUsaGestaoProcessos Then
                     If UserHelper.EscolaUsaGestaoProcessosVenc Then
@@ -114,7 +114,7 @@ Public Class EscolherFuncionariosP005
         chkExcel.Visible = MostraExcel
         chkFormacoes.Visible = P005MostraAcoesFormacao
 
-        If Not UserHelper.TipoUtilizadorProgramaGalmelio Then
+        If Not UserHelper.TipoUtilizadorProgramaInovar Then
             _confp = UserHelper.LPerfis_Acesso_.Find(Function(x As DALDTOs.configuracaodeAcesso) x.DescMenuPai = "Pessoal" AndAlso x.DescSubMenu = "Pessoal")
             PreencheFuncionarios()
             ' Inicio is cleared only after the first fill, so the checkbox handlers skip reloading

@@ -1,10 +1,10 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
 
 Public Partial Class EscolherGuiasDescontos
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Event PodeImprimir(ByVal L As List(Of DTOGuiaDescontoVencimento), GuiaCGATransferencia As Boolean, ImpWord As Boolean, JuntarFuncionariosADSE As Boolean, ListagensSeparadas As Boolean, DataGuiaEntrega As Date)
 
@@ -152,7 +152,7 @@ Public Partial Class EscolherGuiasDescontos
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim serv As New GalmelioServices.Pessoal.DescontosService
+        Dim serv As New InovarServices.Pessoal.DescontosService
         Dim dt As DataTable = serv.GeraFicheiroCPFAE(_Ano, _Mes)
 
         ' An empty result gives a warning and no file, and the cursor is reset first.

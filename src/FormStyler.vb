@@ -1,6 +1,6 @@
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Web.Style
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Web.Style
 
 
 ''' <summary>

@@ -1,5 +1,5 @@
 Public Class FormWithAnoLectivo
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     ' change anolectivo
     Public Event AnoLectivoChanged(ByVal AnoLectivo As Integer)

@@ -1,5 +1,5 @@
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 
 Public Class FrmDocumentos
     Inherits UserControlBase

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GestorDocumentos
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     'UserControl1 overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -2,7 +2,7 @@ Imports Gizmox.WebGUI.Forms
 Imports System.IO
 
 Public Class GestorDocumentos
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     Dim repository As New DocumentosRepository
     Dim dirtyWarning As New WarningOnDirty

@@ -1,6 +1,6 @@
 Imports Gizmox.WebGUI.Forms
 Imports Pessoal.Utils.Calendarios
-Imports galnevex.Libraries
+Imports i9.Libraries
 Imports Gizmox.WebGUI.Common
 Imports Pessoal.UI.Controlos
 

@@ -2,10 +2,10 @@ Imports System.IO
 Imports Pessoal.Utils
 Imports System.Drawing
 Imports Pessoal.BaseForm
-Imports GalmelioServices
+Imports InovarServices
 
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.Pessoal
+Imports InovarServices.GLOBAL_
+Imports InovarServices.Pessoal
 Imports System.Web
 Imports System.Web.Security
 
@@ -33,7 +33,7 @@ Public Class IdentificaPessoal
         _PKPessoal = IDFuncionario
         Me.lblNome.Visible = True
         ctrlFoto.Visible = True
-        Dim objFun As New GalmelioDal.DALPESSOAL.Pessoal(IDFuncionario)
+        Dim objFun As New InovarDal.DALPESSOAL.Pessoal(IDFuncionario)
         If objFun.IsNew Then
             lblNome.Text = ""
         Else
@@ -95,9 +95,9 @@ Public Class IdentificaPessoal
             Exit Sub
         End If
         Dim SoNaoDocente As Boolean = False
-        If TipoUtilizadorProgramaGalmelio_Base Then
-            'Caso GALMELIO_BASE
-            Me.CmbPerfis.Items.Add("GALMELIO")
+        If TipoUtilizadorProgramaInovar_Base Then
+            'Caso INOVAR_BASE
+            Me.CmbPerfis.Items.Add("INOVAR")
             Me.CmbPerfis.Items.Add("Supervisor")
         ElseIf TipoUtilizadorProgramaAdministrador Then
             'Supervisor
@@ -226,7 +226,7 @@ Public Class IdentificaPessoal
                 ' stored 200 wide, a 150-pixel one stays 150.
                 Dim tam As Integer = 200
                 If x.Width < tam Then tam = x.Width
-                Dim arrContent As Byte() = GalmelioMais.Core.Extensions.Images.ResizeAs(stream, Imaging.ImageFormat.Jpeg, tam, 0)
+                Dim arrContent As Byte() = InovarMais.Core.Extensions.Images.ResizeAs(stream, Imaging.ImageFormat.Jpeg, tam, 0)
                 retValue = sImagem.GravaFotoPessoal(IDImagem, IDPessoal, arrContent, LogUtilizadorIP)
             End Using
         Catch exp As Exception
@@ -258,7 +258,7 @@ Public Class IdentificaPessoal
         tblAnoCivil.Columns.Add("ID", GetType(Int32))
         tblAnoCivil.Columns.Add("Valor", GetType(String))
 
-        For Each AC As GalmelioServices.DALDTOs.DTOAnoLectivoAnoCivil In ServicoComboBox.DaListaAnosCivisLectivos()
+        For Each AC As InovarServices.DALDTOs.DTOAnoLectivoAnoCivil In ServicoComboBox.DaListaAnosCivisLectivos()
             tblValor.Rows.Add(AC.AnoCivil, AC.AnoLectivo)
             tblAnoCivil.Rows.Add(AC.AnoCivil, AC.AnoCivil)
         Next

@@ -1,7 +1,7 @@
 Imports InovarServices
 
 Partial Public Class JADM
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     Implements IConfigureAccess
 
     Public ReadOnly Property Grupo() As String Implements InovarServices.IConfigureAccess.Grupo

@@ -1,8 +1,8 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
+Imports InovarServices
 
 Partial Public Class JADSE
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     Implements IConfigureAccess
 
     Public ReadOnly Property Grupo As String Implements IConfigureAccess.Grupo
@@ -46,9 +46,9 @@ Partial Public Class JADSE
 #End Region
 
 #Region "Services"
-    Dim ServicoADSE As New GalmelioServices.Pessoal.ADSEService
-    Dim ServicoPessoal As New GalmelioServices.Pessoal.PessoalService
-    Dim ServicoUtilVenc As New GalmelioServices.Pessoal.UtilVencimentosService
+    Dim ServicoADSE As New InovarServices.Pessoal.ADSEService
+    Dim ServicoPessoal As New InovarServices.Pessoal.PessoalService
+    Dim ServicoUtilVenc As New InovarServices.Pessoal.UtilVencimentosService
 #End Region
 
 #Region "Propriedades"
@@ -79,9 +79,9 @@ Partial Public Class JADSE
         ' further down.
         DefineAcesso()
 
-        GBFF111.Text = " Fonte Financiamento " & GalmelioServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
-        GBFF123.Text = " Fonte Financiamento " & GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
-        GBFF242.Text = " Fonte Financiamento " & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+        GBFF111.Text = " Fonte Financiamento " & InovarServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
+        GBFF123.Text = " Fonte Financiamento " & InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
+        GBFF242.Text = " Fonte Financiamento " & InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
 
         txtProcesso.Validator = Utils.PositiveInteger
         txtNIF.Validator = Utils.PositiveInteger
@@ -187,15 +187,15 @@ Partial Public Class JADSE
         ' The cases are compared against codes fetched for AnoVencimento, and for 123 also
         ' MesVencimento. Those fields must be set before any Enter handler fires.
         Select Case FF
-            Case GalmelioServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
+            Case InovarServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
                 If IsNumeric(txtRemuneracao111.Text) Then R111 = CDbl(txtRemuneracao111.Text)
-                txtDesconto111.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R111 * TaxaADSE, 2)
-            Case GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
+                txtDesconto111.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R111 * TaxaADSE, 2)
+            Case InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
                 If IsNumeric(txtRemuneracao123.Text) Then R123 = CDbl(txtRemuneracao123.Text)
-                txtDesconto123.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R123 * TaxaADSE, 2)
-            Case GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+                txtDesconto123.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R123 * TaxaADSE, 2)
+            Case InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
                 If IsNumeric(txtRemuneracao242.Text) Then R242 = CDbl(txtRemuneracao242.Text)
-                txtDesconto242.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R242 * TaxaADSE, 2)
+                txtDesconto242.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R242 * TaxaADSE, 2)
         End Select
 
         If IsNumeric(txtRemuneracao111.Text) Then R111 = CDbl(txtRemuneracao111.Text)
@@ -205,8 +205,8 @@ Partial Public Class JADSE
         ' The total deduction is taken on the summed remuneration, not summed from the rounded
         ' parts, so it may differ from them by a cent. VerificaExistemDiferencas then reports that
         ' gap.
-        txtRemuneracao.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R111 + R123 + R242, 2)
-        txtDesconto.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda((R111 + R123 + R242) * TaxaADSE, 2)
+        txtRemuneracao.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R111 + R123 + R242, 2)
+        txtDesconto.Text = InovarServices.GLOBAL_.UtilService.Arredonda((R111 + R123 + R242) * TaxaADSE, 2)
 
         VerificaExistemDiferencas()
     End Sub
@@ -221,23 +221,23 @@ Partial Public Class JADSE
         Dim R242 As Double = 0
 
         Select Case FF
-            Case GalmelioServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
+            Case InovarServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
                 If IsNumeric(txtRemuneracao111Entidade.Text) Then R111 = CDbl(txtRemuneracao111Entidade.Text)
-                txtContribuicao111.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R111 * TaxaEntidade, 2)
-            Case GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
+                txtContribuicao111.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R111 * TaxaEntidade, 2)
+            Case InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
                 If IsNumeric(txtRemuneracao123Entidade.Text) Then R123 = CDbl(txtRemuneracao123Entidade.Text)
-                txtContribuicao123.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R123 * TaxaEntidade, 2)
-            Case GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+                txtContribuicao123.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R123 * TaxaEntidade, 2)
+            Case InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
                 If IsNumeric(txtRemuneracao242Entidade.Text) Then R242 = CDbl(txtRemuneracao242Entidade.Text)
-                txtContribuicao242.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R242 * TaxaEntidade, 2)
+                txtContribuicao242.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R242 * TaxaEntidade, 2)
         End Select
 
         If IsNumeric(txtRemuneracao111Entidade.Text) Then R111 = CDbl(txtRemuneracao111Entidade.Text)
         If IsNumeric(txtRemuneracao123Entidade.Text) Then R123 = CDbl(txtRemuneracao123Entidade.Text)
         If IsNumeric(txtRemuneracao242Entidade.Text) Then R242 = CDbl(txtRemuneracao242Entidade.Text)
 
-        txtRemuneracaoEntidade.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R111 + R123 + R242, 2)
-        txtContribuicao.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda((R111 + R123 + R242) * TaxaEntidade, 2)
+        txtRemuneracaoEntidade.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R111 + R123 + R242, 2)
+        txtContribuicao.Text = InovarServices.GLOBAL_.UtilService.Arredonda((R111 + R123 + R242) * TaxaEntidade, 2)
 
         VerificaExistemDiferencas()
     End Sub
@@ -249,7 +249,7 @@ Partial Public Class JADSE
     Private Sub CalculaQuotaFinal()
         Dim R As Double = 0
         If IsNumeric(txtRemuneracao.Text) Then R = CDbl(txtRemuneracao.Text)
-        txtDesconto.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R * TaxaADSE, 2)
+        txtDesconto.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R * TaxaADSE, 2)
         VerificaExistemDiferencas()
     End Sub
 
@@ -259,7 +259,7 @@ Partial Public Class JADSE
     Private Sub CalculaContribuicaoFinal()
         Dim R As Double = 0
         If IsNumeric(txtRemuneracaoEntidade.Text) Then R = CDbl(txtRemuneracaoEntidade.Text)
-        txtContribuicao.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(R * TaxaEntidade, 2)
+        txtContribuicao.Text = InovarServices.GLOBAL_.UtilService.Arredonda(R * TaxaEntidade, 2)
         VerificaExistemDiferencas()
     End Sub
 
@@ -290,8 +290,8 @@ Partial Public Class JADSE
 
         If IsNumeric(txtContribuicao.Text) Then Contrib = CDbl(txtContribuicao.Text)
 
-        Dim DiferencaDesconto = GalmelioServices.GLOBAL_.UtilService.Arredonda(Desc - GalmelioServices.GLOBAL_.UtilService.Arredonda(Desc111 + Desc123 + Desc242, 2), 2)
-        Dim DiferencaContribuicao = GalmelioServices.GLOBAL_.UtilService.Arredonda(Contrib - GalmelioServices.GLOBAL_.UtilService.Arredonda(Contrib111 + Contrib123 + Contrib242, 2), 2)
+        Dim DiferencaDesconto = InovarServices.GLOBAL_.UtilService.Arredonda(Desc - InovarServices.GLOBAL_.UtilService.Arredonda(Desc111 + Desc123 + Desc242, 2), 2)
+        Dim DiferencaContribuicao = InovarServices.GLOBAL_.UtilService.Arredonda(Contrib - InovarServices.GLOBAL_.UtilService.Arredonda(Contrib111 + Contrib123 + Contrib242, 2), 2)
 
         Dim MSG = ""
         If DiferencaDesconto <> 0 Then
@@ -382,25 +382,25 @@ Partial Public Class JADSE
         Else
             ' Cut to 60 characters to match the field's MaxLength.
             txtNome.Text = Mid(DadosFuncionario.Nome, 1, 60)
-            txtNIF.Text = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(ServicoPessoal.GetNIFPessoal(DadosFuncionario.PK_Pessoal), 9, "0")
+            txtNIF.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(ServicoPessoal.GetNIFPessoal(DadosFuncionario.PK_Pessoal), 9, "0")
 
             Dim LDadosADSE As List(Of DALDTOs.DTOPessoalDescontos) = ServicoPessoal.DaListaPessoalDescontos(DadosFuncionario.PK_Pessoal, False)
-            Dim IDADSEF = (New GalmelioServices.Pessoal.DescontosService).DaIDDescontoADSEF()
+            Dim IDADSEF = (New InovarServices.Pessoal.DescontosService).DaIDDescontoADSEF()
             ' Discount 1 or the ADSEF id supplies the NUB and the rate. Discount 2 supplies the
             ' NCGA and discount 21 the NISS. If several entries match, the last one wins. Blank
             ' numbers for 2 and 21 are skipped, so those fields stay as they are.
             For Each Item In LDadosADSE
                 Select Case Item.FK_Desconto
                     Case 1, IDADSEF
-                        txtNUB.Text = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(GalmelioServices.GLOBAL_.UtilService.RetiraLetrasDaString(Item.NumBeneficiario), 9, "0")
+                        txtNUB.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(InovarServices.GLOBAL_.UtilService.RetiraLetrasDaString(Item.NumBeneficiario), 9, "0")
                         ' The percentage is stored as a fraction. Example: 3.5 becomes 0.035.
-                        TaxaADSE = GalmelioServices.GLOBAL_.UtilService.Arredonda(Item.Valor_Percentagem / 100, 5)
+                        TaxaADSE = InovarServices.GLOBAL_.UtilService.Arredonda(Item.Valor_Percentagem / 100, 5)
                     Case 2
                         If Trim(Item.NumBeneficiario) = "" Then Continue For
-                        txtNCGA.Text = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(GalmelioServices.GLOBAL_.UtilService.RetiraLetrasDaString(Item.NumBeneficiario), 7, "0")
+                        txtNCGA.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(InovarServices.GLOBAL_.UtilService.RetiraLetrasDaString(Item.NumBeneficiario), 7, "0")
                     Case 21
                         If Trim(Item.NumBeneficiario) = "" Then Continue For
-                        txtNISS.Text = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(GalmelioServices.GLOBAL_.UtilService.RetiraLetrasDaString(Item.NumBeneficiario), 11, "0")
+                        txtNISS.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(InovarServices.GLOBAL_.UtilService.RetiraLetrasDaString(Item.NumBeneficiario), 11, "0")
                 End Select
             Next
             ' FK_Pessoal set here is the key Gravar later uses to update NIF and NUB on the
@@ -427,15 +427,15 @@ Partial Public Class JADSE
     End Sub
 
     Private Sub txtRemuneracao111_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As KeyEventArgs) Handles txtRemuneracao111.EnterKeyDown
-        CalculaQuota(GalmelioServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, ""))
+        CalculaQuota(InovarServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, ""))
     End Sub
 
     Private Sub txtRemuneracao123_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As KeyEventArgs) Handles txtRemuneracao123.EnterKeyDown
-        CalculaQuota(GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, ""))
+        CalculaQuota(InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, ""))
     End Sub
 
     Private Sub txtRemuneracao242_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As KeyEventArgs) Handles txtRemuneracao242.EnterKeyDown
-        CalculaQuota(GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento))
+        CalculaQuota(InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento))
     End Sub
 
     Private Sub txtRemuneracao_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As KeyEventArgs) Handles txtRemuneracao.EnterKeyDown
@@ -457,7 +457,7 @@ Partial Public Class JADSE
             Utils.MostraMessageBox("Validação de Campos", "Não indicou o NIF")
             txtNIF.Focus()
             Exit Sub
-        ElseIf Not GalmelioServices.GLOBAL_.UtilService.ValidaNIF(CInt(txtNIF.Text)) Then
+        ElseIf Not InovarServices.GLOBAL_.UtilService.ValidaNIF(CInt(txtNIF.Text)) Then
             ' CInt fits because the NIF field allows at most 9 digits.
             Utils.MostraMessageBox("Validação de Campos", "NIF inválido")
             txtNIF.Focus()
@@ -529,19 +529,19 @@ Partial Public Class JADSE
         Dim FF As String = ""
         ' Lists the funding-source codes whose deduction is non-zero, joined by "/". Example:
         ' deductions on 111 and 242 only give the 111 code, then "/", then the 242 code.
-        If CDbl(txtDesconto111.Text) <> 0 Then FF = GalmelioServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
+        If CDbl(txtDesconto111.Text) <> 0 Then FF = InovarServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
         If CDbl(txtDesconto123.Text) <> 0 Then
             If Trim(FF) = "" Then
-                FF = GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
+                FF = InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
             Else
-                FF = FF & "/" & GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
+                FF = FF & "/" & InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
             End If
         End If
         If CDbl(txtDesconto242.Text) <> 0 Then
             If Trim(FF) = "" Then
-                FF = GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+                FF = InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
             Else
-                FF = FF & "/" & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+                FF = FF & "/" & InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
             End If
         End If
 
@@ -549,9 +549,9 @@ Partial Public Class JADSE
         Dim NISS As String = Trim(txtNISS.Text)
         Dim NCGA As String = Trim(txtNCGA.Text)
 
-        If NUB <> "" Then NUB = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(NUB, 9, "0")
-        If NISS <> "" Then NISS = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(NISS, 11, "0")
-        If NCGA <> "" Then NCGA = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(NCGA, 7, "0")
+        If NUB <> "" Then NUB = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(NUB, 9, "0")
+        If NISS <> "" Then NISS = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(NISS, 11, "0")
+        If NCGA <> "" Then NCGA = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(NCGA, 7, "0")
 
         Dim TipoTransferencia As Integer = 0
         Dim NIPCTransf As String = ""
@@ -559,7 +559,7 @@ Partial Public Class JADSE
         If cmbTransferencia.SelectedItem IsNot Nothing Then
             TipoTransferencia = CInt(cmbTransferencia.SelectedValue)
             If TipoTransferencia <> 0 Then
-                NIPCTransf = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(txtNIPCTransferencia.Text, 9, "0")
+                NIPCTransf = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(txtNIPCTransferencia.Text, 9, "0")
                 DataTransf = txtDataTransferencia.Text
             End If
         End If
@@ -578,7 +578,7 @@ Partial Public Class JADSE
 
         linhaFicheiro.Numero_Processo = CInt(txtProcesso.Text)
         linhaFicheiro.Nome_Beneficiario = txtNome.Text
-        linhaFicheiro.NIF_Beneficiario = GalmelioServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(txtNIF.Text, 9, "0")
+        linhaFicheiro.NIF_Beneficiario = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(txtNIF.Text, 9, "0")
         linhaFicheiro.NUB_Beneficiario = NUB
         linhaFicheiro.NCGA_Beneficiario = NCGA
         linhaFicheiro.NISS_Beneficiario = NISS
@@ -647,8 +647,8 @@ Partial Public Class JADSE
 
         If IsNumeric(txtContribuicao.Text) Then Contrib = CDbl(txtContribuicao.Text)
 
-        Dim DiferencaDesconto = GalmelioServices.GLOBAL_.UtilService.Arredonda(Desc - GalmelioServices.GLOBAL_.UtilService.Arredonda(Desc111 + Desc123 + Desc242, 2), 2)
-        Dim DiferencaContribuicao = GalmelioServices.GLOBAL_.UtilService.Arredonda(Contrib - GalmelioServices.GLOBAL_.UtilService.Arredonda(Contrib111 + Contrib123 + Contrib242, 2), 2)
+        Dim DiferencaDesconto = InovarServices.GLOBAL_.UtilService.Arredonda(Desc - InovarServices.GLOBAL_.UtilService.Arredonda(Desc111 + Desc123 + Desc242, 2), 2)
+        Dim DiferencaContribuicao = InovarServices.GLOBAL_.UtilService.Arredonda(Contrib - InovarServices.GLOBAL_.UtilService.Arredonda(Contrib111 + Contrib123 + Contrib242, 2), 2)
 
         Dim CorrigirFF111 As Boolean = (Desc111 <> 0)
         Dim CorrigirFF123 As Boolean = (Desc123 <> 0)
@@ -665,14 +665,14 @@ Partial Public Class JADSE
         ' contribution difference goes to the same source, even if that source's contribution is
         ' zero, because the choice is made on deductions only.
         If CorrigirFF111 Then
-            txtDesconto111.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(CDbl(txtDesconto111.Text) + DiferencaDesconto, 2)
-            txtContribuicao111.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(CDbl(txtContribuicao111.Text) + DiferencaContribuicao, 2)
+            txtDesconto111.Text = InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(txtDesconto111.Text) + DiferencaDesconto, 2)
+            txtContribuicao111.Text = InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(txtContribuicao111.Text) + DiferencaContribuicao, 2)
         ElseIf CorrigirFF123 Then
-            txtDesconto123.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(CDbl(txtDesconto123.Text) + DiferencaDesconto, 2)
-            txtContribuicao123.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(CDbl(txtContribuicao123.Text) + DiferencaContribuicao, 2)
+            txtDesconto123.Text = InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(txtDesconto123.Text) + DiferencaDesconto, 2)
+            txtContribuicao123.Text = InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(txtContribuicao123.Text) + DiferencaContribuicao, 2)
         Else
-            txtDesconto242.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(CDbl(txtDesconto242.Text) + DiferencaDesconto, 2)
-            txtContribuicao242.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(CDbl(txtContribuicao242.Text) + DiferencaContribuicao, 2)
+            txtDesconto242.Text = InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(txtDesconto242.Text) + DiferencaDesconto, 2)
+            txtContribuicao242.Text = InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(txtContribuicao242.Text) + DiferencaContribuicao, 2)
         End If
 
         ' Saving closes and disposes the form, so nothing after this line can touch the controls.
@@ -717,7 +717,7 @@ Partial Public Class JADSE
     End Sub
 
     Private Sub DefineAcesso()
-        If UserHelper.TipoUtilizadorProgramaGalmelio Then
+        If UserHelper.TipoUtilizadorProgramaInovar Then
             confp = New DALDTOs.configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")
         Else
             ' Access is looked up by this form's Grupo and NomeDescritivo. The save button is
@@ -728,15 +728,15 @@ Partial Public Class JADSE
     End Sub
 
     Private Sub txtRemuneracao111Entidade_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As KeyEventArgs) Handles txtRemuneracao111Entidade.EnterKeyDown
-        CalculaContribuicao(GalmelioServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, ""))
+        CalculaContribuicao(InovarServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, ""))
     End Sub
 
     Private Sub txtRemuneracao123Entidade_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As KeyEventArgs) Handles txtRemuneracao123Entidade.EnterKeyDown
-        CalculaContribuicao(GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, ""))
+        CalculaContribuicao(InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, ""))
     End Sub
 
     Private Sub txtRemuneracao242Entidade_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As KeyEventArgs) Handles txtRemuneracao242Entidade.EnterKeyDown
-        CalculaContribuicao(GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento))
+        CalculaContribuicao(InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento))
     End Sub
 
     Private Sub txtRemuneracaoEntidade_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As KeyEventArgs) Handles txtRemuneracaoEntidade.EnterKeyDown

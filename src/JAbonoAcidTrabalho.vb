@@ -1,9 +1,9 @@
 Public Partial Class JAbonoAcidTrabalho
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     Public Event AlterouDados(ByVal ValorAbono As Double, ByVal TemRetroactivo As Boolean, ByVal ValorRetroactivo As Double, ByVal ValorMultiMoeda As Double, ByVal RetroativoMultiMoeda As Double)
 
     Dim JanelaBloqueada As Boolean = False
-    Dim _VencDF As TalroZo.DALDTOs.DTOVencimentosDadosFunc
+    Dim _VencDF As InovarServices.DALDTOs.DTOVencimentosDadosFunc
     Dim _Ano As Integer = 0
     Dim _Mes As Integer = 0
 
@@ -19,18 +19,18 @@ Public Partial Class JAbonoAcidTrabalho
             _Nome_Abono = value
         End Set
     End Property
-    Dim _DTOVencSimples As TalroZo.DALDTOs.DTOVencAcidenteTrabalho
+    Dim _DTOVencSimples As InovarServices.DALDTOs.DTOVencAcidenteTrabalho
     <System.ComponentModel.Browsable(False)> _
-    Public Property DTOVencSimples() As TalroZo.DALDTOs.DTOVencAcidenteTrabalho
+    Public Property DTOVencSimples() As InovarServices.DALDTOs.DTOVencAcidenteTrabalho
         Get
             Return _DTOVencSimples
         End Get
-        Set(ByVal value As TalroZo.DALDTOs.DTOVencAcidenteTrabalho)
+        Set(ByVal value As InovarServices.DALDTOs.DTOVencAcidenteTrabalho)
             _DTOVencSimples = value
         End Set
     End Property
 
-    Public Sub PopulateForm(ByVal VencDF As TalroZo.DALDTOs.DTOVencimentosDadosFunc, ByVal Ano As Integer, ByVal Mes As Integer, ByVal Docente As Boolean)
+    Public Sub PopulateForm(ByVal VencDF As InovarServices.DALDTOs.DTOVencimentosDadosFunc, ByVal Ano As Integer, ByVal Mes As Integer, ByVal Docente As Boolean)
         Me.Cursor = Cursors.WaitCursor
 
         _VencDF = VencDF
@@ -93,11 +93,11 @@ Public Partial Class JAbonoAcidTrabalho
         If JanelaBloqueada = True Then Faltas.BloqueiaDados()
         Faltas.ShowDialog()
     End Sub
-    Private Sub AlterouDiasFaltas(ByVal DT As List(Of TalroZo.DALDTOs.DTOVencimentoFaltasDescontar), ByVal TotalDias As Integer)
+    Private Sub AlterouDiasFaltas(ByVal DT As List(Of InovarServices.DALDTOs.DTOVencimentoFaltasDescontar), ByVal TotalDias As Integer)
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim ServicoVenc As TalroZo.Pessoal.UtilVencimentosService = New TalroZo.Pessoal.UtilVencimentosService
+        Dim ServicoVenc As InovarServices.Pessoal.UtilVencimentosService = New InovarServices.Pessoal.UtilVencimentosService
         ' Only the on-screen amount changes; DTOVencSimples keeps its old value until Validar is
         ' clicked.
         txtValor.Text = ServicoVenc.CalculaValorDescontoFaltasDiasTemposRubricaPrincipal(2, 30, _VencDF.Vencimento_Horario, TotalDias, 0, _VencDF.Horario_Completo, _Docente, _Ano, _Mes)

@@ -1,13 +1,13 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.GLOBAL_
+Imports InovarServices.DALDTOs
+Imports InovarServices.GLOBAL_
 
 Partial Public Class JAbonoFalhas
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region " VARIÁVEIS PRIVADAS "
 
-    Private ServicoUtilVenc As New GalmelioServices.Pessoal.UtilVencimentosService
+    Private ServicoUtilVenc As New InovarServices.Pessoal.UtilVencimentosService
 
 #End Region
 

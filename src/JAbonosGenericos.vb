@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common.Resources
-Imports GalmelioDal
+Imports InovarDal
 
 Public Class JAbonosGenericos
 
@@ -23,13 +23,13 @@ Public Class JAbonosGenericos
         End Set
     End Property
 
-    Private _DTOVenc As GalmelioServices.DALDTOs.DTOVencAbonoGenerico
+    Private _DTOVenc As InovarServices.DALDTOs.DTOVencAbonoGenerico
     <Browsable(False)>
-    Public Property DTOVenc() As GalmelioServices.DALDTOs.DTOVencAbonoGenerico
+    Public Property DTOVenc() As InovarServices.DALDTOs.DTOVencAbonoGenerico
         Get
             Return _DTOVenc
         End Get
-        Set(ByVal value As GalmelioServices.DALDTOs.DTOVencAbonoGenerico)
+        Set(ByVal value As InovarServices.DALDTOs.DTOVencAbonoGenerico)
             _DTOVenc = value
         End Set
     End Property

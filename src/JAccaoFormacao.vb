@@ -1,14 +1,14 @@
 Partial Public Class JAccaoFormacao
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region " Global Variables"
 
-    Dim _Accao As TalroZo.DALDTOs.DTOPessoalAccaoFormacao
+    Dim _Accao As InovarServices.DALDTOs.DTOPessoalAccaoFormacao
     Dim _Docente As Boolean
     Dim _fkPessoal As Integer
-    Dim sImagens As New TalroZo.Pessoal.ImagensService
+    Dim sImagens As New InovarServices.Pessoal.ImagensService
     Dim filepath As String
-    Dim DTODoc As New List(Of TalroZo.DALDTOs.DTODocumentoPessoalAccaoFormacao)
+    Dim DTODoc As New List(Of InovarServices.DALDTOs.DTODocumentoPessoalAccaoFormacao)
     ''' <summary>
     ''' This stays 0 for a new action and is used as the action key for a new attachment.
     ''' </summary>
@@ -31,11 +31,11 @@ Partial Public Class JAccaoFormacao
 #Region " Properties "
 
     <System.ComponentModel.Browsable(False)>
-    Public Property Accao() As TalroZo.DALDTOs.DTOPessoalAccaoFormacao
+    Public Property Accao() As InovarServices.DALDTOs.DTOPessoalAccaoFormacao
         Get
             Return (_Accao)
         End Get
-        Set(ByVal value As TalroZo.DALDTOs.DTOPessoalAccaoFormacao)
+        Set(ByVal value As InovarServices.DALDTOs.DTOPessoalAccaoFormacao)
             _Accao = value
         End Set
     End Property
@@ -62,7 +62,7 @@ Partial Public Class JAccaoFormacao
 #End Region
 
 #Region " Events "
-    Public Event AccaoFormacaoAdicionada(ByVal AccaoFormacao As TalroZo.DALDTOs.DTOPessoalAccaoFormacao, ByVal Editado As Boolean)
+    Public Event AccaoFormacaoAdicionada(ByVal AccaoFormacao As InovarServices.DALDTOs.DTOPessoalAccaoFormacao, ByVal Editado As Boolean)
 #End Region
 
 #Region " Methods "
@@ -318,8 +318,8 @@ Partial Public Class JAccaoFormacao
         ' Both sides are rounded to 2 decimals before comparing. For example, 30 hours against a
         ' step total of 30.004 gives 30.00 on each side and passes.
         If IsNumeric(Me.TxtHoras.Text) AndAlso CInt(Me.TxtHoras.Text) > 0 AndAlso Accao._ListaEscaloes IsNot Nothing AndAlso Accao._ListaEscaloes.Count > 0 Then
-            Dim HorasEscaloes = TalroZo.GLOBAL_.UtilService.Arredonda(Me.Accao._ListaEscaloes.Sum(Function(x) x._Horas), 2)
-            If TalroZo.GLOBAL_.UtilService.Arredonda(CDbl(Me.TxtHoras.Text), 2) < HorasEscaloes Then
+            Dim HorasEscaloes = InovarServices.GLOBAL_.UtilService.Arredonda(Me.Accao._ListaEscaloes.Sum(Function(x) x._Horas), 2)
+            If InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(Me.TxtHoras.Text), 2) < HorasEscaloes Then
                 Msg.ConteudoMensagem &= "Total de horas tem que ser maior ou igual ao total de horas no escalão." & vbCrLf
                 Erro = True
             End If
@@ -327,14 +327,14 @@ Partial Public Class JAccaoFormacao
 
         If IsDate(Me.msktxtDataInicio.Text) Then
             ' Future dates are rejected and today is accepted.
-            If TalroZo.GLOBAL_.UtilService.CDateMinha(Me.msktxtDataInicio.Text) > DateTime.Now.Date Then
+            If InovarServices.GLOBAL_.UtilService.CDateMinha(Me.msktxtDataInicio.Text) > DateTime.Now.Date Then
                 Msg.ConteudoMensagem &= "A data de início tem que ser inferior ao dia de hoje." & vbCrLf
                 Erro = True
             End If
         End If
 
         If IsDate(Me.msktxtDataTermo.Text) Then
-            If TalroZo.GLOBAL_.UtilService.CDateMinha(Me.msktxtDataTermo.Text) > DateTime.Now.Date Then
+            If InovarServices.GLOBAL_.UtilService.CDateMinha(Me.msktxtDataTermo.Text) > DateTime.Now.Date Then
                 Msg.ConteudoMensagem &= "A data de termo tem que ser inferior ao dia de hoje." & vbCrLf
                 Erro = True
             End If
@@ -388,7 +388,7 @@ Partial Public Class JAccaoFormacao
         ' The new DTO reuses the existing record's key and IGEFE origin, or 0 and False for a new
         ' one. It also passes Accao._ListaEscaloes itself, so the step rows added or removed in
         ' this form go back to the caller with it.
-        Dim LAccaoFormacao As New TalroZo.DALDTOs.DTOPessoalAccaoFormacao(PKAcao, LocAnoLectivo, LocFormacao, LocHoras, LocDescr, LocCreditos, Me.DTODoc, Me.txtInstituicao.Text, LocDataInicio, LocDataTermo, Me.txtClassificacao.Text, Me.chkArtigo8.Checked, Me.chkArtigo9.Checked, LocHorasPorUtilizar, OrigemRegistoIGEFE, Accao._ListaEscaloes)
+        Dim LAccaoFormacao As New InovarServices.DALDTOs.DTOPessoalAccaoFormacao(PKAcao, LocAnoLectivo, LocFormacao, LocHoras, LocDescr, LocCreditos, Me.DTODoc, Me.txtInstituicao.Text, LocDataInicio, LocDataTermo, Me.txtClassificacao.Text, Me.chkArtigo8.Checked, Me.chkArtigo9.Checked, LocHorasPorUtilizar, OrigemRegistoIGEFE, Accao._ListaEscaloes)
 
         Dim FormacaoEditada As Boolean = False
         If Accao IsNot Nothing Then
@@ -488,7 +488,7 @@ Partial Public Class JAccaoFormacao
             If DTODoc.Count = 0 Then
                 ' A new attachment is linked to fkPessoal and PKPessoalAccao, which is 0 for an
                 ' action not yet saved.
-                Dim LDTODoc As New TalroZo.DALDTOs.DTODocumentoPessoalAccaoFormacao(0, Me.fkPessoal, Me.PKPessoalAccao, Bytes, NomeF, Descricao)
+                Dim LDTODoc As New InovarServices.DALDTOs.DTODocumentoPessoalAccaoFormacao(0, Me.fkPessoal, Me.PKPessoalAccao, Bytes, NomeF, Descricao)
                 DTODoc.Add(LDTODoc)
             Else
                 DTODoc(0).Documento_Anexo = Bytes
@@ -522,7 +522,7 @@ Partial Public Class JAccaoFormacao
 
     Private Sub btVerAnexo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btVerAnexo.Click
         If Not Me.Accao Is Nothing AndAlso Not Me.Accao.Anexos_AccaoFormacao Is Nothing AndAlso Me.Accao.Anexos_AccaoFormacao.Count > 0 Then
-            Me.SendFile(Me.Accao.Anexos_AccaoFormacao(0).Documento_Anexo, Me.txtAnexo.Text, MilaLia.Core.Shared.DownloadContentType.Attachment)
+            Me.SendFile(Me.Accao.Anexos_AccaoFormacao(0).Documento_Anexo, Me.txtAnexo.Text, InovarMais.Core.Shared.DownloadContentType.Attachment)
         Else
             MyMsg.W("Não existe anexo")
         End If
@@ -530,7 +530,7 @@ Partial Public Class JAccaoFormacao
 
     Private Sub DGEscaloes_CellClick(sender As Object, e As Gizmox.WebGUI.Forms.DataGridViewCellEventArgs) Handles DGEscaloes.CellClick
         If e.RowIndex >= 0 AndAlso Me.DGEscaloes.CurrentRow IsNot Nothing AndAlso e.ColumnIndex = Me.dgtApagar.Index Then
-            Dim escalao As TalroZo.DALDTOs.DTOPessoalAcaoFormHorasEscalao = Me.DGEscaloes.Rows(e.RowIndex).Tag
+            Dim escalao As InovarServices.DALDTOs.DTOPessoalAcaoFormHorasEscalao = Me.DGEscaloes.Rows(e.RowIndex).Tag
             ' Steps below the current IGEFE step count as validated and cannot be deleted. With a
             ' current step of 5, step "3" is blocked and "5" is allowed. A non-numeric step, or a
             ' current step of 0, blocks nothing.
@@ -542,9 +542,9 @@ Partial Public Class JAccaoFormacao
         End If
     End Sub
 
-    Private Sub ApagaEscalao(ByVal Escalao As TalroZo.DALDTOs.DTOPessoalAcaoFormHorasEscalao)
+    Private Sub ApagaEscalao(ByVal Escalao As InovarServices.DALDTOs.DTOPessoalAcaoFormHorasEscalao)
         Me.Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
-        Dim BD As New TalroZo.Pessoal.PessoalServiceNew()
+        Dim BD As New InovarServices.Pessoal.PessoalServiceNew()
         ' The step row is deleted in the database immediately, logged with the user's IP. It is
         ' then removed from the list, and the grid and remaining hours are recomputed.
         BD.DeletePessoalAcaoFormacaoHorasEscalao(Escalao._PKPessoalAcaoFormacaoHorasEscalao, UserHelper.LogUtilizadorIP)
@@ -557,14 +557,14 @@ Partial Public Class JAccaoFormacao
     Private Sub btNovoEscalao_Click(sender As Object, e As EventArgs) Handles btNovoEscalao.Click
         ' A new step starts with key 0, an empty step and 0 hours. It reaches the list only if the
         ' popup raises Gravou.
-        Dim Escalao = New TalroZo.DALDTOs.DTOPessoalAcaoFormHorasEscalao(0, "", 0)
+        Dim Escalao = New InovarServices.DALDTOs.DTOPessoalAcaoFormHorasEscalao(0, "", 0)
         Dim Popup As New JFormacaoHorasEscalao
         AddHandler Popup.Gravou, AddressOf CriouEscalaoes
         Popup.PopulateForm(Escalao, Me._EscalaoIGEFEAtual)
         Popup.ShowDialog()
     End Sub
 
-    Private Sub CriouEscalaoes(Escalao As TalroZo.DALDTOs.DTOPessoalAcaoFormHorasEscalao)
+    Private Sub CriouEscalaoes(Escalao As InovarServices.DALDTOs.DTOPessoalAcaoFormHorasEscalao)
         Accao._ListaEscaloes.Add(Escalao)
         ' The form is marked as changed with a red validate button and a notice, so the user
         ' validates again.
@@ -574,7 +574,7 @@ Partial Public Class JAccaoFormacao
         CheckHorasPorUtilizar()
     End Sub
 
-    Private Sub AtualizaEscaloes(Escalao As TalroZo.DALDTOs.DTOPessoalAcaoFormHorasEscalao)
+    Private Sub AtualizaEscaloes(Escalao As InovarServices.DALDTOs.DTOPessoalAcaoFormHorasEscalao)
         ' Marks the form as changed, then rebuilds the grid and remaining hours from
         ' _ListaEscaloes.
         Me.lblInfoValidar.Visible = True
@@ -586,7 +586,7 @@ Partial Public Class JAccaoFormacao
     Private Sub DGEscaloes_CellDoubleClick(sender As Object, e As Gizmox.WebGUI.Forms.DataGridViewCellEventArgs) Handles DGEscaloes.CellDoubleClick
         ' A double click on any column except the delete column opens the step for editing.
         If e.RowIndex >= 0 AndAlso Me.DGEscaloes.CurrentRow IsNot Nothing AndAlso Not e.ColumnIndex = Me.dgtApagar.Index Then
-            Dim Escalao As TalroZo.DALDTOs.DTOPessoalAcaoFormHorasEscalao = Me.DGEscaloes.Rows(e.RowIndex).Tag
+            Dim Escalao As InovarServices.DALDTOs.DTOPessoalAcaoFormHorasEscalao = Me.DGEscaloes.Rows(e.RowIndex).Tag
             Dim Popup As New JFormacaoHorasEscalao
             AddHandler Popup.Gravou, AddressOf AtualizaEscaloes
             Popup.PopulateForm(Escalao, Me._EscalaoIGEFEAtual)

@@ -1,10 +1,10 @@
 Imports Gizmox.WebGUI.Forms
 Imports InovarServices
-Imports MilaLia.Core.Extensions
+Imports InovarMais.Core.Extensions
 Imports Gizmox.WebGUI.Common
 
 Public Class JAddSaidaTrabalhador
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region " Properties "
     Dim _ano As Integer

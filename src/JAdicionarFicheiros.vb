@@ -4,7 +4,7 @@ Imports InovarServices.Pessoal
 
 Public Class JAdicionarFicheiros
 
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region "EVENTS"
 

@@ -1,5 +1,5 @@
-Imports MilaLia.Core
-Imports MilaLia.Core.Web
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
 Imports InovarServices
 Imports Gizmox.WebGui.Forms
 

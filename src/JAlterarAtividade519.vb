@@ -1,7 +1,7 @@
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Forms.Extenders
 Imports InovarServices.Pessoal
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 Public Class JAlterarAtividade519
 
     Private sAuxilios As New AuxiliosService

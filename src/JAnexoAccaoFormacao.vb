@@ -1,5 +1,5 @@
 Public Class JAnexoAccaoFormacao
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'Variaveis internas
     Private filepath As String
@@ -132,7 +132,7 @@ Public Class JAnexoAccaoFormacao
     Private Sub btVerAnexo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btVerAnexo.Click
 
         If Not _AnexoAtual Is Nothing Then
-            SendFile(_AnexoAtual, _DescricaoAnexoAtual, MilaLia.Core.Shared.DownloadContentType.Attachment)
+            SendFile(_AnexoAtual, _DescricaoAnexoAtual, InovarMais.Core.Shared.DownloadContentType.Attachment)
         Else
             MyMsg.W("Não existe anexo")
         End If
@@ -173,7 +173,7 @@ Public Class JAnexoAccaoFormacao
     Private Sub btVerNovoAnexo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btVerNovoAnexo.Click
 
         If Not _NovoAnexo Is Nothing Then
-            SendFile(_NovoAnexo, _DescricaoNovoAnexo, MilaLia.Core.Shared.DownloadContentType.Attachment)
+            SendFile(_NovoAnexo, _DescricaoNovoAnexo, InovarMais.Core.Shared.DownloadContentType.Attachment)
         Else
             MyMsg.W("Não existe anexo")
         End If

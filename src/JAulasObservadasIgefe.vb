@@ -1,11 +1,11 @@
 Imports System.ComponentModel
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioMais.Core.Web
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
+Imports InovarServices
 
 Public Class JAulasObservadasIgefe
     Inherits FormBase

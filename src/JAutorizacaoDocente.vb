@@ -1,9 +1,9 @@
 Imports InovarServices.Pessoal
 Imports InovarDal.DALPESSOAL
-Imports MilaLia.Utilizadores
+Imports InovarMais.Utilizadores
 
 Public Class JAutorizacaoDocente
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Event GravouDados(ByVal TipoAutorizacao As String, ByVal DataAutorizacao As String)
     Public Event GravouDadosGlobal()

@@ -1,9 +1,9 @@
 Imports Gizmox.WebGUI.Forms
-Imports TalroZo
-Imports TalroZo.Pessoal
+Imports InovarServices
+Imports InovarServices.Pessoal
 
 Public Class JAutorizarFaltasGlobal
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Event GravouAutorizacoes()
 

@@ -2,7 +2,7 @@ Imports Gizmox.WebGUI.Forms
 Imports InovarServices
 
 Public Class JAuxReporEntidadePatronalSet2014
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     Implements IConfigureAccess
 
     ''' <summary>

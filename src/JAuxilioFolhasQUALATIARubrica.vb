@@ -1,8 +1,8 @@
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.Pessoal
+Imports InovarServices
+Imports InovarServices.DALDTOs
 Public Class JAuxilioFolhasQUALATIARubrica
   Inherits FormBase
 

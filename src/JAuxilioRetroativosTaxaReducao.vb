@@ -2,13 +2,13 @@ Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Common.Resources
 Imports InovarServices.Pessoal
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 ''' <summary>
 ''' This pop-up lists earlier and retroactive amounts per employee. It can apply the totals to the
 ''' current payslip or, in the general listing, pick an employee.
 ''' </summary>
 Public Class JAuxilioRetroativosTaxaReducao 'Inherits from FormBase
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Dim sAux As New AuxiliosService
     Dim _ldto As New List(Of DTOPessoalAuxiliosVencimentoSet2014)
@@ -116,7 +116,7 @@ Public Class JAuxilioRetroativosTaxaReducao 'Inherits from FormBase
                         j._TotalGratificacao, j._TotalGratificacaoRetroativo, CDbl(r.Cells(Me.dgtTotal.Name).Value), IIf(j._JaAplicouRetroativos, "SIM", "NÃO"))
         Next
 
-        MyBase.SendFile(UiExtensions.ExportToNewByteArrayExcel(TAB), "RetroativosTaxaReducao.xls", MilaLia.Core.Shared.DownloadContentType.Excel)
+        MyBase.SendFile(UiExtensions.ExportToNewByteArrayExcel(TAB), "RetroativosTaxaReducao.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
 
         Me.Cursor = Cursors.Default
     End Sub
@@ -195,7 +195,7 @@ Public Class JAuxilioRetroativosTaxaReducao 'Inherits from FormBase
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim filePath As String = Utils.GetPhysicalWebPath(Me) & "MISI_Util\Vencimentos_Outubro_2014.pdf"
-            MyBase.SendFile(filePath, "Vencimentos_Outubro_2014.pdf", MilaLia.Core.Shared.DownloadContentType.Pdf)
+            MyBase.SendFile(filePath, "Vencimentos_Outubro_2014.pdf", InovarMais.Core.Shared.DownloadContentType.Pdf)
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default

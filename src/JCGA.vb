@@ -1,14 +1,14 @@
-Imports GalmelioServices
+Imports InovarServices
 
 Imports System.Collections.Generic
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Pessoal
+Imports InovarServices.Pessoal
 Imports Pessoal.Utils
-Imports GalmelioServices.GLOBAL_
+Imports InovarServices.GLOBAL_
 
 
 Public Class JCGA
-  Inherits GalmelioMais.Core.Web.FormBase
+  Inherits InovarMais.Core.Web.FormBase
   Implements IConfigureAccess
 
   Private NovoRegisto As Boolean = False
@@ -20,13 +20,13 @@ Public Class JCGA
 
 #Region "IConfigureAccess"
 
-  Public ReadOnly Property Grupo() As String Implements GalmelioServices.IConfigureAccess.Grupo
+  Public ReadOnly Property Grupo() As String Implements InovarServices.IConfigureAccess.Grupo
     Get
       Return "Vencimentos"
     End Get
   End Property
 
-  Public ReadOnly Property NomeDescritivo() As String Implements GalmelioServices.IConfigureAccess.NomeDescritivo
+  Public ReadOnly Property NomeDescritivo() As String Implements InovarServices.IConfigureAccess.NomeDescritivo
     Get
       Return "Caixa Geral de Aposentações"
     End Get
@@ -776,7 +776,7 @@ Public Class JCGA
   ''' and the save button shows only with create or edit rights.
   ''' </summary>
   Private Sub DefineAcesso()
-    If UserHelper.TipoUtilizadorProgramaGalmelio Then
+    If UserHelper.TipoUtilizadorProgramaInovar Then
       confp = New DALDTOs.configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")
     Else
       confp = UserHelper.LPerfis_Acesso_.Find(Function(x) (x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo))

@@ -1,14 +1,14 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
+Imports InovarServices
+Imports InovarServices.DALDTOs
 
 Partial Public Class JComunicacaoDocente
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 
 #Region "  FUNÇÕES/PROCEDIMENTOS PUBLICOS  "
 
-    Private ServicoFaltas As New GalmelioServices.Pessoal.FaltasService
+    Private ServicoFaltas As New InovarServices.Pessoal.FaltasService
     Public Event GravouDados()
 
     Private dirtyWarning As New WarningOnDirty

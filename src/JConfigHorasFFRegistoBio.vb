@@ -1,7 +1,7 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioMais.Recaptcha
-Imports GalmelioMais.Core.Web
+Imports InovarServices
+Imports InovarMais.Recaptcha
+Imports InovarMais.Core.Web
 ''' <summary>
 ''' Edits the hours each staff member has in three funding sources, recalculating each source's
 ''' salary share and the totals; changes stay in the grid until saved.
@@ -9,7 +9,7 @@ Imports GalmelioMais.Core.Web
 Public Class JConfigHorasFFRegistoBio
     Inherits FormBase
 
-    Private sTempoS As New GalmelioServices.Pessoal.TempoServicoService()
+    Private sTempoS As New InovarServices.Pessoal.TempoServicoService()
     ''' <summary>
     ''' Everything PopulateForm loaded; the teacher filters build their lists from it.
     ''' </summary>
@@ -378,7 +378,7 @@ Public Class JConfigHorasFFRegistoBio
         Next
         MyTable.AcceptChanges()
 
-        SendFile(MyTable.ExportToNewByteArrayExcel(), "Listagem.xls", GalmelioMais.Core.Shared.DownloadContentType.Excel)
+        SendFile(MyTable.ExportToNewByteArrayExcel(), "Listagem.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
         Cursor = Cursors.Default
 
     End Sub

@@ -2,16 +2,16 @@ Option Explicit On
 
 Imports System.Drawing
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
+Imports InovarServices
 
 ''' <summary>
 ''' Edits the meal-allowance flag and amount in the school's second currency for the staff ids
 ''' passed to PopulateForm. Each grid row keeps its DTO in Tag.
 ''' </summary>
 Public Class JConfigSubRefMultiMoeda
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
-    Dim sVenc As New GalmelioServices.Pessoal.VencimentoMultiMoedaService
+    Dim sVenc As New InovarServices.Pessoal.VencimentoMultiMoedaService
     ''' <summary>
     ''' Full unfiltered list. The D/ND filters rebuild the grid from it, and saving writes into
     ''' these same DTOs, so saved values survive a filter change.
@@ -301,7 +301,7 @@ Public Class JConfigSubRefMultiMoeda
 
         DT.AcceptChanges()
 
-        SendFile(DT.ExportToNewByteArrayExcel, "Listagem.xls", GalmelioMais.Core.Shared.DownloadContentType.Excel)
+        SendFile(DT.ExportToNewByteArrayExcel, "Listagem.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
 
         Me.Cursor = Cursors.Default
 

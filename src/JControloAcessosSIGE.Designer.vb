@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class JControloAcessosSIGE
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'Descartar substituições de formulário para limpar a lista de componente.
     <System.Diagnostics.DebuggerNonUserCode()> _

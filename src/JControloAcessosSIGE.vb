@@ -2,12 +2,12 @@ Imports Gizmox.WebGUI.Forms
 Imports InovarServices.API.SIGEWeb.Models
 Imports InovarServices.DALDTOs
 Imports TaskBarEx
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core.Shared
 Imports InovarServices.Pessoal
 Imports System.Linq
 
 Public Class JControloAcessosSIGE
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region "- Variables -"
 
@@ -52,7 +52,7 @@ Public Class JControloAcessosSIGE
 
             For Each Assiduidade In _ListaAcessos(Funcionario).OrderByDescending(Function(x) x.Data)
                 Dim DiaSemana = Utils.DaDiaSemana(Assiduidade.Data, True)
-                Dim Hora = Split(MilaLia.Core.Extensions.Dates.To_ddmmyyyyhhmmss(Assiduidade.Data), " ")
+                Dim Hora = Split(InovarMais.Core.Extensions.Dates.To_ddmmyyyyhhmmss(Assiduidade.Data), " ")
                 Dim HoraEntrada = ""
 
                 ' The time is the part after the first space of the formatted date. Without a
@@ -61,7 +61,7 @@ Public Class JControloAcessosSIGE
                     HoraEntrada = Hora(1)
                 End If
 
-                DGAcessos.Rows.Add({Funcionario.NumProcesso, Funcionario.Nome, Funcionario.Docente, MilaLia.Core.Extensions.Dates.To_ddmmyyyy_ZeroPadded(Assiduidade.Data), DiaSemana, HoraEntrada, Assiduidade.PontoAcesso, Assiduidade.Sentido})
+                DGAcessos.Rows.Add({Funcionario.NumProcesso, Funcionario.Nome, Funcionario.Docente, InovarMais.Core.Extensions.Dates.To_ddmmyyyy_ZeroPadded(Assiduidade.Data), DiaSemana, HoraEntrada, Assiduidade.PontoAcesso, Assiduidade.Sentido})
                 DGAcessos.LastRow.Tag = Funcionario
 
             Next

@@ -1,9 +1,9 @@
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.DALDTOs
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarServices.GLOBAL_
+Imports InovarServices.DALDTOs
 Public Class JDescendente
     Inherits FormBase
 

@@ -1,10 +1,10 @@
-Imports GalmelioDal.DAL.DALPessoal
+Imports InovarDal.DAL.DALPessoal
 Imports i9.Core.Helpers
 Imports System.Linq
 Imports Gizmox.WebGUI.Forms
 
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOsPESSOAL
 
 
 Public Class JDescontoPenhoraAssocVencimento
@@ -23,7 +23,7 @@ Public Class JDescontoPenhoraAssocVencimento
 
     Private Sub PreencheComboAno()
         Dim dt As New DataTable
-        Dim anos As List(Of Integer) = (New GalmelioServices.Pessoal.UtilVencimentosService).DaListaAnosParaFazerVencimento(UserHelper.IDDaEscola)
+        Dim anos As List(Of Integer) = (New InovarServices.Pessoal.UtilVencimentosService).DaListaAnosParaFazerVencimento(UserHelper.IDDaEscola)
 
         dt.Columns.Add("ID", GetType(Integer))
         dt.Columns.Add("Valor", GetType(String))

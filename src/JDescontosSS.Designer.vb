@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class JDescontosSS
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'Formulário overrides dispose para limpar a lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _

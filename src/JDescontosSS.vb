@@ -1,7 +1,7 @@
 Option Explicit On
 
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
+Imports InovarServices
+Imports InovarServices.Pessoal
 Imports Gizmox.WebGUI.Forms
 
 ''' <summary>
@@ -9,12 +9,12 @@ Imports Gizmox.WebGUI.Forms
 ''' total, through AlterouDados.
 ''' </summary>
 Public Class JDescontosSS
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     ''' <summary>
     ''' Carries every grid line and the total discount rounded to two decimals.
     ''' </summary>
-    Public Event AlterouDados(ByVal DTO As List(Of GalmelioServices.DALDTOs.DTOVencimentoDescontoSS), ByVal ValorDesconto As Double)
+    Public Event AlterouDados(ByVal DTO As List(Of InovarServices.DALDTOs.DTOVencimentoDescontoSS), ByVal ValorDesconto As Double)
 
     Dim JanelaBloqueada As Boolean = False
 
@@ -34,7 +34,7 @@ Public Class JDescontosSS
     Public Property FKVencimento As Integer
 
     <ComponentModel.Browsable(False)> _
-    Public Property DTODescSS() As List(Of GalmelioServices.DALDTOs.DTOVencimentoDescontoSS)
+    Public Property DTODescSS() As List(Of InovarServices.DALDTOs.DTOVencimentoDescontoSS)
 
     <ComponentModel.Browsable(False)> _
     Public Property AnoVenc As Integer
@@ -98,12 +98,12 @@ Public Class JDescontosSS
 
         'Calcular a soma de todos os descontos
         Dim Total As Double
-        Dim DtoLista As New List(Of GalmelioServices.DALDTOs.DTOVencimentoDescontoSS)
+        Dim DtoLista As New List(Of InovarServices.DALDTOs.DTOVencimentoDescontoSS)
 
         For Each oRow As Gizmox.WebGUI.Forms.DataGridViewRow In DGSS.Rows
             ' Every grid row must carry its DTO in Tag. PreencheTabela sets it for each row it
             ' adds.
-            Dim Dto = DirectCast(oRow.Tag, GalmelioServices.DALDTOs.DTOVencimentoDescontoSS)
+            Dim Dto = DirectCast(oRow.Tag, InovarServices.DALDTOs.DTOVencimentoDescontoSS)
             DtoLista.Add(Dto)
         Next
 
@@ -126,7 +126,7 @@ Public Class JDescontosSS
             Dim Referencia As String = ""
             Dim TaxaDesconto As Double = 0.0
             ' The default rate comes from desconto 21, the same one btNovo_Click reads.
-            TaxaDesconto = (New GalmelioDal.DALPESSOAL.Desconto(21)).ValorDescontar
+            TaxaDesconto = (New InovarDal.DALPESSOAL.Desconto(21)).ValorDescontar
 
             If MesVenc > 12 Then
                 ' When MesVenc exceeds 12, the month is taken from its second character onward.
@@ -138,13 +138,13 @@ Public Class JDescontosSS
                 Referencia = AnoVenc & If(MesVenc < 10, "0", "") & MesVenc
             End If
 
-            DTODescSS = New List(Of GalmelioServices.DALDTOs.DTOVencimentoDescontoSS)
+            DTODescSS = New List(Of InovarServices.DALDTOs.DTOVencimentoDescontoSS)
             ' With no lines, one default line is built: natureza P, sign +, zero days, pay and
             ' discount.
-            DTODescSS.Add(New GalmelioServices.DALDTOs.DTOVencimentoDescontoSS(0, FKVencimento, Referencia, ServicoPessoal.DaNumeroSS_CGA_ADSE(PKPessoal, 12), "", "", 0.0, "+", "P", 0.0, "+", TaxaDesconto, 0.0))
+            DTODescSS.Add(New InovarServices.DALDTOs.DTOVencimentoDescontoSS(0, FKVencimento, Referencia, ServicoPessoal.DaNumeroSS_CGA_ADSE(PKPessoal, 12), "", "", 0.0, "+", "P", 0.0, "+", TaxaDesconto, 0.0))
         End If
 
-        For Each oItem As GalmelioServices.DALDTOs.DTOVencimentoDescontoSS In DTODescSS
+        For Each oItem As InovarServices.DALDTOs.DTOVencimentoDescontoSS In DTODescSS
             DGSS.Rows.Add(oItem.Taxa_Aplicada & " %", oItem.Numero_SS, oItem.AnoMes_Referencia, oItem.Tipo_Remuneracao, oItem.Sinal_Dias, oItem.Numero_Dias, oItem.Valor_Abono, oItem.Valor_Desconto, "X")
 
             ' These values come from the last item and are reused when a new line is inserted.
@@ -219,10 +219,10 @@ Public Class JDescontosSS
         End If
 
         'Enviar uma lista de todos os DTOS doa registos da DGRID
-        Dim TodosDtos As New List(Of GalmelioServices.DALDTOs.DTOVencimentoDescontoSS)
+        Dim TodosDtos As New List(Of InovarServices.DALDTOs.DTOVencimentoDescontoSS)
 
         For Each oRow As Gizmox.WebGUI.Forms.DataGridViewRow In DGSS.Rows
-            Dim Dto = DirectCast(oRow.Tag, GalmelioServices.DALDTOs.DTOVencimentoDescontoSS)
+            Dim Dto = DirectCast(oRow.Tag, InovarServices.DALDTOs.DTOVencimentoDescontoSS)
             TodosDtos.Add(Dto)
         Next
 
@@ -232,7 +232,7 @@ Public Class JDescontosSS
         Me.Close()
         Me.Dispose()
         'Enviar o valor total de descontos - Alterado em 04072014
-        RaiseEvent AlterouDados(TodosDtos, GalmelioServices.GLOBAL_.UtilService.Arredonda(ValorDesconto, 2))
+        RaiseEvent AlterouDados(TodosDtos, InovarServices.GLOBAL_.UtilService.Arredonda(ValorDesconto, 2))
 
     End Sub
 
@@ -273,7 +273,7 @@ Public Class JDescontosSS
 
             Dim linha As DataGridViewRow = DGSS.Rows(e.RowIndex)
 
-            Dim TD As GalmelioServices.DALDTOs.DTOVencimentoDescontoSS = CType(linha.Tag, GalmelioServices.DALDTOs.DTOVencimentoDescontoSS)
+            Dim TD As InovarServices.DALDTOs.DTOVencimentoDescontoSS = CType(linha.Tag, InovarServices.DALDTOs.DTOVencimentoDescontoSS)
 
             'EDITA O ITEM SELECCIONADO
             txtTaxa.Text = TD.Taxa_Aplicada
@@ -383,7 +383,7 @@ Public Class JDescontosSS
         If NovoRegisto = False Then
 
             Dim CurrentRow As DataGridViewRow = DGSS.CurrentRow
-            Dim Dto As GalmelioServices.DALDTOs.DTOVencimentoDescontoSS = CType(CurrentRow.Tag, GalmelioServices.DALDTOs.DTOVencimentoDescontoSS)
+            Dim Dto As InovarServices.DALDTOs.DTOVencimentoDescontoSS = CType(CurrentRow.Tag, InovarServices.DALDTOs.DTOVencimentoDescontoSS)
             Dto.AnoMes_Referencia = Referencia
             ' Natureza
             Dto.Tipo_Remuneracao = cmbNatureza.SelectedValue
@@ -411,7 +411,7 @@ Public Class JDescontosSS
 
         Else
             ' INSERE NO DS UM NOVO REGISTO
-            Dim Obj As New GalmelioServices.DALDTOs.DTOVencimentoDescontoSS(0, FKVencimento, Referencia, NISS, NomeFunc, DataNAsc, Dias, cmbSinal.SelectedValue, cmbNatureza.SelectedValue, Remuneracao, cmbSinal.SelectedValue, CDbl(txtTaxa.Text), Desconto)
+            Dim Obj As New InovarServices.DALDTOs.DTOVencimentoDescontoSS(0, FKVencimento, Referencia, NISS, NomeFunc, DataNAsc, Dias, cmbSinal.SelectedValue, cmbNatureza.SelectedValue, Remuneracao, cmbSinal.SelectedValue, CDbl(txtTaxa.Text), Desconto)
             ' DTODescSS is never Nothing here, because PreencheTabela creates it on load. The grid
             ' is then rebuilt from this list.
             DTODescSS.Add(Obj)
@@ -482,14 +482,14 @@ Public Class JDescontosSS
             ' The rate is converted from percent and rounded to two decimals before multiplying,
             ' so any precision beyond a whole percent is lost. For example, 11 becomes 0.11, and a
             ' pay of 1500 gives 165.
-            taxa = GalmelioServices.GLOBAL_.UtilService.Arredonda(CDbl(txtTaxa.Text) / 100, 2)
+            taxa = InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(txtTaxa.Text) / 100, 2)
         End If
 
         If IsNumeric(txtRemuneracao.Text) Then
             RemuneracaoCalc = CDbl(txtRemuneracao.Text)
         End If
 
-        txtDesconto.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(taxa * RemuneracaoCalc, 2)
+        txtDesconto.Text = InovarServices.GLOBAL_.UtilService.Arredonda(taxa * RemuneracaoCalc, 2)
 
     End Sub
 

@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports Gizmox.WebGUI.Forms
 
 Partial Public Class JDescricaoSituacao
-  Inherits GalmelioMais.Core.Web.FormBase
+  Inherits InovarMais.Core.Web.FormBase
 
 
   Public Event GravouSituacao(ByVal Situacao As String)

@@ -1,5 +1,5 @@
-Imports LorroTix.DALPESSOAL
-Imports TalroZo
+Imports InovarDal.DALPESSOAL
+Imports InovarServices
 ''' <summary>
 ''' Pop-up where the manager decides on a teacher's absence. The caller sets idFaltaFuncionario
 ''' and/or idComunicacaoFalta, then calls PopulateForm.
@@ -10,8 +10,8 @@ Public Class JDespacharFaltasDocenteColegio
     ' Services
     '---------------------------------------------------------------------------------------
     Dim ServicoComboBox As New GLOBAL_.ComboBoxService
-    Dim sFaltas As New TalroZo.Pessoal.FaltasService
-    Dim sPessoal As New TalroZo.Pessoal.PessoalService
+    Dim sFaltas As New InovarServices.Pessoal.FaltasService
+    Dim sPessoal As New InovarServices.Pessoal.PessoalService
 
     '---------------------------------------------------------------------------------------
     ' Dados enviados para este formulário
@@ -43,7 +43,7 @@ Public Class JDespacharFaltasDocenteColegio
         Dim listaComboConvencoes = ServicoComboBox.DaListaConvencoesMedicos
 
         ' Fill table for combobox
-        For Each dto As TalroZo.DALDTOs.DTOConvencaoMedicos In listaComboConvencoes
+        For Each dto As InovarServices.DALDTOs.DTOConvencaoMedicos In listaComboConvencoes
             tabelaComboConvencao.Rows.Add(dto.PK_Convencao, dto.Convencao)
             tabelaComboConvencao.AcceptChanges()
         Next
@@ -69,7 +69,7 @@ Public Class JDespacharFaltasDocenteColegio
         End If
 
         Dim novaDescricao As String
-        For Each Falta As TalroZo.DALDTOs.DTOFaltas In ServicoComboBox.DaListaFaltas
+        For Each Falta As InovarServices.DALDTOs.DTOFaltas In ServicoComboBox.DaListaFaltas
             novaDescricao = ""
             If exceptLista.Contains(Falta.Letra) Then Continue For
 
@@ -179,7 +179,7 @@ Public Class JDespacharFaltasDocenteColegio
             End If
 
             If sFaltas.FaltaComConvencaoMedica(rFF.Id_Falta) Then
-                Dim rJW As New LorroTix.DALPESSOAL.JustificacoesWeb(LorroTix.DALPESSOAL.JustificacoesWeb.Columns.Id_FaltaFuncionario, idFaltaFuncionario)
+                Dim rJW As New InovarDal.DALPESSOAL.JustificacoesWeb(InovarDal.DALPESSOAL.JustificacoesWeb.Columns.Id_FaltaFuncionario, idFaltaFuncionario)
                 ' With Inicio already False, this fires cmbConvencao_SelectedValueChanged, which
                 ' fills txtConvencao from the convention table. The next line must stay after it
                 ' so the stored number wins.
@@ -307,12 +307,12 @@ Public Class JDespacharFaltasDocenteColegio
         ' Only a double-click on the file-name column opens the attachment.
         If Not e.ColumnIndex = dgtNomeAnexo.Index Then Exit Sub
 
-        Dim registoAnexo = DirectCast(DGAnexos.Rows(e.RowIndex).Tag, TalroZo.DALDTOsPESSOAL.DTOAnexoFalta)
+        Dim registoAnexo = DirectCast(DGAnexos.Rows(e.RowIndex).Tag, InovarServices.DALDTOsPESSOAL.DTOAnexoFalta)
 
         LeDocumento(registoAnexo)
     End Sub
 
-    Private Sub LeDocumento(dtoAnexo As TalroZo.DALDTOsPESSOAL.DTOAnexoFalta)
+    Private Sub LeDocumento(dtoAnexo As InovarServices.DALDTOsPESSOAL.DTOAnexoFalta)
         Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
 
         SendFile(dtoAnexo._Anexo, dtoAnexo._NomeAnexo, Nothing)

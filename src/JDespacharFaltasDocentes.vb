@@ -1,5 +1,5 @@
-Imports galnevex.Services
-Imports GalmelioDal
+Imports InovarServices
+Imports InovarDal
 Imports System.Windows.Forms
 ''' <summary>
 ''' Popup asking whether one ruling applies to every absence in the same group. Sim saves it for all
@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 ''' a button is clicked.
 ''' </summary>
 Public Class JDespacharFaltasDocentes
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region " Component Designer Generated Code "
 
@@ -133,7 +133,7 @@ Public Class JDespacharFaltasDocentes
     Private Sub BtNao_Click(sender As Object, e As EventArgs) Handles BtNao.Click
 
 
-        Dim indexFalta As New GalmelioDal.DALPESSOAL.FaltasFuncionario(idFaltaFuncionario)
+        Dim indexFalta As New InovarDal.DALPESSOAL.FaltasFuncionario(idFaltaFuncionario)
         ' A correction takes precedence: Despacho_Deferido is ignored and the approval is left
         ' without a value.
         If RectificarFalta Then

@@ -1,12 +1,12 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
 
 Public Class JDespacharFaltasGenerico
 
     Public Event GravouDespachos()
 
-    Dim sFaltas As New GalmelioServices.Pessoal.FaltasService
+    Dim sFaltas As New InovarServices.Pessoal.FaltasService
 
 #Region "Popular Form"
 

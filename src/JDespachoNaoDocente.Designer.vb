@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class JDespachoNaoDocente
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'Form reemite Dispose para limpar a lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _

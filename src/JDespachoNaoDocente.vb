@@ -1,11 +1,11 @@
 Imports Gizmox.WebGUI.Common
 Imports InovarServices.Pessoal
 Imports InovarDal
-Imports MilaLia.Core.Tools
+Imports InovarMais.Core.Tools
 Imports Gizmox.WebGUI.Forms
 
 Public Class JDespachoNaoDocente
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Event GravouLinha(ByVal TipoDespacho As String)
     Public Event GravouVariasLinha()

@@ -1,6 +1,6 @@
 Public Class JDiasHorIncomp
 
-    Public Sub PopulateForm(ByVal DictDiasHorIncompDoc As Dictionary(Of Integer, List(Of GalmelioServices.DALDTOsPESSOAL.DTOValidadorDadosFunc)))
+    Public Sub PopulateForm(ByVal DictDiasHorIncompDoc As Dictionary(Of Integer, List(Of InovarServices.DALDTOsPESSOAL.DTOValidadorDadosFunc)))
 
         Me.Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
 

@@ -3,7 +3,7 @@ Imports InovarServices.Pessoal
 Imports InovarServices.DALDTOs
 
 Partial Public Class JDiferencaIRS
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 
     Private AlterouDados As Boolean = False

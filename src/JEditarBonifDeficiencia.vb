@@ -1,7 +1,7 @@
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.DALDTOs
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.MetaEstruturas
-Imports GalmelioServices.Pessoal
+Imports InovarServices.MetaEstruturas
+Imports InovarServices.Pessoal
 
 
 Public Class JEditarBonifDeficiencia

@@ -1,16 +1,16 @@
 Imports Gizmox.WebGUI.Forms
-Imports galnevex.Gestao.Pessoal.Common.Utils
-Imports GalmelioDAL
+Imports i9.Gestao.Pessoal.Common.Utils
+Imports InovarDAL
 
 Public Class JEditarFaltaVencimento
     Inherits FormWithAnoLectivo
 
     Public Event GravouFalta()
-    Dim ServicoFalta As New GalmelioServices.Pessoal.FaltasService
+    Dim ServicoFalta As New InovarServices.Pessoal.FaltasService
     Dim dirtyWarning As New WarningOnDirty
 
     <System.ComponentModel.Browsable(False)>
-    Public Property Detalhe As GalmelioServices.DALDTOs.DTOFaltasDescontaVencimento
+    Public Property Detalhe As InovarServices.DALDTOs.DTOFaltasDescontaVencimento
 
     ''' <summary>
     ''' Detalhe must be set first. The Fill methods skip Nothing, but reading FK_Falta would throw.
@@ -23,7 +23,7 @@ Public Class JEditarFaltaVencimento
         dirtyWarning.SetOriginalWarningControlTemplate()
 
         txtCodigoFalta.Validator = PositiveInteger()
-        chkDiasUteis.Visible = UserHelper.TipoUtilizadorProgramaGalmelio_Base
+        chkDiasUteis.Visible = UserHelper.TipoUtilizadorProgramaInovar_Base
 
         FillTextBoxes()
         FillComboBoxes()
@@ -138,7 +138,7 @@ Public Class JEditarFaltaVencimento
 
         Dim GravaFaltasDiasUteis As Boolean = False
         ' Other users keep the loaded dias-úteis value.
-        If UserHelper.TipoUtilizadorProgramaGalmelio_Base AndAlso chkDiasUteis.Visible Then
+        If UserHelper.TipoUtilizadorProgramaInovar_Base AndAlso chkDiasUteis.Visible Then
             _Detalhe._FaltaDiasUteis = chkDiasUteis.Checked
         End If
 

@@ -1,10 +1,10 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.DALDTOs
 
 Public Class JEditarTabelaSubFamiliar
     Inherits FormWithAnoLectivo
     Public Event GravouSubsidioFamiliar()
-    Dim ServicoSubsidio As New GalmelioServices.Pessoal.SubsidioFamiliarService
+    Dim ServicoSubsidio As New InovarServices.Pessoal.SubsidioFamiliarService
     Dim dirtyWarning As New WarningOnDirty
 
     Dim _Detalhe As DTOTabelaSubsidioFamiliar

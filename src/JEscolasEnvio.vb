@@ -1,9 +1,9 @@
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common.Resources
-Imports GalmelioDal
-Imports GalmelioMais.Core
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
+Imports InovarDal
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
+Imports InovarServices
 
 Public Class JEscolasEnvio
     Inherits FormBase
@@ -14,13 +14,13 @@ Public Class JEscolasEnvio
 
 #Region "Eventos"
 
-    Public Event EscolheuEscola(dto As GalmelioServices.Pessoal.TransferenciaDePessoal.DtoEscolaDestino)
+    Public Event EscolheuEscola(dto As InovarServices.Pessoal.TransferenciaDePessoal.DtoEscolaDestino)
 
 #End Region
 
 #Region "Metodos Publicos"
 
-    Public Sub PopulateForm(LDto As List(Of GalmelioServices.Pessoal.TransferenciaDePessoal.DtoEscolaDestino))
+    Public Sub PopulateForm(LDto As List(Of InovarServices.Pessoal.TransferenciaDePessoal.DtoEscolaDestino))
         Me.Cursor = Cursors.WaitCursor
 
         For Each e In From x In LDto Order By x._NomeEscolaMISI
@@ -37,7 +37,7 @@ Public Class JEscolasEnvio
     Private Sub DGEscolas_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGEscolas.CellDoubleClick
         ' Header cells report row index -1.
         If e.RowIndex >= 0 Then
-            Dim dtoEscola As GalmelioServices.Pessoal.TransferenciaDePessoal.DtoEscolaDestino = DGEscolas.Rows.Item(e.RowIndex).Tag
+            Dim dtoEscola As InovarServices.Pessoal.TransferenciaDePessoal.DtoEscolaDestino = DGEscolas.Rows.Item(e.RowIndex).Tag
 
             Me.Close()
             Me.Dispose()

@@ -1,11 +1,11 @@
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web.Utils
+Imports InovarMais.Core.Web.Utils
 Imports InovarServices
 Imports InovarServices.Pessoal
 Imports InovarServices.DALDTOs
 
 Public Class JEscolherDadosP010
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     ''' <summary>
     ''' Raised from btImprimir_Click with the ticked staff, the dates without time, the absence ID
     ''' (0 for all) and the three print options.

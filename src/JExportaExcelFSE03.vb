@@ -32,7 +32,7 @@ Public Class JExportaExcelFSE03
         Me.Cursor = Cursors.WaitCursor
 
         'Carrega DataTable de Meses para o FORM
-        _DTMeses = (New TalroZo.Pessoal.PessoalReactService).GetListaMesesGravados(DT, FKEixoReact)
+        _DTMeses = (New InovarServices.Pessoal.PessoalReactService).GetListaMesesGravados(DT, FKEixoReact)
 
         'Carrega DataGridView com os meses existentes na DataTable
         For Each dr As DataRow In _DTMeses.Rows

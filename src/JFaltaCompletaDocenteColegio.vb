@@ -221,7 +221,7 @@ Public Class JFaltaCompletaDocenteColegio
 
     Private Sub LeDocumento(ByVal dtoAnexo As InovarServices.DALDTOsPESSOAL.DTOAnexoFalta)
         Me.Cursor = Cursors.WaitCursor
-        SendFile(dtoAnexo._Anexo, dtoAnexo._NomeAnexo, MilaLia.Core.Shared.DownloadContentType.Attachment)
+        SendFile(dtoAnexo._Anexo, dtoAnexo._NomeAnexo, InovarMais.Core.Shared.DownloadContentType.Attachment)
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -1,9 +1,9 @@
-Imports GalmelioDal
-Imports GalmelioDal.DALPESSOAL
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioMais.Core.Web
+Imports InovarDal
+Imports InovarDal.DALPESSOAL
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Forms
 
 Public Class JFaltasDescontouTempoServico

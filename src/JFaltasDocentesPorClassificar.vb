@@ -1,11 +1,11 @@
 Imports System.Drawing
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Ext
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Ext
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOsPESSOAL
 
 Public Class JFaltasDocentesPorClassificar
     Inherits FormBase

@@ -1,20 +1,20 @@
 Imports Gizmox
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core
+Imports InovarMais.Core.Web
+Imports InovarMais.Core
 
-Imports GalmelioServices
+Imports InovarServices
 
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
 
-Imports GalmelioDal.DatabaseBase
-Imports GalmelioDal.Pesoal
+Imports InovarDal.DatabaseBase
+Imports InovarDal.Pesoal
 
-Imports GalmelioDTOs
-Imports GalmelioDTOs.Pessoal
-Imports GalmelioDTOs.Assiduidade
-Imports GalmelioDTOs.Assiduidade.Pessoal
+Imports InovarDTOs
+Imports InovarDTOs.Pessoal
+Imports InovarDTOs.Assiduidade
+Imports InovarDTOs.Assiduidade.Pessoal
 
 Public Class JFaltasPara
   Inherits FormBase

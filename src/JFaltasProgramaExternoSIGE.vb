@@ -1,8 +1,8 @@
 Imports Gizmox.WebGUI.Forms
 Imports InovarServices
 Imports InovarServices.DALDTOs
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Extensions
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Extensions
 
 Partial Public Class JFaltasProgramaExternoSIGE
   Inherits FormBase
@@ -206,7 +206,7 @@ Partial Public Class JFaltasProgramaExternoSIGE
   Private PBar As TaskBarEx.FrmProgressBar
 
   Private Sub PreencheDTO()
-    Dim pr As New MilaLia.CORE.Shared.ProgressReporter
+    Dim pr As New InovarMais.CORE.Shared.ProgressReporter
     pr.OnReportProgress = Sub(x As Integer, y As Object, z As String) PBar.ReportProgress(x, y, z)
     pr.OnSetMinMax = Sub(x As Integer, y As Integer) PBar.SetMinMaxProgressBar(x, y)
 
@@ -277,7 +277,7 @@ Partial Public Class JFaltasProgramaExternoSIGE
     Next
     dt.AcceptChanges()
 
-    SendFile(UiExtensions.ExportToNewByteArrayExcel(dt), "ListaAcessosEmFalta.xls", MilaLia.Core.Shared.DownloadContentType.Excel)
+    SendFile(UiExtensions.ExportToNewByteArrayExcel(dt), "ListaAcessosEmFalta.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
     Cursor = Cursors.Default
 
   End Sub

@@ -2,13 +2,13 @@ Imports Gizmox.WebGUI.Forms
 Imports Telerik.Reporting
 Imports Telerik.Reporting.Processing
 Imports Telerik.Reporting.Drawing
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core.Ext
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Ext
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.GLOBAL_
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarMais.Core.Web
 
 Public Class JFicheiroADM
     Inherits FormBase
@@ -27,8 +27,8 @@ Public Class JFicheiroADM
         Me.Cursor = Cursors.WaitCursor
         _FicheiroADM = FicheiroADM
         Me.Text = "FICHEIRO EXPORTAÇÃO ADM " & NomeMesVencimento & " - " & AnoVencimento
-        rbtFF242.Text = "Só Fonte Financiamento " & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
-        rbtFFTodas.Text = "Fonte Financiamento " & FFService.GetFF_111(AnoVencimento, "") & ", " & FFService.GetFF_123(AnoVencimento, MesVencimento, "") & " e " & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+        rbtFF242.Text = "Só Fonte Financiamento " & InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+        rbtFFTodas.Text = "Fonte Financiamento " & FFService.GetFF_111(AnoVencimento, "") & ", " & FFService.GetFF_123(AnoVencimento, MesVencimento, "") & " e " & InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -44,7 +44,7 @@ Public Class JFicheiroADM
         Dim MesVencimentoNormal As Integer
         ' Months above 12 are additional months; the file name uses the normal month they map to.
         If MesVencimento > 12 Then
-            MesVencimentoNormal = GalmelioServices.Pessoal.UtilVencimentosService.GetMesNormalDoMesAdicional(MesVencimento)
+            MesVencimentoNormal = InovarServices.Pessoal.UtilVencimentosService.GetMesNormalDoMesAdicional(MesVencimento)
         Else
             MesVencimentoNormal = MesVencimento
         End If
@@ -101,8 +101,8 @@ Public Class JFicheiroADM
                         End If
                         NumeroTotalProcessos = NumeroTotalProcessos + 1
                     End If
-                Case GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
-                    If InStr(FicheiroADMValores._FonteFinanciamento, GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento), CompareMethod.Text) <> 0 Then
+                Case InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+                    If InStr(FicheiroADMValores._FonteFinanciamento, InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento), CompareMethod.Text) <> 0 Then
                         If FicheiroADMValores._TipoMovimento = [Enum].TipoMovimento.Credito Then
                             TotalDescontos111Credito = TotalDescontos111Credito + FicheiroADMValores._Desconto242Valor
                         Else
@@ -175,7 +175,7 @@ Public Class JFicheiroADM
             report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
             ' A new GUID gives each error report its own file name.
-            SendFile(report.ExportToStream(GalmelioServices.CrystalReportsExtensions.CrystalReportsExtensions.ToCrystalFormat(GalmelioMais.Core.Shared.DownloadContentType.Pdf)), Guid.NewGuid.ToString() & ".pdf", GalmelioMais.Core.Shared.DownloadContentType.Pdf)
+            SendFile(report.ExportToStream(InovarServices.CrystalReportsExtensions.CrystalReportsExtensions.ToCrystalFormat(InovarMais.Core.Shared.DownloadContentType.Pdf)), Guid.NewGuid.ToString() & ".pdf", InovarMais.Core.Shared.DownloadContentType.Pdf)
         End Using
         Me.Cursor = Cursors.Default
 
@@ -195,7 +195,7 @@ Public Class JFicheiroADM
     End Sub
 
     Private Sub rbtFF242_CheckedChanged(sender As Object, e As EventArgs) Handles rbtFF242.CheckedChanged
-        If rbtFF242.Checked Then CriaFicheiroADM(GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento))
+        If rbtFF242.Checked Then CriaFicheiroADM(InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento))
     End Sub
 
     Private Sub rbtFFTodas_CheckedChanged(sender As Object, e As EventArgs) Handles rbtFFTodas.CheckedChanged

@@ -6,8 +6,8 @@ Imports System.IO
 Imports Gizmox.WebGUI.Forms
 Imports InovarDal
 Imports InovarDal.Utils
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
 Imports InovarServices
 Imports InovarServices.GLOBAL_
 Imports InovarServices.DALDTOs

@@ -1,11 +1,11 @@
 Imports Gizmox.WebGUI.Forms
 
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices.DALDTOs
+Imports InovarMais.Core.Web
+Imports InovarServices.DALDTOs
 
 Public Class JFicheiroSepaMillenium
     Inherits FormBase
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
 #Region "Variaveis"
 
@@ -14,13 +14,13 @@ Public Class JFicheiroSepaMillenium
 
 #End Region
 
-    Public ReadOnly Property Grupo As String Implements GalmelioServices.IConfigureAccess.Grupo
+    Public ReadOnly Property Grupo As String Implements InovarServices.IConfigureAccess.Grupo
         Get
             Return "Vencimentos"
         End Get
     End Property
 
-    Public ReadOnly Property NomeDescritivo As String Implements GalmelioServices.IConfigureAccess.NomeDescritivo
+    Public ReadOnly Property NomeDescritivo As String Implements InovarServices.IConfigureAccess.NomeDescritivo
         Get
             Return "Banco"
         End Get
@@ -63,7 +63,7 @@ Public Class JFicheiroSepaMillenium
 #Region "Acessos"
 
     Private Sub DefineAcesso()
-        If UserHelper.TipoUtilizadorProgramaGalmelio = False Then
+        If UserHelper.TipoUtilizadorProgramaInovar = False Then
             Dim LPerm As configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
             Me.BtGravar.Visible = LPerm.PCriar
         End If

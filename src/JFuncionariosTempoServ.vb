@@ -1,5 +1,5 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Pessoal
+Imports InovarServices.Pessoal
 Public Class JFuncionariosTempoServ
 
     ''' <summary>

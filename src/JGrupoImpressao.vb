@@ -1,11 +1,11 @@
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Forms
 
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioDAL
-Imports GalmelioMais.Core
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarDAL
+Imports InovarMais.Core
 Public Class JGrupoImpressao
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Private _LRegistos As New List(Of String)
     Private _PKGrupo As Integer = 0
@@ -38,7 +38,7 @@ Public Class JGrupoImpressao
             Exit Sub
         End If
 
-        Dim SVC_TG As New GalmelioServices.Pessoal.TabelasGeraisService
+        Dim SVC_TG As New InovarServices.Pessoal.TabelasGeraisService
 
         If SVC_TG.CheckJaExisteNomeGrupoImpressao(_PKGrupo, _CodigoReport, txtNomeGrupo.Text) = True Then
             Me.Cursor = Cursors.Default
@@ -47,7 +47,7 @@ Public Class JGrupoImpressao
         End If
 
 
-        Dim _Grupo As New GalmelioServices.DALDTOsPESSOAL.DTOGrupoImpressao(_PKGrupo, _CodigoReport, txtNomeGrupo.Text, "", _LRegistos)
+        Dim _Grupo As New InovarServices.DALDTOsPESSOAL.DTOGrupoImpressao(_PKGrupo, _CodigoReport, txtNomeGrupo.Text, "", _LRegistos)
 
         Dim PK As Integer = SVC_TG.SaveGrupoImpressao(_Grupo, UserHelper.LogUtilizadorIP)
 

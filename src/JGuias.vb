@@ -1,11 +1,11 @@
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.GLOBAL_
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
+Imports InovarServices.GLOBAL_
 Imports Pessoal.Utils
 
 Public Class JGuias
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 
     ''' <summary>

@@ -10,7 +10,7 @@ Imports System.ComponentModel
 ''' directly.
 ''' </summary>
 Public Class JHabilitacaoAcademica
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region "Var's Globais"
     Dim _Academica As InovarServices.DALDTOs.DTOHabilitacoesPessoal
@@ -650,7 +650,7 @@ Public Class JHabilitacaoAcademica
         ' that no attachment exists.
         If Not _Academica._Anexo Is Nothing AndAlso Not _Academica._Anexo._Anexo Is Nothing Then
 
-            Me.SendFile(_Academica._Anexo._Anexo, txtAnexo.Text, MilaLia.Core.Shared.DownloadContentType.Attachment)
+            Me.SendFile(_Academica._Anexo._Anexo, txtAnexo.Text, InovarMais.Core.Shared.DownloadContentType.Attachment)
 
         Else
             MyMsg.W("Não existe anexo")

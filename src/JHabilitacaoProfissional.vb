@@ -1,7 +1,7 @@
 Imports InovarServices
 Imports InovarServices.GLOBAL_
 Imports InovarServices.Pessoal
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 
 Public Class JHabilitacaoProfissional
     Inherits FormBase

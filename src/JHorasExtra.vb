@@ -1,8 +1,8 @@
 Imports System.Drawing
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarServices.DALDTOsPESSOAL
 
-Imports GalmelioServices
+Imports InovarServices
 
 Public Class JHorasExtra
 
@@ -51,7 +51,7 @@ Public Class JHorasExtra
         For Each RowBD As DataGridViewRow In DGDias.Rows
             Total += CDbl(RowBD.Cells(dgtNumHoras.Name).Value)
         Next
-        txtTotalHoras.Text = GalmelioServices.GLOBAL_.UtilService.Arredonda(Total, 2)
+        txtTotalHoras.Text = InovarServices.GLOBAL_.UtilService.Arredonda(Total, 2)
     End Sub
 
     Public Sub PopulateForm()

@@ -1,11 +1,11 @@
 #Region "Imports"
 
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web 'importar namespace que tem FormBase
-Imports TalroZo
-Imports TalroZo.DALDTOs
-Imports MilaLia.Utilizadores
-Imports MilaLia.Core.Ext
+Imports InovarMais.Core.Web 'importar namespace que tem FormBase
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarMais.Utilizadores
+Imports InovarMais.Core.Ext
 
 #End Region
 
@@ -41,7 +41,7 @@ Public Class JHorasExtraRetroativos
     Dim _IndiceAtual As Integer = 0
     Dim _HorarioCompleto As Double = 0
     Dim _HorarioSemanal As Double = 0
-    Private sVenc As New TalroZo.Pessoal.VencimentosServiceNew2
+    Private sVenc As New InovarServices.Pessoal.VencimentosServiceNew2
 
 #End Region
 
@@ -66,7 +66,7 @@ Public Class JHorasExtraRetroativos
         dt.AcceptChanges()
 
         Dim Anos As List(Of Integer) = New List(Of Integer)
-        Anos = TalroZo.Pessoal.RetroativosHorasExtraService.GetAnosVencimentosProcessados(UserHelper.IDDaEscola, _FKPessoal, _AnoVencimento)
+        Anos = InovarServices.Pessoal.RetroativosHorasExtraService.GetAnosVencimentosProcessados(UserHelper.IDDaEscola, _FKPessoal, _AnoVencimento)
 
         ' Years are listed newest first, and no year is preselected.
         For Each ano As Integer In Anos.OrderByDescending(Function(x) x)
@@ -96,7 +96,7 @@ Public Class JHorasExtraRetroativos
             dt.AcceptChanges()
 
             Dim MesesDic As Dictionary(Of Integer, String) = New Dictionary(Of Integer, String)
-            MesesDic = TalroZo.Pessoal.RetroativosHorasExtraService.GetMesesVencimentosProcessadosDoAno(UserHelper.IDDaEscola, _FKPessoal, Ano)
+            MesesDic = InovarServices.Pessoal.RetroativosHorasExtraService.GetMesesVencimentosProcessadosDoAno(UserHelper.IDDaEscola, _FKPessoal, Ano)
 
             For Each mes As Integer In MesesDic.Keys
                 dt.Rows.Add(mes, MesesDic(mes))
@@ -122,10 +122,10 @@ Public Class JHorasExtraRetroativos
                     ' Each of the four amounts sums the hourly value × coefficient × hours over
                     ' its four hour buckets, then rounds to 2 decimals before CalculaTotais. For
                     ' example, 10 × 1.5 × 4 = 60.00.
-                    ._RetroativoDiurnas = TalroZo.GLOBAL_.UtilService.Arredonda((_ValorHoraL * _Coef1_D * ._Horas1DL) + (_ValorHoraNL * _Coef1_D * ._Horas1DNL) + (_ValorHoraL * _Coef2_D * ._Horas2DL) + (_ValorHoraNL * _Coef2_D * ._Horas2DNL), 2)
-                    ._RetroativoNoturnas = TalroZo.GLOBAL_.UtilService.Arredonda((_ValorHoraL * _Coef1_N * ._Horas1NL) + (_ValorHoraNL * _Coef1_N * ._Horas1NNL) + (_ValorHoraL * _Coef2_N * ._Horas2NL) + (_ValorHoraNL * _Coef2_N * ._Horas2NNL), 2)
-                    ._RetroativoDiurnasAA = TalroZo.GLOBAL_.UtilService.Arredonda((_ValorHoraL * _Coef1_DR * ._Horas1DLR) + (_ValorHoraNL * _Coef1_DR * ._Horas1DNLR) + (_ValorHoraL * _Coef2_DR * ._Horas2DLR) + (_ValorHoraNL * _Coef2_DR * ._Horas2DNLR), 2)
-                    ._RetroativoNoturnasAA = TalroZo.GLOBAL_.UtilService.Arredonda((_ValorHoraL * _Coef1_NR * ._Horas1NLR) + (_ValorHoraNL * _Coef1_NR * ._Horas1NNLR) + (_ValorHoraL * _Coef2_NR * ._Horas2NLR) + (_ValorHoraNL * _Coef2_NR * ._Horas2NNLR), 2)
+                    ._RetroativoDiurnas = InovarServices.GLOBAL_.UtilService.Arredonda((_ValorHoraL * _Coef1_D * ._Horas1DL) + (_ValorHoraNL * _Coef1_D * ._Horas1DNL) + (_ValorHoraL * _Coef2_D * ._Horas2DL) + (_ValorHoraNL * _Coef2_D * ._Horas2DNL), 2)
+                    ._RetroativoNoturnas = InovarServices.GLOBAL_.UtilService.Arredonda((_ValorHoraL * _Coef1_N * ._Horas1NL) + (_ValorHoraNL * _Coef1_N * ._Horas1NNL) + (_ValorHoraL * _Coef2_N * ._Horas2NL) + (_ValorHoraNL * _Coef2_N * ._Horas2NNL), 2)
+                    ._RetroativoDiurnasAA = InovarServices.GLOBAL_.UtilService.Arredonda((_ValorHoraL * _Coef1_DR * ._Horas1DLR) + (_ValorHoraNL * _Coef1_DR * ._Horas1DNLR) + (_ValorHoraL * _Coef2_DR * ._Horas2DLR) + (_ValorHoraNL * _Coef2_DR * ._Horas2DNLR), 2)
+                    ._RetroativoNoturnasAA = InovarServices.GLOBAL_.UtilService.Arredonda((_ValorHoraL * _Coef1_NR * ._Horas1NLR) + (_ValorHoraNL * _Coef1_NR * ._Horas1NNLR) + (_ValorHoraL * _Coef2_NR * ._Horas2NLR) + (_ValorHoraNL * _Coef2_NR * ._Horas2NNLR), 2)
                     .CalculaTotais()
                 End With
             Next
@@ -146,7 +146,7 @@ Public Class JHorasExtraRetroativos
             DGMeses.LastRow.Tag = dtoRetroativo
         Next
 
-        txtValorTotal.Text = Utils.FormatarTexto2CasaDecimais(TalroZo.GLOBAL_.UtilService.Arredonda(ValorTotalRetroativo, 2))
+        txtValorTotal.Text = Utils.FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(ValorTotalRetroativo, 2))
 
         Me.Cursor = Cursors.Default
     End Sub
@@ -252,15 +252,15 @@ Public Class JHorasExtraRetroativos
             End If
         Next
 
-        ValorRetroativoCurrenteAno = TalroZo.GLOBAL_.UtilService.Arredonda(ValorRetroativoCurrenteAno, 2)
-        ValorRetroativoAnosAnteriores = TalroZo.GLOBAL_.UtilService.Arredonda(ValorRetroativoAnosAnteriores, 2)
+        ValorRetroativoCurrenteAno = InovarServices.GLOBAL_.UtilService.Arredonda(ValorRetroativoCurrenteAno, 2)
+        ValorRetroativoAnosAnteriores = InovarServices.GLOBAL_.UtilService.Arredonda(ValorRetroativoAnosAnteriores, 2)
 
         ' The list is written back to the pay DTO even when empty, but the service stores it only
         ' when it has months.
         _DTOVencHoras._LRetroativosMensais = _Ldto
 
         If _Ldto IsNot Nothing AndAlso _Ldto.Count > 0 Then
-            TalroZo.Pessoal.RetroativosHorasExtraService.GravaRetroativosHorasExtra(_Ldto, _FKPessoal, UserHelper.IDDaEscola, _AnoVencimento, _MesVencimento, UserHelper.LogUtilizadorIP)
+            InovarServices.Pessoal.RetroativosHorasExtraService.GravaRetroativosHorasExtra(_Ldto, _FKPessoal, UserHelper.IDDaEscola, _AnoVencimento, _MesVencimento, UserHelper.LogUtilizadorIP)
         End If
 
         Me.Close()
@@ -282,7 +282,7 @@ Public Class JHorasExtraRetroativos
             ValorTotalRetroativo += dtoRetroativo._ValorRetroativo
         Next
 
-        txtValorTotal.Text = Utils.FormatarTexto2CasaDecimais(TalroZo.GLOBAL_.UtilService.Arredonda(ValorTotalRetroativo, 2))
+        txtValorTotal.Text = Utils.FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(ValorTotalRetroativo, 2))
     End Sub
 
     Private Sub cmbMes_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbMes.SelectedValueChanged
@@ -305,12 +305,12 @@ Public Class JHorasExtraRetroativos
             ' zero weekly schedule falls back to the unscaled value instead of dividing by zero.
             ' For example, 1000 × 35 / 28 = 1250.00.
             If _HorarioCompleto > _HorarioSemanal AndAlso _HorarioSemanal > 0 Then
-                VencimentoBaseRetroativo = TalroZo.GLOBAL_.UtilService.Arredonda((_VencBase * _HorarioCompleto) / _HorarioSemanal, 2)
+                VencimentoBaseRetroativo = InovarServices.GLOBAL_.UtilService.Arredonda((_VencBase * _HorarioCompleto) / _HorarioSemanal, 2)
             Else
                 VencimentoBaseRetroativo = _VencBase
             End If
 
-            _Ldto = TalroZo.Pessoal.RetroativosHorasExtraService.GetValoresRetroHorasExtra(UserHelper.IDDaEscola, _FKPessoal, CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue),
+            _Ldto = InovarServices.Pessoal.RetroativosHorasExtraService.GetValoresRetroHorasExtra(UserHelper.IDDaEscola, _FKPessoal, CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue),
                                                                                    _AnoVencimento, _MesVencimento, _IndiceAtual, VencimentoBaseRetroativo)
 
             CalculaRetroativosLista()

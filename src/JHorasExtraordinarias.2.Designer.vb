@@ -1,5 +1,5 @@
 Partial Class JHorasExtraordinarias
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Friend WithEvents CmdGravar As Gizmox.WebGUI.Forms.Button
     Friend WithEvents btnRetroativos As Gizmox.WebGUI.Forms.Button

@@ -1,17 +1,17 @@
 Imports Recursos
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Ext
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Ext
 Partial Public Class JHorasExtraordinarias
     Inherits FormBase
 
 #Region "Var"
 
-    <System.ComponentModel.Browsable(False)> Public Property DTOVencHoras() As Global.TalroZo.DALDTOs.DTOVencHoraExtraordinaria
+    <System.ComponentModel.Browsable(False)> Public Property DTOVencHoras() As Global.InovarServices.DALDTOs.DTOVencHoraExtraordinaria
         Get
             Return DTO_VencHoras
         End Get
-        Set(ByVal value As Global.TalroZo.DALDTOs.DTOVencHoraExtraordinaria)
+        Set(ByVal value As Global.InovarServices.DALDTOs.DTOVencHoraExtraordinaria)
             DTO_VencHoras = value
         End Set
     End Property
@@ -201,7 +201,7 @@ Partial Public Class JHorasExtraordinarias
         ' Vamos buscar o Valor da Hora Extraordinaria
         ' Numa Existencia na tabela Escalao
 
-        Dim DocenteFicha As Boolean = (New Global.TalroZo.Pessoal.PessoalServiceNew()).CheckDocente_1Ciclo(0, FKPessoal)
+        Dim DocenteFicha As Boolean = (New Global.InovarServices.Pessoal.PessoalServiceNew()).CheckDocente_1Ciclo(0, FKPessoal)
 
         ' The rule set is chosen by AnoCivil, while _AnoVenc is what reaches
         ' GetValorHora_HorasExtras_Let. DocenteFicha is only read by that call.
@@ -213,12 +213,12 @@ Partial Public Class JHorasExtraordinarias
                 HorarioServicoHoras = PHorario
                 ' Monthly pay times 12 over 52 weeks of PHorario hours. For example, 1000 * 12 /
                 ' (52 * 35) = 12000 / 1820, about 6.59 per hour.
-                ValorHoraNL = Global.TalroZo.GLOBAL_.UtilService.Arredonda((_VencimentoHorario * 12) / (52 * HorarioServicoHoras), 2)
+                ValorHoraNL = Global.InovarServices.GLOBAL_.UtilService.Arredonda((_VencimentoHorario * 12) / (52 * HorarioServicoHoras), 2)
                 ' On this branch teaching and non-teaching hours share one rate.
                 ValorHoraL = ValorHoraNL
             Else
-                ValorHoraNL = (New Global.TalroZo.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_NaoLet(PHorario, _HorarioCompleto, _VencimentoHorario)
-                ValorHoraL = (New Global.TalroZo.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_Let(DocenteFicha, _VencimentoHorario, _AnoVenc, _HorarioCompleto)
+                ValorHoraNL = (New Global.InovarServices.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_NaoLet(PHorario, _HorarioCompleto, _VencimentoHorario)
+                ValorHoraL = (New Global.InovarServices.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_Let(DocenteFicha, _VencimentoHorario, _AnoVenc, _HorarioCompleto)
                 If UserHelper.EscolaPortuguesaAngola Then
                     ' Only ValorHoraNL is converted with the exchange rate, and only when
                     ' TipoProcessamentoAngola is exactly "SoHorasExtrasPT". ValorHoraL stays as
@@ -226,8 +226,8 @@ Partial Public Class JHorasExtraordinarias
                     If TipoProcessamentoAngola = "SoHorasExtrasPT" Then
                         ' The rate is looked up per school, civil year and payroll month, so a
                         ' month with a different rate gives a different hourly value.
-                        Dim TaxaCambio As Double = New Global.TalroZo.Pessoal.VencimentoMultiMoedaService().GetTaxaCambioMultiMoeda(UserHelper.IDDaEscola, AnoCivil, _MesVenc)
-                        ValorHoraNL = Global.TalroZo.GLOBAL_.UtilService.Arredonda(ValorHoraNL * TaxaCambio, 2)
+                        Dim TaxaCambio As Double = New Global.InovarServices.Pessoal.VencimentoMultiMoedaService().GetTaxaCambioMultiMoeda(UserHelper.IDDaEscola, AnoCivil, _MesVenc)
+                        ValorHoraNL = Global.InovarServices.GLOBAL_.UtilService.Arredonda(ValorHoraNL * TaxaCambio, 2)
                     End If
                 End If
             End If
@@ -242,11 +242,11 @@ Partial Public Class JHorasExtraordinarias
             ' and PIndice = 150 give 800 * 1.5 = 1200. VB "/" is floating division, so 150 / 100
             ' is 1.5, not 1.
             If Indice100 <> 0 Then
-                ValorResultante = Global.TalroZo.GLOBAL_.UtilService.Arredonda(Indice100 * (PIndice / 100), 2)
+                ValorResultante = Global.InovarServices.GLOBAL_.UtilService.Arredonda(Indice100 * (PIndice / 100), 2)
             Else
                 ' With no Indice100 for the year, the result is just PIndice / 100, e.g. 150 gives
                 ' 1.5.
-                ValorResultante = Global.TalroZo.GLOBAL_.UtilService.Arredonda(PIndice / 100, 2)
+                ValorResultante = Global.InovarServices.GLOBAL_.UtilService.Arredonda(PIndice / 100, 2)
             End If
 
             ' PHorario is used below as a divisor. The zero case is handled separately so those
@@ -256,17 +256,17 @@ Partial Public Class JHorasExtraordinarias
                 If PDocente = True Then
                     If UserHelper.EscolaEscolaContinente Then
                         'Formula NOVA - CONTINENTE
-                        ValorHoraNL = (New Global.TalroZo.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_NaoLet(PHorario, _HorarioCompleto, _VencimentoHorario)
-                        ValorHoraL = (New Global.TalroZo.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_Let(DocenteFicha, _VencimentoHorario, _AnoVenc, _HorarioCompleto)
+                        ValorHoraNL = (New Global.InovarServices.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_NaoLet(PHorario, _HorarioCompleto, _VencimentoHorario)
+                        ValorHoraL = (New Global.InovarServices.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_Let(DocenteFicha, _VencimentoHorario, _AnoVenc, _HorarioCompleto)
                     Else
                         ' NAO CONTINENTE
                         HorasDoc = ServUtilVenc.DaHorasHorario_HorasExtra(AnoCivil, True)
                         ' The hours from the year table take precedence, and PHorario is used only
                         ' when the table gives 0.
                         If HorasDoc <> 0 Then
-                            ValorHoraNL = Global.TalroZo.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * (HorasDoc)), 2)
+                            ValorHoraNL = Global.InovarServices.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * (HorasDoc)), 2)
                         Else
-                            ValorHoraNL = Global.TalroZo.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * PHorario), 2)
+                            ValorHoraNL = Global.InovarServices.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * PHorario), 2)
                         End If
                         ' Outside the mainland both rates are the same value.
                         ValorHoraL = ValorHoraNL
@@ -277,23 +277,23 @@ Partial Public Class JHorasExtraordinarias
                     If UserHelper.EscolaMultiMoeda Then
                         HorasNaoDoc = ServUtilVenc.DaHorasHorario_HorasExtra(AnoCivil, False)
                         If HorasNaoDoc <> 0 Then
-                            ValorHoraNL = Global.TalroZo.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * (HorasNaoDoc)), 2)
+                            ValorHoraNL = Global.InovarServices.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * (HorasNaoDoc)), 2)
                         Else
-                            ValorHoraNL = Global.TalroZo.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * PHorario), 2)
+                            ValorHoraNL = Global.InovarServices.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * PHorario), 2)
                         End If
                     Else
-                        ValorHoraNL = Global.TalroZo.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * PHorario), 2)
+                        ValorHoraNL = Global.InovarServices.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / (52 * PHorario), 2)
                     End If
                 End If
             Else
                 If UserHelper.EscolaEscolaContinente Then
                     'Formula NOVA - CONTINENTE
-                    ValorHoraNL = (New Global.TalroZo.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_NaoLet(PHorario, _HorarioCompleto, _VencimentoHorario)
-                    ValorHoraL = (New Global.TalroZo.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_Let(DocenteFicha, _VencimentoHorario, _AnoVenc, _HorarioCompleto)
+                    ValorHoraNL = (New Global.InovarServices.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_NaoLet(PHorario, _HorarioCompleto, _VencimentoHorario)
+                    ValorHoraL = (New Global.InovarServices.Pessoal.UtilVencimentosNew).GetValorHora_HorasExtras_Let(DocenteFicha, _VencimentoHorario, _AnoVenc, _HorarioCompleto)
                 Else
                     ' With no schedule the formula has no hours term. For example, 1200 * 12 / 52
                     ' is about 276.92, a weekly amount rather than an hourly one.
-                    ValorHoraNL = Global.TalroZo.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / 52, 2)
+                    ValorHoraNL = Global.InovarServices.GLOBAL_.UtilService.Arredonda((ValorResultante * 12) / 52, 2)
                     ValorHoraL = ValorHoraNL
                 End If
             End If

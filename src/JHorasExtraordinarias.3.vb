@@ -1,9 +1,9 @@
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.GLOBAL_
+Imports InovarServices.GLOBAL_
 
 Partial Public Class JHorasExtraordinarias
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 
 #Region "Events"

@@ -1,13 +1,13 @@
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement.ToolBar
-Imports Galmelio.GalmelioMais.Business
-Imports Galmelio.GalmelioMais.Core
-Imports Galmelio.GalmelioMais.Core.Web.Confirmar
-Imports GalmelioServices
+Imports Inovar.InovarMais.Business
+Imports Inovar.InovarMais.Core
+Imports Inovar.InovarMais.Core.Web.Confirmar
+Imports InovarServices
 Imports i9.Utilizadores.Services
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class JHorasExtraordinarias
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -34,7 +34,7 @@ Partial Public Class JHorasExtraordinarias
     Friend WithEvents GBNoturnasAA As Gizmox.WebGUI.Forms.GroupBox
     Friend WithEvents GBDiurnasAA As Gizmox.WebGUI.Forms.GroupBox
 
-    Dim ServUtilVenc As New GalmelioServices.Pessoal.UtilVencimentosService
+    Dim ServUtilVenc As New InovarServices.Pessoal.UtilVencimentosService
 
     ''' <summary>
     ''' Handlers attached by the owner must match the AlterouDadosEventHandler signature.
@@ -55,7 +55,7 @@ Partial Public Class JHorasExtraordinarias
     ''' This starts as Nothing, unlike the numeric fields, so any read must come after it is
     ''' assigned.
     ''' </summary>
-    Dim DTO_VencHoras As GalmelioServices.DALDTOs.DTOVencHoraExtraordinaria
+    Dim DTO_VencHoras As InovarServices.DALDTOs.DTOVencHoraExtraordinaria
 
     Dim _PDocente As Boolean
     Dim _PHorario As Double

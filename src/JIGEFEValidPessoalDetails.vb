@@ -1,7 +1,7 @@
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 Imports InovarServices.Pessoal
 Imports System.Data
-Imports MilaLia.Core
+Imports InovarMais.Core
 Imports Telerik.Reporting
 Imports Gizmox.WebGUI.Forms
 
@@ -63,7 +63,7 @@ Public Class JIGEFEValidPessoalDetails
         Next
 
         dtExcel.AcceptChanges()
-        Me.SendFile(dtExcel.ExportToNewByteArrayExcel, "ValidacaoIGEFE.xls", MilaLia.Core.Shared.DownloadContentType.Excel)
+        Me.SendFile(dtExcel.ExportToNewByteArrayExcel, "ValidacaoIGEFE.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
 
         Me.Cursor = Cursors.Default
     End Sub

@@ -1,17 +1,17 @@
-Imports GalmelioServices
+Imports InovarServices
 Imports Gizmox.WebGUI.Forms
 Public Class JINSS_Angola
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     Implements IConfigureAccess
 
-    Private sINSS As New GalmelioServices.Pessoal.INSSService
-    Private ServicoUtilVenc As New GalmelioServices.Pessoal.UtilVencimentosService
-    Private ServicoPessoal As New GalmelioServices.Pessoal.PessoalService
+    Private sINSS As New InovarServices.Pessoal.INSSService
+    Private ServicoUtilVenc As New InovarServices.Pessoal.UtilVencimentosService
+    Private ServicoPessoal As New InovarServices.Pessoal.PessoalService
     Private dirtyWarning As New WarningOnDirty
 
 #Region "EVENTOS"
 
-    Public Event GravouDados(ByVal NovoRegisto As Boolean, ByVal L As GalmelioServices.DALDTOsPESSOAL.DTOLinhaFicheiroINSS)
+    Public Event GravouDados(ByVal NovoRegisto As Boolean, ByVal L As InovarServices.DALDTOsPESSOAL.DTOLinhaFicheiroINSS)
 
 #End Region
 
@@ -19,20 +19,20 @@ Public Class JINSS_Angola
 
     Private NovoRegisto As Boolean = False
     Private Inicio As Boolean = False
-    Private _linhaFicheiro As GalmelioServices.DALDTOsPESSOAL.DTOLinhaFicheiroINSS = Nothing
+    Private _linhaFicheiro As InovarServices.DALDTOsPESSOAL.DTOLinhaFicheiroINSS = Nothing
     Private _pkFicheiroINSS As Integer = 0
 
 #End Region
 
 #Region "Interface IConfigureAccess"
 
-    Public ReadOnly Property Grupo() As String Implements GalmelioServices.IConfigureAccess.Grupo
+    Public ReadOnly Property Grupo() As String Implements InovarServices.IConfigureAccess.Grupo
         Get
             Return "Vencimentos"
         End Get
     End Property
 
-    Public ReadOnly Property NomeDescritivo() As String Implements GalmelioServices.IConfigureAccess.NomeDescritivo
+    Public ReadOnly Property NomeDescritivo() As String Implements InovarServices.IConfigureAccess.NomeDescritivo
         Get
             Return "Segurança Social"
         End Get
@@ -42,7 +42,7 @@ Public Class JINSS_Angola
 
 #Region "FUNÇÕES"
 
-    Public Sub PopulateForm(ByVal LinhaFicheiro As GalmelioServices.DALDTOsPESSOAL.DTOLinhaFicheiroINSS, ByVal pkFicheiroINSS As Integer)
+    Public Sub PopulateForm(ByVal LinhaFicheiro As InovarServices.DALDTOsPESSOAL.DTOLinhaFicheiroINSS, ByVal pkFicheiroINSS As Integer)
         Me.Cursor = Cursors.WaitCursor
         Inicio = True
         ' Warnings stay off while the fields are filled, so loading values does not mark the form
@@ -97,7 +97,7 @@ Public Class JINSS_Angola
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim DadosPessoais As GalmelioServices.DALDTOs.DTODadosFuncIdentificacao = ServicoPessoal.GetDadosIdentificacaoPessoal(CInt(txtProcesso.Text))
+        Dim DadosPessoais As InovarServices.DALDTOs.DTODadosFuncIdentificacao = ServicoPessoal.GetDadosIdentificacaoPessoal(CInt(txtProcesso.Text))
         ' A PK_Pessoal of 0 means no employee was found, so the cursor is reset before leaving.
         If DadosPessoais.PK_Pessoal = 0 Then
             Me.Cursor = Cursors.Default
@@ -107,8 +107,8 @@ Public Class JINSS_Angola
 
         txtNome.Text = DadosPessoais.Nome
 
-        Dim L As List(Of GalmelioServices.DALDTOs.DTOPessoalDescontos) = ServicoPessoal.DaListaPessoalDescontos(DadosPessoais.PK_Pessoal, False)
-        For Each DTO As GalmelioServices.DALDTOs.DTOPessoalDescontos In L
+        Dim L As List(Of InovarServices.DALDTOs.DTOPessoalDescontos) = ServicoPessoal.DaListaPessoalDescontos(DadosPessoais.PK_Pessoal, False)
+        For Each DTO As InovarServices.DALDTOs.DTOPessoalDescontos In L
             ' Only the first discount of type 80 supplies the number; the same code 80 is used
             ' when a changed number is written back on save.
             If DTO.Tipo_Desconto = 80 Then
@@ -209,10 +209,10 @@ Public Class JINSS_Angola
 #End Region
 
     Private Sub DefineAcesso()
-        If (UserHelper.TipoUtilizadorProgramaGalmelio = False) Then
+        If (UserHelper.TipoUtilizadorProgramaInovar = False) Then
             ' Program-type users skip this; others see the save button only with create or edit
             ' rights on the menu entry named by Grupo and NomeDescritivo.
-            Dim perm As GalmelioServices.DALDTOs.configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
+            Dim perm As InovarServices.DALDTOs.configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
             BtGravar.Visible = (perm.PCriar OrElse perm.PEditar)
         End If
     End Sub

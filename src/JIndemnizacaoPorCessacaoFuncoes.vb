@@ -4,14 +4,14 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.ComponentModel
 Imports System.Math
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.Presenter
-Imports GalmelioServices.Presenter.PessoalPresenter
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
+Imports InovarServices.Presenter
+Imports InovarServices.Presenter.PessoalPresenter
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
 
 ''' <summary>
 ''' Pop-up that computes holiday, contract-ending and mutual-agreement amounts, lets them be edited

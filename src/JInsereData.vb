@@ -1,19 +1,19 @@
 Public Class JInsereData
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 #Region "Variaveis"
     Public _ValorData As String
     Public _TextoMensagem As String
 
-    Public Event DataGuardada(ByVal Escalao As GalmelioServices.DALDTOs.DTOEscaloesPessoal)
-    Private _Escaloes As GalmelioServices.DALDTOs.DTOEscaloesPessoal
+    Public Event DataGuardada(ByVal Escalao As InovarServices.DALDTOs.DTOEscaloesPessoal)
+    Private _Escaloes As InovarServices.DALDTOs.DTOEscaloesPessoal
 #End Region
 
 #Region "Propriedades"
-    Public Property Escaloes As GalmelioServices.DALDTOs.DTOEscaloesPessoal
+    Public Property Escaloes As InovarServices.DALDTOs.DTOEscaloesPessoal
         Get
             Return _Escaloes
         End Get
-        Set(value As GalmelioServices.DALDTOs.DTOEscaloesPessoal)
+        Set(value As InovarServices.DALDTOs.DTOEscaloesPessoal)
             _Escaloes = value
         End Set
     End Property
@@ -63,7 +63,7 @@ Public Class JInsereData
 
         ' Escaloes must be set before OK. Every field is copied except the date, which takes
         ' _ValorData.
-        Dim Escalao As GalmelioServices.DALDTOs.DTOEscaloesPessoal = New GalmelioServices.DALDTOs.DTOEscaloesPessoal _
+        Dim Escalao As InovarServices.DALDTOs.DTOEscaloesPessoal = New InovarServices.DALDTOs.DTOEscaloesPessoal _
             (Escaloes.PK_PessoalEscalao, _
              Escaloes.FK_Escalao, _
              Escaloes.Escalao, _

@@ -1,10 +1,10 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Extensions
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioServices.GLOBAL_.UtilService
-Imports GalmelioServices.Pessoal
+Imports InovarMais.Core.Extensions
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.GLOBAL_.UtilService
+Imports InovarServices.Pessoal
 
 
 Public Class JPedidoFerias

@@ -6,12 +6,12 @@ Imports Newtonsoft.Json
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common.Resources
 
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core
 
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOsPESSOAL
 
 Imports i9.Blazor.Gizmox
 Imports i9.API

@@ -1,6 +1,6 @@
 Imports System.Collections.Generic
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 
 Public Class JProcurarGuias
     Inherits FormBase

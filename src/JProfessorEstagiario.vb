@@ -1,10 +1,10 @@
 Option Strict Off
 Option Explicit On
 
-Imports GalmelioServices
+Imports InovarServices
 
 Public Class JProfessorEstagiario
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region "Propriedades"
     Private ServicoComboBox As New GLOBAL_.ComboBoxService

@@ -1,8 +1,8 @@
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices.Pessoal
-Imports GalmelioMais.Core.Ext
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices.DALDTOs
+Imports InovarMais.Core.Web
+Imports InovarServices.Pessoal
+Imports InovarMais.Core.Ext
+Imports InovarMais.Core.Shared
+Imports InovarServices.DALDTOs
 Imports Gizmox.WebGUI.Forms
 
 Public Class JRecalculaFicheiroIRS

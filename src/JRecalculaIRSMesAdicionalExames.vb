@@ -1,11 +1,11 @@
-Imports GalmelioMais.Core.Extensions
+Imports InovarMais.Core.Extensions
 Imports System.Linq
 Imports Gizmox.WebGUI.Forms
 Imports HLP_Utilizadores
 Imports HLP_Coneccao
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioMais.Core.Shared
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarMais.Core.Shared
 
 ''' <summary>
 ''' Lists recalculated exam-payment IRS records, lets the user tick them, then saves the new tax and
@@ -13,7 +13,7 @@ Imports GalmelioMais.Core.Shared
 ''' </summary>
 Public Class JRecalculaIRSMesAdicionalExames
 
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Private sAuxilios As New AuxiliosService()
 

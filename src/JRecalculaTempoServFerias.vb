@@ -1,8 +1,8 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarMais.Core
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOsPESSOAL
 Imports TaskBarEx
 
 Public Class JRecalculaTempoServFerias
@@ -278,7 +278,7 @@ Public Class JRecalculaTempoServFerias
 
         Next
 
-        MyBase.SendFile(d.ExportToNewByteArrayExcel(), "RecalculoFeriasConcedias.xls", GalmelioMais.Core.Shared.DownloadContentType.Excel)
+        MyBase.SendFile(d.ExportToNewByteArrayExcel(), "RecalculoFeriasConcedias.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -1,16 +1,16 @@
 Imports Gizmox.WebGUI.Forms
 
 Public Class JRecalculaTributavelIRS
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 
-    Private sAuxilios As New GalmelioServices.Pessoal.AuxiliosService
+    Private sAuxilios As New InovarServices.Pessoal.AuxiliosService
 
     Private _PKPessoal As Integer = 0
     Private _AnoVenc As Integer = 2012
     Private _IDEscola As Integer = 0
     Private _NIFEscola As String = ""
-    Private _LDTOIRS As New List(Of GalmelioServices.DALDTOs.DTOLinhaFicheiroIRS)
+    Private _LDTOIRS As New List(Of InovarServices.DALDTOs.DTOLinhaFicheiroIRS)
     Private _ErroBarraProgresso As String = ""
 
     Private Sub AbreProgresso()
@@ -72,8 +72,8 @@ Public Class JRecalculaTributavelIRS
                 'Coloca o cursor a awit
                 Me.Cursor = Cursors.WaitCursor
 
-                Dim serv As New GalmelioServices.Pessoal.PessoalService
-                Dim dtoIDent As GalmelioServices.DALDTOs.DTODadosFuncIdentificacao = serv.GetDadosIdentificacaoPessoal(CInt(txtProcesso.Text))
+                Dim serv As New InovarServices.Pessoal.PessoalService
+                Dim dtoIDent As InovarServices.DALDTOs.DTODadosFuncIdentificacao = serv.GetDadosIdentificacaoPessoal(CInt(txtProcesso.Text))
 
                 ' A zero key means no employee matched; the previously chosen employee is kept.
                 If dtoIDent.PK_Pessoal <> 0 Then

@@ -1,10 +1,10 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioServices.Pessoal
+Imports InovarDal
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.Pessoal
 
 Public Class JRecalculaVencimentos
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Private sAux As New AuxiliosServiceNew
     Private _AnoV As Integer
@@ -35,8 +35,8 @@ Public Class JRecalculaVencimentos
         Me.lbTitulo.Text = Titulo
         PreencheGrid()
 
-        'Se já passou o dia 23, só para Galmelio pode alterar
-        If UserHelper.TipoUtilizadorProgramaGalmelio = False Then
+        'Se já passou o dia 23, só para Inovar pode alterar
+        If UserHelper.TipoUtilizadorProgramaInovar = False Then
             ' MesEfeito must be 1 to 12 or this date cannot be built. The comparison is strict, so
             ' the controls stay until the end of the 23rd and are hidden from the 24th.
             If Date.Now.Date > New Date(Ano, MesEfeito, 23).Date Then
@@ -204,7 +204,7 @@ Public Class JRecalculaVencimentos
     Private Sub RecalculaIRS()
 
         _ErroBarraProgresso = ""
-        Dim ProgressLog As New GalmelioMais.Core.Shared.ProgressReporter
+        Dim ProgressLog As New InovarMais.Core.Shared.ProgressReporter
         ' Progress reported by the service is forwarded to the progress form.
         ProgressLog.OnReportProgress = Sub(x, y, z) PBar.ReportProgress(x, y, z)
         ProgressLog.OnSetMinMax = Sub(x, y) PBar.SetMinMaxProgressBar(x, y)
@@ -303,7 +303,7 @@ Public Class JRecalculaVencimentos
 
         Dim excelByteArray = DGAbonosExcel.ExportToNewByteArrayExcel
 
-        SendFile(excelByteArray, "AlteracoesSalariais_DL102021.xls", GalmelioMais.Core.Shared.DownloadContentType.Excel)
+        SendFile(excelByteArray, "AlteracoesSalariais_DL102021.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
 
         Cursor = Cursors.Default
 

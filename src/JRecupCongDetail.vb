@@ -2,22 +2,22 @@ Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common
 Imports System.Collections.Generic
 
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Extensions
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Extensions
 
 Public Class JRecupCongDetail
 
     ''' <summary>
     ''' An empty list leaves its grid empty.
     ''' </summary>
-    Public Sub PopulateForm(ByVal LP1 As List(Of TalroZo.DALDTOsPESSOAL.DTOTempoServicoCongDetalhe), ByVal LP2 As List(Of TalroZo.DALDTOsPESSOAL.DTOTempoServicoCongDetalhe))
+    Public Sub PopulateForm(ByVal LP1 As List(Of InovarServices.DALDTOsPESSOAL.DTOTempoServicoCongDetalhe), ByVal LP2 As List(Of InovarServices.DALDTOsPESSOAL.DTOTempoServicoCongDetalhe))
 
         Me.Cursor = Cursors.WaitCursor
 
 
         Me.DGP1.Clear()
         '  Pre-Existent registos 
-        Dim DTO As TalroZo.DALDTOsPESSOAL.DTOTempoServicoCongDetalhe
+        Dim DTO As InovarServices.DALDTOsPESSOAL.DTOTempoServicoCongDetalhe
         For Each DTO In LP1
             ' Values are added by position, so their order must match the column order set in the
             ' designer (year, school, start, end, H.S., H.C., seniority, elapsed, recalculated,

@@ -1,7 +1,7 @@
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common.Resources
 Imports Pessoal.Utils
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 Imports InovarServices.Pessoal
 
 ''' <summary>
@@ -257,7 +257,7 @@ Public Class JRelFuncMudarFF
     End Sub
 
     Private Sub RecalculaVenc()
-        Dim pRep As New MilaLia.Core.Shared.ProgressReporter
+        Dim pRep As New InovarMais.Core.Shared.ProgressReporter
         pRep.OnReportProgress = Sub(x, y, z) Me.PBar.ReportProgress(x, y, z)
         pRep.OnSetMinMax = Sub(min, max) Me.PBar.SetMinMaxProgressBar(min, max)
 

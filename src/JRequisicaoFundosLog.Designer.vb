@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class JRequisicaoFundosLog : Inherits MilaLia.Core.Web.FormBase
+Partial Class JRequisicaoFundosLog : Inherits InovarMais.Core.Web.FormBase
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

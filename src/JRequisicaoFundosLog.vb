@@ -1,4 +1,4 @@
-Public Class JRequisicaoFundosLog : Inherits MilaLia.Core.Web.FormBase
+Public Class JRequisicaoFundosLog : Inherits InovarMais.Core.Web.FormBase
 
     Private ServicoUtilVenc As New InovarServices.Pessoal.UtilVencimentosNew
     Private _AnoVenc As Integer

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 
 Public Class JRetroactivosVencimentosBase
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 
 #Region "Variáveis"

@@ -10,7 +10,7 @@ Public Class JRubricasTaxas
     ''' Raised only after a confirmed update.
     ''' </summary>
     Public Event AlterouDados()
-    Private ServicoRubrica As New GalmelioServices.Pessoal.RubricasVencimentosService
+    Private ServicoRubrica As New InovarServices.Pessoal.RubricasVencimentosService
 
     Private dirtyWarning As New WarningOnDirty
 

@@ -1,6 +1,6 @@
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices
+Imports InovarMais.Core.Web
+Imports InovarServices.Pessoal
+Imports InovarServices
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common
 
@@ -14,9 +14,9 @@ Public Class JSS
     Implements IConfigureAccess
 
 
-    Dim ServicoSS As New GalmelioServices.Pessoal.SegurancaSocialService
-    Dim ServicoUtilVenc As New GalmelioServices.Pessoal.UtilVencimentosService
-    Dim ServicoPessoal As New GalmelioServices.Pessoal.PessoalService
+    Dim ServicoSS As New InovarServices.Pessoal.SegurancaSocialService
+    Dim ServicoUtilVenc As New InovarServices.Pessoal.UtilVencimentosService
+    Dim ServicoPessoal As New InovarServices.Pessoal.PessoalService
     Dim dirtyWarning As New WarningOnDirty
     ''' <summary>
     ''' Raised only after a successful save and after the form is closed. It carries the saved line
@@ -79,7 +79,7 @@ Public Class JSS
         'LABELS Fundo Financiamento
         lblFF111.Text = "F. F. " & GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
         lblFF123.Text = "F. F. " & GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
-        lbFF242.Text = "F. F. " & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+        lbFF242.Text = "F. F. " & InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
 
         'VALIDATORS
         txtProcesso.Validator = Utils.PositiveInteger()
@@ -372,7 +372,7 @@ Public Class JSS
             Exit Sub
         End If
         If Trim(txtRemuneracao242.Text) = "" Then
-            MostraMessageBox("Validação de Campos", "Não indicou a Remuneração (FF " & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento) & ")")
+            MostraMessageBox("Validação de Campos", "Não indicou a Remuneração (FF " & InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento) & ")")
             txtRemuneracao242.Focus()
             Exit Sub
         End If
@@ -424,9 +424,9 @@ Public Class JSS
         End If
         If CDbl(txtRemuneracao242.Text) <> 0 Then
             If Trim(FundoFinanciamento) = "" Then
-                FundoFinanciamento = GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+                FundoFinanciamento = InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
             Else
-                FundoFinanciamento = FundoFinanciamento & "/" & GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
+                FundoFinanciamento = FundoFinanciamento & "/" & InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
             End If
         End If
 
@@ -503,8 +503,8 @@ Public Class JSS
     End Sub
 
     Private Sub DefineAcesso()
-        If UserHelper.TipoUtilizadorProgramaGalmelio = False Then
-            ' Users of the TipoUtilizadorProgramaGalmelio type skip this check. For everyone else,
+        If UserHelper.TipoUtilizadorProgramaInovar = False Then
+            ' Users of the TipoUtilizadorProgramaInovar type skip this check. For everyone else,
             ' a profile entry with this Grupo and NomeDescritivo must exist, and either create or
             ' edit rights show the save button.
             Dim ponto As DALDTOs.configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)

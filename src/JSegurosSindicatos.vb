@@ -1,6 +1,6 @@
 Imports Gizmox.WebGUI.Forms
 Public Class JSegurosSindicatos
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public TipoDesconto As Integer
     Public GravouDados As Boolean = False
@@ -9,13 +9,13 @@ Public Class JSegurosSindicatos
     Private Inicio As Boolean = True
     Private IDDesconto As Integer = 0
 
-    Private ServicoComboBox As New GalmelioServices.GLOBAL_.ComboBoxService
-    Private ServicoUtil As New GalmelioServices.GLOBAL_.UtilService
-    Private ServicoDescontos As New GalmelioServices.Pessoal.DescontosService
+    Private ServicoComboBox As New InovarServices.GLOBAL_.ComboBoxService
+    Private ServicoUtil As New InovarServices.GLOBAL_.UtilService
+    Private ServicoDescontos As New InovarServices.Pessoal.DescontosService
 
     Private Sub CarregaComboTipo()
 
-        cmbTipo.DataSource = GalmelioServices.Pessoal.DescontosService.GetTiposDesconto("ID", "Valor").DefaultView
+        cmbTipo.DataSource = InovarServices.Pessoal.DescontosService.GetTiposDesconto("ID", "Valor").DefaultView
         cmbTipo.DisplayMember = "Valor"
         cmbTipo.ValueMember = "ID"
         cmbTipo.SelectedItem = -1
@@ -25,7 +25,7 @@ Public Class JSegurosSindicatos
 
     Private Sub CarregaTabela()
 
-        Dim ListaSeguroSindicato As List(Of GalmelioServices.DALDTOs.DTODescontos)
+        Dim ListaSeguroSindicato As List(Of InovarServices.DALDTOs.DTODescontos)
 
         ' Pesquisa Tabela
         ListaSeguroSindicato = ServicoComboBox.DaListaDescontos(TipoDesconto, True, UserHelper.EscolaMultiMoeda, UserHelper.EscolaPortuguesaAngola)
@@ -113,8 +113,8 @@ Public Class JSegurosSindicatos
 
     Private Sub DGSegurosSindicatos_CellDoubleClick(ByVal sender As System.Object, ByVal e As Gizmox.WebGUI.Forms.DataGridViewCellEventArgs) Handles DGSegurosSindicatos.CellDoubleClick
 
-        Dim oDescontos As GalmelioServices.DALDTOs.DTODescontos
-        Dim oCP4 As GalmelioServices.DALDTOs.DTOCodigoPostal
+        Dim oDescontos As InovarServices.DALDTOs.DTODescontos
+        Dim oCP4 As InovarServices.DALDTOs.DTOCodigoPostal
 
         ' The panel stays hidden when there is no current row.
         PASeguroSindicato.Visible = False
@@ -198,10 +198,10 @@ Public Class JSegurosSindicatos
 
     Private Sub cmdGravar_Click(sender As Object, e As EventArgs) Handles CmdGravar.Click
 
-        Dim oDescontos As GalmelioServices.DALDTOs.DTODescontos
+        Dim oDescontos As InovarServices.DALDTOs.DTODescontos
         Dim IDCodigoPostal As Integer = 0
         ' Percentage is the default when no type is selected in the combo.
-        Dim strTipoValor As String = GalmelioServices.Pessoal.DescontosService.TipoDesconto.Percentagem.Id
+        Dim strTipoValor As String = InovarServices.Pessoal.DescontosService.TipoDesconto.Percentagem.Id
         Dim Valor As Double = 0
         Dim Campos_REQ_Preenchidos As Boolean = False
         Dim msgAviso As New MyOKMessageBox()
@@ -258,7 +258,7 @@ Public Class JSegurosSindicatos
 
         ' Any TipoDesconto other than 1 is saved as a union, with "SINDICATOS" and 7; 1 gives
         ' "SEGUROS" and 6.
-        oDescontos = New GalmelioServices.DALDTOs.DTODescontos(IDDesconto, txtAbreviatura.Text, txtDescricao.Text, txtNibIban.Text, _
+        oDescontos = New InovarServices.DALDTOs.DTODescontos(IDDesconto, txtAbreviatura.Text, txtDescricao.Text, txtNibIban.Text, _
                    txtMorada1.Text, txtMorada2.Text, IDCodigoPostal, "", TipoDesconto, If(TipoDesconto = 1, "SEGUROS", "SINDICATOS"), txtNIF.Text, _
                    If(TipoDesconto = 1, 6, 7), txtEMail.Text, strTipoValor, Valor, 2, "", "", txtSwift.Text)
 
@@ -278,7 +278,7 @@ Public Class JSegurosSindicatos
 
     Private Sub btnApagarDGSeguroSindicato_Click(sender As Object, e As EventArgs) Handles btnApagarDGSeguroSindicato.Click
 
-        Dim oDescontos As GalmelioServices.DALDTOs.DTODescontos
+        Dim oDescontos As InovarServices.DALDTOs.DTODescontos
 
         ' Zerar Varíável
         IDDesconto = 0
@@ -317,7 +317,7 @@ Public Class JSegurosSindicatos
         Me.Cursor = Cursors.WaitCursor
         ' Reads the row that is current when Yes is clicked, not when the question was asked, so
         ' the grid selection must not change while the dialog is open.
-        Dim oDescontos As GalmelioServices.DALDTOs.DTODescontos = DGSegurosSindicatos.CurrentRow.Tag
+        Dim oDescontos As InovarServices.DALDTOs.DTODescontos = DGSegurosSindicatos.CurrentRow.Tag
         ServicoDescontos.ApagaDesconto(oDescontos.PK_Desconto, UserHelper.LogUtilizadorIP)
         CarregaTabela()
         GravouDados = True

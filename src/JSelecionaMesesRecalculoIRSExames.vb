@@ -1,4 +1,4 @@
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core.Shared
 Imports InovarServices.DALDTOsPESSOAL
 Imports TaskBarEx
 

@@ -1,5 +1,5 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Web
 
 Public Class JSenhaGerarFicheiro
     Inherits FormBase
@@ -40,7 +40,7 @@ Public Class JSenhaGerarFicheiro
         Dt = System.DateTime.Now()
         Dim SenhaToken As String
         SenhaToken = Dt.ToShortDateString & "<SENHA_SUFIXO>"
-        Dim UService As New GalmelioServices.GLOBAL_.UtilService
+        Dim UService As New InovarServices.GLOBAL_.UtilService
         If Trim(txtSenha.Text) = "" Then
             Utils.MostraMessageBox("Validação de Campos", "Senha inválida")
             Me.txtSenha.Focus()

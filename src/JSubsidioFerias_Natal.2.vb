@@ -2,7 +2,7 @@ Imports InovarServices.DALDTOs
 
 
 Partial Public Class JSubsidioFerias_Natal
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'Variaveis partilhadas
 

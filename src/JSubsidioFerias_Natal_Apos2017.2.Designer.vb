@@ -1,5 +1,5 @@
 Partial Class JSubsidioFerias_Natal_Apos2017
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Friend WithEvents CmdGravar As Gizmox.WebGUI.Forms.Button
     Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip

@@ -4,7 +4,7 @@ Imports InovarServices.CalculaVencimentos.BaseService
 Imports InovarServices.DALDTOs
 
 Partial Public Class JSubsidioFerias_Natal_Apos2017
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     <System.ComponentModel.Browsable(False)> _
     Public Property DTO_VencSFN As DTOVencSFN

@@ -1,6 +1,6 @@
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core
-Imports MilaLia.Core.Web
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
 Imports Pessoal.Fac
 Imports InovarServices.GLOBAL_
 Imports InovarServices
@@ -28,46 +28,46 @@ Partial Public Class JSubsidioFerias_Natal_Apos2017
 
     ' Validators are set before the boxes are filled. Amount boxes accept signed decimals, and
     ' twelfths and day boxes accept positive integers only.
-    txtOutrosRendimentosFerias.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_F.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtVencBaseFerias.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDias_F.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtSubBaseFerias.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtTotal_F.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesObrigatorias_F.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesFacultativas_F.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesObrigatorias_F_R.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesFacultativas_F_R.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_CorrenteAno_F.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtNumDias_CorrenteAno_F.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtValorTotal_CorrenteAno_F.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_AnosAnteriores_F.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtNumDias_AnosAnteriores_F.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtValorTotal_AnosAnteriores_F.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtOutrosRendimentosFerias.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtVencBaseFerias.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtNumDias_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtSubBaseFerias.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtTotal_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesObrigatorias_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesFacultativas_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesObrigatorias_F_R.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesFacultativas_F_R.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_CorrenteAno_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtNumDias_CorrenteAno_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtValorTotal_CorrenteAno_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_AnosAnteriores_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtNumDias_AnosAnteriores_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtValorTotal_AnosAnteriores_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
 
 
-    txtFeriasPagasJunho.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtOutrosRendimentosNatal.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_N.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtDiasTrabalho.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtVencBaseNatal.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtVencBaseNatal2013.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtTaxaReducaoNatal.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtTotal_N2013.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDias_N.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtSubBaseNatal.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtSubBaseNatal2.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtTotal_N.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesObrigatorias_N.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesFacultativas_N.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesObrigatorias_N_R.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesFacultativas_N_R.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_CorrenteAno_N.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtNumDias_CorrenteAno_N.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtValorTotal_CorrenteAno_N.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_AnosAnteriores_N.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtNumDias_AnosAnteriores_N.Validator = MilaLia.Core.Web.Utils.PositiveInteger
-    txtValorTotal_AnosAnteriores_N.Validator = MilaLia.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtFeriasPagasJunho.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtOutrosRendimentosNatal.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtDiasTrabalho.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtVencBaseNatal.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtVencBaseNatal2013.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtTaxaReducaoNatal.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtTotal_N2013.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtNumDias_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtSubBaseNatal.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtSubBaseNatal2.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtTotal_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesObrigatorias_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesFacultativas_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesObrigatorias_N_R.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesFacultativas_N_R.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_CorrenteAno_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtNumDias_CorrenteAno_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtValorTotal_CorrenteAno_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_AnosAnteriores_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtNumDias_AnosAnteriores_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
+    txtValorTotal_AnosAnteriores_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
 
 
     ' With no DTO, every box keeps its designer default.

@@ -1,7 +1,7 @@
 Imports InovarServices.GLOBAL_
 
 Partial Public Class JSubsidioFerias_Natal_Apos2018
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Delegate Sub AlteracoesObrigatoriasFacultativasEventHandler(TotalObrigatoriasFerias As Double, TotalObrigatoriasNatal As Double, TotalFacultativas As Double)
     Public Delegate Sub AlteracoesObrigatoriasFacultativasRApos2019EventHandler(TotalObrigatoriasFeriasR As Double, TotalObrigatoriasNatalR As Double)

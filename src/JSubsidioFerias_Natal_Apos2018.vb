@@ -1,15 +1,15 @@
-Imports GalmelioDal
-Imports GalmelioMais.Core
+Imports InovarDal
+Imports InovarMais.Core
 Imports System.Data.SqlClient
-Imports GalmelioDal.PessoalTableAdapters
-Imports GalmelioMais.Core.Web
+Imports InovarDal.PessoalTableAdapters
+Imports InovarMais.Core.Web
 Imports Pessoal.Rubricas
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.DALDTOs
 
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class JSubsidioFerias_Natal_Apos2018
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -42,9 +42,9 @@ Partial Public Class JSubsidioFerias_Natal_Apos2018
     ''' services already exist when designer code or early event handlers run. Each form instance
     ''' gets its own set.
     ''' </summary>
-    Dim sUtilVenc As New GalmelioServices.Pessoal.UtilVencimentosService
-    Dim sRubr As New GalmelioServices.Pessoal.RubricasVencimentosService
-    Dim sPessoal As New GalmelioServices.Pessoal.PessoalService
+    Dim sUtilVenc As New InovarServices.Pessoal.UtilVencimentosService
+    Dim sRubr As New InovarServices.Pessoal.RubricasVencimentosService
+    Dim sPessoal As New InovarServices.Pessoal.PessoalService
 
     Private _AguardaApos As Boolean = False
 

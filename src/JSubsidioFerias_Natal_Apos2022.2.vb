@@ -1,7 +1,7 @@
 Imports InovarServices.Pessoal
 
 Partial Public Class JSubsidioFerias_Natal_Apos2022
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Event AlterouDadosFerias As AlterouDadosFeriasEventHandler
 

@@ -1,6 +1,6 @@
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 Imports InovarServices
 
 Partial Public Class JSubsidioFerias_Natal_Apos2022

@@ -1,6 +1,6 @@
 Imports System.Globalization
 Partial Class JSubsidioFerias_Natal_Apos2022
-    Inherits GalmelioMais.core.web.FormBase
+    Inherits InovarMais.core.web.FormBase
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  

@@ -5,7 +5,7 @@ Imports Gizmox.WebGUI.Forms
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class JSubsidioFerias_Natal_Apos2022
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Private components As System.ComponentModel.IContainer
 

@@ -1,7 +1,7 @@
-Imports GalmelioServices.GLOBAL_
+Imports InovarServices.GLOBAL_
 
 Partial Public Class JSubsidioFerias_Natal_AposSet2015
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 
     ''' <summary>
@@ -64,50 +64,50 @@ Partial Public Class JSubsidioFerias_Natal_AposSet2015
         Me.txtValorTotal_AnosAnteriores_N.Validator = Utils.PositiveAndNegativeDecimal_V2()
 
         If Not DTO_VencSFN Is Nothing Then
-            txtOutrosRendimentosFerias.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.OutrosRendimentos_Ferias)
+            txtOutrosRendimentosFerias.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.OutrosRendimentos_Ferias)
             txtNumDuodecimos_F.Text = DTO_VencSFN.Duodecimos_F
-            txtVencBaseFerias.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Ferias)
+            txtVencBaseFerias.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Ferias)
             txtNumDias_F.Text = DTO_VencSFN.Dias_F
             txtSubBaseFerias.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Ferias)
-            txtTotal_F.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_F)
-            txtAlteracoesObrigatorias_F.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatorias_F)
-            txtAlteracoesFacultativas_F.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativas_F)
-            txtAlteracoesObrigatorias_F_R.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatoriasF_AnosAnteriores)
-            txtAlteracoesFacultativas_F_R.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativasF_AnosAnteriores)
+            txtTotal_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_F)
+            txtAlteracoesObrigatorias_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatorias_F)
+            txtAlteracoesFacultativas_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativas_F)
+            txtAlteracoesObrigatorias_F_R.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatoriasF_AnosAnteriores)
+            txtAlteracoesFacultativas_F_R.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativasF_AnosAnteriores)
             txtNumDuodecimos_CorrenteAno_F.Text = DTO_VencSFN.Duodecimos_RF
             txtNumDias_CorrenteAno_F.Text = DTO_VencSFN.Dias_RF
-            txtValorTotal_CorrenteAno_F.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RF)
+            txtValorTotal_CorrenteAno_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RF)
 
             txtNumDuodecimos_AnosAnteriores_F.Text = DTO_VencSFN.Duodecimos_RAntF
             txtNumDias_AnosAnteriores_F.Text = DTO_VencSFN.Dias_RAntF
-            txtValorTotal_AnosAnteriores_F.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RAntF)
+            txtValorTotal_AnosAnteriores_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RAntF)
 
-            txtFeriasPagasJunho.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN._FeriasJAPagas)
+            txtFeriasPagasJunho.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN._FeriasJAPagas)
 
-            txtOutrosRendimentosNatal.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.OutrosRendimentos_Natal)
+            txtOutrosRendimentosNatal.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.OutrosRendimentos_Natal)
             txtNumDuodecimos_N.Text = DTO_VencSFN.Duodecimos_N
             ' From 2013 on, the Christmas figures go into the second panel, and
             ' txtTaxaReducaoNatal holds DiasTrabalho_Natal.
             If Me.anoVencimento >= 2013 Then
-                txtVencBaseNatal2013.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Natal)
+                txtVencBaseNatal2013.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Natal)
                 txtTaxaReducaoNatal.Text = DTO_VencSFN.DiasTrabalho_Natal
-                txtSubBaseNatal2.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Natal)
-                txtTotal_N2013.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_N)
+                txtSubBaseNatal2.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Natal)
+                txtTotal_N2013.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_N)
             Else
-                txtVencBaseNatal.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Natal)
+                txtVencBaseNatal.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Natal)
                 txtDiasTrabalho.Text = DTO_VencSFN.DiasTrabalho_Natal
 
-                txtTotal_N.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_N)
+                txtTotal_N.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_N)
             End If
 
             txtNumDias_N.Text = DTO_VencSFN.Dias_N
             ' SubsidioBase_Natal is written to txtSubBaseNatal for every year. It also goes to
             ' txtSubBaseNatal2 from 2013 on.
-            txtSubBaseNatal.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Natal)
-            txtAlteracoesObrigatorias_N.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatorias_N)
-            txtAlteracoesFacultativas_N.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativas_N)
-            txtAlteracoesObrigatorias_N_R.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatoriasN_AnosAnteriores)
-            txtAlteracoesFacultativas_N_R.Text = GalmelioServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativasN_AnosAnteriores)
+            txtSubBaseNatal.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Natal)
+            txtAlteracoesObrigatorias_N.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatorias_N)
+            txtAlteracoesFacultativas_N.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativas_N)
+            txtAlteracoesObrigatorias_N_R.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatoriasN_AnosAnteriores)
+            txtAlteracoesFacultativas_N_R.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativasN_AnosAnteriores)
             txtNumDuodecimos_CorrenteAno_N.Text = DTO_VencSFN.Duodecimos_RN
             txtNumDias_CorrenteAno_N.Text = DTO_VencSFN.Dias_RN
             txtValorTotal_CorrenteAno_N.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RN)
@@ -322,22 +322,22 @@ Partial Public Class JSubsidioFerias_Natal_AposSet2015
 
         ' The current-year amount is the main total plus the current-year total. Earlier years are
         ' reported separately.
-        totalNatal = GalmelioServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.Total_N + DTO_VencSFN.Total_RN, 2)
-        totalNatalRetro = GalmelioServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.Total_RAntN, 2)
+        totalNatal = InovarServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.Total_N + DTO_VencSFN.Total_RN, 2)
+        totalNatalRetro = InovarServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.Total_RAntN, 2)
         ' A retroactive payment is flagged only when the rounded earlier-year total is above zero.
         ' A total that is zero, negative or rounds to 0.00 is not flagged.
         temNatalPagarRetro = (totalNatalRetro > 0)
 
-        totalFerias = GalmelioServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.Total_F + DTO_VencSFN.Total_RF, 2)
-        totalFeriasRetro = GalmelioServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.Total_RAntF, 2)
+        totalFerias = InovarServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.Total_F + DTO_VencSFN.Total_RF, 2)
+        totalFeriasRetro = InovarServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.Total_RAntF, 2)
         temFeriasPagarRetro = (totalFeriasRetro > 0)
 
         ' Mandatory and optional changes are summed across holiday and Christmas before they are
         ' reported.
-        altObrigatorias = GalmelioServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.AlteracoesObrigatorias_F + DTO_VencSFN.AlteracoesObrigatorias_N, 2)
-        altFacultativas = GalmelioServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.AlteracoesFacultativas_F + DTO_VencSFN.AlteracoesFacultativas_N, 2)
-        altObrigatorias_AAnterior = GalmelioServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.AlteracoesObrigatoriasF_AnosAnteriores + DTO_VencSFN.AlteracoesObrigatoriasN_AnosAnteriores, 2)
-        altFacultativas_AAnterior = GalmelioServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.AlteracoesFacultativasF_AnosAnteriores + DTO_VencSFN.AlteracoesFacultativasN_AnosAnteriores, 2)
+        altObrigatorias = InovarServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.AlteracoesObrigatorias_F + DTO_VencSFN.AlteracoesObrigatorias_N, 2)
+        altFacultativas = InovarServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.AlteracoesFacultativas_F + DTO_VencSFN.AlteracoesFacultativas_N, 2)
+        altObrigatorias_AAnterior = InovarServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.AlteracoesObrigatoriasF_AnosAnteriores + DTO_VencSFN.AlteracoesObrigatoriasN_AnosAnteriores, 2)
+        altFacultativas_AAnterior = InovarServices.GLOBAL_.UtilService.Arredonda(DTO_VencSFN.AlteracoesFacultativasF_AnosAnteriores + DTO_VencSFN.AlteracoesFacultativasN_AnosAnteriores, 2)
 
         ' Every reported value is already held in a local, so the events still carry the figures
         ' after the form is closed and disposed. Handlers run after disposal and should not read
@@ -366,7 +366,7 @@ Partial Public Class JSubsidioFerias_Natal_AposSet2015
             If IsNumeric(txtNumDias_F.Text) Then numDias = CDbl(txtNumDias_F.Text)
             If IsNumeric(txtSubBaseFerias.Text) Then valorBase = CDbl(txtSubBaseFerias.Text)
 
-            Dim vDiario As Double = GalmelioServices.GLOBAL_.UtilService.Arredonda(valorBase / 30, 2)
+            Dim vDiario As Double = InovarServices.GLOBAL_.UtilService.Arredonda(valorBase / 30, 2)
             ' Days worked are prorated to 25 per 365 and rounded up. Example: 200 days gives
             ' ceiling(13.70) = 14.
             Dim diasFerias As Integer = CInt(Math.Ceiling(numDias * 25 / 365))
@@ -378,23 +378,23 @@ Partial Public Class JSubsidioFerias_Natal_AposSet2015
             ' The three cases cover every year, so valorTotal is always set in the holiday branch.
             Select Case Me.anoVencimento
                 Case Is < 2014
-                    valorTotal = GalmelioServices.GLOBAL_.UtilService.Arredonda(valorBase / 365 * numDias, 2)
+                    valorTotal = InovarServices.GLOBAL_.UtilService.Arredonda(valorBase / 365 * numDias, 2)
 
                 Case 2014
                     Select Case Me.mesVencimento
                         Case 1, 2, 3, 4, 5, 6, 7, 8 'JAN..AGO
-                            valorTotal = GalmelioServices.GLOBAL_.UtilService.Arredonda(valorBase / 365 * numDias, 2)
+                            valorTotal = InovarServices.GLOBAL_.UtilService.Arredonda(valorBase / 365 * numDias, 2)
 
                         Case Else 'SET..DEZ
                             ' Only September to December 2014 uses this formula. The daily rate is
                             ' rounded before it is multiplied, so its rounding error is scaled
                             ' too. Example: base 1000 gives a daily rate of 33.33, and 200 days
                             ' give 14 holiday days, so the total is 33.33 × 1.365 × 14 = 636.94.
-                            valorTotal = GalmelioServices.GLOBAL_.UtilService.Arredonda(vDiario * 1.365 * diasFerias, 2)
+                            valorTotal = InovarServices.GLOBAL_.UtilService.Arredonda(vDiario * 1.365 * diasFerias, 2)
                     End Select
 
                 Case Is >= 2015
-                    valorTotal = GalmelioServices.GLOBAL_.UtilService.Arredonda(valorBase / 365 * numDias, 2)
+                    valorTotal = InovarServices.GLOBAL_.UtilService.Arredonda(valorBase / 365 * numDias, 2)
 
             End Select
         Else
@@ -403,7 +403,7 @@ Partial Public Class JSubsidioFerias_Natal_AposSet2015
             ' PopulateForm fills this box for every year.
             If IsNumeric(txtSubBaseNatal.Text) Then valorBase = CDbl(txtSubBaseNatal.Text)
 
-            valorTotal = GalmelioServices.GLOBAL_.UtilService.Arredonda(valorBase / 365 * numDias, 2)
+            valorTotal = InovarServices.GLOBAL_.UtilService.Arredonda(valorBase / 365 * numDias, 2)
 
         End If
 

@@ -1,5 +1,5 @@
 Partial Class JSubsidioFerias_Natal_AposSet2015
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'NOTA: o procedimento que se segue é obrigatório para o Windows Forms Designer
     'Pode ser modificado utilizando o Windows Forms Designer. 

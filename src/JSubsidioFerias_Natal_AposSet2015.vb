@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class JSubsidioFerias_Natal_AposSet2015
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

@@ -1,9 +1,9 @@
 Imports System.ComponentModel
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 
-Imports TalroZo
-Imports TalroZo.GLOBAL_
-Imports TalroZo.DALDTOs
+Imports InovarServices
+Imports InovarServices.GLOBAL_
+Imports InovarServices.DALDTOs
 
 Public Class JSubsidioRefeicao
     Inherits FormBase
@@ -21,7 +21,7 @@ Public Class JSubsidioRefeicao
     ''' </summary>
     Dim JanelaBloqueada As Boolean = False 'Variável para guardar se a janela está bloqueada ou não
     Dim AbonoMultiM As Boolean = False
-    Dim ServicoUtilVenc As New TalroZo.Pessoal.UtilVencimentosService
+    Dim ServicoUtilVenc As New InovarServices.Pessoal.UtilVencimentosService
     Dim DTO_VencSubRef As DTOVencSubsidioRefeicao 'Variável para conter as informações do Subsídio Refeição do vencimento
     Private _AnoVencimento As Integer = 0 'Variável para guardar o ano escolhido
     Private _MesVencimento As Integer = 0 'Variával para guardar o mês escolhido
@@ -80,9 +80,9 @@ Public Class JSubsidioRefeicao
             If Docente Then
                 ' Teachers divide the daily value by 22 and other staff by 30, to 2 decimals. A
                 ' value of 110 gives 5.00 for a teacher and 3.67 for other staff.
-                SubRefeicaoDoAno = TalroZo.GLOBAL_.UtilService.Arredonda(ValorDiaMultiMoeda / 22, 2)
+                SubRefeicaoDoAno = InovarServices.GLOBAL_.UtilService.Arredonda(ValorDiaMultiMoeda / 22, 2)
             Else
-                SubRefeicaoDoAno = TalroZo.GLOBAL_.UtilService.Arredonda(ValorDiaMultiMoeda / 30, 2)
+                SubRefeicaoDoAno = InovarServices.GLOBAL_.UtilService.Arredonda(ValorDiaMultiMoeda / 30, 2)
             End If
         Else
             SubRefeicaoDoAno = ServicoUtilVenc.DaValorSubsidoRefeicao(UserHelper.IDDaEscola, _AnoVencimento, _MesVencimento, ValorDiaMultiMoeda, UserHelper.EscolaMultiMoeda)
@@ -210,7 +210,7 @@ Public Class JSubsidioRefeicao
         ' AbonoMultiM is set only in PopulateForm, so without that call both converted amounts go
         ' out as 0.
         If UserHelper.EscolaMultiMoeda AndAlso AbonoMultiM Then
-            Dim ServicoMultiMoeda As New TalroZo.Pessoal.VencimentoMultiMoedaService()
+            Dim ServicoMultiMoeda As New InovarServices.Pessoal.VencimentoMultiMoedaService()
             Dim TCamb = ServicoMultiMoeda.GetTaxaCambioMultiMoeda(UserHelper.IDDaEscola, _AnoVencimento, _MesVencimento)
 
             ' Converted amounts are rounded to whole units, for example 112.75 × 120 = 13530.

@@ -1,8 +1,8 @@
-Imports GalmelioServices.Pessoal
+Imports InovarServices.Pessoal
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarServices
+Imports InovarServices.DALDTOsPESSOAL
 Imports i9.Library.Legacy
 Public Class JTaxaReducaoJan2015
 
@@ -78,7 +78,7 @@ Public Class JTaxaReducaoJan2015
 
         Next
 
-        SendFile(i9.Library.Legacy.UiExtensions.ExportToNewByteArrayExcel(dt), "DiferencaTaxasReducao.xls", GalmelioMais.Core.Shared.DownloadContentType.Excel)
+        SendFile(i9.Library.Legacy.UiExtensions.ExportToNewByteArrayExcel(dt), "DiferencaTaxasReducao.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -1,5 +1,5 @@
 Partial Class JTempoServico
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Friend WithEvents CmdGravar As Gizmox.WebGUI.Forms.Button
     Friend WithEvents Label3 As Gizmox.WebGUI.Forms.Label

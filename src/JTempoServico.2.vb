@@ -1,14 +1,14 @@
-Imports GalmelioDiretorHelper
-Imports GalmelioMais
+Imports InovarDiretorHelper
+Imports InovarMais
 Imports Componentes_Pessoal
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
+Imports InovarServices
+Imports InovarServices.DALDTOs
 Imports i9.Notifications.UI
 Imports Gizmox.WebGUI.Common.Resources
 
 Partial Public Class JTempoServico
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region "Campos"
 

@@ -2,24 +2,24 @@ Imports System
 Imports System.Collections.Generic
 Imports System.Object
 Imports System.String
-Imports GalmelioDal
+Imports InovarDal
 Imports libPessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
-Imports GalmelioMais.Core
+Imports InovarServices.DALDTOs
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarMais.Core
 
 Imports Gizmox.WebGUI
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Server
 Imports System.Data.OleDb
-Imports GalmelioMais.Core.Ext
+Imports InovarMais.Core.Ext
 Partial Public Class JTempoServico
     Inherits FormBase
 
 
-    Public Property Tempo As GalmelioServices.DALDTOs.DTOPessoalTempoServico
+    Public Property Tempo As InovarServices.DALDTOs.DTOPessoalTempoServico
 
     Public Sub PopulateForm(Bloqueia As Boolean)
 

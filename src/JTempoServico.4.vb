@@ -13,7 +13,7 @@ Imports InovarServices.Pessoal
 
 
 Partial Public Class JTempoServico
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Private Sub CmdGravar_Click(sender As Object, e As EventArgs) Handles CmdGravar.Click
         Dim DataIniSTR As String = "", DataFimSTR As String = "", Validar As Boolean = False

@@ -1,5 +1,5 @@
 Partial Class JTempoServico
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     'NOTA: o procedimento a seguir é exigido pelo Designer de Formulário do Windows
     'Pode ser modificado usando o Designer de Formulário. 

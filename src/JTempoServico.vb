@@ -1,13 +1,13 @@
-Imports MilaLia.Core
-Imports MilaLia.Core.CalcularTempoServico
-Imports MilaLia.Core.Web
+Imports InovarMais.Core
+Imports InovarMais.Core.CalcularTempoServico
+Imports InovarMais.Core.Web
 Imports InovarServices
 Imports InovarServices.DALDTOs
 Imports i9.Blazor
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class JTempoServico
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     ''' <summary>
     ''' Every WithEvents control field is Nothing until InitializeComponent runs, so a form built

@@ -1,5 +1,5 @@
 Partial Class JTempoServicoIgefe
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Friend WithEvents Label3 As Gizmox.WebGUI.Forms.Label
     Friend WithEvents TxtEscola As Gizmox.WebGUI.Forms.TextBox

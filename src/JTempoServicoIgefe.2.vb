@@ -5,7 +5,7 @@ Imports InovarServices.Pessoal
 Imports InovarServices.DALDTOs
 
 Partial Public Class JTempoServicoIgefe
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region "Variáveis"
 

@@ -1,9 +1,9 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core
-Imports GalmelioServices
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarMais.Core.Web
+Imports InovarMais.Core
+Imports InovarServices
+Imports InovarServices.GLOBAL_
+Imports InovarServices.DALDTOsPESSOAL
 Public Class JTrabalhoNoturno
     Inherits FormBase
 

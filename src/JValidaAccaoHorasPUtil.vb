@@ -1,11 +1,11 @@
 Imports Gizmox.WebGUI.Forms
-Imports TalroZo.DALDTOsPESSOAL
-Imports TalroZo
-Imports TalroZo.Pessoal
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices
+Imports InovarServices.Pessoal
 Imports System.Collections.Generic
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Shared
-Imports galnevex.Utilizadores.UI
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports i9.Utilizadores.UI
 
 Public Class JValidaAccaoHorasPUtil
     Inherits FormBase
@@ -47,7 +47,7 @@ Public Class JValidaAccaoHorasPUtil
             End If
         Next
 
-        Dim sA As New TalroZo.Pessoal.AuxiliosServiceNew
+        Dim sA As New InovarServices.Pessoal.AuxiliosServiceNew
         ' Called even when no row is ticked, in which case an empty list is sent.
         sA.UpdateAcoesFormacaoHorasPorUtilizar(_lista2Act, UserHelper.LogUtilizadorIP)
 

@@ -1,8 +1,8 @@
 Imports System.ComponentModel
-Imports GalmelioServices
+Imports InovarServices
 
 Public Class JValorDiasParentalidade
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Event AlterouDados(Dias As Integer, ValorBruto As Double, ValorVencimento As Double, ValorIliquido As Double)
 

@@ -1,13 +1,13 @@
-Imports GalmelioServices
+Imports InovarServices
 
 Public Class JVencBancoAngola
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     Implements IConfigureAccess
 
 #Region "Vars"
 
-    Private sPessoal As GalmelioServices.Pessoal.PessoalService = New GalmelioServices.Pessoal.PessoalService
-    Private sBanco As GalmelioServices.Pessoal.VencimentoMultiMoedaService = New GalmelioServices.Pessoal.VencimentoMultiMoedaService
+    Private sPessoal As InovarServices.Pessoal.PessoalService = New InovarServices.Pessoal.PessoalService
+    Private sBanco As InovarServices.Pessoal.VencimentoMultiMoedaService = New InovarServices.Pessoal.VencimentoMultiMoedaService
     Private NovoRegisto As Boolean = False
     Private dirtyWarning As WarningOnDirty = New WarningOnDirty()
     Private _linhaFicheiro As DALDTOsPESSOAL.DTOLinhaFicheiroBancoMultiMoeda
@@ -128,7 +128,7 @@ Public Class JVencBancoAngola
     Private Sub DefineAcesso()
         ' Program-type users skip the check; others see the save button only with create or edit
         ' rights.
-        If Not UserHelper.TipoUtilizadorProgramaGalmelio Then
+        If Not UserHelper.TipoUtilizadorProgramaInovar Then
             Dim ConfP As DALDTOs.configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
             BtGravar.Visible = ConfP.PCriar OrElse ConfP.PEditar
         End If

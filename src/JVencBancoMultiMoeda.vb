@@ -1,15 +1,15 @@
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.Pessoal
+Imports InovarServices
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
 Imports i9.Utilizadores
 Imports Gizmox.WebGUI.Forms
 Imports i9.SingleSession.UI
-Imports GalmelioMais
+Imports InovarMais
 Imports RGPD_UI.Globais.RGPD_AccessControls
 
 Public Class JVencBancoMultiMoeda
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
     Implements IConfigureAccess
 
 #Region "Property"
@@ -143,8 +143,8 @@ Public Class JVencBancoMultiMoeda
 #Region "Load"
 
     Private Sub DefineAcesso()
-        ' Galmelio program users skip the profile check and keep the save button.
-        If UserHelper.TipoUtilizadorProgramaGalmelio = False Then
+        ' Inovar program users skip the profile check and keep the save button.
+        If UserHelper.TipoUtilizadorProgramaInovar = False Then
             ' A profile entry must exist for this Grupo and NomeDescritivo.
             Dim dataAcesso As configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Me.Grupo AndAlso x.DescSubMenu = Me.NomeDescritivo)
             Me.BtGravar.Visible = dataAcesso.PCriar OrElse dataAcesso.PEditar

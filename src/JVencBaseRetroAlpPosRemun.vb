@@ -1,8 +1,8 @@
 #Region "IMPORTS"
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
+Imports InovarServices
+Imports InovarServices.DALDTOs
 Imports System.Drawing
 
 #End Region
@@ -33,7 +33,7 @@ Public Class JVencBaseRetroAlpPosRemun
     ''' </summary>
     Private Inicio As Boolean = True
     Private _Ldto As New List(Of DTOVencBaseRetroativoAltPosRemun)
-    Private sVenc As New GalmelioServices.Pessoal.VencimentosServiceNew2
+    Private sVenc As New InovarServices.Pessoal.VencimentosServiceNew2
     Private _ImagemGridApagar As AssemblyResourceHandle = Nothing
     Private _AnosAnteriores As Boolean = False
     Private _MesAplicarRetroativoAno As Integer = 0

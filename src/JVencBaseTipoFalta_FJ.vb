@@ -1,14 +1,14 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices
-Imports GalmelioServices.Data
+Imports InovarServices.DALDTOs
+Imports InovarServices
+Imports InovarServices.Data
 Imports Pessoal.Globais
-Imports GalmelioMais.Core.Web.Font_Awesome
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Web.Font_Awesome
+Imports InovarMais.Core.Web
 Imports System.Drawing
 
 Public Class JVencBaseTipoFalta_FJ
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 #Region "Eventos"
     ''' <summary>
     ''' Arguments come in this order: partial, family care DL 10A, family care DL 14D, parental
@@ -18,7 +18,7 @@ Public Class JVencBaseTipoFalta_FJ
     Public Event AlterouDados(ByVal DiasParcial As Integer, ByVal TemposParcial As Double, ByVal ValorParcial As Double, ByVal ValorAlteracoesParcial As Double, ByVal DiasAssistFamiliar As Integer, ByVal TemposAssistFamiliar As Double, ByVal ValorAssistFamiliar As Double, ByVal ValorAlteracoesAssistFamiliar As Double, ByVal DiasAssistFamiliar_DL14D As Integer, ByVal TemposAssistFamiliar_DL14D As Double, ByVal ValorAssistFamiliar_DL14D As Double, ByVal ValorAlteracoesAssistFamiliar_DL14D As Double, ByVal DiasParentalidadeParcial As Integer, ByVal ValorParentalidadeParcial As Double, ByVal ValorAlteracoesParentalidadeParcial As Double, ByVal Dias As Integer, ByVal Tempos As Double, ByVal Valor As Double, ByVal ValorAlteracoes As Double)
 #End Region
 #Region "Variáveis"
-    Private ServicoUtilVenc As New GalmelioServices.Pessoal.UtilVencimentosService
+    Private ServicoUtilVenc As New InovarServices.Pessoal.UtilVencimentosService
     Private JanelaBloqueada As Boolean = False
     Private __AnoVenc As Integer = 0
     Private __MesVenc As Integer = 0
@@ -221,7 +221,7 @@ Public Class JVencBaseTipoFalta_FJ
     Private Sub CalculaValoresAssistFamiliar()
         Dim FamilyDays As Integer = 0
         Dim FamilyAmount As Double = 0
-        Dim _VencUtilFamily As GalmelioServices.Pessoal.UtilVencimentosFaltasService = New GalmelioServices.Pessoal.UtilVencimentosFaltasService
+        Dim _VencUtilFamily As InovarServices.Pessoal.UtilVencimentosFaltasService = New InovarServices.Pessoal.UtilVencimentosFaltasService
         If IsNumeric(txtDiasAssistFamiliar.Text) Then
             FamilyDays = CInt(txtDiasAssistFamiliar.Text)
         End If
@@ -237,7 +237,7 @@ Public Class JVencBaseTipoFalta_FJ
     Private Sub CalculaValoresAssistFamiliar_DL14D()
         Dim FamilyDays As Integer = 0
         Dim FamilyAmount As Double = 0
-        Dim _VencUtilFamily As GalmelioServices.Pessoal.UtilVencimentosFaltasService = New GalmelioServices.Pessoal.UtilVencimentosFaltasService
+        Dim _VencUtilFamily As InovarServices.Pessoal.UtilVencimentosFaltasService = New InovarServices.Pessoal.UtilVencimentosFaltasService
         If IsNumeric(txtDiasAssistFamiliar_DL14D.Text) Then
             FamilyDays = CInt(txtDiasAssistFamiliar_DL14D.Text)
         End If
@@ -253,7 +253,7 @@ Public Class JVencBaseTipoFalta_FJ
     Private Sub CalculaValoresParentParcial()
         Dim FamilyDays As Integer = 0
         Dim FamilyAmount As Double = 0
-        Dim _VencUtilFamily As GalmelioServices.Pessoal.UtilVencimentosFaltasService = New GalmelioServices.Pessoal.UtilVencimentosFaltasService
+        Dim _VencUtilFamily As InovarServices.Pessoal.UtilVencimentosFaltasService = New InovarServices.Pessoal.UtilVencimentosFaltasService
         If IsNumeric(txtDiasParentalidadeParcia.Text) Then
             FamilyDays = CInt(txtDiasParentalidadeParcia.Text)
         End If

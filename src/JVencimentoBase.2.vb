@@ -2,7 +2,7 @@ Imports InovarServices.GLOBAL_
 Imports InovarServices.DALDTOs
 Imports Gizmox.WebGUI.Forms
 Partial Public Class JVencimentoBase
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     <System.ComponentModel.Browsable(False)>
     Public Property DTOVencParental() As DTOVencParentalidade

@@ -1,10 +1,10 @@
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.Pessoal
-Imports GalmelioMais.Core.Extensions
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
+Imports InovarMais.Core.Extensions
 
 Partial Public Class JVencimentoBase
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 #Region "Controlos"
 
@@ -100,7 +100,7 @@ Partial Public Class JVencimentoBase
             Dim _AtivarDescontoCGAFaltasInjustificadas As Boolean = Not _DescontaSS AndAlso dto.Tipo_Falta = DTOFaltas.KTipoFalta.Injustificadas
             If _AtivarDescontoCGAFaltasInjustificadas AndAlso UserHelper.EscolaMultiMoeda Then
                 'Verifica se a pessoa tem desconto CGA
-                _AtivarDescontoCGAFaltasInjustificadas = New GalmelioServices.Pessoal.PessoalService().VerificaPessoaTemDescontoCGA(PKPessoal)
+                _AtivarDescontoCGAFaltasInjustificadas = New InovarServices.Pessoal.PessoalService().VerificaPessoaTemDescontoCGA(PKPessoal)
             End If
 
             ' A new dialog is created on every double-click, so this handler is attached once per
@@ -153,7 +153,7 @@ Partial Public Class JVencimentoBase
         Dim _AtivarDescontoCGAFaltasInjustificadas As Boolean = Not _DescontaSS AndAlso dto.Tipo_Falta = DTOFaltas.KTipoFalta.Injustificadas
         If _AtivarDescontoCGAFaltasInjustificadas AndAlso UserHelper.EscolaMultiMoeda Then
             'Verifica se a pessoa tem desconto CGA
-            _AtivarDescontoCGAFaltasInjustificadas = New GalmelioServices.Pessoal.PessoalService().VerificaPessoaTemDescontoCGA(PKPessoal)
+            _AtivarDescontoCGAFaltasInjustificadas = New InovarServices.Pessoal.PessoalService().VerificaPessoaTemDescontoCGA(PKPessoal)
         End If
 
         AddHandler FormTipoAbono.AlterouDados, AddressOf ActualizaRegistoTipoFaltas_FJ

@@ -1,7 +1,7 @@
-Imports GalmelioServices
+Imports InovarServices
 
 Public Class JVencimentoProcExtra
-    Inherits GalmelioMais.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Public Sub New()
         InitializeComponent()

@@ -6,7 +6,7 @@ Imports InovarServices.Pessoal
 ''' properties, then call PopulateForm.
 ''' </summary>
 Public Class JVencimentosLog
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     Dim ServicoUtilVenc As New UtilVencimentosService
 

@@ -3,15 +3,15 @@ Imports System.Drawing
 Imports Gizmox.WebGUI.Common.Interfaces
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Forms.Layout
-Imports GalmelioDiretorApi.PerfisDirector
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioServices.Geral
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.Pessoal
+Imports InovarDiretorApi.PerfisDirector
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.Geral
+Imports InovarServices.GLOBAL_
+Imports InovarServices.Pessoal
 Imports Pessoal.Mensagens
 Imports Pessoal.RelatoriosPessoal
 Imports Pessoal.Utils
@@ -343,7 +343,7 @@ Partial Public Class MenuADSE
     Private Sub DefineAcesso()
         ' Program users get a full-access configuration built here. Everyone else gets the profile
         ' matching this menu's group and name, or Nothing when none matches.
-        If UserHelper.TipoUtilizadorProgramaGalmelio = True Then
+        If UserHelper.TipoUtilizadorProgramaInovar = True Then
             confp = New DALDTOs.configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")
         Else
             confp = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)

@@ -1,13 +1,13 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioMais.Core.Web
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarMais.Core.Web
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class MenuADSE
     Inherits UserControlBase
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
     'Required by the Designer: do not delete.
     Private components As System.ComponentModel.IContainer

@@ -4,17 +4,17 @@ Imports System.Data
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
 Imports ICSharpCode
-Imports MilaLia.Core
-Imports MilaLia
+Imports InovarMais.Core
+Imports InovarMais
 Imports InovarDal
 Imports Telerik.Reporting
 Imports Telerik.Reporting.Processing
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Ext
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Ext
 Imports i9.SingleSession
 
 Partial Public Class MenuAuxilios
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
 
     ''' <summary>

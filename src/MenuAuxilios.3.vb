@@ -8,11 +8,11 @@ Imports System.Data.SqlClient
 Imports System.IO
 
 Imports InovarDal
-Imports MilaLia.Core
-Imports MilaLia.Core.Ext
-Imports MilaLia.Core.DTOs
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core
+Imports InovarMais.Core.Ext
+Imports InovarMais.Core.DTOs
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
 Imports InovarDal.DALPESSOAL
 Imports InovarDal.DALPESSOAL.DALPESSOAL
 Imports InovarDal.DALDTOs

@@ -1,14 +1,14 @@
 Imports System.Web
 Imports TaskBarEx
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOsPESSOAL
 
 Partial Public Class MenuAuxilios
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     Private Sub AbreProgress_RecalculoCGA()
 
@@ -39,7 +39,7 @@ Partial Public Class MenuAuxilios
         reporter.OnReportProgress = Sub(Xw, Yw, Zw) PBar.ReportProgress(Xw, Yw, Zw)
         reporter.OnSetMinMax = Sub(Xw, Yw) PBar.SetMinMaxProgressBar(Xw, Yw)
 
-        _LdtoVencimentosRecalcularCGA = New GalmelioServices.Pessoal.AuxiliosServiceNew().Recalcula_CGA(_IDEscola, 2023, 5, reporter, False, New List(Of Integer), "", "Aux.CGA_052023_V2", "")
+        _LdtoVencimentosRecalcularCGA = New InovarServices.Pessoal.AuxiliosServiceNew().Recalcula_CGA(_IDEscola, 2023, 5, reporter, False, New List(Of Integer), "", "Aux.CGA_052023_V2", "")
 
     End Sub
 
@@ -96,7 +96,7 @@ Partial Public Class MenuAuxilios
 
         Dim Path As String = "Aux Retro Sub Ref - Jan_2026"
 
-        _LdtoVencimentosRecalcular = New GalmelioServices.Pessoal.AuxiliosServiceNew().GetLista_RetroativoSubRefeicao(_IDEscola, 2026, 1, 2, Path, reporter)
+        _LdtoVencimentosRecalcular = New InovarServices.Pessoal.AuxiliosServiceNew().GetLista_RetroativoSubRefeicao(_IDEscola, 2026, 1, 2, Path, reporter)
 
     End Sub
 
@@ -274,7 +274,7 @@ Partial Public Class MenuAuxilios
         Path = "Aux Recal VENC Retro Janeiro 2026_V2"
 
 
-        _LdtoVencimentosRecalcular = New GalmelioServices.Pessoal.AuxiliosServiceNew().Validar_RecalVenc_DL26B(_IDEscola, 2026, 1, 1, 2, "", True, True, Path, reporter, New List(Of Integer), 0, False, 0.15, True)
+        _LdtoVencimentosRecalcular = New InovarServices.Pessoal.AuxiliosServiceNew().Validar_RecalVenc_DL26B(_IDEscola, 2026, 1, 1, 2, "", True, True, Path, reporter, New List(Of Integer), 0, False, 0.15, True)
 
     End Sub
 

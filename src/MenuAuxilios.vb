@@ -14,11 +14,11 @@ Imports i9.Utilizadores.UI
 Imports InovarServices.DALDTOs
 Imports InovarServices.DALDTOsPESSOAL
 Imports InovarDiretorHelper
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class MenuAuxilios
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     'UserControl esta substituindo Dispose para limpar a lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _

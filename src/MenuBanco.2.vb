@@ -1,21 +1,21 @@
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
 
 Partial Public Class MenuBanco
-    Inherits GalmelioMais.Core.Web.UserControlBase
-    Implements GalmelioServices.IConfigureAccess
+    Inherits InovarMais.Core.Web.UserControlBase
+    Implements InovarServices.IConfigureAccess
 
 #Region "Propriedades"
 
-    Public ReadOnly Property Grupo() As String Implements GalmelioServices.IConfigureAccess.Grupo
+    Public ReadOnly Property Grupo() As String Implements InovarServices.IConfigureAccess.Grupo
         Get
             ' Group and display name that this screen reports through IConfigureAccess.
             Return "Vencimentos"
         End Get
     End Property
 
-    Public ReadOnly Property NomeDescritivo() As String Implements GalmelioServices.IConfigureAccess.NomeDescritivo
+    Public ReadOnly Property NomeDescritivo() As String Implements InovarServices.IConfigureAccess.NomeDescritivo
         Get
             Return "Banco"
         End Get

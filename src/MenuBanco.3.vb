@@ -1,16 +1,16 @@
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.DALDTOs
 Imports GlobalExtenders
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices
-Imports GalmelioServices.GLOBAL_
+Imports InovarServices.Pessoal
+Imports InovarServices
+Imports InovarServices.GLOBAL_
 Imports Gizmox.WebGUI.Forms
 
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Web
 
 
 
 Partial Public Class MenuBanco
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IConfigureAccess
 
 

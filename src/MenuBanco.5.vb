@@ -1,11 +1,11 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioDal.Models
-Imports GalmelioServices
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices.CrystalReportsExtensions
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarDal.Models
+Imports InovarServices
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarServices.CrystalReportsExtensions
 
 Partial Public Class MenuBanco
     Inherits UserControlBase

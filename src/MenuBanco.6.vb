@@ -1,20 +1,20 @@
 Option Explicit On
 
 Imports System.IO
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 Imports System.Text
 Imports Gizmox.WebGUI.Forms
 
-Imports GalmelioServices.Pessoal.ExportacoesService
-Imports GalmelioServices.Pessoal.UtilVencimentosService
-Imports GalmelioServices.Pessoal.BancosService
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.Pessoal.ExportacoesService
+Imports InovarServices.Pessoal.UtilVencimentosService
+Imports InovarServices.Pessoal.BancosService
+Imports InovarServices.DALDTOs
 
 
 Partial Public Class MenuBanco
-    Inherits GalmelioMais.Core.Web.UserControlBase
-    Implements GalmelioServices.IConfigureAccess
+    Inherits InovarMais.Core.Web.UserControlBase
+    Implements InovarServices.IConfigureAccess
 
 #Region "Variáveis de instancia"
 
@@ -57,16 +57,16 @@ Partial Public Class MenuBanco
         ' The folder name joins the chosen funding sources with "_" in the fixed order 111, 123,
         ' 242, for example "FF<a>_FF<b>". If none is checked the name stays empty.
         If chkFF111.Checked Then
-            ListaFF.Add(GalmelioServices.GLOBAL_.FFService.GetFF_111(AnoFicheiro, ""))
-            DescricaoFicheiros = "FF" & GalmelioServices.GLOBAL_.FFService.GetFF_111(AnoFicheiro, "") & ""
+            ListaFF.Add(InovarServices.GLOBAL_.FFService.GetFF_111(AnoFicheiro, ""))
+            DescricaoFicheiros = "FF" & InovarServices.GLOBAL_.FFService.GetFF_111(AnoFicheiro, "") & ""
         End If
 
         If chkFF123.Checked Then
-            ListaFF.Add(GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoFicheiro, MesFicheiro, ""))
+            ListaFF.Add(InovarServices.GLOBAL_.FFService.GetFF_123(AnoFicheiro, MesFicheiro, ""))
             If (Trim(DescricaoFicheiros) = "") Then
-                DescricaoFicheiros = "FF" & GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoFicheiro, MesFicheiro, "") & ""
+                DescricaoFicheiros = "FF" & InovarServices.GLOBAL_.FFService.GetFF_123(AnoFicheiro, MesFicheiro, "") & ""
             Else
-                DescricaoFicheiros = DescricaoFicheiros & "_FF" & GalmelioServices.GLOBAL_.FFService.GetFF_123(AnoFicheiro, MesFicheiro, "")
+                DescricaoFicheiros = DescricaoFicheiros & "_FF" & InovarServices.GLOBAL_.FFService.GetFF_123(AnoFicheiro, MesFicheiro, "")
             End If
         End If
 

@@ -1,14 +1,14 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Utils
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices
-Imports GalmelioServices.Modulos
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.Utils
+Imports InovarServices.Pessoal
+Imports InovarServices
+Imports InovarServices.Modulos
+Imports InovarServices.DALDTOs
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class MenuBanco
-    Inherits GalmelioMais.Core.Web.UserControlBase
-    Implements GalmelioServices.IConfigureAccess
+    Inherits InovarMais.Core.Web.UserControlBase
+    Implements InovarServices.IConfigureAccess
 
     'Required by the Form Designer
     Private components As System.ComponentModel.IContainer

@@ -2,18 +2,18 @@ Imports Gizmox.WebGUI.Forms
 Imports CrystalDecisions.Shared
 Imports CrystalDecisions.CrystalReports.Engine
 Imports Pessoal.Utils
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioMais.Core
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.CrystalReportsExtensions
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarServices.GLOBAL_
+Imports InovarServices.CrystalReportsExtensions
 Imports System.Drawing
 
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices
-Imports GalmelioMais.Core.Extensions
+Imports InovarServices.Pessoal
+Imports InovarServices
+Imports InovarMais.Core.Extensions
 
 ''' <summary>
 ''' Monthly bank transfer screen. It lists one month's transfer lines, keeps the loaded file in
@@ -527,7 +527,7 @@ Public Class MenuBancoAngola
     End Sub
 
     Private Sub DefineAcesso()
-        If UserHelper.TipoUtilizadorProgramaGalmelio Then
+        If UserHelper.TipoUtilizadorProgramaInovar Then
             ' This user type gets full rights without a profile lookup.
             confp = New configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")
         Else

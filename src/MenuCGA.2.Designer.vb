@@ -1,5 +1,5 @@
 Partial Class MenuCGA
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     Friend WithEvents DGFicheirosCGA As Gizmox.WebGUI.Forms.DataGridView
     Friend WithEvents dgtNCGA As Gizmox.WebGUI.Forms.DataGridViewTextBoxColumn

@@ -4,7 +4,7 @@ Imports InovarServices.GLOBAL_
 Imports InovarServices.Pessoal
 
 Partial Class MenuCGA
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
 
     ''' <summary>

@@ -1,18 +1,18 @@
 Imports Pessoal.UserHelper
-Imports GalmelioServices.Edubox
-Imports GalmelioDal
+Imports InovarServices.Edubox
+Imports InovarDal
 Imports Pessoal.Vars
 Imports Gizmox.WebGUI.Forms
 Imports System.IO
 Imports System.Drawing.Imaging
 Imports Gizmox.WebGUI.Common.Resources
-Imports GalmelioMais.Core.Extensions
+Imports InovarMais.Core.Extensions
 Imports System.Drawing
-Imports GalmelioServices.Pessoal
+Imports InovarServices.Pessoal
 
 Partial Public Class MenuConfiguracoes
     Inherits UserControlWithAnoLectivo
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
     Private WithEvents btEduboxFaltasTest As Gizmox.WebGUI.Forms.Button
     Private WithEvents btnInfoEduboxFaltas As Gizmox.WebGUI.Forms.Panel
@@ -20,7 +20,7 @@ Partial Public Class MenuConfiguracoes
     Private WithEvents GroupBox7 As Gizmox.WebGUI.Forms.GroupBox
     Private WithEvents btPoliticas As Gizmox.WebGUI.Forms.Button
 
-    Public Property Grupo As String Implements GalmelioServices.IConfigureAccess.Grupo
+    Public Property Grupo As String Implements InovarServices.IConfigureAccess.Grupo
         Get
             ' Fixed value; the setter ignores whatever is assigned.
             Return "Diversos"
@@ -28,7 +28,7 @@ Partial Public Class MenuConfiguracoes
         Set(value As String)
         End Set
     End Property
-    Public Property NomeDescritivo As String Implements GalmelioServices.IConfigureAccess.NomeDescritivo
+    Public Property NomeDescritivo As String Implements InovarServices.IConfigureAccess.NomeDescritivo
         Get
             Return "Configurações"
         End Get
@@ -176,9 +176,9 @@ Partial Public Class MenuConfiguracoes
 
         Update1.PopulateForm()
 
-        Dim pe As GalmelioServices.Edubox.PermissaoEdubox.EduboxConfig = PermissaoEdubox.GetConfig(LogUtilizadorIP, LogIPAdress)
+        Dim pe As InovarServices.Edubox.PermissaoEdubox.EduboxConfig = PermissaoEdubox.GetConfig(LogUtilizadorIP, LogIPAdress)
         Me.txtSenhaEdubox.Text = pe.ApiKey
-        Me.chkEdubox.Checked = pe.AtivoParaGalmelioPessoal
+        Me.chkEdubox.Checked = pe.AtivoParaInovarPessoal
         ShowHideEduboxControls()
 
         ' The Edubox key box is taken out of dirty tracking after it has been filled.
@@ -198,14 +198,14 @@ Partial Public Class MenuConfiguracoes
         txtAniversario_Assunto.Text = EscolaAniversarioAssunto
         txtAniversario_Texto.Text = EscolaAniversarioTexto
 
-        Dim oAne As GalmelioServices.DALDTOs.DTOAnexoEmail = ServicoConfiguracoes.GetDadosAnexoEmail()
+        Dim oAne As InovarServices.DALDTOs.DTOAnexoEmail = ServicoConfiguracoes.GetDadosAnexoEmail()
         txtAnexoEmail.Text = oAne.Nome_Anexo
 
         DefineAcesso()
 
         ' This runs after DefineAcesso, so it overrides any visibility DefineAcesso set for this
         ' checkbox.
-        Me.chkComunFaltaGestorSupervisor.Visible = TipoUtilizadorProgramaGalmelio OrElse EscolaNIFEscola = "600085767"
+        Me.chkComunFaltaGestorSupervisor.Visible = TipoUtilizadorProgramaInovar OrElse EscolaNIFEscola = "600085767"
 
         dirtyWarning.SetWarningsToEnableTo(True)
         Me.Cursor = Cursors.Default
@@ -213,7 +213,7 @@ Partial Public Class MenuConfiguracoes
     End Sub
 
     Private Function CheckEscolaSIGA() As Boolean
-        Dim _sg As String = (New GalmelioServices.Edubox.RH_EduboxService).GetGuidKey(EscolaCodigoEscolaMISI)
+        Dim _sg As String = (New InovarServices.Edubox.RH_EduboxService).GetGuidKey(EscolaCodigoEscolaMISI)
         ' In VB, a Nothing string compares equal to "", so a missing key also gives False.
         If _sg <> "" Then
 
@@ -231,7 +231,7 @@ Partial Public Class MenuConfiguracoes
         dt.Columns.Add("Descricao", GetType(String))
         dt.AcceptChanges()
 
-        For Each dtR As GalmelioServices.DALDTOs.DTOGenericoComboBoxListas In ServicoComboBox.DaListaFuncionariosResponsaveis(0, True)
+        For Each dtR As InovarServices.DALDTOs.DTOGenericoComboBoxListas In ServicoComboBox.DaListaFuncionariosResponsaveis(0, True)
             dt.Rows.Add(New Object() {dtR.PK_Tabela, dtR.Descricao_Valor})
         Next
 

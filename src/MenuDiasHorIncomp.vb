@@ -1,6 +1,6 @@
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 Imports InovarServices.DALDTOsPESSOAL
 
 Public Class MenuDiasHorIncomp

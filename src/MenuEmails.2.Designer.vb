@@ -1,5 +1,5 @@
 Partial Class MenuEmails
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip
     Friend WithEvents TABEnviarEmail As Gizmox.WebGUI.Forms.TabControl

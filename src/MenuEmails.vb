@@ -1,6 +1,6 @@
 Imports InovarDal
-Imports MilaLia
-Imports MilaLia.Core.Web
+Imports InovarMais
+Imports InovarMais.Core.Web
 Imports InovarServices
 Imports InovarServices.Pessoal
 Imports System.Management
@@ -9,7 +9,7 @@ Imports Telerik.Reporting.XmlSerialization
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class MenuEmails
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IConfigureAccess
 
     'UserControl overrides dispose to clean up the component list.

@@ -6,7 +6,7 @@ Imports InovarServices.Pessoal
 Imports InovarServices.DALDTOs
 
 Partial Public Class MenuFolhas
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
 
 #Region "Vencimentos - Eventos"

@@ -1,5 +1,5 @@
 Partial Class MenuFolhas
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
 
     'NOTE: The following procedure is required by the WebGUI Form Designer

@@ -6,12 +6,12 @@ Imports System.Web
 Imports System.IO
 Imports Gizmox.WebGUI.Common.Interfaces
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioMais.Core
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarMais.Core
 
 Partial Public Class MenuFuncionariosMunicipios
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
 
     Private Sub btListagemFaltasMedidata_Click(sender As Object, e As EventArgs) Handles btListagemFaltasMedidata.Click
@@ -200,7 +200,7 @@ Partial Public Class MenuFuncionariosMunicipios
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim _data = GalmelioMais.Core.Extensions.Dates.To_ddmmyyyy_ZeroPadded(Date.Now.Date)
+        Dim _data = InovarMais.Core.Extensions.Dates.To_ddmmyyyy_ZeroPadded(Date.Now.Date)
 
         Dim NomeFicheiroV08 = $"V08_Entidade_{_data}.xlsx"
         Dim NomeFicheiroADM = $"ADM_Entidade_{_data}.xlsx"
@@ -216,7 +216,7 @@ Partial Public Class MenuFuncionariosMunicipios
         lstream.Add(_msv08)
         lstream.Add(_msadm)
 
-        Dim zip = GalmelioServices.Zip.CompressStreamsToByteArray(lstream, v08_adm)
+        Dim zip = InovarServices.Zip.CompressStreamsToByteArray(lstream, v08_adm)
 
         MyBase.SendFile(zip, $"{_NomeEscola}.zip", Core.Shared.DownloadContentType.Zip)
 

@@ -1,11 +1,11 @@
 Imports InovarServices.Domain.Core.Entities
 Imports InovarServices
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Forms
 Imports InovarServices.LocalServiceAgent
 Imports TaskBarEx
-Imports MilaLia.Core.Ext
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core.Ext
+Imports InovarMais.Core.Shared
 Imports InovarServices.Pessoal
 Imports InovarServices.DALDTOs.Pessoal
 Imports InovarServices.DALDTOsPESSOAL
@@ -15,7 +15,7 @@ Imports InovarServices.DALDTOsPESSOAL
 ''' by direct send. It also runs the pre-export and IGEFE validations and shows the export log.
 ''' </summary>
 Public Class MenuIGEFE
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
 
 #Region "PROPS DA IMPLEMENTAÇÃO DE IConfigureAccess"
@@ -486,7 +486,7 @@ Public Class MenuIGEFE
 
         'GERAR RELATÓRIO DE VALIDAÇÕES
         Dim strPdf As System.IO.Stream = ReportingHelper.GeraRelatorioErrosValidacoesMISI(dtValid, Me.cmbMes.GetItemText(Me.cmbMes.SelectedItem), CInt(Me.cmbAno.SelectedValue), "RELATÓRIO DE VALIDAÇÕES PRÉ-EXPORTAÇÃO IGEFE")
-        SendFile(strPdf, "Erros_Validação_IGEFE.pdf", MilaLia.Core.Shared.DownloadContentType.Pdf)
+        SendFile(strPdf, "Erros_Validação_IGEFE.pdf", InovarMais.Core.Shared.DownloadContentType.Pdf)
 
         Me.Cursor = Cursors.Default
     End Sub

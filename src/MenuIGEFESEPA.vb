@@ -1,14 +1,14 @@
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal
-Imports GalmelioDiretorHelper
-Imports GalmelioMais.Core
-Imports GalmelioMais.Core.Web
-Imports GalmelioPessoalDiretorHelper
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioServices.Pessoal
+Imports InovarDal
+Imports InovarDiretorHelper
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
+Imports InovarDiretorHelper
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.Pessoal
 Public Class MenuIGEFESEPA
     Inherits UserControlBase
     Implements IConfigureAccess
@@ -131,7 +131,7 @@ Public Class MenuIGEFESEPA
         txtIban.Text = Exportacao._Iban
         txtSwift.Text = Exportacao._BicSwift
 
-        Dim DadosEscola As DTODadosEscolaGalmelioPessoal = sEscola.DaDadosEscola(UserHelper.IDDaEscola)
+        Dim DadosEscola As DTODadosEscolaInovarPessoal = sEscola.DaDadosEscola(UserHelper.IDDaEscola)
         txtCodigoDGT.Text = DadosEscola.FicheiroDGT_Codigo
         txtNumero.Text = sB.GetNumeroFicheiroDGT(UserHelper.IDDaEscola, Ano, Mes)
 
@@ -412,8 +412,8 @@ Public Class MenuIGEFESEPA
             ' n existe acesso, sai
             Exit Sub
         End If
-        If UserHelper.TipoUtilizadorProgramaGalmelio() Then
-            ' se for utilizador do Galmelio... so tem regras no seu codigo.
+        If UserHelper.TipoUtilizadorProgramaInovar() Then
+            ' se for utilizador do Inovar... so tem regras no seu codigo.
             Exit Sub
         End If
         If CK.AcessoTotal Then

@@ -1,10 +1,10 @@
 Imports Gizmox.WebGUI.Forms
 Imports Pessoal.UserHelper
-Imports GalmelioServices.Utilities
-Imports GalmelioServices.Converters
-Imports GalmelioServices.DAL
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices
+Imports InovarServices.Utilities
+Imports InovarServices.Converters
+Imports InovarServices.DAL
+Imports InovarServices.DALDTOs
+Imports InovarServices
 Imports Pessoal.ReportsDataset
 
 ''' <summary>
@@ -12,7 +12,7 @@ Imports Pessoal.ReportsDataset
 ''' download.
 ''' </summary>
 Public Class MenuMisiLog
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IConfigureAccess
     Private IDExportacaoLOG As Integer = 0
     ''' <summary>
@@ -183,8 +183,8 @@ Public Class MenuMisiLog
     End Sub
 
     Private Sub DefineAcesso() Implements IConfigureAccess.DefineAcesso
-        If Not UserHelper.TipoUtilizadorProgramaGalmelio Then
-            Dim _Acesso As GalmelioServices.DALDTOs.configuracaodeAcesso
+        If Not UserHelper.TipoUtilizadorProgramaInovar Then
+            Dim _Acesso As InovarServices.DALDTOs.configuracaodeAcesso
             _Acesso = UserHelper.LPerfis_Acesso_.Find(Function(x) (x.DescMenuPai = Grupo And x.DescSubMenu = NomeDescritivo))
         End If
     End Sub

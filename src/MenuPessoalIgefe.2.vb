@@ -9,8 +9,8 @@ Imports InovarServices
 Imports InovarServices.DALDTOs
 Imports InovarServices.Pessoal
 Imports InovarServices.GLOBAL_.UtilService
-Imports MilaLia.Core.Extensions.Dates
-Imports MilaLia.Core.Extensions.StringExt
+Imports InovarMais.Core.Extensions.Dates
+Imports InovarMais.Core.Extensions.StringExt
 Imports Pessoal.Pessoal.GestaoPessoal
 Imports MembershipRolesProfiles.RGPD
 Imports InovarServices.RGPD_Helper

@@ -1,13 +1,13 @@
 Imports System.Web
-Imports GalmelioServices.DALDTOs
-Imports GalmelioMais.Core.Extensions
+Imports InovarServices.DALDTOs
+Imports InovarMais.Core.Extensions
 Imports Gizmox.WebGUI.Forms
 
 Partial Public Class MenuPessoalMunicipio
 	Inherits UserControlWithAnoLectivo
 
 
-	Private ServicoPessoal As New GalmelioServices.Pessoal.PessoalMunicipiosService
+	Private ServicoPessoal As New InovarServices.Pessoal.PessoalMunicipiosService
 	''' <summary>
 	''' Set while PopulateForm runs, so the checkbox click and the search handlers do nothing until
 	''' the first load has finished.

@@ -1,6 +1,6 @@
 Imports Pessoal.LibPessoal
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioServices
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices
 
 Public Class MenuReact
     Inherits UserControlWithAnoLectivo
@@ -51,7 +51,7 @@ Public Class MenuReact
 
 
     Private Sub FillEixos()
-        Dim ReactService As New GalmelioServices.Pessoal.PessoalReactService
+        Dim ReactService As New InovarServices.Pessoal.PessoalReactService
         Dim dt As New DataTable
         dt.Columns.Add("ID", GetType(Integer))
         dt.Columns.Add("Value", GetType(String))
@@ -68,7 +68,7 @@ Public Class MenuReact
         ' Tag holds the ID of the last loaded axis. Resetting it before filling makes the next
         ' selection count as a change and load.
         cmbEixo.Tag = -9999
-        GalmelioDiretorHelper.Gui.FillCombo(cmbEixo, dt, "Value", "ID")
+        InovarDiretorHelper.Gui.FillCombo(cmbEixo, dt, "Value", "ID")
         ' No axis starts selected, so TabP stays hidden until one is picked.
         cmbEixo.SelectedItem = Nothing
     End Sub

@@ -7,7 +7,7 @@ Imports InovarServices.Pessoal
 ''' rating lists load on their tab's first visit and are built from the loaded remuneration rows.
 ''' </summary>
 Public Class MenuRemunSuplementos
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
 
 #Region "Variáveis"
@@ -195,7 +195,7 @@ Public Class MenuRemunSuplementos
         ' SaveExpMinLOG takes the file in a positional slot: remuneration first, allowances
         ' second, ratings third.
         sDGAEP.SaveExpMinLOG(FKExpFin, Nothing, Nothing, LogFicheiro, UserHelper.LogUtilizadorIP)
-        SendFile(NomeFicheiro, "Desempenho.csv", MilaLia.Core.Shared.DownloadContentType.Default)
+        SendFile(NomeFicheiro, "Desempenho.csv", InovarMais.Core.Shared.DownloadContentType.Default)
         Try
             IO.File.Delete(NomeFicheiro)
         Catch ex As Exception
@@ -222,7 +222,7 @@ Public Class MenuRemunSuplementos
         Me.Cursor = Cursors.Default
         Dim LogFicheiro() As Byte = IO.File.ReadAllBytes(NomeFicheiro)
         sDGAEP.SaveExpMinLOG(FKExpFin, LogFicheiro, Nothing, Nothing, UserHelper.LogUtilizadorIP)
-        SendFile(NomeFicheiro, "Remuneracoes.csv", MilaLia.Core.Shared.DownloadContentType.Default)
+        SendFile(NomeFicheiro, "Remuneracoes.csv", InovarMais.Core.Shared.DownloadContentType.Default)
         Try
             IO.File.Delete(NomeFicheiro)
         Catch ex As Exception
@@ -301,7 +301,7 @@ Public Class MenuRemunSuplementos
         Me.Cursor = Cursors.Default
         Dim LogFicheiro() As Byte = IO.File.ReadAllBytes(NomeFicheiro)
         sDGAEP.SaveExpMinLOG(FKExpFin, Nothing, LogFicheiro, Nothing, UserHelper.LogUtilizadorIP)
-        SendFile(NomeFicheiro, "Suplementos.csv", MilaLia.Core.Shared.DownloadContentType.Default)
+        SendFile(NomeFicheiro, "Suplementos.csv", InovarMais.Core.Shared.DownloadContentType.Default)
         Try
             IO.File.Delete(NomeFicheiro)
         Catch ex As Exception

@@ -1,5 +1,5 @@
 Partial Class MenuRequisicaoFundos
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
 
     Friend WithEvents DGRubricasReqFundos As Gizmox.WebGUI.Forms.DataGridView

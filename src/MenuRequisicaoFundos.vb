@@ -1,18 +1,18 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core
+Imports InovarMais.Core
 Imports Gizmox.WebGUI.Common.Resources
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
-Imports GalmelioServices.FolhaVencimentos
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarServices.FolhaVencimentos
 Imports System.Collections.Generic
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.Implementations
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
+Imports InovarServices.Implementations
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class MenuRequisicaoFundos
-    Inherits GalmelioMais.Core.Web.UserControlBase
-    Implements GalmelioServices.IConfigureAccess
+    Inherits InovarMais.Core.Web.UserControlBase
+    Implements InovarServices.IConfigureAccess
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -33,7 +33,7 @@ Partial Public Class MenuRequisicaoFundos
     ''' NomeDescritivo and Grupo are read as they stand at that moment. Values assigned to them
     ''' later do not reach this object.
     ''' </summary>
-    Private confp As New GalmelioServices.DALDTOs.configuracaodeAcesso(0, Me.NomeDescritivo, 0, Me.Grupo, "", True, True, True, False, "")
+    Private confp As New InovarServices.DALDTOs.configuracaodeAcesso(0, Me.NomeDescritivo, 0, Me.Grupo, "", True, True, True, False, "")
     ''' <summary>
     ''' Both stay Nothing until assigned, so code that reads them before a load has to check for
     ''' Nothing first.
@@ -55,7 +55,7 @@ Partial Public Class MenuRequisicaoFundos
     ''' Starts as an empty instance rather than Nothing, so it is never Nothing unless something
     ''' reassigns it.
     ''' </summary>
-    Private _guiaReceita As New GalmelioServices.DALDTOs.DTOGuiaReceita()
+    Private _guiaReceita As New InovarServices.DALDTOs.DTOGuiaReceita()
 
     ''' <summary>
     ''' The field initializers above have already run by this point. InitializeComponent then

@@ -1,9 +1,9 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.Pessoal
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
 Imports Newtonsoft.Json
 Imports Pessoal.UserHelper
 Imports System.IO
@@ -14,7 +14,7 @@ Imports System.IO
 ''' </summary>
 Public Class MenuSIOE
     Inherits UserControlBase
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
     Private ServicoUtilVenc As New UtilVencimentosService
     Private sB As New BancosService
@@ -207,8 +207,8 @@ Public Class MenuSIOE
         UtilizadorLog = UserHelper.LogUtilizadorIP
 
         ' Both group boxes are shown only to program users.
-        Me.GroupBox1.Visible = UserHelper.TipoUtilizadorProgramaGalmelio
-        Me.GroupBox2.Visible = UserHelper.TipoUtilizadorProgramaGalmelio
+        Me.GroupBox1.Visible = UserHelper.TipoUtilizadorProgramaInovar
+        Me.GroupBox2.Visible = UserHelper.TipoUtilizadorProgramaInovar
 
         Me.PreencheComboAnos()
         Me.PreencheComboMeses()
@@ -248,7 +248,7 @@ Public Class MenuSIOE
         If Acessos Is Nothing Then Exit Sub
         ' Program users and profiles with full access keep every control. Otherwise only BtEnviar
         ' depends on PCriar.
-        If TipoUtilizadorProgramaGalmelio OrElse Acessos.AcessoTotal Then Exit Sub
+        If TipoUtilizadorProgramaInovar OrElse Acessos.AcessoTotal Then Exit Sub
         Me.BtEnviar.Visible = Acessos.PCriar
     End Sub
     ''' <summary>
@@ -270,7 +270,7 @@ Public Class MenuSIOE
         Dim mes As Integer = cmbMes.SelectedValue
 
         Dim lista = SIOEPublicService.GetDetalheFichaTrabalhador("000000000", "SIOE_ACCESS_KEY_PLACEHOLDER",
-                                                              "000000", GalmelioServices.SIOEService.GetDataReferencia(ano, mes))
+                                                              "000000", InovarServices.SIOEService.GetDataReferencia(ano, mes))
         Utils.MostraMessageBox("SIOE", String.Join(Environment.NewLine, lista))
     End Sub
 
@@ -296,7 +296,7 @@ Public Class MenuSIOE
 
     Private Sub GeraExcelSIOE()
         Try
-            excel = GalmelioServices.SIOEService.GetExcel(AnoSel, MesSel, IdEscola)
+            excel = InovarServices.SIOEService.GetExcel(AnoSel, MesSel, IdEscola)
         Catch ex As Exception
             ' The full exception text is kept for the error popup, and excel stays Nothing.
             _ErroBarraProgresso = ex.ToString
@@ -329,7 +329,7 @@ Public Class MenuSIOE
     End Sub
 
     Private Sub btnFreguesias_Click(sender As Object, e As EventArgs) Handles btnFreguesias.Click
-        BlazorHelper.OpenAndDisposeDialog(galnevex.API.GalmelioPessoal.BlazorRequests.Navigator.SIOEFreguesias(), "Correspondências de freguesias SIOE", 600, 400, Nothing)
+        BlazorHelper.OpenAndDisposeDialog(i9.API.InovarPessoal.BlazorRequests.Navigator.SIOEFreguesias(), "Correspondências de freguesias SIOE", 600, 400, Nothing)
     End Sub
 
 

@@ -1,17 +1,17 @@
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal
-Imports GalmelioDal.Utils
-Imports GalmelioDotNet.GalmelioDirector
-Imports GalmelioMais.Core.Extensions
-Imports GalmelioMais.Core.Extensions.Collections
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioServices.CrystalReportsExtensions
-Imports GalmelioServices.GLOBAL_
+Imports InovarDal
+Imports InovarDal.Utils
+Imports InovarDotNet.InovarDirector
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Extensions.Collections
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.CrystalReportsExtensions
+Imports InovarServices.GLOBAL_
 Imports CrystalDecisions
 Imports CrystalDecisions.CrystalReports
 Imports CrystalDecisions.CrystalReports.Engine
@@ -20,7 +20,7 @@ Imports CrystalDecisions.Shared
 Imports PessoalDashboard
 Imports System.Drawing
 Imports i9.Blazor.Gizmox
-Imports GalmelioServices.GLOBAL_.UserHelper
+Imports InovarServices.GLOBAL_.UserHelper
 
 
 Partial Public Class MenuSS
@@ -243,7 +243,7 @@ Partial Public Class MenuSS
             rpt.Subreports(0).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             rpt.Subreports(0).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
 
-            SendFile(rpt.ExportToStream(GalmelioMais.Core.[Shared].DownloadContentType.Pdf.ToCrystalFormat), "ErrosFicheiroSS.pdf", GalmelioMais.Core.[Shared].DownloadContentType.Pdf)
+            SendFile(rpt.ExportToStream(InovarMais.Core.[Shared].DownloadContentType.Pdf.ToCrystalFormat), "ErrosFicheiroSS.pdf", InovarMais.Core.[Shared].DownloadContentType.Pdf)
         End Using
     End Sub
 
@@ -382,7 +382,7 @@ Partial Public Class MenuSS
     End Sub
 
     Private Sub DefineAcesso()
-        If UserHelper.TipoUtilizadorProgramaGalmelio Then
+        If UserHelper.TipoUtilizadorProgramaInovar Then
             ' Users of this program type get a full access configuration. Everyone else gets the
             ' profile matching this screen's group and descriptive name.
             confp = New configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")

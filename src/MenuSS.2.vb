@@ -1,18 +1,18 @@
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 Imports InovarServices
 Imports InovarServices.GLOBAL_
-Imports MilaLia.Utilizadores
+Imports InovarMais.Utilizadores
 Imports InovarDal
 Imports InovarServices.Pessoal
 Imports InovarServices.DALDTOs
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Extensions
-Imports MilaLia.Core.Extensions.Collections
-Imports MilaLia.Core.Web.Extensions
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Extensions.Collections
+Imports InovarMais.Core.Web.Extensions
 Imports InovarDiretorHelper
 
 Partial Public Class MenuSS
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
 
     'Nome Descritivo do Módulo que deve ser adicionado ao nome do browser

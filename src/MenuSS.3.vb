@@ -10,10 +10,10 @@ Imports InovarServices
 Imports InovarServices.DALDTOs
 Imports InovarServices.DALDTOsPESSOAL
 Imports InovarServices.Pessoal
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 
 Partial Public Class MenuSS
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
 #Region "Variaveis"
 

@@ -1,5 +1,5 @@
 Partial Class MenuSS
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     'NOTE: The following procedure is required by the WebGUI Form Designer
     'It can be modified using the WebGUI Form Designer.  

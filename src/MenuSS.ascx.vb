@@ -1,10 +1,10 @@
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.DALDTOs.SS
-Imports GalmelioServices.Entidades
+Imports InovarMais.Core.Web
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOs.SS
+Imports InovarServices.Entidades
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Pessoal
+Imports InovarServices.Pessoal
 Imports System.Web
 
 Partial Class MenuSS

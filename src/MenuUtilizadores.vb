@@ -7,9 +7,9 @@ Imports Gizmox.WebGUI.Common.Interfaces
 Imports Gizmox.WebGUI.Forms
 Imports PE_101.Dal
 Imports System.Globalization
-Imports MilaLia.Core
-Imports MilaLia.Core.Extensions
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Shared
 
 ''' <summary>
 ''' Administrator screen listing membership users with their full names and roles.

@@ -3,12 +3,12 @@ Imports InovarServices.Pessoal
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms
 Imports TaskBarEx
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core.Shared
 Imports InovarServices
 Imports System.Drawing
 
 Public Class MenuValidacaoPessoal
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
 
     Dim Inicio As Boolean = True

@@ -212,22 +212,22 @@ Public Class MenuVencimentos
     ''' </summary>
     Private Sub HideShowTabs()
         'ano/mes
-        tabAnoMes.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Ano/Mês")
+        tabAnoMes.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Ano/Mês")
         'abonos
-        tabAbonos.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Abonos")
+        tabAbonos.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Abonos")
         'folhas
-        tabFolhas.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Folhas de Vencimento")
+        tabFolhas.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Folhas de Vencimento")
         'guias
-        tabGuias.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Guias")
+        tabGuias.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Guias")
         'cga
-        tabCGA.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Caixa Geral de Aposentações")
+        tabCGA.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Caixa Geral de Aposentações")
         'ss
-        tabSS.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Segurança Social")
+        tabSS.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Segurança Social")
         'adse
-        tabADSE.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "ADSE")
+        tabADSE.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "ADSE")
 
         'requisição de fundos
-        tabRequisicaoFundos.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Requisição de Fundos")
+        tabRequisicaoFundos.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Requisição de Fundos")
 
         If UserHelper.EscolaMultiMoeda Then
             TabBanco.Hide()
@@ -241,12 +241,12 @@ Public Class MenuVencimentos
                 tabINSS.Hide()
 
                 TabBancoMultiMoeda.Hide()
-                TabBancoAngola.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Banco")
+                TabBancoAngola.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Banco")
             Else
                 tabINSSAngola.Hide()
 
                 TabBancoAngola.Hide()
-                TabBancoMultiMoeda.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Banco")
+                TabBancoMultiMoeda.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Banco")
             End If
             tabADM.Hide()
 
@@ -259,23 +259,23 @@ Public Class MenuVencimentos
             tabINSS.Hide()
             tabINSSAngola.Hide()
 
-            TabBanco.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Banco")
+            TabBanco.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Banco")
             TabBancoMultiMoeda.Hide()
             TabBancoAngola.Hide()
         End If
         'IRS-M
-        TabIRSMensal.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "IRS Anual Final")
+        TabIRSMensal.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "IRS Anual Final")
         'IRS-A
-        tabIRSAnual.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "IRS Anual")
+        tabIRSAnual.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "IRS Anual")
 
         'MISI
-        tabMISI.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Diversos", "Exportação Dados » Requisição Fundos")
+        tabMISI.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Diversos", "Exportação Dados » Requisição Fundos")
 
         'IGEFE
-        tabIGEFE.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Diversos", "Exportação Dados » Dados PD / PND")
+        tabIGEFE.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Diversos", "Exportação Dados » Dados PD / PND")
 
         'validador
-        TabValidacao.Visible = UserHelper.TipoUtilizadorProgramaGalmelio OrElse DaVisibilidadeTab("Vencimentos", "Validador")
+        TabValidacao.Visible = UserHelper.TipoUtilizadorProgramaInovar OrElse DaVisibilidadeTab("Vencimentos", "Validador")
 
 
         ' Applies to non-administrators when process management is on but not for salaries, and
@@ -349,7 +349,7 @@ Public Class MenuVencimentos
     End Sub
 
     ''' <summary>
-    ''' Called only when the user is not Galmelio, because OrElse short-circuits. Every menu/submenu
+    ''' Called only when the user is not Inovar, because OrElse short-circuits. Every menu/submenu
     ''' pair must exist in LPerfis_Acesso_, since a missing one leaves r as Nothing and reading
     ''' Visivel throws.
     ''' </summary>

@@ -1,14 +1,14 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
+Imports InovarServices
+Imports InovarServices.Pessoal
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Imports TaskBarEx
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.CrystalReportsExtensions
+Imports InovarServices.DALDTOs
+Imports InovarServices.CrystalReportsExtensions
 Imports System.IO
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 
 ''' <summary>
 ''' A dialog picks staff, dates and filters, then a background task builds one PDF per person, and

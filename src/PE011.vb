@@ -1,11 +1,11 @@
 Imports System.Drawing
 Imports System.IO
-Imports MilaLia.Core
-Imports MilaLia.Core.Download
-Imports MilaLia.Core.Extensions
-Imports MilaLia.Core.Web
-Imports MilaLia.Reporting
-Imports MilaLia.Utilizadores
+Imports InovarMais.Core
+Imports InovarMais.Core.Download
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Web
+Imports InovarMais.Reporting
+Imports InovarMais.Utilizadores
 Imports Gizmox.WebGUI.Forms
 Partial Public Class PE011
     Inherits UserControlBase
@@ -125,7 +125,7 @@ Partial Public Class PE011
         Else
             If _ListaPDF.Count > 0 Then
                 Me.Cursor = Cursors.WaitCursor
-                SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio & ".pdf", MilaLia.Core.Shared.DownloadContentType.Pdf)
+                SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio & ".pdf", InovarMais.Core.Shared.DownloadContentType.Pdf)
                 Me.Cursor = Cursors.Default
             Else
                 Me.Cursor = Cursors.Default

@@ -1,10 +1,10 @@
 Option Strict Off
 Option Explicit On
-Imports GalmelioServices
-Imports GalmelioMais.Reporting
-Imports GalmelioMais.Core.Extensions
-Imports GalmelioMais.Core.Extensions.Data
-Imports GalmelioMais.Core.Web
+Imports InovarServices
+Imports InovarMais.Reporting
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Extensions.Data
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Forms
 ''' <summary>
 ''' Report button for the career progression map of the active calendar year. The whole map comes
@@ -13,7 +13,7 @@ Imports Gizmox.WebGUI.Forms
 Public Class PE015
     Inherits UserControlBase
     Implements IAmReportButton
-    Private sImp As New GalmelioServices.Pessoal.ImpressoesServiceNew
+    Private sImp As New InovarServices.Pessoal.ImpressoesServiceNew
     Public ReadOnly Property NomeExtensoRelatorio As String Implements IAmReportButton.NomeExtensoRelatorio
         Get
             Return Me.ToolTip1.GetToolTip(cmdReport)
@@ -114,7 +114,7 @@ Public Class PE015
         Else
             If _ListaPDF IsNot Nothing Then
                 Me.Cursor = Cursors.WaitCursor
-                SendFile(_ListaPDF, NomeReduzidoRelatorio & ".pdf", GalmelioMais.Core.Shared.DownloadContentType.Pdf)
+                SendFile(_ListaPDF, NomeReduzidoRelatorio & ".pdf", InovarMais.Core.Shared.DownloadContentType.Pdf)
                 Me.Cursor = Cursors.Default
             Else
                 Me.Cursor = Cursors.Default

@@ -1,9 +1,9 @@
 Option Strict Off
 Option Explicit On
-Imports GalmelioServices
-Imports GalmelioMais.Reporting
-Imports GalmelioMais.Core.Extensions
-Imports GalmelioMais.Core.Web
+Imports InovarServices
+Imports InovarMais.Reporting
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Forms
 Imports Relatorios.Pessoal.Avaliacoes
 
@@ -15,8 +15,8 @@ Imports Relatorios.Pessoal.Avaliacoes
 Public Class PE016
     Inherits UserControlBase
     Implements IAmReportButton
-    Private sPessoal As New GalmelioServices.Pessoal.PessoalService
-    Private sPessoalN As New GalmelioServices.Pessoal.PessoalServiceNew
+    Private sPessoal As New InovarServices.Pessoal.PessoalService
+    Private sPessoalN As New InovarServices.Pessoal.PessoalServiceNew
     Public ReadOnly Property NomeExtensoRelatorio As String Implements IAmReportButton.NomeExtensoRelatorio
         Get
             Return Me.ToolTip1.GetToolTip(cmdReport)
@@ -127,7 +127,7 @@ Public Class PE016
                     MostraMessageBox("Impressões", "Não há dados para imprimir")
 
                 Else
-                    SendFile(_DTImpExcel.ExportToNewByteArrayExcel, NomeReduzidoRelatorio & ".xls", GalmelioMais.Core.Shared.DownloadContentType.Excel)
+                    SendFile(_DTImpExcel.ExportToNewByteArrayExcel, NomeReduzidoRelatorio & ".xls", InovarMais.Core.Shared.DownloadContentType.Excel)
 
                 End If
 
@@ -135,7 +135,7 @@ Public Class PE016
                 If _ListaPDF.Count > 0 Then
                     Me.Cursor = Cursors.WaitCursor
                     ' The per-employee PDFs are merged in selection order into a single download.
-                    SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio & ".pdf", GalmelioMais.Core.Shared.DownloadContentType.Pdf)
+                    SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio & ".pdf", InovarMais.Core.Shared.DownloadContentType.Pdf)
                     Me.Cursor = Cursors.Default
                 Else
                     Me.Cursor = Cursors.Default
@@ -168,7 +168,7 @@ Public Class PE016
                 If PBar IsNot Nothing Then PBar.ReportProgress(i, "", NumeroNome.Item1 & " - " & NumeroNome.Item2 & " (" & i & " de " & TotalReduzido & ")")
                 i += 1
 
-                Dim _lst As List(Of GalmelioServices.DALDTOs.DTOPessoalAvalDesempenho) = sPessoalN.GetPessoalAvaliacaoDesempenho(fkPessoal)
+                Dim _lst As List(Of InovarServices.DALDTOs.DTOPessoalAvalDesempenho) = sPessoalN.GetPessoalAvaliacaoDesempenho(fkPessoal)
 
                 ' Employees without evaluations add nothing. If every selected employee has none,
                 ' MostraResultados shows the no-data message.

@@ -3,12 +3,12 @@ Imports InovarServices.CrystalReportsExtensions
 Imports MembershipRolesProfiles.RGPD
 Imports TaskBarEx
 Imports MfaGUILibrary
-Imports MENSAGENS = MilaLia.Core.Messaging
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Extensions
-Imports MilaLia.Core.Extensions.Images
-Imports MilaLia.Core.Extensions.Data
-Imports MilaLia.Reporting
+Imports MENSAGENS = InovarMais.Core.Messaging
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Extensions.Images
+Imports InovarMais.Core.Extensions.Data
+Imports InovarMais.Reporting
 
 ''' <summary>
 ''' Report button that asks for a year and month, builds the list of processed teachers in a
@@ -200,7 +200,7 @@ Public Class PE017
     ''' </summary>
     Private Sub ImprimirMapa()
 
-        Dim moProgress As New MilaLia.Core.Shared.ProgressReporter
+        Dim moProgress As New InovarMais.Core.Shared.ProgressReporter
 
         moProgress.OnReportProgress = Sub(x, y, z)
                                           PBar.ReportProgress(x, y, z)

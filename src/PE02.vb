@@ -1,12 +1,12 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
+Imports InovarServices
+Imports InovarServices.Pessoal
 Imports CrystalDecisions.CrystalReports.Engine
 Imports TaskBarEx
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.CrystalReportsExtensions
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core.Web
+Imports InovarServices.DALDTOs
+Imports InovarServices.CrystalReportsExtensions
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 
 ''' <summary>
 ''' Prints the year's list of contracted teachers synchronously inside the click, with no progress

@@ -1,11 +1,11 @@
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
 Imports InovarServices.Pessoal
 Imports InovarServices.CrystalReportsExtensions
 Imports CrystalDecisions.Shared
 
 Partial Public Class PE048
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
 

@@ -1,9 +1,9 @@
 Imports CrystalDecisions.CrystalReports.Engine
 Imports InovarServices.CrystalReportsExtensions
 Imports MembershipRolesProfiles.RGPD
-Imports MENSAGENS = MilaLia.Core.Messaging
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Extensions.Data
+Imports MENSAGENS = InovarMais.Core.Messaging
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Extensions.Data
 
 ''' <summary>
 ''' Report button for the monthly staff birthday list. Base users are refused, and every access to

@@ -1,7 +1,7 @@
 Imports InovarServices
 Imports InovarServices.DALDTOs
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Forms
 Imports Telerik.Reporting.Processing
 Imports InovarServices.CrystalReportsExtensions

@@ -1,8 +1,8 @@
 Imports System.Web
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Extensions.Data
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Extensions.Data
 Imports InovarServices.Pessoal
 Imports InovarServices.GLOBAL_
 Imports InovarDal.Pessoal
@@ -432,7 +432,7 @@ Partial Public Class PE074
             ' The file name comes from the school's code and the request number.
             Dim NomeFicheiro As String = New RequisicaoFundosService().DaNomeFicheiroRFundos(UserHelper.EscolaCodigoEscolaMISI, NumeroRequisicao)
             ' The merged PDF is produced and sent before the source streams are disposed below.
-            Me.SendFile(Utils.JuntarVariosPDFsNumSo(Me, listCrystals), NomeFicheiro, MilaLia.Core.[Shared].DownloadContentType.Pdf)
+            Me.SendFile(Utils.JuntarVariosPDFsNumSo(Me, listCrystals), NomeFicheiro, InovarMais.Core.[Shared].DownloadContentType.Pdf)
         Else
             Utils.MostraMessageBox("Impressões", "Não existem dados para Imprimir")
         End If

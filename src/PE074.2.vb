@@ -5,10 +5,10 @@ Imports System.Web
 Imports System.Web.Mail
 
 Imports ReportingHelper
-Imports MilaLia.Core
+Imports InovarMais.Core
 Imports Nancy
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 
 Imports InovarServices.GLOBAL_
 Imports InovarServices.Pessoal

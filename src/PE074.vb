@@ -1,10 +1,10 @@
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.GLOBAL_.Utils
-Imports GalmelioServices.Pessoal.ImpressoesService
+Imports InovarServices.GLOBAL_
+Imports InovarServices.GLOBAL_.Utils
+Imports InovarServices.Pessoal.ImpressoesService
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class PE074
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
     Public Sub New()
@@ -93,11 +93,11 @@ Partial Public Class PE074
 
         Dim Obs As String = ""
 
-        Dim sServ As New GalmelioServices.Pessoal.RequisicaoFundosService
+        Dim sServ As New InovarServices.Pessoal.RequisicaoFundosService
 
         Obs = sServ.GetObservacoesRequisicao(UserHelper.IDDaEscola, Ano, Mes, FF)
 
-        Dim instance As New GalmelioServices.Pessoal.ImpressoesService
+        Dim instance As New InovarServices.Pessoal.ImpressoesService
 
         ' A zero year, month or request number stops the print with a message. FF is not checked.
         If Ano = 0 Or Mes = 0 Or nRequisicao = 0 Then
@@ -291,7 +291,7 @@ Partial Public Class PE074
 
 
         'Total Funcionários 
-        Dim TotFuncs As DataTable = (New GalmelioServices.Pessoal.PessoalService).GetTotalFuncionariosModRF3(UserHelper.IDDaEscola, Ano, Mes, FF)
+        Dim TotFuncs As DataTable = (New InovarServices.Pessoal.PessoalService).GetTotalFuncionariosModRF3(UserHelper.IDDaEscola, Ano, Mes, FF)
         Dim sMes As String = Utils.DaNomeMes(Mes, False)
 
         If Mes > 12 Then

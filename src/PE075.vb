@@ -10,8 +10,8 @@ Imports InovarServices.DALDTOs
 Imports InovarServices.Seguranca
 
 Imports ReportingHelper
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.ReportSource

@@ -1,15 +1,15 @@
 Imports ICSharpCode.SharpZipLib.Zip
 Imports System.IO
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core
-Imports GalmelioServices.Pessoal
-Imports GalmelioMais.Core.Extensions
+Imports InovarMais.Core
+Imports InovarServices.Pessoal
+Imports InovarMais.Core.Extensions
 ''' <summary>
 ''' Report button that prints the training courses of the chosen employees, either as one merged PDF
 ''' or as a single spreadsheet.
 ''' </summary>
 Public Class PE08
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
     Private sPessoal As New PessoalService
@@ -130,13 +130,13 @@ Public Class PE08
                     Me.Cursor = Cursors.Default
                     Utils.MostraMessageBox("Impressões", "Não há dados para imprimir")
                 Else
-                    SendFile(UiExtensions.ExportToNewByteArrayExcel(_DTImpExcel), NomeReduzidoRelatorio & ".xls", GalmelioMais.Core.[Shared].DownloadContentType.Excel)
+                    SendFile(UiExtensions.ExportToNewByteArrayExcel(_DTImpExcel), NomeReduzidoRelatorio & ".xls", InovarMais.Core.[Shared].DownloadContentType.Excel)
                 End If
             Else
                 If _ListaPDF.Count > 0 Then
                     Me.Cursor = Cursors.WaitCursor
                     ' The PDFs are merged in selection order, one per employee who has courses.
-                    SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio & ".pdf", GalmelioMais.Core.[Shared].DownloadContentType.Pdf)
+                    SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio & ".pdf", InovarMais.Core.[Shared].DownloadContentType.Pdf)
                     Me.Cursor = Cursors.Default
                 Else
                     Me.Cursor = Cursors.Default
@@ -226,7 +226,7 @@ Public Class PE08
                         Dim report = New Relatorios.Pessoal.AccoesFormacao(d)
                         ' Each employee's report is rendered to its own in-memory PDF stream. It
                         ' stays in memory until MostraResultados merges the list.
-                        Dim xms As New MemoryStream(GalmelioMais.Reporting.Extensions.ToPDF(report))
+                        Dim xms As New MemoryStream(InovarMais.Reporting.Extensions.ToPDF(report))
                         If xms IsNot Nothing Then
                             _ListaPDF.Add(xms)
                         End If

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class PE086
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     'UserControl1 esta substituir o método Dispose para limpar a lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _

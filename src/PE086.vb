@@ -2,9 +2,9 @@ Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
 Imports Gizmox.WebGUI.Common.Resources
 Imports System.IO
-Imports MilaLia.Core
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Web
+Imports InovarMais.Core
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 Imports CrystalDecisions.Shared
 
 ''' <summary>
@@ -282,13 +282,13 @@ Public Class PE086
                     ' A single Word document is sent as it is. Two or more are zipped, each with a
                     ' .doc extension.
                     If _LPDF.Count = 1 Then
-                        Me.SendFile(_LPDF(0), NomeReduzidoRelatorio & ".doc", MilaLia.Core.Shared.DownloadContentType.Word)
+                        Me.SendFile(_LPDF(0), NomeReduzidoRelatorio & ".doc", InovarMais.Core.Shared.DownloadContentType.Word)
                     Else
-                        Me.SendFile(InovarServices.Zip.CompressStreamsToByteArray(_LPDF, ".doc"), NomeReduzidoRelatorio & ".zip", MilaLia.Core.Shared.DownloadContentType.Word)
+                        Me.SendFile(InovarServices.Zip.CompressStreamsToByteArray(_LPDF, ".doc"), NomeReduzidoRelatorio & ".zip", InovarMais.Core.Shared.DownloadContentType.Word)
                     End If
                 Else
                     ' PDF output is always merged into one file.
-                    Me.SendFile(Utils.JuntarVariosPDFsNumSo(Me, _LPDF), NomeReduzidoRelatorio & ".pdf", MilaLia.Core.Shared.DownloadContentType.PDF)
+                    Me.SendFile(Utils.JuntarVariosPDFsNumSo(Me, _LPDF), NomeReduzidoRelatorio & ".pdf", InovarMais.Core.Shared.DownloadContentType.PDF)
                 End If
 
                 ' The streams are disposed after sending. The list itself is cleared only on the
@@ -311,7 +311,7 @@ Public Class PE086
                 Utils.MostraMessageBox("Impressões", "Não existem dados para gerar")
             Else
                 Me.Cursor = Cursors.WaitCursor
-                Me.SendFile(_ResultExcel, "MapaFeriasNaoDocentes.xls", MilaLia.Core.Shared.DownloadContentType.Excel)
+                Me.SendFile(_ResultExcel, "MapaFeriasNaoDocentes.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
                 Me.Cursor = Cursors.Default
             End If
         End If

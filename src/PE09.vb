@@ -1,14 +1,14 @@
 Imports ICSharpCode.SharpZipLib.Zip
 Imports System.IO
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core
-Imports GalmelioServices.Pessoal
-Imports GalmelioMais.Core.Extensions
+Imports InovarMais.Core
+Imports InovarServices.Pessoal
+Imports InovarMais.Core.Extensions
 ''' <summary>
 ''' Report button that prints the teaching posts of the chosen employees as one merged PDF.
 ''' </summary>
 Public Class PE09
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
     Private sPessoal As New PessoalService
@@ -90,7 +90,7 @@ Public Class PE09
         Else
             If _ListaPDF.Count > 0 Then
                 Me.Cursor = Cursors.WaitCursor
-                SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio & ".pdf", GalmelioMais.Core.[Shared].DownloadContentType.Pdf)
+                SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio & ".pdf", InovarMais.Core.[Shared].DownloadContentType.Pdf)
                 Me.Cursor = Cursors.Default
             Else
                 Me.Cursor = Cursors.Default
@@ -149,7 +149,7 @@ Public Class PE09
                     Dim report = New Relatorios.Pessoal.Cargos(d)
                     ' One PDF stream per employee is kept in memory until MostraResultados merges
                     ' them.
-                    Dim xms As New MemoryStream(GalmelioMais.Reporting.Extensions.ToPDF(report))
+                    Dim xms As New MemoryStream(InovarMais.Reporting.Extensions.ToPDF(report))
                     If xms IsNot Nothing Then
                         _ListaPDF.Add(xms)
                     End If

@@ -1,14 +1,14 @@
 Option Strict Off
 Option Explicit On
 Imports System.IO
-Imports GalmelioMais.Core.Shared
+Imports InovarMais.Core.Shared
 Imports System.Collections.Generic
 Imports Pessoal.Utils
 Imports MembershipRolesProfiles
 Imports Gizmox.WebGUI.Forms
 
 Partial Public Class PE094
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
 #Region "Declarações"
@@ -63,7 +63,7 @@ Partial Public Class PE094
     Private Sub cmdReport_Click(sender As Object, e As EventArgs) Handles cmdReport.Click
         ' This user type gets only a message and never reaches the staff picker or the
         ' data-protection log.
-        If UserHelper.TipoUtilizadorProgramaGalmelio_Base Then
+        If UserHelper.TipoUtilizadorProgramaInovar_Base Then
             MostraMessageBox("Impressões", "RGPD - Dados Pessoais")
         Else
             Dim frm As New EscolherFuncionarios With {
@@ -132,13 +132,13 @@ Partial Public Class PE094
                 If _ListaR.Count = 1 Then
                     Me.SendFile(_ListaR(0), "RegistoBiografico.doc", DownloadContentType.Word)
                 Else
-                    Me.SendFile(GalmelioServices.Zip.CompressStreamsToByteArray(_ListaR, ".doc"), "RegistoBiografico.zip", DownloadContentType.Word)
+                    Me.SendFile(InovarServices.Zip.CompressStreamsToByteArray(_ListaR, ".doc"), "RegistoBiografico.zip", DownloadContentType.Word)
                 End If
             ElseIf _ImpExcel Then
                 If _ListaR.Count = 1 Then
                     Me.SendFile(_ListaR(0), "RegistoBiografico.xls", DownloadContentType.Excel)
                 Else
-                    Me.SendFile(GalmelioServices.Zip.CompressStreamsToByteArray(_ListaR, ".xls"), "RegistoBiografico.zip", DownloadContentType.Excel)
+                    Me.SendFile(InovarServices.Zip.CompressStreamsToByteArray(_ListaR, ".xls"), "RegistoBiografico.zip", DownloadContentType.Excel)
                 End If
             Else
                 Me.SendFile(JuntarVariosPDFsNumSo(Me, _ListaR), "RegistoBiografico.pdf", DownloadContentType.Pdf)
@@ -152,7 +152,7 @@ Partial Public Class PE094
 
     Private Sub ImprimirMapa()
 
-        Dim SVC As New GalmelioServices.Pessoal.ImpressoesService
+        Dim SVC As New InovarServices.Pessoal.ImpressoesService
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -210,7 +210,7 @@ Partial Public Class PE094
         LogList.Add(RGPD_Helper.BuildLog(auxComputadorIP, auxNomeExtenso, rgpd_LogEntidades, listColumns, _TipoUtilizadorProgramaNome, _TipoIDUtilizadorProgramaPKUtilizador, _TipoIDUtilizadorProgramaPKPessoal))
 
         If LogList.Any() Then
-            GalmelioServices.RGPD_Helper.SaveRGPDLogsAsParallel(LogList)
+            InovarServices.RGPD_Helper.SaveRGPDLogsAsParallel(LogList)
         End If
     End Sub
 

@@ -1,7 +1,7 @@
-Imports GalmelioDal
+Imports InovarDal
 Imports Pessoal.Utils.WebGui
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices.CrystalReportsExtensions
+Imports InovarMais.Core.Shared
+Imports InovarServices.CrystalReportsExtensions
 Imports Gizmox.WebGUI.Forms
 
 ''' <summary>
@@ -11,7 +11,7 @@ Imports Gizmox.WebGUI.Forms
 ''' apresenta também a herança public property NomeExtensoRelatorio
 ''' </summary>
 Public Class PE100
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
 #Region "Referência á Classe do Pelmera que despoleta o form"
@@ -64,7 +64,7 @@ Public Class PE100
     Private Sub ImprimirMapa(ByVal DataTermo As Date, ByVal formato As DownloadContentType, ByVal ExtensaoFicheiro As String)
 
         'Código para fazer o PDF
-        Dim Serv As New GalmelioServices.Pessoal.ImpressoesService
+        Dim Serv As New InovarServices.Pessoal.ImpressoesService
 
 
         Me.Cursor = Cursors.WaitCursor

@@ -7,8 +7,8 @@ Imports System
 Imports CrystalDecisions
 Imports CrystalDecisions.Shared
 Imports CrystalDecisions.CrystalReports
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
 Imports System.IO
 Imports System.Web
 Imports ICSharpCode

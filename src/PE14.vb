@@ -1,6 +1,6 @@
-Imports GalmelioDal
+Imports InovarDal
 Imports Pessoal.Utils.WebGui
-Imports GalmelioMais.Core.Shared
+Imports InovarMais.Core.Shared
 Imports Gizmox.WebGUI.Forms
 
 ''' <summary>
@@ -10,7 +10,7 @@ Imports Gizmox.WebGUI.Forms
 ''' apresenta também a herança public property NomeExtensoRelatorio
 ''' </summary>
 Public Class PE14
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
 #Region "Referência á Classe do Pelmera que despoleta o form"
@@ -53,7 +53,7 @@ Public Class PE14
 
     Private Sub ImprimirMapa(ByVal DataInicio As Date, ByVal DataFim As Date)
         Me.Cursor = Cursors.WaitCursor
-        Dim ServicePessoal As New GalmelioServices.Pessoal.ImpressoesService
+        Dim ServicePessoal As New InovarServices.Pessoal.ImpressoesService
         Dim DT As DataTable = ServicePessoal.ImprimirMapa014(DataInicio, DataFim)
         ' With no rows the cursor is restored before the message and no file is sent.
         If DT.Rows.Count = 0 Then

@@ -1,9 +1,9 @@
 Imports Pessoal.Utils.Listas
-Imports galnevex.Interop.Virtualization
+Imports i9.Interop.Virtualization
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class PE20
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

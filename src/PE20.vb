@@ -1,7 +1,7 @@
-Imports GalmelioDal
+Imports InovarDal
 Imports Pessoal.Utils.WebGui
-Imports GalmelioMais.Core.Extensions.Data
-Imports GalmelioMais.Core.Shared
+Imports InovarMais.Core.Extensions.Data
+Imports InovarMais.Core.Shared
 
 ''' <summary>
 ''' Inserimos herança (Implements IAmReportButton) da public property NomeExtensoRelatorio
@@ -10,7 +10,7 @@ Imports GalmelioMais.Core.Shared
 ''' apresenta também a herança public property NomeExtensoRelatorio
 ''' </summary>
 Public Class PE20
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
 
@@ -40,8 +40,8 @@ Public Class PE20
         cmdReport.PerformClick()
     End Sub
 
-    Dim sPessoal As New GalmelioServices.Pessoal.PessoalService
-    Dim sImpressoes As New GalmelioServices.Pessoal.ImpressoesService
+    Dim sPessoal As New InovarServices.Pessoal.PessoalService
+    Dim sImpressoes As New InovarServices.Pessoal.ImpressoesService
     ''' <summary>
     ''' Session values are copied into fields here so that GeraMapa, started as an async task, reads
     ''' header, footer and year from these copies rather than from UserHelper.

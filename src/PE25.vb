@@ -1,14 +1,14 @@
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core.Extensions
-Imports GalmelioMais.Core.Extensions.Data
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core
-Imports GalmelioMais.Core.Web
-Imports GalmelioServices.DALDTOs
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Extensions.Data
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
+Imports InovarServices.DALDTOs
 
 Public Class PE25
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
     Private _ImpExcel As Boolean = False
@@ -87,9 +87,9 @@ Public Class PE25
             ImprimirMapaPorGrupoDocencia(Folha)
 
         Else
-            Dim BD As GalmelioServices.Pessoal.ImpressoesService = New GalmelioServices.Pessoal.ImpressoesService
-            Dim UtilV As New GalmelioServices.Pessoal.UtilVencimentosFolhas
-            Dim UtilV_Serv As New GalmelioServices.Pessoal.UtilVencimentosService
+            Dim BD As InovarServices.Pessoal.ImpressoesService = New InovarServices.Pessoal.ImpressoesService
+            Dim UtilV As New InovarServices.Pessoal.UtilVencimentosFolhas
+            Dim UtilV_Serv As New InovarServices.Pessoal.UtilVencimentosService
             Me.Cursor = Cursors.WaitCursor
             Dim ListaStreamPDFs As New List(Of IO.Stream)
             Dim LvFolha As New List(Of Integer)
@@ -127,7 +127,7 @@ Public Class PE25
                 End If
                 Dim DescFolha As String = Vinculo.Descricao_Folha
                 ' assinala a FF se fôr FF_123
-                If {GalmelioServices.GLOBAL_.FFService.GetFF_123(Folha.Ano_Folha, Folha.Mes_Folha, ""), 242, 243}.Contains(Folha.Fonte_Financiamento) Then
+                If {InovarServices.GLOBAL_.FFService.GetFF_123(Folha.Ano_Folha, Folha.Mes_Folha, ""), 242, 243}.Contains(Folha.Fonte_Financiamento) Then
                     DescFolha += " (FF " & Folha.Fonte_Financiamento & ")"
                 End If
 
@@ -227,7 +227,7 @@ Public Class PE25
                     If ListaStreamPDFs.Count = 1 Then ' envia o mapa sárpor
                         SendFile(ListaStreamPDFs(0), Me.NomeReduzidoRelatorio & ".xls", DownloadContentType.Attachment)
                     Else
-                        SendFile(GalmelioServices.Zip.CompressStreamsToByteArray(ListaStreamPDFs, ".xls"), Me.NomeReduzidoRelatorio & ".zip", DownloadContentType.Attachment)
+                        SendFile(InovarServices.Zip.CompressStreamsToByteArray(ListaStreamPDFs, ".xls"), Me.NomeReduzidoRelatorio & ".zip", DownloadContentType.Attachment)
                     End If
                 Else
                     SendFile(JuntarVariosPDFsNumSo(Me, ListaStreamPDFs), "FolhaVencimentos.pdf", DownloadContentType.Pdf)
@@ -258,7 +258,7 @@ Public Class PE25
     ''' NumD is the number of distinct "Numero" values in the summary.
     ''' </summary>
     Private Sub GeraMapa()
-        Dim BD As New GalmelioServices.Pessoal.ImpressoesService
+        Dim BD As New InovarServices.Pessoal.ImpressoesService
 
         Try
             For Each GD In Me._LGrupoDocencia
@@ -267,7 +267,7 @@ Public Class PE25
 
                 Dim DescFolha As String = "Grupo Docência: " & GD.CodGrupo & " - " & GD.DescricaoGrupo
                 ' assinala a FF se fôr FF_123
-                If {GalmelioServices.GLOBAL_.FFService.GetFF_123(Me._Folha.Ano_Folha, Me._Folha.Mes_Folha, ""), 242, 243}.Contains(Me._Folha.Fonte_Financiamento) Then
+                If {InovarServices.GLOBAL_.FFService.GetFF_123(Me._Folha.Ano_Folha, Me._Folha.Mes_Folha, ""), 242, 243}.Contains(Me._Folha.Fonte_Financiamento) Then
                     DescFolha += " (FF " & Me._Folha.Fonte_Financiamento & ")"
                 End If
                 Dim DtAbonosDescontos = BD.ImprimirMapa026(Me._IDDaEscola, Me._Folha.Ano_Folha, Me._Folha.Mes_Folha, Me._Folha.Fonte_Financiamento, New List(Of Integer), Grupo, False, 0)
@@ -321,7 +321,7 @@ Public Class PE25
                     If Me._ListaPDF.Count = 1 Then ' envia o mapa sárpor
                         SendFile(Me._ListaPDF(0), Me.NomeReduzidoRelatorio & ".xls", DownloadContentType.Attachment)
                     Else
-                        SendFile(GalmelioServices.Zip.CompressStreamsToByteArray(Me._ListaPDF, ".xls"), Me.NomeReduzidoRelatorio & ".zip", DownloadContentType.Attachment)
+                        SendFile(InovarServices.Zip.CompressStreamsToByteArray(Me._ListaPDF, ".xls"), Me.NomeReduzidoRelatorio & ".zip", DownloadContentType.Attachment)
                     End If
                 Else
                     SendFile(JuntarVariosPDFsNumSo(Me, Me._ListaPDF), "FolhaVencimentos.pdf", DownloadContentType.Pdf)
@@ -339,8 +339,8 @@ Public Class PE25
     ''' there are no rubrics, and callers skip it.
     ''' </summary>
     Private Function ImprimeFolhaEntidadePatronal(ByVal FD As List(Of DTOFolhaVencDescrRubricas), Ano As Integer, Mes As String, NomeFolha As String, NumeroFolha As Integer, NumeroD As Integer, NumeroND As Integer, FF As Integer) As IO.Stream
-        Dim BDGLOBAL As New GalmelioServices.GLOBAL_.UtilService
-        Dim CaracterSeparadorDecimal As String = GalmelioServices.GLOBAL_.UtilService.DaCaracterSeparadorDecimal
+        Dim BDGLOBAL As New InovarServices.GLOBAL_.UtilService
+        Dim CaracterSeparadorDecimal As String = InovarServices.GLOBAL_.UtilService.DaCaracterSeparadorDecimal
         Dim Quantia As String = ""
         Dim ValorFolha As Double = 0
 
@@ -362,7 +362,7 @@ Public Class PE25
             Else
                 NomeDR += " (Não Docentes)"
             End If
-            DT.Rows.Add(NomeDR, GalmelioServices.GLOBAL_.UtilService.Arredonda(Total, 2), "", 0)
+            DT.Rows.Add(NomeDR, InovarServices.GLOBAL_.UtilService.Arredonda(Total, 2), "", 0)
             ' The total adds unrounded values and is rounded once, when it is written in words.
             ValorFolha += Total
         Next
@@ -375,7 +375,7 @@ Public Class PE25
         ' With no fractional part only euros are written. A one-digit fraction is padded, so
         ' 1234.5 gives "1234" euros and "50" cêntimos. Cents are found only if this separator is
         ' the one in the text form of the rounded value.
-        Dim Euros() = Split(GalmelioServices.GLOBAL_.UtilService.Arredonda(ValorFolha, 2), CaracterSeparadorDecimal)
+        Dim Euros() = Split(InovarServices.GLOBAL_.UtilService.Arredonda(ValorFolha, 2), CaracterSeparadorDecimal)
         If UBound(Euros) = 0 Then
             Quantia = BDGLOBAL.PorExtenso2(Euros(0)) & " euros"
         Else
@@ -422,8 +422,8 @@ Public Class PE25
         End If
         '
         Dim StreamPDF1 As System.IO.Stream = Nothing
-        Dim BDGLOBAL As New GalmelioServices.GLOBAL_.UtilService
-        Dim CaracterSeparadorDecimal As String = GalmelioServices.GLOBAL_.UtilService.DaCaracterSeparadorDecimal
+        Dim BDGLOBAL As New InovarServices.GLOBAL_.UtilService
+        Dim CaracterSeparadorDecimal As String = InovarServices.GLOBAL_.UtilService.DaCaracterSeparadorDecimal
         Dim Quantia As String = ""
         '
         Dim TotalAbono As Double = 0
@@ -434,7 +434,7 @@ Public Class PE25
         Next
         ' The amount to pay is allowances minus deductions, e.g. 1500.75 - 300.25 = 1200.5,
         ' written as 1200 euros and 50 cêntimos.
-        Dim Euros() = Split(GalmelioServices.GLOBAL_.UtilService.Arredonda(TotalAbono - TotalDesconto, 2), CaracterSeparadorDecimal)
+        Dim Euros() = Split(InovarServices.GLOBAL_.UtilService.Arredonda(TotalAbono - TotalDesconto, 2), CaracterSeparadorDecimal)
         If UBound(Euros) = 0 Then
             Quantia = BDGLOBAL.PorExtenso2(Euros(0)) & " euros"
         Else

@@ -1,9 +1,9 @@
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core
-Imports GalmelioServices
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core
+Imports InovarServices
 Imports CrystalDecisions.CrystalReports.Engine
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
 Imports Gizmox.WebGUI.Forms
 
 ''' <summary>
@@ -177,14 +177,14 @@ Public Class PE28
 
             ' Each total is rounded to two places once, after summing the Double values, not row
             ' by row.
-            rptIRsRel.DataDefinition.FormulaFields("T_TributavelAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_TributavelAnoCorrente, 2)) & "'"
-            rptIRsRel.DataDefinition.FormulaFields("T_IRSAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_IRSAnoCorrente, 2)) & "'"
-            rptIRsRel.DataDefinition.FormulaFields("T_SSAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_SSAnoCorrente, 2)) & "'"
-            rptIRsRel.DataDefinition.FormulaFields("T_SindicatoAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_SindicatoAnoCorrente, 2)) & "'"
-            rptIRsRel.DataDefinition.FormulaFields("T_OutrosAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_OutrosAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_TributavelAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_TributavelAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_IRSAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_IRSAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_SSAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_SSAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_SindicatoAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_SindicatoAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_OutrosAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_OutrosAnoCorrente, 2)) & "'"
 
             ' Prior-year rows carry only taxable income, so their other totals are fixed at zero.
-            rptIRsRel.DataDefinition.FormulaFields("T_TributavelAnoAnterior").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_AA, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_TributavelAnoAnterior").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_AA, 2)) & "'"
             rptIRsRel.DataDefinition.FormulaFields("T_IRSAnoAnterior").Text = "'0.00'"
             rptIRsRel.DataDefinition.FormulaFields("T_SSAnoAnterior").Text = "'0.00'"
             rptIRsRel.DataDefinition.FormulaFields("T_SindicatoAnoAnterior").Text = "'0.00'"
@@ -193,20 +193,20 @@ Public Class PE28
 
             ' The final taxable total is current plus prior year. For example, 1000.00 + 250.00
             ' gives 1250.00. The other final totals equal the current-year totals.
-            rptIRsRel.DataDefinition.FormulaFields("T_TributavelFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_TributavelAnoCorrente + T_AA, 2)) & "'"
-            rptIRsRel.DataDefinition.FormulaFields("T_IRSFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_IRSAnoCorrente, 2)) & "'"
-            rptIRsRel.DataDefinition.FormulaFields("T_SSFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_SSAnoCorrente, 2)) & "'"
-            rptIRsRel.DataDefinition.FormulaFields("T_SindicatoFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_SindicatoAnoCorrente, 2)) & "'"
-            rptIRsRel.DataDefinition.FormulaFields("T_OutrosFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_OutrosAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_TributavelFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_TributavelAnoCorrente + T_AA, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_IRSFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_IRSAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_SSFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_SSAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_SindicatoFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_SindicatoAnoCorrente, 2)) & "'"
+            rptIRsRel.DataDefinition.FormulaFields("T_OutrosFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_OutrosAnoCorrente, 2)) & "'"
 
             If ReportingHelper.Reporting_IRSMensal_AnoCivil >= 2013 Then
-                rptIRsRel.DataDefinition.FormulaFields("T_TSTribCorrenteAno").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(TSTrib, 2)) & "'"
-                rptIRsRel.DataDefinition.FormulaFields("T_TSIRSCorrenteAno").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
+                rptIRsRel.DataDefinition.FormulaFields("T_TSTribCorrenteAno").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSTrib, 2)) & "'"
+                rptIRsRel.DataDefinition.FormulaFields("T_TSIRSCorrenteAno").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
                 rptIRsRel.DataDefinition.FormulaFields("T_TSTribAnoAnterior").Text = "'0.00'"
                 rptIRsRel.DataDefinition.FormulaFields("T_TSIRSAnoAnterior").Text = "'0.00'"
 
-                rptIRsRel.DataDefinition.FormulaFields("T_TSTribFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(TSTrib, 2)) & "'"
-                rptIRsRel.DataDefinition.FormulaFields("T_TSIRSFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
+                rptIRsRel.DataDefinition.FormulaFields("T_TSTribFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSTrib, 2)) & "'"
+                rptIRsRel.DataDefinition.FormulaFields("T_TSIRSFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
             End If
 
             rptIRsRel.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE028'"

@@ -1,7 +1,7 @@
-Imports GalmelioServices.DALDTOs
-Imports GalmelioMais.Core.Shared
-Imports GalmelioMais.Core
-Imports GalmelioMais.Core.Extensions.Data
+Imports InovarServices.DALDTOs
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core
+Imports InovarMais.Core.Extensions.Data
 Imports Gizmox.WebGUI.Forms
 
 ''' <summary>
@@ -71,7 +71,7 @@ Public Class PE29
     ''' </summary>
     Private Function ImprimeRelacaoAnual(Ano As Integer) As System.IO.Stream
 
-        Dim ImpresoesServiceXXX As New GalmelioServices.Pessoal.ImpressoesService()
+        Dim ImpresoesServiceXXX As New InovarServices.Pessoal.ImpressoesService()
 
         Dim dtRelacaoAnualIRS As DataTable
 
@@ -120,28 +120,28 @@ Public Class PE29
             rptIRsAnual.DataDefinition.FormulaFields("Ano").Text = "'" & Ano1 & "'"
             rptIRsAnual.DataDefinition.FormulaFields("Anual").Text = "'ANUAL'"
 
-            rptIRsAnual.DataDefinition.FormulaFields("T_TributavelAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_Tributavel - T_AA, 2)) & "'"
-            rptIRsAnual.DataDefinition.FormulaFields("T_IRSAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_IRS, 2)) & "'"
-            rptIRsAnual.DataDefinition.FormulaFields("T_SSAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_SS, 2)) & "'"
-            rptIRsAnual.DataDefinition.FormulaFields("T_SindicatoAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_Sindicato, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_TributavelAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_Tributavel - T_AA, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_IRSAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_IRS, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_SSAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_SS, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_SindicatoAnoCorrente").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_Sindicato, 2)) & "'"
 
-            rptIRsAnual.DataDefinition.FormulaFields("T_TributavelAnoAnterior").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_AA, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_TributavelAnoAnterior").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_AA, 2)) & "'"
             rptIRsAnual.DataDefinition.FormulaFields("T_IRSAnoAnterior").Text = "'0.00'"
             rptIRsAnual.DataDefinition.FormulaFields("T_SSAnoAnterior").Text = "'0.00'"
             rptIRsAnual.DataDefinition.FormulaFields("T_SindicatoAnoAnterior").Text = "'0.00'"
 
-            rptIRsAnual.DataDefinition.FormulaFields("T_TributavelFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_Tributavel, 2)) & "'"
-            rptIRsAnual.DataDefinition.FormulaFields("T_IRSFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_IRS, 2)) & "'"
-            rptIRsAnual.DataDefinition.FormulaFields("T_SSFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_SS, 2)) & "'"
-            rptIRsAnual.DataDefinition.FormulaFields("T_SindicatoFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(T_Sindicato, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_TributavelFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_Tributavel, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_IRSFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_IRS, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_SSFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_SS, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_SindicatoFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(T_Sindicato, 2)) & "'"
 
-            rptIRsAnual.DataDefinition.FormulaFields("T_TSTribCorrenteAno").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(TSTrib, 2)) & "'"
-            rptIRsAnual.DataDefinition.FormulaFields("T_TSIRSCorrenteAno").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_TSTribCorrenteAno").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSTrib, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_TSIRSCorrenteAno").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
             rptIRsAnual.DataDefinition.FormulaFields("T_TSTribAnoAnterior").Text = "'0.00'"
             rptIRsAnual.DataDefinition.FormulaFields("T_TSIRSAnoAnterior").Text = "'0.00'"
 
-            rptIRsAnual.DataDefinition.FormulaFields("T_TSTribFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(TSTrib, 2)) & "'"
-            rptIRsAnual.DataDefinition.FormulaFields("T_TSIRSFinal").Text = "'" & FormatarTexto2CasaDecimais(GalmelioServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_TSTribFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSTrib, 2)) & "'"
+            rptIRsAnual.DataDefinition.FormulaFields("T_TSIRSFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
 
             rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE029'"
             rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & EscolaMoradaEscola & " - " & EscolaCodigoPostalEscola & "'"

@@ -8,9 +8,9 @@ Imports System
 Imports CrystalDecisions
 Imports CrystalDecisions.Shared
 Imports CrystalDecisions.CrystalReports
-Imports MilaLia.Core.Shared
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Extensions.Data
+Imports InovarMais.Core.Shared
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Extensions.Data
 Imports System.IO
 Imports System.Web
 Imports ICSharpCode

@@ -1,6 +1,6 @@
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioMais.Core
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarMais.Core
 Imports System.Data.SqlClient
 Imports CrystalDecisions
 Imports CrystalDecisions.Shared
@@ -8,18 +8,18 @@ Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.CrystalReports.Engine
 Imports System.IO
 Imports System.Web
-Imports GalmelioMais.Core.Shared
+Imports InovarMais.Core.Shared
 Imports i9.API
-Imports GalmelioMais.Core.Extensions
-Imports GalmelioMais.Core.Extensions.Data
-Imports GalmelioMais.Reporting.Extensions
-Imports GalmelioMais.Core.Extensions.Images
-Imports GalmelioMais.Core.Extensions.Web
+Imports InovarMais.Core.Extensions
+Imports InovarMais.Core.Extensions.Data
+Imports InovarMais.Reporting.Extensions
+Imports InovarMais.Core.Extensions.Images
+Imports InovarMais.Core.Extensions.Web
 Imports System.Drawing
 Imports System.Web.UI
 
 Public Class PE30
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
     Dim _send As Boolean = True
     Dim ServicoUtilVenc As New UtilVencimentosService
@@ -141,7 +141,7 @@ Public Class PE30
         ' The rate is only refreshed for multi-currency schools. Otherwise it keeps its previous
         ' value, zero on first use.
         If UserHelper.EscolaMultiMoeda Then
-            _TaxaCambioMultiMoeda = New GalmelioServices.Pessoal.VencimentoMultiMoedaService().GetTaxaCambioMultiMoeda(UserHelper.IDDaEscola, Ano, Mes)
+            _TaxaCambioMultiMoeda = New InovarServices.Pessoal.VencimentoMultiMoedaService().GetTaxaCambioMultiMoeda(UserHelper.IDDaEscola, Ano, Mes)
         End If
 
         _MesTexto = ServicoUtilVenc.DaNomeMesVencimento(_Mes, False, False)
@@ -194,10 +194,10 @@ Public Class PE30
 
     Private Sub GeraMapa(ByVal ListaF As Dictionary(Of Integer, Boolean))
 
-        Dim Servico As New GalmelioServices.Pessoal.ImpressoesService
-        Dim ServicoNew As New GalmelioServices.Pessoal.ImpressoesServiceNew
+        Dim Servico As New InovarServices.Pessoal.ImpressoesService
+        Dim ServicoNew As New InovarServices.Pessoal.ImpressoesServiceNew
 
-        Dim ServicoImpAngola As New GalmelioServices.Pessoal.ImpressoesAngolaService
+        Dim ServicoImpAngola As New InovarServices.Pessoal.ImpressoesAngolaService
 
 
         Dim ListadeTabelas As New Dictionary(Of Integer, List(Of DataTable)) 'PKpessoal,lista de tabelas
@@ -205,14 +205,14 @@ Public Class PE30
         Dim LDicMesTexto As New Dictionary(Of Integer, String)
 
         ' Default month map holds only the selected month.
-        Dim mTexto As String = New GalmelioServices.Pessoal.UtilVencimentosService().DaNomeMesVencimento(_Mes, False, False)
+        Dim mTexto As String = New InovarServices.Pessoal.UtilVencimentosService().DaNomeMesVencimento(_Mes, False, False)
         LDicMesTexto.Add(_Mes, mTexto)
 
         ' A month of zero means every month the service lists for the year. LimMes is taken from
         ' the keys of the same dictionary, so LDicMesTexto(KeyMes) always has an entry in the loop
         ' below.
         If _Mes = 0 Then
-            LDicMesTexto = New GalmelioServices.Pessoal.UtilVencimentosService().DaListaMesesParaFazerVencimento(_IDEscola, _Ano)
+            LDicMesTexto = New InovarServices.Pessoal.UtilVencimentosService().DaListaMesesParaFazerVencimento(_IDEscola, _Ano)
             LimMes = LDicMesTexto.Keys.ToList
         End If
 
@@ -300,12 +300,12 @@ Public Class PE30
         _LogotipoEscola = LogotipoEscola
 
         If EscolaMultiMoeda Then
-            _TaxaCambioMultiMoeda = New GalmelioServices.Pessoal.VencimentoMultiMoedaService().GetTaxaCambioMultiMoeda(IDEscola, Ano, Mes)
+            _TaxaCambioMultiMoeda = New InovarServices.Pessoal.VencimentoMultiMoedaService().GetTaxaCambioMultiMoeda(IDEscola, Ano, Mes)
         End If
 
-        Dim Servico As New GalmelioServices.Pessoal.ImpressoesService
-        Dim ServicoNew As New GalmelioServices.Pessoal.ImpressoesServiceNew
-        Dim ServicoImpAngola As New GalmelioServices.Pessoal.ImpressoesAngolaService
+        Dim Servico As New InovarServices.Pessoal.ImpressoesService
+        Dim ServicoNew As New InovarServices.Pessoal.ImpressoesServiceNew
+        Dim ServicoImpAngola As New InovarServices.Pessoal.ImpressoesAngolaService
 
         Dim ListadeTabelas As New List(Of DataTable)
         Dim Listastreams As New List(Of IO.Stream)
@@ -455,7 +455,7 @@ Public Class PE30
                     Dim PKFunc As Integer = CInt(DT1.Rows(0)("PKPessoal"))
                     ' Item1 is printed with the euro sign and Item2 with the school's currency
                     ' code. The exchange rate shown is the one loaded for the whole run.
-                    Dim ValorMoedaNacional As Tuple(Of Double, Double) = New GalmelioServices.Pessoal.VencimentoMultiMoedaService().GetValoresReceberDoVencimento(PKVenc, PKFunc)
+                    Dim ValorMoedaNacional As Tuple(Of Double, Double) = New InovarServices.Pessoal.VencimentoMultiMoedaService().GetValoresReceberDoVencimento(PKVenc, PKFunc)
                     oRpt.DataDefinition.FormulaFields("TotalReceber").Text = "'" & Utils.FormatarTexto2CasaDecimais(ValorMoedaNacional.Item1) & "€'"
                     oRpt.DataDefinition.FormulaFields("TaxaCambio").Text = "'(" & Utils.FormatarTexto2CasaDecimais(_TaxaCambioMultiMoeda) & "€)'"
                     oRpt.DataDefinition.FormulaFields("TotalReceberMT").Text = "'" & Utils.FormatarTexto2CasaDecimais(ValorMoedaNacional.Item2) & _EscolaMultiMoedaSiglaMoeda & "'"
@@ -491,7 +491,7 @@ Public Class PE30
                     If _EscolaMultiMoeda Then
                         Dim PKVenc As Integer = CInt(DT2.Rows(0)("PKVencimento"))
                         Dim PKFunc As Integer = CInt(DT2.Rows(0)("PKPessoal"))
-                        Dim ValorMoedaNacional As Tuple(Of Double, Double) = New GalmelioServices.Pessoal.VencimentoMultiMoedaService().GetValoresReceberDoVencimento(PKVenc, PKFunc)
+                        Dim ValorMoedaNacional As Tuple(Of Double, Double) = New InovarServices.Pessoal.VencimentoMultiMoedaService().GetValoresReceberDoVencimento(PKVenc, PKFunc)
                         TotalReceberFMultiMoeda = Utils.FormatarTexto2CasaDecimais(ValorMoedaNacional.Item1)
                         TotalReceberFMultiMoeda_MT = Utils.FormatarTexto2CasaDecimais(ValorMoedaNacional.Item2)
 
@@ -593,7 +593,7 @@ Public Class PE30
                 If _EscolaMultiMoeda Then
                     Dim PKVenc As Integer = CInt(DT1.Rows(0)("PKVencimento"))
                     Dim PKFunc As Integer = CInt(DT1.Rows(0)("PKPessoal"))
-                    Dim ValorMoedaNacional As Tuple(Of Double, Double) = New GalmelioServices.Pessoal.VencimentoMultiMoedaService().GetValoresReceberDoVencimento(PKVenc, PKFunc)
+                    Dim ValorMoedaNacional As Tuple(Of Double, Double) = New InovarServices.Pessoal.VencimentoMultiMoedaService().GetValoresReceberDoVencimento(PKVenc, PKFunc)
                     oRpt.DataDefinition.FormulaFields("TotalReceber").Text = "'" & Utils.FormatarTexto2CasaDecimais(ValorMoedaNacional.Item1) & "€'"
                     oRpt.DataDefinition.FormulaFields("TaxaCambio").Text = "'(" & Utils.FormatarTexto2CasaDecimais(_TaxaCambioMultiMoeda) & "€)'"
                     oRpt.DataDefinition.FormulaFields("TotalReceberMT").Text = "'" & Utils.FormatarTexto2CasaDecimais(ValorMoedaNacional.Item2) & _EscolaMultiMoedaSiglaMoeda & "'"

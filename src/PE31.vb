@@ -5,11 +5,11 @@ Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.Shared
 Imports InovarServices
 Imports MembershipRolesProfiles.RGPD
-Imports MilaLia.Core
-Imports MilaLia.Core.[Shared]
+Imports InovarMais.Core
+Imports InovarMais.Core.[Shared]
 
 Public Class PE31
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
     Implements IAmReportButton
 
 #Region "Relatórios"
@@ -282,12 +282,12 @@ Public Class PE31
                     ' A single Word file is sent as-is; several are zipped with a ".doc"
                     ' extension. PDFs are always merged into one file.
                     If _ListaPDF.Count = 1 Then
-                        SendFile(_ListaPDF(0), "IRSRetencaoNaFonte.doc", MilaLia.Core.[Shared].DownloadContentType.Word)
+                        SendFile(_ListaPDF(0), "IRSRetencaoNaFonte.doc", InovarMais.Core.[Shared].DownloadContentType.Word)
                     Else
-                        SendFile(InovarServices.Zip.CompressStreamsToByteArray(_ListaPDF, ".doc"), "IRSRetencaoNaFonte.zip", MilaLia.Core.[Shared].DownloadContentType.Word)
+                        SendFile(InovarServices.Zip.CompressStreamsToByteArray(_ListaPDF, ".doc"), "IRSRetencaoNaFonte.zip", InovarMais.Core.[Shared].DownloadContentType.Word)
                     End If
                 Else
-                    SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), "IRSRetencaoNaFonte.pdf", MilaLia.Core.[Shared].DownloadContentType.PDF)
+                    SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), "IRSRetencaoNaFonte.pdf", InovarMais.Core.[Shared].DownloadContentType.PDF)
                 End If
             Else
                 Utils.MostraMessageBox("Impressões", "Não existem dados para Imprimir")

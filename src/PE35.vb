@@ -1,6 +1,6 @@
-Imports MilaLia.Core
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
 Imports InovarServices.Pessoal
 Imports CrystalDecisions.CrystalReports.Engine
 

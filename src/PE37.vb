@@ -1,11 +1,11 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal
-Imports GalmelioDal.Utils
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices.CrystalReportsExtensions
+Imports InovarDal
+Imports InovarDal.Utils
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarServices.CrystalReportsExtensions
 
 ''' <summary>
 ''' Report button PE037. Print and a user click both run the same employee selection flow; the PDF
@@ -93,7 +93,7 @@ Public Class PE37
                     report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
 
                     ' The PDF stream is exported and sent before the Using disposes the report.
-                    SendFile(report.ExportToStream(GalmelioMais.Core.Shared.DownloadContentType.PDF.ToCrystalFormat), "DescontosCGA.pdf", GalmelioMais.Core.Shared.DownloadContentType.PDF)
+                    SendFile(report.ExportToStream(InovarMais.Core.Shared.DownloadContentType.PDF.ToCrystalFormat), "DescontosCGA.pdf", InovarMais.Core.Shared.DownloadContentType.PDF)
                 End Using
                 Me.Cursor = Cursors.Default
 

@@ -1,11 +1,11 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal
-Imports GalmelioDal.Utils
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices.CrystalReportsExtensions
+Imports InovarDal
+Imports InovarDal.Utils
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarServices.CrystalReportsExtensions
 ''' <summary>
 ''' Report button PE042. It works like PE037, but the period is the school's active salary year and
 ''' month, and the dialog gets no preset key list.
@@ -87,7 +87,7 @@ Public Class PE42
                     report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
 
                     ' The export and send happen before the Using disposes the report.
-                    SendFile(report.ExportToStream(GalmelioMais.Core.Shared.DownloadContentType.PDF.ToCrystalFormat), "RelatorioVencimProcessados.pdf", GalmelioMais.Core.Shared.DownloadContentType.PDF)
+                    SendFile(report.ExportToStream(InovarMais.Core.Shared.DownloadContentType.PDF.ToCrystalFormat), "RelatorioVencimProcessados.pdf", InovarMais.Core.Shared.DownloadContentType.PDF)
                 End Using
             End If
         End If

@@ -1,9 +1,9 @@
 Imports System.IO
 Imports System.Data.SqlClient
-Imports GalmelioDal
-Imports GalmelioDal.Utils
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
+Imports InovarDal
+Imports InovarDal.Utils
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
 ''' <summary>
 ''' This control has no button. Callers use its public methods to send a file or build an error
 ''' report.
@@ -12,7 +12,7 @@ Public Class PE68
     Inherits UserControlBase
 
     Public Sub OpenFicheiro(Caminho As String, NomeFicheiro As String)
-        Me.SendFile(Caminho, NomeFicheiro, GalmelioMais.Core.Shared.DownloadContentType.PDF)
+        Me.SendFile(Caminho, NomeFicheiro, InovarMais.Core.Shared.DownloadContentType.PDF)
     End Sub
 
     ''' <summary>
@@ -20,7 +20,7 @@ Public Class PE68
     ''' </summary>
     Public Sub GravaMostraErrosNaActualizacao(erros As String, nomeFicheiro As String)
 
-        Using MS As Stream = GenerateReport(erros, GalmelioMais.Core.Shared.DownloadContentType.PDF)
+        Using MS As Stream = GenerateReport(erros, InovarMais.Core.Shared.DownloadContentType.PDF)
             ' A VB array bound is the last index, so the array holds Length+1 bytes. Only the
             ' first Length bytes are written.
             Dim bytestream(Convert.ToInt32(MS.Length)) As Byte
@@ -42,7 +42,7 @@ Public Class PE68
 
     End Sub
 
-    Public Function GenerateReport(erros As String, formato As GalmelioMais.Core.Shared.DownloadContentType) As Stream
+    Public Function GenerateReport(erros As String, formato As InovarMais.Core.Shared.DownloadContentType) As Stream
         Dim SQLDataTable As New DataTable
         SQLDataTable.Columns.Add("Tipo", GetType(String))
         SQLDataTable.Columns.Add("Processo", GetType(Integer))
@@ -72,11 +72,11 @@ Public Class PE68
             report.DataDefinition.FormulaFields("OrigemRelatorio").Text = "'" & "ACTUALIZAÇÃO" & "'"
             report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE068'"
 
-            If formato = GalmelioMais.Core.Shared.DownloadContentType.PDF Then
+            If formato = InovarMais.Core.Shared.DownloadContentType.PDF Then
                 ' The stream is returned as the Using disposes the report. The caller owns the
                 ' stream. Formats other than PDF and WORD return Nothing.
                 Return report.ExportToStream(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat)
-            ElseIf formato = GalmelioMais.Core.Shared.DownloadContentType.WORD Then
+            ElseIf formato = InovarMais.Core.Shared.DownloadContentType.WORD Then
                 Return report.ExportToStream(CrystalDecisions.[Shared].ExportFormatType.WordForWindows)
             Else
                 Return Nothing

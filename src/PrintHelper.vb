@@ -2,7 +2,7 @@ Imports Gizmox.WebGUI.Forms
 Imports GarvoVan.V1.Models
 
 Public Class PrintHelper
-    Inherits MilaLia.Core.Web.FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
     ''' <summary>
     ''' Shows the report list for the report buttons found under the given controls, or only a

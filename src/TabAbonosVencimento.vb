@@ -1,10 +1,10 @@
 Imports System.IO
 Imports Gizmox.WebGUI.Forms
-Imports MilaLia.Core.Web
-Imports MilaLia.Core.Extensions
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Extensions
 Imports InovarServices
 Imports InovarServices.Pessoal
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core.Shared
 Imports MembershipRolesProfiles.RGPD
 Public Class TabAbonosVencimento
     Inherits UserControlBase

@@ -1,17 +1,17 @@
-Imports TalroZo
-Imports TalroZo.DALDTOs
+Imports InovarServices
+Imports InovarServices.DALDTOs
 Imports Gizmox.WebGUI.Forms
-Imports TalroZo.DALDTOsPESSOAL
+Imports InovarServices.DALDTOsPESSOAL
 Imports System.ComponentModel
 Imports Pessoal.Actions
 Imports Gizmox.WebGUI.Forms.Extenders
-Imports MilaLia.Core.Ext
-Imports TalroZo.Pessoal
-Imports TalroZo.DALDTOs.Pessoal
+Imports InovarMais.Core.Ext
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs.Pessoal
 Imports System.IO
-Imports MilaLia.Core.[Shared]
-Imports MilaLia.Core
-Imports TalroZo.BEHelperSmart
+Imports InovarMais.Core.[Shared]
+Imports InovarMais.Core
+Imports InovarServices.BEHelperSmart
 Imports ACCUtils
 
 Partial Public Class TabAtualizacaoDados

@@ -1,15 +1,15 @@
 Imports System.Web
-Imports GalmelioMais.Core.Web.UserControlBase
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarMais.Core.Web.UserControlBase
+Imports InovarMais.Core.Shared
+Imports InovarServices.DALDTOsPESSOAL
 
-Imports GalmelioServices.Pessoal
+Imports InovarServices.Pessoal
 
 Imports Gizmox.WebGUI.Forms
 
 
 Public Class TabBalSocQ1
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     Private sBalSoc As New BalancoSocialService
     ''' <summary>

@@ -1,16 +1,16 @@
 Imports System.Data.SqlClient
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioDAL
-Imports GalmelioMais.Core
-Imports GalmelioServices.Pessoal
-Imports GalmelioMais.Core.Web
-Imports GalmelioMais.Core.Shared
-Imports GalmelioServices
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarDAL
+Imports InovarMais.Core
+Imports InovarServices.Pessoal
+Imports InovarMais.Core.Web
+Imports InovarMais.Core.Shared
+Imports InovarServices
 
 
 Partial Public Class TabBalSocQ9
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     ''' <summary>
     ''' This loads one school's figures for the given year and month. It fills one grid row per

@@ -1,5 +1,5 @@
 Partial Class TabBalSocQ9
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     'NOTE: The following procedure is required by the Windows GUI Designer
     'It can be modified using the GUI Designer.  

@@ -1,10 +1,10 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOsPESSOAL
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class TabBalSocQ9
-    Inherits GalmelioMais.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
     'Required by the Web Form Designer
     Private components As System.ComponentModel.IContainer
@@ -31,7 +31,7 @@ Partial Public Class TabBalSocQ9
     ''' Field initializers run before the constructor body, so the service and the list exist before
     ''' InitializeComponent runs.
     ''' </summary>
-    Dim sBalSoc As New GalmelioServices.Pessoal.BalancoSocialService
+    Dim sBalSoc As New InovarServices.Pessoal.BalancoSocialService
     ''' <summary>
     ''' Starts as an empty list rather than Nothing, so code that enumerates it before any data is
     ''' loaded sees zero rows.

@@ -1,6 +1,6 @@
 Partial Class TabCurriculo
     Inherits UserControlWithAnoLectivo
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
 
     'NOTE: The following procedure is required by the Form Designer

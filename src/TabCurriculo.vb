@@ -1,18 +1,18 @@
 Imports System.Data.SqlClient
 Imports SubSonic
-Imports GalmelioDal.Comum
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
+Imports InovarDal.Comum
+Imports InovarServices
+Imports InovarServices.DALDTOs
 Imports Gizmox.WebGUI.Forms
 Imports i9.Services
-Imports Galmelio.GalmelioMais.Utilizadores.Tools
-Imports Galmelio.GalmelioMais.Utilizadores
+Imports Inovar.InovarMais.Utilizadores.Tools
+Imports Inovar.InovarMais.Utilizadores
 Imports i9.Blazor.Gizmox
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class TabCurriculo
     Inherits UserControlWithAnoLectivo
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -61,16 +61,16 @@ Partial Public Class TabCurriculo
     ''' These services are created per tab instance by field initializers, which run before the
     ''' constructor body, so they already exist when InitializeComponent runs.
     ''' </summary>
-    Dim ServicoPessoal As New GalmelioServices.Pessoal.PessoalService
-    Dim SP2 As New GalmelioServices.Pessoal.PessoalServiceNew
-    Dim sImagens As New GalmelioServices.Pessoal.ImagensService
-    Dim sTab As New GalmelioServices.Pessoal.TabelasGeraisService
+    Dim ServicoPessoal As New InovarServices.Pessoal.PessoalService
+    Dim SP2 As New InovarServices.Pessoal.PessoalServiceNew
+    Dim sImagens As New InovarServices.Pessoal.ImagensService
+    Dim sTab As New InovarServices.Pessoal.TabelasGeraisService
     ''' <summary>
     ''' Nothing until loaded; check before reading members.
     ''' </summary>
-    Dim _confp As GalmelioServices.DALDTOs.configuracaodeAcesso = Nothing
-    Dim _dtoAtiv As GalmelioServices.DALDTOs.DTODadosFuncActivProfissional = Nothing
-    Dim _dtoIGEFE As GalmelioServices.Pessoal.DTOIGEFEValidacaoPessoa = Nothing
+    Dim _confp As InovarServices.DALDTOs.configuracaodeAcesso = Nothing
+    Dim _dtoAtiv As InovarServices.DALDTOs.DTODadosFuncActivProfissional = Nothing
+    Dim _dtoIGEFE As InovarServices.Pessoal.DTOIGEFEValidacaoPessoa = Nothing
     ' A variavel ir_ser_incrementada/descrementada no grid na coluna posição se entrar por migração vai decrementar e sempre que faça delete vai incrementar
     ' desta forma temos sempre a posição do escalão actual atribido.
     Dim _EscalaoAtualIGEFE As Integer = 0

@@ -1,9 +1,9 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioMais.Core
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.DALDTOs
+Imports InovarMais.Core
+Imports InovarServices
+Imports InovarServices.Pessoal
+Imports InovarServices.GLOBAL_
+Imports InovarServices.DALDTOs
 
 Partial Public Class TabDadosPessoais : Inherits UserControlWithAnoLectivo : Implements IConfigureAccess
 

@@ -1,9 +1,9 @@
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices
+Imports InovarServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarServices.GLOBAL_
+Imports InovarServices
 
 
 Partial Public Class TabDadosPessoais
@@ -468,11 +468,11 @@ Partial Public Class TabDadosPessoais
         RaiseEvent CopiouFichaDocenteNDocente()
     End Sub
     ''' <summary>
-    ''' Profiles are not applied to the Galmelio user type or in the municipal portal. A read-only
+    ''' Profiles are not applied to the Inovar user type or in the municipal portal. A read-only
     ''' profile without full access disables the whole control.
     ''' </summary>
     Private Sub DefineAcesso() Implements IConfigureAccess.DefineAcesso
-        If Not UserHelper.TipoUtilizadorProgramaGalmelio AndAlso Not UserHelper.PortalMunicipio Then
+        If Not UserHelper.TipoUtilizadorProgramaInovar AndAlso Not UserHelper.PortalMunicipio Then
             Dim Permissao As configuracaodeAcesso
 
             'Obter permissões

@@ -3,13 +3,13 @@ Imports Gizmox.WebGUI.Forms.Application.UserControls
 Imports i9.Gizmox.WebGUI.Forms.Application.UserControls
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
+Imports InovarDal
+Imports InovarServices
+Imports InovarServices.DALDTOs
 Imports Pessoal.ClassesPessoal
 Imports i9.Gizmox.WebGUI.Common.Interfaces
 Imports i9.Web.Api.Core.Interfaces
-Imports GalmelioDal.DTOs
+Imports InovarDal.DTOs
 
 Partial Public Class TabFiscal
     Inherits UserControlWithAnoLectivo
@@ -21,8 +21,8 @@ Partial Public Class TabFiscal
     Private _Nome As String = ""
     Private Inicio As Boolean = True
 
-    Dim ServicoPessoal As New GalmelioServices.Pessoal.PessoalService
-    Dim ServicoSubFamiliar As New GalmelioServices.Pessoal.SubsidioFamiliarService
+    Dim ServicoPessoal As New InovarServices.Pessoal.PessoalService
+    Dim ServicoSubFamiliar As New InovarServices.Pessoal.SubsidioFamiliarService
 
     Public Sub New()
         InitializeComponent()

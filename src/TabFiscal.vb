@@ -1,6 +1,6 @@
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.Pessoal
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class TabFiscal

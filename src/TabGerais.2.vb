@@ -6,12 +6,12 @@ Imports Telerik.Reporting.Drawing
 
 Imports i9.Gestao.Common.ExportData
 
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.Pessoal
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
 
-Imports GalmelioDal
-Imports GalmelioDal.DALPESSOAL
+Imports InovarDal
+Imports InovarDal.DALPESSOAL
 
 Imports Gizmox.WebGUI.Common
 Imports Gizmox.WebGUI.Forms
@@ -414,7 +414,7 @@ Partial Public Class TabGerais
 
     Private Sub DefineAcesso()
         ' Users of this program type get full access and skip the profile lookup entirely.
-        If Not UserHelper.TipoUtilizadorProgramaGalmelio Then
+        If Not UserHelper.TipoUtilizadorProgramaInovar Then
 
             'Obter configuracao especifica
             Dim configEspecifica = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Me.Grupo AndAlso x.DescSubMenu = Me.NomeDescritivo)

@@ -1,6 +1,6 @@
 Partial Class TabGerais
     Inherits UserControlWithAnoLectivo
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()

@@ -4,14 +4,14 @@ Imports InovarServices.DALDTOsPESSOAL
 Imports InovarServices.DALDTOs
 Imports InovarServices.GLOBAL_
 Imports RGPD_UI
-Imports MilaLia.Core.Shared
+Imports InovarMais.Core.Shared
 
 ''' <summary>
 ''' Payroll statistics tab: one grid row per staff category, a totals strip underneath, and two
 ''' export tables rebuilt on every PopulateForm call.
 ''' </summary>
 Public Class TabQuadro31
-    Inherits MilaLia.Core.Web.UserControlBase
+    Inherits InovarMais.Core.Web.UserControlBase
 
 
     Private sDGAEP As New DGAEPService

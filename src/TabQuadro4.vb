@@ -408,7 +408,7 @@ Public Class TabQuadro4
         Cursor = Cursors.WaitCursor
 
         ' Both exports use the same file name. Only the table content tells them apart.
-        Me.SendFile(DTImpressao.ExportToNewByteArrayExcel, "SIOE_Q4.xls", MilaLia.Core.[Shared].DownloadContentType.Xls)
+        Me.SendFile(DTImpressao.ExportToNewByteArrayExcel, "SIOE_Q4.xls", InovarMais.Core.[Shared].DownloadContentType.Xls)
 
         Cursor = Cursors.Default
 
@@ -418,7 +418,7 @@ Public Class TabQuadro4
 
         Cursor = Cursors.WaitCursor
 
-        Me.SendFile(DTImpressaoComFuncionarios.ExportToNewByteArrayExcel, "SIOE_Q4.xls", MilaLia.Core.[Shared].DownloadContentType.Xls)
+        Me.SendFile(DTImpressaoComFuncionarios.ExportToNewByteArrayExcel, "SIOE_Q4.xls", InovarMais.Core.[Shared].DownloadContentType.Xls)
 
         Cursor = Cursors.Default
 

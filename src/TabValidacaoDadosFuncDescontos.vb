@@ -1,9 +1,9 @@
 Imports Gizmox.WebGUI.Forms
 Imports System.Web
-Imports MilaLia.Core.Web
+Imports InovarMais.Core.Web
 Imports Gizmox.WebGUI.Common.Interfaces
-Imports TalroZo
-Imports TalroZo.DALDTOsPESSOAL
+Imports InovarServices
+Imports InovarServices.DALDTOsPESSOAL
 
 Public Class TabValidacaoDadosFuncDescontos
     Inherits UserControlWithAnoLectivo

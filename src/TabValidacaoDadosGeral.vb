@@ -1,5 +1,5 @@
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarServices
+Imports InovarServices.DALDTOsPESSOAL
 Imports System.ComponentModel
 Imports Gizmox.WebGUI.Forms
 
@@ -102,7 +102,7 @@ Public Class TabValidacaoDadosGeral
             dt.Rows.Add(lstValues.ToArray)
         Next
         dt.AcceptChanges()
-        SendFile(dt.ExportToNewByteArrayExcel, "Validacao.xls", GalmelioMais.Core.Shared.DownloadContentType.Excel)
+        SendFile(dt.ExportToNewByteArrayExcel, "Validacao.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -1,6 +1,6 @@
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.DALDTOsPESSOAL
+Imports InovarServices.DALDTOsPESSOAL
 
 Public Class TabValidacaoTempoServicoCodEscola
 
@@ -80,7 +80,7 @@ Public Class TabValidacaoTempoServicoCodEscola
         Next
 
         If listaNomesCodigos.Count > 0 Then
-            Dim AuxServiceClient = New GalmelioServices.Pessoal.AuxiliosServiceNew
+            Dim AuxServiceClient = New InovarServices.Pessoal.AuxiliosServiceNew
             AuxServiceClient.UpdateCodigosEscola_TempoServico(listaNomesCodigos, UserHelper.LogUtilizadorIP)
 
             ' Rows are gathered first and removed afterwards because removing them inside the loop

@@ -1,12 +1,12 @@
 Imports System.Collections.Generic
 Imports System.Drawing
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
+Imports InovarServices
+Imports InovarServices.Pessoal
 
 Partial Public Class TabVencimento
     Inherits UserControlWithAnoLectivo
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
 #Region "IConfigureAccess"
     Public ReadOnly Property Grupo As String Implements IConfigureAccess.Grupo

@@ -1,8 +1,8 @@
 Imports System.Drawing
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices
-Imports GalmelioServices.Pessoal
+Imports InovarServices.DALDTOs
+Imports InovarServices
+Imports InovarServices.Pessoal
 
 Partial Public Class TabVencimento
     Inherits UserControlWithAnoLectivo
@@ -145,7 +145,7 @@ Partial Public Class TabVencimento
         ' above only when it was absent from LstValidFFOption.
         If (CInt(cmbAno.SelectedValue) >= 2023) Then
             Dim Dt = CType(cmbFF.DataSource, DataTable)
-            Dim CurDatatableListFFs As List(Of Integer) = GalmelioMais.Core.Extensions.Data.DataTables.ColumnAsList(Dt, "id")
+            Dim CurDatatableListFFs As List(Of Integer) = InovarMais.Core.Extensions.Data.DataTables.ColumnAsList(Dt, "id")
             For Each _ff In LstValidFFOption
                 If CurDatatableListFFs.Contains(_ff) = False Then
                     Dt.Rows.Add(_ff, _ff)

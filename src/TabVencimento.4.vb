@@ -1,18 +1,18 @@
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioServices.ValidacaoHelpers
-Imports GalmelioServices.GLOBAL_
+Imports InovarServices.ValidacaoHelpers
+Imports InovarServices.GLOBAL_
 Imports Telerik.Reporting.Processing
 Imports System.Drawing
 
 Partial Public Class TabVencimento
     Inherits UserControlWithAnoLectivo
-    Implements GalmelioServices.IConfigureAccess
+    Implements InovarServices.IConfigureAccess
 
     ''' <summary>
     ''' Shows a stored salary read-only. Each combo gets a one-row table holding only the given
     ''' value, so no other year, month, source or activity can be picked.
     ''' </summary>
-    Public Sub PopulateVencimentoParaConsulta(Ano As Integer, Mes As Integer, FF As Integer, DtoVencCalculado As GalmelioServices.DALDTOs.DTOVencimento)
+    Public Sub PopulateVencimentoParaConsulta(Ano As Integer, Mes As Integer, FF As Integer, DtoVencCalculado As InovarServices.DALDTOs.DTOVencimento)
         Cursor = Cursors.WaitCursor
 
         pictAlerta.Visible = False
@@ -90,7 +90,7 @@ Partial Public Class TabVencimento
         Telerik.Reporting.ReportingHelper.Reporting_Vencimento_AnoSeleccionado = Ano
         Telerik.Reporting.ReportingHelper.Reporting_Vencimento_MesSeleccionado = Mes
 
-        ListaOutrosDescontosPessoal = New GalmelioServices.Pessoal.PessoalService().GetListaPessoalDescontos_NaoNormais(FK_Pessoal)
+        ListaOutrosDescontosPessoal = New InovarServices.Pessoal.PessoalService().GetListaPessoalDescontos_NaoNormais(FK_Pessoal)
 
         VencGeral = DtoVencCalculado
         _FKVencimentoJaGravado = 0
@@ -104,7 +104,7 @@ Partial Public Class TabVencimento
         If Mes <= 12 Then
             _PesquisaDescontoSSComMes = "01-" & If(Mes < 10, "0", "") & Mes & "-" & Ano
         Else
-            Dim MesNormal As Integer = GalmelioServices.Pessoal.UtilVencimentosService.GetMesNormalDoMesAdicional(Mes)
+            Dim MesNormal As Integer = InovarServices.Pessoal.UtilVencimentosService.GetMesNormalDoMesAdicional(Mes)
             _PesquisaDescontoSSComMes = "01-" & If(MesNormal < 10, "0", "") & MesNormal & "-" & Ano
         End If
 
@@ -296,11 +296,11 @@ Partial Public Class TabVencimento
                                 ' the list. When both match, FF_123 wins because it is checked
                                 ' last. When neither matches, the stored FF is set again and
                                 ' stays unselected.
-                                If cmbFF.FindStringExact(GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(cmbAno.SelectedValue)) = 0 Then
-                                    FF = GalmelioServices.Pessoal.UtilVencimentosService.GetFF242(cmbAno.SelectedValue)
+                                If cmbFF.FindStringExact(InovarServices.Pessoal.UtilVencimentosService.GetFF242(cmbAno.SelectedValue)) = 0 Then
+                                    FF = InovarServices.Pessoal.UtilVencimentosService.GetFF242(cmbAno.SelectedValue)
                                 End If
-                                If cmbFF.FindStringExact(GalmelioServices.GLOBAL_.FFService.GetFF_123(cmbAno.SelectedValue, cmbMes.SelectedValue, "")) = 0 Then
-                                    FF = GalmelioServices.GLOBAL_.FFService.GetFF_123(cmbAno.SelectedValue, cmbMes.SelectedValue, "")
+                                If cmbFF.FindStringExact(InovarServices.GLOBAL_.FFService.GetFF_123(cmbAno.SelectedValue, cmbMes.SelectedValue, "")) = 0 Then
+                                    FF = InovarServices.GLOBAL_.FFService.GetFF_123(cmbAno.SelectedValue, cmbMes.SelectedValue, "")
                                 End If
                             End If
                             cmbFF.SelectedValue = FF
@@ -391,9 +391,9 @@ Partial Public Class TabVencimento
             ' A new salary whose hours are split between FF111 and FF242 can only be saved
             ' under another source once the principal FF_111 salary exists for that month.
             ' This forces the principal source to be saved first.
-            If VencDadosFunc.PK_Vencimento = 0 And VencDadosFunc.Horario_FF111 <> 0 And VencDadosFunc.Horario_FF242 <> 0 And CInt(cmbFF.SelectedValue) <> GalmelioServices.GLOBAL_.FFService.GetFF_111(cmbAno.SelectedValue, "") Then
-                If ServicoUtilVenc.DaPKVencimento(UserHelper.IDDaEscola, FK_Pessoal, cmbAno.SelectedValue, cmbMes.SelectedValue, GalmelioServices.GLOBAL_.FFService.GetFF_111(cmbAno.SelectedValue, "")) = 0 Then
-                    ConteudoAviso &= $"{vbNewLine}Tem que selecionar a Fonte de Financiamento principal ({GalmelioServices.GLOBAL_.FFService.GetFF_111(cmbAno.SelectedValue, "")})."
+            If VencDadosFunc.PK_Vencimento = 0 And VencDadosFunc.Horario_FF111 <> 0 And VencDadosFunc.Horario_FF242 <> 0 And CInt(cmbFF.SelectedValue) <> InovarServices.GLOBAL_.FFService.GetFF_111(cmbAno.SelectedValue, "") Then
+                If ServicoUtilVenc.DaPKVencimento(UserHelper.IDDaEscola, FK_Pessoal, cmbAno.SelectedValue, cmbMes.SelectedValue, InovarServices.GLOBAL_.FFService.GetFF_111(cmbAno.SelectedValue, "")) = 0 Then
+                    ConteudoAviso &= $"{vbNewLine}Tem que selecionar a Fonte de Financiamento principal ({InovarServices.GLOBAL_.FFService.GetFF_111(cmbAno.SelectedValue, "")})."
                 End If
             End If
         End If
@@ -427,7 +427,7 @@ Partial Public Class TabVencimento
             SomaV = SomaV + CDbl(linha.Cells(dgtValorAbono.Name).Value)
         Next
 
-        ValorSomaAbonos = GalmelioServices.GLOBAL_.UtilService.Arredonda(CDec(SomaV), 2)
+        ValorSomaAbonos = InovarServices.GLOBAL_.UtilService.Arredonda(CDec(SomaV), 2)
 
         If CDec(TotalAbonos) <> ValorSomaAbonos Then
             ConteudoAviso = ConteudoAviso & vbNewLine & "Soma dos Abonos inválida."
@@ -446,8 +446,8 @@ Partial Public Class TabVencimento
         If VerificaDadosAntesDeGravar() Then
 
 
-            ' Year 2027 can only be processed by Galmelio program users.
-            If CInt(cmbAno.SelectedValue) = 2027 AndAlso Not UserHelper.TipoUtilizadorProgramaGalmelio Then
+            ' Year 2027 can only be processed by Inovar program users.
+            If CInt(cmbAno.SelectedValue) = 2027 AndAlso Not UserHelper.TipoUtilizadorProgramaInovar Then
                 MostraMessageBox("Validações", "Ainda não é possivel processar 2027")
                 Exit Sub
             End If

@@ -1,12 +1,12 @@
 Imports System.Web
 Imports Gizmox.WebGUI.Common.Interfaces
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal.DALPESSOAL
-Imports GalmelioDal.DALXXI
-Imports GalmelioServices
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.GLOBAL_
-Imports GalmelioServices.Pessoal
+Imports InovarDal.DALPESSOAL
+Imports InovarDal.DALXXI
+Imports InovarServices
+Imports InovarServices.DALDTOs
+Imports InovarServices.GLOBAL_
+Imports InovarServices.Pessoal
 
 
 Partial Public Class TabVencimento
@@ -572,7 +572,7 @@ Partial Public Class TabVencimento
         Dim Recorrente As Boolean = False
         Dim Ano As Integer = CInt(Me.cmbAno.SelectedValue)
         Dim Mes As Integer = CInt(Me.cmbMes.SelectedValue)
-        Dim Pessoal As New GalmelioDal.DALPESSOAL.Pessoal(Me.FK_Pessoal)
+        Dim Pessoal As New InovarDal.DALPESSOAL.Pessoal(Me.FK_Pessoal)
 
         '24/05/2021 - Correspondência de código para a rubrica - Passou a ser de acordo com o vínculo - DTC,ATC,ETC do pessoal
 
@@ -638,7 +638,7 @@ Partial Public Class TabVencimento
         ' that is present.
         Dim ValorAmbos As Double = Arredonda(TotalObrigatoriasR + TotalFacultativasR, 2)
 
-        Dim Pessoal As New GalmelioDal.DALPESSOAL.Pessoal(Me.FK_Pessoal)
+        Dim Pessoal As New InovarDal.DALPESSOAL.Pessoal(Me.FK_Pessoal)
 
         If Pessoal.VinculoHasValue Then
             Select Case Pessoal.Vinculo

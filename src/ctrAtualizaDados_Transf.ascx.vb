@@ -1,20 +1,20 @@
 Option Strict On
 Option Explicit On
 
-Imports GalmelioServices.DALDTOs
-Imports GalmelioServices.DALDTOsPESSOAL
-Imports GalmelioServices.Pessoal
-Imports GalmelioServices.Tempos
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.Pessoal
+Imports InovarServices.Tempos
 Imports Gizmox.WebGUI.Forms
-Imports GalmelioDal.DALPESSOAL
-Imports GalmelioDal.DALIMAGENS
-Imports GalmelioMais.Core.Extensions
-Imports GalmelioServices
+Imports InovarDal.DALPESSOAL
+Imports InovarDal.DALIMAGENS
+Imports InovarMais.Core.Extensions
+Imports InovarServices
 Partial Public Class ctrAtualizaDados_Transf
 
     Inherits UserControlWithAnoLectivo
 
-    Public Sub PopulateForm(ByVal PKPedido As Integer, PKPessoalAtual As Integer, ByVal dtoImportacao As DTOListaPessoalImportacaoGalmelio, ByVal VeioDoIGEFE As Boolean, ByVal ApenasConsulta As Boolean)
+    Public Sub PopulateForm(ByVal PKPedido As Integer, PKPessoalAtual As Integer, ByVal dtoImportacao As DTOListaPessoalImportacaoInovar, ByVal VeioDoIGEFE As Boolean, ByVal ApenasConsulta As Boolean)
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -43,7 +43,7 @@ Partial Public Class ctrAtualizaDados_Transf
         End If
 
         'guardar os registos escalao + 
-        _Pes = New GalmelioDal.DALPESSOAL.Pessoal
+        _Pes = New InovarDal.DALPESSOAL.Pessoal
         ' _Pes holds the imported personal record that TrataIdentificacao compares against
         ' _dtoAtual.
         _Pes = _Pes.FromXML(_dtoImportacao._ImportarRegisto.Pessoal.PessoalXML)
@@ -53,7 +53,7 @@ Partial Public Class ctrAtualizaDados_Transf
 
         'guarda os registos para ir buscar os ultimos já que a chave é substituida no update
         For Each Item As String In Me._dtoImportacao._ImportarRegisto.PessoalEscalo.EscalaoXML
-            Dim EscPes As New GalmelioDal.DALPESSOAL.PessoalEscalo
+            Dim EscPes As New InovarDal.DALPESSOAL.PessoalEscalo
             EscPes = EscPes.FromXML(Item)
             ' The key and the employee id are set to 0 so the stored step carries neither the key
             ' nor the owner received in the import.
@@ -78,7 +78,7 @@ Partial Public Class ctrAtualizaDados_Transf
         'guarda se por acaso mais tarde trazerem os escaloes do nível ultimo que o nosso programa não conhece (escalao/nivel duma actualizacao)
         If Me._dtoImportacao._ImportarRegisto.TabelaEscaloes IsNot Nothing Then
             For Each Item As String In Me._dtoImportacao._ImportarRegisto.TabelaEscaloes.EscalaoXML
-                Dim Esc As New GalmelioDal.DALPESSOAL.Escalo
+                Dim Esc As New InovarDal.DALPESSOAL.Escalo
                 Esc = Esc.FromXML(Item)
                 Me._TabEscaloes.Add(Esc)
             Next
@@ -86,7 +86,7 @@ Partial Public Class ctrAtualizaDados_Transf
 
         'Guarda os registos para ir buscar os descontos
         For Each Item As String In Me._dtoImportacao._ImportarRegisto.PessoalDesconto.DescontoXML
-            Dim DescoPes As New GalmelioDal.DALPESSOAL.PessoalDesconto
+            Dim DescoPes As New InovarDal.DALPESSOAL.PessoalDesconto
             DescoPes = DescoPes.FromXML(Item)
             DescoPes.Pk_PessoalDescontos = 0
             Me._PesDescontos.Add(DescoPes)
@@ -97,14 +97,14 @@ Partial Public Class ctrAtualizaDados_Transf
             ' Keys are set to 0 for discounts, dependants, family allowance, training,
             ' qualifications, internships, observed lessons and documents, so none of the received
             ' keys are kept.
-            Dim DiscoPes As New GalmelioDal.DALPESSOAL.PessoalDescendente
+            Dim DiscoPes As New InovarDal.DALPESSOAL.PessoalDescendente
             DiscoPes = DiscoPes.FromXML(Item)
             DiscoPes.Pk_PessoalDescendentes = 0
             Me._PesDescendentes.Add(DiscoPes)
         Next
 
         For Each Item As String In Me._dtoImportacao._ImportarRegisto.PessoalSubsidioFamiliar.SubFamiliarXML
-            Dim SubFamilPes As New GalmelioDal.DALPESSOAL.PessoalSubsidioFamiliar
+            Dim SubFamilPes As New InovarDal.DALPESSOAL.PessoalSubsidioFamiliar
             SubFamilPes = SubFamilPes.FromXML(Item)
             SubFamilPes.Pk_PessoalSubsidioFamiliar = 0
             Me._PesSubFamil.Add(SubFamilPes)
@@ -112,7 +112,7 @@ Partial Public Class ctrAtualizaDados_Transf
 
         If Me._dtoImportacao._ImportarRegisto.PessoalAccaoFormacao IsNot Nothing Then
             For Each Item As String In Me._dtoImportacao._ImportarRegisto.PessoalAccaoFormacao.AccaoFormacaoXML
-                Dim RegBio As New GalmelioDal.DALPESSOAL.RegBioAccaoFormacao
+                Dim RegBio As New InovarDal.DALPESSOAL.RegBioAccaoFormacao
                 RegBio = RegBio.FromXML(Item)
                 RegBio.Pk_RegBioAccaoFormacao = 0
                 Me._PesCurriculo.Add(RegBio)
@@ -121,7 +121,7 @@ Partial Public Class ctrAtualizaDados_Transf
 
         If Me._dtoImportacao._ImportarRegisto.PessoalHabilitaco IsNot Nothing Then
             For Each Item As String In Me._dtoImportacao._ImportarRegisto.PessoalHabilitaco.HabilXML
-                Dim PesHab As New GalmelioDal.DALPESSOAL.PessoalHabilitaco
+                Dim PesHab As New InovarDal.DALPESSOAL.PessoalHabilitaco
                 PesHab = PesHab.FromXML(Item)
                 PesHab.Pk_PessoalHabilitacoes = 0
                 Me._PesHabilitacoes.Add(PesHab)
@@ -130,7 +130,7 @@ Partial Public Class ctrAtualizaDados_Transf
 
         If Me._dtoImportacao._ImportarRegisto.PessoalEstagio IsNot Nothing Then
             For Each Item As String In Me._dtoImportacao._ImportarRegisto.PessoalEstagio.EstagioXML
-                Dim EstagioPes As New GalmelioDal.DALPESSOAL.PessoalEstagio
+                Dim EstagioPes As New InovarDal.DALPESSOAL.PessoalEstagio
                 EstagioPes = EstagioPes.FromXML(Item)
                 EstagioPes.Pk_PessoalEstagio = 0
                 Me._PesEstagios.Add(EstagioPes)
@@ -171,7 +171,7 @@ Partial Public Class ctrAtualizaDados_Transf
 
         If Me._dtoImportacao._ImportarRegisto.PessoalAulasObservadas IsNot Nothing Then
             For Each Item As String In Me._dtoImportacao._ImportarRegisto.PessoalAulasObservadas.AulasObservadasXML
-                Dim AulasObs As New GalmelioDal.DALPESSOAL.PessoalAulasObservada
+                Dim AulasObs As New InovarDal.DALPESSOAL.PessoalAulasObservada
                 AulasObs = AulasObs.FromXML(Item)
                 AulasObs.Pk_PessoalAulasObservada = 0
                 Me._PesAulasObservadas.Add(AulasObs)
@@ -275,7 +275,7 @@ Partial Public Class ctrAtualizaDados_Transf
             Me.DGAvaliacao.Visible = False
             Me.DGAulas.Visible = False
         Else
-            Dim PermissoesExtra As DTOPermissoesExtraUtilizador = New GalmelioServices.Pessoal.PessoalServiceNew().GetPermissosExtraUtilizador(UserHelper.TipoIDUtilizadorProgramaPKPessoal, UserHelper.TipoIDUtilizadorProgramaPKUtilizador)
+            Dim PermissoesExtra As DTOPermissoesExtraUtilizador = New InovarServices.Pessoal.PessoalServiceNew().GetPermissosExtraUtilizador(UserHelper.TipoIDUtilizadorProgramaPKPessoal, UserHelper.TipoIDUtilizadorProgramaPKUtilizador)
             Me.DGAvaliacao.Visible = PermissoesExtra._AcessoAvaliacaoDesempenho
             Me.DGAulas.Visible = PermissoesExtra._AcessoAvaliacaoDesempenho
         End If

@@ -1,5 +1,5 @@
 Imports System.Drawing.Color
-Imports Galmelio.MoreControls
+Imports Inovar.MoreControls
 Imports System.IO.File
 Imports Gizmox.WebGUI.Common.Resources
 Imports Gizmox.WebGUI.Forms

@@ -1,6 +1,6 @@
 Imports System.Web
-Imports MilaLia.Core.Bus
-Imports MilaLia.Recaptcha.Validation
+Imports InovarMais.Core.Bus
+Imports InovarMais.Recaptcha.Validation
 
 Namespace Recaptcha
 Public Class AspxPage

@@ -1,0 +1,13 @@
+-- One database per BdItem; the program connects as the user named in src/App.config.
+CREATE DATABASE IF NOT EXISTS Pessoal CHARACTER SET utf8mb4;
+CREATE DATABASE IF NOT EXISTS Ident CHARACTER SET utf8mb4;
+CREATE DATABASE IF NOT EXISTS Misi CHARACTER SET utf8mb4;
+CREATE DATABASE IF NOT EXISTS Imagens CHARACTER SET utf8mb4;
+CREATE DATABASE IF NOT EXISTS Utilizadores CHARACTER SET utf8mb4;
+CREATE DATABASE IF NOT EXISTS RGPD CHARACTER SET utf8mb4;
+CREATE USER IF NOT EXISTS 'pessoal'@'127.0.0.1' IDENTIFIED BY 'pessoal';
+CREATE USER IF NOT EXISTS 'pessoal'@'localhost' IDENTIFIED BY 'pessoal';
+GRANT ALL PRIVILEGES ON *.* TO 'pessoal'@'127.0.0.1';
+GRANT ALL PRIVILEGES ON *.* TO 'pessoal'@'localhost';
+SET GLOBAL log_bin_trust_function_creators = 1;
+FLUSH PRIVILEGES;

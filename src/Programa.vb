@@ -1,0 +1,25 @@
+Imports System.Configuration
+Imports System.IO
+Imports System.Web
+Imports System.Web.SessionState
+
+''' <summary>
+''' The program's start: the settings, a session for UserHelper (which keeps its state in
+''' HttpContext.Current.Session), the signed-in user named by the settings, then the main window.
+''' </summary>
+Module Programa
+    <STAThread>
+    Sub Main()
+        HttpContext.Current = CriaContexto()
+        HttpContext.Current.Session("MyUserName") = ConfigurationManager.AppSettings("UtilizadorSessao")
+    End Sub
+
+    ''' <summary>A request on this machine with an in-process session, as the web host gave one.</summary>
+    Public Function CriaContexto() As HttpContext
+        Dim ctx As New HttpContext(New HttpRequest("", "http://127.0.0.1/", ""), New HttpResponse(TextWriter.Null))
+        Dim sessao As New HttpSessionStateContainer(Guid.NewGuid().ToString("N"), New SessionStateItemCollection(),
+            New HttpStaticObjectsCollection(), 20, True, HttpCookieMode.UseCookies, SessionStateMode.InProc, False)
+        SessionStateUtility.AddHttpSessionStateToContext(ctx, sessao)
+        Return ctx
+    End Function
+End Module

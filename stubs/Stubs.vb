@@ -1,0 +1,1 @@
+' Placeholder so the stand-in project builds before the stand-ins arrive.

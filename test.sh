@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# Builds everything and runs the tests: MariaDB started and loaded from db/, then the build,
+# then the tests under Xvfb so that forms can be created.
+set -euo pipefail
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+bash db/load.sh
+dotnet build src/Pessoal.vbproj -nologo -v q
+xvfb-run -a dotnet test tests/Pessoal.Tests/Pessoal.Tests.vbproj -nologo
