@@ -1,1 +1,0 @@
-' Placeholder so the stand-in project builds before the stand-ins arrive.
