@@ -229,6 +229,5 @@ Partial Public Class DadosEscola
         formEscolas.ShowDialog()
     End Sub
 
-    Public Delegate Sub AlterouDREEventHandler()
 
 End Class

@@ -297,7 +297,4 @@ Public Class IdentificaPessoal
         UserHelper.AnoCivilAtivoNaSessao = selectedAnoCivil
     End Sub
 
-    Private Sub ctrlFoto_DuploClick(sender As Object, e As EventArgs) Handles ctrlFoto.DoubleClick
-
-    End Sub
 End Class

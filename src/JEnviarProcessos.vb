@@ -365,10 +365,6 @@ Public Class JEnviarProcessos
         PesquisaEscola()
     End Sub
 
-    Private Sub txtEscolaMISI_EnterKeyDown(objSender As Object, objArgs As Gizmox.WebGUI.Forms.KeyEventArgs) Handles txtEscolaMISI.EnterKeyDown
-
-    End Sub
-
     Public Event EnviouProcessos()
 
     Private Sub JEnviarProcessos_FormClosing(sender As Object, e As Gizmox.WebGUI.Forms.FormClosingEventArgs) Handles MyBase.FormClosing

@@ -17,8 +17,6 @@ Partial Public Class JSubsidioFerias_Natal_Apos2018
     <System.ComponentModel.Browsable(False)> _
       Public Property PDocente As Boolean
 
-    <System.ComponentModel.Browsable(False)> _
-    Public Property PVencBase As Double
 
     <System.ComponentModel.Browsable(False)> _
     Public Property AplicouTaxa As Boolean

@@ -19,7 +19,6 @@ Partial Public Class JTempoServico
     Inherits FormBase
 
 
-    Public Property Tempo As InovarServices.DALDTOs.DTOPessoalTempoServico
 
     Public Sub PopulateForm(Bloqueia As Boolean)
 

@@ -9,7 +9,6 @@ Partial Public Class JTempoServicoIgefe
     Inherits InovarMais.Core.Web.FormBase
 
     Public Delegate Sub TempoServicoGuardadoEventHandler(ByVal TempoServico As DTOPessoalTempoServico, ByVal Editado As Boolean, ByVal CalculouTempoServ As Boolean)
-    Public Property Tempo As DTOPessoalTempoServico
 
     Private Sub CmbAnoLectivo_SelectedValueChanged(sender As Object, e As EventArgs) Handles CmbAnoLectivo.SelectedValueChanged
 

@@ -9,7 +9,6 @@ Partial Public Class TabFiscal
 
 #Region "Membros"
 
-    Public Delegate Sub ColocaBotaoGravarVermelhoEventHandler()
 
 #End Region
 
