@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE004_Relacao_Professores_Quadro_Grupo
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "AnoLectivo", Cabecalho(), Rodape())
+    End Sub
+End Class

@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE014_Relacao_Faltas_Diarias
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "", Cabecalho(), Rodape())
+    End Sub
+End Class

@@ -1,0 +1,12 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE021_a_Mapa_Individual_Faltas_Acumuladas_Discriminadas_Nao_Docente
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "DataDeXaY Nome NumProcesso NumeroMunicipio PorDescontarVencimento",
+            Cabecalho(),
+            Rodape(),
+            New ReportDocument("Sub2.rpt", 1, ""))
+    End Sub
+End Class

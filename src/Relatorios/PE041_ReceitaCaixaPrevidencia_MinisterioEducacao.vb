@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE041_ReceitaCaixaPrevidencia_MinisterioEducacao
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "Ano CodigoDepositante DesignacaoDepositante Mes", Cabecalho(), Rodape())
+    End Sub
+End Class

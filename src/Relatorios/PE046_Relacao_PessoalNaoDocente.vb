@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE046_Relacao_PessoalNaoDocente
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "AnoLectivo Vinculo", Cabecalho(), Rodape())
+    End Sub
+End Class

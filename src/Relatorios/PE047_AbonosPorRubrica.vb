@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE047_AbonosPorRubrica
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "AnoEconomico ClassifEconomica", Rodape(), Cabecalho())
+    End Sub
+End Class

@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE069_Relatorio_ErrosFicheiroCGA
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 0, "")
+    End Sub
+End Class

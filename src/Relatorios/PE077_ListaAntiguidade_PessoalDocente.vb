@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE077_ListaAntiguidade_PessoalDocente
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "Data", Cabecalho(), Rodape())
+    End Sub
+End Class

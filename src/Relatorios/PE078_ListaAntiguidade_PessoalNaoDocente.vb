@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE078_ListaAntiguidade_PessoalNaoDocente
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "Data", Cabecalho(), Rodape())
+    End Sub
+End Class

@@ -1,0 +1,11 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE086_MapaFeriasNDResumo_V2
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "AnoLista Cargo Escola IncluiPedidoFerias MostraAssinatura NomeDetentorCargo TipoCategoria",
+            Cabecalho(),
+            Rodape())
+    End Sub
+End Class

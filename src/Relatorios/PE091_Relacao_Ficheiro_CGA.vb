@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE091_Relacao_Ficheiro_CGA
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "Ano Mes Total TotalEP", Cabecalho(), Rodape())
+    End Sub
+End Class

@@ -1,0 +1,9 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class PE098_Faltas_Vencimentos
+    Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New(Nothing, 1, "", Cabecalho(), Rodape())
+    End Sub
+End Class
