@@ -50,6 +50,24 @@ Public Class ReportsTests
         End Using
     End Sub
 
+    ''' <summary>PE30 joins each employee's receipt into a book and sends the book as one PDF.</summary>
+    <Fact>
+    Public Sub ReciboTelerik_LivroEmPdf()
+        Dim Livro As New Telerik.Reporting.ReportBook
+        For Each Nome In {"Ana Sousa", "Rui Mendes"}
+            Dim Dados As New Relatorios.Pessoal.ReciboVencimento.Dados With {.NomeFunc = Nome, .Mes = "Março", .TotalReceber = "1234,56 €",
+                .LstAbonosDescontos = New List(Of Relatorios.Pessoal.ReciboVencimento.Dados.Linha)}
+            Dados.LstAbonosDescontos.Add(New Relatorios.Pessoal.ReciboVencimento.Dados.Linha With {.TipoAbono = "Vencimento", .ValorAbono = 1500.5, .TipoDesconto = "IRS", .ValorDesconto = 265.94})
+            InovarMais.Reporting.Extensions.AddPage(Livro, New Relatorios.Pessoal.ReciboVencimento(Dados))
+        Next
+        Using Doc = PdfDocument.Open(InovarMais.Reporting.Extensions.ToPDF(Livro))
+            Dim Texto = String.Join(" ", Doc.GetPages().Select(Function(p) p.Text)).Replace(" ", "")
+            For Each Esperado In {"AnaSousa", "RuiMendes", "Março", "1234,56€", "IRS", "265", "Vencimento"}
+                Assert.Contains(Esperado, Texto)
+            Next
+        End Using
+    End Sub
+
     <Fact>
     Public Sub NomeQueORelatorioNaoTem_Falha()
         Using Rpt = Pe001()
