@@ -54,18 +54,25 @@ Friend Module PlainRenderer
                          G = XGraphics.FromPdfPage(P)
                          Y = 36 : Largura = P.Width.Point - 72
                      End Sub
-        Dim Linha = Sub(textos As IList(Of String), fonte As XFont, altura As Double)
-                        If G Is Nothing OrElse Y + altura > 806 Then Pagina()
-                        Dim w = Largura / System.Math.Max(1, textos.Count)
-                        For i = 0 To textos.Count - 1
-                            Dim t = textos(i)
-                            Do While t.Length > 1 AndAlso G.MeasureString(t, fonte).Width > w - 2
-                                t = t.Substring(0, t.Length - 1)
-                            Loop
-                            G.DrawString(t, fonte, XBrushes.Black, New XRect(36 + i * w, Y, w, altura), XStringFormats.TopLeft)
-                        Next
-                        Y += altura
-                    End Sub
+        ' A row of cells, each cut to its column; a single text (title, formula) wraps over as many lines as it needs.
+        Dim Linha As Action(Of IList(Of String), XFont, Double)
+        Linha = Sub(textos, fonte, altura)
+                    If G Is Nothing OrElse Y + altura > 806 Then Pagina()
+                    Dim w = Largura / System.Math.Max(1, textos.Count)
+                    For i = 0 To textos.Count - 1
+                        Dim t = textos(i).Replace(vbCr, "").Replace(vbLf, " ")
+                        Dim Resto = ""
+                        Do While t.Length > 1 AndAlso G.MeasureString(t, fonte).Width > w - 2
+                            Dim Corte = System.Math.Max(1, System.Math.Min(t.Length - 1, CInt(t.Length * (w - 2) / G.MeasureString(t, fonte).Width)))
+                            If textos.Count = 1 AndAlso t.LastIndexOf(" "c, Corte) > 0 Then Corte = t.LastIndexOf(" "c, Corte)
+                            Resto = t.Substring(Corte) & Resto
+                            t = t.Substring(0, Corte)
+                        Loop
+                        G.DrawString(t, fonte, XBrushes.Black, New XRect(36 + i * w, Y, w, altura), XStringFormats.TopLeft)
+                        If textos.Count = 1 AndAlso Resto.Trim() <> "" Then Y += altura : Linha({Resto.Trim()}, fonte, altura) : Return
+                    Next
+                    Y += altura
+                End Sub
         For Each sec In seccoes
             Linha({sec.Titulo}, Grande, 20)
             For Each c In sec.Campos

@@ -21,6 +21,7 @@ Public Class ReportsTests
         Rpt.Database.Tables(0).SetDataSource(Linhas)
         Rpt.DataDefinition.FormulaFields("AnoLectivo").Text = "'2026/2027'"
         Rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE001'"
+        Rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & String.Join(" ", Enumerable.Repeat("Rua do Poço", 30)) & " 4700-001 Braga'"
         Return Rpt
     End Function
 
@@ -28,7 +29,7 @@ Public Class ReportsTests
     Public Sub Pdf_MostraFormulasELinhas()
         Using Rpt = Pe001(), Pdf = Rpt.ExportToStream(ExportFormatType.PortableDocFormat), Doc = PdfDocument.Open(Pdf)
             Dim Texto = String.Join(" ", Doc.GetPages().Select(Function(p) p.Text))
-            For Each Esperado In {"Escola Básica de Vila Nova", "2026/2027", "Maria Antunes", "José Carvalho", "520", "PE001"}
+            For Each Esperado In {"Escola Básica de Vila Nova", "2026/2027", "Maria Antunes", "José Carvalho", "520", "PE001", "4700-001 Braga"}
                 Assert.Contains(Esperado.Replace(" ", ""), Texto.Replace(" ", ""))
             Next
             Assert.DoesNotContain("'", Texto)
