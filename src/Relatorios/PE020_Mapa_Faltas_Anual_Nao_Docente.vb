@@ -4,7 +4,7 @@ Public Class PE020_Mapa_Faltas_Anual_Nao_Docente
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoLectivo NomeFuncionario NumProcesso",
+        MyBase.New(Nothing, 1, "AnoLectivo, NomeFuncionario, NumProcesso",
             Cabecalho(),
             Rodape(),
             New ReportDocument("Sub2.rpt", 1, ""))

@@ -4,7 +4,7 @@ Public Class PE027_FV_EP
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoEconomico AsistenteTecnico Categoria Mes NIF NumFolha QuantiaPagar TotalDocentes TotalNDocentes",
+        MyBase.New(Nothing, 1, "AnoEconomico, AsistenteTecnico, Categoria, Mes, NIF, NumFolha, QuantiaPagar, TotalDocentes, TotalNDocentes",
             Cabecalho(),
             Rodape())
     End Sub

@@ -4,8 +4,8 @@ Public Class PE030_Recibo_Vencimento_Mensal_Detalhe_V2
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "Ano CategoriaProfissional Horario Indice LBIndiceOuNivel Mes MostraRecibo2 NIB NIF Nome Observacoes Processo SituacaoFiscal TaxaCambio TotalReceber TotalReceberMT TxIRS Vencimento VencimentoBase",
-            New ReportDocument("Sub0.rpt", 1, "MoradaEscola NIFEscola NomeEscola"),
-            New ReportDocument("Sub1.rpt", 1, "MoradaEscola NIFEscola NomeEscola"))
+        MyBase.New(Nothing, 1, "Ano, CategoriaProfissional, Horario, Indice, LBIndiceOuNivel, Mes, MostraRecibo2, NIB, NIF, Nome, Observacoes, Processo, SituacaoFiscal, TaxaCambio, TotalReceber, TotalReceberMT, TxIRS, Vencimento, VencimentoBase",
+            New ReportDocument("Sub0.rpt", 1, "MoradaEscola, NIFEscola, NomeEscola"),
+            New ReportDocument("Sub1.rpt", 1, "MoradaEscola, NIFEscola, NomeEscola"))
     End Sub
 End Class

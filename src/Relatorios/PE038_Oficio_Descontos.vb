@@ -4,7 +4,7 @@ Public Class PE038_Oficio_Descontos
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 0, "Ano Assunto Cargo CodigoPostal EntidadeDescontos Mes Morada NomeDetentorCargo Oficio Processo",
+        MyBase.New(Nothing, 0, "Ano, Assunto, Cargo, CodigoPostal, EntidadeDescontos, Mes, Morada, NomeDetentorCargo, Oficio, Processo",
             Cabecalho(),
             Rodape())
     End Sub

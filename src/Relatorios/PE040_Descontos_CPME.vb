@@ -4,7 +4,7 @@ Public Class PE040_Descontos_CPME
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 0, "Ano Banco CodigoServicoDepositante Data Guia Local Mes NomeEscola NumConta Quantia",
+        MyBase.New(Nothing, 0, "Ano, Banco, CodigoServicoDepositante, Data, Guia, Local, Mes, NomeEscola, NumConta, Quantia",
             Cabecalho(),
             Rodape())
     End Sub

@@ -4,6 +4,6 @@ Public Class PE069_Relatorio_Erros
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoCivil Mes Titulo", Rodape())
+        MyBase.New(Nothing, 1, "AnoCivil, Mes, Titulo", Rodape())
     End Sub
 End Class

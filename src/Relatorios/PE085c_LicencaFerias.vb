@@ -4,7 +4,7 @@ Public Class PE085c_LicencaFerias
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoLista AssinaturaFuncionario Cargo Categoria Dias_Ferias_A_Gozar FaltasDescontar1 FaltasDescontar2 FaltasDescontar3 Ferias FeriasJaGozadas FeriasTempos Nome NumProc TextoFaltasDescontar3",
+        MyBase.New(Nothing, 1, "AnoLista, AssinaturaFuncionario, Cargo, Categoria, Dias_Ferias_A_Gozar, FaltasDescontar1, FaltasDescontar2, FaltasDescontar3, Ferias, FeriasJaGozadas, FeriasTempos, Nome, NumProc, TextoFaltasDescontar3",
             Cabecalho(),
             Rodape())
     End Sub

@@ -4,7 +4,7 @@ Public Class PE086_MapaFeriasNDResumo_V2
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoLista Cargo Escola IncluiPedidoFerias MostraAssinatura NomeDetentorCargo TipoCategoria",
+        MyBase.New(Nothing, 1, "AnoLista, Cargo, Escola, IncluiPedidoFerias, MostraAssinatura, NomeDetentorCargo, TipoCategoria",
             Cabecalho(),
             Rodape())
     End Sub

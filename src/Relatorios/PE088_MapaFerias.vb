@@ -4,7 +4,7 @@ Public Class PE088_MapaFerias
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoLista Cargo Escola IncluiPedidoFerias MostraAssinatura NomeDetentorCargo C1..52",
+        MyBase.New(Nothing, 1, "AnoLista, Cargo, Escola, IncluiPedidoFerias, MostraAssinatura, NomeDetentorCargo, C1..52",
             Cabecalho(),
             Rodape())
     End Sub

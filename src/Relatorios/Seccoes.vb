@@ -10,6 +10,6 @@ Friend Module Seccoes
 
     ''' <summary>Footer: the report's code and the school's address and contacts.</summary>
     Friend Function Rodape() As ReportDocument
-        Return New ReportDocument("Rodape.rpt", 0, "NomeMod MoradaEscola TelEscola FaxEscola EmailEscola")
+        Return New ReportDocument("Rodape.rpt", 0, "NomeMod, MoradaEscola, TelEscola, FaxEscola, EmailEscola")
     End Function
 End Module

@@ -18,11 +18,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
             Me.New(Nothing, 0, "")
         End Sub
 
-        ''' <summary>Formulas are names separated by spaces; "Abono1..8" declares Abono1 to Abono8.
+        ''' <summary>Formulas are names separated by commas; "Abono1..8" declares Abono1 to Abono8.
         ''' A report with no name takes its class name.</summary>
         Public Sub New(nome As String, tabelas As Integer, formulas As String, ParamArray subrelatorios As ReportDocument())
             _Nome = If(nome, Me.GetType().Name)
-            For Each f In formulas.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+            For Each f In formulas.Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "")
                 Dim p = f.IndexOf("..")
                 If p < 0 Then _DataDefinition.FormulaFields.Declara(f) : Continue For
                 Dim Base = f.Substring(0, p).TrimEnd("0123456789".ToCharArray())

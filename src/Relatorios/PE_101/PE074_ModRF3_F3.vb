@@ -5,7 +5,7 @@ Namespace PE_101
         Inherits ReportDocument
 
         Public Sub New()
-            MyBase.New(Nothing, 1, "Ano CodigoEscola D1 D2 D3 D4 Dia Folha Localidade Mes MesData ND1 ND2 ND3 ND4 NReq NomeEscola")
+            MyBase.New(Nothing, 1, "Ano, CodigoEscola, D1, D2, D3, D4, Dia, Folha, Localidade, Mes, MesData, ND1, ND2, ND3, ND4, NReq, NomeEscola")
         End Sub
     End Class
 End Namespace
