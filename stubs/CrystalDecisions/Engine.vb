@@ -77,10 +77,6 @@ Namespace CrystalDecisions.CrystalReports.Engine
         End Function
     End Class
 
-    Public Class ReportClass
-        Inherits ReportDocument
-    End Class
-
     Public Class DataDefinition
         Public ReadOnly Property FormulaFields As New FormulaFieldDefinitions
     End Class
