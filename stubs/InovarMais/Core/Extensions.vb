@@ -29,6 +29,23 @@ Namespace Global.InovarMais.Core.Extensions
         Public Function To_ddmmyyyyhhmmss(value As Date?) As String
             Return If(value.HasValue, value.Value.To_ddmmyyyyhhmmss(), "")
         End Function
+
+        ''' <summary>The first date on or after the value that falls on the given weekday.</summary>
+        <Extension>
+        Public Function GetNext(value As Date, weekDay As DayOfWeek) As Date
+            Return value.AddDays((CInt(weekDay) - CInt(value.DayOfWeek) + 7) Mod 7)
+        End Function
+    End Module
+
+    Public Module Objects
+        ''' <summary>Disposes the object when it is disposable, ignoring a failure to do so.</summary>
+        <Extension>
+        Public Sub TryDispose(value As Object)
+            Try
+                TryCast(value, IDisposable)?.Dispose()
+            Catch ex As Exception
+            End Try
+        End Sub
     End Module
 
     Public Module StringExt
