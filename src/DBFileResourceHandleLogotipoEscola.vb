@@ -16,7 +16,7 @@ Public Class DBFileResourceHandleLogotipoEscola
 
     Protected Overrides Function GetConnection() As IDbConnection
 
-        Return New System.Data.SqlClient.SqlConnection(InovarDal.SubSonicHelper.ConnString.SubsonicProviderHelpers.Ident)
+        Return New MySqlConnector.MySqlConnection(InovarDal.SubSonicHelper.ConnString.SubsonicProviderHelpers.Ident)
     End Function
 
     Protected Overrides Function GetDataReader(ByVal connection As IDbConnection, ByVal qualifier As String) As IDataReader

@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+Imports MySqlConnector
 
 ''' <summary>
 ''' Base for data access to the Pessoal SQL Server database. Each call opens and closes its own
@@ -14,17 +14,17 @@ Public Class SqlServerRepositoryBase
     Protected Const GetLastId As String = "SELECT SCOPE_IDENTITY();"
 
     Protected Function Query(ByVal command As String) As DataTable
-        Dim da As New SqlDataAdapter(command, connectionString)
+        Dim da As New MySqlDataAdapter(command, connectionString)
         Dim dt As New DataTable
         da.Fill(dt)
         Return dt
     End Function
 
     Protected Sub Execute(ByVal command As String)
-        Using connection = New SqlConnection(connectionString)
+        Using connection = New MySqlConnection(connectionString)
             connection.Open()
             Using transaction = connection.BeginTransaction()
-                Using c = New SqlCommand(command, connection, transaction)
+                Using c = New MySqlCommand(command, connection, transaction)
                     c.ExecuteNonQuery()
                     ' Commit runs only after the statement succeeds. If it throws, the uncommitted
                     ' transaction is rolled back when it is disposed.
@@ -37,10 +37,10 @@ Public Class SqlServerRepositoryBase
 
     Protected Function Execute(Of T As Structure)(ByVal command As String) As T
         Dim output As T
-        Using connection = New SqlConnection(connectionString)
+        Using connection = New MySqlConnection(connectionString)
             connection.Open()
             Using transaction = connection.BeginTransaction()
-                Using c = New SqlCommand(command, connection, transaction)
+                Using c = New MySqlCommand(command, connection, transaction)
                     ' An empty result becomes the default value of T. A DBNull result, such as
                     ' SCOPE_IDENTITY with no insert, fails the conversion to T.
                     output = c.ExecuteScalar

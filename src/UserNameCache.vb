@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+Imports MySqlConnector
 Imports InovarDal
 Imports InovarMais.Core
 Imports InovarMais.Core.Extensions
@@ -118,8 +118,8 @@ Public Class UserNameCache
 
     End Sub
     Private Shared Sub ExecuteSQL(ByVal connectionString As String, ByVal query As String)
-        Dim connection As New SqlConnection(connectionString)
-        Dim command As New SqlCommand(query, connection)
+        Dim connection As New MySqlConnection(connectionString)
+        Dim command As New MySqlCommand(query, connection)
         connection.Open()
         command.ExecuteNonQuery()
         connection.Close()
@@ -127,7 +127,7 @@ Public Class UserNameCache
 
     Private Shared Function GetData(ByVal connectionString As String, ByVal query As String) As DataTable
         Dim data As New DataSet()
-        Dim adapter As New SqlDataAdapter(query, connectionString)
+        Dim adapter As New MySqlDataAdapter(query, connectionString)
         adapter.Fill(data)
         Return data.Tables(0)
     End Function
