@@ -1,0 +1,155 @@
+Imports InovarDal
+Imports InovarDal.DALPESSOAL
+
+''' <summary>The data layer against the MariaDB that ./test.sh loads from db/.</summary>
+Public Class DataTests
+
+    <Fact>
+    Public Sub Escola_EConfig_DaBaseDeDados()
+        Dim escola As New Escola(1)
+        Assert.False(escola.IsNew)
+        Assert.Equal("Escola", escola.NomeEscolaImpressao)
+        Assert.False(escola.Fk_DreHasValue)
+        Assert.False(New Config(1).IsNew)
+        Assert.True(New Escola(999999).IsNew)
+    End Sub
+
+    ''' <summary>FaltasLoader and TabTabelas: a new type saved gets its key, is read back, changed and deleted.</summary>
+    <Fact>
+    Public Sub Falta_GravaLeAlteraApaga()
+        Dim f As New Falta(Falta.Columns.Letra, "TST1")
+        Assert.True(f.IsNew)
+        f.Letra = "TST1"
+        f.Descr = "Teste"
+        f.DiasUteis = True
+        f.Antigas = False
+        f.Save()
+        Assert.False(f.IsNew)
+        Assert.True(f.Pk_Falta > 0)
+
+        Dim lida As New Falta(f.Pk_Falta)
+        Assert.False(lida.IsNew)
+        Assert.Equal("Teste", lida.Descr)
+        Assert.True(lida.DiasUteis)
+        Assert.False(lida.Antigas)
+
+        lida.Descr = "Alterada"
+        lida.Save("admin@escola.example")
+        Assert.Equal("Alterada", New Falta(f.Pk_Falta).Descr)
+        Assert.Equal(f.Pk_Falta, New Falta(Falta.Columns.Letra, "TST1").Pk_Falta)
+
+        Falta.Delete(f.Pk_Falta)
+        Assert.True(New Falta(f.Pk_Falta).IsNew)
+    End Sub
+
+    ''' <summary>JDespachoDocente: "rectificar" clears Deferido, which reads back as no value.</summary>
+    <Fact>
+    Public Sub FaltasFuncionario_HasValueFalseGravaNulo()
+        Dim ff As New FaltasFuncionario With {.Id_Funcionario = 1, .Id_Falta = 1, .Data_Falta = #2026-10-05#, .Deferido = True}
+        ff.Save()
+        Dim reg As New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, 1)
+        Assert.True(reg.DeferidoHasValue)
+        Assert.False(reg.RectificarRegistoFaltaHasValue)
+        reg.RectificarRegistoFalta = True
+        reg.DeferidoHasValue = False
+        reg.DataDeferido = #2026-10-06#
+        reg.Save("admin")
+
+        Dim lida As New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, 1)
+        Assert.False(lida.DeferidoHasValue)
+        Assert.False(lida.Deferido)
+        Assert.True(lida.RectificarRegistoFalta)
+        Assert.Equal(#2026-10-05#, lida.Data_Falta)
+        Assert.Equal(#2026-10-06#, lida.DataDeferido)
+        FaltasFuncionario.Delete(FaltasFuncionario.Columns.Id_Funcionario, 1)
+        Assert.True(New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, 1).IsNew)
+    End Sub
+
+    ''' <summary>ctrAtualizaDados_Transf: an imported row from XML, its key cleared, saves as a new row.</summary>
+    <Fact>
+    Public Sub PessoalEscalo_FromXML()
+        Dim xml = "<PessoalEscaloes xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance""><Pk_PessoalEscaloes>77</Pk_PessoalEscaloes><IDFuncionario>12</IDFuncionario>" &
+                  "<DataAlteracao>2019-09-01T00:00:00</DataAlteracao><DataPrevista xsi:nil=""true"" /><Desconhecida>1</Desconhecida></PessoalEscaloes>"
+        Dim esc As New PessoalEscalo
+        esc = esc.FromXML(xml)
+        Assert.True(esc.IsNew)
+        Assert.Equal(77, esc.Pk_PessoalEscaloes)
+        Assert.Equal(12, esc.IDFuncionario)
+        Assert.Equal(#2019-09-01#, esc.DataAlteracao)
+        Assert.False(esc.DataPrevistaHasValue)
+
+        esc.Pk_PessoalEscaloes = 0
+        esc.Save()
+        Assert.NotEqual(0, esc.Pk_PessoalEscaloes)
+        Dim lida As New PessoalEscalo(esc.Pk_PessoalEscaloes)
+        Assert.Equal(12, lida.IDFuncionario)
+        Assert.Equal(#2019-09-01#, lida.DataAlteracao)
+        PessoalEscalo.Delete(esc.Pk_PessoalEscaloes)
+    End Sub
+
+    ''' <summary>UserNameCache's query: user names through the teacher links of the Ident database.</summary>
+    <Fact>
+    Public Sub DALIDENT_SelectInnerJoin()
+        Dim prof As New DALIDENT.Professor With {.Nome = "Professora Teste"}
+        prof.Save()
+        Dim lig As New DALIDENT.LigacaoUtilizadorProfessor With {.Fk_Utilizador = 4242, .Fk_Professor = prof.GetColumnValue(Of Integer)(DALIDENT.Professor.Columns.Pk_Professor)}
+        lig.Save()
+        Try
+            Dim p As DataTable = DALIDENT.DB.Select(New String() {DALIDENT.LigacaoUtilizadorProfessor.Columns.Fk_Utilizador & " Fk_Utilizador", DALIDENT.Professor.Columns.Nome & " Nome"}).
+                From(DALIDENT.LigacaoUtilizadorProfessor.Schema).
+                InnerJoin(DALIDENT.Professor.Pk_ProfessorColumn, DALIDENT.LigacaoUtilizadorProfessor.Fk_ProfessorColumn).
+                ExecuteDataSet().Tables(0)
+            Dim r = p.Select("Fk_Utilizador = 4242").Single()
+            Assert.Equal("Professora Teste", r("Nome"))
+        Finally
+            DALIDENT.LigacaoUtilizadorProfessor.Delete(DALIDENT.LigacaoUtilizadorProfessor.Columns.Fk_Utilizador, 4242)
+            DALIDENT.Professor.Delete(DALIDENT.Professor.Columns.Nome, "Professora Teste")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The providers as the settings name them (system.web/membership and roleManager). They are
+    ''' made here, not through Membership and Roles: in the test runner's AppDomain Mono's
+    ''' System.Web reads the machine settings only.
+    ''' </summary>
+    Private Shared Function Config() As Specialized.NameValueCollection
+        Return New Specialized.NameValueCollection From {{"connectionStringName", "Utilizadores"}, {"applicationName", "GESTPESSOALACORES"}}
+    End Function
+
+    ''' <summary>Sign-in data: the administrator, its password and its Supervisor profile.</summary>
+    <Fact>
+    Public Sub Administrador_EntraComPerfilSupervisor()
+        Dim m As New UtilizadoresMembershipProvider
+        m.Initialize("Utilizadores", Config())
+        Assert.True(m.ValidateUser("admin@escola.example", "admin"))
+        Assert.False(m.ValidateUser("admin@escola.example", "errada"))
+        Assert.False(m.ValidateUser("ninguem", "admin"))
+        Assert.Equal(1, CInt(m.GetUser("admin@escola.example", False).ProviderUserKey))
+        Assert.Null(m.GetUser("ninguem", False))
+        Assert.Equal("admin@escola.example", m.GetUser(1, False).UserName)
+        Dim total As Integer
+        Assert.Equal(1, m.GetAllUsers(0, 100, total).Count)
+
+        Dim r As New UtilizadoresRoleProvider
+        r.Initialize("Utilizadores", Config())
+        Assert.Equal({"Supervisor"}, r.GetRolesForUser("admin@escola.example"))
+        Assert.Empty(r.GetRolesForUser("ninguem"))
+        Assert.Contains("Não Docente", r.GetAllRoles())
+    End Sub
+
+    ''' <summary>JEditarPerfil: profiles given and taken away.</summary>
+    <Fact>
+    Public Sub Perfis_AdicionaERemove()
+        Dim r As New UtilizadoresRoleProvider
+        r.Initialize("Utilizadores", Config())
+        r.AddUsersToRoles({"admin@escola.example"}, {"Consulta"})
+        Try
+            Assert.True(r.IsUserInRole("admin@escola.example", "Consulta"))
+            Assert.Equal({"Supervisor", "Consulta"}, r.GetRolesForUser("admin@escola.example"))
+        Finally
+            r.RemoveUsersFromRoles({"admin@escola.example"}, {"Consulta"})
+        End Try
+        Assert.Equal({"Supervisor"}, r.GetRolesForUser("admin@escola.example"))
+    End Sub
+
+End Class
