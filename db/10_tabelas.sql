@@ -349,3 +349,15 @@ CREATE TABLE IF NOT EXISTS `VencimentosAnosCivis` (
   `AnoLectivoActivo` TINYINT(1) NOT NULL DEFAULT 0,
   UNIQUE KEY (`AnoCivil`)
 );
+
+-- Family allowance brackets of each year (DTOTabelaSubsidioFamiliar).
+CREATE TABLE IF NOT EXISTS `TabelaSubsidioFamiliar` (
+  `Pk_TabelaSubsidioFamiliar` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Ano` INT NOT NULL,
+  `Nome_Escalao` VARCHAR(10) NOT NULL,
+  `Limite_Inferior` DECIMAL(18,2) NULL,
+  `Limite_Superior` DECIMAL(18,2) NULL,
+  `Ate12_Meses` DECIMAL(18,2) NULL,
+  `Entre12e36Meses` DECIMAL(18,2) NULL,
+  `Maior12_Meses` DECIMAL(18,2) NULL
+);

@@ -17,6 +17,7 @@ Public Class DataTests
     ''' <summary>FaltasLoader and TabTabelas: a new type saved gets its key, is read back, changed and deleted.</summary>
     <Fact>
     Public Sub Falta_GravaLeAlteraApaga()
+        Falta.Delete(Falta.Columns.Letra, "TST1")
         Dim f As New Falta(Falta.Columns.Letra, "TST1")
         Assert.True(f.IsNew)
         f.Letra = "TST1"
@@ -45,9 +46,10 @@ Public Class DataTests
     ''' <summary>JDespachoDocente: "rectificar" clears Deferido, which reads back as no value.</summary>
     <Fact>
     Public Sub FaltasFuncionario_HasValueFalseGravaNulo()
-        Dim ff As New FaltasFuncionario With {.Id_Funcionario = 1, .Id_Falta = 1, .Data_Falta = #2026-10-05#, .Deferido = True}
+        FaltasFuncionario.Delete(FaltasFuncionario.Columns.Id_Funcionario, -7)
+        Dim ff As New FaltasFuncionario With {.Id_Funcionario = -7, .Id_Falta = 1, .Data_Falta = #2026-10-05#, .Deferido = True}
         ff.Save()
-        Dim reg As New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, 1)
+        Dim reg As New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, -7)
         Assert.True(reg.DeferidoHasValue)
         Assert.False(reg.RectificarRegistoFaltaHasValue)
         reg.RectificarRegistoFalta = True
@@ -55,14 +57,14 @@ Public Class DataTests
         reg.DataDeferido = #2026-10-06#
         reg.Save("admin")
 
-        Dim lida As New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, 1)
+        Dim lida As New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, -7)
         Assert.False(lida.DeferidoHasValue)
         Assert.False(lida.Deferido)
         Assert.True(lida.RectificarRegistoFalta)
         Assert.Equal(#2026-10-05#, lida.Data_Falta)
         Assert.Equal(#2026-10-06#, lida.DataDeferido)
-        FaltasFuncionario.Delete(FaltasFuncionario.Columns.Id_Funcionario, 1)
-        Assert.True(New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, 1).IsNew)
+        FaltasFuncionario.Delete(FaltasFuncionario.Columns.Id_Funcionario, -7)
+        Assert.True(New FaltasFuncionario(FaltasFuncionario.Columns.Id_Funcionario, -7).IsNew)
     End Sub
 
     ''' <summary>ctrAtualizaDados_Transf: an imported row from XML, its key cleared, saves as a new row.</summary>
@@ -105,6 +107,27 @@ Public Class DataTests
             DALIDENT.LigacaoUtilizadorProfessor.Delete(DALIDENT.LigacaoUtilizadorProfessor.Columns.Fk_Utilizador, 4242)
             DALIDENT.Professor.Delete(DALIDENT.Professor.Columns.Nome, "Professora Teste")
         End Try
+    End Sub
+
+    ''' <summary>MenuValidacaoPessoal: the family allowance brackets of a year corrected, then two removed.</summary>
+    <Fact>
+    Public Sub SubsidioFamiliar_CorrigeEApaga()
+        Dim ano = 1999
+        Dim escaloes = Function() InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.Pessoal, "SELECT * FROM TabelaSubsidioFamiliar WHERE Ano = @ano ORDER BY Nome_Escalao", InovarMais.Core.SQL.Parameter("ano", ano))
+        ActualizacoesFuncoes.DeleteValoresTabelaSubsidioFamiliar("('1', '5', '6')", ano)
+        ActualizacoesFuncoes.CorrigeValorTabelaSubsidioFamiliar("1", ano, 1, 2934.54D, 100D, 30D, "admin")
+        ActualizacoesFuncoes.CorrigeValorTabelaSubsidioFamiliar("1", ano, 1, 2934.54D, 140.76D, 35.19D, "admin")
+        ActualizacoesFuncoes.CorrigeValorTabelaSubsidioFamiliar("5", ano, 8803.63D, 999999.99D, 0, 0, "admin")
+        ActualizacoesFuncoes.CorrigeValorTabelaSubsidioFamiliar("6", ano, 8803.63D, 999999.99D, 0, 0, "admin")
+        Dim dt = escaloes()
+        Assert.Equal(3, dt.Rows.Count)
+        Assert.Equal(140.76D, dt.Rows(0)("Ate12_Meses"))
+        Assert.Equal(35.19D, dt.Rows(0)("Maior12_Meses"))
+
+        ActualizacoesFuncoes.DeleteValoresTabelaSubsidioFamiliar("('5', '6')", ano)
+        dt = escaloes()
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal("1", dt.Rows(0)("Nome_Escalao"))
     End Sub
 
     ''' <summary>
