@@ -50,7 +50,7 @@ Partial Public Class JEscolherFuncionariosPE011
         ' the caller receives.
         dt.Rows.Add("Tesoureio", "Tesoureiro (" & UserHelper.EscolaNomeDoTesoureiro & ")")
 
-        Call Utils.Gui.FillCombo(CmbResponsavel, dt, "Value", "ID")
+        Call Gui.FillCombo(CmbResponsavel, dt, "Value", "ID")
         ' No signatory starts selected, so printing is refused until the user picks one.
         CmbResponsavel.SelectedItem = Nothing
     End Sub

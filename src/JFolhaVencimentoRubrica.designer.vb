@@ -24,24 +24,24 @@ Partial Class JFolhaVencimentoRubrica
         Me.BtGravar = New Gizmox.WebGUI.Forms.Button()
         Me.ToolTip1 = New Gizmox.WebGUI.Forms.ToolTip()
         Me.lbl190 = New Gizmox.WebGUI.Forms.Label()
-        Me.txtActiv190 = New InovarServices.TextBoxComVirgula()
+        Me.txtActiv190 = New Pessoal.TextBoxComVirgula()
         Me.txtValorFolha = New Gizmox.WebGUI.Forms.TextBox()
         Me.Label2 = New Gizmox.WebGUI.Forms.Label()
         Me.cmbRubrica = New Gizmox.WebGUI.Forms.ComboBox()
         Me.GBAtividades = New Gizmox.WebGUI.Forms.GroupBox()
         Me.lbl957 = New Gizmox.WebGUI.Forms.Label()
-        Me.txtActiv957 = New InovarServices.TextBoxComVirgula()
+        Me.txtActiv957 = New Pessoal.TextBoxComVirgula()
         Me.lbl519 = New Gizmox.WebGUI.Forms.Label()
-        Me.txtActiv519 = New InovarServices.TextBoxComVirgula()
-        Me.txtActiv199 = New InovarServices.TextBoxComVirgula()
+        Me.txtActiv519 = New Pessoal.TextBoxComVirgula()
+        Me.txtActiv199 = New Pessoal.TextBoxComVirgula()
         Me.lbl199 = New Gizmox.WebGUI.Forms.Label()
-        Me.txtActiv198 = New InovarServices.TextBoxComVirgula()
+        Me.txtActiv198 = New Pessoal.TextBoxComVirgula()
         Me.lbl198 = New Gizmox.WebGUI.Forms.Label()
-        Me.txtActiv197 = New InovarServices.TextBoxComVirgula()
+        Me.txtActiv197 = New Pessoal.TextBoxComVirgula()
         Me.lbl197 = New Gizmox.WebGUI.Forms.Label()
-        Me.txtActiv192 = New InovarServices.TextBoxComVirgula()
+        Me.txtActiv192 = New Pessoal.TextBoxComVirgula()
         Me.lbl192 = New Gizmox.WebGUI.Forms.Label()
-        Me.txtActiv191 = New InovarServices.TextBoxComVirgula()
+        Me.txtActiv191 = New Pessoal.TextBoxComVirgula()
         Me.lbl191 = New Gizmox.WebGUI.Forms.Label()
         Label6 = New Gizmox.WebGUI.Forms.Label()
         Me.GBAtividades.SuspendLayout()
@@ -371,24 +371,24 @@ Partial Class JFolhaVencimentoRubrica
     Friend WithEvents BtGravar As Gizmox.WebGUI.Forms.Button
     Friend WithEvents ToolTip1 As Gizmox.WebGUI.Forms.ToolTip
     Friend WithEvents lbl190 As Gizmox.WebGUI.Forms.Label
-    Friend WithEvents txtActiv190 As InovarServices.TextBoxComVirgula
+    Friend WithEvents txtActiv190 As Pessoal.TextBoxComVirgula
     Friend WithEvents txtValorFolha As Gizmox.WebGUI.Forms.TextBox
     Friend WithEvents lblNomeFolha As Gizmox.WebGUI.Forms.Label
     Friend WithEvents Label2 As Gizmox.WebGUI.Forms.Label
     Friend WithEvents cmbRubrica As Gizmox.WebGUI.Forms.ComboBox
     Friend WithEvents GBAtividades As Gizmox.WebGUI.Forms.GroupBox
-    Friend WithEvents txtActiv197 As InovarServices.TextBoxComVirgula
+    Friend WithEvents txtActiv197 As Pessoal.TextBoxComVirgula
     Friend WithEvents lbl197 As Gizmox.WebGUI.Forms.Label
-    Friend WithEvents txtActiv192 As InovarServices.TextBoxComVirgula
+    Friend WithEvents txtActiv192 As Pessoal.TextBoxComVirgula
     Friend WithEvents lbl192 As Gizmox.WebGUI.Forms.Label
-    Friend WithEvents txtActiv191 As InovarServices.TextBoxComVirgula
+    Friend WithEvents txtActiv191 As Pessoal.TextBoxComVirgula
     Friend WithEvents lbl191 As Gizmox.WebGUI.Forms.Label
-    Friend WithEvents txtActiv199 As InovarServices.TextBoxComVirgula
+    Friend WithEvents txtActiv199 As Pessoal.TextBoxComVirgula
     Friend WithEvents lbl199 As Gizmox.WebGUI.Forms.Label
-    Friend WithEvents txtActiv198 As InovarServices.TextBoxComVirgula
+    Friend WithEvents txtActiv198 As Pessoal.TextBoxComVirgula
     Friend WithEvents lbl198 As Gizmox.WebGUI.Forms.Label
     Friend WithEvents lbl957 As Gizmox.WebGUI.Forms.Label
-    Friend WithEvents txtActiv957 As InovarServices.TextBoxComVirgula
+    Friend WithEvents txtActiv957 As Pessoal.TextBoxComVirgula
     Friend WithEvents lbl519 As Gizmox.WebGUI.Forms.Label
-    Friend WithEvents txtActiv519 As InovarServices.TextBoxComVirgula
+    Friend WithEvents txtActiv519 As Pessoal.TextBoxComVirgula
 End Class

@@ -39,7 +39,7 @@ Public Class JFormacaoHorasEscalao
 
         CarregaComboEscalao()
 
-        TxtHoras.Validator = InovarServices.Utils.PositiveAndNegativeDecimal_V2()
+        TxtHoras.Validator = Utils.PositiveAndNegativeDecimal_V2()
 
         If Not _Escalao Is Nothing Then
 

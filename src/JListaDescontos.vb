@@ -70,7 +70,7 @@ Public Class JListaDescontos
 
         ' Lista Todos os Descontos
         Dim ListaDTOVD As List(Of InovarServices.DALDTOs.DTOVencimentoDesconto) = _
-                            ServicoUtilVenc.DaListaTodosDescontos(InovarMais.Core.Web.UserHelper.EscolaMultiMoeda)
+                            ServicoUtilVenc.DaListaTodosDescontos(UserHelper.EscolaMultiMoeda)
 
         ' 2) Carregar Lista de Descontos
         For Each DTOVD As InovarServices.DALDTOs.DTOVencimentoDesconto In ListaDTOVD.OrderBy(Function(x) x.Nome_Desconto)

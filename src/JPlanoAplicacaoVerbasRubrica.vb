@@ -129,7 +129,7 @@ Public Class JPlanoAplicacaoVerbasRubrica
         If idPlanoVerbas <> 0 Then
             idPlano = ServicoReqFundos.ActualizaRegistoAplicacaoVerbasRubrica(PlanoVerbasRubrica.PK_PlanoAplicacaoVerbasRubrica, idPlanoVerbas, Me.cmbRubrica.SelectedValue, tR.ClassificacaoEconomica,
                                                                               Me.txtReqAcumulado.Text, Me.txtDispAcumulado.Text, Me.txtEncargosMes.Text,
-                                                                              InovarServices.Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)), UserHelper.LogUtilizadorIP)
+                                                                              Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)), UserHelper.LogUtilizadorIP)
         End If
 
         PlanoVerbasRubrica.PK_PlanoAplicacaoVerbasRubrica = idPlano

@@ -28,46 +28,46 @@ Partial Public Class JSubsidioFerias_Natal_Apos2017
 
     ' Validators are set before the boxes are filled. Amount boxes accept signed decimals, and
     ' twelfths and day boxes accept positive integers only.
-    txtOutrosRendimentosFerias.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtVencBaseFerias.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDias_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtSubBaseFerias.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtTotal_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesObrigatorias_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesFacultativas_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesObrigatorias_F_R.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesFacultativas_F_R.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_CorrenteAno_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtNumDias_CorrenteAno_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtValorTotal_CorrenteAno_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_AnosAnteriores_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtNumDias_AnosAnteriores_F.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtValorTotal_AnosAnteriores_F.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtOutrosRendimentosFerias.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_F.Validator = Utils.PositiveInteger
+    txtVencBaseFerias.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtNumDias_F.Validator = Utils.PositiveInteger
+    txtSubBaseFerias.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtTotal_F.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesObrigatorias_F.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesFacultativas_F.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesObrigatorias_F_R.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesFacultativas_F_R.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_CorrenteAno_F.Validator = Utils.PositiveInteger
+    txtNumDias_CorrenteAno_F.Validator = Utils.PositiveInteger
+    txtValorTotal_CorrenteAno_F.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_AnosAnteriores_F.Validator = Utils.PositiveInteger
+    txtNumDias_AnosAnteriores_F.Validator = Utils.PositiveInteger
+    txtValorTotal_AnosAnteriores_F.Validator = Utils.PositiveAndNegativeDecimal_V2
 
 
-    txtFeriasPagasJunho.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtOutrosRendimentosNatal.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtDiasTrabalho.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtVencBaseNatal.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtVencBaseNatal2013.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtTaxaReducaoNatal.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtTotal_N2013.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDias_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtSubBaseNatal.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtSubBaseNatal2.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtTotal_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesObrigatorias_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesFacultativas_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesObrigatorias_N_R.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtAlteracoesFacultativas_N_R.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_CorrenteAno_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtNumDias_CorrenteAno_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtValorTotal_CorrenteAno_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
-    txtNumDuodecimos_AnosAnteriores_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtNumDias_AnosAnteriores_N.Validator = InovarMais.Core.Web.Utils.PositiveInteger
-    txtValorTotal_AnosAnteriores_N.Validator = InovarMais.Core.Web.Utils.PositiveAndNegativeDecimal_V2
+    txtFeriasPagasJunho.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtOutrosRendimentosNatal.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_N.Validator = Utils.PositiveInteger
+    txtDiasTrabalho.Validator = Utils.PositiveInteger
+    txtVencBaseNatal.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtVencBaseNatal2013.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtTaxaReducaoNatal.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtTotal_N2013.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtNumDias_N.Validator = Utils.PositiveInteger
+    txtSubBaseNatal.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtSubBaseNatal2.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtTotal_N.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesObrigatorias_N.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesFacultativas_N.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesObrigatorias_N_R.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtAlteracoesFacultativas_N_R.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_CorrenteAno_N.Validator = Utils.PositiveInteger
+    txtNumDias_CorrenteAno_N.Validator = Utils.PositiveInteger
+    txtValorTotal_CorrenteAno_N.Validator = Utils.PositiveAndNegativeDecimal_V2
+    txtNumDuodecimos_AnosAnteriores_N.Validator = Utils.PositiveInteger
+    txtNumDias_AnosAnteriores_N.Validator = Utils.PositiveInteger
+    txtValorTotal_AnosAnteriores_N.Validator = Utils.PositiveAndNegativeDecimal_V2
 
 
     ' With no DTO, every box keeps its designer default.

@@ -64,50 +64,50 @@ Partial Public Class JSubsidioFerias_Natal_AposSet2015
         Me.txtValorTotal_AnosAnteriores_N.Validator = Utils.PositiveAndNegativeDecimal_V2()
 
         If Not DTO_VencSFN Is Nothing Then
-            txtOutrosRendimentosFerias.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.OutrosRendimentos_Ferias)
+            txtOutrosRendimentosFerias.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.OutrosRendimentos_Ferias)
             txtNumDuodecimos_F.Text = DTO_VencSFN.Duodecimos_F
-            txtVencBaseFerias.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Ferias)
+            txtVencBaseFerias.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Ferias)
             txtNumDias_F.Text = DTO_VencSFN.Dias_F
             txtSubBaseFerias.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Ferias)
-            txtTotal_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_F)
-            txtAlteracoesObrigatorias_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatorias_F)
-            txtAlteracoesFacultativas_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativas_F)
-            txtAlteracoesObrigatorias_F_R.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatoriasF_AnosAnteriores)
-            txtAlteracoesFacultativas_F_R.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativasF_AnosAnteriores)
+            txtTotal_F.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_F)
+            txtAlteracoesObrigatorias_F.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatorias_F)
+            txtAlteracoesFacultativas_F.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativas_F)
+            txtAlteracoesObrigatorias_F_R.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatoriasF_AnosAnteriores)
+            txtAlteracoesFacultativas_F_R.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativasF_AnosAnteriores)
             txtNumDuodecimos_CorrenteAno_F.Text = DTO_VencSFN.Duodecimos_RF
             txtNumDias_CorrenteAno_F.Text = DTO_VencSFN.Dias_RF
-            txtValorTotal_CorrenteAno_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RF)
+            txtValorTotal_CorrenteAno_F.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RF)
 
             txtNumDuodecimos_AnosAnteriores_F.Text = DTO_VencSFN.Duodecimos_RAntF
             txtNumDias_AnosAnteriores_F.Text = DTO_VencSFN.Dias_RAntF
-            txtValorTotal_AnosAnteriores_F.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RAntF)
+            txtValorTotal_AnosAnteriores_F.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RAntF)
 
-            txtFeriasPagasJunho.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN._FeriasJAPagas)
+            txtFeriasPagasJunho.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN._FeriasJAPagas)
 
-            txtOutrosRendimentosNatal.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.OutrosRendimentos_Natal)
+            txtOutrosRendimentosNatal.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.OutrosRendimentos_Natal)
             txtNumDuodecimos_N.Text = DTO_VencSFN.Duodecimos_N
             ' From 2013 on, the Christmas figures go into the second panel, and
             ' txtTaxaReducaoNatal holds DiasTrabalho_Natal.
             If Me.anoVencimento >= 2013 Then
-                txtVencBaseNatal2013.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Natal)
+                txtVencBaseNatal2013.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Natal)
                 txtTaxaReducaoNatal.Text = DTO_VencSFN.DiasTrabalho_Natal
-                txtSubBaseNatal2.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Natal)
-                txtTotal_N2013.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_N)
+                txtSubBaseNatal2.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Natal)
+                txtTotal_N2013.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_N)
             Else
-                txtVencBaseNatal.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Natal)
+                txtVencBaseNatal.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.ValorVencBase_Natal)
                 txtDiasTrabalho.Text = DTO_VencSFN.DiasTrabalho_Natal
 
-                txtTotal_N.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_N)
+                txtTotal_N.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_N)
             End If
 
             txtNumDias_N.Text = DTO_VencSFN.Dias_N
             ' SubsidioBase_Natal is written to txtSubBaseNatal for every year. It also goes to
             ' txtSubBaseNatal2 from 2013 on.
-            txtSubBaseNatal.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Natal)
-            txtAlteracoesObrigatorias_N.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatorias_N)
-            txtAlteracoesFacultativas_N.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativas_N)
-            txtAlteracoesObrigatorias_N_R.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatoriasN_AnosAnteriores)
-            txtAlteracoesFacultativas_N_R.Text = InovarServices.Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativasN_AnosAnteriores)
+            txtSubBaseNatal.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.SubsidioBase_Natal)
+            txtAlteracoesObrigatorias_N.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatorias_N)
+            txtAlteracoesFacultativas_N.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativas_N)
+            txtAlteracoesObrigatorias_N_R.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesObrigatoriasN_AnosAnteriores)
+            txtAlteracoesFacultativas_N_R.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.AlteracoesFacultativasN_AnosAnteriores)
             txtNumDuodecimos_CorrenteAno_N.Text = DTO_VencSFN.Duodecimos_RN
             txtNumDias_CorrenteAno_N.Text = DTO_VencSFN.Dias_RN
             txtValorTotal_CorrenteAno_N.Text = Utils.FormatarTexto2CasaDecimais(DTO_VencSFN.Total_RN)

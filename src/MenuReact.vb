@@ -68,7 +68,7 @@ Public Class MenuReact
         ' Tag holds the ID of the last loaded axis. Resetting it before filling makes the next
         ' selection count as a change and load.
         cmbEixo.Tag = -9999
-        InovarDiretorHelper.Gui.FillCombo(cmbEixo, dt, "Value", "ID")
+        Gui.FillCombo(cmbEixo, dt, "Value", "ID")
         ' No axis starts selected, so TabP stays hidden until one is picked.
         cmbEixo.SelectedItem = Nothing
     End Sub

@@ -50,7 +50,7 @@ Partial Public Class MenuRequisicaoFundos
 
             Dim _ContabService = New InovarServices.Pessoal.ContabilidadeService
             If _ContabService.CheckReqFundosEstaPaga(Requisicao.PK_RequisicaoFundos) = True Then
-                InovarMais.Core.Web.Utils.MostraMessageBox("Validação de Dados", "A requisição já foi registada na folha de cofre")
+                Utils.MostraMessageBox("Validação de Dados", "A requisição já foi registada na folha de cofre")
                 Exit Sub
             End If
 
@@ -63,7 +63,7 @@ Partial Public Class MenuRequisicaoFundos
             If Requisicao.ReqFundos_Rubricas.Exists(Function(x) x.Valor_Total <> 0 AndAlso Trim(x.Data_Pagamento).Length >= 8) Then
                 Dim _ContabService = New InovarServices.Pessoal.ContabilidadeService
                 If _ContabService.CheckReqFundosEstaPaga(Requisicao.PK_RequisicaoFundos) = False Then
-                    InovarMais.Core.Web.Utils.MostraMessageBox("Validação de Dados", "A requisição já foi apagada da folha de cofre")
+                    Utils.MostraMessageBox("Validação de Dados", "A requisição já foi apagada da folha de cofre")
                     Exit Sub
                 End If
             End If
@@ -88,7 +88,7 @@ Partial Public Class MenuRequisicaoFundos
 
             ' A key of zero means no salary sheet is linked to this line.
             If RubDescVencimneto.FK_FolhasVencimentosDescricaoRubricas = 0 Then
-                InovarMais.Core.Web.Utils.MostraMessageBox("Folhas de Vencimentos", "Não existem dados")
+                Utils.MostraMessageBox("Folhas de Vencimentos", "Não existem dados")
                 Exit Sub
             End If
 
@@ -97,7 +97,7 @@ Partial Public Class MenuRequisicaoFundos
             Dim _folhaVencDescr = _Util.GetDadosFolhasVencimentosDescricao(RubDescVencimneto.FK_FolhasVencimentosDescricaoRubricas)
 
             If _folhaVencDescr Is Nothing Then
-                InovarMais.Core.Web.Utils.MostraMessageBox("Folhas de Vencimentos", "Não existem dados")
+                Utils.MostraMessageBox("Folhas de Vencimentos", "Não existem dados")
                 Exit Sub
             End If
 
@@ -135,25 +135,25 @@ Partial Public Class MenuRequisicaoFundos
     Private Sub btRecalcular_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRecalcular.Click
 
         If cmbAno.SelectedItem Is Nothing Then
-            InovarMais.Core.Web.Utils.MostraMessageBox("Validação de Dados", "Ano inválido")
+            Utils.MostraMessageBox("Validação de Dados", "Ano inválido")
             Exit Sub
         End If
 
         If cmbMes.SelectedItem Is Nothing Then
-            InovarMais.Core.Web.Utils.MostraMessageBox("Validação de Dados", "Mês inválido")
+            Utils.MostraMessageBox("Validação de Dados", "Mês inválido")
             Exit Sub
         End If
 
         If Requisicao IsNot Nothing AndAlso Requisicao.ReqFundos_Rubricas IsNot Nothing Then
             ' A recalculation is refused once any line has a payment date.
             If Requisicao.ReqFundos_Rubricas.Exists(Function(x) x.Data_Pagamento.Length >= 8) Then
-                InovarMais.Core.Web.Utils.MostraMessageBox("Validações", "A requisição já está Paga")
+                Utils.MostraMessageBox("Validações", "A requisição já está Paga")
                 Exit Sub
             End If
             ' From 2023 onwards, payments recorded in the summary also block a recalculation.
             If Requisicao.Ano_Requisicao >= 2023 Then
                 If ServicoReqFundos.CheckRequisicaoFundosResumoTemPagamentos(Requisicao.PK_RequisicaoFundos) = True Then
-                    InovarMais.Core.Web.Utils.MostraMessageBox("Validações", "A requisição já tem pagamentos (ver resumo)")
+                    Utils.MostraMessageBox("Validações", "A requisição já tem pagamentos (ver resumo)")
                     Exit Sub
                 End If
             End If
@@ -183,7 +183,7 @@ Partial Public Class MenuRequisicaoFundos
         End If
 
         ServicoReqFundos.ApagaRequisicaoFundos(Requisicao.PK_RequisicaoFundos,
-                        Utils.ConstroiNomeUtilizadorMexeuVencimentos(InovarMais.Core.Web.UserHelper.GetCallerIp(Me.Context)))
+                        Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
 
         PreencheRequisicaoFundos(cmbAno.Text, cmbMes.SelectedValue, cmbFF.SelectedValue, Numero)
 
@@ -201,7 +201,7 @@ Partial Public Class MenuRequisicaoFundos
         ' The plan is deleted before it is refilled, so the fill builds a new plan rather than
         ' loading the old one.
         ServicoReqFundos.ApagaPlanoAplicacaoVerbas(PlanoAplicacao.PK_PlanoAplicacaoVerbas,
-                        Utils.ConstroiNomeUtilizadorMexeuVencimentos(InovarMais.Core.Web.UserHelper.GetCallerIp(Me.Context)))
+                        Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
 
         PreenchePlanoAplicacaoVerbas(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
 
@@ -261,19 +261,19 @@ Partial Public Class MenuRequisicaoFundos
     Private Sub btCorrigeSaldo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCorrigeSaldo.Click
 
         If cmbAno.SelectedItem Is Nothing Then
-            InovarMais.Core.Web.Utils.MostraMessageBox("Validação de Dados", "Ano inválido")
+            Utils.MostraMessageBox("Validação de Dados", "Ano inválido")
             Exit Sub
         End If
 
         If cmbMes.SelectedItem Is Nothing Then
-            InovarMais.Core.Web.Utils.MostraMessageBox("Validação de Dados", "Mês inválido")
+            Utils.MostraMessageBox("Validação de Dados", "Mês inválido")
             Exit Sub
         End If
 
         ' Here only payment dates on the lines block the correction; the summary is not checked.
         If Requisicao IsNot Nothing AndAlso Requisicao.ReqFundos_Rubricas IsNot Nothing Then
             If Requisicao.ReqFundos_Rubricas.Exists(Function(x) x.Data_Pagamento.Length >= 8) Then
-                InovarMais.Core.Web.Utils.MostraMessageBox("Validações", "A requisição já está Paga")
+                Utils.MostraMessageBox("Validações", "A requisição já está Paga")
                 Exit Sub
             End If
         End If
@@ -392,10 +392,10 @@ Partial Public Class MenuRequisicaoFundos
     ''' this menu group and name, or the default value of Find when no profile matches.
     ''' </summary>
     Private Sub DefineAcesso()
-        If InovarMais.Core.Web.UserHelper.TipoUtilizadorProgramaInovar Then
+        If UserHelper.TipoUtilizadorProgramaInovar Then
             confp = New configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")
         Else
-            confp = InovarMais.Core.Web.UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo And x.DescSubMenu = NomeDescritivo)
+            confp = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo And x.DescSubMenu = NomeDescritivo)
         End If
     End Sub
 
