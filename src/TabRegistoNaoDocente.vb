@@ -388,13 +388,13 @@ Public Class TabRegistoNaoDocente
             Dim servicoPessoal As New PessoalService
             ' A manager is required in the manager flow, and 0 means none is assigned.
             If Me._FKPessoalGestor = 0 Then
-                W("Não tem gestor atribuido." + vbNewLine + "Não é possivel comunicar faltas")
+                MyMsg.W("Não tem gestor atribuido." + vbNewLine + "Não é possivel comunicar faltas")
                 Exit Sub
             End If
             Dim emailGestor As String = servicoPessoal.GetEmailFuncionario(Me._FKPessoalGestor, True)
             ' Trim makes a whitespace-only email count as missing.
             If Trim(emailGestor) = "" Then
-                W("O(A) seu/sua gestor(a) não têm email associado." + vbNewLine + "Não é possivel comunicar faltas")
+                MyMsg.W("O(A) seu/sua gestor(a) não têm email associado." + vbNewLine + "Não é possivel comunicar faltas")
                 Exit Sub
             End If
             Dim J As New JComunicacao_V2

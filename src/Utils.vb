@@ -70,7 +70,7 @@ Public Class Utils
                                              ByVal MostraMensagem As Boolean) As Boolean
         Dim Data As Date
         If TentaConverterData(Caixa.Text, Data) Then Return True
-        If MostraMensagem Then MostraMessageBox("Validação de Datas", NomeCampo & " inválida.")
+        If MostraMensagem Then MostraMessageBox("Validação de Campos", NomeCampo & " inválida.")
         Return False
     End Function
 
