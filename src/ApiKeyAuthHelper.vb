@@ -7,7 +7,7 @@ Public Class ApiKeyAuthHelper
             Return Nothing
         End If
 
-        Dim encoding = Encoding.GetEncoding("iso-8859-1")
+        Dim encoding = System.Text.Encoding.GetEncoding("iso-8859-1")
         Dim key = authorization.Replace("Basic ", "")
 
         Dim roleNames = encoding.GetString(Convert.FromBase64String(key))

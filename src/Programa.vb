@@ -10,6 +10,7 @@ Imports System.Web.SessionState
 Module Programa
     <STAThread>
     Sub Main()
+        If Environment.GetCommandLineArgs().Contains("--web") Then WebHost.Servidor.Corre(New WebAPI.CustomBootstrapper()) : Return
         HttpContext.Current = CriaContexto()
         HttpContext.Current.Session("MyUserName") = ConfigurationManager.AppSettings("UtilizadorSessao")
     End Sub

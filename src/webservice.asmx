@@ -1,0 +1,1 @@
+<%@ WebService Class="Pessoal.webservice, Pessoal" %>
