@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 Namespace Global.InovarDal.SubSonicHelper.ConnString
 
     ''' <summary>Connection strings of the program's databases, from its settings.</summary>
@@ -28,9 +26,7 @@ Namespace Global.InovarDal.SubSonicHelper.ConnString
         End Function
 
         Friend Shared Function Ler(nome As String) As String
-            Dim cs = ConfigurationManager.ConnectionStrings(nome)
-            If cs Is Nothing Then Throw New ConfigurationErrorsException("Connection string '" & nome & "' is missing from the settings.")
-            Return cs.ConnectionString
+            Return SubSonic.DataService.GetConnectionString(nome)
         End Function
 
     End Class

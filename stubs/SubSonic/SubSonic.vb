@@ -7,8 +7,15 @@ Namespace Global.SubSonic
 
     ''' <summary>Opens connections for a provider: the connection string of that name in the program's settings.</summary>
     Public NotInheritable Class DataService
+        Private Shared _settings As ConnectionStringSettingsCollection
+
+        ''' <summary>
+        ''' Read once from the program's settings file itself: under Mono, once System.Web serves the
+        ''' configuration and a request context is set, ConfigurationManager.ConnectionStrings fails.
+        ''' </summary>
         Public Shared Function GetConnectionString(providerName As String) As String
-            Dim cs = ConfigurationManager.ConnectionStrings(providerName)
+            If _settings Is Nothing Then _settings = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).ConnectionStrings.ConnectionStrings
+            Dim cs = _settings(providerName)
             If cs Is Nothing Then Throw New ConfigurationErrorsException("Connection string '" & providerName & "' is missing from the settings.")
             Return cs.ConnectionString
         End Function

@@ -1,5 +1,4 @@
 Imports System.Collections.Specialized
-Imports System.Configuration
 Imports System.Web.Security
 Imports InovarMais.Core
 
@@ -18,7 +17,7 @@ Namespace Global.InovarDal
 
         Public Overrides Sub Initialize(name As String, config As NameValueCollection)
             MyBase.Initialize(name, config)
-            _connectionString = ConfigurationManager.ConnectionStrings(If(config("connectionStringName"), "Utilizadores")).ConnectionString
+            _connectionString = SubSonic.DataService.GetConnectionString(If(config("connectionStringName"), "Utilizadores"))
             _applicationName = If(config("applicationName"), "GESTPESSOALACORES")
         End Sub
 

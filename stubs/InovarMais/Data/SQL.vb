@@ -1,5 +1,4 @@
 ' Stand-in for the shared core library's SQL helper (InovarMais.Core.SQL): queries and statements by connection string or database item, over MySqlConnector.
-Imports System.Configuration
 Imports MySqlConnector
 
 Namespace Global.InovarMais.Core
@@ -17,9 +16,7 @@ Namespace Global.InovarMais.Core
         End Enum
 
         Public Function GetConnectionString(bd As BdItem) As String
-            Dim cs = ConfigurationManager.ConnectionStrings(bd.ToString())
-            If cs Is Nothing Then Throw New ConfigurationErrorsException("Connection string '" & bd.ToString() & "' is missing from the settings.")
-            Return cs.ConnectionString
+            Return SubSonic.DataService.GetConnectionString(bd.ToString())
         End Function
 
         ''' <summary>A parameter by name; the name is written with or without its @.</summary>
