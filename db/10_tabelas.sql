@@ -160,7 +160,7 @@ CREATE TABLE IF NOT EXISTS `ComunicacaoFalta` (
   `MeioDia` TINYINT(1) NULL
 );
 
-CREATE TABLE IF NOT EXISTS `FaltasDescontaTempoServico` (
+CREATE TABLE IF NOT EXISTS `Faltas_Desconta_TempoServico` (
   `Pk_FaltaDescontaTempoServico` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Fk_Falta` INT NULL,
   `Antig30Mais` TINYINT(1) NULL,

@@ -2,11 +2,11 @@ Imports SubSonic
 
 Namespace Global.InovarDal.DALPESSOAL
 
-    ''' <summary>A row of the table FaltasDescontaTempoServico of the Pessoal database.</summary>
+    ''' <summary>A row of the table Faltas_Desconta_TempoServico of the Pessoal database.</summary>
     Public Class FaltasDescontaTempoServico
         Inherits ActiveRecord(Of FaltasDescontaTempoServico)
 
-        Public Shared ReadOnly Schema As New TableSchema.Table("Pessoal", "FaltasDescontaTempoServico", "Pk_FaltaDescontaTempoServico", "Pk_FaltaDescontaTempoServico", "Fk_Falta", "Antig30Mais", "AntigTotal", "Prog30Mais", "ProgTotal", "Conc30Mais", "ConcTotal", "AposentTotal")
+        Public Shared ReadOnly Schema As New TableSchema.Table("Pessoal", "Faltas_Desconta_TempoServico", "Pk_FaltaDescontaTempoServico", "Pk_FaltaDescontaTempoServico", "Fk_Falta", "Antig30Mais", "AntigTotal", "Prog30Mais", "ProgTotal", "Conc30Mais", "ConcTotal", "AposentTotal")
 
         Protected Overrides Function GetSchema() As TableSchema.Table
             Return Schema
