@@ -103,7 +103,7 @@ Namespace Global.SubSonic
             Return Me
         End Function
 
-        Public Function BuildSqlStatement() As String
+        Private Function BuildSqlStatement() As String
             Dim cols = If(_columns Is Nothing OrElse _columns.Length = 0, "*", String.Join(", ", _columns))
             Return "SELECT " & cols & " FROM " & _from & String.Concat(_joins)
         End Function
@@ -122,7 +122,6 @@ Namespace Global.SubSonic
         Private ReadOnly _dirty As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
 
         Public Property IsNew As Boolean = True
-        Public Property IsLoaded As Boolean
 
         Protected MustOverride Function GetSchema() As TableSchema.Table
 
@@ -142,7 +141,6 @@ Namespace Global.SubSonic
                 _values(c.ColumnName) = dt.Rows(0)(c)
             Next
             IsNew = False
-            IsLoaded = True
         End Sub
 
         Public Function GetColumnValue(Of TV)(columnName As String) As TV
