@@ -175,4 +175,29 @@ Public Class DataTests
         Assert.Equal({"Supervisor"}, r.GetRolesForUser("admin@escola.example"))
     End Sub
 
+    Private Class RepositorioOrgaos
+        Inherits SqlServerRepositoryBase
+        Public Function Insere(nome As String) As Integer
+            Return Execute(Of Integer)("INSERT INTO Orgao (Nome_Orgao) VALUES ('" & nome & "'); " & GetLastId)
+        End Function
+        Public Function Nome(pk As Integer) As String
+            Return Query("SELECT Nome_Orgao FROM Orgao WHERE Pk_Orgao = " & pk).Rows(0)(0)
+        End Function
+        Public Sub ExecutaTexto(sql As String)
+            Execute(sql)
+        End Sub
+    End Class
+
+    ''' <summary>SqlServerRepositoryBase: the new key comes back in the same command; a failing batch leaves nothing.</summary>
+    <Fact>
+    Public Sub Repositorio_InsereDevolveChaveEFalhaDesfazTudo()
+        Dim repo As New RepositorioOrgaos
+        Dim pk = repo.Insere("Orgao de teste")
+        Assert.True(pk > 0)
+        Assert.Equal("Orgao de teste", repo.Nome(pk))
+        Assert.ThrowsAny(Of Exception)(Sub() repo.ExecutaTexto("INSERT INTO Orgao (Nome_Orgao) VALUES ('Orgao desfeito'); INSERT INTO TabelaQueNaoExiste VALUES (1)"))
+        Assert.Equal(0, InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.Pessoal, "SELECT * FROM Orgao WHERE Nome_Orgao = 'Orgao desfeito'").Rows.Count)
+        repo.ExecutaTexto("DELETE FROM Orgao WHERE Pk_Orgao = " & pk)
+    End Sub
+
 End Class
