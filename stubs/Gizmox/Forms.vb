@@ -1,225 +1,4865 @@
-' Stand-in for Visual WebGUI (Gizmox.WebGUI.Forms): each control is the System.Windows.Forms control of the same name.
+' Stand-in for Visual WebGUI's controls (Gizmox.WebGUI.Forms): each control is the System.Windows.Forms control of the same name,
+' with the members only Visual WebGUI has; the grid columns share one base column, and every control implements the Control interface.
+Imports SWF = System.Windows.Forms
+
 Namespace Global.Gizmox.WebGUI.Forms
 
-    Public Class DataGridViewCellStyle
-        Inherits System.Windows.Forms.DataGridViewCellStyle
-    End Class
+    Public Class GroupBox
+        Inherits SWF.GroupBox
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property BorderStyle As BorderStyle
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-    Public Class Label
-        Inherits System.Windows.Forms.Label
-    End Class
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
 
-    Public Class DataGridViewTextBoxColumn
-        Inherits System.Windows.Forms.DataGridViewTextBoxColumn
-    End Class
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
 
-    Public Class TextBox
-        Inherits System.Windows.Forms.TextBox
-    End Class
-
-    Public Class Button
-        Inherits System.Windows.Forms.Button
-    End Class
-
-    Public Class DataGridViewColumnHeaderCell
-        Inherits System.Windows.Forms.DataGridViewColumnHeaderCell
-    End Class
-
-    Public Class MaskedTextBox
-        Inherits System.Windows.Forms.MaskedTextBox
-    End Class
-
-    Public Class ToolTip
-        Inherits System.Windows.Forms.ToolTip
-    End Class
-
-    Public Class Panel
-        Inherits System.Windows.Forms.Panel
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
     Public Class CheckBox
-        Inherits System.Windows.Forms.CheckBox
+        Inherits SWF.CheckBox
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property BorderStyle As BorderStyle
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
-    Public Class ComboBox
-        Inherits System.Windows.Forms.ComboBox
+    Public Class Label
+        Inherits SWF.Label
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
-    Public Class GroupBox
-        Inherits System.Windows.Forms.GroupBox
-    End Class
+    Public Class Panel
+        Inherits SWF.Panel
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-    Public Class DataGridView
-        Inherits System.Windows.Forms.DataGridView
-    End Class
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
 
-    Public Class DataGridViewRow
-        Inherits System.Windows.Forms.DataGridViewRow
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
     Public Class FlowLayoutPanel
-        Inherits System.Windows.Forms.FlowLayoutPanel
-    End Class
+        Inherits SWF.FlowLayoutPanel
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-    Public Class RowStyle
-        Inherits System.Windows.Forms.RowStyle
-    End Class
-
-    Public Class KeyEventArgs
-        Inherits System.Windows.Forms.KeyEventArgs
-        Public Sub New(keyData As System.Windows.Forms.Keys)
-            MyBase.New(keyData)
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
         End Sub
-    End Class
 
-    Public Class ColumnStyle
-        Inherits System.Windows.Forms.ColumnStyle
-    End Class
-
-    Public Class DataGridViewCheckBoxColumn
-        Inherits System.Windows.Forms.DataGridViewCheckBoxColumn
-    End Class
-
-    Public Class DataGridViewColumn
-        Inherits System.Windows.Forms.DataGridViewColumn
-    End Class
-
-    Public Class TabPage
-        Inherits System.Windows.Forms.TabPage
-    End Class
-
-    Public Class DataGridViewCellEventArgs
-        Inherits System.Windows.Forms.DataGridViewCellEventArgs
-        Public Sub New(columnIndex As Integer, rowIndex As Integer)
-            MyBase.New(columnIndex, rowIndex)
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
         End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
     Public Class TableLayoutPanel
-        Inherits System.Windows.Forms.TableLayoutPanel
-    End Class
+        Inherits SWF.TableLayoutPanel
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-    Public Class Control
-        Inherits System.Windows.Forms.Control
-    End Class
-
-    Public Class RadioButton
-        Inherits System.Windows.Forms.RadioButton
-    End Class
-
-    Public Class DateTimePicker
-        Inherits System.Windows.Forms.DateTimePicker
-    End Class
-
-    Public Class Form
-        Inherits System.Windows.Forms.Form
-    End Class
-
-    Public Class LinkLabel
-        Inherits System.Windows.Forms.LinkLabel
-    End Class
-
-    Public Class DataGridViewComboBoxColumn
-        Inherits System.Windows.Forms.DataGridViewComboBoxColumn
-    End Class
-
-    Public Class TabControl
-        Inherits System.Windows.Forms.TabControl
-    End Class
-
-    Public Class MenuItem
-        Inherits System.Windows.Forms.MenuItem
-    End Class
-
-    Public Class DataGridViewImageColumn
-        Inherits System.Windows.Forms.DataGridViewImageColumn
-    End Class
-
-    Public Class LinkLabelLinkClickedEventArgs
-        Inherits System.Windows.Forms.LinkLabelLinkClickedEventArgs
-        Public Sub New(link As System.Windows.Forms.LinkLabel.Link)
-            MyBase.New(link)
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
         End Sub
-    End Class
 
-    Public Class FormClosingEventArgs
-        Inherits System.Windows.Forms.FormClosingEventArgs
-        Public Sub New(closeReason As System.Windows.Forms.CloseReason, cancel As Boolean)
-            MyBase.New(closeReason, cancel)
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
         End Sub
-    End Class
 
-    Public Class DataGridViewCellCancelEventArgs
-        Inherits System.Windows.Forms.DataGridViewCellCancelEventArgs
-        Public Sub New(columnIndex As Integer, rowIndex As Integer)
-            MyBase.New(columnIndex, rowIndex)
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
         End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
     Public Class PictureBox
-        Inherits System.Windows.Forms.PictureBox
-    End Class
+        Inherits SWF.PictureBox
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-    Public Class DataGridViewButtonColumn
-        Inherits System.Windows.Forms.DataGridViewButtonColumn
-    End Class
-
-    Public Class ContextMenu
-        Inherits System.Windows.Forms.ContextMenu
-    End Class
-
-    Public Class SplitContainer
-        Inherits System.Windows.Forms.SplitContainer
-    End Class
-
-    Public Class KeyPressEventArgs
-        Inherits System.Windows.Forms.KeyPressEventArgs
-        Public Sub New(keyChar As Char)
-            MyBase.New(keyChar)
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
         End Sub
-    End Class
 
-    Public Class MonthCalendar
-        Inherits System.Windows.Forms.MonthCalendar
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
     Public Class ListBox
-        Inherits System.Windows.Forms.ListBox
+        Inherits SWF.ListBox
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
-    Public Class TreeNode
-        Inherits System.Windows.Forms.TreeNode
+    Public Class CheckedListBox
+        Inherits SWF.CheckedListBox
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
-    Public Class DataGridViewComboBoxCell
-        Inherits System.Windows.Forms.DataGridViewComboBoxCell
+    Public Class SplitContainer
+        Inherits SWF.SplitContainer
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
-    Public Class UserControl
-        Inherits System.Windows.Forms.UserControl
+    Public Class TreeView
+        Inherits SWF.TreeView
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class RadioButton
+        Inherits SWF.RadioButton
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class LinkLabel
+        Inherits SWF.LinkLabel
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Whether the browser handles the click by itself; the desktop always raises LinkClicked.</summary>
+        Public Property ClientMode As Boolean
+        ''' <summary>The address opened when the link is clicked.</summary>
+        Public Property Url As String = ""
+
+        Public Shadows Event LinkClicked As LinkLabelLinkClickedEventHandler
+
+        Protected Overrides Sub OnLinkClicked(e As SWF.LinkLabelLinkClickedEventArgs)
+            MyBase.OnLinkClicked(e)
+            RaiseEvent LinkClicked(Me, New LinkLabelLinkClickedEventArgs(e.Link))
+            If Url <> "" Then Process.Start(Url)
+        End Sub
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
     Public Class NumericUpDown
-        Inherits System.Windows.Forms.NumericUpDown
+        Inherits SWF.NumericUpDown
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>The value the user has typed or chosen.</summary>
+        Public Property CurrentValue As Decimal
+            Get
+                Return Value
+            End Get
+            Set(value As Decimal)
+                Me.Value = value
+            End Set
+        End Property
+
+        ''' <summary>Whether the value changed since the last round trip.</summary>
+        Public Property CurrentValueChanged As Boolean
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
     End Class
 
-    Public Class FormClosedEventArgs
-        Inherits System.Windows.Forms.FormClosedEventArgs
-        Public Sub New(closeReason As System.Windows.Forms.CloseReason)
-            MyBase.New(closeReason)
+    Public Class TabControl
+        Inherits SWF.TabControl
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>The selected page.</summary>
+        Public Property SelectedItem As SWF.TabPage
+            Get
+                Return SelectedTab
+            End Get
+            Set(value As SWF.TabPage)
+                SelectedTab = value
+            End Set
+        End Property
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class TabPage
+        Inherits SWF.TabPage
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>The tip shown over the page's tab.</summary>
+        Public Property HeaderToolTip As String
+            Get
+                Return ToolTipText
+            End Get
+            Set(value As String)
+                ToolTipText = value
+            End Set
+        End Property
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class TextBox
+        Inherits SWF.TextBox
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Raised when the user presses Enter in the box.</summary>
+        Public Event EnterKeyDown As KeyEventHandler
+        Public Shadows Event KeyPress As KeyPressEventHandler
+
+        ''' <summary>The rule the text must follow; text that breaks it is refused when the user leaves the box.</summary>
+        Public Property Validator As TextBoxValidation
+
+        Private _tip As SWF.ToolTip
+
+        Protected Overrides Sub OnKeyDown(e As SWF.KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.KeyCode = SWF.Keys.Enter Then RaiseEvent EnterKeyDown(Me, New KeyEventArgs(e.KeyData))
+        End Sub
+
+        Protected Overrides Sub OnKeyPress(e As SWF.KeyPressEventArgs)
+            MyBase.OnKeyPress(e)
+            Dim args As New KeyPressEventArgs(e.KeyChar) With {.Handled = e.Handled}
+            RaiseEvent KeyPress(Me, args)
+            e.Handled = args.Handled
+        End Sub
+
+        Protected Overrides Sub OnValidating(e As System.ComponentModel.CancelEventArgs)
+            If Validator IsNot Nothing AndAlso Text <> "" AndAlso Not Validator.IsValid(Text) Then
+                e.Cancel = True
+                If IsHandleCreated AndAlso Visible Then
+                    If _tip Is Nothing Then _tip = New SWF.ToolTip()
+                    _tip.Show(Validator.Message, Me, 0, Height, 3000)
+                End If
+                Return
+            End If
+            MyBase.OnValidating(e)
+        End Sub
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class UserControl
+        Inherits SWF.UserControl
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>The request the screen runs in.</summary>
+        Public ReadOnly Property Context As Common.Interfaces.IContext
+            Get
+                Return WebContext.Current
+            End Get
+        End Property
+
+        ''' <summary>The user's session.</summary>
+        Public ReadOnly Property Session As Common.Interfaces.ISessionHandle
+            Get
+                Return WebContext.Current
+            End Get
+        End Property
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class MonthCalendar
+        Inherits SWF.MonthCalendar
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomStyle As String = ""
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>The chosen date.</summary>
+        Public Property Value As Date
+            Get
+                Return SelectionStart
+            End Get
+            Set(value As Date)
+                SetDate(value)
+            End Set
+        End Property
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class Button
+        Inherits SWF.Button
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property BorderStyle As BorderStyle
+        Public Property CustomStyle As String = ""
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class ComboBox
+        Inherits SWF.ComboBox
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property BorderStyle As BorderStyle
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class DateTimePicker
+        Inherits SWF.DateTimePicker
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property BorderStyle As BorderStyle
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>The first day of the week in the drop-down calendar.</summary>
+        Public Property CalendarFirstDayOfWeek As Day = Day.Default
+
+        ''' <summary>Raised after the value changed, as the browser queues the change.</summary>
+        Public Event ValueChangedQueued As EventHandler
+
+        Protected Overrides Sub OnValueChanged(e As EventArgs)
+            MyBase.OnValueChanged(e)
+            RaiseEvent ValueChangedQueued(Me, e)
+        End Sub
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class MaskedTextBox
+        Inherits SWF.MaskedTextBox
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomStyle As String = ""
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Raised when the user presses Enter in the box.</summary>
+        Public Event EnterKeyDown As KeyEventHandler
+
+        Protected Overrides Sub OnKeyDown(e As SWF.KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.KeyCode = SWF.Keys.Enter Then RaiseEvent EnterKeyDown(Me, New KeyEventArgs(e.KeyData))
+        End Sub
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class DataGridView
+        Inherits SWF.DataGridView
+        Implements Control
+        Implements Component
+        Public Property AllowDrag As Boolean Implements Component.AllowDrag
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Public Sub New()
+            RowTemplate = New DataGridViewRow()
+        End Sub
+
+        ''' <summary>Whether the grid pages its rows itself.</summary>
+        Public Property UseInternalPaging As Boolean
+        ''' <summary>Rows on one page.</summary>
+        Public Property ItemsPerPage As Integer = 20
+        ''' <summary>Hides the page navigation bar.</summary>
+        Public Property DisableNavigation As Boolean
+
+        Private _currentPage As Integer = 1
+        ''' <summary>The page shown (from 1); setting it scrolls its first row to the top.</summary>
+        Public Property CurrentPage As Integer
+            Get
+                Return _currentPage
+            End Get
+            Set(value As Integer)
+                _currentPage = Math.Max(1, value)
+                Dim first = (_currentPage - 1) * Math.Max(1, ItemsPerPage)
+                If first < RowCount AndAlso Rows(first).Visible Then FirstDisplayedScrollingRowIndex = first
+            End Set
+        End Property
+
+        Public Shadows Event CellClick As DataGridViewCellEventHandler
+        Public Shadows Event CellDoubleClick As DataGridViewCellEventHandler
+        Public Shadows Event CellContentClick As DataGridViewCellEventHandler
+        Public Shadows Event CellValidated As DataGridViewCellEventHandler
+        Public Shadows Event CellEndEdit As DataGridViewCellEventHandler
+        Public Shadows Event CellValueChanged As DataGridViewCellEventHandler
+        Public Shadows Event CellBeginEdit As DataGridViewCellCancelEventHandler
+
+        Protected Overrides Sub OnCellClick(e As SWF.DataGridViewCellEventArgs)
+            MyBase.OnCellClick(e)
+            RaiseEvent CellClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+        End Sub
+
+        Protected Overrides Sub OnCellDoubleClick(e As SWF.DataGridViewCellEventArgs)
+            MyBase.OnCellDoubleClick(e)
+            RaiseEvent CellDoubleClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+        End Sub
+
+        Protected Overrides Sub OnCellContentClick(e As SWF.DataGridViewCellEventArgs)
+            MyBase.OnCellContentClick(e)
+            RaiseEvent CellContentClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+        End Sub
+
+        Protected Overrides Sub OnCellValidated(e As SWF.DataGridViewCellEventArgs)
+            MyBase.OnCellValidated(e)
+            RaiseEvent CellValidated(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+        End Sub
+
+        Protected Overrides Sub OnCellEndEdit(e As SWF.DataGridViewCellEventArgs)
+            MyBase.OnCellEndEdit(e)
+            RaiseEvent CellEndEdit(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+        End Sub
+
+        Protected Overrides Sub OnCellValueChanged(e As SWF.DataGridViewCellEventArgs)
+            MyBase.OnCellValueChanged(e)
+            RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+        End Sub
+
+        Protected Overrides Sub OnCellBeginEdit(e As SWF.DataGridViewCellCancelEventArgs)
+            MyBase.OnCellBeginEdit(e)
+            Dim args As New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex) With {.Cancel = e.Cancel}
+            RaiseEvent CellBeginEdit(Me, args)
+            e.Cancel = args.Cancel
+        End Sub
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class Form
+        Inherits SWF.Form
+        Implements Control
+        Public Property AllowDrag As Boolean
+        Public Property BorderColor As BorderColor
+        Public Property BorderWidth As BorderWidth
+        Public Property BorderStyle As BorderStyle
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>The request the screen runs in.</summary>
+        Public ReadOnly Property Context As Common.Interfaces.IContext
+            Get
+                Return WebContext.Current
+            End Get
+        End Property
+
+        ''' <summary>The user's session.</summary>
+        Public ReadOnly Property Session As Common.Interfaces.ISessionHandle
+            Get
+                Return WebContext.Current
+            End Get
+        End Property
+
+        ''' <summary>How the form is framed: a window, or masked over the page.</summary>
+        Public Property FormStyle As FormStyle
+
+        Public Shadows Event FormClosing As FormClosingEventHandler
+        Public Shadows Event FormClosed As FormClosedEventHandler
+
+        Private _dialogOwner As SWF.Form
+
+        ''' <summary>
+        ''' Shows the form as Visual WebGUI shows a dialog: the call returns at once, the form stays over its owner (the
+        ''' active form), which takes no input until the form closes; the outcome arrives through the form's events.
+        ''' </summary>
+        Public Shadows Function ShowDialog() As SWF.DialogResult
+            Return ShowDialog(SWF.Form.ActiveForm)
+        End Function
+
+        Public Shadows Function ShowDialog(owner As SWF.IWin32Window) As SWF.DialogResult
+            _dialogOwner = TryCast(owner, SWF.Form)
+            If _dialogOwner Is Me OrElse (_dialogOwner IsNot Nothing AndAlso Not _dialogOwner.Visible) Then _dialogOwner = Nothing
+            If _dialogOwner Is Nothing Then
+                Show()
+            Else
+                If StartPosition = SWF.FormStartPosition.CenterParent Then
+                    StartPosition = SWF.FormStartPosition.Manual
+                    Location = New Drawing.Point(_dialogOwner.Left + (_dialogOwner.Width - Width) \ 2, _dialogOwner.Top + (_dialogOwner.Height - Height) \ 2)
+                End If
+                _dialogOwner.Enabled = False
+                Show(_dialogOwner)
+            End If
+            Return SWF.DialogResult.None
+        End Function
+
+        Protected Overrides Sub OnFormClosing(e As SWF.FormClosingEventArgs)
+            MyBase.OnFormClosing(e)
+            Dim args As New FormClosingEventArgs(e.CloseReason, e.Cancel)
+            RaiseEvent FormClosing(Me, args)
+            e.Cancel = args.Cancel
+        End Sub
+
+        Protected Overrides Sub OnFormClosed(e As SWF.FormClosedEventArgs)
+            If _dialogOwner IsNot Nothing Then
+                _dialogOwner.Enabled = True
+                _dialogOwner.Activate()
+                _dialogOwner = Nothing
+            End If
+            MyBase.OnFormClosed(e)
+            RaiseEvent FormClosed(Me, New FormClosedEventArgs(e.CloseReason))
+        End Sub
+
+        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        Public Sub ForceApply() Implements Control.ForceApply
+            Invalidate()
+        End Sub
+
+        ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
+        Public Sub UnregisterClientAction() Implements Control.UnregisterClientAction
+        End Sub
+
+        Private Property Control_Enabled As Boolean Implements Control.Enabled
+            Get
+                Return Enabled
+            End Get
+            Set(value As Boolean)
+                Enabled = value
+            End Set
+        End Property
+        Private Property Control_Visible As Boolean Implements Control.Visible
+            Get
+                Return Visible
+            End Get
+            Set(value As Boolean)
+                Visible = value
+            End Set
+        End Property
+        Private Property Control_Text As String Implements Control.Text
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+        Private Property Control_Name As String Implements Control.Name
+            Get
+                Return Name
+            End Get
+            Set(value As String)
+                Name = value
+            End Set
+        End Property
+        Private Property Control_BackColor As System.Drawing.Color Implements Control.BackColor
+            Get
+                Return BackColor
+            End Get
+            Set(value As System.Drawing.Color)
+                BackColor = value
+            End Set
+        End Property
+        Private Property Control_ForeColor As System.Drawing.Color Implements Control.ForeColor
+            Get
+                Return ForeColor
+            End Get
+            Set(value As System.Drawing.Color)
+                ForeColor = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImage As System.Drawing.Image Implements Control.BackgroundImage
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As System.Drawing.Image)
+                BackgroundImage = value
+            End Set
+        End Property
+        Private Property Control_BackgroundImageLayout As SWF.ImageLayout Implements Control.BackgroundImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As SWF.ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
+        Private Property Control_Size As System.Drawing.Size Implements Control.Size
+            Get
+                Return Size
+            End Get
+            Set(value As System.Drawing.Size)
+                Size = value
+            End Set
+        End Property
+        Private Property Control_Width As Integer Implements Control.Width
+            Get
+                Return Width
+            End Get
+            Set(value As Integer)
+                Width = value
+            End Set
+        End Property
+        Private Property Control_Height As Integer Implements Control.Height
+            Get
+                Return Height
+            End Get
+            Set(value As Integer)
+                Height = value
+            End Set
+        End Property
+        Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
+            Get
+                Return Controls
+            End Get
+        End Property
+        Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
+            Get
+                Return HasChildren
+            End Get
+        End Property
+        Private Property Control_Parent As SWF.Control Implements Control.Parent
+            Get
+                Return Parent
+            End Get
+            Set(value As SWF.Control)
+                Parent = value
+            End Set
+        End Property
+        Private Property Control_Tag As Object Implements Control.Tag
+            Get
+                Return Tag
+            End Get
+            Set(value As Object)
+                Tag = value
+            End Set
+        End Property
+        Private Property Control_Dock As SWF.DockStyle Implements Control.Dock
+            Get
+                Return Dock
+            End Get
+            Set(value As SWF.DockStyle)
+                Dock = value
+            End Set
+        End Property
+        Private Property Control_Location As System.Drawing.Point Implements Control.Location
+            Get
+                Return Location
+            End Get
+            Set(value As System.Drawing.Point)
+                Location = value
+            End Set
+        End Property
+        Private Property Control_Font As System.Drawing.Font Implements Control.Font
+            Get
+                Return Font
+            End Get
+            Set(value As System.Drawing.Font)
+                Font = value
+            End Set
+        End Property
+        Private Sub Control_Dispose() Implements Control.Dispose
+            Dispose()
+        End Sub
+        Private Sub Control_Update() Implements Control.Update
+            Update()
+        End Sub
+        Private Sub Control_SendToBack() Implements Control.SendToBack
+            SendToBack()
+        End Sub
+        Private Sub Control_BringToFront() Implements Control.BringToFront
+            BringToFront()
+        End Sub
+        Private Function Control_Focus() As Boolean Implements Control.Focus
+            Return Focus()
+        End Function
+    End Class
+
+    Public Class DataGridViewCellStyle
+        Inherits SWF.DataGridViewCellStyle
+    End Class
+
+    Public Class DataGridViewColumnHeaderCell
+        Inherits SWF.DataGridViewColumnHeaderCell
+    End Class
+
+    Public Class DataGridViewRow
+        Inherits SWF.DataGridViewRow
+
+        ''' <summary>Draws the row again.</summary>
+        Public Sub Update()
+            If DataGridView IsNot Nothing AndAlso Index >= 0 Then DataGridView.InvalidateRow(Index)
+        End Sub
+    End Class
+
+    Public Class ContextMenu
+        Inherits SWF.ContextMenu
+    End Class
+
+    Public Class DataGridViewComboBoxCell
+        Inherits SWF.DataGridViewComboBoxCell
+    End Class
+
+    Public Class MenuItem
+        Inherits SWF.MenuItem
+    End Class
+
+    Public Class TreeNode
+        Inherits SWF.TreeNode
+    End Class
+
+    Public Class ToolTip
+        Inherits SWF.ToolTip
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(container As System.ComponentModel.IContainer)
+            MyBase.New(container)
         End Sub
     End Class
 
     Public Class ErrorProvider
-        Inherits System.Windows.Forms.ErrorProvider
+        Inherits SWF.ErrorProvider
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(container As System.ComponentModel.IContainer)
+            MyBase.New(container)
+        End Sub
     End Class
 
-    Public Class CheckedListBox
-        Inherits System.Windows.Forms.CheckedListBox
+    Public Class RowStyle
+        Inherits SWF.RowStyle
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(sizeType As SizeType, size As Single)
+            MyBase.New(CType(sizeType, SWF.SizeType), size)
+        End Sub
     End Class
 
-    Public Class TreeView
-        Inherits System.Windows.Forms.TreeView
+    Public Class ColumnStyle
+        Inherits SWF.ColumnStyle
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(sizeType As SizeType, size As Single)
+            MyBase.New(CType(sizeType, SWF.SizeType), size)
+        End Sub
     End Class
+
+    Public Class DataGridViewColumn
+        Inherits SWF.DataGridViewColumn
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(cellTemplate As SWF.DataGridViewCell)
+            MyBase.New(cellTemplate)
+        End Sub
+
+        ''' <summary>The column's text: the caption of its buttons in a button column.</summary>
+        Public Property Text As String = ""
+
+        ''' <summary>Runs a setting on the template cell and on the column's cells already in the grid.</summary>
+        Protected Sub SetOnCells(Of T As SWF.DataGridViewCell)(setting As Action(Of T))
+            If TypeOf CellTemplate Is T Then setting(CType(CellTemplate, T))
+            If DataGridView Is Nothing Then Return
+            For Each row As SWF.DataGridViewRow In DataGridView.Rows
+                If TypeOf row.Cells(Index) Is T Then setting(CType(row.Cells(Index), T))
+            Next
+        End Sub
+    End Class
+
+    Public Class DataGridViewTextBoxColumn
+        Inherits DataGridViewColumn
+
+        Public Sub New()
+            MyBase.New(New SWF.DataGridViewTextBoxCell())
+            SortMode = SWF.DataGridViewColumnSortMode.Automatic
+        End Sub
+
+        Public Property MaxInputLength As Integer
+            Get
+                Return CType(CellTemplate, SWF.DataGridViewTextBoxCell).MaxInputLength
+            End Get
+            Set(value As Integer)
+                SetOnCells(Of SWF.DataGridViewTextBoxCell)(Sub(c) c.MaxInputLength = value)
+            End Set
+        End Property
+    End Class
+
+    Public Class DataGridViewCheckBoxColumn
+        Inherits DataGridViewColumn
+
+        Public Sub New()
+            MyBase.New(New SWF.DataGridViewCheckBoxCell())
+            DefaultCellStyle.Alignment = SWF.DataGridViewContentAlignment.MiddleCenter
+        End Sub
+    End Class
+
+    Public Class DataGridViewComboBoxColumn
+        Inherits DataGridViewColumn
+
+        Public Sub New()
+            MyBase.New(New DataGridViewComboBoxCell())
+        End Sub
+
+        Private ReadOnly Property Template As DataGridViewComboBoxCell
+            Get
+                Return CType(CellTemplate, DataGridViewComboBoxCell)
+            End Get
+        End Property
+
+        Public Property AutoComplete As Boolean
+            Get
+                Return Template.AutoComplete
+            End Get
+            Set(value As Boolean)
+                SetOnCells(Of SWF.DataGridViewComboBoxCell)(Sub(c) c.AutoComplete = value)
+            End Set
+        End Property
+
+        Public Property DisplayStyle As SWF.DataGridViewComboBoxDisplayStyle
+            Get
+                Return Template.DisplayStyle
+            End Get
+            Set(value As SWF.DataGridViewComboBoxDisplayStyle)
+                SetOnCells(Of SWF.DataGridViewComboBoxCell)(Sub(c) c.DisplayStyle = value)
+            End Set
+        End Property
+
+        Public Property DisplayStyleForCurrentCellOnly As Boolean
+            Get
+                Return Template.DisplayStyleForCurrentCellOnly
+            End Get
+            Set(value As Boolean)
+                SetOnCells(Of SWF.DataGridViewComboBoxCell)(Sub(c) c.DisplayStyleForCurrentCellOnly = value)
+            End Set
+        End Property
+
+        Public Property DropDownWidth As Integer
+            Get
+                Return Template.DropDownWidth
+            End Get
+            Set(value As Integer)
+                SetOnCells(Of SWF.DataGridViewComboBoxCell)(Sub(c) c.DropDownWidth = value)
+            End Set
+        End Property
+
+        Public Property MaxDropDownItems As Integer
+            Get
+                Return Template.MaxDropDownItems
+            End Get
+            Set(value As Integer)
+                SetOnCells(Of SWF.DataGridViewComboBoxCell)(Sub(c) c.MaxDropDownItems = value)
+            End Set
+        End Property
+
+        Public Property DataSource As Object
+            Get
+                Return Template.DataSource
+            End Get
+            Set(value As Object)
+                SetOnCells(Of SWF.DataGridViewComboBoxCell)(Sub(c) c.DataSource = value)
+            End Set
+        End Property
+
+        Public Property DisplayMember As String
+            Get
+                Return Template.DisplayMember
+            End Get
+            Set(value As String)
+                SetOnCells(Of SWF.DataGridViewComboBoxCell)(Sub(c) c.DisplayMember = value)
+            End Set
+        End Property
+
+        Public Property ValueMember As String
+            Get
+                Return Template.ValueMember
+            End Get
+            Set(value As String)
+                SetOnCells(Of SWF.DataGridViewComboBoxCell)(Sub(c) c.ValueMember = value)
+            End Set
+        End Property
+
+        ''' <summary>The choices of the template cell; new rows' cells copy them.</summary>
+        Public ReadOnly Property Items As SWF.DataGridViewComboBoxCell.ObjectCollection
+            Get
+                Return Template.Items
+            End Get
+        End Property
+    End Class
+
+    Public Class DataGridViewImageColumn
+        Inherits DataGridViewColumn
+
+        Public Sub New()
+            MyBase.New(New ImageCell())
+            DefaultCellStyle.Alignment = SWF.DataGridViewContentAlignment.MiddleCenter
+        End Sub
+
+        ''' <summary>The picture of the cells that hold none.</summary>
+        Public Property Image As System.Drawing.Image
+
+        ''' <summary>An image cell that also shows resource handles, and the column's picture when empty.</summary>
+        Private Class ImageCell
+            Inherits SWF.DataGridViewImageCell
+
+            Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As SWF.DataGridViewCellStyle, valueTypeConverter As System.ComponentModel.TypeConverter, formattedValueTypeConverter As System.ComponentModel.TypeConverter, context As SWF.DataGridViewDataErrorContexts) As Object
+                If TypeOf value Is Common.Resources.ResourceHandle Then Return CType(value, Common.Resources.ResourceHandle).ToImage()
+                Dim column = TryCast(OwningColumn, DataGridViewImageColumn)
+                If (value Is Nothing OrElse TypeOf value Is DBNull) AndAlso column?.Image IsNot Nothing Then Return column.Image
+                Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+            End Function
+        End Class
+    End Class
+
+    Public Class DataGridViewButtonColumn
+        Inherits DataGridViewColumn
+
+        Public Sub New()
+            MyBase.New(New ButtonCell())
+        End Sub
+
+        ''' <summary>A button cell whose caption is the column's Text when the cell holds no value.</summary>
+        Private Class ButtonCell
+            Inherits SWF.DataGridViewButtonCell
+
+            Protected Overrides Function GetValue(rowIndex As Integer) As Object
+                Dim value = MyBase.GetValue(rowIndex)
+                Dim column = TryCast(OwningColumn, DataGridViewColumn)
+                If (value Is Nothing OrElse TypeOf value Is DBNull) AndAlso column IsNot Nothing Then Return column.Text
+                Return value
+            End Function
+        End Class
+    End Class
+
+    ''' <summary>What every control of a screen has; each control of the stand-in implements it.</summary>
+    Public Interface Control
+        Property Enabled As Boolean
+        Property Visible As Boolean
+        Property Text As String
+        Property Name As String
+        Property BackColor As System.Drawing.Color
+        Property ForeColor As System.Drawing.Color
+        Property BackgroundImage As System.Drawing.Image
+        Property BackgroundImageLayout As SWF.ImageLayout
+        Property Size As System.Drawing.Size
+        Property Width As Integer
+        Property Height As Integer
+        ReadOnly Property Controls As SWF.Control.ControlCollection
+        ReadOnly Property HasChildren As Boolean
+        Property Parent As SWF.Control
+        Property Tag As Object
+        Property Dock As SWF.DockStyle
+        Property Location As System.Drawing.Point
+        Property Font As System.Drawing.Font
+        Sub Dispose()
+        Sub Update()
+        Sub SendToBack()
+        Sub BringToFront()
+        Function Focus() As Boolean
+        Property CustomTemplate As String
+        Sub ForceApply()
+        Sub UnregisterClientAction()
+    End Interface
 
 End Namespace
