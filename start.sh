@@ -7,4 +7,4 @@ export MONO_IOMAP=all
 bash db/load.sh
 dotnet build src/Pessoal.vbproj -nologo -v q
 exe=src/bin/Debug/net48/Pessoal.exe
-if [ -n "${DISPLAY:-}" ]; then mono "$exe"; else xvfb-run -a mono "$exe"; fi
+if [ -n "${DISPLAY:-}" ]; then mono "$exe" "$@"; else xvfb-run -a mono "$exe" "$@"; fi

@@ -1,0 +1,158 @@
+Imports System.IO
+Imports System.Net
+Imports System.Text
+Imports System.Xml.Linq
+Imports InovarMais.Core
+Imports Newtonsoft.Json.Linq
+
+''' <summary>The web parts through the program's web host (as `Pessoal.exe --web` starts it): the API modules, the SOAP service, the Filtros page.</summary>
+Public Class WebTests
+    Implements IClassFixture(Of WebTests.Anfitriao)
+
+    ''' <summary>One host for the class, on a free port of 127.0.0.1, over the tests' folder (the program and its pages are copied there).</summary>
+    Public Class Anfitriao
+        Implements IDisposable
+        Public ReadOnly Url As String
+        Private ReadOnly _servidor As WebHost.Servidor
+
+        Public Sub New()
+            Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
+            l.Start()
+            Dim porta = DirectCast(l.LocalEndpoint, IPEndPoint).Port
+            l.Stop()
+            _servidor = New WebHost.Servidor(porta, New WebAPI.CustomBootstrapper(), AppDomain.CurrentDomain.BaseDirectory)
+            _servidor.Start()
+            Url = "http://127.0.0.1:" & porta & "/"
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            _servidor.Stop()
+        End Sub
+    End Class
+
+    Private ReadOnly _url As String
+
+    Public Sub New(anfitriao As Anfitriao)
+        _url = anfitriao.Url
+    End Sub
+
+    Private Function Pede(caminho As String, Optional authorization As String = Nothing, Optional soap As String = Nothing) As Tuple(Of Integer, String)
+        Dim req = DirectCast(WebRequest.Create(_url & caminho), HttpWebRequest)
+        If authorization IsNot Nothing Then req.Headers("Authorization") = authorization
+        If soap IsNot Nothing Then
+            req.Method = "POST"
+            req.ContentType = "text/xml; charset=utf-8"
+            req.Headers("SOAPAction") = """http://tempuri.org/ExportaPrimavera"""
+            Dim b = Encoding.UTF8.GetBytes(soap)
+            req.GetRequestStream().Write(b, 0, b.Length)
+        End If
+        Dim resp As HttpWebResponse
+        Try
+            resp = DirectCast(req.GetResponse(), HttpWebResponse)
+        Catch ex As WebException When ex.Response IsNot Nothing
+            resp = DirectCast(ex.Response, HttpWebResponse)
+        End Try
+        Using r As New StreamReader(resp.GetResponseStream())
+            Return Tuple.Create(CInt(resp.StatusCode), r.ReadToEnd())
+        End Using
+    End Function
+
+    Private Shared Function Basic(chave As String) As String
+        Return "Basic " & Convert.ToBase64String(Encoding.GetEncoding("iso-8859-1").GetBytes(chave))
+    End Function
+
+    ''' <summary>
+    ''' api/DiretorNotificacoes: only with the notifications key; counts absences waiting for dispatch
+    ''' in the last 5 days and those dispatched in the last 3, whole days.
+    ''' </summary>
+    <Fact>
+    Public Sub DiretorNotificacoes_ContaPorDespacharEDespachadas()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ComunicacaoFalta WHERE Observacoes = 'WebTests'")
+        Dim chave = Basic("<NOTIFICACOES_API_KEY>")
+        Dim antes = JObject.Parse(Pede("api/DiretorNotificacoes/", chave).Item2)
+        Dim hoje = Date.Today
+        For Each d In {New Object() {hoje.AddDays(-5), DBNull.Value, DBNull.Value}, New Object() {hoje.AddDays(-6), DBNull.Value, DBNull.Value},
+                       New Object() {hoje.AddDays(-9), "Deferido", hoje.AddDays(-3).AddHours(18)}, New Object() {hoje.AddDays(-9), "Deferido", hoje.AddDays(-4).AddHours(23)}}
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO ComunicacaoFalta (DiaFalta, Autorizacao, DataAutorizacao, Observacoes) VALUES (@dia, @aut, @data, 'WebTests')",
+                  SQL.Parameter("dia", d(0)), SQL.Parameter("aut", d(1)), SQL.Parameter("data", d(2)))
+        Next
+        Try
+            Dim r = Pede("api/DiretorNotificacoes/", chave)
+            Assert.Equal(200, r.Item1)
+            Dim depois = JObject.Parse(r.Item2)
+            Assert.True(CBool(depois("OK")))
+            Assert.Equal(CInt(antes("Data")("FaltasPorDespachar")) + 1, CInt(depois("Data")("FaltasPorDespachar")))
+            Assert.Equal(CInt(antes("Data")("FaltasDespachadas")) + 1, CInt(depois("Data")("FaltasDespachadas")))
+
+            Assert.Equal(401, Pede("api/DiretorNotificacoes/").Item1)
+            Assert.Equal(401, Pede("api/DiretorNotificacoes/", Basic("outra")).Item1)
+            Assert.Equal(401, Pede("api/DiretorNotificacoes/", "Basic não-é-base64").Item1)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ComunicacaoFalta WHERE Observacoes = 'WebTests'")
+        End Try
+    End Sub
+
+    ''' <summary>api/reqfundos/inforf/{ano}: the year's funds requests for the key as the module holds it, 403 otherwise; a year that is not a number is no route.</summary>
+    <Fact>
+    Public Sub ReqFundosInfoRF_RequisicoesDoAnoSoComChave()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM RequisicaoFundos WHERE Ano_Requisicao IN (2090, 2091)")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO RequisicaoFundos (Ano_Requisicao, Mes_Requisicao, Numero_Requisicao, FF_Requisicao, Valor_Requisicao) VALUES (2091, 3, 2, 111, 10.5), (2091, 1, 1, 111, 100), (2090, 1, 1, 111, 1)")
+        Try
+            Dim r = Pede("api/reqfundos/inforf/2091", "Basic <API_KEY>")
+            Assert.Equal(200, r.Item1)
+            Dim j = JObject.Parse(r.Item2)
+            Assert.True(CBool(j("OK")))
+            Assert.Equal({1, 3}, j("Data").Select(Function(x) CInt(x("Mes"))).ToArray())
+            Assert.Equal(10.5D, CDec(j("Data")(1)("Valor")))
+
+            Assert.Equal(403, Pede("api/reqfundos/inforf/2091").Item1)
+            Assert.Equal(403, Pede("api/reqfundos/inforf/2091", Basic("<API_KEY>")).Item1)
+            Assert.Equal(404, Pede("api/reqfundos/inforf/ano", "Basic <API_KEY>").Item1)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM RequisicaoFundos WHERE Ano_Requisicao IN (2090, 2091)")
+        End Try
+    End Sub
+
+    ''' <summary>SOAP ExportaPrimavera (webservice.asmx): the month's ERP lines in line order for the school's key; another key is a fault.</summary>
+    <Fact>
+    Public Sub ExportaPrimavera_SoapDevolveLinhasDoMes()
+        Dim chaveAntes = SQL.Q(SQL.BdItem.Pessoal, "SELECT ChavePrimavera FROM Config WHERE Pk_Config = 1").Rows(0)(0)
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ExportaPrimavera WHERE CDU_SIG_Ano = 2091")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET ChavePrimavera = 'chave-do-teste' WHERE Pk_Config = 1")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO ExportaPrimavera (CDU_SIG_Linha, CDU_SIG_Ano, CDU_SIG_mes, CDU_SIG_NOME, CDU_SIG_VALOR) VALUES (2, 2091, 7, 'Bruno', '850.00'), (1, 2091, 7, 'Ana', '1200.10'), (1, 2091, 8, 'Carla', '1.00')")
+        Dim envelope = "<?xml version=""1.0"" encoding=""utf-8""?><soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body>" &
+                       "<ExportaPrimavera xmlns=""http://tempuri.org/""><mes>7</mes><ano>2091</ano><key>{0}</key></ExportaPrimavera></soap:Body></soap:Envelope>"
+        Try
+            Dim r = Pede("webservice.asmx", soap:=String.Format(envelope, "chave-do-teste"))
+            Assert.Equal(200, r.Item1)
+            Dim ns As XNamespace = "http://tempuri.org/"
+            Dim linhas = XDocument.Parse(r.Item2).Descendants(ns + "ExportaPrimavera").ToList()
+            Assert.Equal({"Ana", "Bruno"}, linhas.Select(Function(l) l.Element(ns + "CDU_SIG_NOME").Value).ToArray())
+            Assert.Equal("1200.10", linhas(0).Element(ns + "CDU_SIG_VALOR").Value)
+
+            Dim errada = Pede("webservice.asmx", soap:=String.Format(envelope, "outra"))
+            Assert.Equal(500, errada.Item1)
+            Assert.Contains("Chave inválida", errada.Item2)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ExportaPrimavera WHERE CDU_SIG_Ano = 2091")
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET ChavePrimavera = @c WHERE Pk_Config = 1", SQL.Parameter("c", chaveAntes))
+        End Try
+    End Sub
+
+    ''' <summary>Form1's page WebComponent/Filtros.aspx: the staff identification grid, text cells unwrapped, dates short.</summary>
+    <Fact>
+    Public Sub Filtros_MostraGrelhaDoPessoal()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome = 'Teste Web Filtros'")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Numproc, Data_Val) VALUES ('Teste Web Filtros', 98765, '2031-05-20')")
+        Try
+            Dim r = Pede("WebComponent/Filtros.aspx")
+            Assert.Equal(200, r.Item1)
+            Assert.Contains("<th scope=""col"">Nome</th>", r.Item2)
+            Assert.Contains("<td><nobr>Teste Web Filtros</nobr></td>", r.Item2)
+            Assert.Contains("<td>" & #5/20/2031#.ToString("d") & "</td>", r.Item2)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome = 'Teste Web Filtros'")
+        End Try
+    End Sub
+
+End Class
