@@ -1,25 +1,17 @@
-Imports System.Configuration
 Imports System.IO
 Imports System.Runtime.Serialization.Json
 
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>
-    ''' The master list of profile accesses kept in a JSON file beside the program (the setting
-    ''' FicheiroAcessosPerfis names another), so that a database that lacks an entry gets the rights
-    ''' last saved for it.
+    ''' The master list of profile accesses kept in a JSON file beside the program, so that a
+    ''' database that lacks an entry gets the rights last saved for it.
     ''' </summary>
     Public NotInheritable Class ModelPressistencePessoal
 
         Private Shared ReadOnly Serializador As New DataContractJsonSerializer(GetType(List(Of DALDTOs.configuracaodeAcesso)))
 
-        Public Shared ReadOnly Property Ficheiro As String
-            Get
-                Dim nome = ConfigurationManager.AppSettings("FicheiroAcessosPerfis")
-                If String.IsNullOrEmpty(nome) Then nome = "AcessosPerfis.json"
-                Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, nome)
-            End Get
-        End Property
+        Public Shared ReadOnly Property Ficheiro As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AcessosPerfis.json")
 
         ''' <summary>The list last saved; an empty list when there is no file yet.</summary>
         Public Shared Function DesserializeModel() As List(Of DALDTOs.configuracaodeAcesso)
