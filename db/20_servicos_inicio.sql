@@ -40,3 +40,15 @@ CREATE TABLE IF NOT EXISTS `AcessosPerfil` (
   `SoLeitura` TINYINT(1) NOT NULL DEFAULT 0,
   UNIQUE KEY (`FK_PerfilDaAplicacao`, `DescMenuPai`, `DescSubMenu`)
 );
+
+USE Imagens;
+
+-- The staff members' photos (IdentificaPessoal).
+CREATE TABLE IF NOT EXISTS `ImagemPessoal` (
+  `PK_ImagemPessoal` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Pessoal` INT NOT NULL,
+  `Foto` LONGBLOB NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `DataAlteracao` DATETIME NULL,
+  KEY (`FK_Pessoal`)
+);

@@ -26,7 +26,7 @@ Public Class IdentificaEscola
         Else
             ' Adição do nome do utilizador
             Dim nomeUtilizador As String = UserHelper.TipoUtilizadorProgramaNome
-            Dim svcTabelasGerais As New InovarServices.TabelasGeraisService
+            Dim svcTabelasGerais As New InovarServices.Pessoal.TabelasGeraisService
             Dim ultimoAcesso = svcTabelasGerais.GetUltimoAcessoUtilizador(UserHelper.TipoIDUtilizadorProgramaPKUtilizador, UserHelper.IDControloDeAcesso)
             ' Trim turns Nothing into an empty string, so a missing or blank last-access value
             ' adds no second line and only the name is shown.
