@@ -3,7 +3,7 @@ Imports InovarMais.Core
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>The civil and school years of the school (table VencimentosAnosCivis of the Pessoal database).</summary>
-    Public Class AnoLectivoService
+    Partial Public Class AnoLectivoService
 
         ''' <summary>The civil year marked active; the last one when none is, 0 when there are none.</summary>
         Public Function DaAnoCivilActivo() As Integer

@@ -3,7 +3,7 @@ Imports InovarMais.Core
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>The images the program keeps in the Imagens database.</summary>
-    Public Class ImagensService
+    Partial Public Class ImagensService
 
         ''' <summary>The report logos of the school (table LogotiposRelatoriosPessoal); a DTO with no images when the school has none.</summary>
         Public Function DaLogotiposRelatoriosByte(IDEscola As Integer) As DALDTOs.DTOLogotiposRelatoriosByte

@@ -3,7 +3,7 @@ Imports InovarMais.Core
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>The payroll months of each school (table VencimentosMeses of the Pessoal database).</summary>
-    Public Class UtilVencimentosService
+    Partial Public Class UtilVencimentosService
 
         ''' <summary>The year of the school's active payroll month; 0 when no month is active.</summary>
         Public Function DaAnoActivoVencimento(IDEscola As Integer) As Integer
