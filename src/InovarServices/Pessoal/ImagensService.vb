@@ -41,6 +41,11 @@ Namespace Global.InovarServices.Pessoal
             Return SQL.Q(SQL.BdItem.Imagens, "SELECT Foto FROM ImagemPessoal WHERE FK_Pessoal = @pessoal LIMIT 1", SQL.Parameter("pessoal", IDPessoal)).CreateDataReader()
         End Function
 
+        ''' <summary>The school's logo as a reader whose first column holds the image (no row when there is none).</summary>
+        Public Function DaFotoLogotipoEscola(IDEscola As Integer) As IDataReader
+            Return SQL.Q(SQL.BdItem.Imagens, "SELECT LogotipoEscola FROM LogotiposRelatoriosPessoal WHERE Fk_Escola = @escola LIMIT 1", SQL.Parameter("escola", IDEscola)).CreateDataReader()
+        End Function
+
     End Class
 
 End Namespace

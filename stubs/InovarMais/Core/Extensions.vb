@@ -48,6 +48,14 @@ Namespace Global.InovarMais.Core.Extensions
         End Sub
     End Module
 
+    Public Module Assemblies
+        ''' <summary>The classes of the assembly that can be created and implement or inherit the type.</summary>
+        <Extension>
+        Public Function GetImplementors(value As Reflection.Assembly, type As Type) As IEnumerable(Of Type)
+            Return value.GetTypes().Where(Function(t) t.IsClass AndAlso Not t.IsAbstract AndAlso type.IsAssignableFrom(t))
+        End Function
+    End Module
+
     Public Module StringExt
         ''' <summary>The text without its diacritics: "Conceição" gives "Conceicao".</summary>
         <Extension>
