@@ -148,7 +148,7 @@ Public Class IdentificaPessoal
         If Trim(AnoLectivoTexto) <> "" Then
             ' Only the first four characters are matched, because the ID column of this combo
             ' holds AnoCivil, not the school-year text.
-            Me.CmbAnoLetivo.SelectedValue = Mid(AnoLectivoTexto, 1, 4)
+            Me.CmbAnoLetivo.SelectedValue = CInt(Mid(AnoLectivoTexto, 1, 4))
         End If
 
         If Trim(AnoCivilPrograma) <> "0" Then

@@ -49,6 +49,24 @@ Public Class ServicesTests
         Assert.False(UserHelper.Escola_PermiteLigacaoSIGA)
     End Sub
 
+    ''' <summary>The header of the main window: the first profile is announced and the session takes the program's years.</summary>
+    <Fact>
+    Public Sub IdentificaPessoal_PopulateForm_PerfilEAnosDaSessao()
+        Sessao()
+        Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Variaveis.CarregaVariaveisGlobais()
+        Dim cabecalho As New IdentificaPessoal
+        Dim janela As New Gizmox.WebGUI.Forms.Form
+        janela.Controls.Add(cabecalho)
+        Dim perfil As String = Nothing
+        AddHandler cabecalho.MudouPerfil, Sub(p) perfil = p
+        cabecalho.PopulateForm()
+
+        Assert.Equal("Supervisor", perfil)
+        Assert.Equal(2026, UserHelper.AnoCivilAtivoNaSessao)
+        Assert.Equal(2026, UserHelper.AnoLetivoAtivoNaSessao)
+    End Sub
+
     ''' <summary>Supervisor ends the role loop: roles after it are not read, and Consulta set before it is cleared.</summary>
     <Fact>
     Public Sub PreencheDadosUtilizador_SupervisorTerminaOsPerfis()
