@@ -1,25 +1,35 @@
 Imports System.Configuration
 Imports System.IO
+Imports System.Reflection
 Imports System.Web
+Imports System.Web.Security
 Imports System.Web.SessionState
 
 ''' <summary>
 ''' The program's start: the settings, a session for UserHelper (which keeps its state in
 ''' HttpContext.Current.Session), the signed-in user named by the settings, then the main window.
 ''' </summary>
-Module Programa
+Public Module Programa
     <STAThread>
     Sub Main()
         HttpContext.Current = CriaContexto()
         HttpContext.Current.Session("MyUserName") = ConfigurationManager.AppSettings("UtilizadorSessao")
     End Sub
 
-    ''' <summary>A request on this machine with an in-process session, as the web host gave one.</summary>
+    ''' <summary>
+    ''' A request on this machine with an in-process session, as the web host gave one. Under Mono the
+    ''' first HttpContext swaps the settings for a web site's, which this program has not: the sign-in
+    ''' providers are read first and the program's own settings are put back.
+    ''' </summary>
     Public Function CriaContexto() As HttpContext
+        Dim cm = GetType(ConfigurationManager)
+        Dim proprias = cm.GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim lidos = Roles.Provider IsNot Nothing AndAlso Membership.Provider IsNot Nothing
         Dim ctx As New HttpContext(New HttpRequest("", "http://127.0.0.1/", ""), New HttpResponse(TextWriter.Null))
         Dim sessao As New HttpSessionStateContainer(Guid.NewGuid().ToString("N"), New SessionStateItemCollection(),
             New HttpStaticObjectsCollection(), 20, True, HttpCookieMode.UseCookies, SessionStateMode.InProc, False)
         SessionStateUtility.AddHttpSessionStateToContext(ctx, sessao)
+        cm.GetMethod("ChangeConfigurationSystem", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {proprias})
         Return ctx
     End Function
 End Module

@@ -1,7 +1,5 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Web
-Imports System.Web.SessionState
 Imports InovarMais.Core
 Imports InovarServices.DALDTOs
 Imports Pessoal.Vars
@@ -11,20 +9,9 @@ Public Class ServicesTests
 
     Private Const Admin As String = "admin@escola.example"
 
-    ''' <summary>
-    ''' A session for UserHelper, as the start gives one, signed in as the shipped administrator. Under
-    ''' Mono the first HttpContext swaps the settings for a web site's, which this program has not: the
-    ''' providers are read first and the program's own settings are put back.
-    ''' </summary>
+    ''' <summary>A session for UserHelper, as the start gives one, signed in as the shipped administrator.</summary>
     Private Shared Sub Sessao()
-        Dim cm = GetType(System.Configuration.ConfigurationManager)
-        Dim proprias = cm.GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim lidos = System.Web.Security.Roles.Provider IsNot Nothing AndAlso System.Web.Security.Membership.Provider IsNot Nothing
-        Dim ctx As New HttpContext(New HttpRequest("", "http://127.0.0.1/", ""), New HttpResponse(TextWriter.Null))
-        SessionStateUtility.AddHttpSessionStateToContext(ctx, New HttpSessionStateContainer(Guid.NewGuid().ToString("N"), New SessionStateItemCollection(),
-            New HttpStaticObjectsCollection(), 20, True, HttpCookieMode.UseCookies, SessionStateMode.InProc, False))
-        HttpContext.Current = ctx
-        cm.GetMethod("ChangeConfigurationSystem", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {proprias})
+        HttpContext.Current = Programa.CriaContexto()
         HttpContext.Current.Session("MyUserName") = Admin
     End Sub
 
