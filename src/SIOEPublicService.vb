@@ -15,8 +15,8 @@ Public Class SIOEPublicService
         binding.MaxReceivedMessageSize = 2147483647L
         binding.ReaderQuotas.MaxStringContentLength = Integer.MaxValue
         binding.ReaderQuotas.MaxArrayLength = Integer.MaxValue
-        Dim endpoint As New EndpointAddress("https://ql-wfs-sioe.dgaep.gov.pt/SIOEPublicService.svc")
-        Dim client As New SIOEPublicWebService.SIOEPublicServiceClient(binding, endpoint)
+        Dim endpoint As New EndpointAddress(System.Configuration.ConfigurationManager.AppSettings("SIOEPublicServiceUrl"))
+        Dim client As New SIOEPublicWebService.SIOEPublicServiceClient(If(endpoint.Uri.Scheme = Uri.UriSchemeHttp, New BasicHttpBinding() With {.MaxReceivedMessageSize = binding.MaxReceivedMessageSize}, CType(binding, Channels.Binding)), endpoint)
         Dim msg As List(Of String) = New List(Of String)
 
         ' Call the SIOE Public Service
@@ -31,7 +31,7 @@ Public Class SIOEPublicService
                     msg.Add(String.Format("{0} - {1}", el.Codigo, el.Descricao))
                 Next
             ElseIf Not Response Is Nothing AndAlso Not Response.Erros Is Nothing Then
-                For Each err In Response.Erros
+                For Each err As SIOEPublicWebService.SIOEServiceError In Response.Erros
                     msg.Add(String.Format("{0} - {1}", err.Codigo, err.Mensagem))
                 Next
             End If
