@@ -93,8 +93,8 @@ Public Class MenuFuncionariosEVVOTOR
         Dim CurrentRow As DataGridViewRow = DGFuncionarios.CurrentRow
         CurrentRow.Cells(dgtNumMunicipio.Name).Value = Num
 
-        ' AtualizaNumMunicipio writes Docente, while GeraFaltasDeAte checks E_Mail.
         DirectCast(CurrentRow.Tag, DTOListaPessoal).Docente = Num
+        DirectCast(CurrentRow.Tag, DTOListaPessoal).E_Mail = Num
     End Sub
 
     Private Sub btListagemFunc_Click(sender As Object, e As EventArgs) Handles btListagemFunc.Click

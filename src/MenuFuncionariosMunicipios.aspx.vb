@@ -176,7 +176,7 @@ Partial Public Class MenuFuncionariosMunicipios
         _Result = New PessoalMunicipioEVVOTORService().BuildFicheirosExportacao(_Ano, _DictExp, _LogUtilizadorIP, reporter)
         ' Staff are flagged whenever BuildFicheirosExportacao returns, including when
         ' _Result.Item1 holds error text. They are not flagged if it throws.
-        sPessMun.UpdateFuncionaroExportarMunicipio(_DictExp, False)
+        sMun.UpdateFuncionaroExportarMunicipio(_DictExp, False, _LogUtilizadorIP)
     End Sub
     ''' <summary>
     ''' Checks run in this order: task exception, no result, service errors in Item1. Only after all

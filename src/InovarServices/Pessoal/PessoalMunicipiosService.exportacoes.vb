@@ -1,0 +1,151 @@
+Imports System.Text
+Imports InovarMais.Core
+Imports InovarServices.DALDTOs
+
+Namespace Global.InovarServices.Pessoal
+
+    ''' <summary>The municipality exports (MenuFuncionariosMunicipios, MenuMunicipioSIGA_V2, JNumMunicipio): the staff lists and absences sent to the municipality, and the flags and numbers kept for it on Pessoal.</summary>
+    Partial Public Class PessoalMunicipiosService
+
+        Private Const FuncionarioAtivo As String = "(p.Data_CessacaoFuncao IS NULL OR p.Data_CessacaoFuncao >= CURDATE())"
+
+        Private Shared Function Lista(pks As IEnumerable(Of Integer)) As String
+            Return If(pks Is Nothing OrElse Not pks.Any, "0", String.Join(",", pks.Select(Function(x) CInt(x).ToString)))
+        End Function
+
+        Private Shared Function Txt(v As Object) As String
+            Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString)
+        End Function
+
+        ''' <summary>The staff for the export grid: Docente holds the municipality number, Campo_Extra the "export" flag (True/False), _CampoExtra2 the "abonado por esta escola" flag.</summary>
+        Public Function GetListaPessoalExportar(Ano As Integer) As List(Of DTOListaPessoal)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT p.PK_Pessoal, p.Numproc, p.Nome, p.NumeroFuncionarioMunicipio, p.NumContribuinte, p.Email, COALESCE(p.ExportarParaMunicipio, 0) AS Exp, " &
+                "COALESCE(p.AbonadoPorEstaEscola, 0) AS Abonado, " & FuncionarioAtivo & " AS Ativo FROM Pessoal p " &
+                "WHERE p.Data_CessacaoFuncao IS NULL OR YEAR(p.Data_CessacaoFuncao) >= @ano ORDER BY p.Nome", SQL.Parameter("ano", Ano))
+            Return dt.Rows.Cast(Of DataRow).Select(Function(r) New DTOListaPessoal With {
+                .PK_Pessoal = CInt(r("PK_Pessoal")), .NumProcesso = CInt(If(IsDBNull(r("Numproc")), 0, r("Numproc"))), .Nome = Txt(r("Nome")),
+                .Docente = Txt(r("NumeroFuncionarioMunicipio")), .NIF_Funcionario = Txt(r("NumContribuinte")), .E_Mail = Txt(r("Email")),
+                .Campo_Extra = CBool(r("Exp")).ToString, ._CampoExtra2 = CBool(r("Abonado")), ._FuncionarioAtivo = CBool(r("Ativo"))}).ToList
+        End Function
+
+        ''' <summary>Pessoal.xls: one line per chosen staff member, with the age at the end of the year.</summary>
+        Public Function GetListaPessoal(Ano As Integer, LPK As List(Of Integer)) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT p.Numproc AS Processo, p.NumeroFuncionarioMunicipio AS NumeroMunicipio, p.Nome, p.Sexo, p.DataNascimento, " &
+                "@ano - YEAR(p.DataNascimento) AS Idade, p.Docente, p.NumContribuinte AS NIF, p.NumeroIdentificacao, p.Morada, p.Telef, p.Telemovel, p.Email, " &
+                "p.IBAN, p.NumeroSS_DescontaCGA AS NumeroSS_CGA FROM Pessoal p WHERE p.PK_Pessoal IN (" & Lista(LPK) & ") ORDER BY p.Nome", SQL.Parameter("ano", Ano))
+        End Function
+
+        ''' <summary>Pessoal_Descendentes.xls: the children of the chosen staff.</summary>
+        Public Function GetListaDescendesntes(LPK As List(Of Integer)) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT p.Numproc AS Processo, p.Nome AS Funcionario, d.Nome_Descendente, d.Sexo_Descendente, d.Data_Nascimento, d.Abono_Familia, d.Filho_Deficiente " &
+                "FROM PessoalDescendentes d JOIN Pessoal p ON p.PK_Pessoal = d.IDFuncionario WHERE p.PK_Pessoal IN (" & Lista(LPK) & ") ORDER BY p.Nome, d.Data_Nascimento")
+        End Function
+
+        ''' <summary>Pessoal_Descontos.xls: the deductions of the chosen staff.</summary>
+        Public Function GetListaDescontos(LPK As List(Of Integer)) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT p.Numproc AS Processo, p.Nome AS Funcionario, d.Tipo_Desconto, d.AbreviaturaDesconto, d.DescricaoDesconto, d.NumBeneficiario, d.Valor_Percentagem " &
+                "FROM PessoalDescontos d JOIN Pessoal p ON p.PK_Pessoal = d.IDFuncionario WHERE p.PK_Pessoal IN (" & Lista(LPK) & ") ORDER BY p.Nome")
+        End Function
+
+        ''' <summary>
+        ''' Keeps each listed person's "export" tick (value other than 0 = ticked). With SoMarcados only
+        ''' the ticked ones are marked and the others are left as they were.
+        ''' </summary>
+        Public Sub UpdateFuncionaroExportarMunicipio(Dict As Dictionary(Of Integer, Integer), SoMarcados As Boolean, Optional LogUtilizador As String = "")
+            For Each kv In Dict
+                If SoMarcados AndAlso kv.Value = 0 Then Continue For
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET ExportarParaMunicipio = @e WHERE PK_Pessoal = @pk",
+                      SQL.Parameter("e", kv.Value <> 0), SQL.Parameter("pk", kv.Key))
+            Next
+        End Sub
+
+        Public Sub UpdateFuncionaroAbonadoEscola(LPK As List(Of Integer), Abonado As Boolean, LogUtilizador As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET AbonadoPorEstaEscola = @a WHERE PK_Pessoal IN (" & Lista(LPK) & ")", SQL.Parameter("a", Abonado))
+        End Sub
+
+        Public Sub UpdateFuncionaroNumeroMunicipio(FKPessoal As Integer, Numero As String, LogUtilizador As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumeroFuncionarioMunicipio = @n WHERE PK_Pessoal = @pk", SQL.Parameter("n", Numero), SQL.Parameter("pk", FKPessoal))
+        End Sub
+
+        ''' <summary>The Medidata import: each (SS number, mechanographic number, municipality number) sets the number of the staff member found by SS or mechanographic number; returns one line per entry.</summary>
+        Public Function UpdateFuncionaroNumeroMunicipio(Lista As List(Of Tuple(Of String, String, String)), LogUtilizador As String) As List(Of String)
+            Dim res As New List(Of String)
+            For Each t In Lista
+                Dim n = SQL.X(SQL.BdItem.Pessoal,
+                    "UPDATE Pessoal SET NumeroFuncionarioMunicipio = @num WHERE (@ss <> '' AND NumeroSS_DescontaCGA = @ss) OR (@mec <> '' AND Numero_Mecanografico = @mec)",
+                    SQL.Parameter("num", t.Item3), SQL.Parameter("ss", Trim(t.Item1)), SQL.Parameter("mec", Trim(t.Item2)))
+                res.Add(If(n > 0, "Atualizado: SS " & t.Item1 & " / Nº " & t.Item2 & " -> " & t.Item3, "Não encontrado: SS " & t.Item1 & " / Nº " & t.Item2))
+            Next
+            Return res
+        End Function
+
+        ''' <summary>Item1 True when another staff member already has this number; Item2 is that person's name.</summary>
+        Public Function CheckNumeroMunicipioJaExiste(FKPessoal As Integer, Numero As String) As Tuple(Of Boolean, String)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Nome FROM Pessoal WHERE NumeroFuncionarioMunicipio = @n AND PK_Pessoal <> @pk LIMIT 1",
+                           SQL.Parameter("n", Trim(Numero)), SQL.Parameter("pk", FKPessoal))
+            Return If(dt.Rows.Count > 0, Tuple.Create(True, Txt(dt.Rows(0)(0))), Tuple.Create(False, ""))
+        End Function
+
+        ''' <summary>The absences of the staff between two dates, with the staff member's numbers; with Marcar they are recorded as sent to the municipality.</summary>
+        Private Function FaltasDe(LPK As IEnumerable(Of Integer), Dataini As Date, DataFim As Date, Marcar As Boolean) As DataTable
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT ff.PK_FaltaFuncionario, p.Numproc AS Processo, p.NumeroFuncionarioMunicipio AS NumeroMunicipio, p.NumContribuinte AS NIF, p.Nome, " &
+                "DATE(ff.Data_Falta) AS Data, f.Letra AS CodigoFalta, f.Descr AS Falta, COALESCE(ff.Tempo, 0) AS Tempos, COALESCE(ff.Horas, 0) AS Horas, " &
+                "IF(COALESCE(ff.MeioDia, 0) = 1, 0.5, IF(COALESCE(ff.Horas, 0) > 0 OR COALESCE(ff.Tempo, 0) > 0, 0, 1)) AS Dias " &
+                "FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario LEFT JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta " &
+                "WHERE ff.Id_Funcionario IN (" & Lista(LPK) & ") AND DATE(ff.Data_Falta) BETWEEN @d1 AND @d2 ORDER BY p.Nome, ff.Data_Falta",
+                SQL.Parameter("d1", Dataini.Date), SQL.Parameter("d2", DataFim.Date))
+            If Marcar AndAlso dt.Rows.Count > 0 Then
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE FaltasFuncionario SET _DataEnvioMunicipio = NOW() WHERE PK_FaltaFuncionario IN (" &
+                      Lista(dt.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("PK_FaltaFuncionario")))) & ")")
+            End If
+            Return dt
+        End Function
+
+        ''' <summary>&lt;escola&gt;_Faltas_Ate_&lt;d&gt;.xls: the absences of the chosen staff between two dates.</summary>
+        Public Function GetFaltasParaMunicipio(LPK As List(Of Integer), Dataini As Date, DataFim As Date, Atualiza As Boolean) As DataTable
+            Dim dt = FaltasDe(LPK, Dataini, DataFim, Atualiza)
+            dt.Columns.Remove("PK_FaltaFuncionario")
+            Return dt
+        End Function
+
+        ''' <summary>The Medidata absences CSV: header, then "nº município;NIF;data;código;descrição;dias;horas".</summary>
+        Public Function GetFaltasParaMunicipio_Medidata(LFunc As List(Of DTOListaPessoal), DataInicio As Date, DataFim As Date, Atualiza As Boolean) As List(Of String)
+            Dim linhas As New List(Of String) From {"NumeroMunicipio;NIF;Data;CodigoFalta;Falta;Dias;Horas"}
+            For Each r As DataRow In FaltasDe(LFunc.Select(Function(f) f.PK_Pessoal), DataInicio, DataFim, Atualiza).Rows
+                linhas.Add(String.Join(";", Txt(r("NumeroMunicipio")), Txt(r("NIF")), CDate(r("Data")).ToString("yyyy-MM-dd"), Txt(r("CodigoFalta")), Txt(r("Falta")),
+                                       CDec(r("Dias")).ToString(Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString(Globalization.CultureInfo.InvariantCulture)))
+            Next
+            Return linhas
+        End Function
+
+        ''' <summary>The Elo absences CSV: "nº município;nome;data;código;dias;horas", no header.</summary>
+        Public Function GetFaltasParaMunicipio_ELO(LFunc As List(Of DTOListaPessoal), DataInicio As Date, DataFim As Date, Atualiza As Boolean) As List(Of String)
+            Return FaltasDe(LFunc.Select(Function(f) f.PK_Pessoal), DataInicio, DataFim, Atualiza).Rows.Cast(Of DataRow).Select(Function(r) String.Join(";",
+                Txt(r("NumeroMunicipio")), Txt(r("Nome")), CDate(r("Data")).ToString("dd-MM-yyyy"), Txt(r("CodigoFalta")),
+                CDec(r("Dias")).ToString(Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString(Globalization.CultureInfo.InvariantCulture))).ToList
+        End Function
+
+        ''' <summary>The staff list for Medidata: the staff (Item1, sheet Modelo_V1) and their children (Item2).</summary>
+        Public Function GetListaPessoalExportacao_Medidata(Ano As Integer, LPK As List(Of Integer)) As Tuple(Of DataTable, DataTable)
+            Return Tuple.Create(GetListaPessoal(Ano, LPK), GetListaDescendesntes(LPK))
+        End Function
+
+        ''' <summary>MapaFerias.csv: the holidays (absences whose letter is F) of the chosen staff in the year, one line per day.</summary>
+        Public Function GetMapaFeriasCsv(Ano As Integer, LPK As List(Of Integer)) As StringBuilder
+            Dim sb As New StringBuilder("Processo;Nome;NumeroMunicipio;Data" & vbCrLf)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT p.Numproc, p.Nome, p.NumeroFuncionarioMunicipio, ff.Data_Falta FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario " &
+                "JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta WHERE f.Letra = 'F' AND YEAR(ff.Data_Falta) = @ano AND p.PK_Pessoal IN (" & Lista(LPK) & ") ORDER BY p.Nome, ff.Data_Falta",
+                SQL.Parameter("ano", Ano))
+            For Each r As DataRow In dt.Rows
+                sb.Append(Txt(r(0)) & ";" & Txt(r(1)) & ";" & Txt(r(2)) & ";" & CDate(r(3)).ToString("dd-MM-yyyy") & vbCrLf)
+            Next
+            Return sb
+        End Function
+    End Class
+End Namespace

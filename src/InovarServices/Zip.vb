@@ -1,0 +1,26 @@
+Imports System.IO
+Imports ICSharpCode.SharpZipLib.Zip
+
+Namespace Global.InovarServices
+
+    Public Class Zip
+
+        ''' <summary>A zip holding each stream under the name at the same position.</summary>
+        Public Shared Function CompressStreamsToByteArray(Streams As List(Of Stream), Nomes As List(Of String)) As Byte()
+            Using ms As New MemoryStream
+                Using z As New ZipOutputStream(ms)
+                    z.IsStreamOwner = False
+                    For i = 0 To Streams.Count - 1
+                        z.PutNextEntry(New ZipEntry(Nomes(i)) With {.DateTime = Date.Now})
+                        Streams(i).Position = 0
+                        Streams(i).CopyTo(z)
+                        z.CloseEntry()
+                    Next
+                End Using
+                Return ms.ToArray
+            End Using
+        End Function
+
+    End Class
+
+End Namespace
