@@ -4365,10 +4365,13 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         ''' <summary>
         ''' Shows the form as Visual WebGUI shows a dialog: the call returns at once, the form stays over its owner (the
-        ''' active form), which takes no input until the form closes; the outcome arrives through the form's events.
+        ''' active form, else the last one opened that takes input), which takes no input until the form closes; the
+        ''' outcome arrives through the form's events.
         ''' </summary>
         Public Shadows Function ShowDialog() As SWF.DialogResult
-            Return ShowDialog(SWF.Form.ActiveForm)
+            Dim owner = SWF.Form.ActiveForm
+            If owner Is Nothing OrElse owner Is Me Then owner = SWF.Application.OpenForms.Cast(Of SWF.Form)().LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible AndAlso f.Enabled)
+            Return ShowDialog(owner)
         End Function
 
         Public Shadows Function ShowDialog(owner As SWF.IWin32Window) As SWF.DialogResult

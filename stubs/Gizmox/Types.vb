@@ -36,6 +36,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Sub New(all As Integer)
             Left = all : Top = all : Right = all : Bottom = all
         End Sub
+
+        Public Shared Widening Operator CType(all As Integer) As BorderWidth
+            Return New BorderWidth(all)
+        End Operator
     End Class
 
     ''' <summary>Inner or outer spacing; turns into and from the WinForms Padding.</summary>
@@ -58,6 +62,13 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Padding(p.Left, p.Top, p.Right, p.Bottom)
         End Operator
     End Structure
+
+    ''' <summary>Messages to the user, as the WinForms message box shows them.</summary>
+    Public NotInheritable Class MessageBox
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As SWF.DialogResult
+            Return SWF.MessageBox.Show(SWF.Form.ActiveForm, text, caption, CType(buttons, SWF.MessageBoxButtons), CType(icon, SWF.MessageBoxIcon))
+        End Function
+    End Class
 
     ''' <summary>The mouse pointers, as the WinForms cursors.</summary>
     Public NotInheritable Class Cursors

@@ -1,0 +1,154 @@
+' Stand-in for the shared core library's web base form and user control (InovarMais.Core.Web.FormBase, UserControlBase): downloads, background tasks, session.
+Imports System.Configuration
+Imports System.IO
+Imports InovarMais.Core.Shared
+
+Namespace Global.InovarMais.Core.Web
+
+    Public Class FormBase
+        Inherits Gizmox.WebGUI.Forms.Form
+        Private ReadOnly _tasks As New AsyncTasks()
+
+        Public Sub SendFile(path As String, Optional fileName As String = Nothing, Optional contentType As DownloadContentType = DownloadContentType.Default)
+            Downloads.Save(File.ReadAllBytes(path), If(fileName, IO.Path.GetFileName(path)))
+        End Sub
+
+        Public Sub SendFile(stream As Stream, fileName As String, Optional contentType As DownloadContentType = DownloadContentType.Default)
+            Downloads.Save(Downloads.ReadAll(stream), fileName)
+        End Sub
+
+        Public Sub SendFile(bytes As Byte(), fileName As String, Optional contentType As DownloadContentType = DownloadContentType.Default)
+            Downloads.Save(bytes, fileName)
+        End Sub
+
+        ''' <summary>Runs work away from the screen, then done on the screen's thread; see AsyncTasks.</summary>
+        Public Sub StartAsyncTask(work As Action, done As Action, intervalMs As Integer, title As String, Optional arg As Object = Nothing)
+            _tasks.Start(work, done)
+        End Sub
+
+        ''' <summary>Tells the screen the background work is over, so done runs.</summary>
+        Public Sub SetAsyncTaskAsFinished()
+            _tasks.Finish()
+        End Sub
+
+        Public ReadOnly Property SessionId As String
+            Get
+                Return Session.SessionID
+            End Get
+        End Property
+
+        ''' <summary>The folder the site's files live in (ends with a separator).</summary>
+        Public Function GetPhysicalWebPath() As String
+            Return AppDomain.CurrentDomain.BaseDirectory
+        End Function
+
+        ''' <summary>The program's UserHelper, for members called through the form.</summary>
+        Public ReadOnly Property UserHelper As Object
+            Get
+                Return Downloads.ProgramUserHelper(Me)
+            End Get
+        End Property
+    End Class
+
+    Public Class UserControlBase
+        Inherits Gizmox.WebGUI.Forms.UserControl
+        Private ReadOnly _tasks As New AsyncTasks()
+
+        Public Sub SendFile(path As String, Optional fileName As String = Nothing, Optional contentType As DownloadContentType = DownloadContentType.Default)
+            Downloads.Save(File.ReadAllBytes(path), If(fileName, IO.Path.GetFileName(path)))
+        End Sub
+
+        Public Sub SendFile(stream As Stream, fileName As String, Optional contentType As DownloadContentType = DownloadContentType.Default)
+            Downloads.Save(Downloads.ReadAll(stream), fileName)
+        End Sub
+
+        Public Sub SendFile(bytes As Byte(), fileName As String, Optional contentType As DownloadContentType = DownloadContentType.Default)
+            Downloads.Save(bytes, fileName)
+        End Sub
+
+        ''' <summary>Runs work away from the screen, then done on the screen's thread; see AsyncTasks.</summary>
+        Public Sub StartAsyncTask(work As Action, done As Action, intervalMs As Integer, title As String, Optional arg As Object = Nothing)
+            _tasks.Start(work, done)
+        End Sub
+
+        ''' <summary>Tells the screen the background work is over, so done runs.</summary>
+        Public Sub SetAsyncTaskAsFinished()
+            _tasks.Finish()
+        End Sub
+
+        Public ReadOnly Property SessionId As String
+            Get
+                Return Session.SessionID
+            End Get
+        End Property
+
+        ''' <summary>The folder the site's files live in (ends with a separator).</summary>
+        Public Function GetPhysicalWebPath() As String
+            Return AppDomain.CurrentDomain.BaseDirectory
+        End Function
+
+        ''' <summary>The program's UserHelper, for members called through the control.</summary>
+        Public ReadOnly Property UserHelper As Object
+            Get
+                Return Downloads.ProgramUserHelper(Me)
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>Files sent to the user land in the downloads folder that the setting PastaDownloads names.</summary>
+    Friend Module Downloads
+        Public Function Folder() As String
+            Dim setting = ConfigurationManager.AppSettings("PastaDownloads")
+            Dim path = IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, If(String.IsNullOrEmpty(setting), "downloads", setting)))
+            Directory.CreateDirectory(path)
+            Return path
+        End Function
+
+        Public Sub Save(bytes As Byte(), fileName As String)
+            File.WriteAllBytes(Path.Combine(Folder(), Path.GetFileName(fileName.Replace("\", "/"))), bytes)
+        End Sub
+
+        Public Function ReadAll(stream As Stream) As Byte()
+            If stream.CanSeek Then stream.Position = 0
+            Using copy As New MemoryStream()
+                stream.CopyTo(copy)
+                Return copy.ToArray()
+            End Using
+        End Function
+
+        Public Function ProgramUserHelper(screen As Object) As Object
+            Dim type = screen.GetType().Assembly.GetTypes().FirstOrDefault(Function(t) t.Name = "UserHelper")
+            Return If(type Is Nothing, Nothing, Activator.CreateInstance(type))
+        End Function
+    End Module
+
+    ''' <summary>
+    ''' A screen's background task: work runs on a worker thread; once it returns or calls SetAsyncTaskAsFinished, done runs once
+    ''' on the screen's thread (the browser's polling interval is not needed on the desktop).
+    ''' </summary>
+    Friend Class AsyncTasks
+        Private _ui As Threading.SynchronizationContext
+        Private _done As Action
+
+        Public Sub Start(work As Action, done As Action)
+            _ui = If(Threading.SynchronizationContext.Current, New System.Windows.Forms.WindowsFormsSynchronizationContext())
+            _done = done
+            Threading.Tasks.Task.Run(
+                Sub()
+                    Try
+                        work()
+                    Catch ex As Exception
+                        Trace.TraceError(ex.ToString())
+                    Finally
+                        Finish()
+                    End Try
+                End Sub)
+        End Sub
+
+        Public Sub Finish()
+            Dim done = Threading.Interlocked.Exchange(_done, Nothing)
+            If done IsNot Nothing Then _ui.Post(Sub(state) done(), Nothing)
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,91 @@
+' Stand-in for the TaskBarEx progress window (TaskBarEx.FrmProgressBar): a small window that runs a long job and shows its progress.
+Imports System.Windows.Forms
+
+Namespace Global.TaskBarEx
+
+    ''' <summary>
+    ''' Shows a bar and the job's last message while RunTask's job runs on a worker thread; when the job ends the window
+    ''' closes and the Terminou callback runs on the screen's thread.
+    ''' </summary>
+    Public Class FrmProgressBar
+        Inherits Form
+
+        Private Shared ReadOnly Running As New HashSet(Of String)
+        Private ReadOnly _taskName As String
+        Private ReadOnly _unique As Boolean
+        Private ReadOnly _bar As New ProgressBar With {.Dock = DockStyle.Top, .Height = 24}
+        Private ReadOnly _message As New Label With {.Dock = DockStyle.Fill, .TextAlign = Drawing.ContentAlignment.MiddleCenter}
+        Private _finished As Action
+
+        ''' <param name="taskName">Names the job (the callers add the user to it).</param>
+        ''' <param name="unique">When True, a job of the same name cannot run twice at once.</param>
+        Public Sub New(taskName As String, unique As Boolean)
+            _taskName = taskName
+            _unique = unique
+            FormBorderStyle = FormBorderStyle.FixedDialog
+            ControlBox = False
+            StartPosition = FormStartPosition.CenterScreen
+            ClientSize = New Drawing.Size(360, 80)
+            Padding = New Padding(10)
+            Controls.Add(_message)
+            Controls.Add(_bar)
+        End Sub
+
+        Public Sub SetTitle(title As String)
+            Text = title
+        End Sub
+
+        ''' <summary>Registers what runs once the job has ended.</summary>
+        Public Sub Terminou(finished As Action)
+            _finished = finished
+        End Sub
+
+        ''' <summary>Shows the window and starts the job; returns at once.</summary>
+        Public Sub RunTask(job As Action)
+            SyncLock Running
+                If _unique AndAlso Not Running.Add(_taskName) Then Throw New InvalidOperationException("A tarefa " & _taskName & " já está a correr.")
+            End SyncLock
+            Dim ui = If(Threading.SynchronizationContext.Current, New WindowsFormsSynchronizationContext())
+            Show(Form.ActiveForm)
+            Threading.Tasks.Task.Run(
+                Sub()
+                    Try
+                        job()
+                    Catch ex As Exception
+                        Trace.TraceError(ex.ToString())
+                    Finally
+                        SyncLock Running
+                            Running.Remove(_taskName)
+                        End SyncLock
+                        ui.Post(Sub(state) Ended(), Nothing)
+                    End Try
+                End Sub)
+        End Sub
+
+        Private Sub Ended()
+            Close()
+            _finished?.Invoke()
+        End Sub
+
+        ''' <summary>Moves the bar to value and shows the text (with the operation's name before it when given).</summary>
+        Public Sub ReportProgress(value As Integer, text As Object, operation As String)
+            OnScreen(Sub()
+                         _bar.Value = Math.Min(_bar.Maximum, Math.Max(_bar.Minimum, value))
+                         _message.Text = If(String.IsNullOrEmpty(operation), "", operation & ": ") & Convert.ToString(text)
+                     End Sub)
+        End Sub
+
+        Public Sub SetMinMaxProgressBar(min As Integer, max As Integer)
+            OnScreen(Sub()
+                         _bar.Minimum = min
+                         _bar.Maximum = Math.Max(min, max)
+                     End Sub)
+        End Sub
+
+        Private Sub OnScreen(change As Action)
+            If IsDisposed Then Return
+            If InvokeRequired Then BeginInvoke(change) Else change()
+        End Sub
+    End Class
+
+End Namespace
