@@ -1,5 +1,6 @@
 ' Stand-in for Visual WebGUI's enumerations (Gizmox.WebGUI.Forms): the values WinForms has keep WinForms' numbers, so they flow
-' into the inherited WinForms properties; the values only Visual WebGUI has take the number of the nearest WinForms look.
+' into the inherited WinForms properties; the values only Visual WebGUI has take the number of the nearest WinForms look, except
+' BorderStyle's, which the controls' own BorderStyle property turns into the nearest WinForms border.
 Namespace Global.Gizmox.WebGUI.Forms
 
     <Flags>
@@ -28,28 +29,28 @@ Namespace Global.Gizmox.WebGUI.Forms
         None = 0
         FixedSingle = 1
         Fixed3D = 2
-        Solid = 1
-        [Single] = 1
-        Solid1 = 1
-        Solid2 = 1
-        Dotted = 1
-        Dashed = 1
-        Flat = 1
-        [Double] = 1
-        FixedDouble = 1
-        Bounded = 1
-        Custom = 1
-        [Static] = 1
-        FixedSingle3D = 2
-        Clear = 0
-        NoBorder = 0
-        Inset = 2
-        Outset = 2
-        Shadow = 2
-        ThreeDFlat = 2
-        Sunken = 2
-        Groove = 2
-        Raised = 2
+        Solid = 3
+        [Single] = 4
+        Solid1 = 5
+        Solid2 = 6
+        Dotted = 7
+        Dashed = 8
+        Flat = 9
+        [Double] = 10
+        FixedDouble = 11
+        Bounded = 12
+        Custom = 13
+        [Static] = 14
+        FixedSingle3D = 15
+        Clear = 16
+        NoBorder = 17
+        Inset = 18
+        Outset = 19
+        Shadow = 20
+        ThreeDFlat = 21
+        Sunken = 22
+        Groove = 23
+        Raised = 24
     End Enum
 
     Public Enum CheckState
@@ -337,5 +338,20 @@ Namespace Global.Gizmox.WebGUI.Forms
         Window = 0
         Masked = 1
     End Enum
+
+    ''' <summary>Turns the web borders into the three WinForms draws.</summary>
+    Friend Module BorderStyles
+        Public Function ToWinForms(style As BorderStyle) As System.Windows.Forms.BorderStyle
+            Select Case style
+                Case BorderStyle.None, BorderStyle.Clear, BorderStyle.NoBorder
+                    Return System.Windows.Forms.BorderStyle.None
+                Case BorderStyle.Fixed3D, BorderStyle.FixedSingle3D, BorderStyle.Inset, BorderStyle.Outset, BorderStyle.Shadow,
+                     BorderStyle.ThreeDFlat, BorderStyle.Sunken, BorderStyle.Groove, BorderStyle.Raised
+                    Return System.Windows.Forms.BorderStyle.Fixed3D
+                Case Else
+                    Return System.Windows.Forms.BorderStyle.FixedSingle
+            End Select
+        End Function
+    End Module
 
 End Namespace

@@ -356,6 +356,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -528,6 +540,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -700,6 +724,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -872,6 +908,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -1044,6 +1092,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -1216,6 +1276,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -1388,6 +1460,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -1560,6 +1644,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -1732,6 +1828,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -2261,6 +2369,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The value the user has typed or chosen.</summary>
@@ -2443,6 +2563,7 @@ Namespace Global.Gizmox.WebGUI.Forms
     Public Class TabControl
         Inherits SWF.TabControl
         Implements Control
+        Implements System.ComponentModel.ISupportInitialize
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
@@ -2457,6 +2578,14 @@ Namespace Global.Gizmox.WebGUI.Forms
                 SelectedTab = value
             End Set
         End Property
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+            SuspendLayout()
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            ResumeLayout()
+        End Sub
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -2628,6 +2757,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The tip shown over the page's tab.</summary>
@@ -2810,6 +2951,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Raised when the user presses Enter in the box.</summary>
@@ -3015,6 +3168,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The request the screen runs in.</summary>
@@ -3916,6 +4081,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
         Public Property CustomStyle As String = ""
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Raised when the user presses Enter in the box.</summary>
@@ -4097,6 +4274,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean Implements Component.AllowDrag
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Public Sub New()
@@ -4167,6 +4356,21 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent CellBeginEdit(Me, args)
             e.Cancel = args.Cancel
         End Sub
+
+        ''' <summary>How cells are selected; selecting whole columns turns the columns' automatic sorting into sorting by code.</summary>
+        Public Shadows Property SelectionMode As SWF.DataGridViewSelectionMode
+            Get
+                Return MyBase.SelectionMode
+            End Get
+            Set(value As SWF.DataGridViewSelectionMode)
+                If value = SWF.DataGridViewSelectionMode.FullColumnSelect OrElse value = SWF.DataGridViewSelectionMode.ColumnHeaderSelect Then
+                    For Each column As SWF.DataGridViewColumn In Columns
+                        If column.SortMode = SWF.DataGridViewColumnSortMode.Automatic Then column.SortMode = SWF.DataGridViewColumnSortMode.Programmatic
+                    Next
+                End If
+                MyBase.SelectionMode = value
+            End Set
+        End Property
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
