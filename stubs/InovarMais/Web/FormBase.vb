@@ -37,17 +37,10 @@ Namespace Global.InovarMais.Core.Web
             End Get
         End Property
 
-        ''' <summary>The folder the site's files live in (ends with a separator).</summary>
-        Public Function GetPhysicalWebPath() As String
+        ''' <summary>The folder the site's files live in (ends with a separator); callers may name the screen asking.</summary>
+        Public Function GetPhysicalWebPath(Optional screen As Object = Nothing) As String
             Return AppDomain.CurrentDomain.BaseDirectory
         End Function
-
-        ''' <summary>The program's UserHelper, for members called through the form.</summary>
-        Public ReadOnly Property UserHelper As Object
-            Get
-                Return Downloads.ProgramUserHelper(Me)
-            End Get
-        End Property
     End Class
 
     Public Class UserControlBase
@@ -82,17 +75,10 @@ Namespace Global.InovarMais.Core.Web
             End Get
         End Property
 
-        ''' <summary>The folder the site's files live in (ends with a separator).</summary>
-        Public Function GetPhysicalWebPath() As String
+        ''' <summary>The folder the site's files live in (ends with a separator); callers may name the screen asking.</summary>
+        Public Function GetPhysicalWebPath(Optional screen As Object = Nothing) As String
             Return AppDomain.CurrentDomain.BaseDirectory
         End Function
-
-        ''' <summary>The program's UserHelper, for members called through the control.</summary>
-        Public ReadOnly Property UserHelper As Object
-            Get
-                Return Downloads.ProgramUserHelper(Me)
-            End Get
-        End Property
     End Class
 
     ''' <summary>Files sent to the user land in the downloads folder that the setting PastaDownloads names.</summary>
@@ -114,11 +100,6 @@ Namespace Global.InovarMais.Core.Web
                 stream.CopyTo(copy)
                 Return copy.ToArray()
             End Using
-        End Function
-
-        Public Function ProgramUserHelper(screen As Object) As Object
-            Dim type = screen.GetType().Assembly.GetTypes().FirstOrDefault(Function(t) t.Name = "UserHelper")
-            Return If(type Is Nothing, Nothing, Activator.CreateInstance(type))
         End Function
     End Module
 
