@@ -13,6 +13,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -185,6 +189,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderWidth As BorderWidth
         Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -370,6 +378,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -554,6 +566,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -737,6 +753,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -1106,6 +1126,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -1290,6 +1314,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -1473,6 +1501,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -1842,6 +1874,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -2013,6 +2049,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -2198,6 +2238,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent LinkClicked(Me, New LinkLabelLinkClickedEventArgs(e.Link))
             If Url <> "" Then Process.Start(Url)
         End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -2395,6 +2439,10 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         ''' <summary>Whether the value changed since the last round trip.</summary>
         Public Property CurrentValueChanged As Boolean
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -2998,6 +3046,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             MyBase.OnValidating(e)
         End Sub
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -3196,6 +3248,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Get
         End Property
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -3379,6 +3435,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -3553,6 +3613,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property CustomStyle As String = ""
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -3725,6 +3789,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderWidth As BorderWidth
         Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -3909,6 +3977,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             MyBase.OnValueChanged(e)
             RaiseEvent ValueChangedQueued(Me, e)
         End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -4102,6 +4174,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             MyBase.OnKeyDown(e)
             If e.KeyCode = SWF.Keys.Enter Then RaiseEvent EnterKeyDown(Me, New KeyEventArgs(e.KeyData))
         End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -4611,6 +4687,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent FormClosed(Me, New FormClosedEventArgs(e.CloseReason))
         End Sub
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -4798,6 +4878,25 @@ Namespace Global.Gizmox.WebGUI.Forms
 
     Public Class DataGridViewComboBoxCell
         Inherits SWF.DataGridViewComboBoxCell
+        Implements DataGridViewCell
+
+        Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+            Get
+                Return Value
+            End Get
+            Set(value As Object)
+                Me.Value = value
+            End Set
+        End Property
+
+        Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+            Get
+                Return Style
+            End Get
+            Set(value As SWF.DataGridViewCellStyle)
+                Style = value
+            End Set
+        End Property
     End Class
 
     Public Class MenuItem
@@ -4879,7 +4978,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits DataGridViewColumn
 
         Public Sub New()
-            MyBase.New(New SWF.DataGridViewTextBoxCell())
+            MyBase.New(New TextBoxCell())
             SortMode = SWF.DataGridViewColumnSortMode.Automatic
         End Sub
 
@@ -4891,15 +4990,61 @@ Namespace Global.Gizmox.WebGUI.Forms
                 SetOnCells(Of SWF.DataGridViewTextBoxCell)(Sub(c) c.MaxInputLength = value)
             End Set
         End Property
+
+        Private Class TextBoxCell
+            Inherits SWF.DataGridViewTextBoxCell
+            Implements DataGridViewCell
+
+            Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+                Get
+                    Return Value
+                End Get
+                Set(value As Object)
+                    Me.Value = value
+                End Set
+            End Property
+
+            Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+                Get
+                    Return Style
+                End Get
+                Set(value As SWF.DataGridViewCellStyle)
+                    Style = value
+                End Set
+            End Property
+        End Class
     End Class
 
     Public Class DataGridViewCheckBoxColumn
         Inherits DataGridViewColumn
 
         Public Sub New()
-            MyBase.New(New SWF.DataGridViewCheckBoxCell())
+            MyBase.New(New CheckBoxCell())
             DefaultCellStyle.Alignment = SWF.DataGridViewContentAlignment.MiddleCenter
         End Sub
+
+        Private Class CheckBoxCell
+            Inherits SWF.DataGridViewCheckBoxCell
+            Implements DataGridViewCell
+
+            Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+                Get
+                    Return Value
+                End Get
+                Set(value As Object)
+                    Me.Value = value
+                End Set
+            End Property
+
+            Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+                Get
+                    Return Style
+                End Get
+                Set(value As SWF.DataGridViewCellStyle)
+                    Style = value
+                End Set
+            End Property
+        End Class
     End Class
 
     Public Class DataGridViewComboBoxColumn
@@ -5009,6 +5154,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>An image cell that also shows resource handles, and the column's picture when empty.</summary>
         Private Class ImageCell
             Inherits SWF.DataGridViewImageCell
+            Implements DataGridViewCell
 
             Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As SWF.DataGridViewCellStyle, valueTypeConverter As System.ComponentModel.TypeConverter, formattedValueTypeConverter As System.ComponentModel.TypeConverter, context As SWF.DataGridViewDataErrorContexts) As Object
                 If TypeOf value Is Common.Resources.ResourceHandle Then Return CType(value, Common.Resources.ResourceHandle).ToImage()
@@ -5016,6 +5162,24 @@ Namespace Global.Gizmox.WebGUI.Forms
                 If (value Is Nothing OrElse TypeOf value Is DBNull) AndAlso column?.Image IsNot Nothing Then Return column.Image
                 Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
             End Function
+
+            Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+                Get
+                    Return Value
+                End Get
+                Set(value As Object)
+                    Me.Value = value
+                End Set
+            End Property
+
+            Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+                Get
+                    Return Style
+                End Get
+                Set(value As SWF.DataGridViewCellStyle)
+                    Style = value
+                End Set
+            End Property
         End Class
     End Class
 
@@ -5029,6 +5193,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>A button cell whose caption is the column's Text when the cell holds no value.</summary>
         Private Class ButtonCell
             Inherits SWF.DataGridViewButtonCell
+            Implements DataGridViewCell
 
             Protected Overrides Function GetValue(rowIndex As Integer) As Object
                 Dim value = MyBase.GetValue(rowIndex)
@@ -5036,6 +5201,24 @@ Namespace Global.Gizmox.WebGUI.Forms
                 If (value Is Nothing OrElse TypeOf value Is DBNull) AndAlso column IsNot Nothing Then Return column.Text
                 Return value
             End Function
+
+            Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+                Get
+                    Return Value
+                End Get
+                Set(value As Object)
+                    Me.Value = value
+                End Set
+            End Property
+
+            Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+                Get
+                    Return Style
+                End Get
+                Set(value As SWF.DataGridViewCellStyle)
+                    Style = value
+                End Set
+            End Property
         End Class
     End Class
 
@@ -5067,6 +5250,21 @@ Namespace Global.Gizmox.WebGUI.Forms
         Property CustomTemplate As String
         Sub ForceApply()
         Sub UnregisterClientAction()
+
+        ''' <summary>The controls a control holds.</summary>
+        Class ControlCollection
+            Inherits SWF.Control.ControlCollection
+
+            Public Sub New(owner As SWF.Control)
+                MyBase.New(owner)
+            End Sub
+        End Class
+    End Interface
+
+    ''' <summary>A grid cell; the cells of the stand-in's columns implement it.</summary>
+    Public Interface DataGridViewCell
+        Property Value As Object
+        Property Style As SWF.DataGridViewCellStyle
     End Interface
 
 End Namespace
