@@ -4678,13 +4678,22 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Sub
 
         Protected Overrides Sub OnFormClosed(e As SWF.FormClosedEventArgs)
-            If _dialogOwner IsNot Nothing Then
-                _dialogOwner.Enabled = True
-                _dialogOwner.Activate()
-                _dialogOwner = Nothing
-            End If
+            ReleaseOwner()
             MyBase.OnFormClosed(e)
             RaiseEvent FormClosed(Me, New FormClosedEventArgs(e.CloseReason))
+        End Sub
+
+        ''' <summary>A dialog disposed without being closed frees its owner too.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then ReleaseOwner()
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Private Sub ReleaseOwner()
+            If _dialogOwner Is Nothing Then Return
+            _dialogOwner.Enabled = True
+            _dialogOwner.Activate()
+            _dialogOwner = Nothing
         End Sub
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
