@@ -32,4 +32,21 @@ Public Class GizmoxTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EscolherData_AbreEmHojeEImprimeODiaEscolhidoSemHoras()
+        Using janela As New EscolherData()
+            Dim impresso As Date = Nothing
+            AddHandler janela.PodeImprimir, Sub(dia) impresso = dia
+            janela.PopulateForm()
+            janela.ShowDialog()
+
+            Dim calendario = CType(janela.Controls.Find("MVData", True).Single(), MonthCalendar)
+            Assert.Equal(Date.Today, calendario.SelectionStart.Date)
+            calendario.SetDate(New Date(2024, 3, 15))
+            CType(janela.Controls.Find("BtImprimir", True).Single(), Button).PerformClick()
+
+            Assert.Equal(New Date(2024, 3, 15), impresso)
+        End Using
+    End Sub
+
 End Class
