@@ -7,42 +7,41 @@ Namespace Global.Gizmox.WebGUI.Common.Resources
 
     ''' <summary>A picture the screen shows, fetched from where the handle points; it converts to an Image.</summary>
     Public MustInherit Class ResourceHandle
+        Private _image As Image
+
         ''' <summary>The picture's bytes, or Nothing when there is none.</summary>
         Protected MustOverride Function GetBytes() As Byte()
 
-        ''' <summary>The picture; a blank 16x16 one where the bytes are missing.</summary>
+        ''' <summary>The picture (fetched once); a blank 16x16 one where the bytes are missing.</summary>
         Public Function ToImage() As Image
-            Dim bytes = GetBytes()
-            If bytes Is Nothing OrElse bytes.Length = 0 Then Return New Bitmap(16, 16)
-            Return Image.FromStream(New MemoryStream(bytes))
+            If _image Is Nothing Then
+                Dim bytes = GetBytes()
+                _image = If(bytes Is Nothing OrElse bytes.Length = 0, New Bitmap(16, 16), Image.FromStream(New MemoryStream(bytes)))
+            End If
+            Return _image
         End Function
+
+        Protected Sub SetImage(image As Image)
+            _image = image
+        End Sub
 
         Public Shared Widening Operator CType(handle As ResourceHandle) As Image
             Return If(handle Is Nothing, Nothing, handle.ToImage())
         End Operator
     End Class
 
-    ''' <summary>A picture embedded in an assembly, found by its resource name (or the end of it).</summary>
+    ''' <summary>A picture of the application's own art, under its file name.</summary>
     Public Class AssemblyResourceHandle
         Inherits ResourceHandle
-        Public ReadOnly Property Assembly As Reflection.Assembly
         Public ReadOnly Property Name As String
 
-        Public Sub New(type As Type, name As String)
-            Me.Assembly = type.Assembly : Me.Name = name
-        End Sub
-
-        Public Sub New(name As String)
-            Me.New(If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetCallingAssembly()).GetTypes()(0), name)
+        Public Sub New(name As String, image As Image)
+            Me.Name = name
+            SetImage(image)
         End Sub
 
         Protected Overrides Function GetBytes() As Byte()
-            Dim found = Assembly.GetManifestResourceNames().FirstOrDefault(Function(n) n = Name OrElse n.EndsWith("." & Name, StringComparison.OrdinalIgnoreCase))
-            If found Is Nothing Then Return Nothing
-            Using s = Assembly.GetManifestResourceStream(found), m As New MemoryStream()
-                s.CopyTo(m)
-                Return m.ToArray()
-            End Using
+            Return Nothing
         End Function
     End Class
 

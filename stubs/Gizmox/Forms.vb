@@ -3031,6 +3031,7 @@ Namespace Global.Gizmox.WebGUI.Forms
             MyBase.OnKeyPress(e)
             Dim args As New KeyPressEventArgs(e.KeyChar) With {.Handled = e.Handled}
             RaiseEvent KeyPress(Me, args)
+            e.KeyChar = args.KeyChar
             e.Handled = args.Handled
         End Sub
 
