@@ -21,27 +21,28 @@ Namespace Global.Gizmox.WebGUI.Common.Resources
             Return _image
         End Function
 
-        Protected Sub SetImage(image As Image)
-            _image = image
-        End Sub
-
         Public Shared Widening Operator CType(handle As ResourceHandle) As Image
             Return If(handle Is Nothing, Nothing, handle.ToImage())
         End Operator
     End Class
 
-    ''' <summary>A picture of the application's own art, under its file name.</summary>
+    ''' <summary>A picture embedded in an assembly, found by its resource name (or the end of it).</summary>
     Public Class AssemblyResourceHandle
         Inherits ResourceHandle
+        Public ReadOnly Property Assembly As Reflection.Assembly
         Public ReadOnly Property Name As String
 
-        Public Sub New(name As String, image As Image)
-            Me.Name = name
-            SetImage(image)
+        Public Sub New(type As Type, name As String)
+            Me.Assembly = type.Assembly : Me.Name = name
         End Sub
 
         Protected Overrides Function GetBytes() As Byte()
-            Return Nothing
+            Dim found = Assembly.GetManifestResourceNames().FirstOrDefault(Function(n) n = Name OrElse n.EndsWith("." & Name, StringComparison.OrdinalIgnoreCase))
+            If found Is Nothing Then Return Nothing
+            Using s = Assembly.GetManifestResourceStream(found), m As New MemoryStream()
+                s.CopyTo(m)
+                Return m.ToArray()
+            End Using
         End Function
     End Class
 
