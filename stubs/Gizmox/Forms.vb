@@ -3968,8 +3968,19 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-        ''' <summary>The first day of the week in the drop-down calendar.</summary>
-        Public Property CalendarFirstDayOfWeek As Day = Day.Default
+        Private _firstDay As Day = Day.Default
+        ''' <summary>The first day of the week in the drop-down calendar (Mono's picker keeps that calendar in a field of its own).</summary>
+        Public Property CalendarFirstDayOfWeek As Day
+            Get
+                Return _firstDay
+            End Get
+            Set(value As Day)
+                _firstDay = value
+                Dim field = GetType(SWF.DateTimePicker).GetField("month_calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dim calendar = TryCast(field?.GetValue(Me), SWF.MonthCalendar)
+                If calendar IsNot Nothing Then calendar.FirstDayOfWeek = CType(value, SWF.Day)
+            End Set
+        End Property
 
         ''' <summary>Raised after the value changed, as the browser queues the change.</summary>
         Public Event ValueChangedQueued As EventHandler
