@@ -352,6 +352,21 @@ Namespace Global.Gizmox.WebGUI.Forms
                     Return System.Windows.Forms.BorderStyle.FixedSingle
             End Select
         End Function
+
+        ''' <summary>Draws a control's border in its colours and widths, in the line the style names.</summary>
+        Public Sub Paint(control As System.Windows.Forms.Control, g As System.Drawing.Graphics, style As BorderStyle, color As BorderColor, width As BorderWidth)
+            If color Is Nothing OrElse ToWinForms(style) = System.Windows.Forms.BorderStyle.None Then Return
+            Dim line = System.Windows.Forms.ButtonBorderStyle.Solid
+            Select Case style
+                Case BorderStyle.Dotted : line = System.Windows.Forms.ButtonBorderStyle.Dotted
+                Case BorderStyle.Dashed : line = System.Windows.Forms.ButtonBorderStyle.Dashed
+                Case BorderStyle.Fixed3D, BorderStyle.Inset, BorderStyle.Sunken, BorderStyle.Groove : line = System.Windows.Forms.ButtonBorderStyle.Inset
+                Case BorderStyle.Outset, BorderStyle.Raised, BorderStyle.Shadow : line = System.Windows.Forms.ButtonBorderStyle.Outset
+            End Select
+            Dim w = If(width, New BorderWidth(1))
+            System.Windows.Forms.ControlPaint.DrawBorder(g, control.ClientRectangle, color.Left, w.Left, line, color.Top, w.Top, line,
+                                                         color.Right, w.Right, line, color.Bottom, w.Bottom, line)
+        End Sub
     End Module
 
 End Namespace

@@ -362,21 +362,52 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.Label
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Private _borderStyle As BorderStyle
-        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
         Public Shadows Property BorderStyle As BorderStyle
             Get
                 Return _borderStyle
             End Get
             Set(value As BorderStyle)
                 _borderStyle = value
-                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+                ApplyBorder()
             End Set
         End Property
-        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
@@ -550,21 +581,52 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.Panel
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Private _borderStyle As BorderStyle
-        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
         Public Shadows Property BorderStyle As BorderStyle
             Get
                 Return _borderStyle
             End Get
             Set(value As BorderStyle)
                 _borderStyle = value
-                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+                ApplyBorder()
             End Set
         End Property
-        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
@@ -738,21 +800,52 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.FlowLayoutPanel
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Private _borderStyle As BorderStyle
-        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
         Public Shadows Property BorderStyle As BorderStyle
             Get
                 Return _borderStyle
             End Get
             Set(value As BorderStyle)
                 _borderStyle = value
-                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+                ApplyBorder()
             End Set
         End Property
-        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
@@ -926,21 +1019,52 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.TableLayoutPanel
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
+        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Private _borderStyle As BorderStyle
-        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
         Public Shadows Property BorderStyle As BorderStyle
             Get
                 Return _borderStyle
             End Get
             Set(value As BorderStyle)
                 _borderStyle = value
-                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+                ApplyBorder()
             End Set
         End Property
-        Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -3219,20 +3343,6 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.UserControl
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
-
-        Private _borderStyle As BorderStyle
-        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
-            Get
-                Return _borderStyle
-            End Get
-            Set(value As BorderStyle)
-                _borderStyle = value
-                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
-            End Set
-        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The request the screen runs in.</summary>
@@ -3248,6 +3358,51 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Return WebContext.Current
             End Get
         End Property
+
+        Private _borderStyle As BorderStyle
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
@@ -4628,9 +4783,6 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.Form
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
-        Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The request the screen runs in.</summary>
@@ -4706,6 +4858,50 @@ Namespace Global.Gizmox.WebGUI.Forms
             _dialogOwner.Enabled = True
             _dialogOwner.Activate()
             _dialogOwner = Nothing
+        End Sub
+
+        Private _borderStyle As BorderStyle
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
+        Public Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
         End Sub
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
