@@ -270,7 +270,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>Largest file accepted, in bytes (0: any size).</summary>
         Public Property MaxFileSize As Integer
         Public Property DialogResult As SWF.DialogResult = SWF.DialogResult.None
-        Public ReadOnly Property Files As New List(Of Common.Resources.HttpPostedFileHandle)
+        Public ReadOnly Property Files As New FileCollection()
 
         Public Event FileOk As CancelEventHandler
         Public Event Closed As EventHandler
@@ -281,6 +281,31 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Return If(Files.Count > 0, Files(0), Nothing)
             End Get
         End Property
+
+        ''' <summary>The chosen files by name (enumerating gives the names), or by position.</summary>
+        Public Class FileCollection
+            Inherits System.Collections.Specialized.NameObjectCollectionBase
+
+            Default Public ReadOnly Property Item(index As Integer) As Common.Resources.HttpPostedFileHandle
+                Get
+                    Return CType(BaseGet(index), Common.Resources.HttpPostedFileHandle)
+                End Get
+            End Property
+
+            Default Public ReadOnly Property Item(name As String) As Common.Resources.HttpPostedFileHandle
+                Get
+                    Return CType(BaseGet(name), Common.Resources.HttpPostedFileHandle)
+                End Get
+            End Property
+
+            Friend Sub Add(file As Common.Resources.HttpPostedFileHandle)
+                BaseAdd(file.PostedFileName, file)
+            End Sub
+
+            Friend Sub Clear()
+                BaseClear()
+            End Sub
+        End Class
 
         Public Function ShowDialog() As SWF.DialogResult
             Dim ui = Threading.SynchronizationContext.Current
