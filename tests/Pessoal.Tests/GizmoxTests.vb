@@ -49,4 +49,24 @@ Public Class GizmoxTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub JDiasSubRef_SoAceitaDiasInteiros()
+        Using janela As New JDiasSubRef()
+            Dim gravados As Double = -1
+            AddHandler janela.AlterouDados, Sub(total) gravados = total
+            janela.PopulateForm(22)
+            janela.ShowDialog()
+
+            Dim dias = CType(janela.Controls.Find("txtDias", True).Single(), TextBox)
+            Assert.Equal("22", dias.Text)
+            dias.Text = "2,5"
+            Assert.False(janela.ValidateChildren())
+            dias.Text = "21"
+            Assert.True(janela.ValidateChildren())
+            CType(janela.Controls.Find("CmdGravar", True).Single(), Button).PerformClick()
+
+            Assert.Equal(21.0, gravados)
+        End Using
+    End Sub
+
 End Class
