@@ -12,6 +12,7 @@ Imports System.Web.SessionState
 Public Module Programa
     <STAThread>
     Sub Main()
+        If Environment.GetCommandLineArgs().Contains("--web") Then WebHost.Servidor.Corre(New WebAPI.CustomBootstrapper()) : Return
         HttpContext.Current = CriaContexto()
         HttpContext.Current.Session("MyUserName") = ConfigurationManager.AppSettings("UtilizadorSessao")
     End Sub
