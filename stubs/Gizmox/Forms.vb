@@ -13,6 +13,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -186,6 +190,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -354,9 +362,56 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.Label
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Private _borderStyle As BorderStyle
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -526,9 +581,56 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.Panel
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Private _borderStyle As BorderStyle
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -698,9 +800,56 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.FlowLayoutPanel
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Private _borderStyle As BorderStyle
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -870,9 +1019,52 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.TableLayoutPanel
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Private _borderStyle As BorderStyle
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -1044,7 +1236,23 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -1216,7 +1424,23 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -1388,7 +1612,23 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -1560,6 +1800,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
@@ -1732,7 +1984,23 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -1905,6 +2173,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -2091,6 +2363,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             If Url <> "" Then Process.Start(Url)
         End Sub
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -2261,6 +2537,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The value the user has typed or chosen.</summary>
@@ -2275,6 +2563,10 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         ''' <summary>Whether the value changed since the last round trip.</summary>
         Public Property CurrentValueChanged As Boolean
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -2443,6 +2735,7 @@ Namespace Global.Gizmox.WebGUI.Forms
     Public Class TabControl
         Inherits SWF.TabControl
         Implements Control
+        Implements System.ComponentModel.ISupportInitialize
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
@@ -2457,6 +2750,14 @@ Namespace Global.Gizmox.WebGUI.Forms
                 SelectedTab = value
             End Set
         End Property
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+            SuspendLayout()
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            ResumeLayout()
+        End Sub
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -2628,6 +2929,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The tip shown over the page's tab.</summary>
@@ -2810,6 +3123,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Raised when the user presses Enter in the box.</summary>
@@ -2830,6 +3155,7 @@ Namespace Global.Gizmox.WebGUI.Forms
             MyBase.OnKeyPress(e)
             Dim args As New KeyPressEventArgs(e.KeyChar) With {.Handled = e.Handled}
             RaiseEvent KeyPress(Me, args)
+            e.KeyChar = args.KeyChar
             e.Handled = args.Handled
         End Sub
 
@@ -2844,6 +3170,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             End If
             MyBase.OnValidating(e)
         End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -3013,8 +3343,6 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.UserControl
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The request the screen runs in.</summary>
@@ -3030,6 +3358,55 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Return WebContext.Current
             End Get
         End Property
+
+        Private _borderStyle As BorderStyle
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            MyBase.BorderStyle = If(_borderColor Is Nothing, BorderStyles.ToWinForms(_borderStyle), SWF.BorderStyle.None)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -3214,6 +3591,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -3388,6 +3769,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property CustomStyle As String = ""
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
+
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             Invalidate()
@@ -3560,6 +3945,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderWidth As BorderWidth
         Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -3734,8 +4123,19 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-        ''' <summary>The first day of the week in the drop-down calendar.</summary>
-        Public Property CalendarFirstDayOfWeek As Day = Day.Default
+        Private _firstDay As Day = Day.Default
+        ''' <summary>The first day of the week in the drop-down calendar (Mono's picker keeps that calendar in a field of its own).</summary>
+        Public Property CalendarFirstDayOfWeek As Day
+            Get
+                Return _firstDay
+            End Get
+            Set(value As Day)
+                _firstDay = value
+                Dim field = GetType(SWF.DateTimePicker).GetField("month_calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dim calendar = TryCast(field?.GetValue(Me), SWF.MonthCalendar)
+                If calendar IsNot Nothing Then calendar.FirstDayOfWeek = CType(value, SWF.Day)
+            End Set
+        End Property
 
         ''' <summary>Raised after the value changed, as the browser queues the change.</summary>
         Public Event ValueChangedQueued As EventHandler
@@ -3744,6 +4144,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             MyBase.OnValueChanged(e)
             RaiseEvent ValueChangedQueued(Me, e)
         End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -3916,6 +4320,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
         Public Property CustomStyle As String = ""
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Raised when the user presses Enter in the box.</summary>
@@ -3925,6 +4341,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             MyBase.OnKeyDown(e)
             If e.KeyCode = SWF.Keys.Enter Then RaiseEvent EnterKeyDown(Me, New KeyEventArgs(e.KeyData))
         End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -4097,6 +4517,18 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean Implements Component.AllowDrag
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
+
+        Private _borderStyle As BorderStyle
+        ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
+        Public Shadows Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                MyBase.BorderStyle = BorderStyles.ToWinForms(value)
+            End Set
+        End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Public Sub New()
@@ -4167,6 +4599,21 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent CellBeginEdit(Me, args)
             e.Cancel = args.Cancel
         End Sub
+
+        ''' <summary>How cells are selected; selecting whole columns turns the columns' automatic sorting into sorting by code.</summary>
+        Public Shadows Property SelectionMode As SWF.DataGridViewSelectionMode
+            Get
+                Return MyBase.SelectionMode
+            End Get
+            Set(value As SWF.DataGridViewSelectionMode)
+                If value = SWF.DataGridViewSelectionMode.FullColumnSelect OrElse value = SWF.DataGridViewSelectionMode.ColumnHeaderSelect Then
+                    For Each column As SWF.DataGridViewColumn In Columns
+                        If column.SortMode = SWF.DataGridViewColumnSortMode.Automatic Then column.SortMode = SWF.DataGridViewColumnSortMode.Programmatic
+                    Next
+                End If
+                MyBase.SelectionMode = value
+            End Set
+        End Property
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -4336,9 +4783,6 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.Form
         Implements Control
         Public Property AllowDrag As Boolean
-        Public Property BorderColor As BorderColor
-        Public Property BorderWidth As BorderWidth
-        Public Property BorderStyle As BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>The request the screen runs in.</summary>
@@ -4365,10 +4809,13 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         ''' <summary>
         ''' Shows the form as Visual WebGUI shows a dialog: the call returns at once, the form stays over its owner (the
-        ''' active form), which takes no input until the form closes; the outcome arrives through the form's events.
+        ''' active form, else the last one opened that takes input), which takes no input until the form closes; the
+        ''' outcome arrives through the form's events.
         ''' </summary>
         Public Shadows Function ShowDialog() As SWF.DialogResult
-            Return ShowDialog(SWF.Form.ActiveForm)
+            Dim owner = SWF.Form.ActiveForm
+            If owner Is Nothing OrElse owner Is Me Then owner = SWF.Application.OpenForms.Cast(Of SWF.Form)().LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible AndAlso f.Enabled)
+            Return ShowDialog(owner)
         End Function
 
         Public Shadows Function ShowDialog(owner As SWF.IWin32Window) As SWF.DialogResult
@@ -4395,14 +4842,71 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Sub
 
         Protected Overrides Sub OnFormClosed(e As SWF.FormClosedEventArgs)
-            If _dialogOwner IsNot Nothing Then
-                _dialogOwner.Enabled = True
-                _dialogOwner.Activate()
-                _dialogOwner = Nothing
-            End If
+            ReleaseOwner()
             MyBase.OnFormClosed(e)
             RaiseEvent FormClosed(Me, New FormClosedEventArgs(e.CloseReason))
         End Sub
+
+        ''' <summary>A dialog disposed without being closed frees its owner too.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then ReleaseOwner()
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Private Sub ReleaseOwner()
+            If _dialogOwner Is Nothing Then Return
+            _dialogOwner.Enabled = True
+            _dialogOwner.Activate()
+            _dialogOwner = Nothing
+        End Sub
+
+        Private _borderStyle As BorderStyle
+        Private _borderColor As BorderColor
+        Private _borderWidth As BorderWidth
+
+        ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
+        Public Property BorderStyle As BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyle)
+                _borderStyle = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderColor As BorderColor
+            Get
+                Return _borderColor
+            End Get
+            Set(value As BorderColor)
+                _borderColor = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Public Property BorderWidth As BorderWidth
+            Get
+                Return _borderWidth
+            End Get
+            Set(value As BorderWidth)
+                _borderWidth = value
+                ApplyBorder()
+            End Set
+        End Property
+
+        Private Sub ApplyBorder()
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As SWF.PaintEventArgs)
+            MyBase.OnPaint(e)
+            BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
+        End Sub
+
+        Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
+            Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
+        End Function
 
         ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
         Public Sub ForceApply() Implements Control.ForceApply
@@ -4591,6 +5095,25 @@ Namespace Global.Gizmox.WebGUI.Forms
 
     Public Class DataGridViewComboBoxCell
         Inherits SWF.DataGridViewComboBoxCell
+        Implements DataGridViewCell
+
+        Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+            Get
+                Return Value
+            End Get
+            Set(value As Object)
+                Me.Value = value
+            End Set
+        End Property
+
+        Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+            Get
+                Return Style
+            End Get
+            Set(value As SWF.DataGridViewCellStyle)
+                Style = value
+            End Set
+        End Property
     End Class
 
     Public Class MenuItem
@@ -4672,7 +5195,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits DataGridViewColumn
 
         Public Sub New()
-            MyBase.New(New SWF.DataGridViewTextBoxCell())
+            MyBase.New(New TextBoxCell())
             SortMode = SWF.DataGridViewColumnSortMode.Automatic
         End Sub
 
@@ -4684,15 +5207,61 @@ Namespace Global.Gizmox.WebGUI.Forms
                 SetOnCells(Of SWF.DataGridViewTextBoxCell)(Sub(c) c.MaxInputLength = value)
             End Set
         End Property
+
+        Private Class TextBoxCell
+            Inherits SWF.DataGridViewTextBoxCell
+            Implements DataGridViewCell
+
+            Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+                Get
+                    Return Value
+                End Get
+                Set(value As Object)
+                    Me.Value = value
+                End Set
+            End Property
+
+            Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+                Get
+                    Return Style
+                End Get
+                Set(value As SWF.DataGridViewCellStyle)
+                    Style = value
+                End Set
+            End Property
+        End Class
     End Class
 
     Public Class DataGridViewCheckBoxColumn
         Inherits DataGridViewColumn
 
         Public Sub New()
-            MyBase.New(New SWF.DataGridViewCheckBoxCell())
+            MyBase.New(New CheckBoxCell())
             DefaultCellStyle.Alignment = SWF.DataGridViewContentAlignment.MiddleCenter
         End Sub
+
+        Private Class CheckBoxCell
+            Inherits SWF.DataGridViewCheckBoxCell
+            Implements DataGridViewCell
+
+            Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+                Get
+                    Return Value
+                End Get
+                Set(value As Object)
+                    Me.Value = value
+                End Set
+            End Property
+
+            Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+                Get
+                    Return Style
+                End Get
+                Set(value As SWF.DataGridViewCellStyle)
+                    Style = value
+                End Set
+            End Property
+        End Class
     End Class
 
     Public Class DataGridViewComboBoxColumn
@@ -4802,6 +5371,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>An image cell that also shows resource handles, and the column's picture when empty.</summary>
         Private Class ImageCell
             Inherits SWF.DataGridViewImageCell
+            Implements DataGridViewCell
 
             Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As SWF.DataGridViewCellStyle, valueTypeConverter As System.ComponentModel.TypeConverter, formattedValueTypeConverter As System.ComponentModel.TypeConverter, context As SWF.DataGridViewDataErrorContexts) As Object
                 If TypeOf value Is Common.Resources.ResourceHandle Then Return CType(value, Common.Resources.ResourceHandle).ToImage()
@@ -4809,6 +5379,24 @@ Namespace Global.Gizmox.WebGUI.Forms
                 If (value Is Nothing OrElse TypeOf value Is DBNull) AndAlso column?.Image IsNot Nothing Then Return column.Image
                 Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
             End Function
+
+            Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+                Get
+                    Return Value
+                End Get
+                Set(value As Object)
+                    Me.Value = value
+                End Set
+            End Property
+
+            Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+                Get
+                    Return Style
+                End Get
+                Set(value As SWF.DataGridViewCellStyle)
+                    Style = value
+                End Set
+            End Property
         End Class
     End Class
 
@@ -4822,6 +5410,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>A button cell whose caption is the column's Text when the cell holds no value.</summary>
         Private Class ButtonCell
             Inherits SWF.DataGridViewButtonCell
+            Implements DataGridViewCell
 
             Protected Overrides Function GetValue(rowIndex As Integer) As Object
                 Dim value = MyBase.GetValue(rowIndex)
@@ -4829,6 +5418,24 @@ Namespace Global.Gizmox.WebGUI.Forms
                 If (value Is Nothing OrElse TypeOf value Is DBNull) AndAlso column IsNot Nothing Then Return column.Text
                 Return value
             End Function
+
+            Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
+                Get
+                    Return Value
+                End Get
+                Set(value As Object)
+                    Me.Value = value
+                End Set
+            End Property
+
+            Private Property Cell_Style As SWF.DataGridViewCellStyle Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Style
+                Get
+                    Return Style
+                End Get
+                Set(value As SWF.DataGridViewCellStyle)
+                    Style = value
+                End Set
+            End Property
         End Class
     End Class
 
@@ -4860,6 +5467,21 @@ Namespace Global.Gizmox.WebGUI.Forms
         Property CustomTemplate As String
         Sub ForceApply()
         Sub UnregisterClientAction()
+
+        ''' <summary>The controls a control holds.</summary>
+        Class ControlCollection
+            Inherits SWF.Control.ControlCollection
+
+            Public Sub New(owner As SWF.Control)
+                MyBase.New(owner)
+            End Sub
+        End Class
+    End Interface
+
+    ''' <summary>A grid cell; the cells of the stand-in's columns implement it.</summary>
+    Public Interface DataGridViewCell
+        Property Value As Object
+        Property Style As SWF.DataGridViewCellStyle
     End Interface
 
 End Namespace

@@ -36,6 +36,10 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Sub New(all As Integer)
             Left = all : Top = all : Right = all : Bottom = all
         End Sub
+
+        Public Shared Widening Operator CType(all As Integer) As BorderWidth
+            Return New BorderWidth(all)
+        End Operator
     End Class
 
     ''' <summary>Inner or outer spacing; turns into and from the WinForms Padding.</summary>
@@ -58,6 +62,13 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Padding(p.Left, p.Top, p.Right, p.Bottom)
         End Operator
     End Structure
+
+    ''' <summary>Messages to the user, as the WinForms message box shows them.</summary>
+    Public NotInheritable Class MessageBox
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As SWF.DialogResult
+            Return SWF.MessageBox.Show(SWF.Form.ActiveForm, text, caption, CType(buttons, SWF.MessageBoxButtons), CType(icon, SWF.MessageBoxIcon))
+        End Function
+    End Class
 
     ''' <summary>The mouse pointers, as the WinForms cursors.</summary>
     Public NotInheritable Class Cursors
@@ -259,7 +270,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>Largest file accepted, in bytes (0: any size).</summary>
         Public Property MaxFileSize As Integer
         Public Property DialogResult As SWF.DialogResult = SWF.DialogResult.None
-        Public ReadOnly Property Files As New List(Of Common.Resources.HttpPostedFileHandle)
+        Public ReadOnly Property Files As New FileCollection()
 
         Public Event FileOk As CancelEventHandler
         Public Event Closed As EventHandler
@@ -270,6 +281,31 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Return If(Files.Count > 0, Files(0), Nothing)
             End Get
         End Property
+
+        ''' <summary>The chosen files by name (enumerating gives the names), or by position.</summary>
+        Public Class FileCollection
+            Inherits System.Collections.Specialized.NameObjectCollectionBase
+
+            Default Public ReadOnly Property Item(index As Integer) As Common.Resources.HttpPostedFileHandle
+                Get
+                    Return CType(BaseGet(index), Common.Resources.HttpPostedFileHandle)
+                End Get
+            End Property
+
+            Default Public ReadOnly Property Item(name As String) As Common.Resources.HttpPostedFileHandle
+                Get
+                    Return CType(BaseGet(name), Common.Resources.HttpPostedFileHandle)
+                End Get
+            End Property
+
+            Friend Sub Add(file As Common.Resources.HttpPostedFileHandle)
+                BaseAdd(file.PostedFileName, file)
+            End Sub
+
+            Friend Sub Clear()
+                BaseClear()
+            End Sub
+        End Class
 
         Public Function ShowDialog() As SWF.DialogResult
             Dim ui = Threading.SynchronizationContext.Current
