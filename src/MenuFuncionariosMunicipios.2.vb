@@ -95,8 +95,8 @@ Partial Public Class MenuFuncionariosMunicipios
 
         ' Files for this export are gathered in a per-school folder under the temporary path, and
         ' that folder becomes the zip.
-        If Not My.Computer.FileSystem.DirectoryExists(_PathRoot & "\" & _NomeEscola) Then
-            My.Computer.FileSystem.CreateDirectory(_PathRoot & "\" & _NomeEscola)
+        If Not My.Computer.FileSystem.DirectoryExists(_PathRoot & "/" & _NomeEscola) Then
+            My.Computer.FileSystem.CreateDirectory(_PathRoot & "/" & _NomeEscola)
         End If
 
         ' GeraFicheirosMunicipio runs in the background and reads _LPK, _DictExp, _PathRoot and
@@ -111,7 +111,7 @@ Partial Public Class MenuFuncionariosMunicipios
             Dim FileName As String = ""
             'Pessoal
             DT = sMun.GetListaPessoal(Date.Now.Year, _LPK)
-            FileName = _PathRoot & "\" & _NomeEscola & "\Pessoal.xls"
+            FileName = _PathRoot & "/" & _NomeEscola & "/Pessoal.xls"
             Using MS As New MemoryStream()
                 DT.ToExcelStream(MS)
                 Using file As New FileStream(FileName, FileMode.Create)
@@ -125,7 +125,7 @@ Partial Public Class MenuFuncionariosMunicipios
 
             'DESCENDENTES
             DT = sMun.GetListaDescendesntes(_LPK)
-            FileName = _PathRoot & "\" & _NomeEscola & "\Pessoal_Descendentes.xls"
+            FileName = _PathRoot & "/" & _NomeEscola & "/Pessoal_Descendentes.xls"
             Using MS As New MemoryStream
                 DT.ToExcelStream(MS)
                 Using file As New FileStream(FileName, FileMode.Create)
@@ -136,7 +136,7 @@ Partial Public Class MenuFuncionariosMunicipios
 
             'DESCONTOS
             DT = sMun.GetListaDescontos(_LPK)
-            FileName = _PathRoot & "\" & _NomeEscola & "\Pessoal_Descontos.xls"
+            FileName = _PathRoot & "/" & _NomeEscola & "/Pessoal_Descontos.xls"
             Using MS As New MemoryStream
                 DT.ToExcelStream(MS)
                 Using file As New FileStream(FileName, FileMode.Create)
@@ -172,11 +172,11 @@ Partial Public Class MenuFuncionariosMunicipios
         End If
 
         Dim ZipName As String = _NomeEscola & ".zip"
-        Dim ZipCompletePath As String = _PathRoot & "\" & ZipName
+        Dim ZipCompletePath As String = _PathRoot & "/" & ZipName
         Dim FZ As ICSharpCode.SharpZipLib.Zip.FastZip = New ICSharpCode.SharpZipLib.Zip.FastZip
         ' The zip is written to _PathRoot, beside the school folder rather than inside it, so the
         ' archive never includes itself. Recursion is off, so only top-level files are packed.
-        FZ.CreateZip(ZipCompletePath, _PathRoot & "\" & _NomeEscola, False, "")
+        FZ.CreateZip(ZipCompletePath, _PathRoot & "/" & _NomeEscola, False, "")
 
         SendFile(ZipCompletePath, ZipName)
 
@@ -184,11 +184,11 @@ Partial Public Class MenuFuncionariosMunicipios
         ' are ignored because the file has already been sent.
         Try
             File.Delete(ZipCompletePath)
-            Dim TheFiles() As String = Directory.GetFiles(_PathRoot & "\" & _NomeEscola)
+            Dim TheFiles() As String = Directory.GetFiles(_PathRoot & "/" & _NomeEscola)
             For Each TheFile In TheFiles
                 File.Delete(TheFile)
             Next
-            Directory.Delete(_PathRoot & "\" & _NomeEscola)
+            Directory.Delete(_PathRoot & "/" & _NomeEscola)
         Catch ex As Exception
 
         End Try

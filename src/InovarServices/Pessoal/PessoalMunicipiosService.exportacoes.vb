@@ -135,12 +135,12 @@ Namespace Global.InovarServices.Pessoal
             Return Tuple.Create(GetListaPessoal(Ano, LPK), GetListaDescendesntes(LPK))
         End Function
 
-        ''' <summary>MapaFerias.csv: the holidays (absences whose letter is F) of the chosen staff in the year, one line per day.</summary>
+        ''' <summary>MapaFerias.csv: the holidays (ImpressoesService.LetrasFerias) of the chosen staff in the year, one line per day.</summary>
         Public Function GetMapaFeriasCsv(Ano As Integer, LPK As List(Of Integer)) As StringBuilder
             Dim sb As New StringBuilder("Processo;Nome;NumeroMunicipio;Data" & vbCrLf)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT p.Numproc, p.Nome, p.NumeroFuncionarioMunicipio, ff.Data_Falta FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario " &
-                "JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta WHERE f.Letra = 'F' AND YEAR(ff.Data_Falta) = @ano AND p.PK_Pessoal IN (" & Lista(LPK) & ") ORDER BY p.Nome, ff.Data_Falta",
+                "JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta WHERE f.Letra IN ('" & String.Join("','", ImpressoesService.LetrasFerias) & "') AND YEAR(ff.Data_Falta) = @ano AND p.PK_Pessoal IN (" & Lista(LPK) & ") ORDER BY p.Nome, ff.Data_Falta",
                 SQL.Parameter("ano", Ano))
             For Each r As DataRow In dt.Rows
                 sb.Append(Txt(r(0)) & ";" & Txt(r(1)) & ";" & Txt(r(2)) & ";" & CDate(r(3)).ToString("dd-MM-yyyy") & vbCrLf)
