@@ -37,3 +37,83 @@ CREATE TABLE IF NOT EXISTS `LigacaoFaltasLORRIRIA` (
   `CodigoSS` VARCHAR(50) NULL,
   `CodigoCGA` VARCHAR(50) NULL
 );
+
+-- The school's codes for the payroll files (DadosEscolaService.DaDadosEscola).
+ALTER TABLE `Escola`
+  ADD COLUMN IF NOT EXISTS `DescricaoSS` VARCHAR(255) NULL,
+  ADD COLUMN IF NOT EXISTS `FicheiroDGT_Codigo` VARCHAR(255) NULL,
+  ADD COLUMN IF NOT EXISTS `FicheiroDGT_Balcao` VARCHAR(255) NULL,
+  ADD COLUMN IF NOT EXISTS `FicheiroDGT_ContaEmissora` VARCHAR(255) NULL;
+
+-- The month's bank transfer file (BancosService.DaFicheiroBanco) and its lines.
+CREATE TABLE IF NOT EXISTS `FicheiroBanco` (
+  `PK_FicheiroBanco` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `Ano_Ficheiro` INT NOT NULL,
+  `Mes_Ficheiro` INT NOT NULL,
+  `NIB_Escola` VARCHAR(50) NULL,
+  `IBAN_Escola` VARCHAR(50) NULL,
+  `SWIFT_Escola` VARCHAR(20) NULL,
+  `Referencia_Escola` VARCHAR(255) NULL,
+  `Data_Transferencia` DATETIME NULL
+);
+
+CREATE TABLE IF NOT EXISTS `LinhaFicheiroBanco` (
+  `PK_LinhaFicheiro` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_FicheiroBanco` INT NOT NULL,
+  `FK_Pessoal` INT NULL,
+  `Numero_Processo` INT NULL,
+  `Nome_Funcionario` VARCHAR(255) NULL,
+  `NIB_Funcionario` VARCHAR(50) NULL,
+  `_IBANFuncionario` VARCHAR(50) NULL,
+  `_BICSWIFTFuncionario` VARCHAR(20) NULL,
+  `Codigo_Banco` VARCHAR(20) NULL,
+  `Nome_Banco` VARCHAR(255) NULL,
+  `Fonte_Financiamento` INT NULL,
+  `Valor_Abonos` DOUBLE NULL, `Valor_Descontos` DOUBLE NULL, `Valor_Receber` DOUBLE NULL,
+  `Valor_111Abonos` DOUBLE NULL, `Valor_111Descontos` DOUBLE NULL, `Valor_111Receber` DOUBLE NULL,
+  `Valor_123Abonos` DOUBLE NULL, `Valor_123Descontos` DOUBLE NULL, `Valor_123Receber` DOUBLE NULL,
+  `Valor_242Abonos` DOUBLE NULL, `Valor_242Descontos` DOUBLE NULL, `Valor_242Receber` DOUBLE NULL
+);
+
+-- The DGT file numbers of a school's month.
+CREATE TABLE IF NOT EXISTS `NumeroFicheiroDGT` (
+  `PK_NumeroFicheiroDGT` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `Numero` VARCHAR(50) NOT NULL,
+  `UtilizadorLog` VARCHAR(255) NULL
+);
+
+-- IGEFE SEPA exports (FicheiroSepaIGEFEService): one row per export of a month, one log row per FF file saved or sent.
+CREATE TABLE IF NOT EXISTS `ExportacaoIGEFESepa` (
+  `PK_ExportacaoIGEFESepa` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `CodigoEscola` VARCHAR(50) NULL,
+  `DataExportacao` DATETIME NULL,
+  `UtilizadorLog` VARCHAR(255) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `ExportacaoIGEFESepaLOG` (
+  `PK_ExportacaoIGEFESepaLOG` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_ExportacaoIGEFESepa` INT NOT NULL,
+  `Iban` VARCHAR(50) NULL,
+  `Swift` VARCHAR(20) NULL,
+  `Referencia` VARCHAR(255) NULL,
+  `DataRD` DATETIME NULL,
+  `VersaoSoftware` VARCHAR(100) NULL,
+  `EnviouFicheiro` TINYINT(1) NOT NULL DEFAULT 0,
+  `EnvioSucesso` TINYINT(1) NOT NULL DEFAULT 0,
+  `RelatorioErros` LONGBLOB NULL,
+  `RelatorioEnvio` TEXT NULL,
+  `Ficheiro` LONGBLOB NULL,
+  `NomeFicheiro` VARCHAR(255) NULL,
+  `EnderecoIP` VARCHAR(100) NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `UtilizadorLog` VARCHAR(255) NULL,
+  `FF` VARCHAR(20) NULL,
+  `DataEnvio` DATETIME NULL
+);

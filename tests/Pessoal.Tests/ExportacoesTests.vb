@@ -13,6 +13,8 @@ Public Class ExportacoesTests
     Private Shared Sub Sessao(escola As String)
         HttpContext.Current = Programa.CriaContexto()
         HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
         UserHelper.EscolaNomeEscolaImpressao = escola
         UserHelper.AnoCivilAtivoNaSessao = 2026
     End Sub
@@ -84,5 +86,97 @@ Public Class ExportacoesTests
         Dim marcas = SQL.Q(SQL.BdItem.Pessoal, "SELECT ExportarParaMunicipio FROM Pessoal WHERE Nome LIKE 'TesteMun %' ORDER BY Nome")
         Assert.True(CBool(marcas.Rows(0)(0)))
         Assert.False(CBool(marcas.Rows(1)(0)))
+    End Sub
+
+    ''' <summary>The open dialogs of a type (the program's dialogs return at once and stay open).</summary>
+    Private Shared Function Abertos(Of T As System.Windows.Forms.Form)() As List(Of T)
+        Return System.Windows.Forms.Application.OpenForms.OfType(Of T).ToList
+    End Function
+
+    Private Shared Sub FechaTudo()
+        For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
+            f.Close()
+        Next
+    End Sub
+
+    ''' <summary>A school of its own with a payroll month (March 2026), a funds request of FF 111 and the month's bank file of two staff; the SEPA screen on that month.</summary>
+    Private Shared Function EcraSEPA() As MenuIGEFESEPA
+        Sessao("Escola SEPA")
+        UserHelper.IDDaEscola = 9650
+        For Each s In {"DELETE FROM Escola WHERE PK_Escola = 9650", "DELETE FROM VencimentosMeses WHERE Fk_Escola = 9650",
+                       "DELETE FROM RequisicaoFundos WHERE Ano_Requisicao = 2026 AND Mes_Requisicao = 3",
+                       "DELETE l FROM LinhaFicheiroBanco l JOIN FicheiroBanco f ON f.PK_FicheiroBanco = l.FK_FicheiroBanco WHERE f.FK_Escola = 9650",
+                       "DELETE FROM FicheiroBanco WHERE FK_Escola = 9650", "DELETE FROM Feriados WHERE DataFeriado = '2026-04-03'",
+                       "INSERT INTO Feriados (DataFeriado, NomeFeriado) VALUES ('2026-04-03', 'Sexta-feira Santa')",
+                       "INSERT INTO Escola (PK_Escola, NomeEscola, CodigoEscolaMISI, Iban, Swift_Bic) VALUES (9650, 'Escola SEPA', '165000', 'PT50003506510000000000133', 'CGDIPTPL')",
+                       "INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (9650, 2026, 3, 1)",
+                       "INSERT INTO RequisicaoFundos (Ano_Requisicao, Mes_Requisicao, Numero_Requisicao, FF_Requisicao, Valor_Requisicao) VALUES (2026, 3, 1, 111, 2500)",
+                       "INSERT INTO FicheiroBanco (FK_Escola, Ano_Ficheiro, Mes_Ficheiro) VALUES (9650, 2026, 3)",
+                       "INSERT INTO LinhaFicheiroBanco (FK_FicheiroBanco, Nome_Funcionario, _IBANFuncionario, _BICSWIFTFuncionario, Fonte_Financiamento, Valor_Receber, Valor_111Receber) " &
+                       "SELECT PK_FicheiroBanco, 'Ana Sepa', 'PT50001800000000000000011', 'BCOMPTPL', 111, 1200.5, 1200.5 FROM FicheiroBanco WHERE FK_Escola = 9650 UNION ALL " &
+                       "SELECT PK_FicheiroBanco, 'Rui Sepa', 'PT50003300000000000000022', 'BCOMPTPL', 111, 1000, 1000 FROM FicheiroBanco WHERE FK_Escola = 9650"}
+            SQL.X(SQL.BdItem.Pessoal, s)
+        Next
+        FechaTudo()
+        Dim ecra As New MenuIGEFESEPA
+        ecra.PopulateForm()
+        Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAno").SelectedValue = 2026
+        Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbMes").SelectedValue = 3
+        Return ecra
+    End Function
+
+    ''' <summary>The transfer date of a SEPA file: a Saturday and a holiday are refused with the code's message; a working day goes on to the confirmation.</summary>
+    <Fact>
+    Public Sub SEPA_DataDeTransferenciaNaoPodeSerFimDeSemanaNemFeriado()
+        Using ecra = EcraSEPA()
+            Assert.Equal("165000", Membro(Of Gizmox.WebGUI.Forms.TextBox)(ecra, "txtCodigoEscola_Agrupamento").Text)
+            Dim data = Membro(Of Gizmox.WebGUI.Forms.DateTimePicker)(ecra, "dtpDiaTransferencia")
+            For Each recusada In {#4/4/2026#, #4/3/2026#}
+                data.Value = recusada
+                Chama(ecra, "BtEnviar_Click")
+                Assert.Contains(Abertos(Of MyOKMessageBox)(), Function(m) m.ConteudoMensagem.Contains("Data para transferência inválida"))
+                Assert.Empty(Abertos(Of MyYesOrNoMessageBox)())
+                FechaTudo()
+            Next
+            data.Value = #4/6/2026#
+            Chama(ecra, "BtEnviar_Click")
+            Assert.Empty(Abertos(Of MyOKMessageBox)())
+            Assert.Equal("Gerar e Gravar Ficheiro SEPA para o IGEFE", Assert.Single(Abertos(Of MyYesOrNoMessageBox)()).ConteudoMensagem)
+            FechaTudo()
+        End Using
+    End Sub
+
+    ''' <summary>MenuIGEFESEPA's send: the month's bank file becomes a pain.001 file of FF 111 that reaches the IGEFE stand-in, and the log row keeps IGEFE's answer and the zip.</summary>
+    <Fact>
+    Public Sub SEPA_FicheiroEnviadoAoIGEFE()
+        Dim igefe As New ServidorIGEFE(ConfigurationManager.AppSettings("IGEFEUrl"))
+        igefe.Start()
+        Try
+            Using ecra = EcraSEPA()
+                Membro(Of Gizmox.WebGUI.Forms.DateTimePicker)(ecra, "dtpDiaTransferencia").Value = #4/6/2026#
+                Membro(Of Gizmox.WebGUI.Forms.CheckBox)(ecra, "ckbExportar").Checked = True
+                Chama(ecra, "BtEnviar_Click")
+                Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+                Chama(Assert.Single(Abertos(Of JIGEFESepaDetails)()), "BtGravar_Click")
+                Dim limite = Date.Now.AddSeconds(30)
+                While SQL.Q(SQL.BdItem.Pessoal, "SELECT 1 FROM ExportacaoIGEFESepaLOG l JOIN ExportacaoIGEFESepa x ON x.PK_ExportacaoIGEFESepa = l.FK_ExportacaoIGEFESepa WHERE x.FK_Escola = 9650").Rows.Count = 0 AndAlso Date.Now < limite
+                    System.Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+            End Using
+            Dim p = Assert.Single(igefe.Recebidos)
+            Assert.Equal("/sepa", p.Caminho)
+            Dim log = SQL.Q(SQL.BdItem.Pessoal, "SELECT l.EnviouFicheiro, l.EnvioSucesso, l.RelatorioEnvio, l.FF, l.NomeFicheiro, l.Ficheiro FROM ExportacaoIGEFESepaLOG l " &
+                            "JOIN ExportacaoIGEFESepa x ON x.PK_ExportacaoIGEFESepa = l.FK_ExportacaoIGEFESepa WHERE x.FK_Escola = 9650").Rows(0)
+            Assert.True(CBool(log("EnviouFicheiro")))
+            Assert.True(CBool(log("EnvioSucesso")), log("RelatorioEnvio").ToString)
+            Assert.Contains("2 transferências, total 2200.50 EUR, execução 2026-04-06", log("RelatorioEnvio").ToString)
+            Assert.Equal("111", log("FF").ToString)
+            Assert.Equal("SEPA_165000_202603_FF111.zip", log("NomeFicheiro").ToString)
+            Assert.Equal(p.Corpo, CType(log("Ficheiro"), Byte()))
+        Finally
+            igefe.Stop()
+            FechaTudo()
+        End Try
     End Sub
 End Class
