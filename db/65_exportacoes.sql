@@ -117,3 +117,37 @@ CREATE TABLE IF NOT EXISTS `ExportacaoIGEFESepaLOG` (
   `FF` VARCHAR(20) NULL,
   `DataEnvio` DATETIME NULL
 );
+
+-- Sends of absences to the municipality's SIGA (PessoalMunicipiosService, WebAPI.Send_FaltasPessoal).
+CREATE TABLE IF NOT EXISTS `LogMunicipioExpFaltas` (
+  `PK_LogMunicipioExpFaltas` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Ano` INT NOT NULL,
+  `DataEnvio` DATETIME NOT NULL,
+  `Ficheiro` LONGBLOB NULL,
+  `NomeFicheiro` VARCHAR(255) NULL,
+  `Sucesso` TINYINT(1) NOT NULL DEFAULT 0,
+  `Erros` TEXT NULL,
+  `UtilizadorLog` VARCHAR(255) NULL,
+  `BaseUrl` VARCHAR(500) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `LogFaltasEnviadasSIGA` (
+  `PK_LogFaltasEnviadasSIGA` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_LogMunicipioExpFaltas` INT NOT NULL,
+  `FKFaltaFuncionario` INT NOT NULL,
+  `DataFalta` DATE NULL,
+  `Sucesso` TINYINT(1) NOT NULL DEFAULT 0,
+  `Info` TEXT NULL,
+  `ComAnexo` TINYINT(1) NOT NULL DEFAULT 0,
+  `Apagada` TINYINT(1) NOT NULL DEFAULT 0,
+  `FK_LogApagada` INT NULL
+);
+
+CREATE TABLE IF NOT EXISTS `LogAnexosPosterioresSIGA` (
+  `PK_LogAnexosPosterioresSIGA` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_LogMunicipioExpFaltas` INT NOT NULL,
+  `FKFaltaFuncionario` INT NOT NULL
+);
+
+-- The absence an attachment justifies (sent to SIGA with it).
+ALTER TABLE `AnexoFalta` ADD COLUMN IF NOT EXISTS `Fk_FaltaFuncionario` INT NULL;

@@ -46,6 +46,7 @@ Namespace Global.TaskBarEx
                 If _unique AndAlso Not Running.Add(_taskName) Then Throw New InvalidOperationException("A tarefa " & _taskName & " já está a correr.")
             End SyncLock
             Dim ui = If(Threading.SynchronizationContext.Current, New WindowsFormsSynchronizationContext())
+            Dim sessao = System.Web.HttpContext.Current
             Show(Form.ActiveForm)
             Threading.Tasks.Task.Run(
                 Sub()
@@ -57,7 +58,11 @@ Namespace Global.TaskBarEx
                         SyncLock Running
                             Running.Remove(_taskName)
                         End SyncLock
-                        ui.Post(Sub(state) Ended(), Nothing)
+                        ui.Post(Sub(state)
+                                    ' The program's session (UserHelper) goes with the screen's thread, which Mono's posting does not carry.
+                                    System.Web.HttpContext.Current = sessao
+                                    Ended()
+                                End Sub, Nothing)
                     End Try
                 End Sub)
         End Sub

@@ -106,7 +106,9 @@ Public Class ExportacoesTests
         For Each s In {"DELETE FROM Escola WHERE PK_Escola = 9650", "DELETE FROM VencimentosMeses WHERE Fk_Escola = 9650",
                        "DELETE FROM RequisicaoFundos WHERE Ano_Requisicao = 2026 AND Mes_Requisicao = 3",
                        "DELETE l FROM LinhaFicheiroBanco l JOIN FicheiroBanco f ON f.PK_FicheiroBanco = l.FK_FicheiroBanco WHERE f.FK_Escola = 9650",
-                       "DELETE FROM FicheiroBanco WHERE FK_Escola = 9650", "DELETE FROM Feriados WHERE DataFeriado = '2026-04-03'",
+                       "DELETE FROM FicheiroBanco WHERE FK_Escola = 9650",
+                       "DELETE l FROM ExportacaoIGEFESepaLOG l JOIN ExportacaoIGEFESepa x ON x.PK_ExportacaoIGEFESepa = l.FK_ExportacaoIGEFESepa WHERE x.FK_Escola = 9650",
+                       "DELETE FROM ExportacaoIGEFESepa WHERE FK_Escola = 9650", "DELETE FROM Feriados WHERE DataFeriado = '2026-04-03'",
                        "INSERT INTO Feriados (DataFeriado, NomeFeriado) VALUES ('2026-04-03', 'Sexta-feira Santa')",
                        "INSERT INTO Escola (PK_Escola, NomeEscola, CodigoEscolaMISI, Iban, Swift_Bic) VALUES (9650, 'Escola SEPA', '165000', 'PT50003506510000000000133', 'CGDIPTPL')",
                        "INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (9650, 2026, 3, 1)",
@@ -176,6 +178,67 @@ Public Class ExportacoesTests
             Assert.Equal(p.Corpo, CType(log("Ficheiro"), Byte()))
         Finally
             igefe.Stop()
+            FechaTudo()
+        End Try
+    End Sub
+
+    ''' <summary>MenuMunicipioSIGA_V2's send, in the school's culture (pt-PT dates): the chosen staff member's absence of the year goes to SIGA (directory, token, absence) through the stand-in, the log keeps the success and the spreadsheet is downloaded; a second search finds nothing left to send.</summary>
+    <Fact>
+    Public Sub SIGA_FaltaEnviadaERegistada()
+        Dim siga As New ServidorSIGA(ConfigurationManager.AppSettings("SIGAUrl"))
+        siga.Start()
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("pt-PT")
+        System.Globalization.CultureInfo.DefaultThreadCurrentCulture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Sessao("Escola SIGA")
+            UserHelper.EscolaCodigoEscolaMISI = "165000"
+            UserHelper.Escola_EndPointFaltasSIGA = ""
+            UserHelper.Escola_LoginFaltasSIGA = "escola"
+            UserHelper.Escola_PasswFaltasSIGA = "segredo"
+            For Each s In {"DELETE e FROM LogFaltasEnviadasSIGA e JOIN FaltasFuncionario ff ON ff.PK_FaltaFuncionario = e.FKFaltaFuncionario JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome LIKE 'TesteSiga %'",
+                           "DELETE ff FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome LIKE 'TesteSiga %'",
+                           "DELETE FROM Pessoal WHERE Nome LIKE 'TesteSiga %'", "DELETE FROM LogMunicipioExpFaltas WHERE Ano = 2026",
+                           "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, NumeroFuncionarioMunicipio) VALUES (9201, 'TesteSiga Eva', 'N', '245678901', '501')",
+                           "INSERT INTO FaltasFuncionario (Id_Funcionario, Data_Falta, Horas) SELECT PK_Pessoal, '2026-03-10', 0 FROM Pessoal WHERE Nome = 'TesteSiga Eva'"}
+                SQL.X(SQL.BdItem.Pessoal, s)
+            Next
+            FechaTudo()
+            Dim ff = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT ff.PK_FaltaFuncionario FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome = 'TesteSiga Eva'").Rows(0)(0))
+            Dim xls = Download("Exp_Faltas_Ate_31-03-2026.xls")
+            File.Delete(xls)
+            Using ecra As New MenuMunicipioSIGA_V2
+                ecra.PopulateForm()
+                Membro(Of Gizmox.WebGUI.Forms.MaskedTextBox)(ecra, "txtDataFim").Text = "31-03-2026"
+                Dim func = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(ecra, "DGFuncionarios")
+                Dim colF = Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtExpImp").Index
+                For Each r As Gizmox.WebGUI.Forms.DataGridViewRow In func.Rows
+                    r.Cells(colF).Value = (CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).Nome = "TesteSiga Eva")
+                Next
+                Chama(ecra, "btProcuraFaltas_Click")
+                Dim faltas = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(ecra, "DGFaltas")
+                Dim linha = Assert.Single(faltas.Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow))
+                linha.Cells(Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtEnviarFalta").Index).Value = True
+                Chama(ecra, "btEnviarFaltas_Click")
+                Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+                EsperaDownload(xls)
+                Assert.True(File.Exists(xls))
+                Chama(ecra, "btProcuraFaltas_Click")
+                Assert.Empty(faltas.Rows)
+            End Using
+            Dim recebida = siga.Faltas(ff)
+            Assert.Equal("245678901", CStr(recebida("nif")))
+            Assert.Equal("2026-03-10", CStr(recebida("faultDate")))
+            Assert.Equal("165000", CStr(recebida("schoolMISI")))
+            Assert.Equal("501", CStr(recebida("mechanographicNumber")))
+            Dim log = SQL.Q(SQL.BdItem.Pessoal, "SELECT l.Sucesso, e.Sucesso, e.Info FROM LogMunicipioExpFaltas l JOIN LogFaltasEnviadasSIGA e ON e.FK_LogMunicipioExpFaltas = l.PK_LogMunicipioExpFaltas WHERE e.FKFaltaFuncionario = @ff", SQL.Parameter("ff", ff)).Rows(0)
+            Assert.True(CBool(log(0)))
+            Assert.True(CBool(log(1)))
+            Assert.Contains("TesteSiga Eva em 10-03-2026 registada", log(2).ToString)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            System.Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
+            siga.Stop()
             FechaTudo()
         End Try
     End Sub

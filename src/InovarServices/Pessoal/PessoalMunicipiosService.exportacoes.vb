@@ -147,5 +147,61 @@ Namespace Global.InovarServices.Pessoal
             Next
             Return sb
         End Function
+        ''' <summary>
+        ''' The absences of the staff between two dates not yet received by the municipality's SIGA, with what the platform asks for;
+        ''' Recebido_Com_Sucesso and Info_Rececao are filled by the send.
+        ''' </summary>
+        Public Function ExpFaltasParaMunicipio_SIGA(LPK As List(Of Integer), DataIni As Date, DataFim As Date) As DataTable
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT p.Numproc AS Processo, p.Nome, p.NumContribuinte AS NIF, ff.Id_Falta AS ID_Falta, f.Letra AS Codigo_Falta, f.Descr AS Descricao_Falta, " &
+                "DATE_FORMAT(ff.Data_Falta, '%d-%m-%Y') AS Data, DATE_FORMAT(ff.Data_Falta, '%Y-%m-%d') AS DataFaltaComoString, " &
+                "IF(COALESCE(ff.Horas, 0) > 0 OR COALESCE(ff.Tempo, 0) > 0 OR COALESCE(ff.MeioDia, 0) = 1, 0, 1) AS Dia_Completo, CAST(COALESCE(ff.Horas, 0) AS DOUBLE) AS Horas, " &
+                "p.NumeroFuncionarioMunicipio AS Numero_Municipio, IF(p.Docente = 'S', 'Docente', 'Não Docente') AS CategoriaProfissional, ff.PK_FaltaFuncionario AS FKFaltaFuncionario, " &
+                "EXISTS (SELECT 1 FROM AnexoFalta a WHERE a.Fk_FaltaFuncionario = ff.PK_FaltaFuncionario) AS FaltaComAnexosJustificacao, " &
+                "DATE_FORMAT(COALESCE(ff.DataDeferido, ff.Data_Falta), '%Y-%m-%d') AS DataCriacaoFaltaComoString " &
+                "FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario LEFT JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta " &
+                "WHERE ff.Id_Funcionario IN (" & Lista(LPK) & ") AND DATE(ff.Data_Falta) BETWEEN @d1 AND @d2 " &
+                "AND NOT EXISTS (SELECT 1 FROM LogFaltasEnviadasSIGA e WHERE e.FKFaltaFuncionario = ff.PK_FaltaFuncionario AND e.Sucesso = 1 AND e.Apagada = 0) ORDER BY p.Nome, ff.Data_Falta",
+                SQL.Parameter("d1", DataIni.Date), SQL.Parameter("d2", DataFim.Date))
+            dt.Columns.Add("Recebido_Com_Sucesso", GetType(Boolean))
+            dt.Columns.Add("Info_Rececao", GetType(String))
+            Return dt
+        End Function
+
+        ''' <summary>Logs a send to SIGA (the spreadsheet of the absences, the result) and which absence was received; the log's id.</summary>
+        Public Function SaveLogMunicipioExpFaltas(Ano As Integer, Ficheiro As Byte(), NomeFicheiro As String, Sucesso As Boolean, Erros As String, LogUtilizador As String, Faltas As DataTable, BaseUrl As String) As Integer
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO LogMunicipioExpFaltas (Ano, DataEnvio, Ficheiro, NomeFicheiro, Sucesso, Erros, UtilizadorLog, BaseUrl) VALUES (@a, NOW(), @f, @n, @s, @e, @u, @b)",
+                  SQL.Parameter("a", Ano), SQL.Parameter("f", Ficheiro), SQL.Parameter("n", NomeFicheiro), SQL.Parameter("s", Sucesso), SQL.Parameter("e", If(Erros, "")),
+                  SQL.Parameter("u", LogUtilizador), SQL.Parameter("b", BaseUrl))
+            Dim id = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT MAX(PK_LogMunicipioExpFaltas) FROM LogMunicipioExpFaltas").Rows(0)(0))
+            For Each r As DataRow In Faltas.Rows
+                SQL.X(SQL.BdItem.Pessoal, "INSERT INTO LogFaltasEnviadasSIGA (FK_LogMunicipioExpFaltas, FKFaltaFuncionario, DataFalta, Sucesso, Info, ComAnexo, Apagada) VALUES (@l, @ff, @d, @s, @i, @an, 0)",
+                      SQL.Parameter("l", id), SQL.Parameter("ff", r("FKFaltaFuncionario")), SQL.Parameter("d", Date.ParseExact(r("DataFaltaComoString").ToString, "yyyy-MM-dd", Nothing)),
+                      SQL.Parameter("s", Not IsDBNull(r("Recebido_Com_Sucesso")) AndAlso CBool(r("Recebido_Com_Sucesso"))), SQL.Parameter("i", Txt(r("Info_Rececao"))),
+                      SQL.Parameter("an", CBool(r("FaltaComAnexosJustificacao"))))
+            Next
+            Return id
+        End Function
+
+        ''' <summary>The absences SIGA was asked to delete: no longer counted as received (sent again when they are still here).</summary>
+        Public Sub SaveLogFaltasApagadasEnviadasSIGA(IDLog As Integer, LFKFaltaFuncionario As List(Of Integer))
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE LogFaltasEnviadasSIGA SET Apagada = 1, FK_LogApagada = @l WHERE Apagada = 0 AND FKFaltaFuncionario IN (" & Lista(LFKFaltaFuncionario) & ")", SQL.Parameter("l", IDLog))
+        End Sub
+
+        ''' <summary>The absences whose later justification went to SIGA.</summary>
+        Public Sub SaveLogAnexosPosterioresSIGA(IDLog As Integer, LFKFaltaFuncionario As List(Of Integer))
+            For Each id In LFKFaltaFuncionario
+                SQL.X(SQL.BdItem.Pessoal, "INSERT INTO LogAnexosPosterioresSIGA (FK_LogMunicipioExpFaltas, FKFaltaFuncionario) VALUES (@l, @ff)", SQL.Parameter("l", IDLog), SQL.Parameter("ff", id))
+            Next
+        End Sub
+
+        ''' <summary>The sends to SIGA of the year, newest first.</summary>
+        Public Function GetLOGMunicipioExpFaltas(Ano As Integer) As List(Of DTOExpPessoalMISILOG)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM LogMunicipioExpFaltas WHERE Ano = @a ORDER BY PK_LogMunicipioExpFaltas DESC", SQL.Parameter("a", Ano)).Rows.Cast(Of DataRow).Select(
+                Function(r) New DTOExpPessoalMISILOG With {.PK_ExpPessoalMISILOG = CInt(r("PK_LogMunicipioExpFaltas")), .Data_Envio = CDate(r("DataEnvio")).ToString("dd-MM-yyyy HH:mm"),
+                    .Enviou_Ficheiro = True, .Envio_Sucesso = CBool(r("Sucesso")), ._ResultadoExportacaoIGEFE = Txt(r("Erros")), .Relatorio_Envio = Txt(r("Erros")),
+                    .Ficheiro_ZIP = If(IsDBNull(r("Ficheiro")), Nothing, CType(r("Ficheiro"), Byte())), .Nome_FicheiroZIP = Txt(r("NomeFicheiro")), .Utilizador_Programa = Txt(r("UtilizadorLog"))}).ToList
+        End Function
+
     End Class
 End Namespace

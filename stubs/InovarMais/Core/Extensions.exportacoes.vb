@@ -1,4 +1,4 @@
-' Stand-in for more of the shared core library's extension methods (InovarMais.Core.Extensions): a date as SQL text, a stream's bytes, a table as an Excel 97-2003 sheet (NPOI).
+' Stand-in for more of the shared core library's extension methods (InovarMais.Core.Extensions): a date as SQL text, a stream's bytes, a table as an Excel 97-2003 sheet or its bytes (NPOI).
 Imports System.IO
 Imports System.Runtime.CompilerServices
 Imports NPOI.HSSF.UserModel
@@ -55,6 +55,15 @@ Namespace Global.InovarMais.Core.Extensions.Data
             Next
             wb.Write(stream, True)
         End Sub
+
+        ''' <summary>The table as the bytes of an .xls workbook (see ToExcelStream).</summary>
+        <Extension>
+        Public Function ExportToNewByteArrayExcel(table As DataTable) As Byte()
+            Using ms As New MemoryStream
+                ToExcelStream(table, ms)
+                Return ms.ToArray
+            End Using
+        End Function
     End Module
 
 End Namespace
