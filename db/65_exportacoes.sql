@@ -151,3 +151,54 @@ CREATE TABLE IF NOT EXISTS `LogAnexosPosterioresSIGA` (
 
 -- The absence an attachment justifies (sent to SIGA with it).
 ALTER TABLE `AnexoFalta` ADD COLUMN IF NOT EXISTS `Fk_FaltaFuncionario` INT NULL;
+
+-- IGEFE staff exports (IGEFEService, AgregadorExportacaoPessoalIgefe) and the school's GesEdu sign-in.
+ALTER TABLE `Pessoal`
+  ADD COLUMN IF NOT EXISTS `_ExportarParaIGEFE` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `Vinculo` INT NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `IDFuncionario` INT NULL;
+ALTER TABLE `Config`
+  ADD COLUMN IF NOT EXISTS `LoginGesEdu` VARCHAR(255) NULL,
+  ADD COLUMN IF NOT EXISTS `SenhaGesEdu` VARCHAR(255) NULL;
+
+CREATE TABLE IF NOT EXISTS `ExportacaoIGEFE` (
+  `PK_ExportacaoIGEFE` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `CodigoEscola` VARCHAR(50) NULL,
+  `DataExportacao` DATETIME NULL,
+  `UtilizadorLog` VARCHAR(255) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `ExportacaoIGEFELOG` (
+  `PK_ExportacaoIGEFELOG` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_ExportacaoIGEFE` INT NOT NULL,
+  `Data` DATETIME NOT NULL,
+  `VersaoSoftware` VARCHAR(100) NULL,
+  `EnviouFicheiro` TINYINT(1) NOT NULL DEFAULT 0,
+  `EnvioSucesso` TINYINT(1) NOT NULL DEFAULT 0,
+  `RelatorioErros` LONGBLOB NULL,
+  `RelatorioEnvio` TEXT NULL,
+  `Ficheiro` LONGBLOB NULL,
+  `NomeFicheiro` VARCHAR(255) NULL,
+  `EnderecoIP` VARCHAR(100) NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `UtilizadorLog` VARCHAR(255) NULL,
+  `CodigoEscola` VARCHAR(50) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `ExportacaoIGEFELOGPessoal` (
+  `PK_ExportacaoIGEFELOGPessoal` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_ExportacaoIGEFELOG` INT NOT NULL,
+  `FKPessoal` INT NOT NULL,
+  `Processo` INT NULL,
+  `Nome` VARCHAR(255) NULL,
+  `Docente` TINYINT(1) NOT NULL DEFAULT 0,
+  `CodUO` VARCHAR(50) NULL,
+  `FichPessoal` TINYINT(1) NOT NULL DEFAULT 0,
+  `FichFaltas` TINYINT(1) NOT NULL DEFAULT 0,
+  `FichVencimentos` TINYINT(1) NOT NULL DEFAULT 0,
+  `FichTempoServico` TINYINT(1) NOT NULL DEFAULT 0,
+  `FichCessacao` TINYINT(1) NOT NULL DEFAULT 0
+);

@@ -1,4 +1,4 @@
-' Stand-in for IGEFE's reception of the schools' files (HTTP on 127.0.0.1): takes the zipped SEPA transfer files (POST sepa) and the monthly staff export (POST pessoal), checks their shape and answers {"sucesso", "mensagem"}.
+' Stand-in for IGEFE's reception of the schools' files (HTTP on 127.0.0.1): takes the zipped SEPA transfer files (POST sepa) and the monthly staff export (POST pessoal, GesEdu sign-in), checks their shape and answers {"sucesso", "mensagem"}; answers the service time validation asked for the teachers (POST validacao).
 Imports System.IO
 Imports System.IO.Compression
 Imports System.Xml.Linq
@@ -33,6 +33,7 @@ Namespace Global.ServidoresLocais
 
         Protected Overrides Function Responde(p As PedidoRecebido) As Tuple(Of Integer, String, String)
             If p.Metodo <> "POST" Then Return Resposta(False, "Método não suportado")
+            If p.Caminho.TrimStart("/"c).ToLowerInvariant() = "validacao" Then Return Validacao(JObject.Parse(p.Texto))
             If String.IsNullOrEmpty(p.Cabecalhos("X-Escola")) Then Return Resposta(False, "Falta o código da escola")
             Dim ficheiros As Dictionary(Of String, Byte())
             Try
@@ -42,7 +43,11 @@ Namespace Global.ServidoresLocais
             End Try
             Select Case p.Caminho.TrimStart("/"c).ToLowerInvariant()
                 Case "sepa" : Return Sepa(ficheiros)
-                Case "pessoal" : Return Pessoal(ficheiros)
+                Case "pessoal"
+                    Dim aut = If(p.Cabecalhos("Authorization"), "")
+                    Dim cred = If(aut.StartsWith("Basic "), Text.Encoding.UTF8.GetString(Convert.FromBase64String(aut.Substring(6))), "")
+                    If cred.Split(":"c)(0) = "" OrElse Not cred.Contains(":") OrElse cred.EndsWith(":") Then Return Resposta(False, "Credenciais GesEdu em falta ou inválidas")
+                    Return Pessoal(ficheiros)
                 Case Else : Return Resposta(False, "Operação desconhecida: " & p.Caminho)
             End Select
         End Function
@@ -74,6 +79,17 @@ Namespace Global.ServidoresLocais
             Dim partes = ficheiros.OrderBy(Function(f) f.Key).Select(Function(f) f.Key & ": " &
                 Math.Max(0, Text.Encoding.UTF8.GetString(f.Value).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length - 1) & " registos")
             Return Resposta(True, "Recebido: " & String.Join(", ", partes))
+        End Function
+        ''' <summary>The service time validation asked for a year: each teacher of the request comes back, for that year, as received for analysis (no reasons yet); a request without teachers is refused.</summary>
+        Private Shared Function Validacao(pedido As JObject) As Tuple(Of Integer, String, String)
+            Dim docentes = If(TryCast(pedido("docentes"), JArray), New JArray)
+            Dim ano = CInt(pedido("ano"))
+            Dim resposta As New JArray(docentes.Select(Function(d) New JObject From {
+                {"nif", d("nif")}, {"sucesso", CStr(d("nif")).Length = 9}, {"mensagem", If(CStr(d("nif")).Length = 9, "Pedido recebido", "NIF inválido")},
+                {"docentes", New JArray(New JObject From {{"nif", d("nif")}, {"nome", d("nome")}, {"processo", d("processo")}, {"escalao", ""}, {"dataInicioEscalao", ""},
+                    {"recuperacao", New JArray(New JObject From {{"ano", ano}, {"estado", "Em análise"}, {"motivos", New JArray()}})}})}}))
+            If docentes.Count = 0 Then Return Tuple.Create(400, "application/json; charset=utf-8", "[]")
+            Return Tuple.Create(200, "application/json; charset=utf-8", resposta.ToString())
         End Function
     End Class
 End Namespace

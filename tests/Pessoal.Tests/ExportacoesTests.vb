@@ -99,8 +99,8 @@ Public Class ExportacoesTests
         Next
     End Sub
 
-    ''' <summary>A school of its own with a payroll month (March 2026), a funds request of FF 111 and the month's bank file of two staff; the SEPA screen on that month.</summary>
-    Private Shared Function EcraSEPA() As MenuIGEFESEPA
+    ''' <summary>A school of its own with a payroll month (March 2026), a funds request of FF 111 and the month's bank file of two staff.</summary>
+    Private Shared Sub EscolaDeTeste()
         Sessao("Escola SEPA")
         UserHelper.IDDaEscola = 9650
         For Each s In {"DELETE FROM Escola WHERE PK_Escola = 9650", "DELETE FROM VencimentosMeses WHERE Fk_Escola = 9650",
@@ -119,6 +119,11 @@ Public Class ExportacoesTests
                        "SELECT PK_FicheiroBanco, 'Rui Sepa', 'PT50003300000000000000022', 'BCOMPTPL', 111, 1000, 1000 FROM FicheiroBanco WHERE FK_Escola = 9650"}
             SQL.X(SQL.BdItem.Pessoal, s)
         Next
+    End Sub
+
+    ''' <summary>The SEPA screen of the test school on March 2026.</summary>
+    Private Shared Function EcraSEPA() As MenuIGEFESEPA
+        EscolaDeTeste()
         FechaTudo()
         Dim ecra As New MenuIGEFESEPA
         ecra.PopulateForm()
@@ -239,6 +244,58 @@ Public Class ExportacoesTests
             Threading.Thread.CurrentThread.CurrentCulture = cultura
             System.Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
             siga.Stop()
+            FechaTudo()
+        End Try
+    End Sub
+
+    ''' <summary>MenuIGEFE's send: the month's files (staff, and absences of the month before) go to the IGEFE stand-in with the GesEdu sign-in typed; the log keeps IGEFE's answer and which files carried the staff member.</summary>
+    <Fact>
+    Public Sub IGEFE_FicheirosDoMesEnviados()
+        Dim igefe As New ServidorIGEFE(ConfigurationManager.AppSettings("IGEFEUrl"))
+        igefe.Start()
+        Try
+            EscolaDeTeste()
+            For Each s In {"DELETE l FROM ExportacaoIGEFELOG l JOIN ExportacaoIGEFE x ON x.PK_ExportacaoIGEFE = l.FK_ExportacaoIGEFE WHERE x.FK_Escola = 9650",
+                           "DELETE FROM ExportacaoIGEFE WHERE FK_Escola = 9650",
+                           "DELETE ff FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome LIKE 'TesteIgefe %'",
+                           "DELETE FROM Pessoal WHERE Nome LIKE 'TesteIgefe %'",
+                           "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, NumeroSS_DescontaCGA, IBAN) VALUES (9301, 'TesteIgefe Rui', 'S', '234567890', '12345678901', 'PT50000700000000000000033')",
+                           "INSERT INTO FaltasFuncionario (Id_Funcionario, Data_Falta, Horas) SELECT PK_Pessoal, '2026-02-10', 0 FROM Pessoal WHERE Nome = 'TesteIgefe Rui'"}
+                SQL.X(SQL.BdItem.Pessoal, s)
+            Next
+            FechaTudo()
+            Using ecra As New MenuIGEFE
+                ecra.PopulateForm()
+                Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAno").SelectedValue = 2026
+                Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbMes").SelectedValue = 3
+                Membro(Of Gizmox.WebGUI.Forms.CheckBox)(ecra, "ckbExportar").Checked = True
+                Membro(Of Gizmox.WebGUI.Forms.TextBox)(ecra, "txtLoginGesEdu").Text = "gesedu"
+                Membro(Of Gizmox.WebGUI.Forms.TextBox)(ecra, "txtSenhaGesEdu").Text = "senha"
+                Chama(ecra, "BtEnviar_Click")
+                Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+                Dim limite = Date.Now.AddSeconds(30)
+                While SQL.Q(SQL.BdItem.Pessoal, "SELECT 1 FROM ExportacaoIGEFELOG l JOIN ExportacaoIGEFE x ON x.PK_ExportacaoIGEFE = l.FK_ExportacaoIGEFE WHERE x.FK_Escola = 9650").Rows.Count = 0 AndAlso Date.Now < limite
+                    System.Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+            End Using
+            Dim p = Assert.Single(igefe.Recebidos)
+            Assert.Equal("/pessoal", p.Caminho)
+            Assert.Equal("Basic " & Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("gesedu:senha")), p.Cabecalhos("Authorization"))
+            Using z As New ZipFile(New MemoryStream(p.Corpo))
+                Dim Le = Function(n As String) New StreamReader(z.GetInputStream(z.GetEntry(n))).ReadToEnd()
+                Assert.Contains("234567890;9301;TesteIgefe Rui;S;", Le("Pessoal.txt"))
+                Assert.Contains("234567890;2026-02-10;", Le("Assiduidade.txt"))
+            End Using
+            Dim log = SQL.Q(SQL.BdItem.Pessoal, "SELECT l.EnvioSucesso, l.RelatorioEnvio, g.FichPessoal, g.FichFaltas, g.FichCessacao FROM ExportacaoIGEFELOG l JOIN ExportacaoIGEFE x ON x.PK_ExportacaoIGEFE = l.FK_ExportacaoIGEFE " &
+                            "JOIN ExportacaoIGEFELOGPessoal g ON g.FK_ExportacaoIGEFELOG = l.PK_ExportacaoIGEFELOG WHERE x.FK_Escola = 9650 AND g.Nome = 'TesteIgefe Rui'").Rows(0)
+            Assert.True(CBool(log(0)), log(1).ToString)
+            Assert.StartsWith("Recebido: Assiduidade.txt:", log(1).ToString)
+            Assert.True(CBool(log(2)))
+            Assert.True(CBool(log(3)))
+            Assert.False(CBool(log(4)))
+        Finally
+            igefe.Stop()
             FechaTudo()
         End Try
     End Sub

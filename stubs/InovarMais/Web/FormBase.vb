@@ -110,9 +110,11 @@ Namespace Global.InovarMais.Core.Web
     Friend Class AsyncTasks
         Private _ui As Threading.SynchronizationContext
         Private _done As Action
+        Private _sessao As System.Web.HttpContext
 
         Public Sub Start(work As Action, done As Action)
             _ui = If(Threading.SynchronizationContext.Current, New System.Windows.Forms.WindowsFormsSynchronizationContext())
+            _sessao = System.Web.HttpContext.Current
             _done = done
             Threading.Tasks.Task.Run(
                 Sub()
@@ -128,7 +130,11 @@ Namespace Global.InovarMais.Core.Web
 
         Public Sub Finish()
             Dim done = Threading.Interlocked.Exchange(_done, Nothing)
-            If done IsNot Nothing Then _ui.Post(Sub(state) done(), Nothing)
+            ' The program's session (UserHelper) goes with the screen's thread, which Mono's posting does not carry.
+            If done IsNot Nothing Then _ui.Post(Sub(state)
+                                                    System.Web.HttpContext.Current = _sessao
+                                                    done()
+                                                End Sub, Nothing)
         End Sub
     End Class
 
