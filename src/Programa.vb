@@ -7,13 +7,13 @@ Imports System.Web.SessionState
 
 ''' <summary>
 ''' The program's start: the settings, a session for UserHelper (which keeps its state in
-''' HttpContext.Current.Session), the signed-in user named by the settings, then the main window.
+''' HttpContext.Current.Session), then the sign-in form, which opens the main window.
 ''' </summary>
 Public Module Programa
     <STAThread>
     Sub Main()
         HttpContext.Current = CriaContexto()
-        HttpContext.Current.Session("MyUserName") = ConfigurationManager.AppSettings("UtilizadorSessao")
+        System.Windows.Forms.Application.Run(New frmLogin)
     End Sub
 
     ''' <summary>

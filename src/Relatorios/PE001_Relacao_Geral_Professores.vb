@@ -4,6 +4,6 @@ Public Class PE001_Relacao_Geral_Professores
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoLectivo, NomeEscola", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "AnoLectivo, NomeEscola", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

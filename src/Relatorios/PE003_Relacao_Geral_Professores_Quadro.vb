@@ -4,6 +4,6 @@ Public Class PE003_Relacao_Geral_Professores_Quadro
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoLectivo", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "AnoLectivo", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

@@ -5,7 +5,7 @@ Public Class PE020_Mapa_Faltas_Anual_Nao_Docente
 
     Public Sub New()
         MyBase.New(Nothing, 1, "AnoLectivo, NomeFuncionario, NumProcesso",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape(),
             New ReportDocument("Sub2.rpt", 1, ""))
     End Sub

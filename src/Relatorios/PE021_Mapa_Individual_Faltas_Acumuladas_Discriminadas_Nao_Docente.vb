@@ -5,7 +5,7 @@ Public Class PE021_Mapa_Individual_Faltas_Acumuladas_Discriminadas_Nao_Docente
 
     Public Sub New()
         MyBase.New(Nothing, 1, "DataDeXaY, Nome, NumProcesso, NumeroMunicipio, PorDescontarVencimento",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape(),
             New ReportDocument("Sub2.rpt", 1, ""))
     End Sub

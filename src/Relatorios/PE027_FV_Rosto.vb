@@ -5,7 +5,7 @@ Public Class PE027_FV_Rosto
 
     Public Sub New()
         MyBase.New(Nothing, 1, "AnoEconomico, AsistenteTecnico, Categoria, Mes, NIF, NumFolha, QuantiaPagar, TotalDocentes, TotalNDocentes",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

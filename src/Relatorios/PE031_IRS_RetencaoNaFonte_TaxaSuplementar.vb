@@ -5,7 +5,7 @@ Public Class PE031_IRS_RetencaoNaFonte_TaxaSuplementar
 
     Public Sub New()
         MyBase.New(Nothing, 1, "Ano, MoradaEntidadePagadora, MoradaTitularRendimentos, NIF_EntidadePagadora, NIF_TitularRendimentos, Nome_EntidadePagadora, Nome_TitularRendimentos",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

@@ -4,6 +4,6 @@ Public Class PE033_Relacao_Bancos
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "Banco, Moeda", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "Banco, Moeda", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

@@ -5,7 +5,7 @@ Public Class PE034_Resumo_Bancos
 
     Public Sub New()
         MyBase.New(Nothing, 1, "Ano, FuncFF111, FuncFF123, FuncFF242, FuncFFTodas, Mes, Moeda, MostraDetalhes, NomeFF111, NomeFF123, NomeFF242, ValorFF111, ValorFF123, ValorFF242, ValorFFTodas",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

@@ -4,6 +4,6 @@ Public Class PE036_Guia_Descontos
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "Ano, Entidade, Mes", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "Ano, Entidade, Mes", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

@@ -4,6 +4,6 @@ Public Class PE037_Relacao_Descontos_CGA
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "Ano, Mes", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "Ano, Mes", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

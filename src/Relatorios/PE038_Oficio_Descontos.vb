@@ -5,7 +5,7 @@ Public Class PE038_Oficio_Descontos
 
     Public Sub New()
         MyBase.New(Nothing, 0, "Ano, Assunto, Cargo, CodigoPostal, EntidadeDescontos, Mes, Morada, NomeDetentorCargo, Oficio, Processo",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

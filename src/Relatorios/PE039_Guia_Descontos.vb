@@ -5,7 +5,7 @@ Public Class PE039_Guia_Descontos
 
     Public Sub New()
         MyBase.New(Nothing, 0, "Ano, Data, EntidadeDescontos, Guia, Importancia, Local, Mes, NIF, NomeFuncionario, NumeroConta, Quantia Entregue, SeparadorDe",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

@@ -5,7 +5,7 @@ Public Class PE040_Descontos_CPME
 
     Public Sub New()
         MyBase.New(Nothing, 0, "Ano, Banco, CodigoServicoDepositante, Data, Guia, Local, Mes, NomeEscola, NumConta, Quantia",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

@@ -4,6 +4,6 @@ Public Class PE041_ReceitaCaixaPrevidencia_MinisterioEducacao
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "Ano, CodigoDepositante, DesignacaoDepositante, Mes", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "Ano, CodigoDepositante, DesignacaoDepositante, Mes", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

@@ -5,7 +5,7 @@ Public Class PE044_RelacaoFaltas_PessoalDocente
 
     Public Sub New()
         MyBase.New(Nothing, 1, "Ano, Legenda, Mes, MostraSubReportLegenda, Ferias1..5, Faltas1..16",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape(),
             New ReportDocument("Sub2.rpt", 1, ""))
     End Sub

@@ -5,7 +5,7 @@ Public Class PE045_RelacaoFaltas_PessoalNaoDocente
 
     Public Sub New()
         MyBase.New(Nothing, 1, "Ano, Legenda, Mes, MostraSubReportLegenda, Ferias1..5, Faltas1..16",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape(),
             New ReportDocument("Sub2.rpt", 1, ""))
     End Sub

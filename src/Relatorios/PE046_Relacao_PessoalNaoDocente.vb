@@ -4,6 +4,6 @@ Public Class PE046_Relacao_PessoalNaoDocente
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "AnoLectivo, Vinculo", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "AnoLectivo, Vinculo", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

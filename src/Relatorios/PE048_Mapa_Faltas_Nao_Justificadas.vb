@@ -4,6 +4,6 @@ Public Class PE048_Mapa_Faltas_Nao_Justificadas
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "DataDeXaY", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "DataDeXaY", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

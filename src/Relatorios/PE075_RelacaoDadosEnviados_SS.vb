@@ -4,6 +4,6 @@ Public Class PE075_RelacaoDadosEnviados_SS
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "Ano, CodigoSS, MesReferencia, NIF, NomeEntidade, NumeroSS", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "Ano, CodigoSS, MesReferencia, NIF, NomeEntidade, NumeroSS", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

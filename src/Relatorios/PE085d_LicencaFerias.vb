@@ -5,7 +5,7 @@ Public Class PE085d_LicencaFerias
 
     Public Sub New()
         MyBase.New(Nothing, 1, "AnoLista, AssinaturaFuncionario, Cargo, Categoria, Dias_Ferias_A_Gozar, FaltasDescontar1, FaltasDescontar2, FaltasDescontar3, Ferias, FeriasJaGozadas, FeriasTempos, Nome, NumProc, TextoFaltasDescontar3",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

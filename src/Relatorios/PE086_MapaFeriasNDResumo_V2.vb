@@ -5,7 +5,7 @@ Public Class PE086_MapaFeriasNDResumo_V2
 
     Public Sub New()
         MyBase.New(Nothing, 1, "AnoLista, Cargo, Escola, IncluiPedidoFerias, MostraAssinatura, NomeDetentorCargo, TipoCategoria",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

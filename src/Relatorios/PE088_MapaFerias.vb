@@ -5,7 +5,7 @@ Public Class PE088_MapaFerias
 
     Public Sub New()
         MyBase.New(Nothing, 1, "AnoLista, Cargo, Escola, IncluiPedidoFerias, MostraAssinatura, NomeDetentorCargo, C1..52",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             Rodape())
     End Sub
 End Class

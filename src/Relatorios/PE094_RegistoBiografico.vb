@@ -5,7 +5,7 @@ Public Class PE094_RegistoBiografico
 
     Public Sub New()
         MyBase.New(Nothing, 1, "",
-            Cabecalho(),
+            Seccoes.Cabecalho(),
             New ReportDocument("Legenda.rpt", 1, ""),
             New ReportDocument("RegBioActividades.rpt", 1, ""),
             New ReportDocument("RegBioEscaloes.rpt", 1, ""),

@@ -4,6 +4,6 @@ Public Class PE098_Faltas_Vencimentos
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

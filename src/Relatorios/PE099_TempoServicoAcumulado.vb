@@ -4,6 +4,6 @@ Public Class PE099_TempoServicoAcumulado
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "Falta1, Falta2, Falta3, Falta4, LegendaFaltas, Nome, NumFunc", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "Falta1, Falta2, Falta3, Falta4, LegendaFaltas, Nome, NumFunc", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

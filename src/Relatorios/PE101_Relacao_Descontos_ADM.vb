@@ -4,6 +4,6 @@ Public Class PE101_Relacao_Descontos_ADM
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 1, "Ano, Mes, TipoDesconto", Cabecalho(), Rodape())
+        MyBase.New(Nothing, 1, "Ano, Mes, TipoDesconto", Seccoes.Cabecalho(), Rodape())
     End Sub
 End Class

@@ -5,6 +5,7 @@ Imports InovarServices.DALDTOs
 Imports Pessoal.Vars
 
 ''' <summary>The start-up hubs (Variaveis filling UserHelper) over the services, against the MariaDB that ./test.sh loads.</summary>
+<Collection("Sessao")>
 Public Class ServicesTests
 
     Private Const Admin As String = "admin@escola.example"

@@ -59,4 +59,30 @@ Namespace Global.InovarMais.Core.Bus
         End Sub
     End Class
 
+    ''' <summary>The messages the programs hand each other over the bus.</summary>
+    Public Class BusMessages
+
+        ''' <summary>A notice for the user of the session that sent it, shown once.</summary>
+        Public Class ShowNotification
+            Private ReadOnly _chamadoPor As New HashSet(Of String)
+
+            Public ReadOnly Property SessionId As String
+            Public ReadOnly Property message As String
+            Public ReadOnly Property Valor As Integer
+
+            Public Sub New(sessionId As String, message As String, valor As Integer)
+                Me.SessionId = sessionId
+                Me.message = message
+                Me.Valor = valor
+            End Sub
+
+            ''' <summary>True for another session's handler, or when this session already took the notice; the first call marks it taken.</summary>
+            Public Function AlreadyCalledBy(sessionId As String) As Boolean
+                SyncLock _chamadoPor
+                    Return sessionId <> Me.SessionId OrElse Not _chamadoPor.Add(sessionId)
+                End SyncLock
+            End Function
+        End Class
+    End Class
+
 End Namespace
