@@ -2,7 +2,6 @@ Imports System.Web.Security
 Imports VB = Microsoft.VisualBasic
 Imports System.Web
 Imports System.Web.HttpServerUtility
-Imports System.Web.HttpContext
 Imports Pessoal.Vars
 Imports InovarServices
 Imports InovarServices.DALDTOs

@@ -1,7 +1,7 @@
 Namespace Global.InovarServices.GLOBAL_.Politicas
 
     ''' <summary>Loads the program's policies (UserHelper.Politicas, one value for the whole process).</summary>
-    Public Class PoliticasController
+    Partial Public Class PoliticasController
 
         ''' <summary>The policies in force. No code reads a member of it yet.</summary>
         Public Class Politicas

@@ -1,0 +1,42 @@
+-- Tables the main window's start reads: the database's version (footer), the users' preferences
+-- (dashboard), the RGPD officer (RGPD button), the second-factor decisions (start-up MFA checks).
+USE Pessoal;
+
+-- One row per update of the database; the newest is the version shown.
+CREATE TABLE IF NOT EXISTS `VersaoBaseDados` (
+  `PK_VersaoBaseDados` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Major` INT NOT NULL,
+  `Minor` INT NOT NULL,
+  `DataActualizacao` DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP
+);
+INSERT INTO VersaoBaseDados (Major, Minor) SELECT 1, 0 FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM VersaoBaseDados);
+
+-- A value kept under a key (for example <PKPessoal>_PREF_DASHBOARD_PESSOAL).
+CREATE TABLE IF NOT EXISTS `Preferencias` (
+  `Chave` VARCHAR(150) NOT NULL PRIMARY KEY,
+  `Valor` TEXT NULL
+);
+
+USE RGPD;
+
+-- The users named data protection officers (DPO).
+CREATE TABLE IF NOT EXISTS `DPO` (
+  `FK_Utilizador` INT NOT NULL PRIMARY KEY
+);
+
+USE Utilizadores;
+
+-- Second factor per profile: required with no opt-out, or the supervisor's decision already taken.
+CREATE TABLE IF NOT EXISTS `MfaPerfil` (
+  `FK_PerfilDaAplicacao` INT NOT NULL PRIMARY KEY,
+  `Obrigatorio` TINYINT(1) NOT NULL DEFAULT 0,
+  `DecisaoGlobal` TINYINT(1) NULL
+);
+
+-- Users made to set up the second factor for an application.
+CREATE TABLE IF NOT EXISTS `MfaUtilizador` (
+  `FK_Utilizador` INT NOT NULL,
+  `FK_Aplicacao` INT NOT NULL,
+  `Forcado` TINYINT(1) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`FK_Utilizador`, `FK_Aplicacao`)
+);
