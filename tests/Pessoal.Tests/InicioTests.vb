@@ -34,7 +34,12 @@ Public Class InicioTests
 
     <Fact>
     Public Sub frmLogin_RecusaPasswordErradaEAceitaACerta()
-        Assert.False(Entrar("errada"))
+        HttpContext.Current = Programa.CriaContexto()
+        Dim login As New frmLogin
+        Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtPassword").Text = "errada"
+        Clica(login, "BtEntrar")
+        Dim aviso = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Single(Function(m) m.TituloMensagem = "Entrar")
+        aviso.Close()
         Assert.Null(HttpContext.Current.Session("MyUserName"))
         Assert.False(UserHelper.TipoUtilizadorProgramaAdministrador)
 
