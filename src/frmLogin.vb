@@ -28,6 +28,7 @@ Public Class frmLogin
     End Sub
 
     Private Sub frmLogin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Variaveis.CarregaPoliticas()
         Variaveis.CarregaDadosEscolaPaginaLogin()
         lblNomeEscola.Text = UserHelper.NomeEscolaPaginaLogin
     End Sub
