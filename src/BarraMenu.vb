@@ -55,12 +55,15 @@ Public Class BarraMenu
         RaiseEvent MenuClicked(MenuItem.Pessoal)
     End Sub
 
-    ''' <summary>Signs out: the open screen is closed, the session emptied and the sign-in form takes the window.</summary>
+    ''' <summary>Signs out: the open screen is closed, the session ended and the sign-in form takes the window.</summary>
     Public Sub SairDoPrograma()
         RaiseEvent MenuClicked(MenuItem.Sair)
-        If System.Web.HttpContext.Current?.Session IsNot Nothing Then
-            System.Web.HttpContext.Current.Session.Clear()
-            System.Web.HttpContext.Current.Session.Abandon()
+        Dim sessao = System.Web.HttpContext.Current?.Session
+        If sessao IsNot Nothing Then
+            sessao.Abandon()
+            ' Like a web session abandoned during a request, it is emptied once the current event is
+            ' over, so the code that called this (Inicial's start-up) still finishes.
+            If IsHandleCreated Then BeginInvoke(New Action(AddressOf sessao.Clear)) Else sessao.Clear()
         End If
         Context.Redirect("frmLogin.wgx")
     End Sub

@@ -92,10 +92,15 @@ Public Class InicioTests
         Dim c = NovoCabecalho()
         Dim clicados As New List(Of BarraMenu.MenuItem)
         AddHandler c.MenuClicked, Sub(item) clicados.Add(item)
+        c.FindForm().Show()
         c.MenuProfessor.SairDoPrograma()
         Assert.Equal("Sair", String.Join(" ", clicados))
+        ' The caller's event still reads the session; it is emptied once the event is over.
+        Assert.Equal(Admin, HttpContext.Current.Session("MyUserName"))
+        System.Windows.Forms.Application.DoEvents()
         Assert.Null(HttpContext.Current.Session("MyUserName"))
         Assert.False(UserHelper.TipoUtilizadorProgramaAdministrador)
         Assert.Null(UserHelper.LPerfis_Acesso_)
+        c.FindForm().Close()
     End Sub
 End Class
