@@ -79,7 +79,7 @@ Public Class JEditarDesconto
         Me.PreencheComboTipo()
         Me.FillTextBoxes()
         ' The accounting group is shown only for multi-currency schools.
-        Me.GBPoc.Visible = Me.UserHelper.EscolaMultiMoeda
+        Me.GBPoc.Visible = UserHelper.EscolaMultiMoeda
         Me.dirtyWarning.SetWarningsToEnableTo(True)
         Me.Cursor = Cursors.Default
 
@@ -182,7 +182,7 @@ Public Class JEditarDesconto
 
         ' Rounding defaults to 2 places when the field is blank or not numeric.
         Dim LA As Integer = 2
-        Dim Log As String = Me.UserHelper.LogUtilizadorIP
+        Dim Log As String = UserHelper.LogUtilizadorIP
 
         ' With nothing selected, the type falls back to percentage.
         LO = DescontosService.TipoDesconto.Percentagem.Id
