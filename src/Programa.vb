@@ -26,7 +26,7 @@ Public Module Programa
         Dim cm = GetType(ConfigurationManager)
         Dim proprias = cm.GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim lidos = Roles.Provider IsNot Nothing AndAlso Membership.Provider IsNot Nothing
-        Dim ctx As New HttpContext(New Hosting.SimpleWorkerRequest("", "", TextWriter.Null))
+        Dim ctx As New HttpContext(New Hosting.SimpleWorkerRequest("/", AppDomain.CurrentDomain.BaseDirectory, "", "", TextWriter.Null))
         Dim sessao As New HttpSessionStateContainer(Guid.NewGuid().ToString("N"), New SessionStateItemCollection(),
             New HttpStaticObjectsCollection(), 20, True, HttpCookieMode.UseCookies, SessionStateMode.InProc, False)
         SessionStateUtility.AddHttpSessionStateToContext(ctx, sessao)
