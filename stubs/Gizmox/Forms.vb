@@ -5439,8 +5439,14 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Class
     End Class
 
+    ''' <summary>What every component of a screen has: it can be disposed.</summary>
+    Public Interface ComponentBase
+        Inherits IDisposable
+    End Interface
+
     ''' <summary>What every control of a screen has; each control of the stand-in implements it.</summary>
     Public Interface Control
+        Inherits ComponentBase
         Property Enabled As Boolean
         Property Visible As Boolean
         Property Text As String
