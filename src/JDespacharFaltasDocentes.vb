@@ -1,6 +1,6 @@
 Imports InovarServices
 Imports InovarDal
-Imports System.Windows.Forms
+Imports Gizmox.WebGUI.Forms
 ''' <summary>
 ''' Popup asking whether one ruling applies to every absence in the same group. Sim saves it for all
 ''' listed rows, Não for idFaltaFuncionario alone. The caller sets the four properties below before

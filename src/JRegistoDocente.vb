@@ -8,7 +8,7 @@ Imports i9.Utilizadores.UI
 Imports Gizmox.WebGUI.Common.Interfaces
 Imports InovarServices.DALDTOsPESSOAL
 Public Class JRegistoDocente
-    Inherits FormBase
+    Inherits InovarMais.Core.Web.FormBase
 
 
     Public Event GravouDados()

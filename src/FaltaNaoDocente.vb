@@ -1,0 +1,35 @@
+''' <summary>One row of a non-teaching staff member's absence page: a notice, its record, or both (FaltasNaoDocenteLoader).</summary>
+Public Class FaltaNaoDocente
+    Public Property idFalta As Integer
+    Public Property idComunicacaoFalta As Integer
+    Public Property idFaltaFuncionario As Integer
+    Public Property DataCriacaoComunicacao As String
+    Public Property DataComunicacao As String
+    Public Property TipoAutorizacao As String
+    Public Property DataAutorizacao As String
+    Public Property DataFalta As String
+    Public Property TipoFalta As String
+    Public Property DiaDaSemana As String
+    Public Property NumeroHoras As String
+    Public Property MeioDia As Boolean
+    Public Property MotivoFaltaCND As String
+    Public Property ObservacoesAutorizacao As String
+    Public Property ObservacoesDespacho As String
+    Public Property TipoDespacho As String
+    Public Property RectificarRegistoFalta As Boolean
+    Public Property DataDespacho As String
+    Public Property Descontou_Vencimento As Boolean
+    Public Property _TemJustificacaoFalta As Boolean
+
+    Public ReadOnly Property Deferido As Boolean
+        Get
+            Return TipoDespacho = "Deferido"
+        End Get
+    End Property
+
+    Public ReadOnly Property Indeferido As Boolean
+        Get
+            Return TipoDespacho = "Indeferido"
+        End Get
+    End Property
+End Class

@@ -1,0 +1,7 @@
+Namespace Global.InovarServices.Pessoal
+
+    Public Class FaltasProgramaExternoService
+
+    End Class
+
+End Namespace

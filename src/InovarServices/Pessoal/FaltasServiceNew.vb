@@ -1,0 +1,7 @@
+Namespace Global.InovarServices.Pessoal
+
+    Partial Public Class FaltasServiceNew
+
+    End Class
+
+End Namespace

@@ -1,0 +1,7 @@
+Namespace Global.InovarServices.Pessoal
+
+    Partial Public Class ImpressoesService
+
+    End Class
+
+End Namespace

@@ -1,0 +1,7 @@
+Namespace Global.InovarServices.Pessoal
+
+    Partial Public Class PessoalServiceNew
+
+    End Class
+
+End Namespace

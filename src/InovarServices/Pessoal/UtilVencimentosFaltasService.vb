@@ -1,0 +1,7 @@
+Namespace Global.InovarServices.Pessoal
+
+    Public Class UtilVencimentosFaltasService
+
+    End Class
+
+End Namespace

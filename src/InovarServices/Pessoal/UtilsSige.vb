@@ -1,0 +1,7 @@
+Namespace Global.InovarServices.Pessoal
+
+    Public Class UtilsSige
+
+    End Class
+
+End Namespace
