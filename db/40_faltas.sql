@@ -168,3 +168,15 @@ INSERT IGNORE INTO `Feriados` (`PK_Feriado`, `DataFeriado`, `NomeFeriado`) VALUE
   (7, '2026-11-01', 'Todos os Santos'), (8, '2026-12-01', 'Restauração da Independência'), (9, '2026-12-08', 'Imaculada Conceição'),
   (10, '2026-12-25', 'Natal'), (11, '2027-01-01', 'Ano Novo'), (12, '2027-04-25', 'Dia da Liberdade'), (13, '2027-05-01', 'Dia do Trabalhador'),
   (14, '2027-06-10', 'Dia de Portugal'), (15, '2027-08-15', 'Assunção');
+
+-- The person's manager, who analyses their notices in the manager flow.
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `Fk_PessoalGestor` INT NULL;
+
+-- The users who give the final ruling on absences in the manager flow, and where they get notices.
+CREATE TABLE IF NOT EXISTS `UtilizadorDespachoFaltas` (
+  `PK_UtilizadorDespachoFaltas` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NULL,
+  `Fk_Utilizador` INT NULL,
+  `Nome` VARCHAR(255) NULL,
+  `EmailEnvioComunicacoes` VARCHAR(255) NULL
+);
