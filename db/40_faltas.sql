@@ -180,3 +180,11 @@ CREATE TABLE IF NOT EXISTS `UtilizadorDespachoFaltas` (
   `Nome` VARCHAR(255) NULL,
   `EmailEnvioComunicacoes` VARCHAR(255) NULL
 );
+
+-- Extra rights of a user; PodeApagarVencimentos lets them delete absences already deducted from a salary.
+CREATE TABLE IF NOT EXISTS `PermissoesExtraUtilizador` (
+  `PK_PermissoesExtraUtilizador` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Pessoal` INT NULL,
+  `Fk_Utilizador` INT NULL
+);
+ALTER TABLE `PermissoesExtraUtilizador` ADD COLUMN IF NOT EXISTS `PodeApagarVencimentos` TINYINT(1) NULL;
