@@ -281,7 +281,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>True when the person already has a notice, not refused, on that day.</summary>
         Public Function VerificaJaExisteMarcacaoComunicadoDiaFuncionario(PKPessoal As Integer, Dia As Date, IgnoraRecusadas As Boolean) As Boolean
-            Return CInt(Um("SELECT COUNT(*) FROM ComunicacaoFalta WHERE Fk_Funcionario = @p AND DATE(DiaFalta) = @d AND IFNULL(Autorizacao, 'P') <> 'N' AND (@i = 0 OR IFNULL(Despacho, 'P') <> 'N')",
+            Return CInt(Um("SELECT COUNT(*) FROM ComunicacaoFalta WHERE Fk_Funcionario = @p AND DATE(DiaFalta) = @d AND IFNULL(Autorizacao, 'P') <> 'N' AND (@i = 0 OR IFNULL(Despacho, 'P') <> 'I')",
                            P("@p", PKPessoal), P("@d", Dia.Date), P("@i", IgnoraRecusadas))) > 0
         End Function
 
@@ -293,15 +293,9 @@ Namespace Global.InovarServices.Pessoal
         End Sub
 
         ''' <summary>The notices still waiting for authorisation between two dates.</summary>
-        Public Function GetFaltasFuncionarioPorAutorizar(DataInicio As Date, DataFim As Date, AnoCivil As Integer) As List(Of Tuple(Of String, String, Integer, DTORegistoFaltasFuncionario))
-            Dim lista As New List(Of Tuple(Of String, String, Integer, DTORegistoFaltasFuncionario))
-            For Each r As DataRow In Q(SqlComunicacoes & "JOIN Pessoal p ON p.PK_Pessoal = c.Fk_Funcionario WHERE IFNULL(c.Autorizacao, 'P') = 'P' AND c.DiaFalta BETWEEN @i AND @f ORDER BY c.DiaFalta",
-                                       P("@i", DataInicio.Date), P("@f", DataFim.Date)).Rows
-                Dim d = Linha(r)
-                Dim pes = Q("SELECT Nome, Numproc FROM Pessoal WHERE PK_Pessoal = @p", P("@p", d._FKPessoal)).Rows(0)
-                lista.Add(Tuple.Create(Txt(pes, "Nome"), CStr(Int(pes, "Numproc")), d._FKPessoal, d))
-            Next
-            Return lista
+        Public Function GetFaltasFuncionarioPorAutorizar(DataInicio As Date, DataFim As Date, AnoCivil As Integer) As List(Of DTORegistoFaltasFuncionario)
+            Return Q(SqlComunicacoes & "WHERE IFNULL(c.Autorizacao, 'P') = 'P' AND DATE(c.DiaFalta) BETWEEN @i AND @f ORDER BY c.DiaFalta",
+                     P("@i", DataInicio.Date), P("@f", DataFim.Date)).Rows.Cast(Of DataRow).Select(Function(r) Linha(r)).ToList
         End Function
 
         ''' <summary>Deletes a notice (and its lessons and attachments); the day is kept in FaltasApagadas.</summary>
@@ -536,6 +530,80 @@ Namespace Global.InovarServices.Pessoal
         Public Function GetObservacoesDespachoFaltaRetificar(idFaltaFuncionario As Integer) As String
             Return CStr(If(Um("SELECT InformServicos FROM FaltasFuncionario WHERE PK_FaltaFuncionario = @f AND RectificarRegistoFalta = 1", P("@f", idFaltaFuncionario)), ""))
         End Function
+#End Region
+
+#Region "Rulings and classification"
+        ''' <summary>The records without a ruling between two dates, of teachers (Docente "S") or of the other staff ("N").</summary>
+        Public Function GetFaltasFuncionarioPorDespachar(DataInicio As Date, DataFim As Date, Docente As String) As List(Of DTORegistoFaltasFuncionario)
+            Return Q(SqlRegistos.Replace("NULL AS PK_ComunicacaoFalta", "f.Fk_ComunicacaoFalta AS PK_ComunicacaoFalta") &
+                     "JOIN Pessoal p ON p.PK_Pessoal = f.Id_Funcionario WHERE f.DataDeferido IS NULL AND DATE(f.Data_Falta) BETWEEN @i AND @f AND IFNULL(p.Docente, 'N') = @d ORDER BY f.Data_Falta",
+                     P("@i", DataInicio.Date), P("@f", DataFim.Date), P("@d", Docente)).Rows.Cast(Of DataRow).Select(Function(r) Linha(r)).ToList
+        End Function
+
+        ''' <summary>The ruling on one record: granted, refused or to rectify, with observations.</summary>
+        Public Sub SaveDespachoFalta(idFaltaFuncionario As Integer, Deferido As Boolean, Indeferido As Boolean, Rectificar As Boolean, Observacoes As String, LogUtilizadorIP As String)
+            DespachaListaFaltas(New List(Of Integer) From {idFaltaFuncionario}, Deferido AndAlso Not Indeferido, Observacoes, Rectificar, LogUtilizadorIP)
+        End Sub
+
+        ''' <summary>The classifications of teachers' absences (key, order, initials, description).</summary>
+        Public Function GetDataTableClassificaoFaltas() As DataTable
+            Return Q("SELECT PK_ClassificacaoFalta, Ordem, Sigla, Descricao FROM ClassificacaoFalta ORDER BY Ordem")
+        End Function
+
+        Public Function GetNomeClassificacaoFalta(idClassificacao As Integer) As String
+            Return CStr(If(Um("SELECT Descricao FROM ClassificacaoFalta WHERE PK_ClassificacaoFalta = @c", P("@c", idClassificacao)), ""))
+        End Function
+
+        ''' <summary>The absence type a classification registers (0 when it names none).</summary>
+        Public Function GetIDFaltaPelaClassificaoFalta(idClassificacao As Integer) As Integer
+            Return CInt(If(Um("SELECT Fk_Falta FROM ClassificacaoFalta WHERE PK_ClassificacaoFalta = @c", P("@c", idClassificacao)), 0))
+        End Function
+
+        ''' <summary>The notice an absence record came from, or Nothing.</summary>
+        Public Function GetComunicaoFalta(idFaltaFuncionario As Integer) As DTOComunicacaoFaltas
+            Dim c = Um("SELECT Fk_ComunicacaoFalta FROM FaltasFuncionario WHERE PK_FaltaFuncionario = @f", P("@f", idFaltaFuncionario))
+            Return If(c Is Nothing, Nothing, LeDadosComunicacaoFaltas(CInt(c)))
+        End Function
+
+        ''' <summary>
+        ''' Teachers' notices between two dates not classified yet, with their record and lessons;
+        ''' with a cycle director (PKPessoalDirCiclo) only of the teachers they manage.
+        ''' </summary>
+        Public Function GetListaFaltasPorClassificar(DataInicio As Date, DataFim As Date, PKPessoalDirCiclo As Integer) As List(Of DTOFaltasPorClassificar)
+            Dim lista As New List(Of DTOFaltasPorClassificar)
+            For Each r As DataRow In Q("SELECT c.*, p.Nome AS NomePessoal, p.Numproc FROM ComunicacaoFalta c JOIN Pessoal p ON p.PK_Pessoal = c.Fk_Funcionario " &
+                                       "WHERE p.Docente = 'S' AND c.Fk_ClassificacaoFalta IS NULL AND DATE(c.DiaFalta) BETWEEN @i AND @f AND (@d = 0 OR p.Fk_PessoalGestor = @d) ORDER BY c.DiaFalta",
+                                       P("@i", DataInicio.Date), P("@f", DataFim.Date), P("@d", PKPessoalDirCiclo)).Rows
+                Dim pk = Int(r, "PK_ComunicacaoFalta")
+                Dim dto As New DTOFaltasPorClassificar With {._FKPessoal = Int(r, "Fk_Funcionario"), ._NomeFuncionario = Txt(r, "NomePessoal"), ._NumeroProcesso = Int(r, "Numproc"),
+                                                             ._FKComunicacaoFalta = pk, ._dtoComunicacaoFalta = Comunicacao(r),
+                                                             ._ldtoComunicacaoFaltaDisciplinas = GetComunicacaoFaltasDisciplina_PelaComunicacao(pk)}
+                Dim reg = Q(SqlRegistos.Replace("NULL AS PK_ComunicacaoFalta", "f.Fk_ComunicacaoFalta AS PK_ComunicacaoFalta") & "WHERE f.Fk_ComunicacaoFalta = @c", P("@c", pk))
+                If reg.Rows.Count > 0 Then
+                    dto._dtoFaltaFuncionario = Linha(reg.Rows(0))
+                    dto._FKFaltaFuncionario = dto._dtoFaltaFuncionario.PK_FaltaFuncionario
+                End If
+                lista.Add(dto)
+            Next
+            Return lista
+        End Function
+
+        ''' <summary>
+        ''' Classifies a teacher's notice: the notice keeps the classification and the record of the
+        ''' absence (created when missing) gets the type, day, periods, reason and medical data.
+        ''' </summary>
+        Public Sub SaveClassificacaoRegistoFalta(FKPessoal As Integer, idFaltaFuncionario As Integer, idComunicacaoFalta As Integer, idClassificacao As Integer, IDFalta As Integer,
+                                                 DataFalta As Date, Tempos As Integer, Motivo As String, IDConvencao As Integer, NumConvencao As String, CedulaMedico As String,
+                                                 CentroSaudeCodigo As String, CentroSaudeDescricao As String, LogUtilizadorIP As String)
+            If idComunicacaoFalta <> 0 Then
+                X("UPDATE ComunicacaoFalta SET Fk_ClassificacaoFalta = @c, Fk_Falta = @f, Log = @log WHERE PK_ComunicacaoFalta = @pk",
+                  P("@c", idClassificacao), P("@f", If(IDFalta = 0, Nothing, CObj(IDFalta))), P("@log", Left(LogUtilizadorIP, 255)), P("@pk", idComunicacaoFalta))
+            End If
+            Dim grupo = If(idComunicacaoFalta <> 0, DaGrupoRegsitoFaltasPelaComunicacao(idComunicacaoFalta), DaUltimoGrupoRegistoFalta() + 1)
+            Dim id = GravaFaltasNormal(idFaltaFuncionario, FKPessoal, DataFalta.ToString("dd-MM-yyyy"), Tempos, IDFalta, False, IDConvencao, NumConvencao, CedulaMedico, False, 0, "",
+                                       Motivo, idComunicacaoFalta, grupo, False, CentroSaudeCodigo, CentroSaudeDescricao, LogUtilizadorIP, False)
+            X("UPDATE FaltasFuncionario SET Fk_ClassificacaoFalta = @c WHERE PK_FaltaFuncionario = @id", P("@c", idClassificacao), P("@id", id))
+        End Sub
 #End Region
 
 #Region "Absence types"
