@@ -17,8 +17,8 @@ Public Class DataTests
     ''' <summary>FaltasLoader and TabTabelas: a new type saved gets its key, is read back, changed and deleted.</summary>
     <Fact>
     Public Sub Falta_GravaLeAlteraApaga()
-        Falta.Delete(Falta.Columns.Letra, "TST1")
-        Dim f As New Falta(Falta.Columns.Letra, "TST1")
+        DALPESSOAL.Falta.Delete(DALPESSOAL.Falta.Columns.Letra, "TST1")
+        Dim f As New DALPESSOAL.Falta(DALPESSOAL.Falta.Columns.Letra, "TST1")
         Assert.True(f.IsNew)
         f.Letra = "TST1"
         f.Descr = "Teste"
@@ -28,7 +28,7 @@ Public Class DataTests
         Assert.False(f.IsNew)
         Assert.True(f.Pk_Falta > 0)
 
-        Dim lida As New Falta(f.Pk_Falta)
+        Dim lida As New DALPESSOAL.Falta(f.Pk_Falta)
         Assert.False(lida.IsNew)
         Assert.Equal("Teste", lida.Descr)
         Assert.True(lida.DiasUteis)
@@ -36,11 +36,11 @@ Public Class DataTests
 
         lida.Descr = "Alterada"
         lida.Save("admin@escola.example")
-        Assert.Equal("Alterada", New Falta(f.Pk_Falta).Descr)
-        Assert.Equal(f.Pk_Falta, New Falta(Falta.Columns.Letra, "TST1").Pk_Falta)
+        Assert.Equal("Alterada", New DALPESSOAL.Falta(f.Pk_Falta).Descr)
+        Assert.Equal(f.Pk_Falta, New DALPESSOAL.Falta(DALPESSOAL.Falta.Columns.Letra, "TST1").Pk_Falta)
 
-        Falta.Delete(f.Pk_Falta)
-        Assert.True(New Falta(f.Pk_Falta).IsNew)
+        DALPESSOAL.Falta.Delete(f.Pk_Falta)
+        Assert.True(New DALPESSOAL.Falta(f.Pk_Falta).IsNew)
     End Sub
 
     ''' <summary>JDespachoDocente: "rectificar" clears Deferido, which reads back as no value.</summary>

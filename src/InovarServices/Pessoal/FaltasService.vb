@@ -749,9 +749,16 @@ Namespace Global.InovarServices.Pessoal
                 If Trim(ResponderPara) <> "" Then msg.ReplyToList.Add(ResponderPara)
                 msg.Subject = assunto
                 msg.Body = corpo.ToString
-                Using cliente As New Net.Mail.SmtpClient(ServidorSMTP, If(PortaSMTP = 0, 25, PortaSMTP))
-                    cliente.EnableSsl = SSL
+                msg.BodyEncoding = Text.Encoding.UTF8
+                Using cliente As New Net.Mail.SmtpClient With {.Port = If(PortaSMTP = 0, 25, PortaSMTP), .EnableSsl = SSL}
+                    If Trim(ServidorSMTP) <> "" Then cliente.Host = Trim(ServidorSMTP)
                     If Trim(LoginSMTP) <> "" Then cliente.Credentials = New Net.NetworkCredential(LoginSMTP, PasswordSMTP)
+                    ' With the setting PastaEmails the message is written to that folder (.eml) instead of going to the server.
+                    Dim pasta = Configuration.ConfigurationManager.AppSettings("PastaEmails")
+                    If Not String.IsNullOrEmpty(pasta) Then
+                        cliente.DeliveryMethod = Net.Mail.SmtpDeliveryMethod.SpecifiedPickupDirectory
+                        cliente.PickupDirectoryLocation = IO.Directory.CreateDirectory(IO.Path.GetFullPath(pasta)).FullName
+                    End If
                     cliente.Send(msg)
                 End Using
             End Using

@@ -1,0 +1,213 @@
+Imports InovarMais.Core
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
+
+''' <summary>Absences through the service calls the absence screens make, against the MariaDB of db/.</summary>
+Public Class FaltasTests
+
+    Private ReadOnly sF As New FaltasService
+    Private ReadOnly sN As New FaltasServiceNew
+
+    ''' <summary>A person of its own for each test, with no absences.</summary>
+    Private Shared Function NovaPessoa(pk As Integer, docente As Boolean) As Integer
+        For Each t In {"FaltasApagadas", "ComunicacaoFalta"}
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM " & t & " WHERE Fk_Funcionario = @p", SQL.Parameter("@p", pk))
+        Next
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FaltasFuncionario WHERE Id_Funcionario = @p", SQL.Parameter("@p", pk))
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("@p", pk))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Email) VALUES (@p, @n, @p, @d, 'pessoa@escola.example')",
+              SQL.Parameter("@p", pk), SQL.Parameter("@n", "Pessoa " & pk), SQL.Parameter("@d", If(docente, "S", "N")))
+        Return pk
+    End Function
+
+    Private Function Pagina(pk As Integer) As List(Of DTORegistoFaltasFuncionario)
+        Return sF.DaRegistosFaltasFuncionario(pk, #2026-09-01#, #2027-08-31#)
+    End Function
+
+    ''' <summary>JComunicacaoDocente: a notice over periods is saved pending, shows on the page, blocks a second notice that day, and its e-mail can be read.</summary>
+    <Fact>
+    Public Sub Comunicacao_GravaPendenteRecusaMesmoDiaEnviaEmail()
+        Dim pk = NovaPessoa(91001, True)
+        Dim tempos As New DTOComunicacaoFaltasTempos(0, 0, True, True, False, False, False, False, False)
+        sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-05#}, 2, tempos, False, "Consulta médica", 0, False, "P", "professor - 127.0.0.1")
+
+        Dim linha = Pagina(pk).Single
+        Assert.Equal("P", linha.Tipo_Autorizacao)
+        Assert.Equal("", linha.Data_Autorizacao)
+        Assert.Equal("05-10-2026", linha.Data_Comunicacao)
+        Assert.Equal(2, linha.Tempos)
+        Assert.Equal(0, linha.PK_FaltaFuncionario)
+        Assert.True(sF.VerificaJaExisteMarcacaoComunicadoDiaFuncionario(pk, #2026-10-05#, False))
+        Assert.False(sF.VerificaJaExisteMarcacaoComunicadoDiaFuncionario(pk, #2026-10-06#, False))
+
+        Dim pasta = IO.Path.GetFullPath(Configuration.ConfigurationManager.AppSettings("PastaEmails"))
+        Dim antes = If(IO.Directory.Exists(pasta), IO.Directory.GetFiles(pasta).Length, 0)
+        sF.EnviaEmailComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-05#}, "direcao@escola.example; servicos@escola.example", "Escola", "", "", "", 25, False,
+                                       "escola@escola.example", "professor", "Escola", False, False, "", False, "")
+        Dim ficheiro = IO.Directory.GetFiles(pasta).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last
+        Assert.Equal(antes + 1, IO.Directory.GetFiles(pasta).Length)
+        Dim texto = IO.File.ReadAllText(ficheiro)
+        Assert.Contains("servicos@escola.example", texto)
+        Dim corpo = texto.Substring(texto.IndexOf(vbCrLf & vbCrLf)).Trim
+        If texto.Contains("Content-Transfer-Encoding: base64") Then corpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(corpo))
+        Assert.Contains("Pessoa 91001", corpo)
+        Assert.Contains("05-10-2026", corpo)
+    End Sub
+
+    ''' <summary>JAutorizarFaltasGlobal: the executive's answer leaves the pending list and dates the notice.</summary>
+    <Fact>
+    Public Sub Autorizacao_SaiDosPendentesComData()
+        Dim pk = NovaPessoa(91002, True)
+        Dim id = sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-07#}, 0, Nothing, False, "Formação", 0, False, "P", "prof").Single
+        Assert.Contains(sF.GetFaltasFuncionarioPorAutorizar(#2026-09-01#, #2027-08-31#, 2026), Function(d) d.FK_ComunicacaoFalta = id)
+
+        sF.SaveAutorizacaoFaltas(id, True, True, "Autorizo", "direcao")
+        Assert.DoesNotContain(sF.GetFaltasFuncionarioPorAutorizar(#2026-09-01#, #2027-08-31#, 2026), Function(d) d.FK_ComunicacaoFalta = id)
+        Dim linha = Pagina(pk).Single
+        Assert.Equal("A", linha.Tipo_Autorizacao)
+        Assert.Equal(Date.Today.ToString("dd-MM-yyyy"), linha.Data_Autorizacao)
+        Assert.Contains("Autorizada", sF.GetLogFaltaFuncionario(id, 0))
+    End Sub
+
+    ''' <summary>JRegistoDocente: an authorised notice is registered on its row; the day is then taken, except for periods that still fit.</summary>
+    <Fact>
+    Public Sub Registo_PelaComunicacao_DiaOcupado()
+        Dim pk = NovaPessoa(91003, True)
+        Dim id = sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-12#}, 3, Nothing, False, "Doença", 0, False, "A", "prof").Single
+        Dim f1 = sF.DaIDFaltaPelaLetra("F1")
+        Dim grupo = sF.DaGrupoRegsitoFaltasPelaComunicacao(id)
+        Assert.Equal(0, sF.VerificaPodeGravarFaltaNoDia(pk, #2026-10-12#, True, 3, False, 0, False))
+        Dim ff = sF.GravaFaltasNormal(0, pk, "12-10-2026", 3, f1, False, 1, "123456", "12345", False, 0, "", "Doença", id, grupo, False, "001122", "Centro", "servicos", False)
+
+        Dim linha = Pagina(pk).Single
+        Assert.Equal(ff, linha.PK_FaltaFuncionario)
+        Assert.Equal(id, linha.FK_ComunicacaoFalta)
+        Assert.StartsWith("F1 - ", linha.NomeFalta)
+        Assert.True(linha.JustificacaoWeb)
+        Assert.Equal("12345", sF.GetFaltaFuncionario(ff).Cedula_Medico)
+        Assert.Equal(1, sF.VerificaPodeGravarFaltaNoDia(pk, #2026-10-12#, True, 4, False, 0, False))
+        Assert.Equal(4, sF.VerificaPodeGravarFaltaNoDia(pk, #2026-10-12#, True, 5, False, 0, False))
+        Assert.Equal(4, sF.VerificaPodeGravarFaltaNoDia(pk, #2026-10-12#, True, 0, False, 0, False))
+        Assert.Equal(grupo, sF.DaGrupoRegsitoFaltasPelaComunicacao(id))
+    End Sub
+
+    ''' <summary>JRegistoNaoDocente over several days: a working-day type skips the weekend and holidays; days already taken are reported.</summary>
+    <Fact>
+    Public Sub Registo_EntreDatas_DiasUteis()
+        Dim pk = NovaPessoa(91004, False)
+        Dim f45 = sF.DaIDFaltaPelaLetra("F45")
+        Assert.True(sF.FaltaDeDiasUteis(f45))
+        Assert.True(sF.VerificaDataEFeriado(#2026-12-08#))
+        ' Friday 4th + 3 working days: Mon 7th, (8th holiday), Wed 9th.
+        Dim fim = sF.DaDataFimMarcacaoFaltas(#2026-12-04#, 3, f45, False)
+        Assert.Equal(#2026-12-09#, fim)
+        Dim registos As New List(Of DTOFaltasFuncionario)
+        sF.GravaFaltasEntraDatas(#2026-12-04#, fim, pk, f45, 0, "", "", registos, False, "", "Serviço", 0, False, "servicos", False, "", "")
+        Assert.Equal({"04-12-2026", "07-12-2026", "09-12-2026"}, registos.Select(Function(r) r.Data_Falta).ToArray)
+        Assert.Equal(3, sF.VerificaJaExistemFaltasMarcadas(pk, #2026-12-01#, #2026-12-31#).Count)
+        Assert.Equal(2, sF.DaTotalFaltasComGrupoRegistoSemDataDeferimento(registos(0).PK_FaltaFuncionario))
+    End Sub
+
+    ''' <summary>JDespacharFaltasDocentes: one ruling for the group; the page and PE007/PE014 show it; a refused one leaves the yearly map.</summary>
+    <Fact>
+    Public Sub Despacho_Grupo_MapasPE007PE014()
+        Dim pk = NovaPessoa(91005, True)
+        Dim f1 = sF.DaIDFaltaPelaLetra("F1")
+        Dim registos As New List(Of DTOFaltasFuncionario)
+        sF.GravaFaltasEntraDatas(#2026-11-02#, #2026-11-03#, pk, f1, 0, "", "", registos, False, "", "Gripe", 0, False, "servicos", False, "", "")
+        Dim ids = sF.DaRegistosFaltasFuncionarioMesmoGrupo(registos(0).PK_FaltaFuncionario).Select(Function(r) r.PK_FaltaFuncionario).ToList
+        Assert.Equal(2, ids.Count)
+
+        sF.DespachaListaFaltas(ids, True, "Deferido", False, "direcao")
+        Assert.Equal(0, sF.DaTotalFaltasComGrupoRegistoSemDataDeferimento(ids(0)))
+        Assert.All(Pagina(pk), Sub(l) Assert.True(l.Deferido AndAlso l.Data_Deferido <> ""))
+
+        Dim mapa = New ImpressoesService().ImprimirMapa007020(pk, True, "2026/2027")
+        Assert.Equal(2, mapa.Select("Motivo LIKE 'F1 - %'").Sum(Function(r) CInt(r("Dias"))))
+        Assert.Equal(11, mapa.Select("Motivo = 'sem faltas'").Length)
+        Assert.Equal(2, New ImpressoesService().ImprimirMapa014(#2026-11-01#, #2026-11-30#).Select("Nome = 'Pessoa 91005' AND Despacho = 'Deferido'").Length)
+
+        sF.SaveDespachoFalta(ids(0), False, True, False, "Indeferido", "direcao")
+        Assert.Equal(1, New ImpressoesService().ImprimirMapa007020(pk, True, "2026/2027").Select("Motivo LIKE 'F1 - %'").Length)
+    End Sub
+
+    ''' <summary>Manager flow: the notice is analysed and granted for its whole group, which becomes records.</summary>
+    <Fact>
+    Public Sub FluxoGestor_AnaliseDespachoCriaRegistos()
+        Dim pk = NovaPessoa(91006, False)
+        Dim grupo = sF.DaUltimoGrupoComunicacao() + 1
+        Dim f45 = sF.DaIDFaltaPelaLetra("F45")
+        For Each d In {#2026-10-19#, #2026-10-20#}
+            Dim dto = sN.GetComunicacaoFalta(0, pk)
+            dto.Dia_Falta = d.ToString("dd-MM-yyyy")
+            dto.Motivo_Falta = "Tribunal"
+            dto.FK_Falta = f45
+            sF.GravaComunicacaoFaltas(dto, False, grupo, "funcionario")
+        Next
+        Dim primeiro = Pagina(pk).First.FK_ComunicacaoFalta
+        Assert.Contains(sN.GetComunicacoesFaltasPara_(#2026-10-01#, #2026-10-31#, False, 0), Function(t) t.Item1 = pk)
+
+        Dim analise = sN.GetComunicacaoFalta(primeiro, pk)
+        analise.Autorizacao_Falta = "A"
+        sF.GravaComunicacaoFaltasDoGrupo(analise, True, "gestor", False)
+        Assert.Contains(sN.GetComunicacoesFaltasPara_(#2026-10-01#, #2026-10-31#, True, 0), Function(t) t.Item1 = pk)
+
+        analise.Despacho_Falta = "A"
+        Dim dias = sF.GravaComunicacaoFaltasDoGrupo(analise, False, "diretor", True)
+        Assert.Equal(2, dias.Count)
+        sN.GravaFaltasNormal_PeloGrupoComunicacao(dias.Keys.ToList, pk, False, "diretor")
+        Assert.All(Pagina(pk), Sub(l) Assert.True(l.PK_FaltaFuncionario > 0 AndAlso l.FK_Falta = f45))
+        Assert.DoesNotContain(sN.GetComunicacoesFaltasPara_(#2026-10-01#, #2026-10-31#, True, 0), Function(t) t.Item1 = pk)
+    End Sub
+
+    ''' <summary>TabRegistoDocente's delete buttons: deleted notices and records leave the page and are listed by JFaltasApagadas.</summary>
+    <Fact>
+    Public Sub Apagar_ComunicacaoERegisto_ListaApagadas()
+        Dim pk = NovaPessoa(91007, True)
+        Dim id = sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-21#}, 0, Nothing, False, "Motivo", 0, False, "P", "prof").Single
+        Dim ff = sF.GravaFaltasNormal(0, pk, "22-10-2026", 0, sF.DaIDFaltaPelaLetra("F65"), False, 0, "", "", False, 0, "", "", 0, 1, False, "", "", "servicos", False)
+        sF.ApagaComunicacaoFalta(id, "prof")
+        sF.ApagaFaltaFuncionario(pk, ff, "servicos")
+        Assert.Empty(Pagina(pk))
+        Dim apagadas = sN.GetFaltasApagadas(pk, #2026-10-01#, #2026-10-31#)
+        Assert.Equal(2, apagadas.Count)
+        Assert.Contains(apagadas, Function(a) a.Abrevitura_Autorizacao.Contains("F65»"))
+    End Sub
+
+    ''' <summary>The limit warnings count the year's records of the kind (art. 102: 7 days; F123: twice).</summary>
+    <Fact>
+    Public Sub Limites_Art102_F123()
+        Dim pk = NovaPessoa(91008, True)
+        Dim f51 = sF.DaIDFaltaPelaLetra("F51")
+        sF.GravaFaltasEntraDatas(#2026-09-07#, #2026-09-15#, pk, f51, 0, "", "", Nothing, False, "", "", 0, False, "s", False, "", "")
+        Dim ate14 = sN.CheckFaltas102AtingiuLimite(pk, True, #2026-09-01#, #2026-09-14#)
+        Assert.False(ate14.Item1)
+        Assert.Contains("tem 6 dias", ate14.Item2)
+        Assert.True(sN.CheckFaltas102AtingiuLimite(pk, True, #2026-09-01#, #2026-09-15#).Item1)
+
+        Dim f123 = sF.DaIDFaltaPelaLetra("F123")
+        sF.GravaFaltasEntraDatas(#2026-10-01#, #2026-10-02#, pk, f123, 0, "", "", Nothing, False, "", "", 0, False, "s", False, "", "")
+        Assert.False(sN.CheckFaltasF123AtingiuLimite(pk, #2026-09-01#, #2027-08-31#).Item1)
+        sF.GravaFaltasEntraDatas(#2026-11-05#, #2026-11-05#, pk, f123, 0, "", "", Nothing, False, "", "", 0, False, "s", False, "", "")
+        Assert.True(sN.CheckFaltasF123AtingiuLimite(pk, #2026-09-01#, #2027-08-31#).Item1)
+    End Sub
+
+    ''' <summary>TabFaltasVencimentos / JEditarFaltaVencimento: the salary deductions of a type are saved and read back by the table's record.</summary>
+    <Fact>
+    Public Sub TabelaFaltasVencimentos_GravaELe()
+        Dim f65 = sF.DaIDFaltaPelaLetra("F65")
+        Dim dto = sF.DaListaFaltasDescontaVencimento(1).Single(Function(d) d.FK_Falta = f65)
+        dto.RC_Vencimento = True
+        dto.RSS_SS = True
+        dto.RC_Doenca = False
+        sF.GravaFaltaDescontaVencimento(dto, "admin", False)
+        Dim lido = sF.DaListaFaltasDescontaVencimento(1).Single(Function(d) d.FK_Falta = f65)
+        Assert.True(lido.RC_Vencimento AndAlso lido.RSS_SS AndAlso Not lido.RC_Doenca)
+        Dim registo As New InovarDal.DALPESSOAL.FaltasDescontaVencimento(lido.PK_FaltaDescontaVenc)
+        Assert.True(registo.Rc_Vencimento)
+        Assert.True(registo.Rss_Ss)
+        Assert.True(sF.VerificaJaExisteLetraFalta(0, "F65"))
+        Assert.False(sF.VerificaJaExisteLetraFalta(f65, "F65"))
+    End Sub
+
+End Class
