@@ -188,3 +188,12 @@ CREATE TABLE IF NOT EXISTS `PermissoesExtraUtilizador` (
   `Fk_Utilizador` INT NULL
 );
 ALTER TABLE `PermissoesExtraUtilizador` ADD COLUMN IF NOT EXISTS `PodeApagarVencimentos` TINYINT(1) NULL;
+
+-- Which requests each user validates (their e-mail gets the notifications), and the consent to send the person's data to SIGA.
+ALTER TABLE `PermissoesExtraUtilizador`
+  ADD COLUMN IF NOT EXISTS `PodeValidarPedidoFerias` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `PodeValidarPedidoFaltas` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `PodeValidarJustifFaltas` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `PodeValidarPedidoAtualizDados` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `PodeValidarPedidoTransfProc` TINYINT(1) NULL;
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `ExportarParaSIGA` TINYINT(1) NULL;

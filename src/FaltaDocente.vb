@@ -23,6 +23,13 @@ Public Class FaltaDocente
     Public Property _DescricaoClassifFalta As String
     Public Property _TemJustifFalta As Boolean
 
+    ''' <summary>The executive authorised the notice.</summary>
+    Public ReadOnly Property Autoriza As Boolean
+        Get
+            Return TipoAutorizacao = "Sim"
+        End Get
+    End Property
+
     Public ReadOnly Property Deferido As Boolean
         Get
             Return TipoDespacho = "Deferido"

@@ -21,6 +21,13 @@ Public Class FaltaNaoDocente
     Public Property Descontou_Vencimento As Boolean
     Public Property _TemJustificacaoFalta As Boolean
 
+    ''' <summary>The executive authorised the notice.</summary>
+    Public ReadOnly Property Autoriza As Boolean
+        Get
+            Return TipoAutorizacao = "Sim"
+        End Get
+    End Property
+
     Public ReadOnly Property Deferido As Boolean
         Get
             Return TipoDespacho = "Deferido"

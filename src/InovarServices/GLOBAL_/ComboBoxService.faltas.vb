@@ -5,7 +5,7 @@ Namespace Global.InovarServices.GLOBAL_
     Partial Public Class ComboBoxService
 
         ''' <summary>The absence types for the absence forms; F142–F144 only in multi-currency schools.</summary>
-        Public Function DaListaFaltas(EscolaMultiMoeda As Boolean) As List(Of DALDTOs.DTOFaltas)
+        Public Function DaListaFaltas(Optional EscolaMultiMoeda As Boolean = False) As List(Of DALDTOs.DTOFaltas)
             Return DaListaFaltas_ParaConfiguracao(False, EscolaMultiMoeda)
         End Function
 

@@ -12,6 +12,11 @@ Namespace Global.InovarServices.Pessoal
                                                                          ._EmailEnvioComunicacoes = FaltasService.Txt(r, "EmailEnvioComunicacoes")}).ToList
         End Function
 
+        ''' <summary>Whether the user is one of the school's dispatch users.</summary>
+        Public Function CheckUtilizadoresPodeDespacharFaltas(IDEscola As Integer, PKUtilizador As Integer) As Boolean
+            Return GetUtilizadoresDespachoFaltas(IDEscola).Any(Function(u) u._FKUtilizador = PKUtilizador)
+        End Function
+
     End Class
 
 End Namespace

@@ -280,7 +280,7 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>True when the person already has a notice, not refused, on that day.</summary>
-        Public Function VerificaJaExisteMarcacaoComunicadoDiaFuncionario(PKPessoal As Integer, Dia As Date, IgnoraRecusadas As Boolean) As Boolean
+        Public Function VerificaJaExisteMarcacaoComunicadoDiaFuncionario(PKPessoal As Integer, Dia As Date, Optional IgnoraRecusadas As Boolean = False) As Boolean
             Return CInt(Um("SELECT COUNT(*) FROM ComunicacaoFalta WHERE Fk_Funcionario = @p AND DATE(DiaFalta) = @d AND IFNULL(Autorizacao, 'P') <> 'N' AND (@i = 0 OR IFNULL(Despacho, 'P') <> 'I')",
                            P("@p", PKPessoal), P("@d", Dia.Date), P("@i", IgnoraRecusadas))) > 0
         End Function
@@ -641,7 +641,7 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>The keys of the types not offered to teachers (Docente) or to non-teaching staff.</summary>
-        Public Function GetListFaltasNaoMostra(Docente As Boolean) As List(Of Integer)
+        Public Function GetListFaltasNaoMostra(Optional Docente As Boolean = True) As List(Of Integer)
             Return Q("SELECT Pk_Falta FROM Faltas WHERE " & If(Docente, "NaoMostraDocente", "NaoMostraNaoDocente") & " = 1").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList
         End Function
 
@@ -730,24 +730,32 @@ Namespace Global.InovarServices.Pessoal
                                                LoginSMTP As String, PasswordSMTP As String, PortaSMTP As Integer, SSL As Boolean, EmailEscola As String,
                                                LogUtilizadorIP As String, NomeAmigavel As String, ParaDespacho As Boolean, Retificar As Boolean,
                                                ObservacoesRetificar As String, ApenasJustificacao As Boolean, ResponderPara As String)
-            Dim destinos = EmailsPara.Split({";"c, ","c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(e) e.Trim).Where(Function(e) e <> "").ToList
+            Dim assunto = If(Retificar, "Falta para retificar", If(ParaDespacho, "Falta para despacho", If(ApenasJustificacao, "Justificação de falta", "Comunicação de falta")))
+            EnviaEmail(PKPessoal, Datas, EmailsPara, NomeEscola, ServidorSMTP, LoginSMTP, PasswordSMTP, PortaSMTP, SSL, EmailEscola, NomeAmigavel, assunto,
+                       If(Retificar, ObservacoesRetificar, ""), ResponderPara)
+        End Sub
+
+        ''' <summary>Sends "assunto - person" with the days and observations to the addresses (separated by ; or ,).</summary>
+        Friend Sub EnviaEmail(PKPessoal As Integer, Datas As List(Of Date), EmailsPara As String, NomeEscola As String, ServidorSMTP As String,
+                              LoginSMTP As String, PasswordSMTP As String, PortaSMTP As Integer, SSL As Boolean, EmailEscola As String,
+                              NomeAmigavel As String, Assunto As String, Observacoes As String, ResponderPara As String)
+            Dim destinos = If(EmailsPara, "").Split({";"c, ","c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(e) e.Trim).Where(Function(e) e <> "").ToList
             If destinos.Count = 0 Then Exit Sub
-            Dim pes = Q("SELECT Nome, Numproc FROM Pessoal WHERE PK_Pessoal = @p", P("@p", PKPessoal))
-            Dim nome = If(pes.Rows.Count > 0, Txt(pes.Rows(0), "Nome"), "")
-            Dim assunto = If(Retificar, "Falta para retificar", If(ParaDespacho, "Falta para despacho", If(ApenasJustificacao, "Justificação de falta", "Comunicação de falta"))) & " - " & nome
+            Dim pes = Q("SELECT Nome FROM Pessoal WHERE PK_Pessoal = @p", P("@p", PKPessoal))
+            Assunto &= " - " & If(pes.Rows.Count > 0, Txt(pes.Rows(0), "Nome"), "")
             Dim corpo As New Text.StringBuilder
             corpo.AppendLine(NomeEscola)
             corpo.AppendLine()
-            corpo.AppendLine(assunto)
+            corpo.AppendLine(Assunto)
             If Datas IsNot Nothing AndAlso Datas.Count > 0 Then corpo.AppendLine("Dia(s): " & String.Join(", ", Datas.Select(Function(d) d.ToString("dd-MM-yyyy"))))
-            If Retificar AndAlso Trim(ObservacoesRetificar) <> "" Then corpo.AppendLine("Observações: " & ObservacoesRetificar)
+            If Trim(Observacoes) <> "" Then corpo.AppendLine("Observações: " & Observacoes)
             Using msg As New Net.Mail.MailMessage()
                 msg.From = New Net.Mail.MailAddress(EmailEscola, If(Trim(NomeAmigavel) <> "", NomeAmigavel, NomeEscola))
                 For Each d In destinos
                     msg.To.Add(d)
                 Next
                 If Trim(ResponderPara) <> "" Then msg.ReplyToList.Add(ResponderPara)
-                msg.Subject = assunto
+                msg.Subject = Assunto
                 msg.Body = corpo.ToString
                 msg.BodyEncoding = Text.Encoding.UTF8
                 Using cliente As New Net.Mail.SmtpClient With {.Port = If(PortaSMTP = 0, 25, PortaSMTP), .EnableSsl = SSL}

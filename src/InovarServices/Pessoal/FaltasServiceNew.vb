@@ -75,19 +75,15 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>The notice's attachment, or an empty one.</summary>
         Public Function GetAnexoJustificacaoFalta_Comunicacao(PKComunicacaoFalta As Integer) As DTOAnexoFalta
-            Return GetAnexoJustificacaoFalta_Comunicacao(New List(Of Integer) From {PKComunicacaoFalta})
+            Dim t = Q("SELECT * FROM AnexoFalta WHERE Fk_ComunicacaoFalta = @c ORDER BY PK_AnexoFalta DESC LIMIT 1", P("@c", PKComunicacaoFalta))
+            If t.Rows.Count = 0 Then Return New DTOAnexoFalta(0, "", "", Nothing)
+            Dim r = t.Rows(0)
+            Return New DTOAnexoFalta(CInt(r("PK_AnexoFalta")), FaltasService.Txt(r, "NomeAnexo"), FaltasService.Txt(r, "DescricaoAnexo"), If(IsDBNull(r("Anexo")), Nothing, CType(r("Anexo"), Byte())))
         End Function
 
-        ''' <summary>The attachment of any of these notices (the days of one notice share it), or an empty one.</summary>
-        Public Function GetAnexoJustificacaoFalta_Comunicacao(PKsComunicacaoFalta As List(Of Integer)) As DTOAnexoFalta
-            For Each pk In PKsComunicacaoFalta
-                Dim t = Q("SELECT * FROM AnexoFalta WHERE Fk_ComunicacaoFalta = @c ORDER BY PK_AnexoFalta DESC LIMIT 1", P("@c", pk))
-                If t.Rows.Count > 0 Then
-                    Dim r = t.Rows(0)
-                    Return New DTOAnexoFalta(CInt(r("PK_AnexoFalta")), FaltasService.Txt(r, "NomeAnexo"), FaltasService.Txt(r, "DescricaoAnexo"), If(IsDBNull(r("Anexo")), Nothing, CType(r("Anexo"), Byte())))
-                End If
-            Next
-            Return New DTOAnexoFalta(0, "", "", Nothing)
+        ''' <summary>Which of these notices have an attachment.</summary>
+        Public Function GetAnexoJustificacaoFalta_Comunicacao(PKsComunicacaoFalta As List(Of Integer)) As List(Of Integer)
+            Return PKsComunicacaoFalta.Where(Function(pk) pk <> 0 AndAlso CInt(Q("SELECT COUNT(*) FROM AnexoFalta WHERE Fk_ComunicacaoFalta = @c", P("@c", pk)).Rows(0)(0)) > 0).Distinct.ToList
         End Function
 
         Public Sub SaveAnexoJustificacaoFalta_Comunicacao(dto As DTOAnexoFalta, PKComunicacaoFalta As Integer, LogUtilizadorIP As String)
