@@ -18,7 +18,7 @@ Public Class FaltaDocente
     Public Property TipoDespacho As String
     Public Property RectificarRegistoFalta As Boolean
     Public Property DataDespacho As String
-    Public Property Descontou_Vencimento As Boolean
+    Public Property Descontou_Vencimento As String
     Public Property _AbreviaturaClassifFalta As String
     Public Property _DescricaoClassifFalta As String
     Public Property _TemJustifFalta As Boolean

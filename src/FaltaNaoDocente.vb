@@ -18,7 +18,7 @@ Public Class FaltaNaoDocente
     Public Property TipoDespacho As String
     Public Property RectificarRegistoFalta As Boolean
     Public Property DataDespacho As String
-    Public Property Descontou_Vencimento As Boolean
+    Public Property Descontou_Vencimento As String
     Public Property _TemJustificacaoFalta As Boolean
 
     ''' <summary>The executive authorised the notice.</summary>

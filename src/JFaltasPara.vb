@@ -93,7 +93,7 @@ Public Class JFaltasPara
         If bFaltasResponsavel Then
           ' Takes the first four characters of the school-year text as the year; CInt throws if
           ' they are not digits.
-          _AnoLectivoDesp = CInt(Left(UserHelper.AnoLectivoTexto, 4))
+          _AnoLectivoDesp = CInt(Strings.Left(UserHelper.AnoLectivoTexto, 4))
         Else
           _AnoLectivoDesp = UserHelper.AnoCivilPrograma
         End If

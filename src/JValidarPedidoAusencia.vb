@@ -55,7 +55,7 @@ Public Class JValidarPedidoAusencia
         _AnoCivil = AnoCivil
 
         ' The log value is the prefix plus the user and IP, capped at 50 characters.
-        _LogUser = Left("A.P.A.-" & UserHelper.LogUtilizadorIP, 50)
+        _LogUser = Strings.Left("A.P.A.-" & UserHelper.LogUtilizadorIP, 50)
         _EscolaMultiMoeda = InovarMais.Core.UserHelper.EscolaMultiMoeda
         _DataInicio = DataInicio
         _DataFim = DataFim

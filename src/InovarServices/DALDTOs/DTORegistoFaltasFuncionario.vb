@@ -26,7 +26,8 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Data_Deferido As String = ""
         Public Property Deferido As Boolean
         Public Property Rectificar_RegistoFalta As Boolean
-        Public Property Descontou_Vencimento As Boolean
+        ''' <summary>"N/A" without a record, "--" not deducted, "Sim" deducted from a salary.</summary>
+        Public Property Descontou_Vencimento As String
         Public Property FK_ConvencaoMedico As Integer
         Public Property JustificacaoWeb As Boolean
         Public Property _ClassificacaoFaltaSigla As String = ""

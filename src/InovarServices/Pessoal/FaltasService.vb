@@ -102,7 +102,7 @@ Namespace Global.InovarServices.Pessoal
                 .Data_Deferido = DiaTxt(r, "DataDeferido"),
                 .Deferido = Bool(r, "Deferido"),
                 .Rectificar_RegistoFalta = Bool(r, "RectificarRegistoFalta"),
-                .Descontou_Vencimento = Bool(r, "DescontouVencimento")}
+                .Descontou_Vencimento = If(Int(r, "PK_FaltaFuncionario") = 0, "N/A", If(Bool(r, "DescontouVencimento"), "Sim", "--"))}
             ' A pending notice has no authorisation date yet.
             If d.Tipo_Autorizacao <> "P" Then d.Data_Autorizacao = DiaTxt(r, "DataAutorizacao")
             If d.FK_Falta <> 0 Then
@@ -486,6 +486,14 @@ Namespace Global.InovarServices.Pessoal
                 X("UPDATE FaltasFuncionario SET Deferido = @d, DataDeferido = CURDATE(), InformServicos = @o, RectificarRegistoFalta = @r, Log = @log WHERE PK_FaltaFuncionario = @id",
                   P("@d", Deferido AndAlso Not RectificarFaltas), P("@o", Observacoes), P("@r", RectificarFaltas), P("@log", Left(LogUtilizadorIP, 255)), P("@id", id))
                 Regista(0, id, If(RectificarFaltas, "Rectificar", If(Deferido, "Deferida", "Indeferida")), LogUtilizadorIP)
+            Next
+        End Sub
+
+        ''' <summary>Marks (or clears) the records as deducted from a salary.</summary>
+        Public Sub MarcaDescontouVencimento(ListaIDFaltasFunc As List(Of Integer), Descontou As Boolean, LogUtilizadorIP As String)
+            For Each id In ListaIDFaltasFunc
+                X("UPDATE FaltasFuncionario SET DescontouVencimento = @v, Log = @log WHERE PK_FaltaFuncionario = @id", P("@v", Descontou), P("@log", Left(LogUtilizadorIP, 255)), P("@id", id))
+                Regista(0, id, If(Descontou, "Descontou no vencimento", "Não descontou no vencimento"), LogUtilizadorIP)
             Next
         End Sub
 
