@@ -64,7 +64,7 @@ Public Class JComunicacaoDocenteComDiscip
             ' The signed-in user is left out, so the lesson plan cannot be handed to oneself.
             If pk <> UserHelper.TipoIDUtilizadorProgramaPKPessoal Then ListaOrdenada.Rows.Add(pk, ListaPessoal(pk))
         Next
-        FillCombo(cmbDocentes, ListaOrdenada, "Nome", "ID")
+        Gui.FillCombo(cmbDocentes, ListaOrdenada, "Nome", "ID")
         ' Nothing is preselected, so checking the plan box forces an explicit choice, which is
         ' checked on save.
         cmbDocentes.SelectedItem = Nothing

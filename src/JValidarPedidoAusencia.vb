@@ -56,7 +56,7 @@ Public Class JValidarPedidoAusencia
 
         ' The log value is the prefix plus the user and IP, capped at 50 characters.
         _LogUser = Strings.Left("A.P.A.-" & UserHelper.LogUtilizadorIP, 50)
-        _EscolaMultiMoeda = InovarMais.Core.UserHelper.EscolaMultiMoeda
+        _EscolaMultiMoeda = UserHelper.EscolaMultiMoeda
         _DataInicio = DataInicio
         _DataFim = DataFim
 
