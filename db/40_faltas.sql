@@ -197,3 +197,7 @@ ALTER TABLE `PermissoesExtraUtilizador`
   ADD COLUMN IF NOT EXISTS `PodeValidarPedidoAtualizDados` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `PodeValidarPedidoTransfProc` TINYINT(1) NULL;
 ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `ExportarParaSIGA` TINYINT(1) NULL;
+
+-- The school's address notices are sent from, and who gets the notices (Diversos » Configurações changes both).
+UPDATE `Escola` SET `Email` = 'escola@escola.example' WHERE `PK_Escola` = 1 AND `Email` IS NULL;
+UPDATE `Config` SET `EmailsParaComunicacaoFaltas` = 'direcao@escola.example' WHERE `EmailsParaComunicacaoFaltas` IS NULL;

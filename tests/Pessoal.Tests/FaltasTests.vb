@@ -42,7 +42,7 @@ Public Class FaltasTests
 
         Dim pasta = IO.Path.GetFullPath(Configuration.ConfigurationManager.AppSettings("PastaEmails"))
         Dim antes = If(IO.Directory.Exists(pasta), IO.Directory.GetFiles(pasta).Length, 0)
-        sF.EnviaEmailComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-05#}, "direcao@escola.example; servicos@escola.example", "Escola", "", "", "", 25, False,
+        sF.EnviaEmailComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-05#}, "direcao@escola.example; servicos@escola.example", "Escola", "", "", "", "", False,
                                        "escola@escola.example", "professor", "Escola", False, False, "", False, "")
         Dim ficheiro = IO.Directory.GetFiles(pasta).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last
         Assert.Equal(antes + 1, IO.Directory.GetFiles(pasta).Length)

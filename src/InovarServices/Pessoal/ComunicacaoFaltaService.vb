@@ -60,7 +60,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>Tells a subscriber that the person made (or, with Cancelado, withdrew) a holiday or absence request.</summary>
         Public Sub EnviaEmailComunicacaoFaltas(PKPessoal As Integer, Datas As List(Of Date), EmailPara As String, NomeEscola As String, ServidorSMTP As String,
-                                               LoginSMTP As String, PasswordSMTP As String, PortaSMTP As Integer, SSL As Boolean, EmailEscola As String,
+                                               LoginSMTP As String, PasswordSMTP As String, PortaSMTP As String, SSL As Boolean, EmailEscola As String,
                                                LogUtilizadorIP As String, NomeAmigavel As String, Cancelado As Boolean, PedidoFerias As Boolean,
                                                PedidoAusencia As Boolean, ResponderPara As String)
             Dim assunto = If(PedidoFerias, "Pedido de férias", "Pedido de ausência") & If(Cancelado, " cancelado", "")

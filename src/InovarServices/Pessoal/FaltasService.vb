@@ -735,7 +735,7 @@ Namespace Global.InovarServices.Pessoal
         ''' marks a justification of an absence already registered.
         ''' </summary>
         Public Sub EnviaEmailComunicacaoFaltas(PKPessoal As Integer, Datas As List(Of Date), EmailsPara As String, NomeEscola As String, ServidorSMTP As String,
-                                               LoginSMTP As String, PasswordSMTP As String, PortaSMTP As Integer, SSL As Boolean, EmailEscola As String,
+                                               LoginSMTP As String, PasswordSMTP As String, PortaSMTP As String, SSL As Boolean, EmailEscola As String,
                                                LogUtilizadorIP As String, NomeAmigavel As String, ParaDespacho As Boolean, Retificar As Boolean,
                                                ObservacoesRetificar As String, ApenasJustificacao As Boolean, ResponderPara As String)
             Dim assunto = If(Retificar, "Falta para retificar", If(ParaDespacho, "Falta para despacho", If(ApenasJustificacao, "Justificação de falta", "Comunicação de falta")))
@@ -745,7 +745,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>Sends "assunto - person" with the days and observations to the addresses (separated by ; or ,).</summary>
         Friend Sub EnviaEmail(PKPessoal As Integer, Datas As List(Of Date), EmailsPara As String, NomeEscola As String, ServidorSMTP As String,
-                              LoginSMTP As String, PasswordSMTP As String, PortaSMTP As Integer, SSL As Boolean, EmailEscola As String,
+                              LoginSMTP As String, PasswordSMTP As String, PortaSMTP As String, SSL As Boolean, EmailEscola As String,
                               NomeAmigavel As String, Assunto As String, Observacoes As String, ResponderPara As String)
             Dim destinos = If(EmailsPara, "").Split({";"c, ","c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(e) e.Trim).Where(Function(e) e <> "").ToList
             If destinos.Count = 0 Then Exit Sub
@@ -766,7 +766,8 @@ Namespace Global.InovarServices.Pessoal
                 msg.Subject = Assunto
                 msg.Body = corpo.ToString
                 msg.BodyEncoding = Text.Encoding.UTF8
-                Using cliente As New Net.Mail.SmtpClient With {.Port = If(PortaSMTP = 0, 25, PortaSMTP), .EnableSsl = SSL}
+                Dim porta As Integer
+                Using cliente As New Net.Mail.SmtpClient With {.Port = If(Integer.TryParse(PortaSMTP, porta) AndAlso porta > 0, porta, 25), .EnableSsl = SSL}
                     If Trim(ServidorSMTP) <> "" Then cliente.Host = Trim(ServidorSMTP)
                     If Trim(LoginSMTP) <> "" Then cliente.Credentials = New Net.NetworkCredential(LoginSMTP, PasswordSMTP)
                     ' With the setting PastaEmails the message is written to that folder (.eml) instead of going to the server.
