@@ -85,7 +85,7 @@ Public Class JFaltaCompletaDocenteColegio
     ''' before FillTextBoxes, because FillTextBoxes selects values in them.
     ''' </summary>
     Public Sub PopulateForm()
-        Cursor = Cursors.WaitCursor
+        Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
         Inicio = True
 
         FillComboFaltas()
@@ -99,7 +99,7 @@ Public Class JFaltaCompletaDocenteColegio
         End If
 
         Inicio = False
-        Cursor = Cursors.Default
+        Cursor = Gizmox.WebGUI.Forms.Cursors.Default
     End Sub
 
     Private Sub FillTextBoxes()
@@ -220,9 +220,9 @@ Public Class JFaltaCompletaDocenteColegio
     End Sub
 
     Private Sub LeDocumento(ByVal dtoAnexo As InovarServices.DALDTOsPESSOAL.DTOAnexoFalta)
-        Me.Cursor = Cursors.WaitCursor
+        Me.Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
         SendFile(dtoAnexo._Anexo, dtoAnexo._NomeAnexo, InovarMais.Core.Shared.DownloadContentType.Attachment)
-        Me.Cursor = Cursors.Default
+        Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
     End Sub
 
 

@@ -56,12 +56,12 @@ Public Class PPedidoAusencia
     Private Sub cmdReport_Click(sender As Object, e As EventArgs) Handles cmdReport.Click
         ' With nothing collected, the user gets a message instead of a PDF.
         If _ListaPDF.Count > 0 Then
-            Me.Cursor = Cursors.WaitCursor
+            Me.Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
             ' The file name comes from the button text, giving "PPedidoAusencia.pdf".
             Me.SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio + ".pdf", InovarMais.Core.Shared.DownloadContentType.Pdf)
-            Me.Cursor = Cursors.Default
+            Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
         Else
-            Me.Cursor = Cursors.Default
+            Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
             Utils.MostraMessageBox("Impressões", "Não há dados para imprimir")
         End If
     End Sub
