@@ -643,6 +643,48 @@ Namespace Global.InovarServices.Pessoal
             Return New DTOFaltas With {.PK_Falta = Int(t.Rows(0), "Pk_Falta"), .Letra = Txt(t.Rows(0), "Letra"), .Descricao = Txt(t.Rows(0), "Descr"), .Cod_ME = Int(t.Rows(0), "CodME")}
         End Function
 
+        ''' <summary>Which service-time counts the absence type reduces (none when it has no row).</summary>
+        Public Function VerificaTipoDescontoFalta(IDFalta As Integer) As DTOFaltaDescontoTempoServ
+            Dim r As New InovarDal.DALPESSOAL.FaltasDescontaTempoServico(InovarDal.DALPESSOAL.FaltasDescontaTempoServico.Columns.Fk_Falta, IDFalta)
+            If r.IsNew Then Return New DTOFaltaDescontoTempoServ(0, IDFalta, False, False, False, False, False, False, False)
+            Return New DTOFaltaDescontoTempoServ(r.Pk_FaltaDescontaTempoServico, IDFalta, r.Antig30Mais, r.AntigTotal, r.Prog30Mais, r.ProgTotal, r.Conc30Mais, r.ConcTotal, r.AposentTotal)
+        End Function
+
+        ''' <summary>The absence types of the records between two dates.</summary>
+        Public Function GetListaFaltasEntreDatas(DataInicio As Date, DataFim As Date) As List(Of DTOFaltas)
+            Return Tipos("SELECT DISTINCT t.* FROM Faltas t JOIN FaltasFuncionario f ON f.Id_Falta = t.Pk_Falta WHERE DATE(f.Data_Falta) BETWEEN @i AND @f ORDER BY t.Pk_Falta",
+                         P("@i", DataInicio.Date), P("@f", DataFim.Date))
+        End Function
+
+        ''' <summary>
+        ''' The absence types of the month's records of teachers (Docente) or of the other staff.
+        ''' FKEscola is not applied: the staff record holds no school of service yet.
+        ''' </summary>
+        Public Function GetListaFaltasDoMes(AnoCivil As Integer, Mes As Integer, Docente As Boolean, FKEscola As Integer) As List(Of DTOFaltas)
+            Return Tipos("SELECT DISTINCT t.* FROM Faltas t JOIN FaltasFuncionario f ON f.Id_Falta = t.Pk_Falta JOIN Pessoal p ON p.PK_Pessoal = f.Id_Funcionario " &
+                         "WHERE YEAR(f.Data_Falta) = @a AND MONTH(f.Data_Falta) = @m AND (IFNULL(p.Docente, 'N') = 'S') = @d ORDER BY t.CodME, t.Pk_Falta",
+                         P("@a", AnoCivil), P("@m", Mes), P("@d", Docente))
+        End Function
+
+        ''' <summary>The ministry codes of the holiday absence types (F56, F55, F94, F51, F52).</summary>
+        Public Function GetListaFaltasFerias() As List(Of Integer)
+            Return Q("SELECT CodME FROM Faltas WHERE Letra IN ('F56', 'F55', 'F94', 'F51', 'F52') AND CodME IS NOT NULL").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList
+        End Function
+
+        Private Function Tipos(texto As String, ParamArray ps As MySqlParameter()) As List(Of DTOFaltas)
+            Return Q(texto, ps).Rows.Cast(Of DataRow).Select(Function(r) New DTOFaltas(Int(r, "Pk_Falta"), Txt(r, "Letra"), Txt(r, "Descr"), Int(r, "CodME"), Nothing)).ToList
+        End Function
+
+        ''' <summary>Every notice between two dates, for the Excel listing: day, person, periods/hours, reason, authorisation and record.</summary>
+        Public Function GetListagemComunicacaoFaltasCSJB(DataInicio As Date, DataFim As Date) As DataTable
+            Return Q("SELECT DATE_FORMAT(c.DiaFalta, '%d-%m-%Y') AS Dia, p.Numproc AS Processo, p.Nome, IFNULL(c.Tempos, 0) AS Tempos, IFNULL(c.Horas, 0) AS Horas, " &
+                     "IF(IFNULL(c.MeioDia, 0) = 1, 'Sim', 'Não') AS MeioDia, IFNULL(c.Observacoes, '') AS Motivo, " &
+                     "CASE c.Autorizacao WHEN 'A' THEN 'Sim' WHEN 'N' THEN 'Não' ELSE '--' END AS Autorizada, IFNULL(CONCAT(t.Letra, ' - ', t.Descr), '') AS Falta " &
+                     "FROM ComunicacaoFalta c JOIN Pessoal p ON p.PK_Pessoal = c.Fk_Funcionario LEFT JOIN FaltasFuncionario f ON f.Fk_ComunicacaoFalta = c.PK_ComunicacaoFalta " &
+                     "LEFT JOIN Faltas t ON t.Pk_Falta = f.Id_Falta WHERE DATE(c.DiaFalta) BETWEEN @i AND @f ORDER BY c.DiaFalta, p.Nome",
+                     P("@i", DataInicio.Date), P("@f", DataFim.Date))
+        End Function
+
         ''' <summary>Whether the type needs a sick note (medical convention, note number, doctor).</summary>
         Public Function FaltaComConvencaoMedica(IDFalta As Integer) As Boolean
             Return CBool(If(Um("SELECT ComConvencaoMedica FROM Faltas WHERE Pk_Falta = @f", P("@f", IDFalta)), False))
