@@ -210,4 +210,54 @@ Public Class FaltasTests
         Assert.False(sF.VerificaJaExisteLetraFalta(f65, "F65"))
     End Sub
 
+    ''' <summary>JValidarPedidoAusencia / JPedidoFerias: a holiday request is listed by group; approval registers its days, refusal lists them as refused.</summary>
+    <Fact>
+    Public Sub PedidoAusencia_AprovaRegistaRecusaLista()
+        Dim pk = NovaPessoa(91009, False)
+        Dim f56 = sF.DaIDFaltaPelaLetra("F56")
+        Dim grupo = sF.DaUltimoGrupoComunicacao() + 1
+        For Each d In {#2026-07-06#, #2026-07-07#, #2026-07-20#}
+            Dim dto = sN.GetComunicacaoFalta(0, pk)
+            dto.Dia_Falta = d.ToString("dd-MM-yyyy")
+            dto.FK_Falta = f56
+            dto.Motivo_Falta = "Pedido de Férias"
+            sF.GravaComunicacaoFaltas(dto, False, If(d.Day = 20, grupo + 1, grupo), "funcionario")
+        Next
+        Dim sC As New ComunicacaoFaltaService
+        Dim pedidos = sC.GetComunicacaoFaltaPorGrupo(pk, #2026-01-01#, #2026-12-31#, True)
+        Assert.Equal({1, 2}, pedidos.Select(Function(g) g._ListaDias.Count).OrderBy(Function(n) n).ToArray)
+
+        Dim julho = pedidos.Single(Function(g) g._ListaDias.Count = 2)
+        Assert.Equal("", New AutorizarAprovarValidarService().AprovaAusencias(pk, julho._ListaDias, f56, False, 0, "", "", "", "", False, "validador", False, 2025, 2026))
+        Assert.Equal(2, sF.VerificaJaExistemFaltasMarcadas(pk, #2026-07-01#, #2026-07-31#).Count)
+        Assert.Single(sC.GetComunicacaoFaltaPorGrupo(pk, #2026-01-01#, #2026-12-31#, True))
+
+        Dim resto = sC.GetComunicacaoFaltaPorGrupo(pk, #2026-01-01#, #2026-12-31#, True).Single._ListaDias.Single
+        sF.SaveAutorizacaoFaltas(resto.PK_ComunicacaoFalta, False, False, "Serviço", "validador")
+        Dim recusados = New AutorizarAprovarValidarService().GetListaPedidosFeriasRecusados(2026, pk)
+        Assert.Equal(#2026-07-20#, recusados.Single._DiaFalta)
+        Assert.Equal("Serviço", recusados.Single._Observacoes)
+    End Sub
+
+    ''' <summary>JFaltasDocentesPorClassificar and the page's "Venc." column: a classified notice gets its record and leaves the list; a record marked as deducted shows so.</summary>
+    <Fact>
+    Public Sub Classificacao_CriaRegisto_MarcaVencimento()
+        Dim pk = NovaPessoa(91010, True)
+        Dim id = sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {#2026-11-16#}, 3, Nothing, False, "Sem aviso", 0, False, "A", "prof").Single
+        Dim porClassificar = sF.GetListaFaltasPorClassificar(#2026-11-01#, #2026-11-30#, 0).Single(Function(x) x._FKPessoal = pk)
+        Assert.Null(porClassificar._dtoFaltaFuncionario)
+        Dim injust = sF.GetDataTableClassificaoFaltas.Select("Sigla = 'Injust'")(0)
+        Dim f65 = sF.GetIDFaltaPelaClassificaoFalta(CInt(injust("PK_ClassificacaoFalta")))
+        Assert.Equal(sF.DaIDFaltaPelaLetra("F65"), f65)
+        sF.SaveClassificacaoRegistoFalta(pk, 0, id, CInt(injust("PK_ClassificacaoFalta")), f65, #2026-11-16#, 3, "Sem aviso", 0, "", "", "", "", "diretor")
+        Assert.DoesNotContain(sF.GetListaFaltasPorClassificar(#2026-11-01#, #2026-11-30#, 0), Function(x) x._FKPessoal = pk)
+
+        Dim linha = Pagina(pk).Single
+        Assert.Equal("Injust", linha._ClassificacaoFaltaSigla)
+        Assert.Equal("--", linha.Descontou_Vencimento)
+        sF.MarcaDescontouVencimento(New List(Of Integer) From {linha.PK_FaltaFuncionario}, True, "vencimentos")
+        Assert.Equal("Sim", Pagina(pk).Single.Descontou_Vencimento)
+        Assert.True(New UtilVencimentosFaltasService().VerificaFaltaAssociadaVencimento(linha.PK_FaltaFuncionario))
+    End Sub
+
 End Class
