@@ -156,7 +156,7 @@ Public Class FaltasTests
         Dim dias = sF.GravaComunicacaoFaltasDoGrupo(analise, False, "diretor", True)
         Assert.Equal(2, dias.Count)
         sN.GravaFaltasNormal_PeloGrupoComunicacao(dias.Keys.ToList, pk, False, "diretor")
-        Assert.All(Pagina(pk), Sub(l) Assert.True(l.PK_FaltaFuncionario > 0 AndAlso l.FK_Falta = f45))
+        Assert.All(Pagina(pk), Sub(l) Assert.True(l.PK_FaltaFuncionario > 0 AndAlso l.FK_Falta = f45 AndAlso l.Deferido))
         Assert.DoesNotContain(sN.GetComunicacoesFaltasPara_(#2026-10-01#, #2026-10-31#, True, 0), Function(t) t.Item1 = pk)
     End Sub
 

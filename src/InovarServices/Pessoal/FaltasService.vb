@@ -367,8 +367,9 @@ Namespace Global.InovarServices.Pessoal
                       P("@m", MeioDia), P("@h", Horas), P("@dd", If(DataDeferido = "", Nothing, LeData(DataDeferido))), P("@mot", Motivo),
                       P("@c", If(idComunicacaoFalta = 0, Nothing, CObj(idComunicacaoFalta))), P("@g", Grupo), P("@v", DescontouVencimento), P("@l", ComponenteLetiva), P("@log", Left(LogUtilizadorIP, 255))}
             If idFaltaFuncionario = 0 Then
-                X("INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Tempo, FaltaSegDia, MeioDia, Horas, DataDeferido, Motivo, Fk_ComunicacaoFalta, Grupo, DescontouVencimento, FaltaComponenteLetiva, DataCriacao, Log) " &
-                  "VALUES (@p, @f, @d, @t, @s, @m, @h, @dd, @mot, @c, @g, @v, @l, NOW(), @log)", ps)
+                ' A record made with a ruling date (a notice granted in the manager flow) is granted.
+                X("INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Tempo, FaltaSegDia, MeioDia, Horas, DataDeferido, Deferido, Motivo, Fk_ComunicacaoFalta, Grupo, DescontouVencimento, FaltaComponenteLetiva, DataCriacao, Log) " &
+                  "VALUES (@p, @f, @d, @t, @s, @m, @h, @dd, IF(@dd IS NULL, NULL, 1), @mot, @c, @g, @v, @l, NOW(), @log)", ps)
                 idFaltaFuncionario = CInt(Um("SELECT MAX(PK_FaltaFuncionario) FROM FaltasFuncionario WHERE Id_Funcionario = @p", P("@p", PKPessoal)))
                 Regista(idComunicacaoFalta, idFaltaFuncionario, "Falta registada", LogUtilizadorIP)
             Else

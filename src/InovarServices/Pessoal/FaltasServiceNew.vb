@@ -113,8 +113,8 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>
-        ''' A granted notice becomes absence records: each day of the list gets one, linked to its
-        ''' notice, in one group, with the notice's type, periods or hours and medical data.
+        ''' A granted notice becomes absence records, granted today: each day of the list gets one,
+        ''' linked to its notice, in one group, with the notice's type, periods or hours and medical data.
         ''' </summary>
         Public Sub GravaFaltasNormal_PeloGrupoComunicacao(PKsComunicacaoFalta As List(Of Integer), PKPessoal As Integer, Docente As Boolean, LogUtilizadorIP As String)
             Dim sF As New FaltasService
@@ -125,7 +125,7 @@ Namespace Global.InovarServices.Pessoal
                 Dim existente = Q("SELECT PK_FaltaFuncionario FROM FaltasFuncionario WHERE Fk_ComunicacaoFalta = @c", P("@c", pk))
                 Dim id = If(existente.Rows.Count > 0, CInt(existente.Rows(0)(0)), 0)
                 sF.GravaFaltasNormal(id, PKPessoal, c.Dia_Falta, If(Docente, c.Tempos_Falta, 0), c.FK_Falta, c.SegFalta_Dia, c.FK_Convencao, c.Num_Convencao, c.Cedula_Medico,
-                                     c.Meio_Dia, c.Horas_Falta, "", c.Motivo_Falta, pk, grupo, False, c._CentroSaudeCodigo, c._CentroSaudeDescricao, LogUtilizadorIP, c._ComponenteLetiva)
+                                     c.Meio_Dia, c.Horas_Falta, Date.Today.ToString("dd-MM-yyyy"), c.Motivo_Falta, pk, grupo, False, c._CentroSaudeCodigo, c._CentroSaudeDescricao, LogUtilizadorIP, c._ComponenteLetiva)
             Next
         End Sub
 #End Region
