@@ -8,32 +8,32 @@ Namespace Global.InovarServices.DALDTOs
     Public Class DTOComunicacaoFaltas
         Public Property PK_ComunicacaoFalta As Integer
         Public Property FK_Funcionario As Integer
-        Public Property Motivo_Falta As String
-        Public Property Observacoes_Falta As String
-        Public Property Dia_Falta As String
+        Public Property Motivo_Falta As String = ""
+        Public Property Observacoes_Falta As String = ""
+        Public Property Dia_Falta As String = ""
         Public Property NumDias_Falta As Integer
         Public Property Tempos_Falta As Integer
         Public Property TemposLectivos_Falta As DTOComunicacaoFaltasTempos
         Public Property SegFalta_Dia As Boolean
         Public Property Horas_Falta As Decimal
         Public Property Meio_Dia As Boolean
-        Public Property Data_Comunicacao As String
+        Public Property Data_Comunicacao As String = ""
         Public Property Entregou_Plano As Boolean
         Public Property FK_Falta As Integer
-        Public Property Tipo_Falta As String
+        Public Property Tipo_Falta As String = ""
         Public Property FK_Convencao As Integer
-        Public Property Num_Convencao As String
-        Public Property Autorizacao_Falta As String
-        Public Property Despacho_Falta As String
-        Public Property Cedula_Medico As String
-        Public Property Data_Despacho As String
+        Public Property Num_Convencao As String = ""
+        Public Property Autorizacao_Falta As String = ""
+        Public Property Despacho_Falta As String = ""
+        Public Property Cedula_Medico As String = ""
+        Public Property Data_Despacho As String = ""
         Public Property _ComponenteLetiva As Boolean
         Public Property _FKDocenteRecebeuPlano As Integer
         Public Property _FKClassificacaoFalta As Integer
-        Public Property _CentroSaudeCodigo As String
-        Public Property _CentroSaudeDescricao As String
-        Public Property _ObservacoesAutorizacao As String
-        Public Property _NomeDocenteRecebeuPlano As String
+        Public Property _CentroSaudeCodigo As String = ""
+        Public Property _CentroSaudeDescricao As String = ""
+        Public Property _ObservacoesAutorizacao As String = ""
+        Public Property _NomeDocenteRecebeuPlano As String = ""
         Public Property _DiaFaltaDate As Date
         Public Property _Grupo As Integer
 

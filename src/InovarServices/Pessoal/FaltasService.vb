@@ -212,7 +212,7 @@ Namespace Global.InovarServices.Pessoal
             Dim dia = If(LeData(dto.Dia_Falta), dto._DiaFaltaDate)
             Dim t = If(dto.TemposLectivos_Falta, New DTOComunicacaoFaltasTempos(0, 0, False, False, False, False, False, False, False))
             Dim ps = New List(Of MySqlParameter) From {
-                P("@pk", dto.PK_ComunicacaoFalta), P("@func", dto.FK_Funcionario), P("@falta", If(dto.FK_Falta = 0, Nothing, CObj(dto.FK_Falta))), P("@grupo", Grupo),
+                P("@pk", dto.PK_ComunicacaoFalta), P("@func", dto.FK_Funcionario), P("@falta", TipoDaComunicacao(dto)), P("@grupo", Grupo),
                 P("@aut", If(dto.Autorizacao_Falta = "", "P", dto.Autorizacao_Falta)), P("@dataaut", If(dto.Autorizacao_Falta = "A" OrElse dto.Autorizacao_Falta = "N", CObj(Date.Today), Nothing)),
                 P("@obsaut", dto._ObservacoesAutorizacao), P("@dia", dia), P("@tempos", dto.Tempos_Falta), P("@seg", dto.SegFalta_Dia), P("@dias", dto.NumDias_Falta),
                 P("@obs", dto.Motivo_Falta), P("@plano", dto.Entregou_Plano), P("@horas", dto.Horas_Falta), P("@meio", dto.Meio_Dia),
@@ -252,13 +252,21 @@ Namespace Global.InovarServices.Pessoal
                 X("UPDATE ComunicacaoFalta SET Fk_Falta = @falta, Autorizacao = @aut, DataAutorizacao = IF(@aut = 'P', NULL, IFNULL(DataAutorizacao, CURDATE())), ObservacoesAutorizacao = @obsaut, " &
                   "Despacho = @desp, DataDespacho = IF(@desp = 'P', NULL, CURDATE()), ObservacoesDespacho = @obsdesp, Fk_Convencao = @conv, NumConvencao = @numconv, CedulaMedico = @ced, " &
                   "CentroSaudeCodigo = @cscod, CentroSaudeDescricao = @csdesc, Fk_ClassificacaoFalta = @classif, ComponenteLetiva = @letiva, EntregouPlano = @plano, Log = @log WHERE PK_ComunicacaoFalta = @pk",
-                  P("@pk", pk), P("@falta", If(dto.FK_Falta = 0, Nothing, CObj(dto.FK_Falta))), P("@aut", If(dto.Autorizacao_Falta = "", "P", dto.Autorizacao_Falta)), P("@obsaut", dto._ObservacoesAutorizacao),
+                  P("@pk", pk), P("@falta", TipoDaComunicacao(dto)), P("@aut", If(dto.Autorizacao_Falta = "", "P", dto.Autorizacao_Falta)), P("@obsaut", dto._ObservacoesAutorizacao),
                   P("@desp", If(dto.Despacho_Falta = "", "P", dto.Despacho_Falta)), P("@obsdesp", dto.Observacoes_Falta), P("@conv", If(dto.FK_Convencao = 0, Nothing, CObj(dto.FK_Convencao))),
                   P("@numconv", dto.Num_Convencao), P("@ced", dto.Cedula_Medico), P("@cscod", dto._CentroSaudeCodigo), P("@csdesc", dto._CentroSaudeDescricao),
                   P("@classif", If(dto._FKClassificacaoFalta = 0, Nothing, CObj(dto._FKClassificacaoFalta))), P("@letiva", dto._ComponenteLetiva), P("@plano", dto.Entregou_Plano), P("@log", Left(LogUtilizadorIP, 255)))
                 Regista(pk, 0, If(Despacho, "Despacho " & dto.Despacho_Falta, If(AnaliseGestor, "Análise do gestor", "Comunicação alterada")), LogUtilizadorIP)
             Next
             Return dias
+        End Function
+
+        ''' <summary>The notice's absence type: FK_Falta, or the key the request screens keep as text in Tipo_Falta; Nothing for none ("Outra").</summary>
+        Private Shared Function TipoDaComunicacao(dto As DTOComunicacaoFaltas) As Object
+            If dto.FK_Falta <> 0 Then Return dto.FK_Falta
+            Dim k As Integer
+            If Integer.TryParse(dto.Tipo_Falta, k) AndAlso k <> 0 Then Return k
+            Return Nothing
         End Function
 
         ''' <summary>One notice row, or Nothing.</summary>

@@ -39,7 +39,7 @@ Namespace Global.InovarServices.Pessoal
             Dim dto = If(PKComunicacaoFalta = 0, Nothing, New FaltasService().LeDadosComunicacaoFaltas(PKComunicacaoFalta))
             If dto Is Nothing Then
                 dto = New DTOComunicacaoFaltas With {.FK_Funcionario = PKPessoal, .Dia_Falta = Date.Today.ToString("dd-MM-yyyy"), ._DiaFaltaDate = Date.Today,
-                                                     .NumDias_Falta = 1, .Autorizacao_Falta = "P", .Despacho_Falta = "P", .Motivo_Falta = "", .Observacoes_Falta = "",
+                                                     .NumDias_Falta = 1, .Autorizacao_Falta = "P", .Despacho_Falta = "P", .Tipo_Falta = "0",
                                                      .TemposLectivos_Falta = New DTOComunicacaoFaltasTempos(0, 0, False, False, False, False, False, False, False)}
             End If
             Return dto
