@@ -10,7 +10,7 @@ Public Class FaltaNaoDocente
     Public Property DataFalta As String
     Public Property TipoFalta As String
     Public Property DiaDaSemana As String
-    Public Property NumeroHoras As String
+    Public Property NumeroHoras As Decimal
     Public Property MeioDia As Boolean
     Public Property MotivoFaltaCND As String
     Public Property ObservacoesAutorizacao As String

@@ -42,7 +42,7 @@ Public Class JAutorizarFaltasGenerico
             Next
         Else
             For Each f In LFaltasND.Where(Function(x) x.idComunicacaoFalta <> 0 AndAlso x.TipoAutorizacao = "--")
-                DGFaltas.Rows(DGFaltas.Rows.Add(True, f.DataComunicacao, If(f.MeioDia, "1/2", f.NumeroHoras), f.MotivoFaltaCND)).Tag = f.idComunicacaoFalta
+                DGFaltas.Rows(DGFaltas.Rows.Add(True, f.DataComunicacao, If(f.MeioDia, "1/2", CStr(f.NumeroHoras)), f.MotivoFaltaCND)).Tag = f.idComunicacaoFalta
             Next
         End If
     End Sub

@@ -37,7 +37,7 @@ Public Class JMarcarFaltasDescVencimento
             Next
         Else
             For Each f In listaFaltasND.Where(Function(x) x.idFaltaFuncionario <> 0)
-                DGFaltas.Rows(DGFaltas.Rows.Add(False, f.DataFalta, f.TipoFalta, If(f.MeioDia, "1/2", f.NumeroHoras))).Tag = f.idFaltaFuncionario
+                DGFaltas.Rows(DGFaltas.Rows.Add(False, f.DataFalta, f.TipoFalta, If(f.MeioDia, "1/2", CStr(f.NumeroHoras)))).Tag = f.idFaltaFuncionario
             Next
         End If
     End Sub

@@ -51,7 +51,7 @@ Public Class JRegistarFaltasGenerico
             Next
         Else
             For Each f In LFaltasND.Where(Function(x) x.idComunicacaoFalta <> 0 AndAlso x.idFaltaFuncionario = 0 AndAlso UCase(x.TipoAutorizacao) = "SIM")
-                DGFaltas.Rows(DGFaltas.Rows.Add(True, f.DataComunicacao, If(f.MeioDia, "1/2", f.NumeroHoras), f.MotivoFaltaCND)).Tag = f.idComunicacaoFalta
+                DGFaltas.Rows(DGFaltas.Rows.Add(True, f.DataComunicacao, If(f.MeioDia, "1/2", CStr(f.NumeroHoras)), f.MotivoFaltaCND)).Tag = f.idComunicacaoFalta
             Next
         End If
     End Sub
