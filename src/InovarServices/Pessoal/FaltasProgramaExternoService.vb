@@ -1,7 +1,0 @@
-Namespace Global.InovarServices.Pessoal
-
-    Public Class FaltasProgramaExternoService
-
-    End Class
-
-End Namespace

@@ -1,7 +1,0 @@
-Namespace Global.InovarServices.Pessoal
-
-    Public Class UtilsSige
-
-    End Class
-
-End Namespace
