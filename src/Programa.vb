@@ -12,6 +12,8 @@ Imports System.Web.SessionState
 Public Module Programa
     <STAThread>
     Sub Main()
+        Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        Threading.Thread.CurrentThread.CurrentUICulture = Threading.Thread.CurrentThread.CurrentCulture
         If Environment.GetCommandLineArgs().Contains("--web") Then WebHost.Servidor.Corre(New WebAPI.CustomBootstrapper()) : Return
         HttpContext.Current = CriaContexto()
         System.Windows.Forms.Application.Run(New frmLogin)

@@ -4,7 +4,7 @@ Imports Nancy
 Namespace WebAPI
 Public Class DashboardUserIdentity
     Implements IUserIdentity
-    Private Const apiKeyConst = "YOUR_DASHBOARD_API_KEY"
+    Private Shared ReadOnly apiKeyConst As String = System.Configuration.ConfigurationManager.AppSettings("ApiKeyDashboard")
     Public IsAuth As Boolean
 
     Public ReadOnly Property Claims As IEnumerable(Of String) Implements IUserIdentity.Claims

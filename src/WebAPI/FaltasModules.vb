@@ -68,7 +68,7 @@ Namespace WebAPI
         Implements IUserIdentity
 
 
-        Private Const apiKeyConst As String = "<NOTIFICACOES_API_KEY>"
+        Private Shared ReadOnly apiKeyConst As String = System.Configuration.ConfigurationManager.AppSettings("ApiKeyNotificacoes")
         Public IsAuth As Boolean
 
         ''' <summary>
@@ -111,7 +111,7 @@ Namespace WebAPI
         Implements IUserIdentity
 
 
-        Private Const apiKeyConst As String = "<FALTAS_REGISTAR_API_KEY>"
+        Private Shared ReadOnly apiKeyConst As String = System.Configuration.ConfigurationManager.AppSettings("ApiKeyFaltasRegistar")
         Public IsAuth As Boolean
 
         Friend Shared Function ValidateAuthHeader(apikey As String) As IUserIdentity
@@ -143,7 +143,7 @@ Namespace WebAPI
         Implements IUserIdentity
 
 
-        Private Const apiKeyConst As String = "<FALTAS_DESPACHAR_API_KEY>"
+        Private Shared ReadOnly apiKeyConst As String = System.Configuration.ConfigurationManager.AppSettings("ApiKeyFaltasDespachar")
         Public IsAuth As Boolean
 
         Friend Shared Function ValidateAuthHeader(apikey As String) As IUserIdentity

@@ -27,7 +27,7 @@ Public Class ReqFundosInfoModule
     ''' blank key fails.
     ''' </summary>
     Public Function ValidateHeaderApiKey() As Boolean
-        Dim ApiKeyBase64 As String = "<API_KEY>"
+        Dim ApiKeyBase64 As String = System.Configuration.ConfigurationManager.AppSettings("ApiKeyRequisicaoFundos")
         Dim ApiKey As String = CustomBootstrapper.GetBase64ApiKey(Me.Context)
 
         If String.IsNullOrWhiteSpace(ApiKey) Then

@@ -68,7 +68,7 @@ Public Class WebTests
     <Fact>
     Public Sub DiretorNotificacoes_ContaPorDespacharEDespachadas()
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ComunicacaoFalta WHERE Observacoes = 'WebTests'")
-        Dim chave = Basic("<NOTIFICACOES_API_KEY>")
+        Dim chave = Basic(System.Configuration.ConfigurationManager.AppSettings("ApiKeyNotificacoes"))
         Dim antes = JObject.Parse(Pede("api/DiretorNotificacoes/", chave).Item2)
         Dim hoje = Date.Today
         For Each d In {New Object() {hoje.AddDays(-5), DBNull.Value, DBNull.Value}, New Object() {hoje.AddDays(-6), DBNull.Value, DBNull.Value},
@@ -98,7 +98,7 @@ Public Class WebTests
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM RequisicaoFundos WHERE Ano_Requisicao IN (2090, 2091)")
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO RequisicaoFundos (Ano_Requisicao, Mes_Requisicao, Numero_Requisicao, FF_Requisicao, Valor_Requisicao) VALUES (2091, 3, 2, 111, 10.5), (2091, 1, 1, 111, 100), (2090, 1, 1, 111, 1)")
         Try
-            Dim r = Pede("api/reqfundos/inforf/2091", "Basic <API_KEY>")
+            Dim r = Pede("api/reqfundos/inforf/2091", "Basic " & System.Configuration.ConfigurationManager.AppSettings("ApiKeyRequisicaoFundos"))
             Assert.Equal(200, r.Item1)
             Dim j = JObject.Parse(r.Item2)
             Assert.True(CBool(j("OK")))
@@ -106,8 +106,8 @@ Public Class WebTests
             Assert.Equal(10.5D, CDec(j("Data")(1)("Valor")))
 
             Assert.Equal(403, Pede("api/reqfundos/inforf/2091").Item1)
-            Assert.Equal(403, Pede("api/reqfundos/inforf/2091", Basic("<API_KEY>")).Item1)
-            Assert.Equal(404, Pede("api/reqfundos/inforf/ano", "Basic <API_KEY>").Item1)
+            Assert.Equal(403, Pede("api/reqfundos/inforf/2091", Basic(System.Configuration.ConfigurationManager.AppSettings("ApiKeyRequisicaoFundos"))).Item1)
+            Assert.Equal(404, Pede("api/reqfundos/inforf/ano", "Basic " & System.Configuration.ConfigurationManager.AppSettings("ApiKeyRequisicaoFundos")).Item1)
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM RequisicaoFundos WHERE Ano_Requisicao IN (2090, 2091)")
         End Try
