@@ -155,4 +155,26 @@ Public Class WebTests
         End Try
     End Sub
 
+    ''' <summary>The reCAPTCHA page: a ticked box sends a token and the page answers with its RaiseEvents script; an empty one does not.</summary>
+    <Fact>
+    Public Sub Recaptcha_SoComTokenChamaRaiseEvents()
+        Dim pagina = Pede("Recaptcha/AspxPage.aspx")
+        Assert.Equal(200, pagina.Item1)
+        Dim campo = Function(nome As String) Text.RegularExpressions.Regex.Match(pagina.Item2, "name=""" & nome & """[^>]*value=""([^""]*)""").Groups(1).Value
+        Dim envia = Function(token As String)
+                        Dim corpo = "__VIEWSTATE=" & Uri.EscapeDataString(campo("__VIEWSTATE")) & "&__EVENTVALIDATION=" & Uri.EscapeDataString(campo("__EVENTVALIDATION")) &
+                                    "&btnGo=Continuar" & If(token Is Nothing, "", "&g-Recaptcha-Response=" & token)
+                        Dim req = DirectCast(WebRequest.Create(_url & "Recaptcha/AspxPage.aspx"), HttpWebRequest)
+                        req.Method = "POST" : req.ContentType = "application/x-www-form-urlencoded"
+                        Dim b = Encoding.UTF8.GetBytes(corpo)
+                        req.GetRequestStream().Write(b, 0, b.Length)
+                        Using r As New StreamReader(req.GetResponse().GetResponseStream())
+                            Return r.ReadToEnd()
+                        End Using
+                    End Function
+        Assert.Contains("data-sitekey=""local""", pagina.Item2)
+        Assert.Contains("RaiseEvents();", envia(campo("g-Recaptcha-Response")))
+        Assert.DoesNotContain("RaiseEvents();", envia(Nothing))
+    End Sub
+
 End Class
