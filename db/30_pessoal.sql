@@ -329,3 +329,35 @@ ALTER TABLE `PessoalAulasObservadas`
   ADD COLUMN IF NOT EXISTS `_DataDispensado` DATETIME NULL,
   ADD COLUMN IF NOT EXISTS `_OutrasObservacoes` TEXT NULL;
 
+-- The identification tab's lists (ComboBoxService).
+CREATE TABLE IF NOT EXISTS `EstadosCivis` (
+  `PK_EstadoCivil` INT NOT NULL PRIMARY KEY,
+  `Descricao` VARCHAR(100) NOT NULL,
+  `DescricaoExtra` VARCHAR(100) NULL
+);
+INSERT IGNORE INTO `EstadosCivis` (`PK_EstadoCivil`, `Descricao`, `DescricaoExtra`) VALUES
+  (1, 'Solteiro', NULL), (2, 'Casado', NULL), (3, 'Divorciado', NULL), (4, 'Viúvo', NULL),
+  (5, 'Separado', 'judicialmente de pessoas e bens'), (6, 'União de facto', NULL);
+
+CREATE TABLE IF NOT EXISTS `ME_TipoIdentificacao` (
+  `PK_ME_TipoIdentificacao` INT NOT NULL PRIMARY KEY,
+  `Descricao` VARCHAR(100) NOT NULL
+);
+INSERT IGNORE INTO `ME_TipoIdentificacao` (`PK_ME_TipoIdentificacao`, `Descricao`) VALUES
+  (1, 'Bilhete de Identidade'), (2, 'Passaporte'), (3, 'Autorização de Residência'),
+  (4, 'Bilhete de Identidade Estrangeiro'), (5, 'Outro'), (6, 'Cartão de Cidadão');
+
+CREATE TABLE IF NOT EXISTS `ArquivosIdentificacao` (
+  `PK_Arquivo` INT NOT NULL PRIMARY KEY,
+  `Arquivo` VARCHAR(100) NOT NULL
+);
+INSERT IGNORE INTO `ArquivosIdentificacao` (`PK_Arquivo`, `Arquivo`) VALUES
+  (1, 'Lisboa'), (2, 'Porto'), (3, 'Coimbra'), (4, 'Ponta Delgada'), (5, 'Funchal');
+
+CREATE TABLE IF NOT EXISTS `Nacionalidades` (
+  `PK_Nacionalidade` INT NOT NULL PRIMARY KEY,
+  `Nacionalidade` VARCHAR(100) NOT NULL
+);
+INSERT IGNORE INTO `Nacionalidades` (`PK_Nacionalidade`, `Nacionalidade`) VALUES
+  (1, 'Portuguesa'), (2, 'Espanhola'), (3, 'Francesa'), (4, 'Brasileira'), (5, 'Angolana'),
+  (6, 'Cabo-verdiana'), (7, 'Moçambicana'), (8, 'Ucraniana'), (9, 'Outra');

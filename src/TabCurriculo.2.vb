@@ -15,13 +15,13 @@ Partial Public Class TabCurriculo
     'Variáveis da Avaliação do Desempenho
 #End Region
 
-    Public ReadOnly Property Grupo() As String
+    Public ReadOnly Property Grupo() As String Implements InovarServices.IConfigureAccess.Grupo
         Get
             Return "Pessoal"
         End Get
     End Property
 
-    Public ReadOnly Property NomeDescritivo() As String
+    Public ReadOnly Property NomeDescritivo() As String Implements InovarServices.IConfigureAccess.NomeDescritivo
         Get
             Return "Currículo"
         End Get

@@ -207,7 +207,7 @@ Partial Public Class TabDadosPessoais : Inherits UserControlWithAnoLectivo : Imp
 	''' <summary>
 	''' Enabling or disabling the tab walks the whole control tree through RecurseDisable.
 	''' </summary>
-	Public Sub SetEnabledTo(ByVal state As Boolean) Implements IConfigureAccess.SetEnabledTo
+	Public Sub SetEnabledTo(ByVal state As Boolean)
 		RecurseDisable(Me, state)
 	End Sub
 

@@ -471,7 +471,7 @@ Partial Public Class TabDadosPessoais
     ''' Profiles are not applied to the Inovar user type or in the municipal portal. A read-only
     ''' profile without full access disables the whole control.
     ''' </summary>
-    Private Sub DefineAcesso() Implements IConfigureAccess.DefineAcesso
+    Private Sub DefineAcesso()
         If Not UserHelper.TipoUtilizadorProgramaInovar AndAlso Not UserHelper.PortalMunicipio Then
             Dim Permissao As configuracaodeAcesso
 

@@ -97,7 +97,7 @@ Partial Public Class TabFiscal
     ''' DadosBancarios and dadosSubsidioFamiliar must both be set before this runs, because their
     ''' members are read directly.
     ''' </summary>
-    Public Sub PopulateForm(IDFuncionario As Integer, Processo As Integer, Nome As String) Implements IConfigureAccess.PopulateForm
+    Public Sub PopulateForm(IDFuncionario As Integer, Processo As Integer, Nome As String)
 
         ' Inicio is True only while the fields are filled from the DTOs, and is cleared at the
         ' very end.

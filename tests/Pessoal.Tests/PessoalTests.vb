@@ -132,4 +132,17 @@ Public Class PessoalTests
         End Try
     End Sub
 
+    ''' <summary>The ID checksum that SaveDadosPessoais runs for a BI (type 1) or a citizen card (type 6).</summary>
+    <Fact>
+    Public Sub Validador_DigitoDeControloBIeCC()
+        Dim v As New ValidadorPessoalService
+        Assert.True(v.VerificarSeBIValidoECalculaDigito("12345678"))
+        Assert.True(v.VerificarSeBIValidoECalculaDigito("123456789"))
+        Assert.False(v.VerificarSeBIValidoECalculaDigito("123456788"))
+        Assert.False(v.VerificarSeBIValidoECalculaDigito("1234A678"))
+        Assert.True(v.ValidaCC("12345678 9 ZZ1"))
+        Assert.False(v.ValidaCC("12345678 9 ZZ2"))
+        Assert.False(v.ValidaCC("123456788"))
+    End Sub
+
 End Class

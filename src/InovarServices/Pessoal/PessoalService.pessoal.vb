@@ -97,8 +97,9 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>
-        ''' Saves the record: a new one (PK_Pessoal 0) is inserted, an existing one updated; the rows of each list
-        ''' are inserted (key 0) or updated; the change is logged. Returns the record's key.
+        ''' Saves the record: a new one (PK_Pessoal 0) is inserted, an existing one updated. Each list given is the
+        ''' record's whole list: its rows are inserted (key 0) or updated and the record's other rows deleted; a list
+        ''' passed as Nothing is left as it is. Returns the record's key.
         ''' </summary>
         Public Function GravaPessoal(Identificacao As DTODadosFuncIdentificacao, Habilitacoes As List(Of DTOHabilitacoesPessoal),
                                      Estagios As List(Of DTOEstagiosPessoal), SitProfissional As DTODadosFuncSitProfissional,
@@ -233,16 +234,20 @@ Namespace Global.InovarServices.Pessoal
 
         Private Shared Sub GravaLista(Of T)(Tabela As String, ColunaChave As String, PropriedadeChave As String, IDFuncionario As Integer, Lista As List(Of T))
             If Lista Is Nothing Then Exit Sub
+            Dim guardadas As New List(Of Integer) From {0}
             For Each item In Lista
                 Dim valores As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
                 Junta(item, valores)
                 valores("IDFuncionario") = IDFuncionario
                 Dim pk = GetType(T).GetProperty(PropriedadeChave)
                 pk.SetValue(item, Grava(Tabela, ColunaChave, CInt(pk.GetValue(item)), valores))
+                guardadas.Add(CInt(pk.GetValue(item)))
             Next
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM `" & Tabela & "` WHERE IDFuncionario = @id AND `" & ColunaChave & "` NOT IN (" & String.Join(", ", guardadas) & ")",
+                  SQL.Parameter("id", IDFuncionario))
         End Sub
 
-        Private Shared Function LeLista(Of T As New)(Tabela As String, ColunaChave As String, PropriedadeChave As String, IDFuncionario As Integer, Ordem As String) As List(Of T)
+        Friend Shared Function LeLista(Of T As New)(Tabela As String, ColunaChave As String, PropriedadeChave As String, IDFuncionario As Integer, Ordem As String) As List(Of T)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM `" & Tabela & "` WHERE IDFuncionario = @id ORDER BY `" & Ordem & "`, `" & ColunaChave & "`",
                            SQL.Parameter("id", IDFuncionario))
             Dim l As New List(Of T)

@@ -1,0 +1,30 @@
+Imports InovarMais.Core
+Imports InovarServices.DALDTOs
+
+Namespace Global.InovarServices.GLOBAL_
+
+    Partial Public Class ComboBoxService
+
+        Public Function DaListaEstadosCivis() As List(Of DTOEstadosCivis)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_EstadoCivil, Descricao, COALESCE(DescricaoExtra, '') FROM EstadosCivis ORDER BY PK_EstadoCivil").Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOEstadosCivis With {.PK_EstadoCivil = CInt(r(0)), .Descricao = CStr(r(1)), ._DescricaoExtra = CStr(r(2))}).ToList()
+        End Function
+
+        Public Function DaListaTipoIdentificacao() As List(Of DTOTipoIdentificacao)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_ME_TipoIdentificacao, Descricao FROM ME_TipoIdentificacao ORDER BY Descricao").Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOTipoIdentificacao With {.PK_ME_TipoIdentificacao = CInt(r(0)), .Descricao = CStr(r(1))}).ToList()
+        End Function
+
+        Public Function DaListaArquivosIdentificacao() As List(Of DTOArquivoIdentificacao)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Arquivo, Arquivo FROM ArquivosIdentificacao ORDER BY Arquivo").Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOArquivoIdentificacao With {.PK_Arquivo = CInt(r(0)), .Arquivo = CStr(r(1))}).ToList()
+        End Function
+
+        Public Function DaListaNacionalidades() As List(Of DTONacionalidade)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Nacionalidade, Nacionalidade FROM Nacionalidades ORDER BY Nacionalidade").Rows.Cast(Of DataRow).
+                Select(Function(r) New DTONacionalidade With {.PK_Nacionalidade = CInt(r(0)), .Nacionalidade = CStr(r(1))}).ToList()
+        End Function
+
+    End Class
+
+End Namespace
