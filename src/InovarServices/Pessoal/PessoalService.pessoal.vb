@@ -77,6 +77,23 @@ Namespace Global.InovarServices.Pessoal
                   SQL.Parameter("doc", Docente), SQL.Parameter("quem", UtilizadorAlterou), SQL.Parameter("id", IDFuncionario))
         End Sub
 
+        ''' <summary>The program's users that no staff record is linked to yet: key, login and name.</summary>
+        Public Function DaListaUtilizadoresSemFicha() As DataTable
+            Dim ligados = SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT Fk_TabelaUtilizadores FROM Pessoal WHERE Fk_TabelaUtilizadores > 0").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList()
+            Dim dt = SQL.Q(SQL.BdItem.Utilizadores, "SELECT u.PK_Utilizador, u.Login, COALESCE(n.Nome, '') AS Nome FROM Utilizador u " &
+                           "LEFT JOIN NomesUtilizadores n ON n.FK_Utilizador = u.PK_Utilizador ORDER BY u.Login")
+            For Each r In dt.Rows.Cast(Of DataRow).Where(Function(x) ligados.Contains(CInt(x("PK_Utilizador")))).ToList()
+                dt.Rows.Remove(r)
+            Next
+            Return dt
+        End Function
+
+        ''' <summary>Links the staff record to a program user (Pessoal.Fk_TabelaUtilizadores).</summary>
+        Public Sub AssociaUtilizador(IDFuncionario As Integer, PKUtilizador As Integer)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Fk_TabelaUtilizadores = @utilizador WHERE PK_Pessoal = @id",
+                  SQL.Parameter("utilizador", PKUtilizador), SQL.Parameter("id", IDFuncionario))
+        End Sub
+
 #End Region
 
 #Region "Reading and saving the record"
