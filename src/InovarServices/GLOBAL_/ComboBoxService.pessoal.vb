@@ -25,6 +25,16 @@ Namespace Global.InovarServices.GLOBAL_
                 Select(Function(r) New DTONacionalidade With {.PK_Nacionalidade = CInt(r(0)), .Nacionalidade = CStr(r(1))}).ToList()
         End Function
 
+        ''' <summary>The bonds of teachers (Docente) or of non-teaching staff, named as on the mainland or the islands, for a Portuguese school in Angola or not.</summary>
+        Public Function DaListaVinculos(Docente As Boolean, EscolaContinente As Boolean, EscolaPortuguesaAngola As Boolean) As List(Of DTOVinculo)
+            Return SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT Pk_Me_Acesso, IF(@continente, VinculoContinente, COALESCE(VinculoIlhas, VinculoContinente)), COALESCE(Abreviatura, ''), " &
+                "COALESCE(CodigoMISI, 0), COALESCE(DescricaoMISI, '') FROM Me_Acesso " &
+                "WHERE IF(@docente, ParaDocentes, ParaNaoDocentes) AND COALESCE(Angola, 0) = @angola ORDER BY Pk_Me_Acesso",
+                SQL.Parameter("continente", EscolaContinente), SQL.Parameter("docente", Docente), SQL.Parameter("angola", EscolaPortuguesaAngola)).Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOVinculo With {.PK_Vinculo = CInt(r(0)), .Vinculo = CStr(r(1)), .Abreviatura = CStr(r(2)), ._CodigoMISI = CInt(r(3)), ._DescricaoMISI = CStr(r(4))}).ToList()
+        End Function
+
     End Class
 
 End Namespace
