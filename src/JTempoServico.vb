@@ -119,6 +119,8 @@ Partial Public Class JTempoServico
 #End Region
 
 #Region "Event Handlers"
+    Public Delegate Sub TempoServicoGuardadoEventHandler(ByVal TempoServico As DTOPessoalTempoServico, ByVal NovoRegisto As Boolean, ByVal CalculouTempoServico As Boolean)
+    Public Delegate Sub DesdobrouTempoServicoAcumuladoEventHandler()
 
     ''' <summary>
     ''' RaiseEvent does nothing when no handler is attached, so the form still works when opened by

@@ -22,7 +22,7 @@ Partial Public Class TabAtualizacaoDados
         End Get
     End Property
 
-    Public ReadOnly Property NomeDescritivo() As String
+    Public ReadOnly Property NomeDescritivo() As String Implements IConfigureAccess.NomeDescritivo
         Get
             Return "Identificação"
         End Get
