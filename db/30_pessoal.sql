@@ -399,19 +399,21 @@ INSERT IGNORE INTO `Nacionalidades` (`PK_Nacionalidade`, `Nacionalidade`) VALUES
   (1, 'Portuguesa'), (2, 'Espanhola'), (3, 'Francesa'), (4, 'Brasileira'), (5, 'Angolana'),
   (6, 'Cabo-verdiana'), (7, 'Moçambicana'), (8, 'Ucraniana'), (9, 'Outra');
 
--- The bonds (vínculos) of staff: for teachers and/or non-teaching staff, their MISI code.
+-- The bonds (vínculos) of staff: for teachers and/or non-teaching staff, their MISI code, whether they are
+-- of the school's own board (DoQuadro: their steps follow the pay table).
 ALTER TABLE `Me_Acesso`
   ADD COLUMN IF NOT EXISTS `ParaDocentes` TINYINT(1) NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS `ParaNaoDocentes` TINYINT(1) NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS `CodigoMISI` INT NULL,
   ADD COLUMN IF NOT EXISTS `DescricaoMISI` VARCHAR(255) NULL,
-  ADD COLUMN IF NOT EXISTS `Angola` TINYINT(1) NOT NULL DEFAULT 0;
-INSERT IGNORE INTO `Me_Acesso` (`Pk_Me_Acesso`, `VinculoContinente`, `VinculoIlhas`, `Abreviatura`, `ParaDocentes`, `ParaNaoDocentes`, `CodigoMISI`, `DescricaoMISI`) VALUES
-  (1, 'Quadro de Agrupamento / Escola', 'Quadro de Escola', 'QA', 1, 0, 1, 'Quadro'),
-  (2, 'Quadro de Zona Pedagógica', 'Quadro de Zona Pedagógica', 'QZP', 1, 0, 2, 'Quadro de zona'),
-  (3, 'Contratado', 'Contratado', 'CTR', 1, 0, 3, 'Contrato a termo resolutivo'),
-  (4, 'Contrato a termo resolutivo', 'Contrato a termo resolutivo', 'CTRT', 0, 1, 4, 'Contrato a termo resolutivo'),
-  (5, 'Contrato por tempo indeterminado', 'Contrato por tempo indeterminado', 'CTI', 0, 1, 5, 'Contrato de trabalho em funções públicas por tempo indeterminado');
+  ADD COLUMN IF NOT EXISTS `Angola` TINYINT(1) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS `DoQuadro` TINYINT(1) NOT NULL DEFAULT 0;
+INSERT IGNORE INTO `Me_Acesso` (`Pk_Me_Acesso`, `VinculoContinente`, `VinculoIlhas`, `Abreviatura`, `ParaDocentes`, `ParaNaoDocentes`, `CodigoMISI`, `DescricaoMISI`, `DoQuadro`) VALUES
+  (1, 'Quadro de Agrupamento / Escola', 'Quadro de Escola', 'QA', 1, 0, 1, 'Quadro', 1),
+  (2, 'Quadro de Zona Pedagógica', 'Quadro de Zona Pedagógica', 'QZP', 1, 0, 2, 'Quadro de zona', 1),
+  (3, 'Contratado', 'Contratado', 'CTR', 1, 0, 3, 'Contrato a termo resolutivo', 0),
+  (4, 'Contrato a termo resolutivo', 'Contrato a termo resolutivo', 'CTRT', 0, 1, 4, 'Contrato a termo resolutivo', 0),
+  (5, 'Contrato por tempo indeterminado', 'Contrato por tempo indeterminado', 'CTI', 0, 1, 5, 'Contrato de trabalho em funções públicas por tempo indeterminado', 1);
 
 -- The pay tables (JEscaloes): the steps of each professional category; -10 is the teaching career.
 ALTER TABLE `Escaloes`
@@ -423,3 +425,24 @@ ALTER TABLE `Escaloes`
 INSERT IGNORE INTO `Escaloes` (`Pk_Escalao`, `FK_CategoriaProfissional`, `Escalao`, `Indice`, `Anos`) VALUES
   (1, -10, '1', 167, 4), (2, -10, '2', 188, 4), (3, -10, '3', 205, 4), (4, -10, '4', 218, 4), (5, -10, '5', 235, 2),
   (6, -10, '6', 245, 4), (7, -10, '7', 272, 4), (8, -10, '8', 299, 4), (9, -10, '9', 340, 4), (10, -10, '10', 370, 0);
+
+-- The professional categories; Funcao marks the ones the code looks up by role; QZP the teachers of a
+-- pedagogical-zone board; Estagiario the trainee teachers.
+CREATE TABLE IF NOT EXISTS `CategoriasProfissionais` (
+  `PK_Categoria` INT NOT NULL PRIMARY KEY,
+  `Categoria` VARCHAR(255) NOT NULL,
+  `Docente` TINYINT(1) NOT NULL DEFAULT 0,
+  `Continente` TINYINT(1) NULL,
+  `Angola` TINYINT(1) NOT NULL DEFAULT 0,
+  `CaboVerde` TINYINT(1) NOT NULL DEFAULT 0,
+  `FK_Vinculo` INT NULL,
+  `QZP` TINYINT(1) NOT NULL DEFAULT 0,
+  `Estagiario` TINYINT(1) NOT NULL DEFAULT 0,
+  `Funcao` VARCHAR(50) NULL
+);
+INSERT IGNORE INTO `CategoriasProfissionais` (`PK_Categoria`, `Categoria`, `Docente`, `QZP`, `Estagiario`, `Funcao`) VALUES
+  (1, 'Professor do Quadro', 1, 0, 0, NULL), (2, 'Professor do Quadro de Zona Pedagógica', 1, 1, 0, NULL),
+  (3, 'Professor Contratado', 1, 0, 0, NULL), (4, 'Professor Estagiário', 1, 0, 1, NULL),
+  (5, 'Docente de nível 2', 1, 0, 0, 'DocenteNivel2'),
+  (20, 'Assistente Operacional', 0, 0, 0, NULL), (21, 'Assistente Técnico', 0, 0, 0, NULL),
+  (22, 'Técnico Superior', 0, 0, 0, 'TecnicoSuperior'), (23, 'Técnico Especializado', 0, 0, 0, 'TecnicoEspecializado');

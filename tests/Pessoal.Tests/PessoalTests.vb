@@ -132,6 +132,34 @@ Public Class PessoalTests
         End Try
     End Sub
 
+    ''' <summary>JTempoServico's save and TabTempoServico's delete: a service period with an absence that discounts reads back with it; deleting it takes both.</summary>
+    <Fact>
+    Public Sub TempoServico_PeriodoComFaltasGravaLeApaga()
+        Dim id = Grava(NovoFuncionario("Teste Tempo " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "", "T1"))
+        Try
+            Dim faltas As New List(Of DTOPessoalTempoServFaltas) From {New DTOPessoalTempoServFaltas(0, 0, 3, "Doença", 5, 0, 5, 0)}
+            Dim ts As New DTOPessoalTempoServico(0, 2024, "2024/2025", "Escola A", "01-09-2024", "31-08-2025", 360, 360, 355, 0, 0, "", 365, 5, True, 1,
+                                                 "QA", "Quadro", "110", 7, "1.º Ciclo", "", 0, 0, 0, 25, 0, "", faltas, 25, 0, 22, 3,
+                                                 False, False, False, False, "0", 1)
+            Dim servico As New PessoalService
+            Dim pk = servico.GravaPessoalTempoServico(id, ts, "teste")
+            Dim lido = Assert.Single(servico.DaListaPessoalTempoServico(id, True))
+            Assert.Equal(pk, lido.PK_PessoalTempoServico)
+            Assert.Equal("01-09-2024", lido.DataInicio)
+            Assert.Equal(355, lido.Progressao)
+            Assert.Equal("1.º Ciclo", lido.Nome_Grupo)
+            Dim falta = Assert.Single(lido.Lista_Faltas)
+            Assert.Equal("Doença", falta.Nome_Falta)
+            Assert.Equal(5.0, falta.Descontar_Dias)
+
+            servico.ApagaPessoalTempoServico(pk, "teste")
+            Assert.Empty(servico.DaListaPessoalTempoServico(id, True))
+            Assert.Empty(servico.DaListaPessoalTempoServicoFaltas(pk))
+        Finally
+            Apaga(id)
+        End Try
+    End Sub
+
     ''' <summary>The ID checksum that SaveDadosPessoais runs for a BI (type 1) or a citizen card (type 6).</summary>
     <Fact>
     Public Sub Validador_DigitoDeControloBIeCC()

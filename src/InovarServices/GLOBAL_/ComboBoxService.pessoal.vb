@@ -35,6 +35,20 @@ Namespace Global.InovarServices.GLOBAL_
                 Select(Function(r) New DTOVinculo With {.PK_Vinculo = CInt(r(0)), .Vinculo = CStr(r(1)), .Abreviatura = CStr(r(2)), ._CodigoMISI = CInt(r(3)), ._DescricaoMISI = CStr(r(4))}).ToList()
         End Function
 
+        ''' <summary>
+        ''' The categories of teachers (Docente) or of non-teaching staff for the school's region (mainland, Portuguese
+        ''' school in Angola or in Cape Verde) and, when one is given, the bond (IDVinculo, 0 for any).
+        ''' </summary>
+        Public Function DaListaCategoriasProfissionais(Docente As Boolean, EscolaContinente As Boolean, Optional EscolaPortuguesaAngola As Boolean = False,
+                                                      Optional IDVinculo As Integer = 0, Optional EscolaPortuguesaCaboVerde As Boolean = False) As List(Of DTOCategoriaProfissional)
+            Return SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT PK_Categoria, Categoria FROM CategoriasProfissionais WHERE Docente = @docente AND (Continente IS NULL OR Continente = @continente) " &
+                "AND COALESCE(Angola, 0) = @angola AND COALESCE(CaboVerde, 0) = @caboverde AND (@vinculo = 0 OR FK_Vinculo IS NULL OR FK_Vinculo = @vinculo) ORDER BY Categoria",
+                SQL.Parameter("docente", Docente), SQL.Parameter("continente", EscolaContinente), SQL.Parameter("angola", EscolaPortuguesaAngola),
+                SQL.Parameter("caboverde", EscolaPortuguesaCaboVerde), SQL.Parameter("vinculo", IDVinculo)).Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOCategoriaProfissional With {.PK_Categoria = CInt(r(0)), .Categoria = CStr(r(1))}).ToList()
+        End Function
+
     End Class
 
 End Namespace
