@@ -446,3 +446,66 @@ INSERT IGNORE INTO `CategoriasProfissionais` (`PK_Categoria`, `Categoria`, `Doce
   (5, 'Docente de nível 2', 1, 0, 0, 'DocenteNivel2'),
   (20, 'Assistente Operacional', 0, 0, 0, NULL), (21, 'Assistente Técnico', 0, 0, 0, NULL),
   (22, 'Técnico Superior', 0, 0, 0, 'TecnicoSuperior'), (23, 'Técnico Especializado', 0, 0, 0, 'TecnicoEspecializado');
+
+-- Teaching groups: Tipo M (music) and D (dance) mark the art groups; Ativo those in use.
+ALTER TABLE `CodigosGrupo`
+  ADD COLUMN IF NOT EXISTS `Tipo` CHAR(1) NULL,
+  ADD COLUMN IF NOT EXISTS `Ativo` TINYINT(1) NOT NULL DEFAULT 1;
+INSERT IGNORE INTO `CodigosGrupo` (`PK_CodigoGrupo`, `CodGrupo`, `DescricaoGrupo`) VALUES
+  (1, '100', 'Educação Pré-Escolar'), (2, '110', '1.º Ciclo do Ensino Básico'), (3, '200', 'Português e Estudos Sociais/História'),
+  (4, '230', 'Matemática e Ciências da Natureza'), (5, '300', 'Português'), (6, '500', 'Matemática'), (7, '620', 'Educação Física');
+
+-- The reasons for the cessation of functions (TabDadosProfissionais: 1 to 5 have their own date fields).
+CREATE TABLE IF NOT EXISTS `MotivosCessacaoFuncoes` (
+  `PK_MotivoCessacaoFuncoes` INT NOT NULL PRIMARY KEY,
+  `Motivo` VARCHAR(100) NOT NULL
+);
+INSERT IGNORE INTO `MotivosCessacaoFuncoes` VALUES
+  (1, 'Termo de Contrato'), (2, 'Exoneração'), (3, 'Aposentação'), (4, 'Limite de Idade'), (5, 'Falecimento'),
+  (6, 'Mobilidade'), (7, 'Denúncia do Contrato');
+
+-- Qualifications (JHabilitacaoAcademica, JHabilitacaoProfissional).
+CREATE TABLE IF NOT EXISTS `TiposEstagio` (
+  `PK_TipoEstagio` INT NOT NULL PRIMARY KEY,
+  `TipoEstagio` VARCHAR(150) NOT NULL
+);
+INSERT IGNORE INTO `TiposEstagio` VALUES
+  (1, 'Estágio Pedagógico'), (2, 'Profissionalização em Serviço'), (3, 'Profissionalização em Exercício'), (4, 'Estágio Integrado');
+CREATE TABLE IF NOT EXISTS `TipologiasUniversidade` (
+  `PK_TipologiaUniversidade` INT NOT NULL PRIMARY KEY,
+  `Descricao` VARCHAR(150) NOT NULL
+);
+INSERT IGNORE INTO `TipologiasUniversidade` VALUES
+  (1, 'Ensino Superior Público Universitário'), (2, 'Ensino Superior Público Politécnico'),
+  (3, 'Ensino Superior Privado Universitário'), (4, 'Ensino Superior Privado Politécnico');
+CREATE TABLE IF NOT EXISTS `Universidades` (
+  `PK_Universidade` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Universidade` VARCHAR(255) NOT NULL,
+  `FK_TipologiaUniversidade` INT NULL,
+  `Outra` TINYINT(1) NOT NULL DEFAULT 0
+);
+INSERT IGNORE INTO `Universidades` (`PK_Universidade`, `Universidade`, `FK_TipologiaUniversidade`, `Outra`) VALUES (1, 'Outra', NULL, 1);
+CREATE TABLE IF NOT EXISTS `CursosSuperiores` (
+  `PK_CursoSuperior` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Curso` VARCHAR(255) NOT NULL,
+  `FK_Universidade` INT NOT NULL
+);
+CREATE TABLE IF NOT EXISTS `FormacoesAcademicas` (
+  `PK_FormacaoAcademica` INT NOT NULL PRIMARY KEY,
+  `FormacaoAcademica` VARCHAR(150) NOT NULL,
+  `CodFormacao` INT NOT NULL,
+  `ParaDocentes` TINYINT(1) NOT NULL DEFAULT 1,
+  `ParaNaoDocentes` TINYINT(1) NOT NULL DEFAULT 1
+);
+INSERT IGNORE INTO `FormacoesAcademicas` VALUES
+  (1, 'Inferior ao 4.º ano', 1, 0, 1), (2, '4.º ano', 2, 0, 1), (3, '6.º ano', 3, 0, 1), (4, '9.º ano', 4, 0, 1),
+  (5, '11.º ano', 5, 0, 1), (6, '12.º ano', 6, 0, 1), (7, 'Bacharelato', 7, 1, 1), (8, 'Licenciatura', 8, 1, 1),
+  (9, 'Mestrado', 9, 1, 1), (10, 'Doutoramento', 10, 1, 1), (11, 'Pós-graduação', 11, 1, 1);
+
+-- Performance-evaluation grades.
+ALTER TABLE `TabelaAvaliacaoDesempenho`
+  ADD COLUMN IF NOT EXISTS `ParaDocentes` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `ParaNaoDocentes` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `AnoInicio` INT NULL;
+INSERT IGNORE INTO `TabelaAvaliacaoDesempenho` (`PK_TabelaAvaliacaoDesempenho`, `Nota`) VALUES
+  (1, 'Excelente'), (2, 'Muito Bom'), (3, 'Bom'), (4, 'Regular'), (5, 'Insuficiente');

@@ -49,6 +49,75 @@ Namespace Global.InovarServices.GLOBAL_
                 Select(Function(r) New DTOCategoriaProfissional With {.PK_Categoria = CInt(r(0)), .Categoria = CStr(r(1))}).ToList()
         End Function
 
+        Private Shared Function Grupos(Tipo As String, SoAtivos As Boolean) As List(Of DTOGrupoDocencia)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_CodigoGrupo, COALESCE(CodGrupo, ''), COALESCE(DescricaoGrupo, '') FROM CodigosGrupo " &
+                         "WHERE COALESCE(Tipo, '') = @tipo AND (NOT @ativos OR COALESCE(Ativo, 1)) ORDER BY CodGrupo",
+                         SQL.Parameter("tipo", Tipo), SQL.Parameter("ativos", SoAtivos)).Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOGrupoDocencia With {.PK_CodigoGrupo = CInt(r(0)), .CodGrupo = CStr(r(1)), .DescricaoGrupo = CStr(r(2))}).ToList()
+        End Function
+
+        ''' <summary>The teaching (recruitment) groups; the civil year is the one the list is shown for.</summary>
+        Public Function DaListaCodigosGrupo(Optional AnoCivil As Integer = 0) As List(Of DTOGrupoDocencia)
+            Return Grupos("", False)
+        End Function
+
+        ''' <summary>The music teaching groups (only those in use when SoAtivos).</summary>
+        Public Function DaListaCodigosGrupoMusica(SoAtivos As Boolean) As List(Of DTOGrupoDocencia)
+            Return Grupos("M", SoAtivos)
+        End Function
+
+        ''' <summary>The dance teaching groups (only those in use when SoAtivos).</summary>
+        Public Function DaListaCodigosGrupoDanca(SoAtivos As Boolean) As List(Of DTOGrupoDocencia)
+            Return Grupos("D", SoAtivos)
+        End Function
+
+        ''' <summary>The reasons for the cessation of functions, as a table of ID and Value (1 end of contract, 2 dismissal, 3 retirement, 4 age limit, 5 death, then others).</summary>
+        Public Function GetListaMotivoCessacaoFuncoes() As DataTable
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_MotivoCessacaoFuncoes AS ID, Motivo AS Value FROM MotivosCessacaoFuncoes ORDER BY PK_MotivoCessacaoFuncoes")
+            Dim r = dt.NewRow()
+            r("ID") = 0 : r("Value") = ""
+            dt.Rows.InsertAt(r, 0)
+            Return dt
+        End Function
+
+        Public Function DaListaTipoEstagio() As List(Of DTOTipoEstagio)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_TipoEstagio, TipoEstagio FROM TiposEstagio ORDER BY TipoEstagio").Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOTipoEstagio With {.PK_TipoEstagio = CInt(r(0)), .TipoEstagio = CStr(r(1))}).ToList()
+        End Function
+
+        Public Function DaListaTipologiaUniversidades() As List(Of DTOTipologiaUniversidade)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_TipologiaUniversidade, Descricao FROM TipologiasUniversidade ORDER BY PK_TipologiaUniversidade").Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOTipologiaUniversidade With {.PK_TipologiaUniversidade = CInt(r(0)), .Descricao = CStr(r(1))}).ToList()
+        End Function
+
+        ''' <summary>The institutions of one kind, and the "other" entry whose name is typed by hand.</summary>
+        Public Function DaListaUniversidades(IDTipologia As Integer) As List(Of DTOUniversidades)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Universidade, Universidade FROM Universidades WHERE FK_TipologiaUniversidade = @tipo OR Outra ORDER BY Outra, Universidade",
+                         SQL.Parameter("tipo", IDTipologia)).Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOUniversidades With {.PK_Universidade = CInt(r(0)), .Universidade = CStr(r(1))}).ToList()
+        End Function
+
+        Public Function DaListaCursosUniversidade(IDUniversidade As Integer) As List(Of DTOCursoSuperior)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_CursoSuperior, Curso FROM CursosSuperiores WHERE FK_Universidade = @universidade ORDER BY Curso",
+                         SQL.Parameter("universidade", IDUniversidade)).Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOCursoSuperior With {.PK_CursoSuperior = CInt(r(0)), .Curso = CStr(r(1))}).ToList()
+        End Function
+
+        ''' <summary>The levels of academic qualification for teachers (Docente) or for non-teaching staff.</summary>
+        Public Function DaListaFormacaoAcademica(Docente As Boolean) As List(Of DTOFormacaoAcademica)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_FormacaoAcademica, FormacaoAcademica, CodFormacao FROM FormacoesAcademicas " &
+                         "WHERE IF(@docente, ParaDocentes, ParaNaoDocentes) ORDER BY CodFormacao", SQL.Parameter("docente", Docente)).Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOFormacaoAcademica With {.PK_FormacaoAcademica = CInt(r(0)), .FormacaoAcademica = CStr(r(1)), .CodFormacao = CInt(r(2))}).ToList()
+        End Function
+
+        ''' <summary>The performance-evaluation grades of teachers (Docente) or of non-teaching staff in force in the year (0: any).</summary>
+        Public Function DaListaNotasAvaliacaoDesempenho(Ano As Integer, Docente As Boolean) As List(Of DTOClassifAvaliacaoDesempenho)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_TabelaAvaliacaoDesempenho, COALESCE(Nota, '') FROM TabelaAvaliacaoDesempenho " &
+                         "WHERE IF(@docente, COALESCE(ParaDocentes, 1), COALESCE(ParaNaoDocentes, 1)) AND (@ano = 0 OR COALESCE(AnoInicio, 0) <= @ano) " &
+                         "ORDER BY PK_TabelaAvaliacaoDesempenho", SQL.Parameter("docente", Docente), SQL.Parameter("ano", Ano)).Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOClassifAvaliacaoDesempenho With {.PK_TabelaAvaliacaoDesempenho = CInt(r(0)), .Nota_Avaliacao = CStr(r(1))}).ToList()
+        End Function
+
     End Class
 
 End Namespace

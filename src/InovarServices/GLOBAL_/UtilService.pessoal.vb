@@ -1,0 +1,15 @@
+Imports InovarMais.Core
+
+Namespace Global.InovarServices.GLOBAL_
+
+    Partial Public Class UtilService
+
+        ''' <summary>True when no institution is chosen (0) or the chosen one is the "other" entry, whose name is typed by hand.</summary>
+        Public Function VerificaUniversidadeOutra(IDUniversidade As Integer) As Boolean
+            If IDUniversidade = 0 Then Return True
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT 1 FROM Universidades WHERE PK_Universidade = @id AND Outra", SQL.Parameter("id", IDUniversidade)).Rows.Count > 0
+        End Function
+
+    End Class
+
+End Namespace
