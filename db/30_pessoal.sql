@@ -482,7 +482,8 @@ CREATE TABLE IF NOT EXISTS `Universidades` (
   `PK_Universidade` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Universidade` VARCHAR(255) NOT NULL,
   `FK_TipologiaUniversidade` INT NULL,
-  `Outra` TINYINT(1) NOT NULL DEFAULT 0
+  `Outra` TINYINT(1) NOT NULL DEFAULT 0,
+  `Codigo` VARCHAR(20) NULL
 );
 INSERT IGNORE INTO `Universidades` (`PK_Universidade`, `Universidade`, `FK_TipologiaUniversidade`, `Outra`) VALUES (1, 'Outra', NULL, 1);
 CREATE TABLE IF NOT EXISTS `CursosSuperiores` (
@@ -509,3 +510,36 @@ ALTER TABLE `TabelaAvaliacaoDesempenho`
   ADD COLUMN IF NOT EXISTS `AnoInicio` INT NULL;
 INSERT IGNORE INTO `TabelaAvaliacaoDesempenho` (`PK_TabelaAvaliacaoDesempenho`, `Nota`) VALUES
   (1, 'Excelente'), (2, 'Muito Bom'), (3, 'Bom'), (4, 'Regular'), (5, 'Insuficiente');
+
+-- The pedagogical zone boards of teachers (mainland).
+CREATE TABLE IF NOT EXISTS `QZP` (
+  `PK_QZP` INT NOT NULL PRIMARY KEY,
+  `Descricao` VARCHAR(150) NOT NULL
+);
+INSERT IGNORE INTO `QZP` VALUES
+  (1, 'Alto Minho'), (2, 'Cávado'), (3, 'Ave'), (4, 'Área Metropolitana do Porto'), (5, 'Douro e Trás-os-Montes'),
+  (6, 'Beiras e Serra da Estrela'), (7, 'Região de Coimbra e Leiria'), (8, 'Lisboa Oeste e Vale do Tejo'),
+  (9, 'Área Metropolitana de Lisboa'), (10, 'Alentejo e Algarve');
+
+-- Trainee teachers supervised by a teacher (DadosIrsPosicaoRemuneratoria).
+CREATE TABLE IF NOT EXISTS `PessoalProfEstagiario` (
+  `PK_PessoalProfEstagiario` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `IDFuncionario` INT NOT NULL,
+  `_Orientador` VARCHAR(255) NULL,
+  `_Semestre` INT NULL
+);
+
+-- The lists of values of the SIOE staff sheet (SIOEService).
+CREATE TABLE IF NOT EXISTS `SIOEListasValores` (
+  `Lista` VARCHAR(60) NOT NULL,
+  `Id` INT NOT NULL,
+  `Descricao` VARCHAR(255) NOT NULL,
+  PRIMARY KEY (`Lista`, `Id`)
+);
+INSERT IGNORE INTO `SIOEListasValores` VALUES
+  ('MotivoEntradaEntidadeExercicioFuncoes', 1, 'Recrutamento'), ('MotivoEntradaEntidadeExercicioFuncoes', 2, 'Mobilidade'),
+  ('MotivoEntradaEntidadeExercicioFuncoes', 3, 'Cedência de interesse público'), ('MotivoEntradaEntidadeExercicioFuncoes', 4, 'Comissão de serviço'),
+  ('MotivoEntradaEntidadeExercicioFuncoes', 5, 'Outro'),
+  ('MotivoAlteracaoEntidadeOrigem', 1, 'Mobilidade'), ('MotivoAlteracaoEntidadeOrigem', 2, 'Reestruturação de serviços'),
+  ('MotivoAlteracaoEntidadeOrigem', 3, 'Outro'),
+  ('TipoMudancaSituacao', 1, 'Entrada'), ('TipoMudancaSituacao', 2, 'Saída'), ('TipoMudancaSituacao', 3, 'Alteração de situação');

@@ -289,4 +289,143 @@ End Sub
   End Sub
 
 
+#Region "Listas e grelhas"
+  Private Shared Function TabelaIDDescricao() As DataTable
+    Dim t As New DataTable
+    t.Columns.Add("ID", GetType(String))
+    t.Columns.Add("Descricao", GetType(String))
+    Return t
+  End Function
+
+  Private Shared Sub Liga(Combo As ComboBox, Tabela As DataTable)
+    Combo.DataSource = Tabela.DefaultView
+    Combo.DisplayMember = "Descricao"
+    Combo.ValueMember = "ID"
+    Combo.SelectedItem = Nothing
+  End Sub
+
+  ''' <summary>The transitional pay intervals (0: none).</summary>
+  Private Sub CarregaIntervaloRemunTransitoria()
+    Dim t As New DataTable
+    t.Columns.Add("ID", GetType(Integer))
+    t.Columns.Add("Descricao", GetType(String))
+    t.Rows.Add(0, "--")
+    For i = 1 To 10
+      t.Rows.Add(i, i & ".º intervalo")
+    Next
+    Liga(cmbIntervaloRemunTransitoria, t)
+  End Sub
+
+  ''' <summary>The professional situations; 3 is service at another cluster as its administrative services report it.</summary>
+  Private Sub CarregaComboSituacao()
+    Dim t As New DataTable
+    t.Columns.Add("ID", GetType(Integer))
+    t.Columns.Add("Descricao", GetType(String))
+    t.Rows.Add(1, "Em exercício de funções")
+    t.Rows.Add(2, "Em exercício de funções noutra escola")
+    t.Rows.Add(3, "Em exercício de funções (segundo informação do SADS de outro Agrupamento)")
+    t.Rows.Add(4, "Licença sem vencimento")
+    t.Rows.Add(5, "Outra situação")
+    Liga(CmbSituacao, t)
+  End Sub
+
+  ''' <summary>The clusters and schools where the staff member teaches or works ("id##MISI code").</summary>
+  Private Sub CarregaComboEscolaLecciona()
+    Liga(CmbEscolaOndeLecciona, sEscola.DaListaEscolasAgrupamentosMISI("##"))
+  End Sub
+
+  ''' <summary>The school of the staff member's placement ("id#MISI code").</summary>
+  Private Sub CarregaComboProvimentoEscola()
+    cmbQZPNovo.Visible = False
+    Liga(CmbProvimento, sEscola.DaListaEscolasAgrupamentosMISI("#"))
+  End Sub
+
+  ''' <summary>A QZP teacher is placed in a zone board: the placement lists the boards, and the new board is asked too.</summary>
+  Private Sub CarregaComboProvimentoQZP()
+    Dim t = TabelaIDDescricao()
+    For Each r As DataRow In ServicoComboBox.DaListaQZP().Rows
+      t.Rows.Add(r("ID") & "#" & r("ID"), r("Descricao"))
+    Next
+    Liga(CmbProvimento, t)
+    Dim novo As New DataTable
+    novo.Columns.Add("ID", GetType(Integer))
+    novo.Columns.Add("Descricao", GetType(String))
+    For Each r As DataRow In ServicoComboBox.DaListaQZP().Rows
+      novo.Rows.Add(r("ID"), r("Descricao"))
+    Next
+    Liga(cmbQZPNovo, novo)
+    cmbQZPNovo.Visible = True
+  End Sub
+
+  ''' <summary>Non-teaching staff on the mainland are placed in a district ("id#id").</summary>
+  Private Sub CarregaComboProvimentoDistritos()
+    cmbQZPNovo.Visible = False
+    Dim t = TabelaIDDescricao()
+    For Each d In ServicoComboBox.DaListaDistritos()
+      t.Rows.Add(d.PK_Distrito & "#" & d.PK_Distrito, d.Distrito)
+    Next
+    Liga(CmbProvimento, t)
+  End Sub
+
+  ''' <summary>
+  ''' The pay-position grid: the staff member's own steps, or, for a new record or a new category (Nova), the steps of the
+  ''' category's pay table (teachers: the teaching career, but for the second-level category) with no dates yet.
+  ''' </summary>
+  Private Sub FillDGPosicaoRemuneratoria(IDCategoria As Integer, Nova As Boolean)
+    Dim escaloes As List(Of DTOEscaloesPessoal)
+    If Nova Then
+      escaloes = ServicoPessoal.DaTabelaEscaloes(If(_ValorDocente AndAlso IDCategoria <> _FkCategoriaDocenteNivel2, -10, IDCategoria))
+      escaloes.ForEach(Sub(esc) esc.Posicao_Remuneratoria = esc.Escalao)
+    Else
+      escaloes = ServicoPessoal.DaListaEscaloesPessoalExistente(_PK_Funcionario, IDCategoria)
+    End If
+    DGTabelaRemuneratoria.Rows.Clear()
+    For Each esc In escaloes
+      Dim i = DGTabelaRemuneratoria.Rows.Add(esc.Posicao_Remuneratoria, esc.Escalao, esc.Anos, esc.Indice, esc.Vencimento,
+                                             If(esc.DataAlteracao = "", "__-__-____", esc.DataAlteracao), If(esc.DataMudanca = "", "__-__-____", esc.DataMudanca),
+                                             esc.PK_PessoalEscalao, esc.FK_Escalao)
+      DGTabelaRemuneratoria.Rows(i).Tag = esc
+    Next
+    DGTabelaRemuneratoria.Visible = True
+    lbIndice.Visible = False
+    txtIndice.Visible = False
+    txtVencimentoIndice.Visible = False
+  End Sub
+
+  Private Sub FillDGPosicaoRemuneratoria_Angola(IDCategoria As Integer, Nova As Boolean)
+    FillDGPosicaoRemuneratoria(IDCategoria, Nova)
+  End Sub
+
+  ''' <summary>The steps as the grid holds them.</summary>
+  Public Function GetTabelaEscaloes() As List(Of DTOEscaloesPessoal)
+    Return GuardaEscaloes(False)
+  End Function
+
+  ''' <summary>
+  ''' Without a step table the base pay comes from the index: a teacher's from the teaching career's step of that index
+  ''' (looked up again when Recalcula), a non-teaching staff member's as typed.
+  ''' </summary>
+  Private Sub VerificaSeTemVencimentoBasePeloIndice(Recalcula As Boolean)
+    txtVencimentoIndice.Visible = True
+    txtVencimentoIndice.Enabled = Not _ValorDocente
+    If Recalcula AndAlso _ValorDocente AndAlso IsNumeric(txtIndice.Text) Then
+      txtVencimentoIndice.Text = New PessoalServiceNew().GetVencimentoDoIndice_D(CInt(txtIndice.Text))
+    End If
+  End Sub
+
+  ''' <summary>The option "contracted after retirement" is for teachers whose bond is not of the school's board.</summary>
+  Private Sub CheckMostraOpcaoDocContrAposent()
+    chkDocContrAposAposent.Visible = _ValorDocente AndAlso cmbVinculo.SelectedItem IsNot Nothing AndAlso
+                                     Not ServicoPessoal.VerificaPessoalDoQuadroPeloVinculo_ParaEscaloes(CInt(cmbVinculo.SelectedValue), True)
+  End Sub
+
+  ''' <summary>The trainee teachers the teacher supervises.</summary>
+  Private Sub FillProfessorEstagiario()
+    DGProfEstagiario.Rows.Clear()
+    For Each est In DadosIRS._ProfessorEstagiario
+      DGProfEstagiario.Rows(DGProfEstagiario.Rows.Add(est._Semestre, est._Orientador)).Tag = est
+    Next
+  End Sub
+#End Region
+
 End Class

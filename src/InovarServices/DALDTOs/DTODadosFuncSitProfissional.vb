@@ -50,6 +50,9 @@ Namespace Global.InovarServices.DALDTOs
             Public Property _Orientador As String = ""
             Public Property _Semestre As Integer
 
+            Public Sub New()
+            End Sub
+
             Public Sub New(PKPessoalProfEstagiario As Integer, Orientador As String, Semestre As Integer)
                 _PKPessoalProfEstagiario = PKPessoalProfEstagiario : _Orientador = Orientador : _Semestre = Semestre
             End Sub

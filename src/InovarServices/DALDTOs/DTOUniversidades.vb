@@ -4,6 +4,7 @@ Namespace Global.InovarServices.DALDTOs
     Public Class DTOUniversidades
         Public Property PK_Universidade As Integer
         Public Property Universidade As String = ""
+        Public Property Codigo As String = ""
     End Class
 
 End Namespace

@@ -90,11 +90,11 @@ Namespace Global.InovarServices.GLOBAL_
                 Select(Function(r) New DTOTipologiaUniversidade With {.PK_TipologiaUniversidade = CInt(r(0)), .Descricao = CStr(r(1))}).ToList()
         End Function
 
-        ''' <summary>The institutions of one kind, and the "other" entry whose name is typed by hand.</summary>
-        Public Function DaListaUniversidades(IDTipologia As Integer) As List(Of DTOUniversidades)
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Universidade, Universidade FROM Universidades WHERE FK_TipologiaUniversidade = @tipo OR Outra ORDER BY Outra, Universidade",
-                         SQL.Parameter("tipo", IDTipologia)).Rows.Cast(Of DataRow).
-                Select(Function(r) New DTOUniversidades With {.PK_Universidade = CInt(r(0)), .Universidade = CStr(r(1))}).ToList()
+        ''' <summary>The institutions of one kind (0: all), and the "other" entry whose name is typed by hand.</summary>
+        Public Function DaListaUniversidades(Optional IDTipologia As Integer = 0) As List(Of DTOUniversidades)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Universidade, Universidade, COALESCE(Codigo, '') FROM Universidades " &
+                         "WHERE @tipo = 0 OR FK_TipologiaUniversidade = @tipo OR Outra ORDER BY Outra, Universidade", SQL.Parameter("tipo", IDTipologia)).Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOUniversidades With {.PK_Universidade = CInt(r(0)), .Universidade = CStr(r(1)), .Codigo = CStr(r(2))}).ToList()
         End Function
 
         Public Function DaListaCursosUniversidade(IDUniversidade As Integer) As List(Of DTOCursoSuperior)
@@ -116,6 +116,11 @@ Namespace Global.InovarServices.GLOBAL_
                          "WHERE IF(@docente, COALESCE(ParaDocentes, 1), COALESCE(ParaNaoDocentes, 1)) AND (@ano = 0 OR COALESCE(AnoInicio, 0) <= @ano) " &
                          "ORDER BY PK_TabelaAvaliacaoDesempenho", SQL.Parameter("docente", Docente), SQL.Parameter("ano", Ano)).Rows.Cast(Of DataRow).
                 Select(Function(r) New DTOClassifAvaliacaoDesempenho With {.PK_TabelaAvaliacaoDesempenho = CInt(r(0)), .Nota_Avaliacao = CStr(r(1))}).ToList()
+        End Function
+
+        ''' <summary>The pedagogical zone boards (QZP) of teachers, as a table of ID and Descricao.</summary>
+        Public Function DaListaQZP() As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_QZP AS ID, CONCAT('QZP ', LPAD(PK_QZP, 2, '0'), ' - ', Descricao) AS Descricao FROM QZP ORDER BY PK_QZP")
         End Function
 
     End Class

@@ -118,6 +118,7 @@ Namespace Global.InovarServices.Pessoal
             dto.DTO_DadosFuncFiscaisBancarios.DTO_SubRefDiasSemana = New DTOPessoalDiasSemanaSubRef
             Le(r, dto.DTO_DadosFuncFiscaisBancarios.DTO_SubRefDiasSemana)
             dto._DtoMaterialEscola._FKPessoal = IDFuncionario
+            dto.DTO_DadosFuncSitProfissional._ProfessorEstagiario = LeLista(Of DTODadosFuncSitProfissional.DTODadosFuncSitPEstagiario)("PessoalProfEstagiario", "PK_PessoalProfEstagiario", "_PKPessoalProfEstagiario", IDFuncionario, "PK_PessoalProfEstagiario")
             Return dto
         End Function
 
@@ -149,6 +150,7 @@ Namespace Global.InovarServices.Pessoal
             Identificacao.PK_Pessoal = id
             GravaLista("PessoalHabilitacoes", "Pk_PessoalHabilitacoes", "PK_PessoalHabilitacao", id, Habilitacoes)
             GravaLista("PessoalEstagio", "Pk_PessoalEstagio", "PK_PessoalEstagio", id, Estagios)
+            If SitProfissional IsNot Nothing Then GravaLista("PessoalProfEstagiario", "PK_PessoalProfEstagiario", "_PKPessoalProfEstagiario", id, SitProfissional._ProfessorEstagiario)
             GravaLista("PessoalEscaloes", "Pk_PessoalEscaloes", "PK_PessoalEscalao", id, Escaloes)
             GravaLista("PessoalCargos", "PK_PessoalCargo", "PK_PessoalCargo", id, Cargos)
             GravaLista("PessoalDescontos", "Pk_PessoalDescontos", "PK_PessoalDesconto", id, Descontos)

@@ -1,3 +1,4 @@
+Imports InovarMais.Core
 Imports InovarServices.DALDTOs
 
 Namespace Global.InovarServices.Pessoal
@@ -13,6 +14,19 @@ Namespace Global.InovarServices.Pessoal
         Public Function GetPessoalAvaliacaoDesempAulasOBS(IDFuncionario As Integer) As List(Of DTOPessoalAvalDesempAulasObs)
             Return PessoalService.LeLista(Of DTOPessoalAvalDesempAulasObs)("PessoalAulasObservadas", "Pk_PessoalAulasObservada", "_PKPessoalAulaOBS", IDFuncionario, "_DataObservacao")
         End Function
+
+        ''' <summary>The base pay of the teaching career's step with this index; 0 when the career has no such step.</summary>
+        Public Function GetVencimentoDoIndice_D(Indice As Integer) As Double
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(Vencimento, 0) FROM Escaloes WHERE FK_CategoriaProfissional = -10 AND Indice = @indice LIMIT 1",
+                           SQL.Parameter("indice", Indice))
+            Return If(dt.Rows.Count = 0, 0, CDbl(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>Deletes a trainee teacher from their supervisor's record.</summary>
+        Public Sub DeleteProfessorEstagiario(PKPessoalProfEstagiario As Integer, LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalProfEstagiario WHERE PK_PessoalProfEstagiario = @pk", SQL.Parameter("pk", PKPessoalProfEstagiario))
+        End Sub
+
 
     End Class
 

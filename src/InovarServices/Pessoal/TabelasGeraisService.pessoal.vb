@@ -30,6 +30,18 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("categoria", IDCategoria)).Rows.Count > 0
         End Function
 
+        ''' <summary>The steps of the teaching career as (index, "Nº escalão", "Índice n"), lowest first; the year is the one they are shown for.</summary>
+        Public Function GetIndicesEscalao_AvalDesemp(Ano As Integer) As List(Of Tuple(Of String, String, String))
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT Indice, Escalao FROM Escaloes WHERE FK_CategoriaProfissional = -10 ORDER BY Indice").Rows.Cast(Of DataRow).
+                Select(Function(r) Tuple.Create(CStr(r(0)), CStr(r(1)) & ".º Escalão", "Índice " & CStr(r(0)))).ToList()
+        End Function
+
+        ''' <summary>The step of the teaching career that an index belongs to (1, 2, ...); 0 for an index outside the career.</summary>
+        Public Function MapIndicesEscalao_AvalDesemp(Indice As String, Ano As Integer) As Integer
+            Dim l = GetIndicesEscalao_AvalDesemp(Ano)
+            Return l.FindIndex(Function(t) t.Item1 = Trim(Indice)) + 1
+        End Function
+
     End Class
 
 End Namespace
