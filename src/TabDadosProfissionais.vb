@@ -337,7 +337,7 @@ Public Class TabDadosProfissionais
     Private Sub DefineAcesso()
         ' Profile limits apply only when the user is neither TipoUtilizadorProgramaInovar nor
         ' PortalMunicipio.
-        If Me.UserHelper.TipoUtilizadorProgramaInovar = False AndAlso Me.UserHelper.PortalMunicipio = False Then
+        If UserHelper.TipoUtilizadorProgramaInovar = False AndAlso UserHelper.PortalMunicipio = False Then
             ' The profile list must hold an entry for this Grupo and NomeDescritivo, since the
             ' next line reads acesso without a Nothing check.
             Dim acesso As DALDTOs.configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
