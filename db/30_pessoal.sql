@@ -543,3 +543,20 @@ INSERT IGNORE INTO `SIOEListasValores` VALUES
   ('MotivoAlteracaoEntidadeOrigem', 1, 'Mobilidade'), ('MotivoAlteracaoEntidadeOrigem', 2, 'Reestruturação de serviços'),
   ('MotivoAlteracaoEntidadeOrigem', 3, 'Outro'),
   ('TipoMudancaSituacao', 1, 'Entrada'), ('TipoMudancaSituacao', 2, 'Saída'), ('TipoMudancaSituacao', 3, 'Alteração de situação');
+
+USE Imagens;
+-- The documents attached to qualifications and the criminal-record documents of staff (ImagensService).
+CREATE TABLE IF NOT EXISTS `AnexosPessoalHabilitacao` (
+  `PK_AnexoPessoalHabilitacao` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_PessoalHabilitacao` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `NomeFicheiro` VARCHAR(255) NOT NULL,
+  `Anexo` LONGBLOB NULL
+);
+CREATE TABLE IF NOT EXISTS `AnexosRegistoCriminal` (
+  `PK_AnexoRegistoCriminal` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Pessoal` INT NOT NULL,
+  `NomeFicheiro` VARCHAR(255) NOT NULL,
+  `Anexo` LONGBLOB NULL
+);
+USE Pessoal;

@@ -149,6 +149,9 @@ Namespace Global.InovarServices.Pessoal
             Dim id = Grava("Pessoal", "PK_Pessoal", Identificacao.PK_Pessoal, valores)
             Identificacao.PK_Pessoal = id
             GravaLista("PessoalHabilitacoes", "Pk_PessoalHabilitacoes", "PK_PessoalHabilitacao", id, Habilitacoes)
+            For Each h In If(Habilitacoes, New List(Of DTOHabilitacoesPessoal)).Where(Function(x) x._Anexo IsNot Nothing AndAlso x._Anexo._Anexo IsNot Nothing AndAlso x._Anexo._PKAnexo <= 0)
+                Call New ImagensService().GravaAnexoPessoalHabilitacao(h.PK_PessoalHabilitacao, id, h._Anexo)
+            Next
             GravaLista("PessoalEstagio", "Pk_PessoalEstagio", "PK_PessoalEstagio", id, Estagios)
             If SitProfissional IsNot Nothing Then GravaLista("PessoalProfEstagiario", "PK_PessoalProfEstagiario", "_PKPessoalProfEstagiario", id, SitProfissional._ProfessorEstagiario)
             GravaLista("PessoalEscaloes", "Pk_PessoalEscaloes", "PK_PessoalEscalao", id, Escaloes)
@@ -164,7 +167,7 @@ Namespace Global.InovarServices.Pessoal
 
         Public Function DaListaHabilitacoesPessoal(IDFuncionario As Integer) As List(Of DTOHabilitacoesPessoal)
             Dim l = LeLista(Of DTOHabilitacoesPessoal)("PessoalHabilitacoes", "Pk_PessoalHabilitacoes", "PK_PessoalHabilitacao", IDFuncionario, "DataConclusao")
-            l.ForEach(Sub(h) h._Anexo = New DTOHabilitacoesPessoal.DTOPessoalHabilitacaoAnexo(0, "", Nothing))
+            l.ForEach(Sub(h) h._Anexo = New DTOHabilitacoesPessoal.DTOPessoalHabilitacaoAnexo(-1, "", Nothing))
             Return l
         End Function
 
