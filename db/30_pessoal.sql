@@ -57,7 +57,7 @@ ALTER TABLE `Pessoal`
   ADD COLUMN IF NOT EXISTS `AbonadoPorEstaEscola` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `_BICSWIFTMultiMoeda` VARCHAR(255) NULL,
   ADD COLUMN IF NOT EXISTS `_ConjugueDeficiente` TINYINT(1) NULL,
-  ADD COLUMN IF NOT EXISTS `_GrauIncapacidade` DOUBLE NULL,
+  ADD COLUMN IF NOT EXISTS `_GrauIncapacidade` INT NULL,
   ADD COLUMN IF NOT EXISTS `_IBANMultiMoeda` VARCHAR(255) NULL,
   ADD COLUMN IF NOT EXISTS `_IRSAdicionalParcAbater` DOUBLE NULL,
   ADD COLUMN IF NOT EXISTS `_IRSArt12A` TINYINT(1) NULL,
@@ -69,8 +69,9 @@ ALTER TABLE `Pessoal`
   ADD COLUMN IF NOT EXISTS `_RecebeSubNatalEmMultiMoeda` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `_SFNDuodecimos` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `_TabelaOrigemIRS` INT NULL,
-  ADD COLUMN IF NOT EXISTS `_TipoVencimentoMultimoeda` INT NULL,
+  ADD COLUMN IF NOT EXISTS `_TipoVencimentoMultimoeda` VARCHAR(255) NULL,
   ADD COLUMN IF NOT EXISTS `_VencimentoBaseParaVencExtra` DOUBLE NULL,
+  ADD COLUMN IF NOT EXISTS `_RecebeSS` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `Recebe_Segunda` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `Recebe_Terca` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `Recebe_Quarta` TINYINT(1) NULL,
@@ -560,3 +561,14 @@ CREATE TABLE IF NOT EXISTS `AnexosRegistoCriminal` (
   `Anexo` LONGBLOB NULL
 );
 USE Pessoal;
+
+-- The change log of staff records (PessoalServiceNew.SaveAlteracaoIdentificacao, JLogIdentificacao).
+CREATE TABLE IF NOT EXISTS `PessoalLogAlteracoes` (
+  `PK_PessoalLogAlteracoes` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `IDFuncionario` INT NOT NULL,
+  `Campo` VARCHAR(100) NULL,
+  `Valor` VARCHAR(255) NULL,
+  `Descricao` VARCHAR(255) NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `Data` DATETIME NOT NULL
+);

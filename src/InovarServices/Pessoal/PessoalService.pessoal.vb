@@ -216,7 +216,11 @@ Namespace Global.InovarServices.Pessoal
         Private Shared Function Propriedades(t As Type) As IEnumerable(Of PropertyInfo)
             Return t.GetProperties(BindingFlags.Public Or BindingFlags.Instance).Where(
                 Function(p) p.CanRead AndAlso p.CanWrite AndAlso p.GetIndexParameters().Length = 0 AndAlso
-                    (p.PropertyType.IsPrimitive OrElse p.PropertyType Is GetType(String) OrElse p.PropertyType Is GetType(Date) OrElse p.PropertyType Is GetType(Decimal)))
+                    Simples(If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType)))
+        End Function
+
+        Private Shared Function Simples(t As Type) As Boolean
+            Return t.IsPrimitive OrElse t Is GetType(String) OrElse t Is GetType(Date) OrElse t Is GetType(Decimal)
         End Function
 
         ''' <summary>The columns of a table and their types, read once.</summary>
@@ -299,7 +303,7 @@ Namespace Global.InovarServices.Pessoal
                 If TypeOf v Is Date AndAlso p.PropertyType Is GetType(String) Then
                     v = CDate(v).ToString("dd-MM-yyyy", CultureInfo.InvariantCulture)
                 Else
-                    v = Convert.ChangeType(v, p.PropertyType, CultureInfo.InvariantCulture)
+                    v = Convert.ChangeType(v, If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType), CultureInfo.InvariantCulture)
                 End If
                 p.SetValue(dto, v)
             Next

@@ -28,6 +28,18 @@ Namespace Global.InovarServices.Pessoal
         End Sub
 
 
+        ''' <summary>True when the staff record has changes in its log (PessoalLogAlteracoes).</summary>
+        Public Function CheckPessoalTemLogAlteracoesIdentificacao(IDFuncionario As Integer) As Boolean
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT 1 FROM PessoalLogAlteracoes WHERE IDFuncionario = @id LIMIT 1", SQL.Parameter("id", IDFuncionario)).Rows.Count > 0
+        End Function
+
+        ''' <summary>Notes a change of the staff record in its log: the part, what it concerned, what was done, who did it and when.</summary>
+        Public Sub SaveAlteracaoIdentificacao(IDFuncionario As Integer, Campo As String, Valor As String, Descricao As String, LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalLogAlteracoes (IDFuncionario, Campo, Valor, Descricao, Utilizador, Data) VALUES (@id, @c, @v, @d, @u, NOW())",
+                  SQL.Parameter("id", IDFuncionario), SQL.Parameter("c", Campo), SQL.Parameter("v", Valor), SQL.Parameter("d", Descricao), SQL.Parameter("u", LogUtilizadorIP))
+        End Sub
+
+
     End Class
 
 End Namespace
