@@ -266,6 +266,11 @@ Namespace Global.InovarServices.Pessoal
             Return Chave
         End Function
 
+        ''' <summary>The rows of a list table that belong to the record @id: by IDFuncionario, or FK_Pessoal where the table has it (the payroll's rows).</summary>
+        Private Shared Function DoFuncionario(Tabela As String) As String
+            Return If(Colunas(Tabela).ContainsKey("FK_Pessoal"), "(IDFuncionario = @id OR FK_Pessoal = @id)", "IDFuncionario = @id")
+        End Function
+
         Private Shared Sub GravaLista(Of T)(Tabela As String, ColunaChave As String, PropriedadeChave As String, IDFuncionario As Integer, Lista As List(Of T))
             If Lista Is Nothing Then Exit Sub
             Dim guardadas As New List(Of Integer) From {0}
@@ -273,16 +278,17 @@ Namespace Global.InovarServices.Pessoal
                 Dim valores As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
                 Junta(item, valores)
                 valores("IDFuncionario") = IDFuncionario
+                valores("FK_Pessoal") = IDFuncionario
                 Dim pk = GetType(T).GetProperty(PropriedadeChave)
                 pk.SetValue(item, Grava(Tabela, ColunaChave, CInt(pk.GetValue(item)), valores))
                 guardadas.Add(CInt(pk.GetValue(item)))
             Next
-            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM `" & Tabela & "` WHERE IDFuncionario = @id AND `" & ColunaChave & "` NOT IN (" & String.Join(", ", guardadas) & ")",
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM `" & Tabela & "` WHERE " & DoFuncionario(Tabela) & " AND `" & ColunaChave & "` NOT IN (" & String.Join(", ", guardadas) & ")",
                   SQL.Parameter("id", IDFuncionario))
         End Sub
 
         Friend Shared Function LeLista(Of T As New)(Tabela As String, ColunaChave As String, PropriedadeChave As String, IDFuncionario As Integer, Ordem As String) As List(Of T)
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM `" & Tabela & "` WHERE IDFuncionario = @id ORDER BY `" & Ordem & "`, `" & ColunaChave & "`",
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM `" & Tabela & "` WHERE " & DoFuncionario(Tabela) & " ORDER BY `" & Ordem & "`, `" & ColunaChave & "`",
                            SQL.Parameter("id", IDFuncionario))
             Dim l As New List(Of T)
             For Each r As DataRow In dt.Rows

@@ -15,6 +15,7 @@ Namespace Global.InovarServices.Pessoal
             Dim valores As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
             Junta(Item, valores)
             valores("IDFuncionario") = IDFuncionario
+            valores("FK_Pessoal") = IDFuncionario
             Dim pk = Item.GetType().GetProperty(PropriedadeChave)
             pk.SetValue(Item, Grava(Tabela, ColunaChave, CInt(pk.GetValue(Item)), valores))
             Return CInt(pk.GetValue(Item))

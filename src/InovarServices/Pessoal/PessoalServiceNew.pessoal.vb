@@ -40,6 +40,13 @@ Namespace Global.InovarServices.Pessoal
         End Sub
 
 
+        ''' <summary>The change log of a staff record, newest first: date, part, value, what was done, who.</summary>
+        Public Function DaListaLogAlteracoesIdentificacao(IDFuncionario As Integer) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT Data, Campo, Valor, Descricao, Utilizador FROM PessoalLogAlteracoes WHERE IDFuncionario = @id ORDER BY Data DESC, PK_PessoalLogAlteracoes DESC",
+                         SQL.Parameter("id", IDFuncionario))
+        End Function
+
+
     End Class
 
 End Namespace
