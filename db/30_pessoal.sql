@@ -572,3 +572,21 @@ CREATE TABLE IF NOT EXISTS `PessoalLogAlteracoes` (
   `Utilizador` VARCHAR(255) NULL,
   `Data` DATETIME NOT NULL
 );
+
+-- A training action's hours per career step, and its documents (Imagens).
+CREATE TABLE IF NOT EXISTS `PessoalAcaoFormacaoHorasEscalao` (
+  `PK_PessoalAcaoFormacaoHorasEscalao` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_RegBioAccaoFormacao` INT NOT NULL,
+  `Escalao` VARCHAR(50) NULL,
+  `Horas` DOUBLE NULL
+);
+USE Imagens;
+CREATE TABLE IF NOT EXISTS `DocumentosPessoalAccaoFormacao` (
+  `PK_DocumentoPessoal` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_RegBioAccaoFormacao` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `NomeFicheiro` VARCHAR(255) NULL,
+  `Descricao` VARCHAR(255) NULL,
+  `Documento` LONGBLOB NULL
+);
+USE Pessoal;

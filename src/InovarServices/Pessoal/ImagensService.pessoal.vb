@@ -52,6 +52,11 @@ Namespace Global.InovarServices.Pessoal
                   SQL.Parameter("a", PKAnexo), SQL.Parameter("p", IDFuncionario))
         End Sub
 
+        ''' <summary>Deletes a document of a training action.</summary>
+        Public Sub DeleteDocumentoPessoalAccaoFormacao(PK_DocumentoPessoal As Integer)
+            SQL.X(SQL.BdItem.Imagens, "DELETE FROM DocumentosPessoalAccaoFormacao WHERE PK_DocumentoPessoal = @pk", SQL.Parameter("pk", PK_DocumentoPessoal))
+        End Sub
+
     End Class
 
 End Namespace

@@ -159,6 +159,9 @@ Namespace Global.InovarServices.Pessoal
             GravaLista("PessoalDescontos", "Pk_PessoalDescontos", "PK_PessoalDesconto", id, Descontos)
             GravaLista("PessoalTempoServico", "PK_PessoalTempoServico", "PK_PessoalTempoServico", id, TempoServico)
             GravaLista("RegBioAccaoFormacao", "Pk_RegBioAccaoFormacao", "PK_RegBioAccaoFormacao", id, AccoesFormacao)
+            For Each a In If(AccoesFormacao, New List(Of DTOPessoalAccaoFormacao))
+                GravaHorasEDocumentosAccaoFormacao(a, id)
+            Next
             GravaLista("PessoalDescendentes", "Pk_PessoalDescendentes", "PK_PessoalDescendentes", id, Descendentes)
             GravaLista("PessoalAvaliacaoDesempenho", "Pk_PessoalAvalDesempenho", "_PKPessoalAvalDesempenho", id, AvalDesempenho)
             GravaLista("PessoalAulasObservadas", "Pk_PessoalAulasObservada", "_PKPessoalAulaOBS", id, AulasObservadas)
@@ -187,9 +190,32 @@ Namespace Global.InovarServices.Pessoal
             Return l
         End Function
 
+        ''' <summary>The training actions, each with the hours it counts per step and its documents.</summary>
         Public Function DaListaPessoalAccaoFormacao(IDFuncionario As Integer) As List(Of DTOPessoalAccaoFormacao)
-            Return LeLista(Of DTOPessoalAccaoFormacao)("RegBioAccaoFormacao", "Pk_RegBioAccaoFormacao", "PK_RegBioAccaoFormacao", IDFuncionario, "Ano")
+            Dim l = LeLista(Of DTOPessoalAccaoFormacao)("RegBioAccaoFormacao", "Pk_RegBioAccaoFormacao", "PK_RegBioAccaoFormacao", IDFuncionario, "Ano")
+            For Each a In l
+                a._ListaEscaloes = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_PessoalAcaoFormacaoHorasEscalao, Escalao, Horas FROM PessoalAcaoFormacaoHorasEscalao WHERE FK_RegBioAccaoFormacao = @a ORDER BY Escalao",
+                                         SQL.Parameter("a", a.PK_RegBioAccaoFormacao)).Rows.Cast(Of DataRow).
+                    Select(Function(r) New DTOPessoalAcaoFormHorasEscalao(CInt(r(0)), Texto(r(1)), CDbl(r(2)))).ToList()
+                a.Anexos_AccaoFormacao = SQL.Q(SQL.BdItem.Imagens, "SELECT PK_DocumentoPessoal, NomeFicheiro, Descricao, Documento FROM DocumentosPessoalAccaoFormacao WHERE FK_RegBioAccaoFormacao = @a",
+                                               SQL.Parameter("a", a.PK_RegBioAccaoFormacao)).Rows.Cast(Of DataRow).
+                    Select(Function(r) New DTODocumentoPessoalAccaoFormacao(CInt(r(0)), IDFuncionario, a.PK_RegBioAccaoFormacao, TryCast(r(3), Byte()), Texto(r(1)), Texto(r(2)))).ToList()
+            Next
+            Return l
         End Function
+
+        ''' <summary>Saves a training action's hours per step (new or changed) and its new documents.</summary>
+        Private Shared Sub GravaHorasEDocumentosAccaoFormacao(a As DTOPessoalAccaoFormacao, IDFuncionario As Integer)
+            For Each e In If(a._ListaEscaloes, New List(Of DTOPessoalAcaoFormHorasEscalao))
+                Dim v As New Dictionary(Of String, Object) From {{"FK_RegBioAccaoFormacao", a.PK_RegBioAccaoFormacao}, {"Escalao", e._Escalao}, {"Horas", e._Horas}}
+                e._PKPessoalAcaoFormacaoHorasEscalao = Grava("PessoalAcaoFormacaoHorasEscalao", "PK_PessoalAcaoFormacaoHorasEscalao", e._PKPessoalAcaoFormacaoHorasEscalao, v)
+            Next
+            For Each d In If(a.Anexos_AccaoFormacao, New List(Of DTODocumentoPessoalAccaoFormacao)).Where(Function(x) x.PK_DocumentoPessoal = 0 AndAlso x.Documento_Anexo IsNot Nothing)
+                d.PK_DocumentoPessoal = CInt(SQL.Q(SQL.BdItem.Imagens, "INSERT INTO DocumentosPessoalAccaoFormacao (FK_RegBioAccaoFormacao, FK_Pessoal, NomeFicheiro, Descricao, Documento) " &
+                                                   "VALUES (@a, @p, @n, @d, @b); SELECT LAST_INSERT_ID();", SQL.Parameter("a", a.PK_RegBioAccaoFormacao), SQL.Parameter("p", IDFuncionario),
+                                                   SQL.Parameter("n", d.Nome_Ficheiro), SQL.Parameter("d", d.Descricao_Ficheiro), SQL.Parameter("b", d.Documento_Anexo)).Rows(0)(0))
+            Next
+        End Sub
 
         Public Function DaListaPessoalDescendentes(IDFuncionario As Integer) As List(Of DTOPessoalDescendentes)
             Return LeLista(Of DTOPessoalDescendentes)("PessoalDescendentes", "Pk_PessoalDescendentes", "PK_PessoalDescendentes", IDFuncionario, "Data_Nascimento")

@@ -47,6 +47,11 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
 
+        ''' <summary>Deletes the hours a training action counted for a step.</summary>
+        Public Sub DeletePessoalAcaoFormacaoHorasEscalao(PK As Integer, LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalAcaoFormacaoHorasEscalao WHERE PK_PessoalAcaoFormacaoHorasEscalao = @pk", SQL.Parameter("pk", PK))
+        End Sub
+
     End Class
 
 End Namespace
