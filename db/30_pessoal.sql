@@ -352,17 +352,19 @@ ALTER TABLE `PessoalDescendentes`
 
 ALTER TABLE `PessoalAvaliacaoDesempenho`
   ADD COLUMN IF NOT EXISTS `IDFuncionario` INT NULL,
-  ADD COLUMN IF NOT EXISTS `_AnoLetivo` VARCHAR(255) NULL,
+  ADD COLUMN IF NOT EXISTS `_AnoLetivo` INT NULL,
   ADD COLUMN IF NOT EXISTS `_CodAvaliacao` INT NULL,
+  ADD COLUMN IF NOT EXISTS `_Avaliacao` VARCHAR(255) NULL,
   ADD COLUMN IF NOT EXISTS `_AvaliacaoQuantitativa` DOUBLE NULL,
   ADD COLUMN IF NOT EXISTS `_DataAvaliacao` DATETIME NULL,
-  ADD COLUMN IF NOT EXISTS `_EscalaoAtual` VARCHAR(255) NULL;
+  ADD COLUMN IF NOT EXISTS `_EscalaoAtual` VARCHAR(255) NULL,
+  ADD COLUMN IF NOT EXISTS `_MobilizaEscalao` VARCHAR(255) NULL;
 
 ALTER TABLE `PessoalAulasObservadas`
   ADD COLUMN IF NOT EXISTS `IDFuncionario` INT NULL,
   ADD COLUMN IF NOT EXISTS `_DataObservacao` DATETIME NULL,
-  ADD COLUMN IF NOT EXISTS `_EscalaoObservacao` TEXT NULL,
-  ADD COLUMN IF NOT EXISTS `_MobilizaEscalaoObservacao` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `_EscalaoObservacao` INT NULL,
+  ADD COLUMN IF NOT EXISTS `_MobilizaEscalaoObservacao` INT NULL,
   ADD COLUMN IF NOT EXISTS `_DispensadoObservacao` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `_DataDispensado` DATETIME NULL,
   ADD COLUMN IF NOT EXISTS `_OutrasObservacoes` TEXT NULL;
@@ -588,5 +590,16 @@ CREATE TABLE IF NOT EXISTS `DocumentosPessoalAccaoFormacao` (
   `NomeFicheiro` VARCHAR(255) NULL,
   `Descricao` VARCHAR(255) NULL,
   `Documento` LONGBLOB NULL
+);
+USE Pessoal;
+
+USE Imagens;
+-- The documents of observed lessons.
+CREATE TABLE IF NOT EXISTS `AnexosPessoalAulasObs` (
+  `PK_AnexoPessoalAulasObs` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_PessoalAulaOBS` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `NomeFicheiro` VARCHAR(255) NOT NULL,
+  `Anexo` LONGBLOB NULL
 );
 USE Pessoal;

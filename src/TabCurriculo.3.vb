@@ -172,4 +172,162 @@ Partial Public Class TabCurriculo
 
     Public Delegate Sub ColocaBotaoGravarVermelhoEventHandler()
 
+#Region "Avaliação do desempenho e aulas observadas"
+    Private Sub FillDGAvaliacoes(ByVal IDFuncionario As Integer)
+        DGAvaliacao.Clear()
+        For Each a In SP2.GetPessoalAvaliacaoDesempenho(IDFuncionario)
+            DGAvaliacao.Rows.Add(a._AnoLetivo & "/" & (a._AnoLetivo + 1), a._Avaliacao, a._AvaliacaoQuantitativa, a._DataAvaliacao.ToString("dd-MM-yyyy"),
+                                 a._EscalaoAtual, a._MobilizaEscalao, a._PKPessoalAvalDesempenho)
+            DGAvaliacao.LastRow.Tag = a
+        Next
+    End Sub
+
+    Private Sub FillAulasObservadas()
+        DGAulas.Clear()
+        For Each a In SP2.GetPessoalAvaliacaoDesempAulasOBS(FKPessoal)
+            AdicionaAula(a)
+        Next
+    End Sub
+
+    Private Sub AdicionaAula(a As DTOPessoalAvalDesempAulasObs)
+        DGAulas.Rows.Add(a._DataObservacao.ToString("dd-MM-yyyy"), a._EscalaoObservacao, a._DispensadoObservacao, a._MobilizaEscalaoObservacao,
+                         a._OutrasObservacoes, a._PKPessoalAulaOBS)
+        DGAulas.LastRow.Tag = a
+    End Sub
+
+    ''' <summary>Observed lessons are a teacher's; the posts and training dialogs are told the category.</summary>
+    Private Sub MostraEscondeMenus(ByVal Docente As Boolean)
+        PessoalDocente = Docente
+        DGAulas.Visible = Docente
+        CmdAdicionarAula.Visible = Docente
+        CmdRemoverAula.Visible = Docente
+    End Sub
+
+    ''' <summary>The profile's rights on this tab: adding and removing follow them; a read-only profile disables the tab.</summary>
+    Private Sub DefineAcesso()
+        If UserHelper.TipoUtilizadorProgramaInovar OrElse UserHelper.PortalMunicipio Then Exit Sub
+        _confp = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
+        If _confp Is Nothing OrElse _confp.AcessoTotal Then Exit Sub
+        For Each b In {CmdAdicionarCargo, CmdAdicionarAccaoFormacao, CmdAdicionarAvaliacao, CmdAdicionarAula}
+            b.Visible = b.Visible AndAlso _confp.PCriar
+        Next
+        For Each b In {CmdRemoverCargo, CmdRemoverAccaoFormacao, CmdRemoverAvaliacao, CmdRemoverAula, btApagarAnexo}
+            b.Visible = b.Visible AndAlso _confp.PApagar
+        Next
+        If _confp.SoLeitura Then Me.Enabled = False
+    End Sub
+
+    Public Sub SetEnabledTo(ByVal state As Boolean)
+        For Each c As Control In {CmdAdicionarCargo, CmdRemoverCargo, CmdAdicionarAccaoFormacao, CmdRemoverAccaoFormacao, CmdAdicionarAvaliacao,
+                                  CmdRemoverAvaliacao, CmdAdicionarAula, CmdRemoverAula, btApagarAnexo, btMigrarCargos, txtDescricao, TxtDataEmissao, TxtDataValidade}
+            c.Enabled = state
+        Next
+    End Sub
+
+    ''' <summary>Viewing the criminal record is logged for data protection.</summary>
+    Private Sub SaveRGPD()
+        Dim entidades = RGPD_Helper.GetEntidadeConsultada({FKPessoal}.ToList())
+        RGPD_Helper.SaveRGPDLog(RGPD_Helper.BuildLog(UserHelper.GetCallerIp(Me.Context), "Pessoal-Currículo", entidades, {"Registo criminal"}.ToList(),
+                                                     UserHelper.TipoUtilizadorProgramaNome, UserHelper.TipoIDUtilizadorProgramaPKUtilizador,
+                                                     UserHelper.TipoIDUtilizadorProgramaPKPessoal))
+    End Sub
+
+    Private Sub AbreAvaliacao(a As DTOPessoalAvalDesempenho, Editado As Boolean)
+        Dim j As New JAvalDesempenho
+        AddHandler j.AvaliacaoAdicionada, AddressOf RefreshAvaliacao
+        j.PopulateForm(a, Editado, FKPessoal, _Docente)
+        j.ShowDialog()
+    End Sub
+
+    Private Sub CmdAdicionarAvaliacao_Click(sender As Object, e As EventArgs) Handles CmdAdicionarAvaliacao.Click
+        AbreAvaliacao(New DTOPessoalAvalDesempenho, False)
+    End Sub
+
+    Private Sub DGAvaliacao_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGAvaliacao.CellDoubleClick
+        If e.RowIndex >= 0 Then AbreAvaliacao(CType(DGAvaliacao.Rows(e.RowIndex).Tag, DTOPessoalAvalDesempenho), True)
+    End Sub
+
+    ''' <summary>An evaluation added or changed in the dialog is saved at once and the grid read again.</summary>
+    Private Sub RefreshAvaliacao(a As DTOPessoalAvalDesempenho, Editado As Boolean)
+        SP2.GravaPessoalAvaliacaoDesempenho(FKPessoal, a)
+        FillDGAvaliacoes(FKPessoal)
+    End Sub
+
+    Private Sub CmdRemoverAvaliacao_Click(sender As Object, e As EventArgs) Handles CmdRemoverAvaliacao.Click
+        If DGAvaliacao.CurrentRow Is Nothing Then Exit Sub
+        Dim f As New MyYesOrNoMessageBox With {.TituloMensagem = "Eliminar Avaliação", .ConteudoMensagem = "Eliminar a avaliação selecionada?"}
+        AddHandler f.BotaoSimClicked, Sub()
+                                          SP2.ApagaPessoalAvaliacaoDesempenho(CType(DGAvaliacao.CurrentRow.Tag, DTOPessoalAvalDesempenho)._PKPessoalAvalDesempenho)
+                                          FillDGAvaliacoes(FKPessoal)
+                                      End Sub
+        f.ShowDialog()
+    End Sub
+
+    Private Sub AbreAula(a As DTOPessoalAvalDesempAulasObs, Editado As Boolean)
+        Dim j As New JAulasObservadas
+        AddHandler j.AualaAdicionada, AddressOf RefreshAula
+        j.PopulateForm(a, Editado, FKPessoal, _EscalaoAtualIGEFE, _Docente)
+        j.ShowDialog()
+    End Sub
+
+    Private Sub CmdAdicionarAula_Click(sender As Object, e As EventArgs) Handles CmdAdicionarAula.Click
+        AbreAula(New DTOPessoalAvalDesempAulasObs, False)
+    End Sub
+
+    Private Sub DGAulas_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGAulas.CellDoubleClick
+        If e.RowIndex >= 0 Then AbreAula(CType(DGAulas.Rows(e.RowIndex).Tag, DTOPessoalAvalDesempAulasObs), True)
+    End Sub
+
+    ''' <summary>An observed lesson added or changed in the dialog is saved at once (with its document) and the grid read again.</summary>
+    Private Sub RefreshAula(a As DTOPessoalAvalDesempAulasObs, Editado As Boolean)
+        SP2.GravaPessoalAvaliacaoDesempAulasOBS(FKPessoal, a)
+        FillAulasObservadas()
+    End Sub
+
+    Private Sub CmdRemoverAula_Click(sender As Object, e As EventArgs) Handles CmdRemoverAula.Click
+        If DGAulas.CurrentRow Is Nothing Then Exit Sub
+        Dim f As New MyYesOrNoMessageBox With {.TituloMensagem = "Eliminar Aula Observada", .ConteudoMensagem = "Eliminar a aula observada selecionada?"}
+        AddHandler f.BotaoSimClicked, Sub()
+                                          SP2.ApagaPessoalAvaliacaoDesempAulasOBS(CType(DGAulas.CurrentRow.Tag, DTOPessoalAvalDesempAulasObs)._PKPessoalAulaOBS)
+                                          FillAulasObservadas()
+                                      End Sub
+        f.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Editar cargos e ações de formação"
+    Private Sub DGCargos_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGCargos.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim c = CType(DGCargos.Rows(e.RowIndex).Tag, DTOPessoalCargos)
+        Dim j As New JCargo With {.Docente = PessoalDocente, .Cargo = c, .Novo = False}
+        AddHandler j.CargoGuardado, AddressOf RefreshCargos
+        j.PopulateForm()
+        j.ShowDialog()
+    End Sub
+
+    Private Sub DGAccoesFormacao_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGAccoesFormacao.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim j As New JAccaoFormacao With {.Docente = PessoalDocente, .fkPessoal = FKPessoal, .Accao = CType(DGAccoesFormacao.Rows(e.RowIndex).Tag, DTOPessoalAccaoFormacao)}
+        AddHandler j.AccaoFormacaoAdicionada, AddressOf RefreshAccoesFormacao
+        j.PopulateForm(_EscalaoAtualIGEFE)
+        j.ShowDialog()
+    End Sub
+
+    ''' <summary>A click on the attachments column downloads the training action's document.</summary>
+    Private Sub DGAccoesFormacao_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGAccoesFormacao.CellContentClick
+        If e.RowIndex < 0 OrElse e.ColumnIndex <> dgtAnexosAccao.Index Then Exit Sub
+        Dim a = CType(DGAccoesFormacao.Rows(e.RowIndex).Tag, DTOPessoalAccaoFormacao)
+        Dim d = a.Anexos_AccaoFormacao.FirstOrDefault(Function(x) x.Documento_Anexo IsNot Nothing)
+        If d IsNot Nothing Then SendFile(d.Documento_Anexo, d.Nome_Ficheiro, InovarMais.Core.Shared.DownloadContentType.Attachment)
+    End Sub
+
+    Private Sub btMigrarCargos_Click(sender As Object, e As EventArgs) Handles btMigrarCargos.Click
+        Dim j As New JMigrarCargos
+        AddHandler j.GravouDados, Sub() FillDGCargos(FKPessoal)
+        j.PopulateForm(FKPessoal, UserHelper.AnoLetivoAtivoNaSessao)
+        j.ShowDialog()
+    End Sub
+#End Region
+
+
 End Class

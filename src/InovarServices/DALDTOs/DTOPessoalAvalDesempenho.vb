@@ -1,13 +1,15 @@
 Namespace Global.InovarServices.DALDTOs
 
-    ''' <summary>A performance evaluation of a staff member (table PessoalAvaliacaoDesempenho).</summary>
+    ''' <summary>A performance evaluation of a staff member (table PessoalAvaliacaoDesempenho): school year, grade, mark, date, the step it was in and the step it lets the teacher move to.</summary>
     Public Class DTOPessoalAvalDesempenho
         Public Property _PKPessoalAvalDesempenho As Integer
-        Public Property _AnoLetivo As String = ""
+        Public Property _AnoLetivo As Integer
         Public Property _CodAvaliacao As Integer
+        Public Property _Avaliacao As String = ""
         Public Property _AvaliacaoQuantitativa As Double
-        Public Property _DataAvaliacao As String = ""
+        Public Property _DataAvaliacao As Date = Date.Today
         Public Property _EscalaoAtual As String = ""
+        Public Property _MobilizaEscalao As String = ""
     End Class
 
 End Namespace

@@ -57,6 +57,15 @@ Namespace Global.InovarServices.Pessoal
             SQL.X(SQL.BdItem.Imagens, "DELETE FROM DocumentosPessoalAccaoFormacao WHERE PK_DocumentoPessoal = @pk", SQL.Parameter("pk", PK_DocumentoPessoal))
         End Sub
 
+        ''' <summary>Fills the document of an observed lesson (key, file name, bytes); key 0 and no bytes when it has none.</summary>
+        Public Sub GetAnexoPessoalAvaliacaoDesempAulasOBS(PK_PessoalAulaOBS As Integer, Anexo As DTOHabilitacoesPessoal.DTOPessoalHabilitacaoAnexo)
+            Dim dt = SQL.Q(SQL.BdItem.Imagens, "SELECT PK_AnexoPessoalAulasObs, NomeFicheiro, Anexo FROM AnexosPessoalAulasObs WHERE FK_PessoalAulaOBS = @a LIMIT 1",
+                           SQL.Parameter("a", PK_PessoalAulaOBS))
+            Anexo._PKAnexo = 0 : Anexo._NomeFicheiro = "" : Anexo._Anexo = Nothing
+            If dt.Rows.Count = 0 Then Exit Sub
+            Anexo._PKAnexo = CInt(dt.Rows(0)(0)) : Anexo._NomeFicheiro = CStr(dt.Rows(0)(1)) : Anexo._Anexo = CType(dt.Rows(0)(2), Byte())
+        End Sub
+
     End Class
 
 End Namespace

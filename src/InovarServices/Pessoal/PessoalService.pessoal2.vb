@@ -6,12 +6,12 @@ Namespace Global.InovarServices.Pessoal
     ''' <summary>The lists of the record's tabs that are changed one row at a time: posts, service periods and their absences, training, deductions, dependants.</summary>
     Partial Public Class PessoalService
 
-        Private Shared Sub Apaga(Tabela As String, ColunaChave As String, Chave As Integer)
+        Friend Shared Sub Apaga(Tabela As String, ColunaChave As String, Chave As Integer)
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM `" & Tabela & "` WHERE `" & ColunaChave & "` = @chave", SQL.Parameter("chave", Chave))
         End Sub
 
         ''' <summary>Inserts (key 0) or updates one row of a list of the record; returns its key.</summary>
-        Private Shared Function GravaItem(Tabela As String, ColunaChave As String, PropriedadeChave As String, IDFuncionario As Integer, Item As Object) As Integer
+        Friend Shared Function GravaItem(Tabela As String, ColunaChave As String, PropriedadeChave As String, IDFuncionario As Integer, Item As Object) As Integer
             Dim valores As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
             Junta(Item, valores)
             valores("IDFuncionario") = IDFuncionario

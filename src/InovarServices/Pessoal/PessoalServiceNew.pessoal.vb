@@ -52,6 +52,31 @@ Namespace Global.InovarServices.Pessoal
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalAcaoFormacaoHorasEscalao WHERE PK_PessoalAcaoFormacaoHorasEscalao = @pk", SQL.Parameter("pk", PK))
         End Sub
 
+        ''' <summary>Saves a performance evaluation of the staff member (key 0: a new one).</summary>
+        Public Sub GravaPessoalAvaliacaoDesempenho(IDFuncionario As Integer, Avaliacao As DTOPessoalAvalDesempenho)
+            PessoalService.GravaItem("PessoalAvaliacaoDesempenho", "Pk_PessoalAvalDesempenho", "_PKPessoalAvalDesempenho", IDFuncionario, Avaliacao)
+        End Sub
+
+        Public Sub ApagaPessoalAvaliacaoDesempenho(PK As Integer)
+            PessoalService.Apaga("PessoalAvaliacaoDesempenho", "Pk_PessoalAvalDesempenho", PK)
+        End Sub
+
+        ''' <summary>Saves an observed lesson of the staff member (key 0: a new one) and the document uploaded for it.</summary>
+        Public Sub GravaPessoalAvaliacaoDesempAulasOBS(IDFuncionario As Integer, Aula As DTOPessoalAvalDesempAulasObs)
+            Dim pk = PessoalService.GravaItem("PessoalAulasObservadas", "Pk_PessoalAulasObservada", "_PKPessoalAulaOBS", IDFuncionario, Aula)
+            If Aula._AnexoAulas IsNot Nothing AndAlso Aula._AnexoAulas._Anexo IsNot Nothing AndAlso Aula._AnexoAulas._PKAnexo <= 0 Then
+                SQL.X(SQL.BdItem.Imagens, "DELETE FROM AnexosPessoalAulasObs WHERE FK_PessoalAulaOBS = @a", SQL.Parameter("a", pk))
+                Aula._AnexoAulas._PKAnexo = CInt(SQL.Q(SQL.BdItem.Imagens, "INSERT INTO AnexosPessoalAulasObs (FK_PessoalAulaOBS, FK_Pessoal, NomeFicheiro, Anexo) VALUES (@a, @p, @n, @b); SELECT LAST_INSERT_ID();",
+                                                       SQL.Parameter("a", pk), SQL.Parameter("p", IDFuncionario), SQL.Parameter("n", Aula._AnexoAulas._NomeFicheiro),
+                                                       SQL.Parameter("b", Aula._AnexoAulas._Anexo)).Rows(0)(0))
+            End If
+        End Sub
+
+        Public Sub ApagaPessoalAvaliacaoDesempAulasOBS(PK As Integer)
+            SQL.X(SQL.BdItem.Imagens, "DELETE FROM AnexosPessoalAulasObs WHERE FK_PessoalAulaOBS = @a", SQL.Parameter("a", PK))
+            PessoalService.Apaga("PessoalAulasObservadas", "Pk_PessoalAulasObservada", PK)
+        End Sub
+
     End Class
 
 End Namespace
