@@ -66,6 +66,10 @@ Namespace Global.InovarServices.Pessoal
             Anexo._PKAnexo = CInt(dt.Rows(0)(0)) : Anexo._NomeFicheiro = CStr(dt.Rows(0)(1)) : Anexo._Anexo = CType(dt.Rows(0)(2), Byte())
         End Sub
 
+        Public Sub DeleteAnexoPessoalAvaliacaoDesempAulasOBS(PKAnexo As Integer, IDFuncionario As Integer, LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Imagens, "DELETE FROM AnexosPessoalAulasObs WHERE PK_AnexoPessoalAulasObs = @pk", SQL.Parameter("pk", PKAnexo))
+        End Sub
+
     End Class
 
 End Namespace
