@@ -603,3 +603,14 @@ CREATE TABLE IF NOT EXISTS `AnexosPessoalAulasObs` (
   `Anexo` LONGBLOB NULL
 );
 USE Pessoal;
+
+-- The weekly timetable of non-teaching staff (MenuHorarioPessoalNaoDocente).
+CREATE TABLE IF NOT EXISTS `PessoalHorarioNaoDocente` (
+  `IDFuncionario` INT NOT NULL,
+  `DiaSemana` INT NOT NULL,
+  `EntradaManha` VARCHAR(5) NULL,
+  `SaidaManha` VARCHAR(5) NULL,
+  `EntradaTarde` VARCHAR(5) NULL,
+  `SaidaTarde` VARCHAR(5) NULL,
+  PRIMARY KEY (`IDFuncionario`, `DiaSemana`)
+);

@@ -27,6 +27,8 @@ Public Class TabsPessoal
     Friend WithEvents TabPAbonos As New TabPage With {.Text = "Abonos"}
     Friend WithEvents TabPAtualizacaoDados As New TabPage With {.Text = "Atualização de Dados"}
     Friend WithEvents TabPHoraioD As New TabPage With {.Text = "Horário"}
+    Friend WithEvents TabPHorarioND As New TabPage With {.Text = "Horário"}
+    Friend WithEvents TabPDocumentos As New TabPage With {.Text = "Documentos"}
     Friend WithEvents TabPProgCarreira As New TabPage With {.Text = "Progressão na Carreira"}
     Friend WithEvents TabValidacao As New TabPage With {.Text = "Validador"}
     Friend WithEvents TabPTransferenciaPessoal As New TabPage With {.Text = "Transferência"}
@@ -44,6 +46,8 @@ Public Class TabsPessoal
     Friend WithEvents TabAtualizacaoDados1 As New TabAtualizacaoDados With {.Dock = DockStyle.Fill}
     Friend WithEvents TabProgCarreira1 As New TabProgCarreira With {.Dock = DockStyle.Fill}
     Friend WithEvents MenuValidacaoPessoal1 As New MenuValidacaoPessoal With {.Dock = DockStyle.Fill}
+    Friend WithEvents TabDocumentos1 As New TabDocumentos With {.Dock = DockStyle.Fill}
+    Friend WithEvents MenuHorarioPessoalNaoDocente1 As New MenuHorarioPessoalNaoDocente With {.Dock = DockStyle.Fill}
     Friend WithEvents btEnviarProcessos As New Button With {.Text = "Enviar processos para outra escola", .Width = 260}
     Friend WithEvents btPedirProcesso As New Button With {.Text = "Pedir processo a outra escola", .Width = 260, .Top = 30}
 
@@ -62,11 +66,13 @@ Public Class TabsPessoal
         TabPFaltas.Controls.Add(PAFaltas)
         TabPAbonos.Controls.Add(TabAbonosVencimento1)
         TabPAtualizacaoDados.Controls.Add(TabAtualizacaoDados1)
+        TabPDocumentos.Controls.Add(TabDocumentos1)
+        TabPHorarioND.Controls.Add(MenuHorarioPessoalNaoDocente1)
         TabPProgCarreira.Controls.Add(TabProgCarreira1)
         TabValidacao.Controls.Add(MenuValidacaoPessoal1)
         TabPTransferenciaPessoal.Controls.AddRange(New Control() {btEnviarProcessos, btPedirProcesso})
         TabControl1.TabPages.AddRange(New TabPage() {TabPIdentificacao, TabPProfissional, TabPFiscal, TabPCurriculo, TabPTempoServico, TabPFaltas,
-                                                     TabPAbonos, TabPAtualizacaoDados, TabPHoraioD, TabPProgCarreira, TabValidacao,
+                                                     TabPAbonos, TabPAtualizacaoDados, TabPDocumentos, TabPHorarioND, TabPHoraioD, TabPProgCarreira, TabValidacao,
                                                      TabPTransferenciaPessoal, TabPTransferenciaDocenteIGEFE})
         Controls.Add(TabControl1)
         Controls.Add(btnGravar)
@@ -114,12 +120,17 @@ Public Class TabsPessoal
             TabAbonosVencimento1.PopulateForm(_Docente)
             TabAtualizacaoDados1.PopulateForm(IDFuncionario, ident, _Ficha.DTO_DadosFuncFiscaisBancarios, _Ficha.DTO_DadosFuncSubFamiliar,
                                               _Ficha.DTO_DadosFuncActivProfissional, PeloProprio)
+            TabDocumentos1.PopulateForm(_Ficha.DTO_DadosFuncFiscaisBancarios.NumContribuinte)
+            MenuHorarioPessoalNaoDocente1.PopulateForm(IDFuncionario)
         End If
 
         ' A new record has only its own tabs; the staff member's own record changes through requests.
-        For Each t In {TabPFaltas, TabPAbonos, TabPAtualizacaoDados}
+        For Each t In {TabPFaltas, TabPAbonos, TabPAtualizacaoDados, TabPDocumentos}
             t.Visible = IDFuncionario <> 0
         Next
+        TabPHorarioND.Visible = IDFuncionario <> 0 AndAlso Not _Docente
+        TabPHoraioD.Visible = False
+        MenuHorarioPessoalNaoDocente1.SetReadOnly(Not PeloProprio)
         For Each t In {TabPProgCarreira, TabValidacao, TabPTransferenciaPessoal, TabPTransferenciaDocenteIGEFE, TabPHoraioD}
             t.Visible = Not PeloProprio
         Next

@@ -77,6 +77,18 @@ Namespace Global.InovarServices.Pessoal
             PessoalService.Apaga("PessoalAulasObservadas", "Pk_PessoalAulasObservada", PK)
         End Sub
 
+        ''' <summary>The weekly timetable of a non-teaching staff member: DiaSemana (1 Monday) and the morning and afternoon times (hh:mm).</summary>
+        Public Function DaHorarioPessoalNaoDocente(IDFuncionario As Integer) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT DiaSemana, EntradaManha, SaidaManha, EntradaTarde, SaidaTarde FROM PessoalHorarioNaoDocente WHERE IDFuncionario = @id ORDER BY DiaSemana",
+                         SQL.Parameter("id", IDFuncionario))
+        End Function
+
+        Public Sub GravaHorarioPessoalNaoDocente(IDFuncionario As Integer, DiaSemana As Integer, EntradaManha As String, SaidaManha As String, EntradaTarde As String, SaidaTarde As String)
+            SQL.X(SQL.BdItem.Pessoal, "REPLACE INTO PessoalHorarioNaoDocente (IDFuncionario, DiaSemana, EntradaManha, SaidaManha, EntradaTarde, SaidaTarde) VALUES (@id, @d, @em, @sm, @et, @st)",
+                  SQL.Parameter("id", IDFuncionario), SQL.Parameter("d", DiaSemana), SQL.Parameter("em", EntradaManha), SQL.Parameter("sm", SaidaManha),
+                  SQL.Parameter("et", EntradaTarde), SQL.Parameter("st", SaidaTarde))
+        End Sub
+
     End Class
 
 End Namespace
