@@ -94,6 +94,19 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("vinculo", FKVinculo), SQL.Parameter("docente", Docente)).Rows.Count > 0
         End Function
 
+        ''' <summary>The name of a professional category; "" for none.</summary>
+        Public Function DaNomeCategoriaProfissional(ID As Integer) As String
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Categoria FROM CategoriasProfissionais WHERE PK_Categoria = @id", SQL.Parameter("id", ID))
+            Return If(dt.Rows.Count = 0, "", CStr(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>The staff member's last academic qualification (latest conclusion), as "qualification - course"; "" when none.</summary>
+        Public Function DaUltimaHabilitacao(IDFuncionario As Integer) As String
+            Dim h = DaListaHabilitacoesPessoal(IDFuncionario).LastOrDefault()
+            If h Is Nothing Then Return ""
+            Return h.Habilitacao & If(Trim(h.Curso) = "", "", " - " & h.Curso)
+        End Function
+
     End Class
 
 End Namespace
