@@ -1,0 +1,123 @@
+-- Payroll (Vencimentos): the salaries saved per person, year, month and funding source, their
+-- allowances, deductions and change log; the pay of each pay position; the IRS withholding tables;
+-- the deduction rates; and the staff-record columns the salary is computed from.
+USE Pessoal;
+
+-- Staff record columns a salary reads (fiscal data; hours and deductions of the person).
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `TotalDependentes` INT NULL;
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `TitularesIRS` INT NULL;
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `Isento_IRS` TINYINT(1) NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `FK_Pessoal` INT NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_Completo` DECIMAL(9,2) NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF111` DECIMAL(9,2) NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF123` DECIMAL(9,2) NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF242` DECIMAL(9,2) NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `FK_Pessoal` INT NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `FK_Desconto` INT NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Data_Limite` DATETIME NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Tipo_ValorPercentagem` VARCHAR(1) NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Valor_Percentagem` DECIMAL(18,5) NULL;
+
+-- A deduction's type code (3/33 ADSE, 4 CGA, 5 IRS, 12 social security, others general), its
+-- rate on the person's pay (percent) and the employer's rate.
+ALTER TABLE `Descontos` ADD COLUMN IF NOT EXISTS `Tipo` INT NULL;
+ALTER TABLE `Descontos` ADD COLUMN IF NOT EXISTS `Taxa` DECIMAL(9,5) NULL;
+ALTER TABLE `Descontos` ADD COLUMN IF NOT EXISTS `TaxaEntidade` DECIMAL(9,5) NULL;
+
+-- Monthly pay of each pay position (índice for teachers, nível for non-teaching staff) per year.
+CREATE TABLE IF NOT EXISTS `TabelaIndices` (
+  `PK_TabelaIndices` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Ano` INT NOT NULL,
+  `Docente` TINYINT(1) NOT NULL,
+  `Indice` INT NOT NULL,
+  `Valor` DECIMAL(18,2) NOT NULL,
+  UNIQUE KEY (`Ano`, `Docente`, `Indice`)
+);
+
+-- IRS withholding tables: for a monthly taxable pay up to Limite, withholding =
+-- pay x Taxa - ParcelaAbater - dependents x ParcelaDependente. Tabela 1: single or married with
+-- two earners, 2: single with dependents, 3: married, one earner.
+CREATE TABLE IF NOT EXISTS `TabelaIRS` (
+  `PK_TabelaIRS` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Ano` INT NOT NULL,
+  `Tabela` INT NOT NULL,
+  `Limite` DECIMAL(18,2) NOT NULL,
+  `Taxa` DECIMAL(9,5) NOT NULL,
+  `ParcelaAbater` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `ParcelaDependente` DECIMAL(18,2) NOT NULL DEFAULT 0
+);
+
+CREATE TABLE IF NOT EXISTS `Vencimentos` (
+  `PK_Vencimento` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FonteFinanciamento` INT NOT NULL,
+  `Actividade` INT NOT NULL,
+  `FK_Vinculo` INT NULL,
+  `Indice` INT NULL,
+  `VencimentoBase` DECIMAL(18,2) NULL,
+  `HorarioSemanal` DECIMAL(9,2) NULL,
+  `HorarioCompleto` DECIMAL(9,2) NULL,
+  `VencimentoHorario` DECIMAL(18,2) NULL,
+  `TotalAbonos` DECIMAL(18,2) NULL,
+  `TotalDescontos` DECIMAL(18,2) NULL,
+  `TotalReceber` DECIMAL(18,2) NULL,
+  `TaxaReducaoSalarial` DECIMAL(9,5) NULL,
+  `Observacoes` TEXT NULL,
+  `GravouSemRecalcularDescontos` TINYINT(1) NOT NULL DEFAULT 0,
+  `DataCriacao` DATETIME NOT NULL,
+  `DataAlteracao` DATETIME NULL,
+  `NumeroAlteracao` INT NOT NULL DEFAULT 0,
+  UNIQUE KEY (`FK_Escola`, `FK_Pessoal`, `Ano`, `Mes`, `FonteFinanciamento`)
+);
+
+CREATE TABLE IF NOT EXISTS `VencimentosAbonos` (
+  `PK_VencimentoAbonos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Vencimento` INT NOT NULL,
+  `FK_Abono` INT NOT NULL,
+  `Valor` DECIMAL(18,2) NOT NULL,
+  `ValorAntesReducao` DECIMAL(18,2) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `VencimentosDescontos` (
+  `PK_VencimentoDescontos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Vencimento` INT NOT NULL,
+  `FK_Desconto` INT NOT NULL,
+  `FK_PessoalDesconto` INT NULL,
+  `Valor` DECIMAL(18,2) NOT NULL,
+  `Incidencia` DECIMAL(18,2) NULL,
+  `Taxa` DECIMAL(9,5) NULL,
+  `ValorEntidade` DECIMAL(18,2) NULL,
+  `Observacoes` VARCHAR(255) NULL
+);
+
+-- Change history of the salaries (JVencimentosLog) and extra operations on one.
+CREATE TABLE IF NOT EXISTS `VencimentosLOG` (
+  `PK_VencimentosLOG` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FonteFinanciamento` INT NULL,
+  `TipoLog` VARCHAR(100) NOT NULL,
+  `DataLog` DATETIME NOT NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `EnderecoIP` VARCHAR(100) NULL
+);
+
+-- Reference data: the salary rubrics (TipoAbono 1 base pay, 2 meal allowance) and the standard
+-- deductions with their rates.
+INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Designacao`, `CodigoInterno`, `TipoAbono`, `Retroactivo`, `Docente`) VALUES
+  (1, '01.01.03', 'Vencimento Base', 'D010', 1, 0, 1),
+  (2, '01.01.04', 'Vencimento Base', 'ND010', 1, 0, 0),
+  (3, '01.02.05', 'Subsídio de Refeição', 'D020', 2, 0, 1),
+  (4, '01.02.05', 'Subsídio de Refeição', 'ND020', 2, 0, 0)
+ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`);
+INSERT INTO `Descontos` (`PK_Desconto`, `Desconto`, `Descricao`, `TipoDesconto`, `ValorDescontar`, `Tipo`, `Taxa`, `TaxaEntidade`) VALUES
+  (3, 'ADSE', 'ADSE - Direção-Geral de Proteção Social', '3', 0, 3, 3.5, 2.5),
+  (4, 'CGA', 'Caixa Geral de Aposentações', '4', 0, 4, 11, 23.75),
+  (5, 'IRS', 'IRS Retido na Fonte', '5', 0, 5, 0, 0),
+  (12, 'SS', 'Segurança Social', '12', 0, 12, 11, 23.75)
+ON DUPLICATE KEY UPDATE `Tipo` = VALUES(`Tipo`), `Taxa` = VALUES(`Taxa`), `TaxaEntidade` = VALUES(`TaxaEntidade`);

@@ -1,0 +1,16 @@
+Namespace Global.InovarServices.GLOBAL_
+
+    Partial Public Class UtilService
+
+        ''' <summary>Rounds to the given decimal places, a half away from zero (1.005 € gives 1.01 €, -2.5 gives -3).</summary>
+        Public Shared Function Arredonda(Valor As Double, CasasDecimais As Integer) As Double
+            Return CDbl(Math.Round(CDec(Valor), CasasDecimais, MidpointRounding.AwayFromZero))
+        End Function
+
+        Public Shared Function Arredonda(Valor As Decimal, CasasDecimais As Integer) As Decimal
+            Return Math.Round(Valor, CasasDecimais, MidpointRounding.AwayFromZero)
+        End Function
+
+    End Class
+
+End Namespace
