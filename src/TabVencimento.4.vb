@@ -522,5 +522,42 @@ Partial Public Class TabVencimento
         ValidaRetroativosHorasExtraEGrava()
     End Sub
 
+    ''' <summary>Retroactive overtime (JHorasExtraRetroativos) is paid only through the overtime allowance; without it the save asks first.</summary>
+    Private Sub ValidaRetroativosHorasExtraEGrava()
+        If VencHorasExtra._LRetroativosMensais.Sum(Function(x) x._ValorRetroativo) <> 0 AndAlso Not VencAbonos.Exists(Function(x) x.Tipo_Abono = 5 AndAlso x.Valor_Abono <> 0) Then
+            Dim Notificacao As New MyYesOrNoMessageBox With {.TituloMensagem = "Gravar", .ConteudoMensagem = "Atenção! Os retroativos de horas extraordinárias não constam do vencimento." & vbNewLine & vbNewLine & "- Pretende continuar?"}
+            AddHandler Notificacao.BotaoSimClicked, AddressOf GravaDados
+            Notificacao.ShowDialog()
+        Else
+            GravaDados()
+        End If
+    End Sub
+
+    ''' <summary>Saves the salary as shown (hours, observations, totals) and reloads it with its saved stamp.</summary>
+    Private Sub GravaDados()
+        If IsNumeric(txtHorario.Text) Then VencDadosFunc.Horario_Semanal = CDbl(txtHorario.Text)
+        VencDadosFunc.Observacoes_Vencimento = txtObservacoes.Text
+        VencDadosFunc.Total_Abonos = CDbl(txtValorTotal_Abonos.Text) : VencDadosFunc.Total_Descontos = CDbl(txtValorTotal_Descontos.Text) : VencDadosFunc.Total_Receber = CDbl(txtTotalReceber.Text)
+        _FKVencimentoJaGravado = ServicoVencimento.GravaVencimento(VencGeral, UserHelper.IDDaEscola, cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue, cmbActividade.SelectedValue,
+                                                                   Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.LogUtilizadorIP), UserHelper.LogUtilizadorIP)
+        dirtyWarning.IsInEditMode = False
+        RaiseEvent GravouVencimento()
+        PreencheVencimento(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue, -1.0)
+    End Sub
+
+    Private Sub btnApagar_Click(sender As Object, e As EventArgs) Handles btnApagar.Click
+        If VencDadosFunc Is Nothing OrElse VencDadosFunc.PK_Vencimento = 0 OrElse AnoMesBloqueado Then Exit Sub
+        Dim Notificacao As New MyYesOrNoMessageBox With {.TituloMensagem = "Apagar Vencimento", .ConteudoMensagem = "Apagar o vencimento de " & cmbMes.Text & " de " & cmbAno.Text & " (FF " & cmbFF.Text & ")?"}
+        AddHandler Notificacao.BotaoSimClicked, AddressOf ApagaVencimento
+        Notificacao.ShowDialog()
+    End Sub
+
+    Private Sub ApagaVencimento()
+        ServicoVencimento.ApagaVencimento(VencDadosFunc.PK_Vencimento, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.LogUtilizadorIP), UserHelper.LogUtilizadorIP)
+        dirtyWarning.IsInEditMode = False
+        _FKVencimentoJaGravado = 0
+        RaiseEvent ApagouVencimento()
+        PreencheVencimento(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue, -1.0)
+    End Sub
 
 End Class

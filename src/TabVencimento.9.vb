@@ -399,7 +399,7 @@ Partial Public Class TabVencimento
     ''' Visibility is toggled across the whole control tree, except for the controls RecurseVisible
     ''' skips.
     ''' </summary>
-    Public Sub SetVisibleTo(ByVal state As Boolean) Implements IConfigureAccess.SetVisibleTo
+    Public Sub SetVisibleTo(ByVal state As Boolean)
         RecurseVisible(Me, state)
     End Sub
 

@@ -1,0 +1,145 @@
+Imports InovarMais.Core
+Imports InovarServices.DALDTOs
+Imports InovarServices.GLOBAL_
+Imports InovarServices.Pessoal
+
+''' <summary>Payroll: a month's salary computed, saved, reopened and deleted through the calls TabVencimento makes; the rules it rests on.</summary>
+Public Class VencimentosTests
+
+    Private Const Escola As Integer = 9501
+    Private Const Pessoa As Integer = 95001
+    Private Const Ano As Integer = 2091
+
+    Private Shared Sub Prepara(Optional Indice As Integer = 167)
+        SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM VencimentosAbonos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
+            "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
+            "DELETE FROM Vencimentos WHERE FK_Pessoal = @p; DELETE FROM VencimentosLOG WHERE FK_Pessoal = @p;" &
+            "DELETE FROM PessoalDescontos WHERE FK_Pessoal = @p; DELETE FROM PessoalTempoServico WHERE FK_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p;" &
+            "DELETE FROM TabelaIndices WHERE Ano = @ano; DELETE FROM TabelaIRS WHERE Ano = @ano; DELETE FROM Descontos WHERE PK_Desconto = 9590;" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Maria Teste', 'S', 1, @ind, 0, 2);" &
+            "INSERT INTO PessoalTempoServico (FK_Pessoal, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2090-09-01', 22, 20);" &
+            "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 167, 1800);" &
+            "INSERT INTO TabelaIRS (Ano, Tabela, Limite, Taxa, ParcelaAbater, ParcelaDependente) VALUES (@ano, 1, 900, 0, 0, 0), (@ano, 1, 2000, 22, 200, 20), (@ano, 1, 999999, 35, 450, 20);" &
+            "INSERT INTO PessoalDescontos (FK_Pessoal, FK_Desconto) VALUES (@p, 3), (@p, 5), (@p, 12);",
+            SQL.Parameter("p", Pessoa), SQL.Parameter("ano", Ano), SQL.Parameter("ind", Indice))
+    End Sub
+
+    Private Shared Function Calcula(Mes As Integer, Optional Horario As Double = -1.0, Optional FKGravado As Integer = 0) As DTOVencimento
+        Return New VencimentosService().DaVencimentoFuncionario(Escola, Pessoa, Ano, Mes, FFService.GetFF_111(Ano, ""), Nothing, Horario, True, "PROCESSAMENTO NORMAL",
+                                                                FKGravado, "127.0.0.1", False, -1, False, Nothing, "600000000", False)
+    End Function
+
+    ''' <summary>TabVencimento: the month's salary is computed, saved (GravaDados), reopened with the same figures and deleted (btnApagar).</summary>
+    <Fact>
+    Public Sub Vencimento_CalculaGravaReabreApaga()
+        Prepara()
+        Dim util As New UtilVencimentosService
+        Dim v = Calcula(3)
+        Dim df = v.Vencimentos_DadosFunc
+        Assert.Equal(0, df.PK_Vencimento)
+        Assert.Equal("", df.Data_Processado)
+        Assert.Equal(1800.0, df.Vencimentos_Base)
+        Assert.Equal(20.0, df.Horario_Semanal)
+        Assert.Equal(1636.36, df.Vencimento_Horario)
+        Dim valor = Function(tipo As Integer) v.Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = tipo).Valor_Desconto
+        Assert.Equal(57.27, valor(3))
+        Assert.Equal(180.0, valor(12))
+        Assert.Equal(160.0, valor(5))
+        Assert.Equal(1636.36, df.Total_Abonos)
+        Assert.Equal(397.27, df.Total_Descontos)
+        Assert.Equal(1239.09, df.Total_Receber)
+        Assert.False(util.CheckVencimentoJaProcessado(Escola, Pessoa, Ano, 3))
+
+        v.Vencimentos_DadosFunc.Observacoes_Vencimento = "Março"
+        Dim pk = New VencimentosService().GravaVencimento(v, Escola, Ano, 3, 111, 190, "admin", "127.0.0.1")
+        Assert.True(pk > 0)
+        Assert.True(util.CheckVencimentoJaProcessado(Escola, Pessoa, Ano, 3, 111))
+        Assert.Equal(pk, util.DaPKVencimento(Escola, Pessoa, Ano, 3, 111))
+
+        Dim lido = Calcula(3)
+        Assert.Equal(pk, lido.Vencimentos_DadosFunc.PK_Vencimento)
+        Assert.NotEqual("", lido.Vencimentos_DadosFunc.Data_Processado)
+        Assert.Equal("", lido.Vencimentos_DadosFunc.Numero_Alteracao)
+        Assert.Equal("Março", lido.Vencimentos_DadosFunc.Observacoes_Vencimento)
+        Assert.Equal(1239.09, lido.Vencimentos_DadosFunc.Total_Receber)
+        Assert.Equal({1636.36}, lido.Vencimentos_Abonos.Select(Function(a) a.Valor_Abono))
+        Assert.Equal({57.27, 160.0, 180.0}, lido.Vencimentos_Descontos.Select(Function(d) d.Valor_Desconto).OrderBy(Function(x) x))
+
+        Call New VencimentosService().GravaVencimento(lido, Escola, Ano, 3, 111, 190, "admin", "127.0.0.1")
+        Assert.Equal("1", Calcula(3).Vencimentos_DadosFunc.Numero_Alteracao)
+
+        Call New VencimentosService().ApagaVencimento(pk, "admin", "127.0.0.1")
+        Assert.False(util.CheckVencimentoJaProcessado(Escola, Pessoa, Ano, 3))
+        Assert.Equal("APAGOU VENCIMENTO,ALTERAÇÃO,CRIAÇÃO", String.Join(",", util.DaListaVencimentosLOG(0, Pessoa, Ano, 3, 0).Select(Function(l) l.Tipo_Log)))
+    End Sub
+
+    ''' <summary>txtHorario + Enter: new weekly hours recompute the base and every deduction, and the saved key is kept so that the save replaces it.</summary>
+    <Fact>
+    Public Sub Vencimento_NovoHorarioRecalcula()
+        Prepara()
+        Dim pk = New VencimentosService().GravaVencimento(Calcula(4), Escola, Ano, 4, 111, 190, "admin", "")
+        Dim v = Calcula(4, 22.0, pk)
+        Assert.Equal(pk, v.Vencimentos_DadosFunc.PK_Vencimento)
+        Assert.Equal(1800.0, v.Vencimentos_DadosFunc.Vencimento_Horario)
+        Assert.Equal(198.0, v.Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 12).Valor_Desconto)
+        Assert.Equal(196.0, v.Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 5).Valor_Desconto)
+    End Sub
+
+    ''' <summary>Other deductions: a fixed value or a percentage of the base from the staff record; one whose end date has passed is not in the salary.</summary>
+    <Fact>
+    Public Sub Desconto_Geral_ValorPercentagemEDataLimite()
+        Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, TipoDesconto, ValorDescontar, Tipo) VALUES (9590, 'SIND', 'Sindicato', '7', 5, 7);" &
+              "INSERT INTO PessoalDescontos (FK_Pessoal, FK_Desconto, Tipo_ValorPercentagem, Valor_Percentagem) VALUES (@p, 9590, 'P', 1);", SQL.Parameter("p", Pessoa))
+        Assert.Equal(16.36, Calcula(5).Vencimentos_Descontos.Single(Function(d) d.FK_Desconto = 9590).Valor_Desconto)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET Tipo_ValorPercentagem = 'V', Valor_Percentagem = 12.5 WHERE FK_Pessoal = @p AND FK_Desconto = 9590", SQL.Parameter("p", Pessoa))
+        Assert.Equal(12.5, Calcula(5).Vencimentos_Descontos.Single(Function(d) d.FK_Desconto = 9590).Valor_Desconto)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET Data_Limite = '2091-04-30' WHERE FK_Pessoal = @p AND FK_Desconto = 9590", SQL.Parameter("p", Pessoa))
+        Assert.True(Calcula(4).Vencimentos_Descontos.Exists(Function(d) d.FK_Desconto = 9590))
+        Assert.False(Calcula(5).Vencimentos_Descontos.Exists(Function(d) d.FK_Desconto = 9590))
+    End Sub
+
+    ''' <summary>IRS withholding: the bracket whose limit the pay does not exceed, less the deduction and per dependent, never negative; the table by the person's situation.</summary>
+    <Fact>
+    Public Sub IRS_TabelaDeRetencao()
+        Prepara()
+        Dim irs As New TabelasIRSService
+        Assert.Equal(0.0, irs.CalculaRetencao(Ano, 1, 850, 0).Valor_Desconto)
+        Assert.Equal(240.0, irs.CalculaRetencao(Ano, 1, 2000, 0).Valor_Desconto)
+        Assert.Equal(200.0, irs.CalculaRetencao(Ano, 1, 2000, 2).Valor_Desconto)
+        Assert.Equal(0.0, irs.CalculaRetencao(Ano, 1, 910, 1).Valor_Desconto)
+        Assert.Equal(0.35, irs.CalculaRetencao(Ano, 1, 2000.01, 0).Taxa)
+        Assert.Equal(0.0, irs.CalculaRetencao(Ano, 2, 2000, 0).Valor_Desconto)
+        Assert.Equal(3, TabelasIRSService.DaTabela(1, 2))
+        Assert.Equal(2, TabelasIRSService.DaTabela(2, 1))
+        Assert.Equal(1, TabelasIRSService.DaTabela(0, 0))
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Isento_IRS = 1 WHERE PK_Pessoal = @p", SQL.Parameter("p", Pessoa))
+        Assert.Equal(0.0, Calcula(3).Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 5).Valor_Desconto)
+    End Sub
+
+    ''' <summary>Arredonda: a half rounds away from zero, on the decimal value the user sees.</summary>
+    <Fact>
+    Public Sub Arredonda_MeioAfastaDeZero()
+        Assert.Equal(1.01, UtilService.Arredonda(1.005, 2))
+        Assert.Equal(-3.0, UtilService.Arredonda(-2.5, 0))
+        Assert.Equal(750.3D, UtilService.Arredonda(750.295D, 2))
+        Assert.Equal(3.5, UtilService.Arredonda(0.035 * 100, 5))
+    End Sub
+
+    ''' <summary>Payroll months: an additional month is its calendar month, and a month before the school's active one is closed.</summary>
+    <Fact>
+    Public Sub Meses_AdicionalEBloqueado()
+        Assert.Equal(1, UtilVencimentosService.GetMesNormalDoMesAdicional(21))
+        Assert.Equal(8, UtilVencimentosService.GetMesNormalDoMesAdicional(28))
+        Assert.Equal(12, UtilVencimentosService.GetMesNormalDoMesAdicional(12))
+        Assert.Equal("Janeiro (Adicional)", New UtilVencimentosService().DaNomeMesVencimento(31, False, False))
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM VencimentosMeses WHERE Fk_Escola = @e; INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (@e, @ano, 4, 1)",
+              SQL.Parameter("e", Escola), SQL.Parameter("ano", Ano))
+        Dim util As New UtilVencimentosService
+        Assert.True(util.VerificaAnoMesBloqueado(Escola, Ano, 3))
+        Assert.False(util.VerificaAnoMesBloqueado(Escola, Ano, 4))
+        Assert.False(util.VerificaAnoMesBloqueado(Escola, Ano + 1, 1))
+    End Sub
+
+End Class
