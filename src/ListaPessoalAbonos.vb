@@ -290,7 +290,7 @@ Public Class ListaPessoalAbonos
             ' Matches on the process number in column 0. The first row with that number wins.
             If CInt(row.Cells(0).Value) = Processo Then
                 DGListaPessoal.MoveRowAndSelectWithPagging(row.Index)
-                Dim DTemp As InovarServices.DALDTOs.DTOListaPessoal = CType(DGListaPessoal.Rows(0).Tag, InovarServices.DALDTOs.DTOListaPessoal)
+                Dim DTemp As InovarServices.DALDTOs.DTOListaPessoal = CType(row.Tag, InovarServices.DALDTOs.DTOListaPessoal)
                 Encontrado = True
                 RaiseEvent PessoalSelecionadoChanged(DTemp.PK_Pessoal)
                 Exit Sub

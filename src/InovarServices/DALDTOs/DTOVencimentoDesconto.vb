@@ -13,8 +13,8 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Valor_Desconto As Double
         Public Property TaxaIRS_Vencimento As Double
         Public Property TaxaIRS_Retroactivo As Double
-        Public Property DTO_DescADSE As DTOVencimentoDescontoADSE = New DTOVencimentoDescontoADSE
-        Public Property DTO_DescCGA As DTOVencimentoDescontoCGA = New DTOVencimentoDescontoCGA
+        Public Property DTO_DescADSE As List(Of DTOVencimentoDescontoADSE) = New List(Of DTOVencimentoDescontoADSE)
+        Public Property DTO_DescCGA As List(Of DTOVencimentoDescontoCGA) = New List(Of DTOVencimentoDescontoCGA)
         Public Property DTO_DescIRS As DTOVencimentoDescontoIRS = New DTOVencimentoDescontoIRS
         Public Property DTO_DescIRSSuplementar As DTOVencimentoDescIRSSuplementar = New DTOVencimentoDescIRSSuplementar
         Public Property DTO_DescSS As List(Of DTOVencimentoDescontoSS) = New List(Of DTOVencimentoDescontoSS)

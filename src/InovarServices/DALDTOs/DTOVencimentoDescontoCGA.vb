@@ -1,8 +1,9 @@
 Namespace Global.InovarServices.DALDTOs
 
-    ''' <summary>How the CGA deduction was worked out: the amount it falls on and the rate.</summary>
+    ''' <summary>One line of the CGA deduction (the month it refers to): the pay it falls on, the rate and the value.</summary>
     Public Class DTOVencimentoDescontoCGA
 
+        Public Property AnoMes_Referencia As String = ""
         Public Property Incidencia As Double
         Public Property Taxa As Double
         Public Property Valor_Desconto As Double

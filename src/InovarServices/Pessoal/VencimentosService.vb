@@ -186,12 +186,22 @@ Namespace Global.InovarServices.Pessoal
             Return d
         End Function
 
+        ''' <summary>The rate a deduction came to on the pay it falls on.</summary>
+        Private Shared Function Taxa(d As DTOVencimentoDesconto) As Double
+            Return If(d._ValorIncidenciaDesconto = 0, 0, UtilService.Arredonda(d.Valor_Desconto / d._ValorIncidenciaDesconto, 5))
+        End Function
+
+        ''' <summary>The month a deduction line refers to, as AAAAMM (an additional month as its calendar month).</summary>
+        Public Shared Function AnoMes(Ano As Integer, Mes As Integer) As String
+            Return Ano & UtilVencimentosService.GetMesNormalDoMesAdicional(Mes).ToString("00")
+        End Function
+
         ''' <summary>ADSE: its rate (Descontos.Taxa) on base pay and subsidies.</summary>
         Public Function CalculaDesconto_ADSE(PKVencimento As Integer, Ano As Integer, Mes As Integer, IDEscola As Integer, FK_Pessoal As Integer,
                                              Abonos As List(Of DTOVencimentoAbono), Venc As DTOVencimento, TipoDesconto As Integer, Facultativa As Boolean) As DTOVencimentoDesconto
             Dim d = PorTaxa(TipoDesconto, 0, IncidenciaBase(Abonos))
-            d.DTO_DescADSE = New DTOVencimentoDescontoADSE With {.Incidencia = d._ValorIncidenciaDesconto, .Valor_Desconto = d.Valor_Desconto, .ADSE_Facultativa = Facultativa,
-                                                                 .Taxa = If(d._ValorIncidenciaDesconto = 0, 0, UtilService.Arredonda(d.Valor_Desconto / d._ValorIncidenciaDesconto, 5))}
+            d.DTO_DescADSE = New List(Of DTOVencimentoDescontoADSE) From {New DTOVencimentoDescontoADSE With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Incidencia = d._ValorIncidenciaDesconto,
+                                                                 .Valor_Desconto = d.Valor_Desconto, .Taxa = Taxa(d)}}
             Return d
         End Function
 
@@ -199,8 +209,8 @@ Namespace Global.InovarServices.Pessoal
         Public Function CalculaDesconto_CGA(IDEscola As Integer, FK_Pessoal As Integer, Ano As Integer, Mes As Integer, PKVencimento As Integer,
                                             Abonos As List(Of DTOVencimentoAbono), Venc As DTOVencimento, EscolaMultiMoeda As Boolean) As DTOVencimentoDesconto
             Dim d = PorTaxa(TipoDescontoCGA, 0, IncidenciaBase(Abonos))
-            d.DTO_DescCGA = New DTOVencimentoDescontoCGA With {.Incidencia = d._ValorIncidenciaDesconto, .Valor_Desconto = d.Valor_Desconto,
-                                                               .Taxa = If(d._ValorIncidenciaDesconto = 0, 0, UtilService.Arredonda(d.Valor_Desconto / d._ValorIncidenciaDesconto, 5))}
+            d.DTO_DescCGA = New List(Of DTOVencimentoDescontoCGA) From {New DTOVencimentoDescontoCGA With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Incidencia = d._ValorIncidenciaDesconto,
+                                                               .Valor_Desconto = d.Valor_Desconto, .Taxa = Taxa(d)}}
             Return d
         End Function
 
@@ -210,11 +220,10 @@ Namespace Global.InovarServices.Pessoal
                                            Parentalidade As DTOVencParentalidade, Cessacao As DTOVencCessacaoFuncoes, Venc As DTOVencimento,
                                            VencimentoHorario As Double, HorarioCompleto As Double, Vencimento As Object, Docente As Boolean) As DTOVencimentoDesconto
             Dim d = PorTaxa(TipoDescontoSS, 0, IncidenciaTotal(Abonos))
-            Dim mesNormal = UtilVencimentosService.GetMesNormalDoMesAdicional(Mes)
             d.DTO_DescSS = New List(Of DTOVencimentoDescontoSS) From {
-                New DTOVencimentoDescontoSS With {.AnoMes_Referencia = Ano & mesNormal.ToString("00"), .Tipo_Remuneracao = "P", .Sinal_Remuneracao = "+",
+                New DTOVencimentoDescontoSS With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Tipo_Remuneracao = "P", .Sinal_Remuneracao = "+",
                                                   .Valor_Abono = d._ValorIncidenciaDesconto, .Sinal_Dias = "+", .Numero_Dias = 30, .Valor_Desconto = d.Valor_Desconto,
-                                                  .Taxa_Aplicada = If(d._ValorIncidenciaDesconto = 0, 0, UtilService.Arredonda(d.Valor_Desconto / d._ValorIncidenciaDesconto, 5)),
+                                                  .Taxa_Aplicada = Taxa(d),
                                                   .Nome_Pessoa = If(Venc IsNot Nothing, Venc.Vencimentos_DadosFunc.Nome_Pessoal, "")}}
             Return d
         End Function
