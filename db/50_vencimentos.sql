@@ -121,3 +121,15 @@ INSERT INTO `Descontos` (`PK_Desconto`, `Desconto`, `Descricao`, `TipoDesconto`,
   (5, 'IRS', 'IRS Retido na Fonte', '5', 0, 5, 0, 0),
   (12, 'SS', 'Segurança Social', '12', 0, 12, 11, 23.75)
 ON DUPLICATE KEY UPDATE `Tipo` = VALUES(`Tipo`), `Taxa` = VALUES(`Taxa`), `TaxaEntidade` = VALUES(`TaxaEntidade`);
+
+-- The school's yearly payroll values: meal allowance per day, cash-handling allowance per day and
+-- its monthly maximum.
+CREATE TABLE IF NOT EXISTS `VencimentosValoresAno` (
+  `PK_VencimentosValoresAno` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `SubsidioRefeicaoDia` DECIMAL(18,2) NULL,
+  `AbonoFalhasDia` DECIMAL(18,2) NULL,
+  `AbonoFalhasMaximo` DECIMAL(18,2) NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`)
+);

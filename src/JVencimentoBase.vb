@@ -48,6 +48,9 @@ Partial Public Class JVencimentoBase
     ''' RaiseEvent does nothing when no handler is attached, so the calling screen must subscribe
     ''' before any change is reported.
     ''' </summary>
+    Public Delegate Sub AlterouDadosEventHandler(ByVal ValorAbono As Double, ByVal TemRetroactivo As Boolean, ByVal ValorRetroactivo As Double, ByVal ValorMultiMoeda As Double, ByVal RetroativoMultiMoeda As Double)
+    Public Delegate Sub AlterouDadosObrigacoesEventHandler(ByVal TotalObrigatorias As Double, ByVal TotalFacultativas As Double, ByVal ValorProcessar As Double)
+    Public Delegate Sub AlterouDadosObrigacoesREventHandler(ByVal TotalObrigatoriasR As Double, ByVal TotalFacultativasR As Double)
     Public Event AlterouDados As AlterouDadosEventHandler
     Public Event AlterouDadosObrigacoes As AlterouDadosObrigacoesEventHandler
     Public Event AlterouDadosObrigacoesR As AlterouDadosObrigacoesREventHandler

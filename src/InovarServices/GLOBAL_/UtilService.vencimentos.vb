@@ -7,6 +7,10 @@ Namespace Global.InovarServices.GLOBAL_
             Return CDbl(Math.Round(CDec(Valor), CasasDecimais, MidpointRounding.AwayFromZero))
         End Function
 
+        Public Shared Function Arredonda(Valor As String, CasasDecimais As Integer) As Double
+            Return Arredonda(CDbl(Valor), CasasDecimais)
+        End Function
+
         Public Shared Function Arredonda(Valor As Decimal, CasasDecimais As Integer) As Decimal
             Return Math.Round(Valor, CasasDecimais, MidpointRounding.AwayFromZero)
         End Function

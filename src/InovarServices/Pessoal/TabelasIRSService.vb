@@ -54,6 +54,25 @@ Namespace Global.InovarServices.Pessoal
             Desconto.DTO_DescIRS.Valor_Desconto = Desconto.Valor_Desconto
         End Sub
 
+        ''' <summary>The withholding of a month's taxable pay in the person's table (by the IRS data of the staff record); none when exempt.</summary>
+        Public Shared Function RetencaoDaPessoa(FK_Pessoal As Integer, Ano As Integer, Tributavel As Double) As DTOVencimentoDescontoIRS
+            Dim p = SQL.Q(SQL.BdItem.Pessoal, "SELECT TotalDependentes, TitularesIRS, Isento_IRS FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
+            Dim dependentes = If(p.Rows.Count = 1, VencimentosService.Inteiro(p.Rows(0)("TotalDependentes")), 0)
+            If p.Rows.Count = 1 AndAlso VencimentosService.Inteiro(p.Rows(0)("Isento_IRS")) <> 0 Then Return New DTOVencimentoDescontoIRS With {.Tributavel = Tributavel, .Dependentes = dependentes}
+            Return New TabelasIRSService().CalculaRetencao(Ano, DaTabela(If(p.Rows.Count = 1, VencimentosService.Inteiro(p.Rows(0)("TitularesIRS")), 0), dependentes), Tributavel, dependentes)
+        End Function
+
+        ''' <summary>
+        ''' The IRS of a month's pay with its retroactive added (JRetroactivosVencimentosBase): the
+        ''' rate of the person's table for the month's pay with the retroactive, and that rate of the
+        ''' retroactive; True when a table gave the rate.
+        ''' </summary>
+        Public Function GetValorIRSParaRetroativoVencimento(FK_Pessoal As Integer, Ano As Integer, ValorMes As Double, MesVencimento As Integer, MesRetroativo As Integer,
+                                                            TipoTaxa As Object, Tributavel As Object, Retroativo As Double) As Tuple(Of Double, Double, Boolean)
+            Dim r = RetencaoDaPessoa(FK_Pessoal, Ano, ValorMes)
+            Return Tuple.Create(r.Taxa, UtilService.Arredonda(Retroativo * r.Taxa, 2), r.Taxa <> 0)
+        End Function
+
     End Class
 
 End Namespace

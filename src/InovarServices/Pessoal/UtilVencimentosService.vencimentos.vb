@@ -124,6 +124,146 @@ Namespace Global.InovarServices.Pessoal
             Return If(dt.Rows.Count = 0, 0, CInt(dt.Rows(0)(0)))
         End Function
 
+        ''' <summary>True from June 2023, when retroactive IRS follows the tables of that date.</summary>
+        Public Shared Function checkIRSAposJunho2023(Ano As Integer, Mes As Integer) As Boolean
+            Return Ano > 2023 OrElse (Ano = 2023 AndAlso GetMesNormalDoMesAdicional(Mes) >= 6)
+        End Function
+
+        ''' <summary>A value less the salary-reduction rate (0.035 takes 3.5%), to the cent.</summary>
+        Public Function AplicaTaxaAValor(Valor As Double, Taxa As Double) As Double
+            Return GLOBAL_.UtilService.Arredonda(Valor * (1 - Taxa), 2)
+        End Function
+
+        ''' <summary>The salary-reduction rate of a month's pay (see VencimentosService.TaxaReducao).</summary>
+        Public Function CalculaValorPercentagemReducaoSalarial(Valor As Double, Ano As Integer, Mes As Integer) As Double
+            Return VencimentosService.TaxaReducao(Valor, Ano)
+        End Function
+
+        ''' <summary>A holiday or Christmas subsidy's base with the salary-reduction rate of its value applied.</summary>
+        Public Function CalculaValorSFN_ComDesconto(Valor As Double, OutrosRendimentos As Double, Ano As Integer, Mes As Integer, Taxa As Object) As Double
+            Dim t = If(Taxa Is Nothing, VencimentosService.TaxaReducao(Valor + OutrosRendimentos, Ano), CDbl(Taxa))
+            Return AplicaTaxaAValor(Valor, t)
+        End Function
+
+        ''' <summary>
+        ''' The pay an absence takes from the base pay: a day is the monthly pay over DiasMes, and a
+        ''' lesson/hour is the hourly pay (monthly pay x 12 / (52 x full-time weekly hours)).
+        ''' </summary>
+        Public Function CalculaValorDescontoFaltasDiasTemposRubricaPrincipal(TipoFalta As Integer, DiasMes As Integer, VencimentoHorario As Double, Dias As Double, Tempos As Double,
+                                                                             HorarioCompleto As Double, Docente As Boolean, Ano As Integer, Mes As Integer) As Double
+            Dim valor = VencimentoHorario / If(DiasMes > 0, DiasMes, 30) * Dias
+            If HorarioCompleto > 0 Then valor += VencimentoHorario * 12 / (52 * HorarioCompleto) * Tempos
+            Return GLOBAL_.UtilService.Arredonda(valor, 2)
+        End Function
+
+        ''' <summary>The parental-leave subsidy of a run of days: the day's pay times the days, and the part the rate pays.</summary>
+        Public Function CalculaValorLinhaFaltasParentalidade(PK As Integer, FKVencimentoParentalidade As Integer, TipoSubsidio As Integer, NumeroDias As Double,
+                                                             ValorVencimento As Double, TaxaSubsidio As Double, VencimentoBase As Double) As DTOParentalidadeDias
+            Dim bruto = GLOBAL_.UtilService.Arredonda(VencimentoBase / 30 * NumeroDias, 2)
+            Return New DTOParentalidadeDias(PK, FKVencimentoParentalidade, TipoSubsidio, NumeroDias, bruto, ValorVencimento, TaxaSubsidio, GLOBAL_.UtilService.Arredonda(bruto * TaxaSubsidio, 2))
+        End Function
+
+        ''' <summary>Full-time weekly hours for overtime: 35, the public service's normal weekly period.</summary>
+        Public Function DaHorasHorario_HorasExtra(Ano As Integer, Docente As Boolean) As Double
+            Return 35
+        End Function
+
+        ''' <summary>The pay of pay position 100 of a year, which pay positions and overtime are reckoned from.</summary>
+        Public Function DaIndice100Vencimentos(Ano As Integer, Docente As Boolean) As Double
+            Return New VencimentosService().DaVencimentoBaseIndice(Ano, Docente, 100)
+        End Function
+
+        Public Function DaIndice100HorasExtras(Ano As Integer, Docente As Boolean) As Double
+            Return DaIndice100Vencimentos(Ano, Docente)
+        End Function
+
+        ''' <summary>The retroactive (earlier years) rubric of an allowance: by its code when given, else the first retroactive rubric of the type.</summary>
+        Public Function DaIDRubricaRetroactivoAnosAnteriores(TipoAbono As Integer, CodigoRubrica As String, Docente As Integer) As Integer
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_TabelaRubrica FROM TabelaRubrica WHERE (CodigoInterno = @codigo OR (@codigo = '' AND TipoAbono = @tipo AND Retroactivo = 1 AND (Docente = @doc OR Docente IS NULL))) ORDER BY Pk_TabelaRubrica LIMIT 1",
+                           SQL.Parameter("codigo", If(CodigoRubrica, "")), SQL.Parameter("tipo", TipoAbono), SQL.Parameter("doc", Docente))
+            Return If(dt.Rows.Count = 0, 0, CInt(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>The years the person has saved salaries in, latest first.</summary>
+        Public Function DaListaAnosParaConsultarVencimento(IDEscola As Integer, FK_Pessoal As Integer) As List(Of Integer)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT Ano FROM Vencimentos WHERE FK_Escola = @escola AND FK_Pessoal = @pessoa ORDER BY Ano DESC",
+                         SQL.Parameter("escola", IDEscola), SQL.Parameter("pessoa", FK_Pessoal)).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
+        End Function
+
+        ''' <summary>The months of a year the person has saved salaries in, with their names.</summary>
+        Public Function DaListaMesesParaConsultarVencimento(IDEscola As Integer, Ano As Integer, FK_Pessoal As Integer) As Dictionary(Of Integer, String)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT Mes FROM Vencimentos WHERE FK_Escola = @escola AND FK_Pessoal = @pessoa AND Ano = @ano ORDER BY Mes",
+                         SQL.Parameter("escola", IDEscola), SQL.Parameter("pessoa", FK_Pessoal), SQL.Parameter("ano", Ano)).Rows.Cast(Of DataRow)() _
+                .ToDictionary(Function(r) CInt(r(0)), Function(r) DaNomeMesVencimento(CInt(r(0)), False, False))
+        End Function
+
+        ''' <summary>The staff with a saved salary of the month.</summary>
+        Public Function DaListaFuncionariosComVencimentoProcessado(IDEscola As Integer, Ano As Integer, Mes As Integer) As List(Of Integer)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT FK_Pessoal FROM Vencimentos WHERE FK_Escola = @escola AND Ano = @ano AND Mes = @mes",
+                         SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes)).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
+        End Function
+
+        ''' <summary>The staff whose service at the school starts after the month (their first service-time record begins later).</summary>
+        Public Function GetListaFuncionariosComEntradaEscolaMaiorVencimento(IDEscola As Integer, Ano As Integer, Mes As Integer) As List(Of Integer)
+            Dim fimMes = New Date(Ano, GetMesNormalDoMesAdicional(Mes), 1).AddMonths(1)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT FK_Pessoal FROM PessoalTempoServico WHERE FK_Pessoal IS NOT NULL GROUP BY FK_Pessoal HAVING MIN(DataInicio) >= @fim",
+                         SQL.Parameter("fim", fimMes)).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
+        End Function
+
+        ''' <summary>The months of a parental leave, from its first month up to the salary's, each with no value yet.</summary>
+        Public Function DaListaMesesValores_Parentalidade(FK_Pessoal As Integer, PKVencimentoParentalidade As Integer, MesVencimento As Integer, MesInicio As Integer, Ano As Integer) As List(Of DTOParentalidadeMeses)
+            Dim lista As New List(Of DTOParentalidadeMeses)
+            For m = Math.Max(1, MesInicio) To GetMesNormalDoMesAdicional(MesVencimento)
+                lista.Add(New DTOParentalidadeMeses(0, PKVencimentoParentalidade, m, DaNomeMesVencimento(m, False, False), 0, 0))
+            Next
+            Return lista
+        End Function
+
+        ''' <summary>The rate (percent) of a deduction of the Descontos table.</summary>
+        Public Function DaTaxaDescontoDoDesconto(FK_Desconto As Integer) As Double
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Taxa FROM Descontos WHERE PK_Desconto = @pk", SQL.Parameter("pk", FK_Desconto))
+            Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>The IRS rate of the person's table for a month's taxable pay.</summary>
+        Public Function DaTaxaIRSFuncionario(FK_Pessoal As Integer, Pensionista As Boolean, Ano As Integer, Valor As Double) As Double
+            Return TabelasIRSService.RetencaoDaPessoa(FK_Pessoal, Ano, Valor).Taxa
+        End Function
+
+        Private Function ValorAno(IDEscola As Integer, Ano As Integer, Coluna As String) As Double
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT " & Coluna & " FROM VencimentosValoresAno WHERE Fk_Escola = @escola AND Ano <= @ano ORDER BY Ano DESC LIMIT 1",
+                           SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano))
+            Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>The school's cash-handling allowance per day in the year.</summary>
+        Public Function DaValorDiaAbonoFalhas(IDEscola As Integer, Ano As Integer) As Double
+            Return ValorAno(IDEscola, Ano, "AbonoFalhasDia")
+        End Function
+
+        ''' <summary>The most a month's cash-handling allowance may come to in the year.</summary>
+        Public Function GetMaxValorParaAbonoFalhas(Ano As Integer) As Double
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT AbonoFalhasMaximo FROM VencimentosValoresAno WHERE Ano <= @ano AND AbonoFalhasMaximo IS NOT NULL ORDER BY Ano DESC LIMIT 1", SQL.Parameter("ano", Ano))
+            Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>The school's meal allowance per day in the year; a multi-currency school gets the same day value for its other currency.</summary>
+        Public Function DaValorSubsidoRefeicao(IDEscola As Integer, Ano As Integer, Mes As Integer, ByRef ValorDiaMultiMoeda As Double, EscolaMultiMoeda As Boolean) As Double
+            Dim v = ValorAno(IDEscola, Ano, "SubsidioRefeicaoDia")
+            ValorDiaMultiMoeda = If(EscolaMultiMoeda, v, 0)
+            Return v
+        End Function
+
+        ''' <summary>The days of compensation a contract's length gives: DiasUmAno days for each full year, in proportion for the rest.</summary>
+        Public Function GetValorDiasCessacaoFuncoes(NumDiasContrato As Integer, DiasUmAno As Double) As Double
+            Return GLOBAL_.UtilService.Arredonda(NumDiasContrato / 365.0 * DiasUmAno, 2)
+        End Function
+
+        ''' <summary>The termination compensation: the month's pay over 30 for each day of compensation.</summary>
+        Public Function GetValorTotalFormulaCessacaoFuncoes(TotalDiasContrato As Double, NumDias As Integer, RemuneracaoMes As Double, Ano As Integer, DiasUmAno As Integer) As Double
+            Return GLOBAL_.UtilService.Arredonda(RemuneracaoMes / 30 * TotalDiasContrato, 2)
+        End Function
+
     End Class
 
 End Namespace

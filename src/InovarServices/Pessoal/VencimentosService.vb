@@ -291,24 +291,28 @@ Namespace Global.InovarServices.Pessoal
             Return d
         End Function
 
-        ''' <summary>The salary-reduction rate a salary's pay calls for; the rule has not applied since 2015 (no rate).</summary>
+        ''' <summary>The salary-reduction rate a salary's pay (all but the meal allowance) calls for.</summary>
         Public Function DaTaxaReducaoVencimento(Ano As Integer, Mes As Integer, Abonos As List(Of DTOVencimentoAbono), RubricaPrincipal As DTOVencRubricaPrincipal,
                                                 SFN As DTOVencSFN, Doenca As DTOVencDoenca, Cessacao As DTOVencCessacaoFuncoes, Arredondar As Boolean) As Double
-            If Ano > 2014 Then Return 0
-            ' Lei do OE 2011, art. 19.º: 3.5% on pay from 1500 to 2000 €, 3.5% + 16% of the excess
-            ' over 2000 € up to 4165 €, 10% above.
-            Dim total = IncidenciaTotal(Abonos)
-            Dim taxa As Double
-            If total < 1500 Then
-                taxa = 0
-            ElseIf total <= 2000 Then
-                taxa = 0.035
-            ElseIf total <= 4165 Then
-                taxa = 0.035 + 0.16 * (total - 2000) / total
-            Else
-                taxa = 0.1
-            End If
+            Dim taxa = TaxaReducao(IncidenciaTotal(Abonos), Ano)
             Return If(Arredondar, UtilService.Arredonda(taxa, 5), taxa)
+        End Function
+
+        ''' <summary>The salary-reduction rate of the holiday and Christmas subsidies of a salary, by their own value.</summary>
+        Public Function DaTaxaReducaoVencimentoSFN(Ano As Integer, Mes As Integer, Abonos As List(Of DTOVencimentoAbono), SFN As DTOVencSFN) As Double
+            Return UtilService.Arredonda(TaxaReducao(SFN.Total_F + SFN.Total_N, Ano), 5)
+        End Function
+
+        ''' <summary>
+        ''' The salary-reduction rate of a month's pay (Lei do OE 2011, art. 19.º, kept to 2014): none
+        ''' below 1500 €, 3.5% up to 2000 €, 3.5% of 2000 € plus 16% of the part over 2000 € (as a rate
+        ''' of the whole) up to 4165 €, 10% above; none outside 2011-2014.
+        ''' </summary>
+        Public Shared Function TaxaReducao(Total As Double, Ano As Integer) As Double
+            If Ano < 2011 OrElse Ano > 2014 OrElse Total < 1500 Then Return 0
+            If Total <= 2000 Then Return 0.035
+            If Total <= 4165 Then Return (0.035 * 2000 + 0.16 * (Total - 2000)) / Total
+            Return 0.1
         End Function
 
         ''' <summary>Pay from the person's other funding sources of the same month, which the IRS of this one is computed with; the saved salaries' taxable pay.</summary>
@@ -322,15 +326,47 @@ Namespace Global.InovarServices.Pessoal
             Return CDbl(dt.Rows(0)(0))
         End Function
 
-        ''' <summary>Applies a salary-reduction rate to every allowance (keeping the value before it) and records the rate.</summary>
-        Public Sub AplicaTaxaReducaoSalarial(Venc As DTOVencimento, Taxa As Double)
+        ''' <summary>Applies the salary-reduction rates to every allowance (the SFN rate to the holiday and Christmas subsidies), keeping the value before them.</summary>
+        Public Sub AplicaTaxaReducaoSalarial(Ano As Integer, DescontaSS As Boolean, Venc As DTOVencimento, Taxa As Double, TaxaSFN As Double, Docente As Boolean)
             For Each a In Venc.Vencimentos_Abonos
                 If a.Valor_AntesReducaoSalarial = 0 Then a.Valor_AntesReducaoSalarial = a.Valor_Abono
-                a.Valor_Abono = UtilService.Arredonda(a.Valor_AntesReducaoSalarial * (1 - Taxa), 2)
+                Dim t = If(a.Tipo_Abono = VencimentoDTO.TipoAbono.ColaboradorTerceiros OrElse a.Tipo_Abono = VencimentoDTO.TipoAbono.Apoio_Exterior, TaxaSFN, Taxa)
+                a.Valor_Abono = UtilService.Arredonda(a.Valor_AntesReducaoSalarial * (1 - t), 2)
             Next
-            Venc.Vencimentos_DadosFunc.Taxa_ReducaoSalarial = Taxa
+            Venc.Vencimentos_DadosFunc.Taxa_ReducaoSalarial = If(Taxa <> 0, Taxa, TaxaSFN)
             ActualizaTotais(Venc)
         End Sub
+
+        ''' <summary>The person's saved salary of a month for reading (the first funding source's); Nothing when there is none.</summary>
+        Public Function DaVencimentoFuncionarioParaConsulta(IDEscola As Integer, FK_Pessoal As Integer, Ano As Integer, Mes As Integer) As DTOVencimento
+            Dim l = New UtilVencimentosService().DaListaFFinancVencFuncionarioDoMes(IDEscola, FK_Pessoal, Ano, Mes)
+            If l.Count = 0 Then Return Nothing
+            Return LeVencimentoGravado(New UtilVencimentosService().DaPKVencimento(IDEscola, FK_Pessoal, Ano, Mes, l(0)))
+        End Function
+
+        ''' <summary>
+        ''' Automatic processing (JVencimentoAutomatico): computes and saves the month's salary on
+        ''' FF 111 of each listed person (DTOListaPessoal: PK_Pessoal, Nome) who has none yet and whose
+        ''' pay position gives a pay, reporting progress; returns how many were saved.
+        ''' </summary>
+        Public Function FazProcessamentoAutomatico(Lista As IList, IDEscola As Integer, Ano As Integer, Mes As Integer, AnoAnterior As Integer, MesAnterior As Integer,
+                                                   EscolaContinente As Boolean, Utilizador As String, LogUtilizadorIP As String, EscolaMultiMoeda As Boolean,
+                                                   Progresso As Object, EscolaAngola As Boolean, EscolaCaboVerde As Boolean, NIFEscola As String) As Integer
+            Dim util As New UtilVencimentosService
+            Dim ff = FFService.GetFF_111(Ano, NIFEscola)
+            Dim gravados = 0, n = 0
+            If Progresso IsNot Nothing Then Progresso.SetMinMax(0, Lista.Count)
+            For Each p As Object In Lista
+                n += 1
+                If Progresso IsNot Nothing Then Progresso.ReportProgress(n, "", p.Nome & " (" & n & " de " & Lista.Count & ")")
+                If util.CheckVencimentoJaProcessado(IDEscola, CInt(p.PK_Pessoal), Ano, Mes) Then Continue For
+                Dim v = CalculaVencimento(CInt(p.PK_Pessoal), Ano, Mes, ff, -1)
+                If v.Vencimentos_DadosFunc.Vencimento_Horario <= 0 Then Continue For
+                GravaVencimento(v, IDEscola, Ano, Mes, ff, v.Vencimentos_DadosFunc.Actividade_Vencimentos, Utilizador, LogUtilizadorIP)
+                gravados += 1
+            Next
+            Return gravados
+        End Function
 
 #End Region
 
