@@ -133,3 +133,9 @@ CREATE TABLE IF NOT EXISTS `VencimentosValoresAno` (
   `AbonoFalhasMaximo` DECIMAL(18,2) NULL,
   UNIQUE KEY (`Fk_Escola`, `Ano`)
 );
+
+-- The staff record's data the payroll reads: awaiting retirement; the beneficiary number of each
+-- of the person's deductions (SS, CGA, ADSE).
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `AguardaAposentacao` TINYINT(1) NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `NumBeneficiario` VARCHAR(50) NULL;
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `Fk_PessoalGestor` INT NULL;

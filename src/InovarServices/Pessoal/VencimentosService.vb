@@ -505,7 +505,7 @@ Namespace Global.InovarServices.Pessoal
 #Region "Reads"
 
         ''' <summary>Full-time hours and the hours on each funding source of the person's latest service-time record up to the year.</summary>
-        Private Function DaHorario(FK_Pessoal As Integer, Ano As Integer) As Double()
+        Friend Function DaHorario(FK_Pessoal As Integer, Ano As Integer) As Double()
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Horario_Completo, Horario_FF111, Horario_FF123, Horario_FF242 FROM PessoalTempoServico WHERE FK_Pessoal = @pk " &
                            "AND (DataInicio IS NULL OR YEAR(DataInicio) <= @ano) ORDER BY DataInicio DESC, PK_PessoalTempoServico DESC LIMIT 1", SQL.Parameter("pk", FK_Pessoal), SQL.Parameter("ano", Ano))
             If dt.Rows.Count = 0 Then Return {0.0, 0.0, 0.0, 0.0}
@@ -542,7 +542,7 @@ Namespace Global.InovarServices.Pessoal
             Return New DTOVencimentoDesconto With {.FK_Desconto = CInt(r("PK_Desconto")), .Tipo_Desconto = tipo, .Abreviatura_Desconto = Texto(r("Desconto")), .Nome_Desconto = Texto(r("Descricao"))}
         End Function
 
-        Private Shared Function EDocente(valor As Object) As Boolean
+        Friend Shared Function EDocente(valor As Object) As Boolean
             If IsDBNull(valor) OrElse valor Is Nothing Then Return False
             Dim s = CStr(valor).Trim().ToUpper()
             Return s = "S" OrElse s = "1" OrElse s = "TRUE" OrElse s = "D" OrElse s = "DOCENTE" OrElse s = "SIM"

@@ -1,0 +1,62 @@
+Imports InovarMais.Core
+
+Namespace Global.InovarServices.Pessoal
+
+    Partial Public Class PessoalService
+
+        ''' <summary>True when the staff record marks the person as teaching staff (Pessoal.Docente "S").</summary>
+        Public Function VerificaEDocente(FK_Pessoal As Integer) As Boolean
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Docente FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
+            Return dt.Rows.Count = 1 AndAlso VencimentosService.EDocente(dt.Rows(0)(0))
+        End Function
+
+        ''' <summary>True when the person pays social security (type 12 deduction) on the given date (dd-MM-yyyy).</summary>
+        Public Function VerificaPessoaTemDescontoSS(FK_Pessoal As Integer, Data As String) As Boolean
+            Return TemDesconto(FK_Pessoal, VencimentosService.TipoDescontoSS, Date.ParseExact(Data, "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        End Function
+
+        ''' <summary>True when the person pays CGA (type 4 deduction) today.</summary>
+        Public Function VerificaPessoaTemDescontoCGA(FK_Pessoal As Integer) As Boolean
+            Return TemDesconto(FK_Pessoal, VencimentosService.TipoDescontoCGA, Date.Today)
+        End Function
+
+        Private Shared Function TemDesconto(FK_Pessoal As Integer, Tipo As Integer, Data As Date) As Boolean
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto " &
+                           "WHERE pd.FK_Pessoal = @pk AND d.Tipo = @tipo AND (pd.Data_Limite IS NULL OR pd.Data_Limite >= @data)",
+                           SQL.Parameter("pk", FK_Pessoal), SQL.Parameter("tipo", Tipo), SQL.Parameter("data", Data))
+            Return CInt(dt.Rows(0)(0)) > 0
+        End Function
+
+        ''' <summary>The person's beneficiary number for a deduction type (12 social security, 4 CGA, 3 ADSE); "" when the record gives none.</summary>
+        Public Function DaNumeroSS_CGA_ADSE(FK_Pessoal As Integer, TipoDesconto As Integer) As String
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT pd.NumBeneficiario FROM PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto " &
+                           "WHERE pd.FK_Pessoal = @pk AND d.Tipo = @tipo AND pd.NumBeneficiario IS NOT NULL ORDER BY pd.Pk_PessoalDescontos LIMIT 1",
+                           SQL.Parameter("pk", FK_Pessoal), SQL.Parameter("tipo", TipoDesconto))
+            Return If(dt.Rows.Count = 0, "", CStr(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>
+        ''' True when the person's salary needs the biographical record's timetable: staff with a
+        ''' link (Pessoal.Vinculo); someone without one is paid without it.
+        ''' </summary>
+        Public Function checkPrecisaRegBioParaVencimento(FK_Pessoal As Integer) As Boolean
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Vinculo FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
+            Return dt.Rows.Count = 1 AndAlso Not IsDBNull(dt.Rows(0)(0)) AndAlso CInt(dt.Rows(0)(0)) <> 0
+        End Function
+
+        ''' <summary>True when the staff record marks the person as awaiting retirement.</summary>
+        Public Function checkPessoalAguardarAposentacao(FK_Pessoal As Integer) As Boolean
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT AguardaAposentacao FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
+            Return dt.Rows.Count = 1 AndAlso VencimentosService.Inteiro(dt.Rows(0)(0)) <> 0
+        End Function
+
+        ''' <summary>The teaching staff whose process manager is the user (Pessoal.Fk_PessoalGestor); all teaching staff when the school does not assign salaries by manager.</summary>
+        Public Function GetListaPKMeusFuncionariosDocentes(PKPessoalUtilizador As Integer, UsaGestaoProcessosVencimentos As Boolean) As List(Of Integer)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, Docente FROM Pessoal" & If(UsaGestaoProcessosVencimentos, " WHERE Fk_PessoalGestor = @gestor", ""),
+                           SQL.Parameter("gestor", PKPessoalUtilizador))
+            Return dt.Rows.Cast(Of DataRow)().Where(Function(r) VencimentosService.EDocente(r("Docente"))).Select(Function(r) CInt(r("PK_Pessoal"))).ToList()
+        End Function
+
+    End Class
+
+End Namespace
