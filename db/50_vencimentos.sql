@@ -139,3 +139,21 @@ CREATE TABLE IF NOT EXISTS `VencimentosValoresAno` (
 ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `AguardaAposentacao` TINYINT(1) NULL;
 ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `NumBeneficiario` VARCHAR(50) NULL;
 ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `Fk_PessoalGestor` INT NULL;
+
+-- Overtime retroactives saved from a salary month (JHorasExtraRetroativos).
+CREATE TABLE IF NOT EXISTS `VencimentosHorasExtraRetroativos` (
+  `PK_VencimentosHorasExtraRetroativos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `AnoVencimento` INT NOT NULL,
+  `MesVencimento` INT NOT NULL,
+  `AnoRetroativo` INT NOT NULL,
+  `MesRetroativo` INT NOT NULL,
+  `IndiceAnterior` INT NULL,
+  `VencimentoAtual` DECIMAL(18,2) NULL,
+  `NumHoras` DECIMAL(9,2) NULL,
+  `ValorRecebido` DECIMAL(18,2) NULL,
+  `ValorRetroativo` DECIMAL(18,2) NULL,
+  `EnderecoIP` VARCHAR(100) NULL
+);
+ALTER TABLE `TabelaRubrica` ADD COLUMN IF NOT EXISTS `AplicaTaxaReducao` TINYINT(1) NULL;
