@@ -106,15 +106,21 @@ CREATE TABLE IF NOT EXISTS `VencimentosLOG` (
   `Utilizador` VARCHAR(255) NULL,
   `EnderecoIP` VARCHAR(100) NULL
 );
+ALTER TABLE `VencimentosLOG` ADD COLUMN IF NOT EXISTS `VencBaseAnterior` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `VencBaseActual` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `AbonosAnterior` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `AbonosActual` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `DescontosAnterior` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `DescontosActual` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `ReceberAnterior` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `ReceberActual` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `GravouSemRecalcDescontos` TINYINT(1) NULL;
 
--- Reference data: the salary rubrics (TipoAbono 1 base pay, 2 meal allowance) and the standard
+-- Reference data: the base-pay rubrics (TipoAbono 1; D for teaching, ND for non-teaching staff, the
+-- retroactive ones for earlier years) and the standard
 -- deductions with their rates.
 INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Designacao`, `CodigoInterno`, `TipoAbono`, `Retroactivo`, `Docente`) VALUES
-  (1, '01.01.03', 'Vencimento Base', 'D010', 1, 0, 1),
-  (2, '01.01.04', 'Vencimento Base', 'ND010', 1, 0, 0),
-  (3, '01.02.05', 'Subsídio de Refeição', 'D020', 2, 0, 1),
-  (4, '01.02.05', 'Subsídio de Refeição', 'ND020', 2, 0, 0)
-ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`);
+  (1, '01.01.03', 'Vencimento Base', 'D10', 1, 0, 1),
+  (2, '01.01.03', 'Vencimento Base (Anos Anteriores)', 'D20', 1, 1, 1),
+  (3, '01.01.04', 'Vencimento Base', 'ND10', 1, 0, 0),
+  (4, '01.01.04', 'Vencimento Base (Anos Anteriores)', 'ND20', 1, 1, 0)
+ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `Retroactivo` = VALUES(`Retroactivo`), `Docente` = VALUES(`Docente`);
 INSERT INTO `Descontos` (`PK_Desconto`, `Desconto`, `Descricao`, `TipoDesconto`, `ValorDescontar`, `Tipo`, `Taxa`, `TaxaEntidade`) VALUES
   (3, 'ADSE', 'ADSE - Direção-Geral de Proteção Social', '3', 0, 3, 3.5, 2.5),
   (4, 'CGA', 'Caixa Geral de Aposentações', '4', 0, 4, 11, 23.75),

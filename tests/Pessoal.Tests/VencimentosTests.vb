@@ -69,9 +69,18 @@ Public Class VencimentosTests
         Call New VencimentosService().GravaVencimento(lido, Escola, Ano, 3, 111, 190, "admin", "127.0.0.1")
         Assert.Equal("1", Calcula(3).Vencimentos_DadosFunc.Numero_Alteracao)
 
+        lido.Vencimentos_DadosFunc.Observacoes_Vencimento = "Alterado"
+        lido.Vencimentos_Descontos.RemoveAll(Function(d) d.Tipo_Desconto = 3)
+        VencimentosService.ActualizaTotais(lido)
+        Call New VencimentosService().GravaVencimento(lido, Escola, Ano, 3, 111, 190, "admin", "127.0.0.1")
+        Dim alteracao = util.DaListaVencimentosLOG(0, Pessoa, Ano, 3, 0).First()
+        Assert.Equal(1239.09, alteracao.Receber_Anterior)
+        Assert.Equal(1296.36, alteracao.Receber_Actual)
+        Assert.Equal("2", Calcula(3).Vencimentos_DadosFunc.Numero_Alteracao)
+
         Call New VencimentosService().ApagaVencimento(pk, "admin", "127.0.0.1")
         Assert.False(util.CheckVencimentoJaProcessado(Escola, Pessoa, Ano, 3))
-        Assert.Equal("APAGOU VENCIMENTO,ALTERAÇÃO,CRIAÇÃO", String.Join(",", util.DaListaVencimentosLOG(0, Pessoa, Ano, 3, 0).Select(Function(l) l.Tipo_Log)))
+        Assert.Equal("APAGOU VENCIMENTO,ALTERAÇÃO,ALTERAÇÃO,CRIAÇÃO", String.Join(",", util.DaListaVencimentosLOG(0, Pessoa, Ano, 3, 0).Select(Function(l) l.Tipo_Log)))
     End Sub
 
     ''' <summary>txtHorario + Enter: new weekly hours recompute the base and every deduction, and the saved key is kept so that the save replaces it.</summary>

@@ -33,6 +33,11 @@ Namespace Global.InovarServices.DALDTOs
         Public Property _ValorRecebido As Double
         Public Property _ValorRetroativo As Double
 
+        ''' <summary>The month's retroactive: day and night overtime of this year and of earlier years.</summary>
+        Public Sub CalculaTotais()
+            _ValorRetroativo = GLOBAL_.UtilService.Arredonda(_RetroativoDiurnas + _RetroativoNoturnas + _RetroativoDiurnasAA + _RetroativoNoturnasAA, 2)
+        End Sub
+
     End Class
 
 End Namespace

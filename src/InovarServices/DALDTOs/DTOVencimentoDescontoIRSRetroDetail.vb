@@ -5,6 +5,7 @@ Namespace Global.InovarServices.DALDTOs
 
         Public Property _PKVencimentoDescIRSRetroDetail As Integer
         Public Property _Mes As Integer
+        Public Property _NomeMes As String = ""
         Public Property _FF As Integer
         Public Property _ValorIRSInicial As Double
         Public Property _ValorIRSFinal As Double

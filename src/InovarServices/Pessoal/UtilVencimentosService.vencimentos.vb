@@ -108,7 +108,12 @@ Namespace Global.InovarServices.Pessoal
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM VencimentosLOG WHERE FK_Pessoal = @pessoa AND Ano = @ano AND Mes = @mes AND (@ff = 0 OR FonteFinanciamento = @ff) ORDER BY DataLog DESC, PK_VencimentosLOG DESC",
                          SQL.Parameter("pessoa", FK_Pessoal), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes), SQL.Parameter("ff", FonteFinanc)).Rows.Cast(Of DataRow)() _
                 .Select(Function(r) New DTOVencimentoLog With {.Tipo_Log = CStr(r("TipoLog")), .Data_Log = CDate(r("DataLog")).ToString("dd-MM-yyyy HH:mm:ss"),
-                                                              .Nome_Utilizador = VencimentosService.Texto(r("Utilizador")), .Endereco_IP = VencimentosService.Texto(r("EnderecoIP"))}).ToList()
+                                                              .Nome_Utilizador = VencimentosService.Texto(r("Utilizador")), .Endereco_IP = VencimentosService.Texto(r("EnderecoIP")),
+                                                              .Venc_BaseAnterior = VencimentosService.Numero(r("VencBaseAnterior")), .Venc_BaseActual = VencimentosService.Numero(r("VencBaseActual")),
+                                                              .Abonos_Anterior = VencimentosService.Numero(r("AbonosAnterior")), .Abonos_Actual = VencimentosService.Numero(r("AbonosActual")),
+                                                              .Descontos_Anterior = VencimentosService.Numero(r("DescontosAnterior")), .Descontos_Actual = VencimentosService.Numero(r("DescontosActual")),
+                                                              .Receber_Anterior = VencimentosService.Numero(r("ReceberAnterior")), .Receber_Actual = VencimentosService.Numero(r("ReceberActual")),
+                                                              ._GravouSemRecalcDescontos = VencimentosService.Inteiro(r("GravouSemRecalcDescontos")) <> 0}).ToList()
         End Function
 
         ''' <summary>The key of the allowance rubric with an internal code (TabelaRubrica.CodigoInterno); 0 when there is none.</summary>

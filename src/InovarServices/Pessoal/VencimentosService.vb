@@ -397,7 +397,15 @@ Namespace Global.InovarServices.Pessoal
                                    End Using
                                End Function
                     Dim log As String
+                    ' The saved base pay and totals before this save (none for a new salary), which the log keeps beside the new ones.
+                    Dim anterior As Object() = {Nothing, Nothing, Nothing, Nothing}
                     If df.PK_Vencimento > 0 Then
+                        Using cmd As New MySqlConnector.MySqlCommand("SELECT VencimentoHorario, TotalAbonos, TotalDescontos, TotalReceber FROM Vencimentos WHERE PK_Vencimento = @pk", cn, tr)
+                            cmd.Parameters.Add(SQL.Parameter("pk", df.PK_Vencimento))
+                            Using rd = cmd.ExecuteReader()
+                                If rd.Read() Then anterior = {rd(0), rd(1), rd(2), rd(3)}
+                            End Using
+                        End Using
                         exec("UPDATE Vencimentos SET Actividade = @activ, FonteFinanciamento = @ff, FK_Vinculo = @vinculo, Indice = @indice, VencimentoBase = @base, HorarioSemanal = @hs, " &
                              "HorarioCompleto = @hc, VencimentoHorario = @vh, TotalAbonos = @ta, TotalDescontos = @td, TotalReceber = @tr, TaxaReducaoSalarial = @taxa, " &
                              "Observacoes = @obs, GravouSemRecalcularDescontos = @semrecalc, DataAlteracao = @agora, NumeroAlteracao = NumeroAlteracao + 1 WHERE PK_Vencimento = @pk", campos)
@@ -423,9 +431,10 @@ Namespace Global.InovarServices.Pessoal
                               SQL.Parameter("inc", d._ValorIncidenciaDesconto), SQL.Parameter("taxa", d.TaxaIRS_Vencimento), SQL.Parameter("ent", d._ValorDescontoDaEntidade),
                               SQL.Parameter("obs", d._ObservacoesVencDesconto)}))
                     Next
-                    exec("INSERT INTO VencimentosLOG (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, TipoLog, DataLog, Utilizador, EnderecoIP) VALUES (@escola, @pessoa, @ano, @mes, @ff, @log, @agora, @user, @ip)",
-                         {SQL.Parameter("escola", IDEscola), SQL.Parameter("pessoa", df.FK_Pessoal), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes), SQL.Parameter("ff", FonteFinanc),
-                          SQL.Parameter("log", log), SQL.Parameter("agora", agora), SQL.Parameter("user", Utilizador), SQL.Parameter("ip", LogUtilizadorIP)})
+                    exec("INSERT INTO VencimentosLOG (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, TipoLog, DataLog, Utilizador, EnderecoIP, VencBaseAnterior, VencBaseActual, AbonosAnterior, AbonosActual, " &
+                         "DescontosAnterior, DescontosActual, ReceberAnterior, ReceberActual, GravouSemRecalcDescontos) VALUES (@escola, @pessoa, @ano, @mes, @ff, @log, @agora, @user, @ip, @baseA, @vh, @abA, @ta, @descA, @td, @recA, @tr, @semrecalc)",
+                         campos.Concat({SQL.Parameter("log", log), SQL.Parameter("user", Utilizador), SQL.Parameter("ip", LogUtilizadorIP), SQL.Parameter("baseA", anterior(0)),
+                                        SQL.Parameter("abA", anterior(1)), SQL.Parameter("descA", anterior(2)), SQL.Parameter("recA", anterior(3))}))
                     tr.Commit()
                 End Using
             End Using
@@ -476,11 +485,11 @@ Namespace Global.InovarServices.Pessoal
             Dim h2 = DaHorario(df.FK_Pessoal, df.Ano_Vencimento)
             df.Horario_FF111 = h2(1) : df.Horario_FF123 = h2(2) : df.Horario_FF242 = h2(3)
             CarregaCarimbos(df, r)
-            For Each a As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT va.*, t.ClassificacaoEconomica, t.Designacao, t.CodigoInterno, t.TipoAbono FROM VencimentosAbonos va " &
+            For Each a As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT va.*, t.ClassificacaoEconomica, t.Designacao, t.CodigoInterno, t.TipoAbono, t.Retroactivo FROM VencimentosAbonos va " &
                                            "LEFT JOIN TabelaRubrica t ON t.Pk_TabelaRubrica = va.FK_Abono WHERE va.FK_Vencimento = @pk ORDER BY va.PK_VencimentoAbonos", SQL.Parameter("pk", PKVencimento)).Rows
                 v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.PK_VencimentoAbonos = CInt(a("PK_VencimentoAbonos")), .FK_Vencimento = PKVencimento, .FK_Abono = CInt(a("FK_Abono")),
                     .Tipo_Abono = Inteiro(a("TipoAbono")), .Codigo_Abono = Texto(a("CodigoInterno")), .Classificacao_Economica = Texto(a("ClassificacaoEconomica")),
-                    .Nome_Abono = Texto(a("Designacao")), .Valor_Abono = Numero(a("Valor")), .Valor_AntesReducaoSalarial = Numero(a("ValorAntesReducao"))})
+                    .Nome_Abono = Texto(a("Designacao")), .Abono_Retroactivo = Inteiro(a("Retroactivo")) <> 0, .Valor_Abono = Numero(a("Valor")), .Valor_AntesReducaoSalarial = Numero(a("ValorAntesReducao"))})
             Next
             For Each d As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM VencimentosDescontos WHERE FK_Vencimento = @pk ORDER BY PK_VencimentoDescontos", SQL.Parameter("pk", PKVencimento)).Rows
                 Dim n = If(DaDesconto(CInt(d("FK_Desconto"))), New DTOVencimentoDesconto With {.FK_Desconto = CInt(d("FK_Desconto"))})
