@@ -163,3 +163,21 @@ CREATE TABLE IF NOT EXISTS `VencimentosHorasExtraRetroativos` (
   `EnderecoIP` VARCHAR(100) NULL
 );
 ALTER TABLE `TabelaRubrica` ADD COLUMN IF NOT EXISTS `AplicaTaxaReducao` TINYINT(1) NULL;
+
+-- Monthly notes of the payroll (NotasMensaisService).
+CREATE TABLE IF NOT EXISTS `NotasMensais` (
+  `PK_NotasMensais` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Fk_Pessoal` INT NULL,
+  `Nome` VARCHAR(255) NULL,
+  `Processo` VARCHAR(50) NULL,
+  `Local` VARCHAR(50) NULL,
+  `Descricao` TEXT NULL,
+  `Montante` DECIMAL(18,2) NULL,
+  `Mes` INT NOT NULL,
+  `Conclusao` DATETIME NULL,
+  `TipoNota` INT NOT NULL,
+  `Sistema` TINYINT(1) NOT NULL DEFAULT 0,
+  `Utilizador` VARCHAR(255) NULL
+);

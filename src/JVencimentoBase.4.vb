@@ -79,11 +79,11 @@ Partial Public Class JVencimentoBase
             ' Only the list matching the absence type is handed over; any other type leaves
             ' DTOFaltas unassigned.
             Select Case dto.Tipo_Falta
-                Case FaltasDtoServer.KTipoFalta.Justificadas
+                Case DTOFaltas.KTipoFalta.Justificadas
                     FormTipoAbono.DTOFaltas = dto.ListaFaltas_Justificadas
-                Case FaltasDtoServer.KTipoFalta.Greves
+                Case DTOFaltas.KTipoFalta.Greves
                     FormTipoAbono.DTOFaltas = dto.ListaFaltas_Greve
-                Case FaltasDtoServer.KTipoFalta.Injustificadas
+                Case DTOFaltas.KTipoFalta.Injustificadas
                     FormTipoAbono.DTOFaltas = dto.ListaFaltas_Injustificadas
             End Select
 

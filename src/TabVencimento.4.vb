@@ -87,8 +87,8 @@ Partial Public Class TabVencimento
 
         ' Reports read the year and month from these shared fields, so they follow the salary
         ' shown.
-        Telerik.Reporting.ReportingHelper.Reporting_Vencimento_AnoSeleccionado = Ano
-        Telerik.Reporting.ReportingHelper.Reporting_Vencimento_MesSeleccionado = Mes
+        ReportingHelper.Reporting_Vencimento_AnoSeleccionado = Ano
+        ReportingHelper.Reporting_Vencimento_MesSeleccionado = Mes
 
         ListaOutrosDescontosPessoal = New InovarServices.Pessoal.PessoalService().GetListaPessoalDescontos_NaoNormais(FK_Pessoal)
 
