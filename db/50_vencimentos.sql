@@ -181,3 +181,15 @@ CREATE TABLE IF NOT EXISTS `NotasMensais` (
   `Sistema` TINYINT(1) NOT NULL DEFAULT 0,
   `Utilizador` VARCHAR(255) NULL
 );
+
+-- Multi-currency schools: the exchange rate of each month, and the deductions a person pays in
+-- the other currency.
+CREATE TABLE IF NOT EXISTS `VencimentosTaxaCambio` (
+  `PK_VencimentosTaxaCambio` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `Taxa` DECIMAL(18,6) NOT NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
+);
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `RecebeMultiMoeda` TINYINT(1) NULL;

@@ -187,7 +187,7 @@ Partial Public Class JDiferencaIRS
         Dim LDTOs As New List(Of DTOVencimentoDescontoIRSRetroDetail)
 
         AuxServ.CalculaDiferencasIRSNovembro2013(_PKPessoal, _Docente, _FF, UserHelper.IDDaEscola,
-                                                 LDTOs, New List(Of DTOVencimDescIRSRetroSuplDetail))
+                                                 LDTOs, New List(Of DTOVencimentoDescIRSRetroSuplDetail))
 
         For Each Det In LDTOs
 
