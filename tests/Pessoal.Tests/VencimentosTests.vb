@@ -136,16 +136,19 @@ Public Class VencimentosTests
         Assert.Equal(3.5, UtilService.Arredonda(0.035 * 100, 5))
     End Sub
 
-    ''' <summary>Payroll months: an additional month is its calendar month, and a month before the school's active one is closed.</summary>
+    ''' <summary>MenuAnoMes: the saved month becomes the school's only active one; an additional month is its calendar month, and a month before the active one is closed.</summary>
     <Fact>
     Public Sub Meses_AdicionalEBloqueado()
         Assert.Equal(1, UtilVencimentosService.GetMesNormalDoMesAdicional(21))
         Assert.Equal(8, UtilVencimentosService.GetMesNormalDoMesAdicional(28))
         Assert.Equal(12, UtilVencimentosService.GetMesNormalDoMesAdicional(12))
         Assert.Equal("Janeiro (Adicional)", New UtilVencimentosService().DaNomeMesVencimento(31, False, False))
-        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM VencimentosMeses WHERE Fk_Escola = @e; INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (@e, @ano, 4, 1)",
-              SQL.Parameter("e", Escola), SQL.Parameter("ano", Ano))
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM VencimentosMeses WHERE Fk_Escola = @e", SQL.Parameter("e", Escola))
         Dim util As New UtilVencimentosService
+        util.GravaMesActivoVencimento(Escola, Ano, 3)
+        util.GravaMesActivoVencimento(Escola, Ano, 4)
+        Assert.Equal(Ano, util.DaAnoActivoVencimento(Escola))
+        Assert.Equal(4, util.DaMesActivoVencimento(Escola))
         Assert.True(util.VerificaAnoMesBloqueado(Escola, Ano, 3))
         Assert.False(util.VerificaAnoMesBloqueado(Escola, Ano, 4))
         Assert.False(util.VerificaAnoMesBloqueado(Escola, Ano + 1, 1))

@@ -269,6 +269,13 @@ Namespace Global.InovarServices.Pessoal
             Return GLOBAL_.UtilService.Arredonda(RemuneracaoMes / 30 * TotalDiasContrato, 2)
         End Function
 
+        ''' <summary>Makes a year and month the school's active payroll month (the others stop being active).</summary>
+        Public Sub GravaMesActivoVencimento(IDEscola As Integer, Ano As Integer, Mes As Integer)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE VencimentosMeses SET Activo = 0 WHERE Fk_Escola = @escola;" &
+                  "INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (@escola, @ano, @mes, 1) ON DUPLICATE KEY UPDATE Activo = 1",
+                  SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes))
+        End Sub
+
     End Class
 
 End Namespace
