@@ -193,3 +193,19 @@ CREATE TABLE IF NOT EXISTS `VencimentosTaxaCambio` (
   UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
 );
 ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `RecebeMultiMoeda` TINYINT(1) NULL;
+
+-- Payroll sheets of each month and funding source (DTOFolhaVencimentos); one with a payment date
+-- closes its salaries.
+CREATE TABLE IF NOT EXISTS `FolhasVencimentos` (
+  `PK_FolhaVencimentos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FonteFinanciamento` INT NOT NULL,
+  `NumeroFolha` INT NULL,
+  `Descricao` VARCHAR(255) NULL,
+  `DataPagamento` DATETIME NULL,
+  `ValorIliquido` DECIMAL(18,2) NULL,
+  `TotalDescontos` DECIMAL(18,2) NULL,
+  `ValorLiquido` DECIMAL(18,2) NULL
+);

@@ -636,7 +636,7 @@ Partial Public Class TabVencimento
 
         ' Both lines receive the combined amount. Example: 10.10 and 5.25 give 15.35 on each line
         ' that is present.
-        Dim ValorAmbos As Double = Arredonda(TotalObrigatoriasR + TotalFacultativasR, 2)
+        Dim ValorAmbos As Double = UtilService.Arredonda(TotalObrigatoriasR + TotalFacultativasR, 2)
 
         Dim Pessoal As New InovarDal.DALPESSOAL.Pessoal(Me.FK_Pessoal)
 

@@ -29,6 +29,29 @@ Namespace Global.InovarServices.Pessoal
             Return Tuple.Create(receber, UtilService.Arredonda(receber * GetTaxaCambioMultiMoeda(CInt(r("FK_Escola")), CInt(r("Ano")), CInt(r("Mes"))), 0))
         End Function
 
+        ''' <summary>
+        ''' A multi-currency month: the exchange rate set for it and, for each saved salary, the base
+        ''' pay, subsidies, allowances, deductions and net pay in euros and at that rate in the other
+        ''' currency (rounded to whole units).
+        ''' </summary>
+        Public Function GetVencimentoMultiMoeda(IDEscola As Integer, Ano As Integer, Mes As Integer, ComLinhas As Boolean, SiglaMoeda As String, DescricaoMoeda As String, SaoTomePrincipe As Boolean) As DALDTOsPESSOAL.DTOMultiMoeda
+            Dim taxa = GetTaxaCambioMultiMoeda(IDEscola, Ano, Mes)
+            Dim dto As New DALDTOsPESSOAL.DTOMultiMoeda With {._TaxaCambio = taxa}
+            If Not ComLinhas Then Return dto
+            For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT v.*, p.Numproc, p.Nome, p.Docente, COALESCE((SELECT SUM(va.Valor) FROM VencimentosAbonos va JOIN TabelaRubrica t ON t.Pk_TabelaRubrica = va.FK_Abono " &
+                                           "WHERE va.FK_Vencimento = v.PK_Vencimento AND t.TipoAbono IN (3, 34)), 0) AS SFN FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
+                                           "WHERE v.FK_Escola = @escola AND v.Ano = @ano AND v.Mes = @mes ORDER BY p.Numproc", SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes)).Rows
+                Dim base = VencimentosService.Numero(r("VencimentoHorario")), sfn = VencimentosService.Numero(r("SFN")), receber = VencimentosService.Numero(r("TotalReceber"))
+                dto._LinhasVencimento.Add(New DALDTOsPESSOAL.DTOMultiMoedaLinha With {._PKMultiMoedaVecimentoLinha = CInt(r("PK_Vencimento")), ._Processo = VencimentosService.Inteiro(r("Numproc")),
+                    ._NomeFuncionario = VencimentosService.Texto(r("Nome")), ._Docente = VencimentosService.EDocente(r("Docente")), ._SiglaMoeda = SiglaMoeda,
+                    ._VencimentoBase = VencimentosService.Numero(r("VencimentoBase")), ._VencimentoBaseAtual = base, ._ValorVencBaseEuro = base, ._ValorVencimentoEuro = receber,
+                    ._ValorVencimentoOutraMoeda = UtilService.Arredonda(receber * taxa, 0), ._ValorSFNEuro = sfn, ._ValorSFNOutraMoeda = UtilService.Arredonda(sfn * taxa, 0),
+                    ._ValorAbonoOutraMoeda = UtilService.Arredonda(VencimentosService.Numero(r("TotalAbonos")) * taxa, 0),
+                    ._ValorDescontoOutraMoeda = UtilService.Arredonda(VencimentosService.Numero(r("TotalDescontos")) * taxa, 0), ._ValorReferencia = receber, ._ValorReferenciaSFN = sfn})
+            Next
+            Return dto
+        End Function
+
     End Class
 
 End Namespace
