@@ -59,6 +59,20 @@ Namespace Global.InovarServices.Pessoal
             Next
         End Sub
 
+        Private Const OperacaoRetroativoSetembro2014 As String = "APLICOU RETROATIVO TAXA REDUCAO SETEMBRO 2014"
+
+        ''' <summary>True when the September 2014 refund was already applied to the saved salary (its log has the operation).</summary>
+        Public Function CheckJaAplicouRetroativosTaxaReducaoSetembro2014(PKVencimento As Integer) As Boolean
+            Return CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM VencimentosLOG l JOIN Vencimentos v ON v.FK_Pessoal = l.FK_Pessoal AND v.Ano = l.Ano AND v.Mes = l.Mes AND v.FonteFinanciamento = l.FonteFinanciamento " &
+                                "WHERE v.PK_Vencimento = @pk AND l.TipoLog = @op", SQL.Parameter("pk", PKVencimento), SQL.Parameter("op", OperacaoRetroativoSetembro2014)).Rows(0)(0)) > 0
+        End Function
+
+        ''' <summary>True when the September 2014 refund was already applied to one of the person's salaries.</summary>
+        Public Function CheckJaAplicouRetroativosTaxaReducaoSetembro2014PorPessoal(FK_Pessoal As Integer) As Boolean
+            Return CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM VencimentosLOG WHERE FK_Pessoal = @pessoa AND TipoLog = @op",
+                                SQL.Parameter("pessoa", FK_Pessoal), SQL.Parameter("op", OperacaoRetroativoSetembro2014)).Rows(0)(0)) > 0
+        End Function
+
     End Class
 
 End Namespace

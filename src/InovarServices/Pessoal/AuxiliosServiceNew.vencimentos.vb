@@ -25,7 +25,7 @@ Namespace Global.InovarServices.Pessoal
                     ._DescontoIRSAtual = atual, ._DescontoIRSCorrigido = corrigido, ._TotalDescontosAtual = descontos, ._TotalDescontosCorrigido = UtilService.Arredonda(descontos - atual + corrigido, 2),
                     ._TotalVencimentoAtual = VencimentosService.Numero(r("TotalReceber")), ._TotalVencimentoCorrigido = UtilService.Arredonda(VencimentosService.Numero(r("TotalAbonos")) - (descontos - atual + corrigido), 2),
                     ._ValorSepa = UtilService.Arredonda(VencimentosService.Numero(r("TotalAbonos")) - (descontos - atual + corrigido), 2),
-                    ._UltimaAlteracaoVencimento = CDate(r("Ultima")).ToString("dd-MM-yyyy HH:mm"), ._JaAplicouCorrecao = Math.Abs(atual - corrigido) < 0.005})
+                    ._UltimaAlteracaoVencimento = CDate(r("Ultima")), ._JaAplicouCorrecao = Math.Abs(atual - corrigido) < 0.005})
             Next
             Return lista
         End Function
@@ -44,6 +44,27 @@ Namespace Global.InovarServices.Pessoal
                          "JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal JOIN VencimentosAbonos va ON va.FK_Vencimento = v.PK_Vencimento JOIN TabelaRubrica t ON t.Pk_TabelaRubrica = va.FK_Abono " &
                          "WHERE v.Ano = @ano AND v.Mes = @mes AND t.Designacao LIKE '%Desloca%' ORDER BY p.Numproc", SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes))
         End Function
+
+        ''' <summary>
+        ''' Applies the September/October 2024 IRS correction to the listed November 2024 salaries:
+        ''' the IRS line takes the corrected withholding, the totals follow, and the salary's log
+        ''' records it.
+        ''' </summary>
+        Public Sub RetificaVencimentos_IRSRetroSetOut2024(Lista As List(Of DTOPessoalCorrIRSSetOut2024), UtilizadorLog As String, Utilizador As String, Progresso As Object)
+            Dim n = 0
+            If Progresso IsNot Nothing Then Progresso.SetMinMax(0, Lista.Count)
+            For Each d In Lista
+                n += 1
+                If Progresso IsNot Nothing Then Progresso.ReportProgress(n, "", d._Nome)
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE VencimentosDescontos vd JOIN Descontos ds ON ds.PK_Desconto = vd.FK_Desconto SET vd.Valor = @irs WHERE vd.FK_Vencimento = @pk AND ds.Tipo = 5;" &
+                      "UPDATE Vencimentos SET TotalDescontos = @descontos, TotalReceber = @receber, DataAlteracao = @agora, NumeroAlteracao = NumeroAlteracao + 1 WHERE PK_Vencimento = @pk;" &
+                      "INSERT INTO VencimentosLOG (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, TipoLog, DataLog, Utilizador, DescontosAnterior, DescontosActual, ReceberAnterior, ReceberActual) " &
+                      "SELECT FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, 'CORRECAO IRS SETEMBRO/OUTUBRO 2024', @agora, @user, @descAnt, @descontos, @recAnt, @receber FROM Vencimentos WHERE PK_Vencimento = @pk",
+                      SQL.Parameter("irs", d._DescontoIRSCorrigido), SQL.Parameter("pk", d._PKVencimento), SQL.Parameter("descontos", d._TotalDescontosCorrigido),
+                      SQL.Parameter("receber", d._TotalVencimentoCorrigido), SQL.Parameter("descAnt", d._TotalDescontosAtual), SQL.Parameter("recAnt", d._TotalVencimentoAtual),
+                      SQL.Parameter("agora", Date.Now), SQL.Parameter("user", UtilizadorLog))
+            Next
+        End Sub
 
     End Class
 

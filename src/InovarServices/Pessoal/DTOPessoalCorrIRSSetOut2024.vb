@@ -13,7 +13,7 @@ Namespace Global.InovarServices.Pessoal
         Public Property _TotalVencimentoAtual As Double
         Public Property _TotalVencimentoCorrigido As Double
         Public Property _ValorSepa As Double
-        Public Property _UltimaAlteracaoVencimento As String = ""
+        Public Property _UltimaAlteracaoVencimento As Date
         Public Property _JaAplicouCorrecao As Boolean
 
     End Class
