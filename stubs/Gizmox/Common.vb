@@ -7,14 +7,18 @@ Namespace Global.Gizmox.WebGUI.Common.Resources
 
     ''' <summary>A picture the screen shows, fetched from where the handle points; it converts to an Image.</summary>
     Public MustInherit Class ResourceHandle
+        Private _image As Image
+
         ''' <summary>The picture's bytes, or Nothing when there is none.</summary>
         Protected MustOverride Function GetBytes() As Byte()
 
-        ''' <summary>The picture; a blank 16x16 one where the bytes are missing.</summary>
+        ''' <summary>The picture (fetched once); a blank 16x16 one where the bytes are missing.</summary>
         Public Function ToImage() As Image
-            Dim bytes = GetBytes()
-            If bytes Is Nothing OrElse bytes.Length = 0 Then Return New Bitmap(16, 16)
-            Return Image.FromStream(New MemoryStream(bytes))
+            If _image Is Nothing Then
+                Dim bytes = GetBytes()
+                _image = If(bytes Is Nothing OrElse bytes.Length = 0, New Bitmap(16, 16), Image.FromStream(New MemoryStream(bytes)))
+            End If
+            Return _image
         End Function
 
         Public Shared Widening Operator CType(handle As ResourceHandle) As Image
@@ -30,10 +34,6 @@ Namespace Global.Gizmox.WebGUI.Common.Resources
 
         Public Sub New(type As Type, name As String)
             Me.Assembly = type.Assembly : Me.Name = name
-        End Sub
-
-        Public Sub New(name As String)
-            Me.New(If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetCallingAssembly()).GetTypes()(0), name)
         End Sub
 
         Protected Overrides Function GetBytes() As Byte()
