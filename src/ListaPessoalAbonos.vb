@@ -223,7 +223,7 @@ Public Class ListaPessoalAbonos
                 ' matches are only collected.
                 If det.NumProcesso = processo OrElse det.NIF_Funcionario = CStr(processo) Then
                     encontrado = True
-                    Me.DGListaPessoal.MoveRowAndSelect(row.Index)
+                    Me.DGListaPessoal.MoveRowAndSelect(row.Index, 0)
                     Cursor = Cursors.Default
                     RaiseEvent PessoalSelecionadoChanged(det.PK_Pessoal)
                     Exit Sub
@@ -289,7 +289,7 @@ Public Class ListaPessoalAbonos
         For Each row As DataGridViewRow In Me.DGListaPessoal.Rows
             ' Matches on the process number in column 0. The first row with that number wins.
             If CInt(row.Cells(0).Value) = Processo Then
-                DGListaPessoal.MoveRowAndSelectWithPagging(row.Index)
+                DGListaPessoal.MoveRowAndSelectWithPagging(row.Index, 0)
                 Dim DTemp As InovarServices.DALDTOs.DTOListaPessoal = CType(row.Tag, InovarServices.DALDTOs.DTOListaPessoal)
                 Encontrado = True
                 RaiseEvent PessoalSelecionadoChanged(DTemp.PK_Pessoal)

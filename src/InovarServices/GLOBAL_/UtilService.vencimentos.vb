@@ -15,6 +15,12 @@ Namespace Global.InovarServices.GLOBAL_
             Return Math.Round(Valor, CasasDecimais, MidpointRounding.AwayFromZero)
         End Function
 
+        ''' <summary>True when the text is a date written dd-MM-yyyy (or dd/MM/yyyy).</summary>
+        Public Function EData(Texto As String) As Boolean
+            Dim d As Date
+            Return Date.TryParseExact(Trim(Texto), {"dd-MM-yyyy", "dd/MM/yyyy"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d)
+        End Function
+
     End Class
 
 End Namespace

@@ -57,6 +57,12 @@ Namespace Global.InovarServices.Pessoal
             Return dt.Rows.Cast(Of DataRow)().Where(Function(r) VencimentosService.EDocente(r("Docente"))).Select(Function(r) CInt(r("PK_Pessoal"))).ToList()
         End Function
 
+        ''' <summary>The person's process number as text; "0" when there is none.</summary>
+        Public Function GetNumProcessoFuncionario(FK_Pessoal As Integer) As String
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Numproc FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
+            Return If(dt.Rows.Count = 0, "0", CStr(VencimentosService.Inteiro(dt.Rows(0)(0))))
+        End Function
+
     End Class
 
 End Namespace
