@@ -154,4 +154,41 @@ Public Class VencimentosTests
         Assert.False(util.VerificaAnoMesBloqueado(Escola, Ano + 1, 1))
     End Sub
 
+    ''' <summary>CGA: its rate on the base pay and subsidies, not on other allowances; the employer's part beside it.</summary>
+    <Fact>
+    Public Sub Desconto_CGA_SoSobreBaseESubsidios()
+        Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalDescontos WHERE FK_Pessoal = @p; INSERT INTO PessoalDescontos (FK_Pessoal, FK_Desconto) VALUES (@p, 4)", SQL.Parameter("p", Pessoa))
+        Dim v = Calcula(6, 22.0)
+        v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.Tipo_Abono = VencimentoDTO.TipoAbono.Gratificacoes, .Valor_Abono = 100})
+        v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.Tipo_Abono = VencimentoDTO.TipoAbono.ColaboradorTerceiros, .Valor_Abono = 900})
+        Call New VencimentosService().RecalculaDescontos(v)
+        Dim cga = v.Vencimentos_Descontos.Single()
+        Assert.Equal(297.0, cga.Valor_Desconto)
+        Assert.Equal(641.25, cga._ValorDescontoDaEntidade)
+        Assert.Equal(2800.0, v.Vencimentos_DadosFunc.Total_Abonos)
+        Assert.Equal(2503.0, v.Vencimentos_DadosFunc.Total_Receber)
+    End Sub
+
+    ''' <summary>JVencimentoAutomatico: the ticked staff without a salary of the month get it computed and saved; one already saved is left as it is.</summary>
+    <Fact>
+    Public Sub ProcessamentoAutomatico_GravaSoOsQueFaltam()
+        Prepara()
+        Dim lista As New List(Of Object) From {New With {.PK_Pessoal = Pessoa, .Nome = "Maria Teste"}}
+        Assert.Equal(1, New VencimentosService().FazProcessamentoAutomatico(lista, Escola, Ano, 7, Ano, 6, True, "admin", "", False, Nothing, False, False, ""))
+        Assert.True(New UtilVencimentosService().CheckVencimentoJaProcessado(Escola, Pessoa, Ano, 7, 111))
+        Assert.Equal(0, New VencimentosService().FazProcessamentoAutomatico(lista, Escola, Ano, 7, Ano, 6, True, "admin", "", False, Nothing, False, False, ""))
+    End Sub
+
+    ''' <summary>The salary-reduction rate (2011-2014): none below 1500 EUR, 3.5% to 2000 EUR, graduated to 4165 EUR, 10% above, none after 2014.</summary>
+    <Fact>
+    Public Sub TaxaReducaoSalarial_Escaloes()
+        Assert.Equal(0.0, VencimentosService.TaxaReducao(1499.99, 2013))
+        Assert.Equal(0.035, VencimentosService.TaxaReducao(2000, 2013))
+        Assert.Equal(0.07071, UtilService.Arredonda(VencimentosService.TaxaReducao(2800, 2013), 5))
+        Assert.Equal(0.1, VencimentosService.TaxaReducao(4165.01, 2012))
+        Assert.Equal(0.0, VencimentosService.TaxaReducao(3000, 2015))
+        Assert.Equal(1930.0, New UtilVencimentosService().AplicaTaxaAValor(2000, 0.035))
+    End Sub
+
 End Class
