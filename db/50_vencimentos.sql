@@ -209,3 +209,4 @@ CREATE TABLE IF NOT EXISTS `FolhasVencimentos` (
   `TotalDescontos` DECIMAL(18,2) NULL,
   `ValorLiquido` DECIMAL(18,2) NULL
 );
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `NumContribuinte` VARCHAR(20) NULL;

@@ -191,4 +191,24 @@ Public Class VencimentosTests
         Assert.Equal(1930.0, New UtilVencimentosService().AplicaTaxaAValor(2000, 0.035))
     End Sub
 
+    ''' <summary>MenuIRS_Anual / MenuIRS_AnualFinal: a month's IRS list has each person's taxable pay, IRS, compulsory contributions and ADSE; the year's adds the months up.</summary>
+    <Fact>
+    Public Sub IRS_ListasMensalEAnual()
+        Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumContribuinte = '123456789' WHERE PK_Pessoal = @p", SQL.Parameter("p", Pessoa))
+        Dim vs As New VencimentosService
+        vs.GravaVencimento(Calcula(3), Escola, Ano, 3, 111, 190, "admin", "")
+        vs.GravaVencimento(Calcula(4, 22.0), Escola, Ano, 4, 111, 190, "admin", "")
+        Dim marco = New IRSService().DaLinhasIRS(Escola, Ano, 3).Single()
+        Assert.Equal("123456789", marco.NIF_Funcionario)
+        Assert.Equal(1636.36, marco.Rendimentos_Ano)
+        Assert.Equal(160.0, marco.Retencao_Ano)
+        Assert.Equal(180.0, marco.Contribuicao_Final)
+        Assert.Equal(57.27, marco.Contribuicao_ADSE)
+        Dim doAno = New IRSService().DaLinhasIRS(Escola, Ano, 0).Single()
+        Assert.Equal(3436.36, doAno.Rendimentos_Ano)
+        Assert.Equal(356.0, doAno.Retencao_Ano)
+        Assert.Equal(378.0, doAno.Contribuicao_Final)
+    End Sub
+
 End Class
