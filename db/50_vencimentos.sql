@@ -210,3 +210,21 @@ CREATE TABLE IF NOT EXISTS `FolhasVencimentos` (
   `ValorLiquido` DECIMAL(18,2) NULL
 );
 ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `NumContribuinte` VARCHAR(20) NULL;
+
+-- Deduction slips (guias) of each payroll month and funding source.
+CREATE TABLE IF NOT EXISTS `GuiasDescontoVencimento` (
+  `PK_GuiaDescontoVencimento` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FonteFinanciamento` INT NOT NULL,
+  `FK_Desconto` INT NULL,
+  `FK_PessoalDesconto` INT NULL,
+  `NumeroGuia` INT NOT NULL,
+  `Descricao` VARCHAR(255) NULL,
+  `DataGuia` DATETIME NULL,
+  `DataPagamento` DATETIME NULL,
+  `Valor` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `TipoRendimentoIRS` VARCHAR(5) NULL,
+  `Utilizador` VARCHAR(255) NULL
+);

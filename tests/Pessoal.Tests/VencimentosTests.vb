@@ -211,4 +211,21 @@ Public Class VencimentosTests
         Assert.Equal(378.0, doAno.Contribuicao_Final)
     End Sub
 
+    ''' <summary>JGuiasAutomaticas: one slip per deduction of the month's saved salaries, worth their sum, numbered on; a taken number is refused (JGuias).</summary>
+    <Fact>
+    Public Sub Guias_AutomaticasPorDesconto()
+        Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM GuiasDescontoVencimento WHERE Fk_Escola = @e", SQL.Parameter("e", Escola))
+        Call New VencimentosService().GravaVencimento(Calcula(3), Escola, Ano, 3, 111, 190, "admin", "")
+        Dim folhas As New UtilVencimentosFolhas
+        Assert.Equal(1, folhas.DaUltimoNumeroGuia(Escola, Ano, 111))
+        folhas.CriaGuiasDescontoVencimentosAutomaticas(Escola, Ano, 3, New List(Of Integer) From {111}, #2091-03-23#, 7, "")
+        Dim guias = folhas.DaGuiasDescontosVencimentos(Escola, Ano, 3, 111)
+        Assert.Equal("7:3:57.27,8:5:160,9:12:180", String.Join(",", guias.Select(Function(g) g.Numero_Guia & ":" & g.FK_Desconto & ":" & g.Valor_Guia.ToString(Globalization.CultureInfo.InvariantCulture))))
+        Assert.Equal("23-03-2091", guias(0).Data_Guia)
+        Assert.Equal(10, folhas.DaUltimoNumeroGuia(Escola, Ano, 111))
+        Assert.True(folhas.VerificaNumeroGuiaJaExiste(0, Escola, Ano, 111, 8))
+        Assert.False(folhas.VerificaNumeroGuiaJaExiste(guias(1).PK_GuiaDescontoVencimento, Escola, Ano, 111, 8))
+    End Sub
+
 End Class

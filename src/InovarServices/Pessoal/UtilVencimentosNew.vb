@@ -4,7 +4,7 @@ Imports InovarServices.GLOBAL_
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>Salary helpers: the previous month's pay position, a saved salary's month, overtime hourly pay.</summary>
-    Public Class UtilVencimentosNew
+    Partial Public Class UtilVencimentosNew
 
         ''' <summary>True when the person's saved salary of the month before (a month's additional months count as that month) had another pay position or base pay.</summary>
         Public Function CheckDiferencaIndice_Vencimento_MesAnterior(FK_Pessoal As Integer, Ano As Integer, Mes As Integer, Indice As Integer, VencimentoBase As Double) As Boolean
