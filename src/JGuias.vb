@@ -235,7 +235,7 @@ Public Class JGuias
         ' clashing with itself.
         If LinhaGuiaVencimento.PK_GuiaDescontoVencimento <= 0 OrElse LinhaGuiaVencimento.Numero_Guia <> CInt(txtNumeroGuia.Text) Then
             Dim ExisteGuia As Boolean = ServicoFolha.VerificaNumeroGuiaJaExiste(LinhaGuiaVencimento.PK_GuiaDescontoVencimento,
-                           Global.UserHelper.IDDaEscola, AnoGuia, FonteFinanc, txtNumeroGuia.Text)
+                           UserHelper.IDDaEscola, AnoGuia, FonteFinanc, txtNumeroGuia.Text)
             If ExisteGuia Then
                 MostraMessageBox("Validação de Dados", "Já existe uma Guia com este número")
                 Exit Sub
@@ -426,10 +426,10 @@ Public Class JGuias
             LinhaGuiaVencimento._TipoRendimentoIRS = ""
         End If
 
-        ServicoFolha.GravaGuiaDescontoVencimento(Global.UserHelper.IDDaEscola, CInt(Me.AnoGuia), Me.MesGuia, Me.FonteFinanc,
+        ServicoFolha.GravaGuiaDescontoVencimento(UserHelper.IDDaEscola, CInt(Me.AnoGuia), Me.MesGuia, Me.FonteFinanc,
                                                  LinhaGuiaVencimento,
-                                                 ConstroiNomeUtilizadorMexeuVencimentos(Global.UserHelper.GetCallerIp(Me.Context)),
-                                                 Global.UserHelper.LogUtilizadorIP)
+                                                 ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)),
+                                                 UserHelper.LogUtilizadorIP)
         Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
 
         ' Renumbering is offered only when the saved slip has a nonzero key and its number differs
@@ -470,10 +470,10 @@ Public Class JGuias
                 NovaNGuiaAux += 1
 
                 Linha.Numero_Guia = NovaNGuiaAux
-                ServicoFolha.GravaGuiaDescontoVencimento(Global.UserHelper.IDDaEscola, CInt(Me.AnoGuia), Me.MesGuia, Me.FonteFinanc,
+                ServicoFolha.GravaGuiaDescontoVencimento(UserHelper.IDDaEscola, CInt(Me.AnoGuia), Me.MesGuia, Me.FonteFinanc,
                                                          Linha,
-                                                         ConstroiNomeUtilizadorMexeuVencimentos(Global.UserHelper.GetCallerIp(Me.Context)),
-                                                         Global.UserHelper.LogUtilizadorIP)
+                                                         ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)),
+                                                         UserHelper.LogUtilizadorIP)
             End If
         Next
         FechaJanela()

@@ -90,7 +90,7 @@ Public Class JProcurarGuias
                     Dim dtGuia As Date = InovarServices.GLOBAL_.UtilService.CDateMinha(Linha.Cells(dgtData.Name).Value)
                     ' The log text is cut to 50 characters; the 19-character prefix leaves room
                     ' for 31 characters of the IP.
-                    sGuia.Save_Ano_Data_Guia(Guia.PK_GuiaDescontoVencimento, ano, dtGuia, Left("FIND GUIA BY NUMBER" & UserHelper.LogUtilizadorIP, 50))
+                    sGuia.Save_Ano_Data_Guia(Guia.PK_GuiaDescontoVencimento, ano, dtGuia, Strings.Left("FIND GUIA BY NUMBER" & UserHelper.LogUtilizadorIP, 50))
                 End If
             End If
         Next
