@@ -3,20 +3,21 @@
 -- the deduction rates; and the staff-record columns the salary is computed from.
 USE Pessoal;
 
--- Staff record columns a salary reads (fiscal data; hours and deductions of the person).
+-- Staff record columns a salary reads (fiscal data; hours and deductions of the person, keyed by
+-- IDFuncionario as the staff record keeps them).
 ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `TotalDependentes` INT NULL;
 ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `TitularesIRS` INT NULL;
 ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `Isento_IRS` TINYINT(1) NULL;
-ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `FK_Pessoal` INT NULL;
-ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_Completo` DECIMAL(9,2) NULL;
-ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF111` DECIMAL(9,2) NULL;
-ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF123` DECIMAL(9,2) NULL;
-ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF242` DECIMAL(9,2) NULL;
-ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `FK_Pessoal` INT NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `IDFuncionario` INT NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_Completo` DOUBLE NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF111` DOUBLE NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF123` DOUBLE NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF242` DOUBLE NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `IDFuncionario` INT NULL;
 ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `FK_Desconto` INT NULL;
 ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Data_Limite` DATETIME NULL;
-ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Tipo_ValorPercentagem` VARCHAR(1) NULL;
-ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Valor_Percentagem` DECIMAL(18,5) NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Tipo_ValorPercentagem` VARCHAR(255) NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Valor_Percentagem` DOUBLE NULL;
 
 -- A deduction's type code (3/33 ADSE, 4 CGA, 5 IRS, 12 social security, others general), its
 -- rate on the person's pay (percent) and the employer's rate.
@@ -192,7 +193,7 @@ CREATE TABLE IF NOT EXISTS `VencimentosTaxaCambio` (
   `Taxa` DECIMAL(18,6) NOT NULL,
   UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
 );
-ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `RecebeMultiMoeda` TINYINT(1) NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `_RecebeMultiMoeda` TINYINT(1) NULL;
 
 -- Payroll sheets of each month and funding source (DTOFolhaVencimentos); one with a payment date
 -- closes its salaries.

@@ -15,13 +15,13 @@ Public Class VencimentosTests
             "DELETE FROM VencimentosAbonos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
             "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
             "DELETE FROM Vencimentos WHERE FK_Pessoal = @p; DELETE FROM VencimentosLOG WHERE FK_Pessoal = @p;" &
-            "DELETE FROM PessoalDescontos WHERE FK_Pessoal = @p; DELETE FROM PessoalTempoServico WHERE FK_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p;" &
+            "DELETE FROM PessoalDescontos WHERE IDFuncionario = @p; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p;" &
             "DELETE FROM TabelaIndices WHERE Ano = @ano; DELETE FROM TabelaIRS WHERE Ano = @ano; DELETE FROM Descontos WHERE PK_Desconto = 9590;" &
             "INSERT INTO Pessoal (PK_Pessoal, Nome, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Maria Teste', 'S', 1, @ind, 0, 2);" &
-            "INSERT INTO PessoalTempoServico (FK_Pessoal, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2090-09-01', 22, 20);" &
+            "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2090-09-01', 22, 20);" &
             "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 167, 1800);" &
             "INSERT INTO TabelaIRS (Ano, Tabela, Limite, Taxa, ParcelaAbater, ParcelaDependente) VALUES (@ano, 1, 900, 0, 0, 0), (@ano, 1, 2000, 22, 200, 20), (@ano, 1, 999999, 35, 450, 20);" &
-            "INSERT INTO PessoalDescontos (FK_Pessoal, FK_Desconto) VALUES (@p, 3), (@p, 5), (@p, 12);",
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 3), (@p, 5), (@p, 12);",
             SQL.Parameter("p", Pessoa), SQL.Parameter("ano", Ano), SQL.Parameter("ind", Indice))
     End Sub
 
@@ -100,11 +100,11 @@ Public Class VencimentosTests
     Public Sub Desconto_Geral_ValorPercentagemEDataLimite()
         Prepara()
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, TipoDesconto, ValorDescontar, Tipo) VALUES (9590, 'SIND', 'Sindicato', '7', 5, 7);" &
-              "INSERT INTO PessoalDescontos (FK_Pessoal, FK_Desconto, Tipo_ValorPercentagem, Valor_Percentagem) VALUES (@p, 9590, 'P', 1);", SQL.Parameter("p", Pessoa))
+              "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, Tipo_ValorPercentagem, Valor_Percentagem) VALUES (@p, 9590, 'P', 1);", SQL.Parameter("p", Pessoa))
         Assert.Equal(16.36, Calcula(5).Vencimentos_Descontos.Single(Function(d) d.FK_Desconto = 9590).Valor_Desconto)
-        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET Tipo_ValorPercentagem = 'V', Valor_Percentagem = 12.5 WHERE FK_Pessoal = @p AND FK_Desconto = 9590", SQL.Parameter("p", Pessoa))
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET Tipo_ValorPercentagem = 'V', Valor_Percentagem = 12.5 WHERE IDFuncionario = @p AND FK_Desconto = 9590", SQL.Parameter("p", Pessoa))
         Assert.Equal(12.5, Calcula(5).Vencimentos_Descontos.Single(Function(d) d.FK_Desconto = 9590).Valor_Desconto)
-        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET Data_Limite = '2091-04-30' WHERE FK_Pessoal = @p AND FK_Desconto = 9590", SQL.Parameter("p", Pessoa))
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET Data_Limite = '2091-04-30' WHERE IDFuncionario = @p AND FK_Desconto = 9590", SQL.Parameter("p", Pessoa))
         Assert.True(Calcula(4).Vencimentos_Descontos.Exists(Function(d) d.FK_Desconto = 9590))
         Assert.False(Calcula(5).Vencimentos_Descontos.Exists(Function(d) d.FK_Desconto = 9590))
     End Sub
@@ -158,7 +158,7 @@ Public Class VencimentosTests
     <Fact>
     Public Sub Desconto_CGA_SoSobreBaseESubsidios()
         Prepara()
-        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalDescontos WHERE FK_Pessoal = @p; INSERT INTO PessoalDescontos (FK_Pessoal, FK_Desconto) VALUES (@p, 4)", SQL.Parameter("p", Pessoa))
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalDescontos WHERE IDFuncionario = @p; INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 4)", SQL.Parameter("p", Pessoa))
         Dim v = Calcula(6, 22.0)
         v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.Tipo_Abono = VencimentoDTO.TipoAbono.Gratificacoes, .Valor_Abono = 100})
         v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.Tipo_Abono = VencimentoDTO.TipoAbono.ColaboradorTerceiros, .Valor_Abono = 900})

@@ -22,7 +22,7 @@ Namespace Global.InovarServices.Pessoal
 
         Private Shared Function TemDesconto(FK_Pessoal As Integer, Tipo As Integer, Data As Date) As Boolean
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto " &
-                           "WHERE pd.FK_Pessoal = @pk AND d.Tipo = @tipo AND (pd.Data_Limite IS NULL OR pd.Data_Limite >= @data)",
+                           "WHERE pd.IDFuncionario = @pk AND d.Tipo = @tipo AND (pd.Data_Limite IS NULL OR pd.Data_Limite >= @data)",
                            SQL.Parameter("pk", FK_Pessoal), SQL.Parameter("tipo", Tipo), SQL.Parameter("data", Data))
             Return CInt(dt.Rows(0)(0)) > 0
         End Function
@@ -30,7 +30,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>The person's beneficiary number for a deduction type (12 social security, 4 CGA, 3 ADSE); "" when the record gives none.</summary>
         Public Function DaNumeroSS_CGA_ADSE(FK_Pessoal As Integer, TipoDesconto As Integer) As String
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT pd.NumBeneficiario FROM PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto " &
-                           "WHERE pd.FK_Pessoal = @pk AND d.Tipo = @tipo AND pd.NumBeneficiario IS NOT NULL ORDER BY pd.Pk_PessoalDescontos LIMIT 1",
+                           "WHERE pd.IDFuncionario = @pk AND d.Tipo = @tipo AND pd.NumBeneficiario IS NOT NULL ORDER BY pd.Pk_PessoalDescontos LIMIT 1",
                            SQL.Parameter("pk", FK_Pessoal), SQL.Parameter("tipo", TipoDesconto))
             Return If(dt.Rows.Count = 0, "", CStr(dt.Rows(0)(0)))
         End Function

@@ -93,7 +93,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>The value or percentage the person's record gives for a deduction still in force in the month; 0 when it gives none.</summary>
         Public Function DaValorDoDescontoFuncionario(FK_Pessoal As Integer, FK_Desconto As Integer, Ano As Integer, Mes As Integer) As Double
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Valor_Percentagem FROM PessoalDescontos WHERE FK_Pessoal = @pessoa AND FK_Desconto = @desc AND (Data_Limite IS NULL OR Data_Limite >= @inicio) ORDER BY Pk_PessoalDescontos LIMIT 1",
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Valor_Percentagem FROM PessoalDescontos WHERE IDFuncionario = @pessoa AND FK_Desconto = @desc AND (Data_Limite IS NULL OR Data_Limite >= @inicio) ORDER BY Pk_PessoalDescontos LIMIT 1",
                            SQL.Parameter("pessoa", FK_Pessoal), SQL.Parameter("desc", FK_Desconto), SQL.Parameter("inicio", New Date(Ano, GetMesNormalDoMesAdicional(Mes), 1)))
             Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
         End Function
@@ -211,7 +211,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>The staff whose service at the school starts after the month (their first service-time record begins later).</summary>
         Public Function GetListaFuncionariosComEntradaEscolaMaiorVencimento(IDEscola As Integer, Ano As Integer, Mes As Integer) As List(Of Integer)
             Dim fimMes = New Date(Ano, GetMesNormalDoMesAdicional(Mes), 1).AddMonths(1)
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT FK_Pessoal FROM PessoalTempoServico WHERE FK_Pessoal IS NOT NULL GROUP BY FK_Pessoal HAVING MIN(DataInicio) >= @fim",
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT IDFuncionario FROM PessoalTempoServico WHERE IDFuncionario IS NOT NULL GROUP BY IDFuncionario HAVING MIN(DataInicio) >= @fim",
                          SQL.Parameter("fim", fimMes)).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
         End Function
 

@@ -13,9 +13,9 @@ Namespace Global.InovarServices.Pessoal
             Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
         End Function
 
-        ''' <summary>True when the person's record has the deduction paid in the other currency (PessoalDescontos.RecebeMultiMoeda).</summary>
+        ''' <summary>True when the person's record has the deduction paid in the other currency (PessoalDescontos._RecebeMultiMoeda).</summary>
         Public Function CheckDescontoFuncionarioMultiM(FK_Pessoal As Integer, FK_Desconto As Integer) As Boolean
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM PessoalDescontos WHERE FK_Pessoal = @pessoa AND FK_Desconto = @desc AND RecebeMultiMoeda = 1",
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM PessoalDescontos WHERE IDFuncionario = @pessoa AND FK_Desconto = @desc AND _RecebeMultiMoeda = 1",
                            SQL.Parameter("pessoa", FK_Pessoal), SQL.Parameter("desc", FK_Desconto))
             Return CInt(dt.Rows(0)(0)) > 0
         End Function

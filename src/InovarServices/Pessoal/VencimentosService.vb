@@ -92,7 +92,7 @@ Namespace Global.InovarServices.Pessoal
 
             For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal,
                     "SELECT pd.Pk_PessoalDescontos, pd.Data_Limite, d.PK_Desconto FROM PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto " &
-                    "WHERE pd.FK_Pessoal = @pk ORDER BY d.PK_Desconto, pd.Pk_PessoalDescontos", SQL.Parameter("pk", FK_Pessoal)).Rows
+                    "WHERE pd.IDFuncionario = @pk ORDER BY d.PK_Desconto, pd.Pk_PessoalDescontos", SQL.Parameter("pk", FK_Pessoal)).Rows
                 If Not IsDBNull(r("Data_Limite")) AndAlso CDate(r("Data_Limite")) < New Date(Ano, UtilVencimentosService.GetMesNormalDoMesAdicional(Mes), 1) Then Continue For
                 Dim d = DaDesconto(CInt(r("PK_Desconto")))
                 d._FKPessoalDesconto = CInt(r("Pk_PessoalDescontos"))
@@ -275,7 +275,7 @@ Namespace Global.InovarServices.Pessoal
             Dim fixo = SQL.Q(SQL.BdItem.Pessoal, "SELECT ValorDescontar FROM Descontos WHERE PK_Desconto = @pk", SQL.Parameter("pk", FK_Desconto))
             Dim valor = If(fixo.Rows.Count = 1, Numero(fixo.Rows(0)(0)), 0)
             Dim pd = SQL.Q(SQL.BdItem.Pessoal, "SELECT Tipo_ValorPercentagem, Valor_Percentagem FROM PessoalDescontos WHERE " &
-                           If(FKPessoalDesconto > 0, "Pk_PessoalDescontos = @pd", "FK_Pessoal = @pessoa AND FK_Desconto = @desc ORDER BY Pk_PessoalDescontos LIMIT 1"),
+                           If(FKPessoalDesconto > 0, "Pk_PessoalDescontos = @pd", "IDFuncionario = @pessoa AND FK_Desconto = @desc ORDER BY Pk_PessoalDescontos LIMIT 1"),
                            SQL.Parameter("pd", FKPessoalDesconto), SQL.Parameter("pessoa", FK_Pessoal), SQL.Parameter("desc", FK_Desconto))
             Dim incidencia = IncidenciaBase(Abonos)
             If pd.Rows.Count = 1 AndAlso Not IsDBNull(pd.Rows(0)("Valor_Percentagem")) Then
@@ -515,7 +515,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>Full-time hours and the hours on each funding source of the person's latest service-time record up to the year.</summary>
         Friend Function DaHorario(FK_Pessoal As Integer, Ano As Integer) As Double()
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Horario_Completo, Horario_FF111, Horario_FF123, Horario_FF242 FROM PessoalTempoServico WHERE FK_Pessoal = @pk " &
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Horario_Completo, Horario_FF111, Horario_FF123, Horario_FF242 FROM PessoalTempoServico WHERE IDFuncionario = @pk " &
                            "AND (DataInicio IS NULL OR YEAR(DataInicio) <= @ano) ORDER BY DataInicio DESC, PK_PessoalTempoServico DESC LIMIT 1", SQL.Parameter("pk", FK_Pessoal), SQL.Parameter("ano", Ano))
             If dt.Rows.Count = 0 Then Return {0.0, 0.0, 0.0, 0.0}
             Dim r = dt.Rows(0)
