@@ -129,15 +129,28 @@ INSERT INTO `Descontos` (`PK_Desconto`, `Desconto`, `Descricao`, `TipoDesconto`,
   (12, 'SS', 'Segurança Social', '12', 0, 12, 11, 23.75)
 ON DUPLICATE KEY UPDATE `Tipo` = VALUES(`Tipo`), `Taxa` = VALUES(`Taxa`), `TaxaEntidade` = VALUES(`TaxaEntidade`);
 
--- The school's yearly payroll values: meal allowance per day, cash-handling allowance per day and
--- its monthly maximum.
-CREATE TABLE IF NOT EXISTS `VencimentosValoresAno` (
-  `PK_VencimentosValoresAno` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+-- The school's general payroll values of each year (TabGerais, DTOTabelaDadosGeraisVenc).
+CREATE TABLE IF NOT EXISTS `TabelaDadosGeraisVencimentos` (
+  `PK_TabelaDadosGeraisVencimentos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Fk_Escola` INT NOT NULL,
   `Ano` INT NOT NULL,
-  `SubsidioRefeicaoDia` DECIMAL(18,2) NULL,
-  `AbonoFalhasDia` DECIMAL(18,2) NULL,
-  `AbonoFalhasMaximo` DECIMAL(18,2) NULL,
+  `Subsidio_Refeicao` DOUBLE NULL,
+  `Valor_AbonoFalhas` DOUBLE NULL,
+  `AbonoFalhas_ValorIsencaoIRS` DOUBLE NULL,
+  `Indice100_Docentes` DOUBLE NULL,
+  `Indice100_NDocentes` DOUBLE NULL,
+  `Indice100_HorasExtras` DOUBLE NULL,
+  `Horario_Docente` DOUBLE NULL,
+  `HorarioNaoDocente` DOUBLE NULL,
+  `CoefD_1Diurno` DOUBLE NULL,
+  `CoefD_2Diurno` DOUBLE NULL,
+  `CoefD_1Nocturno` DOUBLE NULL,
+  `CoefD_2Nocturno` DOUBLE NULL,
+  `CoefND_1Diurno` DOUBLE NULL,
+  `CoefND_2Diurno` DOUBLE NULL,
+  `CoefND_1Nocturno` DOUBLE NULL,
+  `CoefND_2Nocturno` DOUBLE NULL,
+  `Familias_Monoparentais` DOUBLE NULL,
   UNIQUE KEY (`Fk_Escola`, `Ano`)
 );
 

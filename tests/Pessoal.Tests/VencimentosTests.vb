@@ -228,4 +228,18 @@ Public Class VencimentosTests
         Assert.False(folhas.VerificaNumeroGuiaJaExiste(guias(1).PK_GuiaDescontoVencimento, Escola, Ano, 111, 8))
     End Sub
 
+    ''' <summary>TabGerais: the year's general values saved are what the editors read (meal allowance per day, position 100, overtime hours; 35 hours when none are set).</summary>
+    <Fact>
+    Public Sub TabelaGeral_ValoresDoAno()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaDadosGeraisVencimentos WHERE Ano >= @ano", SQL.Parameter("ano", Ano))
+        Dim util As New UtilVencimentosService
+        Assert.Equal(35.0, util.DaHorasHorario_HorasExtra(Ano + 5, False))
+        Call New TabelasGeraisService().GravaDadosGeraisVencimentos(Escola, Ano, New DTOTabelaDadosGeraisVenc With {.Subsidio_Refeicao = 6.15, .Indice100_Docentes = 1234.5, ._HorarioNaoDocente = 40}, "")
+        Dim md As Double
+        Assert.Equal(6.15, util.DaValorSubsidoRefeicao(Escola, Ano + 1, 1, md, False))
+        Assert.Equal(1234.5, util.DaIndice100Vencimentos(Ano, True))
+        Assert.Equal(40.0, util.DaHorasHorario_HorasExtra(Ano, False))
+        Assert.Equal(6.15, New TabelasGeraisService().DaValoresTabelaGeralVencimentos(Escola, Ano).Subsidio_Refeicao)
+    End Sub
+
 End Class

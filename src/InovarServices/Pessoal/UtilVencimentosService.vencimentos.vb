@@ -168,18 +168,26 @@ Namespace Global.InovarServices.Pessoal
             Return New DTOParentalidadeDias(PK, FKVencimentoParentalidade, TipoSubsidio, NumeroDias, bruto, ValorVencimento, TaxaSubsidio, GLOBAL_.UtilService.Arredonda(bruto * TaxaSubsidio, 2))
         End Function
 
-        ''' <summary>Full-time weekly hours for overtime: 35, the public service's normal weekly period.</summary>
+        ''' <summary>Full-time weekly hours for overtime (TabGerais); 35, the public service's normal weekly period, when none is set.</summary>
         Public Function DaHorasHorario_HorasExtra(Ano As Integer, Docente As Boolean) As Double
-            Return 35
+            Dim v = ValorAnoQualquerEscola(Ano, If(Docente, "Horario_Docente", "HorarioNaoDocente"))
+            Return If(v > 0, v, 35)
         End Function
 
-        ''' <summary>The pay of pay position 100 of a year, which pay positions and overtime are reckoned from.</summary>
+        Private Shared Function ValorAnoQualquerEscola(Ano As Integer, Coluna As String) As Double
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT " & Coluna & " FROM TabelaDadosGeraisVencimentos WHERE Ano <= @ano AND " & Coluna & " IS NOT NULL ORDER BY Ano DESC LIMIT 1", SQL.Parameter("ano", Ano))
+            Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>The pay of pay position 100 of a year (TabGerais; else the pay position table), which pay positions and overtime are reckoned from.</summary>
         Public Function DaIndice100Vencimentos(Ano As Integer, Docente As Boolean) As Double
-            Return New VencimentosService().DaVencimentoBaseIndice(Ano, Docente, 100)
+            Dim v = ValorAnoQualquerEscola(Ano, If(Docente, "Indice100_Docentes", "Indice100_NDocentes"))
+            Return If(v > 0, v, New VencimentosService().DaVencimentoBaseIndice(Ano, Docente, 100))
         End Function
 
         Public Function DaIndice100HorasExtras(Ano As Integer, Docente As Boolean) As Double
-            Return DaIndice100Vencimentos(Ano, Docente)
+            Dim v = ValorAnoQualquerEscola(Ano, "Indice100_HorasExtras")
+            Return If(v > 0, v, DaIndice100Vencimentos(Ano, Docente))
         End Function
 
         ''' <summary>The retroactive (earlier years) rubric of an allowance: by its code when given, else the first retroactive rubric of the type.</summary>
@@ -236,25 +244,25 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         Private Function ValorAno(IDEscola As Integer, Ano As Integer, Coluna As String) As Double
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT " & Coluna & " FROM VencimentosValoresAno WHERE Fk_Escola = @escola AND Ano <= @ano ORDER BY Ano DESC LIMIT 1",
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT " & Coluna & " FROM TabelaDadosGeraisVencimentos WHERE Fk_Escola = @escola AND Ano <= @ano ORDER BY Ano DESC LIMIT 1",
                            SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano))
             Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
         End Function
 
         ''' <summary>The school's cash-handling allowance per day in the year.</summary>
         Public Function DaValorDiaAbonoFalhas(IDEscola As Integer, Ano As Integer) As Double
-            Return ValorAno(IDEscola, Ano, "AbonoFalhasDia")
+            Return ValorAno(IDEscola, Ano, "Valor_AbonoFalhas")
         End Function
 
-        ''' <summary>The most a month's cash-handling allowance may come to in the year.</summary>
+        ''' <summary>The most a month's cash-handling allowance may come to in the year: its IRS-exempt value (TabGerais).</summary>
         Public Function GetMaxValorParaAbonoFalhas(Ano As Integer) As Double
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT AbonoFalhasMaximo FROM VencimentosValoresAno WHERE Ano <= @ano AND AbonoFalhasMaximo IS NOT NULL ORDER BY Ano DESC LIMIT 1", SQL.Parameter("ano", Ano))
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT AbonoFalhas_ValorIsencaoIRS FROM TabelaDadosGeraisVencimentos WHERE Ano <= @ano AND AbonoFalhas_ValorIsencaoIRS IS NOT NULL ORDER BY Ano DESC LIMIT 1", SQL.Parameter("ano", Ano))
             Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
         End Function
 
         ''' <summary>The school's meal allowance per day in the year; a multi-currency school gets the same day value for its other currency.</summary>
         Public Function DaValorSubsidoRefeicao(IDEscola As Integer, Ano As Integer, Mes As Integer, ByRef ValorDiaMultiMoeda As Double, EscolaMultiMoeda As Boolean) As Double
-            Dim v = ValorAno(IDEscola, Ano, "SubsidioRefeicaoDia")
+            Dim v = ValorAno(IDEscola, Ano, "Subsidio_Refeicao")
             ValorDiaMultiMoeda = If(EscolaMultiMoeda, v, 0)
             Return v
         End Function
