@@ -114,13 +114,15 @@ ALTER TABLE `VencimentosLOG` ADD COLUMN IF NOT EXISTS `VencBaseAnterior` DECIMAL
   ADD COLUMN IF NOT EXISTS `GravouSemRecalcDescontos` TINYINT(1) NULL;
 
 -- Reference data: the base-pay rubrics (TipoAbono 1; D for teaching, ND for non-teaching staff, the
--- retroactive ones for earlier years) and the standard
+-- retroactive ones for earlier years), the meal allowance (TipoAbono 2) and the standard
 -- deductions with their rates.
 INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Designacao`, `CodigoInterno`, `TipoAbono`, `Retroactivo`, `Docente`) VALUES
   (1, '01.01.03', 'Vencimento Base', 'D10', 1, 0, 1),
   (2, '01.01.03', 'Vencimento Base (Anos Anteriores)', 'D20', 1, 1, 1),
   (3, '01.01.04', 'Vencimento Base', 'ND10', 1, 0, 0),
-  (4, '01.01.04', 'Vencimento Base (Anos Anteriores)', 'ND20', 1, 1, 0)
+  (4, '01.01.04', 'Vencimento Base (Anos Anteriores)', 'ND20', 1, 1, 0),
+  (5, '01.02.05', 'Subsídio de Refeição', 'D30', 2, 0, 1),
+  (6, '01.02.05', 'Subsídio de Refeição', 'ND50', 2, 0, 0)
 ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `Retroactivo` = VALUES(`Retroactivo`), `Docente` = VALUES(`Docente`);
 INSERT INTO `Descontos` (`PK_Desconto`, `Desconto`, `Descricao`, `TipoDesconto`, `ValorDescontar`, `Tipo`, `Taxa`, `TaxaEntidade`) VALUES
   (3, 'ADSE', 'ADSE - Direção-Geral de Proteção Social', '3', 0, 3, 3.5, 2.5),

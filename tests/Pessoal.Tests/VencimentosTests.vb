@@ -16,13 +16,13 @@ Public Class VencimentosTests
             "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
             "DELETE FROM Vencimentos WHERE FK_Pessoal = @p; DELETE FROM VencimentosLOG WHERE FK_Pessoal = @p;" &
             "DELETE FROM PessoalDescontos WHERE IDFuncionario = @p; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p;" &
-            "DELETE FROM TabelaIndices WHERE Ano = @ano; DELETE FROM TabelaIRS WHERE Ano = @ano; DELETE FROM Descontos WHERE PK_Desconto = 9590;" &
+            "DELETE FROM TabelaIndices WHERE Ano = @ano; DELETE FROM TabelaDadosGeraisVencimentos WHERE Fk_Escola = @e; DELETE FROM TabelaIRS WHERE Ano = @ano; DELETE FROM Descontos WHERE PK_Desconto = 9590;" &
             "INSERT INTO Pessoal (PK_Pessoal, Nome, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Maria Teste', 'S', 1, @ind, 0, 2);" &
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2090-09-01', 22, 20);" &
             "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 167, 1800);" &
             "INSERT INTO TabelaIRS (Ano, Tabela, Limite, Taxa, ParcelaAbater, ParcelaDependente) VALUES (@ano, 1, 900, 0, 0, 0), (@ano, 1, 2000, 22, 200, 20), (@ano, 1, 999999, 35, 450, 20);" &
             "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 3), (@p, 5), (@p, 12);",
-            SQL.Parameter("p", Pessoa), SQL.Parameter("ano", Ano), SQL.Parameter("ind", Indice))
+            SQL.Parameter("p", Pessoa), SQL.Parameter("ano", Ano), SQL.Parameter("ind", Indice), SQL.Parameter("e", Escola))
     End Sub
 
     Private Shared Function Calcula(Mes As Integer, Optional Horario As Double = -1.0, Optional FKGravado As Integer = 0) As DTOVencimento
@@ -234,12 +234,25 @@ Public Class VencimentosTests
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaDadosGeraisVencimentos WHERE Ano >= @ano", SQL.Parameter("ano", Ano))
         Dim util As New UtilVencimentosService
         Assert.Equal(35.0, util.DaHorasHorario_HorasExtra(Ano + 5, False))
-        Call New TabelasGeraisService().GravaDadosGeraisVencimentos(Escola, Ano, New DTOTabelaDadosGeraisVenc With {.Subsidio_Refeicao = 6.15, .Indice100_Docentes = 1234.5, ._HorarioNaoDocente = 40}, "")
+        Call New TabelasGeraisService().GravaDadosGeraisVencimentos(Escola + 1, Ano, New DTOTabelaDadosGeraisVenc With {.Subsidio_Refeicao = 6.15, .Indice100_Docentes = 1234.5, ._HorarioNaoDocente = 40}, "")
         Dim md As Double
-        Assert.Equal(6.15, util.DaValorSubsidoRefeicao(Escola, Ano + 1, 1, md, False))
+        Assert.Equal(6.15, util.DaValorSubsidoRefeicao(Escola + 1, Ano + 1, 1, md, False))
         Assert.Equal(1234.5, util.DaIndice100Vencimentos(Ano, True))
         Assert.Equal(40.0, util.DaHorasHorario_HorasExtra(Ano, False))
-        Assert.Equal(6.15, New TabelasGeraisService().DaValoresTabelaGeralVencimentos(Escola, Ano).Subsidio_Refeicao)
+        Assert.Equal(6.15, New TabelasGeraisService().DaValoresTabelaGeralVencimentos(Escola + 1, Ano).Subsidio_Refeicao)
+    End Sub
+
+    ''' <summary>Meal allowance: the school's value per day for each working day of the month, on the FF 111 salary only, and outside the social security and IRS incidence.</summary>
+    <Fact>
+    Public Sub SubsidioRefeicao_DiasUteis()
+        Prepara()
+        Call New TabelasGeraisService().GravaDadosGeraisVencimentos(Escola, Ano, New DTOTabelaDadosGeraisVenc With {.Subsidio_Refeicao = 6}, "")
+        Dim v = Calcula(3)
+        Assert.Equal(VencimentosService.DiasUteis(Ano, 3), v.Vencimento_SubRefeicao.Dias_Uteis)
+        Assert.Equal(6.0 * VencimentosService.DiasUteis(Ano, 3), v.Vencimentos_Abonos.Single(Function(a) a.Tipo_Abono = 2).Valor_Abono)
+        Assert.Equal(180.0, v.Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 12).Valor_Desconto)
+        Assert.Empty(New VencimentosService().DaVencimentoFuncionario(Escola, Pessoa, Ano, 3, 242, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False).Vencimentos_Abonos.Where(Function(a) a.Tipo_Abono = 2))
+        Assert.Equal(22, VencimentosService.DiasUteis(2026, 4))
     End Sub
 
 End Class

@@ -37,7 +37,7 @@ Namespace Global.InovarServices.Pessoal
                 Dim gravado = LeVencimentoGravado(pk)
                 If gravado IsNot Nothing Then Return gravado
             End If
-            Dim v = CalculaVencimento(FK_Pessoal, Ano, Mes, FonteFinanc, HorarioParaRecalculo, Actividade)
+            Dim v = CalculaVencimento(FK_Pessoal, Ano, Mes, FonteFinanc, HorarioParaRecalculo, Actividade, IDEscola)
             If pk > 0 Then
                 Dim h = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM Vencimentos WHERE PK_Vencimento = @pk", SQL.Parameter("pk", pk))
                 If h.Rows.Count = 1 Then
@@ -49,7 +49,7 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>Computes a salary that is not saved: base pay from the pay position and hours, and each of the person's deductions.</summary>
-        Public Function CalculaVencimento(FK_Pessoal As Integer, Ano As Integer, Mes As Integer, FonteFinanc As Integer, HorarioParaRecalculo As Double, Optional Actividade As Integer = -1) As DTOVencimento
+        Public Function CalculaVencimento(FK_Pessoal As Integer, Ano As Integer, Mes As Integer, FonteFinanc As Integer, HorarioParaRecalculo As Double, Optional Actividade As Integer = -1, Optional IDEscola As Integer = 0) As DTOVencimento
             Dim v As New DTOVencimento
             Dim df = v.Vencimentos_DadosFunc
             Dim p = SQL.Q(SQL.BdItem.Pessoal, "SELECT Nome, Vinculo, Indice, Docente FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
@@ -90,6 +90,21 @@ Namespace Global.InovarServices.Pessoal
             v.Vencimento_RubricaPrincipal.Vencimento_Base = df.Vencimento_Horario
             v.Vencimento_RubricaPrincipal.Valor_Processar = df.Vencimento_Horario
 
+            ' Meal allowance, paid with the FF 111 salary: the school's value per day (TabGerais) for
+            ' each working day (Monday to Friday) of a calendar month; additional months have none.
+            Dim refeicao = DaRubrica(VencimentoDTO.TipoAbono.Subsidio_Refeicao, docente)
+            Dim valorDia = New UtilVencimentosService().DaValorSubsidoRefeicao(IDEscola, Ano, Mes, 0, False)
+            If refeicao IsNot Nothing AndAlso valorDia > 0 AndAlso Mes <= 12 AndAlso FonteFinanc = FFService.GetFF_111(Ano, "") Then
+                Dim dias = DiasUteis(Ano, Mes)
+                With v.Vencimento_SubRefeicao
+                    .Dias_Uteis = dias
+                    .ValorTotal_Dias = UtilService.Arredonda(dias * valorDia, 2)
+                    .ValorDias_MenosFaltas = .ValorTotal_Dias
+                End With
+                refeicao.Valor_Abono = v.Vencimento_SubRefeicao.ValorTotal_Dias
+                v.Vencimentos_Abonos.Add(refeicao)
+            End If
+
             For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal,
                     "SELECT pd.Pk_PessoalDescontos, pd.Data_Limite, d.PK_Desconto FROM PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto " &
                     "WHERE pd.IDFuncionario = @pk ORDER BY d.PK_Desconto, pd.Pk_PessoalDescontos", SQL.Parameter("pk", FK_Pessoal)).Rows
@@ -100,6 +115,11 @@ Namespace Global.InovarServices.Pessoal
             Next
             RecalculaDescontos(v)
             Return v
+        End Function
+
+        ''' <summary>The working days (Monday to Friday) of a calendar month.</summary>
+        Public Shared Function DiasUteis(Ano As Integer, Mes As Integer) As Integer
+            Return Enumerable.Range(1, Date.DaysInMonth(Ano, Mes)).Count(Function(d) New Date(Ano, Mes, d).DayOfWeek <> DayOfWeek.Saturday AndAlso New Date(Ano, Mes, d).DayOfWeek <> DayOfWeek.Sunday)
         End Function
 
         ''' <summary>Weekly hours worked over full-time hours, applied to the pay position's monthly pay; the full pay when full-time hours are unknown.</summary>
@@ -360,7 +380,7 @@ Namespace Global.InovarServices.Pessoal
                 n += 1
                 If Progresso IsNot Nothing Then Progresso.ReportProgress(n, "", p.Nome & " (" & n & " de " & Lista.Count & ")")
                 If util.CheckVencimentoJaProcessado(IDEscola, CInt(p.PK_Pessoal), Ano, Mes) Then Continue For
-                Dim v = CalculaVencimento(CInt(p.PK_Pessoal), Ano, Mes, ff, -1)
+                Dim v = CalculaVencimento(CInt(p.PK_Pessoal), Ano, Mes, ff, -1, -1, IDEscola)
                 If v.Vencimentos_DadosFunc.Vencimento_Horario <= 0 Then Continue For
                 GravaVencimento(v, IDEscola, Ano, Mes, ff, v.Vencimentos_DadosFunc.Actividade_Vencimentos, Utilizador, LogUtilizadorIP)
                 gravados += 1
