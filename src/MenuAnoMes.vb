@@ -37,7 +37,7 @@ Public Class MenuAnoMes
         cmbMes = New Gizmox.WebGUI.Forms.ComboBox With {.Location = New Point(90, 48), .Size = New Size(150, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
         btGravar = New Gizmox.WebGUI.Forms.Button With {.Text = "Gravar", .Location = New Point(165, 80), .Size = New Size(75, 24)}
         lbActivo = New Gizmox.WebGUI.Forms.Label With {.Location = New Point(20, 120), .Size = New Size(400, 23)}
-        Controls.AddRange(New Gizmox.WebGUI.Forms.Control() {cmbAno, cmbMes, btGravar, lbActivo})
+        Controls.AddRange(New System.Windows.Forms.Control() {cmbAno, cmbMes, btGravar, lbActivo})
     End Sub
 
     ''' <summary>Offers the years with payroll months and the session's year and the next, the twelve months, and shows the active month.</summary>
