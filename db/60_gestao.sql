@@ -1,0 +1,45 @@
+-- Gestão and Diversos menus: the school's location lists, banks, the MISI school registry, settings.
+USE Pessoal;
+
+CREATE TABLE IF NOT EXISTS `Me_Concelho` (
+  `Pk_MEConcelho` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_MEDistrito` INT NOT NULL,
+  `Concelho` VARCHAR(255) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `Me_Freguesia` (
+  `Pk_MEFreguesia` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_MEConcelho` INT NOT NULL,
+  `Freguesia` VARCHAR(255) NULL
+);
+
+-- Banks by the first four digits of a NIB (BancosService.GetSwift).
+CREATE TABLE IF NOT EXISTS `Bancos` (
+  `CodigoBanco` CHAR(4) NOT NULL PRIMARY KEY,
+  `NomeBanco` VARCHAR(255) NULL,
+  `Swift` VARCHAR(11) NULL
+);
+INSERT IGNORE INTO Bancos (CodigoBanco, NomeBanco, Swift) VALUES
+  ('0007', 'Novo Banco', 'BESCPTPL'), ('0010', 'Banco BPI', 'BBPIPTPL'), ('0018', 'Banco Santander Totta', 'TOTAPTPL'),
+  ('0023', 'Banco ActivoBank', 'ACTVPTPL'), ('0033', 'Banco Comercial Português', 'BCOMPTPL'),
+  ('0035', 'Caixa Geral de Depósitos', 'CGDIPTPL'), ('0036', 'Caixa Económica Montepio Geral', 'MPIOPTPL'),
+  ('0045', 'Caixa de Crédito Agrícola Mútuo', 'CCCMPTPL'), ('0079', 'Banco BIC Português', 'BPNPPTPL'),
+  ('0193', 'Banco CTT', 'CTTVPTPL'), ('0781', 'Direção-Geral do Tesouro e Finanças', 'IGCPPTPL');
+
+INSERT IGNORE INTO Me_Distrito (Pk_MEDistrito, Distrito) VALUES
+  (1, 'Aveiro'), (2, 'Beja'), (3, 'Braga'), (4, 'Bragança'), (5, 'Castelo Branco'), (6, 'Coimbra'), (7, 'Évora'),
+  (8, 'Faro'), (9, 'Guarda'), (10, 'Leiria'), (11, 'Lisboa'), (12, 'Portalegre'), (13, 'Porto'), (14, 'Santarém'),
+  (15, 'Setúbal'), (16, 'Viana do Castelo'), (17, 'Vila Real'), (18, 'Viseu'), (31, 'Ilha da Madeira'),
+  (41, 'Ilha de Santa Maria'), (42, 'Ilha de São Miguel'), (43, 'Ilha Terceira'), (44, 'Ilha Graciosa'),
+  (45, 'Ilha de São Jorge'), (46, 'Ilha do Pico'), (47, 'Ilha do Faial'), (48, 'Ilha das Flores'), (49, 'Ilha do Corvo');
+
+USE Misi;
+
+-- The MISI registry of schools (DadosEscolaService): mainland and Azores codes.
+CREATE TABLE IF NOT EXISTS `EscolasMISI` (
+  `Pk_EscolaMISI` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Codigo` VARCHAR(20) NOT NULL,
+  `Nome` VARCHAR(255) NULL,
+  `TipoEnsino` INT NULL,
+  `Acores` TINYINT(1) NOT NULL DEFAULT 0
+);

@@ -1,0 +1,22 @@
+Imports InovarMais.Core
+
+Namespace Global.InovarServices.GLOBAL_
+
+    ''' <summary>Lists for the program's combo boxes.</summary>
+    Partial Public Class ComboBoxService
+
+        ''' <summary>The municipalities of a district (Me_Concelho), by name.</summary>
+        Public Function DaListaConcelhos(idDistrito As Integer) As List(Of DALDTOs.DTOConcelho)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_MEConcelho, Concelho FROM Me_Concelho WHERE Fk_MEDistrito = @d ORDER BY Concelho", SQL.Parameter("d", idDistrito))
+            Return dt.Rows.Cast(Of DataRow).Select(Function(r) New DALDTOs.DTOConcelho With {.PK_Concelho = CInt(r(0)), .Concelho = If(IsDBNull(r(1)), "", CStr(r(1)))}).ToList()
+        End Function
+
+        ''' <summary>The parishes of a municipality (Me_Freguesia), by name.</summary>
+        Public Function DaListaFreguesias(idConcelho As Integer) As List(Of DALDTOs.DTOFreguesia)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_MEFreguesia, Freguesia FROM Me_Freguesia WHERE Fk_MEConcelho = @c ORDER BY Freguesia", SQL.Parameter("c", idConcelho))
+            Return dt.Rows.Cast(Of DataRow).Select(Function(r) New DALDTOs.DTOFreguesia With {.PK_Freguesia = CInt(r(0)), .Freguesia = If(IsDBNull(r(1)), "", CStr(r(1)))}).ToList()
+        End Function
+
+    End Class
+
+End Namespace

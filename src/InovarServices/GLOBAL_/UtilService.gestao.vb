@@ -1,0 +1,79 @@
+Imports InovarMais.Core
+
+Namespace Global.InovarServices.GLOBAL_
+
+    Partial Public Class UtilService
+
+        ''' <summary>
+        ''' A Portuguese tax number: nine digits whose last one is the check digit of the first eight
+        ''' (weights 9 to 2, modulo 11; a remainder of 0 or 1 gives 0, otherwise 11 less the remainder).
+        ''' </summary>
+        Public Shared Function ValidaNIF(nif As Integer) As Boolean
+            Dim s = CStr(nif)
+            If nif <= 0 OrElse s.Length <> 9 Then Return False
+            Dim soma = 0
+            For i = 0 To 7
+                soma += CInt(CStr(s(i))) * (9 - i)
+            Next
+            Dim resto = soma Mod 11
+            Return CInt(CStr(s(8))) = If(resto < 2, 0, 11 - resto)
+        End Function
+
+        ''' <summary>The postal code with key id (Misi.T_Codigos_Postais); empty parts when there is none.</summary>
+        Public Function DaDadosCodigoPostal(id As Integer) As DALDTOs.DTOCodigoPostal
+            Dim cp As New DALDTOs.DTOCodigoPostal
+            Dim dt = SQL.Q(SQL.BdItem.Misi, "SELECT Id_Codigo_Postal, Codigo, CP3, Localidade FROM T_Codigos_Postais WHERE Id_Codigo_Postal = @id", SQL.Parameter("id", id))
+            If dt.Rows.Count > 0 Then
+                Dim r = dt.Rows(0)
+                cp.ID = CInt(r("Id_Codigo_Postal"))
+                cp.CP4 = TryGetValue(Of String)(r("Codigo"), "")
+                cp.CP3 = TryGetValue(Of String)(r("CP3"), "")
+                cp.Localidade = TryGetValue(Of String)(r("Localidade"), "")
+            End If
+            Return cp
+        End Function
+
+        ''' <summary>
+        ''' Looks a postal code up by its first part and, when given, its second part and locality.
+        ''' Returns {key, CP4, CP3, locality} of the first match, or an empty list when none matches.
+        ''' </summary>
+        Public Function ValidaCodigoPostal(cp4 As String, cp3 As String, localidade As String) As List(Of String)
+            Dim res As New List(Of String)
+            If Trim(cp4) = "" Then Return res
+            Dim dt = SQL.Q(SQL.BdItem.Misi,
+                           "SELECT Id_Codigo_Postal, Codigo, CP3, Localidade FROM T_Codigos_Postais WHERE Codigo = @cp4" &
+                           " AND (@cp3 = '' OR CP3 = @cp3) AND (@loc = '' OR Localidade = @loc) ORDER BY CP3, Id_Codigo_Postal LIMIT 1",
+                           SQL.Parameter("cp4", Trim(cp4)), SQL.Parameter("cp3", Trim(cp3)), SQL.Parameter("loc", Trim(localidade)))
+            If dt.Rows.Count = 0 Then Return res
+            Dim r = dt.Rows(0)
+            res.Add(CStr(r("Id_Codigo_Postal")))
+            res.Add(TryGetValue(Of String)(r("Codigo"), ""))
+            res.Add(TryGetValue(Of String)(r("CP3"), ""))
+            res.Add(TryGetValue(Of String)(r("Localidade"), ""))
+            Return res
+        End Function
+
+        ''' <summary>The value converted to T, or valorDefeito when it is Nothing, DBNull or does not convert.</summary>
+        Public Function TryGetValue(Of T)(valor As Object, valorDefeito As T) As T
+            If valor Is Nothing OrElse IsDBNull(valor) Then Return valorDefeito
+            Try
+                Return CType(Convert.ChangeType(valor, GetType(T)), T)
+            Catch ex As Exception
+                Return valorDefeito
+            End Try
+        End Function
+
+        ''' <summary>
+        ''' The key and text columns of a table for a combo box, read through the SubSonic provider
+        ''' of that name; filtro is an optional WHERE condition written by the caller, ordem the sort column.
+        ''' </summary>
+        Public Function PreencheDSComboBoxes(provider As String, tabela As String, colunaValor As String, colunaTexto As String, filtro As String, ordem As String) As DataSet
+            Dim sqlText = "SELECT `" & colunaValor & "`, `" & colunaTexto & "` FROM `" & tabela & "`"
+            If Trim(filtro) <> "" Then sqlText &= " WHERE " & filtro
+            If Trim(ordem) <> "" Then sqlText &= " ORDER BY `" & ordem & "`"
+            Return SubSonic.DataService.GetDataSet(provider, sqlText)
+        End Function
+
+    End Class
+
+End Namespace
