@@ -43,3 +43,22 @@ CREATE TABLE IF NOT EXISTS `EscolasMISI` (
   `TipoEnsino` INT NULL,
   `Acores` TINYINT(1) NOT NULL DEFAULT 0
 );
+
+USE Pessoal;
+
+-- The IRS rate types for back pay offered in MenuConfiguracoes (Config.TipoTaxaIRSRetroativos).
+CREATE TABLE IF NOT EXISTS `TiposTaxaIRSRetroativos` (
+  `Pk_TipoTaxa` INT NOT NULL PRIMARY KEY,
+  `Descricao` VARCHAR(255) NOT NULL
+);
+INSERT IGNORE INTO TiposTaxaIRSRetroativos (Pk_TipoTaxa, Descricao) VALUES
+  (1, 'Taxa do mês a que respeita'), (2, 'Taxa do mês do pagamento');
+
+-- The attachment of the birthday e-mail (one at most).
+CREATE TABLE IF NOT EXISTS `ConfigAnexoEmail` (
+  `Pk_AnexoEmail` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Nome_Anexo` VARCHAR(255) NULL,
+  `Anexo` LONGBLOB NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `DataAlteracao` DATETIME NULL
+);

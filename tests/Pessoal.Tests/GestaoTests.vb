@@ -65,4 +65,64 @@ Public Class GestaoTests
         Assert.Equal("", s.GetSwift("9998000000000000000000"))
     End Sub
 
+
+    ''' <summary>MenuConfiguracoes.btGravar: the settings saved are those read back when the row is reopened; the birthday attachment is replaced and removed.</summary>
+    <Fact>
+    Public Sub Configuracoes_GravaERele()
+        Dim s As New ConfiguracoesService
+        Dim antes As New Config(1)
+        Try
+            s.GravaConfiguracoes(1, " smtp.teste ", "conta", "segredo", "2525", True, True, False, 0, "http://127.0.0.1/sige", "admin",
+                                 "faltas@escola.example", True, "Secretaria", "", "bcc@escola.example", "Parabéns", "Texto", "", False,
+                                 False, "", "", "", False, True, "09", 2, "resp@escola.example", 22)
+            Dim c As New Config(1)
+            Assert.Equal("smtp.teste", c.Smtp)
+            Assert.Equal("2525", c.PortaSMTP)
+            Assert.True(c.AutenticacaoMail)
+            Assert.Equal(2, c.TipoTaxaIRSRetroativos)
+            Assert.Equal(22, c.TemposDoHorarioCompl22Horas)
+            Assert.Equal("09", c.EmailAniversarioHoraEnvio)
+            Assert.True(s.GetConfigTiposTaxasParaIRSRetroativos().ContainsKey(c.TipoTaxaIRSRetroativos))
+
+            s.SaveAnexoEmail({1, 2, 3}, "a.pdf", "admin")
+            s.SaveAnexoEmail({4, 5}, "b.pdf", "admin")
+            Dim an = s.GetDadosAnexoEmail()
+            Assert.Equal("b.pdf", an.Nome_Anexo)
+            Assert.Equal(New Byte() {4, 5}, an.Anexo)
+            s.DeleteAnexoEmail("admin")
+            Assert.Equal("", s.GetDadosAnexoEmail().Nome_Anexo)
+        Finally
+            s.GravaConfiguracoes(1, antes.Smtp, antes.LoginContaMail, antes.PasswContaMail, antes.PortaSMTP, antes.AutenticacaoMail, antes.UtilizaGestaoProcessos,
+                                 antes.UtilizaGestaoProcessosVenc, antes.Fk_FuncResponsavelVenc, antes.WebServerSige3, "admin", antes.EmailsParaComunicacaoFaltas,
+                                 antes.TrataNumDiasSSHorIncompletos, antes.RemetenteAlternativoEmail, antes.PortalUnicardSIGE, antes.Aniversario_EmailCC,
+                                 antes.Aniversario_Assunto, antes.Aniversario_Texto, "", antes.UsarEmailInstParaEnvio, antes.ExportaDadosParaSIGA,
+                                 antes.EndPointSigaFaltas, antes.LoginSigaFaltas, antes.PasswSigaFaltas, antes.ComunFaltaGestorSupervisor,
+                                 antes.EmailAniversarioConfigHora, antes.EmailAniversarioHoraEnvio, antes.TipoTaxaIRSRetroativos, antes.EmailResponderPara,
+                                 antes.TemposDoHorarioCompl22Horas)
+        End Try
+    End Sub
+
+    ''' <summary>MenuEmails: an e-mail with an attachment reaches the SMTP server; a server that is not there gives the error text, not an exception.</summary>
+    <Fact>
+    Public Sub Email_ComAnexoChegaAoServidorSMTP()
+        Dim srv As New SmtpStandIn.ServidorSmtp(0)
+        Try
+            Dim anexos As New List(Of InovarServices.DALDTOs.DTOAnexoEmail) From {New InovarServices.DALDTOs.DTOAnexoEmail(0, 0, "recibo.pdf", {37, 80, 68, 70})}
+            Dim erro = New InovarServices.EMAIL.EmailService().SendEmailComAnexos_V2("Escola", "127.0.0.1", "", "", CStr(srv.Porta), False,
+                          "Recibo", "escola@escola.example", "ana@escola.example", "Segue o recibo.", anexos, "Secretaria", "resp@escola.example", Nothing)
+            Assert.True(erro = "", erro)
+            Assert.Equal(1, srv.Mensagens.Count)
+            Dim m = srv.Mensagens(0)
+            Assert.Contains("Subject: Recibo", m)
+            Assert.Contains("To: ana@escola.example", m)
+            Assert.Contains("Reply-To: resp@escola.example", m)
+            Assert.Contains("recibo.pdf", m)
+            Assert.Contains(Convert.ToBase64String({37, 80, 68, 70}), m)
+        Finally
+            srv.Stop()
+        End Try
+        Assert.NotEqual("", New InovarServices.EMAIL.EmailService().SendEmailComAnexos_V2("Escola", "127.0.0.1", "", "", "1", False,
+                          "x", "escola@escola.example", "ana@escola.example", "", Nothing, "", "", Nothing))
+    End Sub
+
 End Class
