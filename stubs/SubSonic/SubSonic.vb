@@ -7,8 +7,15 @@ Namespace Global.SubSonic
 
     ''' <summary>Opens connections for a provider: the connection string of that name in the program's settings.</summary>
     Public NotInheritable Class DataService
+        Private Shared _settings As ConnectionStringSettingsCollection
+
+        ''' <summary>
+        ''' Read once from the program's settings file itself: under Mono, once System.Web serves the
+        ''' configuration and a request context is set, ConfigurationManager.ConnectionStrings fails.
+        ''' </summary>
         Public Shared Function GetConnectionString(providerName As String) As String
-            Dim cs = ConfigurationManager.ConnectionStrings(providerName)
+            If _settings Is Nothing Then _settings = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).ConnectionStrings.ConnectionStrings
+            Dim cs = _settings(providerName)
             If cs Is Nothing Then Throw New ConfigurationErrorsException("Connection string '" & providerName & "' is missing from the settings.")
             Return cs.ConnectionString
         End Function
@@ -96,7 +103,7 @@ Namespace Global.SubSonic
             Return Me
         End Function
 
-        Public Function BuildSqlStatement() As String
+        Private Function BuildSqlStatement() As String
             Dim cols = If(_columns Is Nothing OrElse _columns.Length = 0, "*", String.Join(", ", _columns))
             Return "SELECT " & cols & " FROM " & _from & String.Concat(_joins)
         End Function
@@ -115,7 +122,6 @@ Namespace Global.SubSonic
         Private ReadOnly _dirty As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
 
         Public Property IsNew As Boolean = True
-        Public Property IsLoaded As Boolean
 
         Protected MustOverride Function GetSchema() As TableSchema.Table
 
@@ -135,7 +141,6 @@ Namespace Global.SubSonic
                 _values(c.ColumnName) = dt.Rows(0)(c)
             Next
             IsNew = False
-            IsLoaded = True
         End Sub
 
         Public Function GetColumnValue(Of TV)(columnName As String) As TV
