@@ -4,14 +4,18 @@ USE Pessoal;
 CREATE TABLE IF NOT EXISTS `Me_Concelho` (
   `Pk_MEConcelho` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Fk_MEDistrito` INT NOT NULL,
+  `Codigo` CHAR(4) NULL,
   `Concelho` VARCHAR(255) NULL
 );
 
 CREATE TABLE IF NOT EXISTS `Me_Freguesia` (
   `Pk_MEFreguesia` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Fk_MEConcelho` INT NOT NULL,
+  `Codigo` CHAR(6) NULL,
   `Freguesia` VARCHAR(255) NULL
 );
+-- The official codes: district DD, municipality DDCC, parish DDCCFF (JAgrupamentosEscolasMISI).
+ALTER TABLE `Me_Distrito` ADD COLUMN IF NOT EXISTS `Codigo` CHAR(2) NULL;
 
 -- Banks by the first four digits of a NIB (BancosService.GetSwift).
 CREATE TABLE IF NOT EXISTS `Bancos` (
@@ -32,6 +36,7 @@ INSERT IGNORE INTO Me_Distrito (Pk_MEDistrito, Distrito) VALUES
   (15, 'Setúbal'), (16, 'Viana do Castelo'), (17, 'Vila Real'), (18, 'Viseu'), (31, 'Ilha da Madeira'),
   (41, 'Ilha de Santa Maria'), (42, 'Ilha de São Miguel'), (43, 'Ilha Terceira'), (44, 'Ilha Graciosa'),
   (45, 'Ilha de São Jorge'), (46, 'Ilha do Pico'), (47, 'Ilha do Faial'), (48, 'Ilha das Flores'), (49, 'Ilha do Corvo');
+UPDATE Me_Distrito SET Codigo = LPAD(Pk_MEDistrito, 2, '0') WHERE Codigo IS NULL AND Pk_MEDistrito IN (1,2,3,4,5,6,7,8,9,10,11,12,13,14,15,16,17,18,31,41,42,43,44,45,46,47,48,49);
 
 USE Misi;
 
@@ -39,8 +44,19 @@ USE Misi;
 CREATE TABLE IF NOT EXISTS `EscolasMISI` (
   `Pk_EscolaMISI` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Codigo` VARCHAR(20) NOT NULL,
+  `Agrup_ID` VARCHAR(20) NULL,
   `Nome` VARCHAR(255) NULL,
+  `Sede` CHAR(1) NULL,
+  `Freguesia` VARCHAR(6) NULL,
   `TipoEnsino` INT NULL,
+  `Acores` TINYINT(1) NOT NULL DEFAULT 0
+);
+
+-- The MISI registry of school clusters (EscolaService).
+CREATE TABLE IF NOT EXISTS `AgrupamentosMISI` (
+  `Pk_AgrupamentoMISI` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Codigo` VARCHAR(20) NOT NULL,
+  `Nome` VARCHAR(255) NULL,
   `Acores` TINYINT(1) NOT NULL DEFAULT 0
 );
 

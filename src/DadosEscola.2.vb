@@ -31,7 +31,7 @@ Partial Public Class DadosEscola
     ''' Carrega os dados do Controlo UC_DadosEscola</summary>
     ''' <remarks>
     ''' No início da rotina fica Inicio=True e, depois de carregadas as combos, False</remarks>
-    Public Sub PopulateForm() Implements InovarServices.IConfigureAccess.LoadControl
+    Public Sub PopulateForm()
 
         ' Must be True before the combos are filled and selected. The district and
         ' municipality change handlers do nothing while it is set, so the explicit loads below

@@ -141,6 +141,7 @@ Partial Public Class DadosEscola
         Dim formData = New frmInsereData With {.ValorData = mkbDataPortaria.Text, .TextoMensagem = "Data Portaria"}
 
         AddHandler formData.EscolheuData, AddressOf NovaDataPortaria
+        formData.PopulateForm()
 
         formData.ShowDialog()
 
@@ -150,6 +151,7 @@ Partial Public Class DadosEscola
 
         Dim formData = New frmInsereData With {.ValorData = mkbDataInicioActividade.Text, .TextoMensagem = "Data Início da Actividade"}
         AddHandler formData.EscolheuData, AddressOf NovaDataActividade
+        formData.PopulateForm()
 
         formData.ShowDialog()
 

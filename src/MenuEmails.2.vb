@@ -28,7 +28,7 @@ Partial Public Class MenuEmails
 
 #Region "NEED REFRESH"
     <System.ComponentModel.Browsable(False)>
-    Public WriteOnly Property _NeedRefresh() As Boolean Implements IConfigureAccess._NeedRefresh
+    Public WriteOnly Property _NeedRefresh() As Boolean
         Set(value As Boolean)
             needRefresh = value
         End Set

@@ -27,7 +27,7 @@ Partial Public Class Updater
     ''' _path must be set here before Actualiza can use it; the update button relies on PopulateForm
     ''' having run.
     ''' </summary>
-    Public Sub PopulateForm() Implements IConfigureAccess.PopulateForm
+    Public Sub PopulateForm()
         Me.Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
 
         ' File names are appended to this path directly, with no separator added.

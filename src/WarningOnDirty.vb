@@ -48,7 +48,7 @@ Public Class WarningOnDirty
     End Sub
 
     ''' <summary>Watches the fields of these controls and of every control inside them.</summary>
-    Public Sub SetControlsToHandlerWhenDirty(ByVal ParamArray Controlos As Control())
+    Public Sub SetControlsToHandlerWhenDirty(ByVal ParamArray Controlos As Object())
         For Each Controlo As Control In Controlos
             Liga(Controlo, True)
         Next

@@ -5,6 +5,12 @@ Namespace Global.InovarServices.GLOBAL_
     ''' <summary>Lists for the program's combo boxes.</summary>
     Partial Public Class ComboBoxService
 
+        ''' <summary>The districts (Me_Distrito), by name.</summary>
+        Public Function DaListaDistritos() As List(Of DALDTOs.DTODistrito)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_MEDistrito, Distrito FROM Me_Distrito ORDER BY Distrito")
+            Return dt.Rows.Cast(Of DataRow).Select(Function(r) New DALDTOs.DTODistrito With {.PK_Distrito = CInt(r(0)), .Distrito = If(IsDBNull(r(1)), "", CStr(r(1)))}).ToList()
+        End Function
+
         ''' <summary>The municipalities of a district (Me_Concelho), by name.</summary>
         Public Function DaListaConcelhos(idDistrito As Integer) As List(Of DALDTOs.DTOConcelho)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_MEConcelho, Concelho FROM Me_Concelho WHERE Fk_MEDistrito = @d ORDER BY Concelho", SQL.Parameter("d", idDistrito))

@@ -74,6 +74,32 @@ Namespace Global.InovarServices.GLOBAL_
             Return SubSonic.DataService.GetDataSet(provider, sqlText)
         End Function
 
+        ''' <summary>The official code (DDCCFF) of the parish with key id; "" when there is none.</summary>
+        Public Function DaCodFreguesia_Pessoal(id As Integer) As String
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Codigo FROM Me_Freguesia WHERE Pk_MEFreguesia = @id", SQL.Parameter("id", id))
+            Return If(dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)), "", CStr(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>The key of the parish with that official code; 0 when there is none.</summary>
+        Public Function DaIDFreguesia_Pessoal(codigo As String) As Integer
+            Return DaID("SELECT Pk_MEFreguesia FROM Me_Freguesia WHERE Codigo = @c", codigo)
+        End Function
+
+        ''' <summary>The key of the municipality with that official code (DDCC); 0 when there is none.</summary>
+        Public Function DaIDConcelho_Pessoal(codigo As String) As Integer
+            Return DaID("SELECT Pk_MEConcelho FROM Me_Concelho WHERE Codigo = @c", codigo)
+        End Function
+
+        ''' <summary>The key of the district with that official code (DD); 0 when there is none.</summary>
+        Public Function DaIDDistrito_Pessoal(codigo As String) As Integer
+            Return DaID("SELECT Pk_MEDistrito FROM Me_Distrito WHERE Codigo = @c", codigo)
+        End Function
+
+        Private Function DaID(sqlText As String, codigo As String) As Integer
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, sqlText, SQL.Parameter("c", Trim(codigo)))
+            Return If(dt.Rows.Count = 0, 0, CInt(dt.Rows(0)(0)))
+        End Function
+
     End Class
 
 End Namespace
