@@ -78,3 +78,14 @@ CREATE TABLE IF NOT EXISTS `ConfigAnexoEmail` (
   `Utilizador` VARCHAR(255) NULL,
   `DataAlteracao` DATETIME NULL
 );
+
+-- The staff whose biographical record of a school year (its first civil year) is closed (MenuConfiguracoes).
+CREATE TABLE IF NOT EXISTS `RegistoBiograficoEncerrado` (
+  `Pk_RegistoBiograficoEncerrado` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Pessoal` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Docente` TINYINT(1) NOT NULL,
+  `DataEncerramento` DATETIME NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  UNIQUE KEY `UQ_RegBioEncerrado` (`Fk_Pessoal`, `Ano`)
+);
