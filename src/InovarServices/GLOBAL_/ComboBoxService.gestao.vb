@@ -23,6 +23,13 @@ Namespace Global.InovarServices.GLOBAL_
             Return dt.Rows.Cast(Of DataRow).Select(Function(r) New DALDTOs.DTOFreguesia With {.PK_Freguesia = CInt(r(0)), .Freguesia = If(IsDBNull(r(1)), "", CStr(r(1)))}).ToList()
         End Function
 
+        ''' <summary>The staff who can be named responsible (number and name), leaving out pkPessoal; with soUtilizadores, only those linked to a user of the program.</summary>
+        Public Function DaListaFuncionariosResponsaveis(pkPessoal As Integer, soUtilizadores As Boolean) As List(Of DALDTOs.DTOGenericoComboBoxListas)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, CONCAT(IFNULL(Numproc, ''), ' - ', IFNULL(Nome, '')) FROM Pessoal WHERE PK_Pessoal <> @pk" &
+                           " AND (@u = 0 OR IFNULL(Fk_TabelaUtilizadores, 0) > 0) ORDER BY Nome", SQL.Parameter("pk", pkPessoal), SQL.Parameter("u", soUtilizadores))
+            Return dt.Rows.Cast(Of DataRow).Select(Function(r) New DALDTOs.DTOGenericoComboBoxListas With {.PK_Tabela = CInt(r(0)), .Descricao_Valor = CStr(r(1))}).ToList()
+        End Function
+
     End Class
 
 End Namespace

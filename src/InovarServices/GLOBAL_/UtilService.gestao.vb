@@ -100,6 +100,16 @@ Namespace Global.InovarServices.GLOBAL_
             Return If(dt.Rows.Count = 0, 0, CInt(dt.Rows(0)(0)))
         End Function
 
+        ''' <summary>True when the text is one e-mail address (name@domain.tld).</summary>
+        Public Function EmailValido(email As String) As Boolean
+            Return Text.RegularExpressions.Regex.IsMatch(Trim(If(email, "")), "^[^@\s;,]+@[^@\s;,]+\.[^@\s;,]+$")
+        End Function
+
+        ''' <summary>Saves whether an executive's absences need prior authorisation (Config.AutorizacaoFaltasExecutivo).</summary>
+        Public Sub GravaConfigAutorizacaoFaltasExecutivo(autorizacao As Boolean)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET AutorizacaoFaltasExecutivo = @a WHERE Pk_Config = 1", SQL.Parameter("a", autorizacao))
+        End Sub
+
     End Class
 
 End Namespace
