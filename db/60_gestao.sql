@@ -89,3 +89,28 @@ CREATE TABLE IF NOT EXISTS `RegistoBiograficoEncerrado` (
   `Utilizador` VARCHAR(255) NULL,
   UNIQUE KEY `UQ_RegBioEncerrado` (`Fk_Pessoal`, `Ano`)
 );
+
+-- Document management (Gestão » Documentos): categories, the school's documents, the staff's personal documents.
+CREATE TABLE IF NOT EXISTS `GestaoDocumental_Categorias` (
+  `Pk_Categoria` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Designacao` VARCHAR(255) NOT NULL,
+  `Fk_SuperCategoria` INT NULL
+);
+CREATE TABLE IF NOT EXISTS `GestaoDocumental_Documentos` (
+  `Pk_Documento` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Numero` INT NOT NULL DEFAULT 0,
+  `Titulo` VARCHAR(255) NULL,
+  `Emissor` VARCHAR(255) NULL,
+  `Data` DATETIME NULL,
+  `Url` VARCHAR(500) NULL,
+  `Fk_Categoria` INT NOT NULL
+);
+CREATE TABLE IF NOT EXISTS `GestaoDocumental_DocumentosPrivados` (
+  `Pk_DocumentoPrivado` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Titulo` VARCHAR(255) NULL,
+  `Emissor` VARCHAR(255) NULL,
+  `Data` DATETIME NULL,
+  `Url` VARCHAR(500) NULL,
+  `NifDestinatario` INT NOT NULL,
+  `Tipo` INT NOT NULL DEFAULT 0
+);
