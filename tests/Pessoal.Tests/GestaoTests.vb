@@ -125,4 +125,43 @@ Public Class GestaoTests
                           "x", "escola@escola.example", "ana@escola.example", "", Nothing, "", "", Nothing))
     End Sub
 
+    ''' <summary>
+    ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
+    ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
+    ''' a personal document is found by its recipient; a deleted one is gone.
+    ''' </summary>
+    <Fact>
+    Public Sub Documentos_GravaPesquisaApaga()
+        Dim cats As New CategoriasRepository, repo As New DocumentosRepository, priv As New DocumentosPrivadosRepository
+        Dim raiz = cats.Save(New Categoria("Actas Teste"))
+        Dim cat = cats.Save(New Categoria("Conselho Pedagógico Teste", raiz.Id))
+        Dim doc As Documento = Nothing, dp As DocumentoPrivado = Nothing
+        Try
+            Assert.Equal(cat.Id, cats.LoadChildren(raiz).Single().Id)
+            Assert.False(cats.CanDelete(raiz))
+            Dim numero = repo.GetLastDocNumber()
+            doc = repo.Save(New Documento With {.Categoria = cat, .Numero = numero, .Titulo = "Acta zqxw da reunião", .Emissor = "Direção Zqxw", .DataSubmissao = Date.Today})
+            doc.Url = "/DocumentRepository/" & doc.Id & "_acta.pdf"
+            repo.Save(doc)
+            Assert.Equal(numero + 1, repo.GetLastDocNumber())
+            Assert.Equal("pdf", repo.LoadAllFrom(cat).Single().ExtensaoFicheiro)
+            Assert.Equal(doc.Id, SearchDocumentos.FindPublicos("zqxw da").Single().Id)
+            Assert.Contains(SearchDocumentos.FindPublicos(CStr(numero)), Function(d) d.Id = doc.Id)
+            Assert.Equal(2, SearchDocumentos.FindPublicos("Zqxw").Count)
+
+            dp = priv.Save(New DocumentoPrivado With {.Titulo = "Recibo zqxw", .Emissor = "Secretaria", .DataSubmissao = Date.Today.AddDays(-1), .NifDestinatario = 123456789})
+            Assert.Equal(dp.Id, priv.LoadAllFromPast(123456789).Single(Function(d) d.Id = dp.Id).Id)
+            Assert.Equal(dp.Id, SearchDocumentos.FindPrivados("Recibo zqxw").Single().Id)
+
+            repo.Delete(doc)
+            Assert.Empty(SearchDocumentos.FindPublicos("zqxw da"))
+            Assert.True(cats.CanDelete(cat))
+        Finally
+            If doc IsNot Nothing Then repo.Delete(doc)
+            If dp IsNot Nothing Then priv.Delete(dp)
+            cats.Delete(cat)
+            cats.Delete(raiz)
+        End Try
+    End Sub
+
 End Class
