@@ -125,6 +125,32 @@ Public Class GestaoTests
                           "x", "escola@escola.example", "ana@escola.example", "", Nothing, "", "", Nothing))
     End Sub
 
+    ''' <summary>MenuConfiguracoes: a new civil year follows the last one, inactive, with its school year; saving the grid keeps one active of each and is read back.</summary>
+    <Fact>
+    Public Sub AnosCivis_NovoAnoEAtivo()
+        Dim s As New AnoLectivoService
+        Dim ultimo = s.DaUltimoAnoCivil()
+        Try
+            s.CriaNovoAnoCivil(1, ultimo + 1, "N.A.-admin", True)
+            s.CriaNovoAnoCivil(1, ultimo + 1, "N.A.-admin", True)
+            Assert.Equal(ultimo + 1, s.DaUltimoAnoCivil())
+            Dim anos = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_VencimentosAnosCivis, AnoCivil, AnoActivo, AnoLectivo, AnoLectivoActivo FROM VencimentosAnosCivis").Rows.Cast(Of DataRow)().
+                Select(Function(r) New InovarServices.DALDTOs.DTOAnoLectivoAnoCivil(CInt(r(0)), CInt(r(1)), CBool(r(2)), CStr(r(3)), CBool(r(4)))).ToList()
+            Dim novo = anos.Single(Function(a) a.AnoCivil = ultimo + 1)
+            Assert.Equal((ultimo + 1) & "/" & (ultimo + 2), novo.AnoLectivo)
+            Assert.False(novo.AnoCivil_Activo)
+            Dim ativo = Function() CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT AnoCivil FROM VencimentosAnosCivis WHERE AnoActivo = 1").Rows(0)(0))
+            Dim antes = ativo()
+            s.GravaDadosAnosCivisLectivos(anos.Select(Function(a) New InovarServices.DALDTOs.DTOAnoLectivoAnoCivil(a.PK_AnoCivilVencimentos, a.AnoCivil,
+                                              a.AnoCivil = ultimo + 1, a.AnoLectivo, a.AnoLectivo_Activo)).ToList(), "admin")
+            Assert.Equal(ultimo + 1, ativo())
+            s.GravaDadosAnosCivisLectivos(anos, "admin")
+            Assert.Equal(antes, ativo())
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM VencimentosAnosCivis WHERE AnoCivil = @a", SQL.Parameter("a", ultimo + 1))
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
