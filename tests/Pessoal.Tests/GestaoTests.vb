@@ -1,47 +1,63 @@
+Imports System.Web
 Imports InovarMais.Core
 Imports InovarDal.DALPESSOAL
 Imports InovarServices.GLOBAL_
 Imports InovarServices.Pessoal
 
+' The screens' tests share one session (HttpContext.Current) and one database: the test classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>The Gestão and Diversos menus' jobs, through the services their screens call.</summary>
 Public Class GestaoTests
 
     ''' <summary>
-    ''' DadosEscola: the postal code found from its first part, the IBAN and SWIFT derived from the
-    ''' NIB, saved with the school and read back after reopening as PopulateForm reads them.
+    ''' Diversos » Escola as the user works it: a school is opened, a wrong NIF is refused with the
+    ''' code's message and nothing is saved; with a good NIF the record is saved, with the IBAN typed
+    ''' and the postal code found by its parts, and a reopened screen shows them.
     ''' </summary>
     <Fact>
-    Public Sub DadosEscola_GravaERecarregaEscola()
-        SQL.X(SQL.BdItem.Misi, "DELETE FROM T_Codigos_Postais WHERE Codigo = '9999'")
-        SQL.X(SQL.BdItem.Misi, "INSERT INTO T_Codigos_Postais (Codigo, CP3, Localidade) VALUES ('9999', '001', 'Vila Teste'), ('9999', '002', 'Aldeia Teste')")
-        Dim sUtil As New UtilService, sBancos As New BancosService
-
-        ' txt1ParteCodigoPostalEscola_EnterKeyDown, then btnGuardar_Click with both parts
-        Dim cp = sUtil.ValidaCodigoPostal("9999", "", "")
-        Assert.Equal({"9999", "001", "Vila Teste"}, cp.Skip(1).ToArray())
-        Dim cp2 = sUtil.ValidaCodigoPostal("9999", "002", "Aldeia Teste")
-        Assert.Equal(0, sUtil.ValidaCodigoPostal("9999", "003", "").Count)
-
-        Dim escola As New Escola()
-        escola.NomeEscola = "Escola de teste"
-        escola.Nc = "123456789"
-        escola.Nib = Replace("0035-0123-00000000000-00", "-", "")
-        escola.Iban = sBancos.GetIBAN("0035.0123.00000000000.00")
-        escola.Swift_Bic = sBancos.GetSwift("0035.0123.00000000000.00")
-        escola.Id_Codigo_Postal = CInt(cp2(0))
-        escola.Save("admin@escola.example")
+    Public Sub DadosEscola_EcraGravaERecarrega()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Escola WHERE PK_Escola = 901; INSERT INTO Escola (PK_Escola, NomeEscola, NomeEscolaImpressao, Nc, Nib) VALUES (901, 'Escola 901', 'Escola 901', '123456789', '003501230000000000026')")
+        SQL.X(SQL.BdItem.Misi, "DELETE FROM T_Codigos_Postais WHERE Codigo = '9901'; INSERT INTO T_Codigos_Postais (Codigo, CP3, Localidade) VALUES ('9901', '123', 'Vila Nova Teste')")
         Try
-            Dim lida As New Escola(escola.GetColumnValue(Of Integer)("PK_Escola"))
-            Assert.False(lida.IsNew)
-            Assert.Equal("123456789", lida.Nc)
-            Assert.Equal("CGDIPTPL", lida.Swift_Bic)
-            Assert.StartsWith("PT", lida.Iban)
-            Dim cpLido = sUtil.DaDadosCodigoPostal(sUtil.TryGetValue(lida.Id_Codigo_Postal, 0))
-            Assert.Equal("002", cpLido.CP3)
-            Assert.Equal("Aldeia Teste", cpLido.Localidade)
+            Dim abre = Function()
+                           UserHelper.IDDaEscola = 901
+                           Dim ecra As New DadosEscola
+                           Dim janela As New Gizmox.WebGUI.Forms.Form
+                           janela.Controls.Add(ecra)
+                           janela.Show()
+                           ecra.PopulateForm()
+                           Return ecra
+                       End Function
+            Dim caixa = Function(ecra As DadosEscola, nome As String) ecra.Controls.Find(nome, True)(0)
+
+            Dim e1 = abre()
+            Assert.Equal("123456789", caixa(e1, "txtNIF").Text)
+            caixa(e1, "txtNIF").Text = "123456780"
+            CType(caixa(e1, "btnGuardar"), Gizmox.WebGUI.Forms.Button).PerformClick()
+            Assert.Contains(Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)(), Function(m) m.ConteudoMensagem = "NIF inválido")
+            Assert.Equal("123456789", New Escola(901).Nc)
+
+            caixa(e1, "txtNIF").Text = "501442600"
+            caixa(e1, "txtIban").Text = "PT50003501230000000000026"
+            caixa(e1, "txt1ParteCodigoPostalEscola").Text = "9901"
+            caixa(e1, "txt2ParteCodigoPostalEscola").Text = "123"
+            caixa(e1, "txtCodigoPostalLocalidade").Text = "Vila Nova Teste"
+            CType(caixa(e1, "btnGuardar"), Gizmox.WebGUI.Forms.Button).PerformClick()
+            Assert.Equal("501442600", New Escola(901).Nc)
+
+            Dim e2 = abre()
+            Assert.Equal("501442600", caixa(e2, "txtNIF").Text)
+            Assert.Equal("PT50003501230000000000026", caixa(e2, "txtIban").Text)
+            Assert.Equal("Vila Nova Teste", caixa(e2, "txtCodigoPostalLocalidade").Text)
         Finally
-            Escola.Delete(escola.GetColumnValue(Of Integer)("PK_Escola"))
-            SQL.X(SQL.BdItem.Misi, "DELETE FROM T_Codigos_Postais WHERE Codigo = '9999'")
+            UserHelper.IDDaEscola = 1
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Escola WHERE PK_Escola = 901")
+            SQL.X(SQL.BdItem.Misi, "DELETE FROM T_Codigos_Postais WHERE Codigo = '9901'")
         End Try
     End Sub
 
