@@ -114,3 +114,26 @@ CREATE TABLE IF NOT EXISTS `GestaoDocumental_DocumentosPrivados` (
   `NifDestinatario` INT NOT NULL,
   `Tipo` INT NOT NULL DEFAULT 0
 );
+
+-- The e-mails sent to staff (Diversos » Emails, payroll guides) and their attachments.
+CREATE TABLE IF NOT EXISTS `EmailsEnviados` (
+  `Pk_EmailEnviado` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Pessoal` INT NOT NULL DEFAULT 0,
+  `Fk_Utilizador` INT NOT NULL DEFAULT 0,
+  `Utilizador` VARCHAR(255) NULL,
+  `DataEnvio` DATETIME NOT NULL,
+  `Remetente` VARCHAR(255) NULL,
+  `Destinatario` VARCHAR(500) NULL,
+  `NomeDestinatario` VARCHAR(255) NULL,
+  `Assunto` VARCHAR(500) NULL,
+  `Texto` TEXT NULL,
+  `Enviado` TINYINT(1) NOT NULL DEFAULT 0,
+  `Erro` TEXT NULL,
+  `EnderecoIP` VARCHAR(255) NULL
+);
+CREATE TABLE IF NOT EXISTS `EmailsEnviadosAnexos` (
+  `Pk_EmailEnviadoAnexo` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_EmailEnviado` INT NOT NULL,
+  `Nome_Anexo` VARCHAR(255) NULL,
+  `Anexo` LONGBLOB NULL
+);

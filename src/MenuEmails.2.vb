@@ -592,4 +592,241 @@ Partial Public Class MenuEmails
 
 #End Region
 
+#Region "Emails enviados, log, seleccionar, anexos"
+
+    ''' <summary>The log of every e-mail sent (Inovar_Base users): date, type (sent or failed), subject and, for the row, the addressee and the error.</summary>
+    Private Sub FilLEmailsLog()
+        DGEmailsLog.Clear()
+        For Each m In sPessoal.DaListaEmailsLog()
+            DGEmailsLog.Rows.Add(m.DataEnvio.ToShortDateString(), If(m.Enviado, "Enviado", "Não enviado"), m.Assunto,
+                                 m.NomeDestinatario & " <" & m.Destinatario & ">" & If(m.Erro <> "", " » " & m.Erro, ""))
+            DGEmailsLog.LastRow.Tag = m
+        Next
+    End Sub
+
+    Private Sub DefineAcesso()
+        If Not UserHelper.TipoUtilizadorProgramaInovar Then
+            Dim acesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
+            If Not acesso.AcessoTotal Then
+                btEnviarEmailNormal.Visible = acesso.PCriar
+                btEnviarEmailMapas.Visible = acesso.PCriar
+            End If
+        End If
+    End Sub
+
+    ''' <summary>The e-mails sent to the staff member of the current row.</summary>
+    Private Sub ClicouCelulaParaMostrarEmailsEnviados()
+        DGEmailsEnviados.Clear()
+        If DGPessoal.CurrentRow Is Nothing Then Exit Sub
+        For Each m In sPessoal.DaListaEmailsEnviados(CType(DGPessoal.CurrentRow.Tag, DTOListaPessoal).PK_Pessoal)
+            DGEmailsEnviados.Rows.Add(m.DataEnvio.ToShortDateString(), m.Remetente, m.Assunto, m.Enviado, m.Erro)
+            DGEmailsEnviados.LastRow.Tag = m
+        Next
+    End Sub
+
+    ''' <summary>Ticks or unticks every row that can be ticked (those with an address).</summary>
+    Private Sub SeleccionaNaoSeleccionaFuncionarios(Seleccionar As Boolean)
+        For Each row As DataGridViewRow In DGPessoal.Rows
+            If Not row.Cells(dgtEnviar.Name).ReadOnly Then row.Cells(dgtEnviar.Name).Value = Seleccionar
+        Next
+    End Sub
+
+    ''' <summary>Ticks (or unticks) only the staff of the list, and unticks (or ticks) the others.</summary>
+    Private Sub SeleccionaNaoSeleccionaFuncionarios(PKsPessoal As List(Of Integer), Seleccionar As Boolean)
+        For Each row As DataGridViewRow In DGPessoal.Rows
+            If row.Cells(dgtEnviar.Name).ReadOnly Then Continue For
+            row.Cells(dgtEnviar.Name).Value = If(PKsPessoal.Contains(CType(row.Tag, DTOListaPessoal).PK_Pessoal), Not Seleccionar, Seleccionar)
+        Next
+    End Sub
+
+    Private Sub MostraResultadoEmailNormal()
+        If Trim(_ErroBarraProgresso) <> "" Then
+            OpenPopupErrosProgressBar(_ErroBarraProgresso, "ERROS")
+        ElseIf Trim(ErrosEnvioNormal) <> "" Then
+            OpenPopupErrosProgressBar(ErrosEnvioNormal, "EMAILS NÃO ENVIADOS")
+        Else
+            MostraMessageBox("Email", "Email(s) enviado(s) com sucesso.")
+        End If
+        If TABEnviarEmail.SelectedTab.Name = tbEmailsEnviados.Name Then ClicouCelulaParaMostrarEmailsEnviados()
+    End Sub
+
+    Private Sub DGPessoal_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGPessoal.CellClick
+        If e.RowIndex >= 0 AndAlso TABEnviarEmail.SelectedTab.Name = tbEmailsEnviados.Name Then ClicouCelulaParaMostrarEmailsEnviados()
+    End Sub
+
+    Private Sub DGPessoal_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGPessoal.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim c = DGPessoal.Rows(e.RowIndex).Cells(dgtEnviar.Name)
+        If Not c.ReadOnly Then c.Value = Not CBool(c.Value)
+    End Sub
+
+    Private Sub DGEmailsEnviados_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGEmailsEnviados.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim m = CType(DGEmailsEnviados.Rows(e.RowIndex).Tag, DTOEmailEnviado)
+        OpenPopupErrosProgressBar(m.Assunto & vbCrLf & vbCrLf & m.Texto & If(m.Anexos.Count > 0, vbCrLf & vbCrLf & "Anexos: " & String.Join(", ", m.Anexos.Select(Function(a) a.Nome_Anexo)), "") &
+                                  If(m.Erro <> "", vbCrLf & vbCrLf & "Erro: " & m.Erro, ""), "EMAIL")
+    End Sub
+
+    Private Sub DGEmailsLog_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGEmailsLog.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim m = CType(DGEmailsLog.Rows(e.RowIndex).Tag, DTOEmailEnviado)
+        OpenPopupErrosProgressBar(m.Utilizador & " » " & m.NomeDestinatario & " <" & m.Destinatario & ">" & vbCrLf & m.Assunto & vbCrLf & vbCrLf & m.Texto &
+                                  If(m.Erro <> "", vbCrLf & vbCrLf & "Erro: " & m.Erro, ""), "EMAIL")
+    End Sub
+
+    Private Sub chkTodos_CheckedChanged(sender As Object, e As EventArgs) Handles chkTodos.CheckedChanged
+        SeleccionaNaoSeleccionaFuncionarios(chkTodos.Checked)
+    End Sub
+
+    ''' <summary>Only the rows of the grid's current page (ItemsPerPage rows each).</summary>
+    Private Sub chkTodosDaPagina_CheckedChanged(sender As Object, e As EventArgs) Handles chkTodosDaPagina.CheckedChanged
+        Dim primeira = If(DGPessoal.CurrentRow Is Nothing, 0, DGPessoal.CurrentRow.Index \ DGPessoal.ItemsPerPage * DGPessoal.ItemsPerPage)
+        For i = primeira To Math.Min(primeira + DGPessoal.ItemsPerPage, DGPessoal.Rows.Count) - 1
+            If Not DGPessoal.Rows(i).Cells(dgtEnviar.Name).ReadOnly Then DGPessoal.Rows(i).Cells(dgtEnviar.Name).Value = chkTodosDaPagina.Checked
+        Next
+    End Sub
+
+    Private Sub chkSoVencimentos_Click(sender As Object, e As EventArgs) Handles chkSoVencimentos.Click
+        If Not Inicio Then FillDGListaPessoal()
+    End Sub
+
+    Private Sub cmbAnoMes_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbAno.SelectedValueChanged, cmbMes.SelectedValueChanged
+        If Not Inicio AndAlso chkSoVencimentos.Checked AndAlso CType(sender, ComboBox).SelectedItem IsNot Nothing Then FillDGListaPessoal()
+    End Sub
+
+    Private Sub btNovoAnexoEmailNormal_Click(sender As Object, e As EventArgs) Handles btNovoAnexoEmailNormal.Click
+        OpenFileDialog1.ShowDialog()
+    End Sub
+
+    ''' <summary>An attachment up to 10 MB joins the plain e-mail's list and grid.</summary>
+    Private Sub OpenFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
+        Dim nome = IO.Path.GetFileName(OpenFileDialog1.FileName)
+        Dim bytes = IO.File.ReadAllBytes(OpenFileDialog1.FileName)
+        If CheckFicheiroUltrapassaTamanhoMaximo(10, bytes.Length) Then
+            MostraMessageBox("Anexo", "O ficheiro ultrapassa o tamanho máximo (10 MB).")
+            Exit Sub
+        End If
+        lAnexosEmailNormal.Add(New DTOAnexoEmail(0, 0, nome, bytes))
+        DGEmailNormalAnexos.Rows.Add(nome)
+    End Sub
+
+    Private Sub btApagarAnexoEmailNormal_Click(sender As Object, e As EventArgs) Handles btApagarAnexoEmailNormal.Click
+        If DGEmailNormalAnexos.CurrentRow Is Nothing Then Exit Sub
+        lAnexosEmailNormal.RemoveAt(DGEmailNormalAnexos.CurrentRow.Index)
+        DGEmailNormalAnexos.Rows.RemoveAt(DGEmailNormalAnexos.CurrentRow.Index)
+    End Sub
+
+#End Region
+
+#Region "Enviar Email com Mapas"
+
+    Private Sub btEnviarEmailMapas_Click(sender As Object, e As EventArgs) Handles btEnviarEmailMapas.Click
+        ErrosEnvioMapas = ""
+        If BadDataOnEmailComMapas() Then Exit Sub
+        Dim PE011Escolhido = DGMapas.Rows.Cast(Of DataGridViewRow).Any(Function(r) CBool(r.Cells(dgtEscolherMapa.Name).Value) AndAlso CStr(r.Cells(dgtCodigo.Name).Value) = "PE011")
+        If PE011Escolhido Then
+            Dim j As New JEscolherFuncionariosPE011_Email
+            AddHandler j.PodeImprimir, Sub(tipo, nome, texto)
+                                           _TipoResponsavel_PE011 = tipo : _NomeResponsavel_PE011 = nome : _TextoDeclaracao_PE011 = texto
+                                           ConfirmaEnvioEmailMapas()
+                                       End Sub
+            j.PopulateForm()
+            j.ShowDialog()
+        Else
+            ConfirmaEnvioEmailMapas()
+        End If
+    End Sub
+
+    Private Sub ConfirmaEnvioEmailMapas()
+        Dim MyMessageBox As New MyYesOrNoMessageBox With {.TituloMensagem = "Email", .ConteudoMensagem = "Confirma o envio do email com os relatórios para o(s) Funcionário(s)/Docente(s) indicados?"}
+        AddHandler MyMessageBox.BotaoSimClicked, Sub()
+                                                     _ErroBarraProgresso = ""
+                                                     _LpksPessoalFalhouEmail.Clear()
+                                                     StartAsyncTask(AddressOf EnviarEmailMapas, AddressOf MostraResultadoEmailMapas, 300, "", Nothing)
+                                                 End Sub
+        MyMessageBox.ShowDialog()
+    End Sub
+
+    ''' <summary>The PDF of one ticked report for one staff member (its row's code and designation pick the variant); Nothing when it has no data.</summary>
+    Private Function ConstroiMapaPDF(codigo As String, designacao As String, p As DTOListaPessoal, ano As Integer, mes As Integer) As Byte()
+        Select Case codigo
+            Case "PE011"
+                Return New PE011().ImprimeMapa_PorEmails(p.PK_Pessoal, _EscolaNomeEscolaImpressao, _LogotipoEscola, _EmailEscola, _MoradaEscola, _CodPostalEscola, _TelefoneEscola,
+                                                         _NIFEscola, _FaxEscola, _NomeResponsavel_PE011, _TipoResponsavel_PE011, _TextoDeclaracao_PE011, _EscolaLocalidadeImpressaoEscola)
+            Case "PE030", "PE030D", "PE030A", "PE030F", "PE030DF", "PE030AF"
+                Return New PE30().GeraMapa(_IDEscola, p.PK_Pessoal, ano, mes, DaNomeMes(mes), _EscolaNomeEscolaImpressao, _MoradaEscola, _CodPostalEscola, _TelefoneEscola, _FaxEscola,
+                                           _EmailEscola, _NIFEscola, _Logotipos, False, codigo.Contains("A"), _EscolaMultiMoeda, codigo.Contains("D"), codigo.EndsWith("F"),
+                                           _CodEscolaMISI, _Angola, p.Docente = "S", _LogotipoEscola)
+            Case "PE031"
+                Return New PE31().GeraMapa(_IDEscola, ano, p.PK_Pessoal, _EscolaNomeEscolaImpressao, _MoradaEscola, _CodPostalEscola, _TelefoneEscola, _FaxEscola, _EmailEscola,
+                                           _NIFEscola, _NomeEscola, _Logotipos, designacao.Contains("Globais"), _LogIP, designacao.Contains("A3"))
+            Case "PE048"
+                Return New PE048().ConstroiMapa(ano, mes, p.PK_Pessoal, _Logotipos, _EscolaNomeEscolaImpressao, _MoradaEscola, _CodPostalEscola, _TelefoneEscola, _FaxEscola, _EmailEscola)
+            Case "PE077"
+                Dim lista As New List(Of Integer) From {p.PK_Pessoal}
+                Dim s = If(p.Docente = "S", New PE077().GeraMapaPessoalDocente(lista, False, False, CStr(cmbAnoLetivo.Text), _Logotipos, _EscolaNomeEscolaImpressao, _MoradaEscola,
+                                                                                _CodPostalEscola, _TelefoneEscola, _FaxEscola, _EmailEscola, False),
+                                            New PE077().GeraMapaPessoalNaoDocente(lista, False, ano, _Logotipos, _EscolaNomeEscolaImpressao, _MoradaEscola, _CodPostalEscola,
+                                                                                  _TelefoneEscola, _FaxEscola, _EmailEscola, False))
+                If s Is Nothing Then Return Nothing
+                Using ms As New IO.MemoryStream
+                    s.CopyTo(ms)
+                    Return ms.ToArray()
+                End Using
+            Case "PE085", "PE085A"
+                Return New PE085().ConstroiMapa(If(cmbAnoLetivo.SelectedItem Is Nothing, ano, CInt(cmbAnoLetivo.SelectedValue)), cmbAnoLetivo.Text, p.PK_Pessoal, codigo = "PE085A",
+                                                _Logotipos, _EscolaNomeEscolaImpressao, _MoradaEscola, _CodPostalEscola, _TelefoneEscola, _FaxEscola, _EmailEscola, _UsaGestaoProcessos, _EscolaMultiMoeda)
+        End Select
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' One e-mail per ticked person, from the payroll address, with a PDF of each ticked report;
+    ''' each attempt is recorded like the plain e-mails.
+    ''' </summary>
+    Private Sub EnviarEmailMapas()
+        Try
+            Dim EmailService As New InovarServices.EMAIL.EmailService
+            Dim ano = If(cmbAno.SelectedItem Is Nothing, 0, CInt(cmbAno.SelectedValue)), mes = If(cmbMes.SelectedItem Is Nothing, 0, CInt(cmbMes.SelectedValue))
+            For Each row As DataGridViewRow In DGPessoal.Rows
+                If Not CBool(row.Cells(dgtEnviar.Name).Value) Then Continue For
+                Dim p = CType(row.Tag, DTOListaPessoal)
+                lAnexosEmailMapas.Clear()
+                For Each m As DataGridViewRow In DGMapas.Rows
+                    If Not CBool(m.Cells(dgtEscolherMapa.Name).Value) Then Continue For
+                    Dim pdf = ConstroiMapaPDF(CStr(m.Cells(dgtCodigo.Name).Value), CStr(m.Cells(dgtNomeMapa.Name).Value), p, ano, mes)
+                    If pdf IsNot Nothing Then lAnexosEmailMapas.Add(New DTOAnexoEmail(0, 0, CStr(m.Cells(dgtCodigo.Name).Value) & "_" & p.NumProcesso & ".pdf", pdf))
+                Next
+                Dim sErr = If(lAnexosEmailMapas.Count = 0, "Sem dados para os relatórios indicados.",
+                              EmailService.SendEmailComAnexos_V2(_EscolaNomeEscolaImpressao, _EmailSMTP, _EmailLoginSMTP, _EmailPasswSMTP, _EmailPortaSMTP, _EmailSSL,
+                                  txtAssuntoEmailMapas.Text, txtEmailParaVencimentos.Text, CStr(row.Cells(dgtEmail.Name).Value), txtTextoEmailMapas.Text, lAnexosEmailMapas,
+                                  _EmailNomeAmigavel, txtEmailParaVencimentos.Text, Nothing))
+                If sErr <> "" Then
+                    ErrosEnvioMapas &= If(ErrosEnvioMapas = "", "", vbCrLf & "-----------------------------" & vbCrLf) & p.NumProcesso & " (" & p.Nome & ") » " & vbCrLf & sErr
+                    _LpksPessoalFalhouEmail.Add(p.PK_Pessoal)
+                End If
+                sPessoal.GravaEmailEnviado(New DTOEmailEnviado(0, _TipoUtilizadorProgramaNome, 0, p.PK_Pessoal, 0, Date.Now.Date, txtEmailParaVencimentos.Text, CStr(row.Cells(dgtEmail.Name).Value),
+                                           txtAssuntoEmailMapas.Text, txtTextoEmailMapas.Text, p.Nome, sErr = "", sErr, lAnexosEmailMapas.ToList(), 0),
+                                           Nothing, _TipoIDUtilizadorProgramaPKUtilizador, _TipoUtilizadorProgramaNome & " (" & _TipoTipoUtilizadorPrograma & ")", _EnderecoIP)
+            Next
+            LimpaCamposEmailMapas()
+        Catch ex As Exception
+            _ErroBarraProgresso = ex.ToString
+        Finally
+            SetAsyncTaskAsFinished()
+        End Try
+    End Sub
+
+    Private Sub MostraResultadoEmailMapas()
+        If Trim(_ErroBarraProgresso) <> "" Then
+            OpenPopupErrosProgressBar(_ErroBarraProgresso, "ERROS")
+        ElseIf Trim(ErrosEnvioMapas) <> "" Then
+            OpenPopupErrosProgressBar(ErrosEnvioMapas, "EMAILS NÃO ENVIADOS")
+        Else
+            MostraMessageBox("Email", "Email(s) enviado(s) com sucesso.")
+        End If
+    End Sub
+
+#End Region
+
 End Class

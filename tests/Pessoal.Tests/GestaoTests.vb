@@ -134,6 +134,16 @@ Public Class GestaoTests
             Assert.Contains("Reply-To: resp@escola.example", m)
             Assert.Contains("recibo.pdf", m)
             Assert.Contains(Convert.ToBase64String({37, 80, 68, 70}), m)
+
+            ' EnviarEmailNormal records each attempt; the "Emails Enviados" tab lists them for the person.
+            Dim ps As New PessoalService
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM EmailsEnviados WHERE Fk_Pessoal = -55")
+            ps.GravaEmailEnviado(New InovarServices.DALDTOs.DTOEmailEnviado(0, "Administrador", 0, -55, 0, Date.Today, "escola@escola.example", "ana@escola.example",
+                                 "Recibo", "Segue o recibo.", "Ana", erro = "", erro, anexos, 0), Nothing, 1, "Administrador (Supervisor)", "127.0.0.1")
+            Dim enviado = ps.DaListaEmailsEnviados(-55).Single()
+            Assert.True(enviado.Enviado)
+            Assert.Equal("recibo.pdf", enviado.Anexos.Single().Nome_Anexo)
+            SQL.X(SQL.BdItem.Pessoal, "DELETE a FROM EmailsEnviadosAnexos a JOIN EmailsEnviados e ON e.Pk_EmailEnviado = a.Fk_EmailEnviado WHERE e.Fk_Pessoal = -55; DELETE FROM EmailsEnviados WHERE Fk_Pessoal = -55")
         Finally
             srv.Stop()
         End Try
