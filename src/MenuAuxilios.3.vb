@@ -124,7 +124,7 @@ Partial Public Class MenuAuxilios
     End Sub
     Private Sub AbreProgressoObservacoes()
         _ErroBarraProgresso = ""
-        Me.StartAsyncTask(AddressOf AtualizaObservacoes, AddressOf Terminou, 300, "", Nothing)
+        Me.StartAsyncTask(AddressOf AtualizaObservacoes, AddressOf MostraResultadoBarraProgresso, 300, "", Nothing)
     End Sub
     Private Sub AtualizaObservacoes()
         _ErroBarraProgresso = ""

@@ -178,6 +178,37 @@ Public Class GestaoTests
     End Sub
 
     ''' <summary>
+    ''' Diversos » Auxílios: the name buttons rewrite every staff name (capitals, small letters, a
+    ''' capital per word); the process button moves a process to a free number and refuses a taken one.
+    ''' </summary>
+    <Fact>
+    Public Sub Auxilios_NomesEProcessos()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc IN (-901, -902, -903)")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Numproc) VALUES ('joão da silva', -901), ('Ana Sá', -902)")
+        Dim s As New AuxiliosService, p As New PessoalService
+        Dim nome = Function(n As Integer) CStr(SQL.Q(SQL.BdItem.Pessoal, "SELECT Nome FROM Pessoal WHERE Numproc = @n", SQL.Parameter("n", n)).Rows(0)(0))
+        Dim antes = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, Nome FROM Pessoal WHERE Nome IS NOT NULL")
+        Try
+            Assert.True(s.AlteraNomesPessoal(1, "admin") >= 2)
+            Assert.Equal("JOÃO DA SILVA", nome(-901))
+            s.AlteraNomesPessoal(3, "admin")
+            Assert.Equal("João Da Silva", nome(-901))
+            s.AlteraNomesPessoal(2, "admin")
+            Assert.Equal("ana sá", nome(-902))
+
+            Assert.False(s.AlteraNumeroProcesso(-901, -902, "admin"))
+            Assert.True(s.AlteraNumeroProcesso(-901, -903, "admin"))
+            Assert.Equal(0, p.GetPKPessoalPeloProcesso(-901))
+            Assert.NotEqual(0, p.GetPKPessoalPeloProcesso(-903))
+        Finally
+            For Each r As DataRow In antes.Rows
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Nome = @n WHERE PK_Pessoal = @pk", SQL.Parameter("n", r(1)), SQL.Parameter("pk", r(0)))
+            Next
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc IN (-901, -902, -903)")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
     ''' a personal document is found by its recipient; a deleted one is gone.

@@ -4,6 +4,12 @@ Namespace Global.InovarServices.Pessoal
 
     Partial Public Class PessoalService
 
+        ''' <summary>The key of the staff member with that process number; 0 when there is none.</summary>
+        Public Function GetPKPessoalPeloProcesso(processo As Integer) As Integer
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal FROM Pessoal WHERE Numproc = @p LIMIT 1", SQL.Parameter("p", processo))
+            Return If(dt.Rows.Count = 0, 0, CInt(dt.Rows(0)(0)))
+        End Function
+
         ''' <summary>Records an e-mail sent (or not) to a staff member, with its attachments' names and bytes (EmailsEnviados, EmailsEnviadosAnexos).</summary>
         Public Sub GravaEmailEnviado(email As DALDTOs.DTOEmailEnviado, guia As Object, pkUtilizador As Integer, utilizador As String, enderecoIP As String)
             Dim id = CInt(SQL.Q(SQL.BdItem.Pessoal,
