@@ -117,7 +117,7 @@ Public Class MenuUtilizadores
 
                     ' Every filter word must equal or start some word of the name. For example,
                     ' "ana sil" matches "Ana Maria Silva" but not "Ana Costa".
-                    For Each text In teste
+                    For Each text As String In teste
                         If FinalList.Contains(text) OrElse FinalList.Exists(Function(x) x.StartsWith(text)) Then
                             AllWordsStartWithFilter = True
                         Else
@@ -132,7 +132,7 @@ Public Class MenuUtilizadores
                          AllWordsStartWithFilter Or _
                          ContainsTexto(user.Email, filterNome) Or _
                          ContainsTexto(user.UserName, filterNome) Or _
-                         Roles.GetRolesForUser(user.UserName).Any(Function(x) ContainsTexto(x, filterNome))
+                         System.Web.Security.Roles.GetRolesForUser(user.UserName).Any(Function(x) ContainsTexto(x, filterNome))
 
                     ' accept set to True means the user does not match the filter and is skipped.
                     If Not AddUser Then
@@ -142,7 +142,7 @@ Public Class MenuUtilizadores
 
                 'isFilteredByName
                 If Trim(fullname) = "" AndAlso Trim(filterNome) = "" Then
-                    If Roles.IsUserInRole(user.UserName, "Supervisor") Then
+                    If System.Web.Security.Roles.IsUserInRole(user.UserName, "Supervisor") Then
                         If Not fullname = "" And accept Then
                             GoTo DONTADD
                         Else
@@ -163,7 +163,7 @@ Public Class MenuUtilizadores
 ADD:
 
             Dim perfis As String = ""
-            For Each role As String In Roles.GetRolesForUser(user.UserName)
+            For Each role As String In System.Web.Security.Roles.GetRolesForUser(user.UserName)
                 perfis &= role & ", "
             Next
 

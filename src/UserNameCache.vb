@@ -189,8 +189,8 @@ Public Class UserNameCache
         Dim idperfil As Integer = CInt(dt.Rows(0)(0))
         ' Rows that reference the profile are deleted before the profile itself. All three
         ' statements run in one batch with the same id.
-        query = "DELETE FROM UtilizadorNoPerfil WHERE FK_PerfilDaAplicacao = @idperfil "
-        query &= "DELETE FROM PerfisManuais WHERE FK_PerfilDaAplicacao = @idperfil "
+        query = "DELETE FROM UtilizadorNoPerfil WHERE FK_PerfilDaAplicacao = @idperfil; "
+        query &= "DELETE FROM PerfisManuais WHERE FK_PerfilDaAplicacao = @idperfil; "
         query &= "DELETE FROM PerfilDaAplicacao WHERE PK_PerfilDaAplicacao = @idperfil "
         SQL.X(connectionUtilizadores, query, SQL.Parameter("idperfil", idperfil))
     End Sub

@@ -209,6 +209,43 @@ Public Class GestaoTests
     End Sub
 
     ''' <summary>
+    ''' Diversos » Utilizadores » Acessos: a profile's access edited in the grid and saved is what the
+    ''' session's profile accesses hold afterwards; a manual profile is created and, with no users, deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub AcessoMenus_GravaAcessoDoPerfil()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Dim ecra As New AcessoMenus
+        Dim janela As New Gizmox.WebGUI.Forms.Form
+        janela.Controls.Add(ecra)
+        janela.Show()
+        ecra.PopulateForm()
+        Dim grelha = CType(ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.DataGridView)().Single(), Gizmox.WebGUI.Forms.DataGridView)
+        Dim dt = CType(grelha.DataSource, DataTable)
+        Dim linha = dt.Rows(0)
+        Dim pk = CInt(linha("Pk")), antes = CBool(linha("Criar"))
+        Try
+            linha("Criar") = Not antes
+            ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.Button)().Single(Function(b) b.Text = "Gravar").PerformClick()
+            Assert.Equal(Not antes, UserHelper.LPerfis_Acesso_.Single(Function(a) a.Pk_AcessosPerfil = pk).PCriar)
+
+            Dim novo = ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.TextBox)().Single()
+            novo.Text = "Perfil Teste Gestao"
+            ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.Button)().Single(Function(b) b.Text = "Novo perfil").PerformClick()
+            Assert.Contains(UserHelper.LPerfis_Acesso_, Function(a) a.NomePerfil = "Perfil Teste Gestao")
+            Dim combo = ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.ComboBox)().Single()
+            combo.SelectedIndex = combo.FindStringExact("Perfil Teste Gestao")
+            ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.Button)().Single(Function(b) b.Text = "Apagar perfil").PerformClick()
+            Assert.DoesNotContain(UserHelper.LPerfis_Acesso_, Function(a) a.NomePerfil = "Perfil Teste Gestao")
+        Finally
+            SQL.X(SQL.BdItem.Utilizadores, "UPDATE AcessosPerfil SET PCriar = @c WHERE Pk_AcessosPerfil = @pk", SQL.Parameter("c", antes), SQL.Parameter("pk", pk))
+            janela.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
     ''' a personal document is found by its recipient; a deleted one is gone.

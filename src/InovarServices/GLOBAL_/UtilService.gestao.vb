@@ -110,6 +110,16 @@ Namespace Global.InovarServices.GLOBAL_
             SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET AutorizacaoFaltasExecutivo = @a WHERE Pk_Config = 1", SQL.Parameter("a", autorizacao))
         End Sub
 
+        ''' <summary>
+        ''' The list as the body of an SQL IN: "(1, 2, 3)", each item between aspa (e.g. "'" for text,
+        ''' doubled inside). An empty list gives an empty set, so IN matches nothing and NOT IN everything.
+        ''' </summary>
+        Public Shared Function BuildIN(Of T)(valores As IEnumerable(Of T), aspa As String) As String
+            Dim itens = valores.Select(Function(v) aspa & If(aspa = "", CStr(CObj(v)), Replace(CStr(CObj(v)), aspa, aspa & aspa)) & aspa).ToList()
+            If itens.Count = 0 Then Return "(SELECT NULL FROM DUAL WHERE 1 = 0)"
+            Return "(" & String.Join(", ", itens) & ")"
+        End Function
+
     End Class
 
 End Namespace
