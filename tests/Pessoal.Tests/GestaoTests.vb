@@ -10,6 +10,13 @@ Imports InovarServices.Pessoal
 ''' <summary>The Gestão and Diversos menus' jobs, through the services their screens call.</summary>
 Public Class GestaoTests
 
+    ''' <summary>The user closes the message boxes left open, which hold their screen until then.</summary>
+    Private Shared Sub FechaMensagens()
+        For Each m In Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList()
+            m.Close()
+        Next
+    End Sub
+
     ''' <summary>
     ''' Diversos » Escola as the user works it: a school is opened, a wrong NIF is refused with the
     ''' code's message and nothing is saved; with a good NIF the record is saved, with the IBAN typed
@@ -40,6 +47,7 @@ Public Class GestaoTests
             caixa(e1, "txtNIF").Text = "123456780"
             CType(caixa(e1, "btnGuardar"), Gizmox.WebGUI.Forms.Button).PerformClick()
             Assert.Contains(Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)(), Function(m) m.ConteudoMensagem = "NIF inválido")
+            FechaMensagens()
             Assert.Equal("123456789", New Escola(901).Nc)
 
             caixa(e1, "txtNIF").Text = "501442600"
@@ -230,6 +238,7 @@ Public Class GestaoTests
             linha("Criar") = Not antes
             ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.Button)().Single(Function(b) b.Text = "Gravar").PerformClick()
             Assert.Equal(Not antes, UserHelper.LPerfis_Acesso_.Single(Function(a) a.Pk_AcessosPerfil = pk).PCriar)
+            FechaMensagens()
 
             Dim novo = ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.TextBox)().Single()
             novo.Text = "Perfil Teste Gestao"
