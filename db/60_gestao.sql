@@ -137,3 +137,27 @@ CREATE TABLE IF NOT EXISTS `EmailsEnviadosAnexos` (
   `Nome_Anexo` VARCHAR(255) NULL,
   `Anexo` LONGBLOB NULL
 );
+
+-- Settings' history (JLogAlteracoesConfig), the school's policy text, SIGE access points, staff sent to SIGA.
+CREATE TABLE IF NOT EXISTS `ConfigLogAlteracoes` (
+  `Pk_ConfigLogAlteracoes` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Chave` VARCHAR(100) NOT NULL,
+  `ValorAnterior` VARCHAR(255) NULL,
+  `ValorNovo` VARCHAR(255) NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `Data` DATETIME NOT NULL
+);
+CREATE TABLE IF NOT EXISTS `ConfigPoliticas` (
+  `Fk_Escola` INT NOT NULL PRIMARY KEY,
+  `Politica` TEXT NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `DataAlteracao` DATETIME NULL
+);
+CREATE TABLE IF NOT EXISTS `PontosAcessoSIGE` (
+  `Pk_PontoAcessoSIGE` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Portal` VARCHAR(255) NULL,
+  `Codigo` VARCHAR(50) NOT NULL,
+  `Descricao` VARCHAR(255) NULL,
+  `Entrada` TINYINT(1) NOT NULL DEFAULT 1
+);
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `ExportarParaSIGA` TINYINT(1) NULL;

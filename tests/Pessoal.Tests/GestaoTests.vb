@@ -107,6 +107,11 @@ Public Class GestaoTests
             Assert.Equal(22, c.TemposDoHorarioCompl22Horas)
             Assert.Equal("09", c.EmailAniversarioHoraEnvio)
             Assert.True(s.GetConfigTiposTaxasParaIRSRetroativos().ContainsKey(c.TipoTaxaIRSRetroativos))
+            If antes.TipoTaxaIRSRetroativos <> 2 Then
+                Dim log = SQL.Q(SQL.BdItem.Pessoal, "SELECT ValorNovo, Utilizador FROM ConfigLogAlteracoes WHERE Chave = 'TIPO_TAXA_IRS_RETROATIVOS' ORDER BY Pk_ConfigLogAlteracoes DESC LIMIT 1").Rows(0)
+                Assert.Equal("2", CStr(log(0)))
+                Assert.Equal("admin", CStr(log(1)))
+            End If
 
             s.SaveAnexoEmail({1, 2, 3}, "a.pdf", "admin")
             s.SaveAnexoEmail({4, 5}, "b.pdf", "admin")

@@ -5,7 +5,7 @@ Namespace Global.InovarServices.Pessoal
     ''' <summary>The school's settings (the row of Config), the birthday e-mail's attachment and the IRS rate types for back pay.</summary>
     Partial Public Class ConfiguracoesService
 
-        ''' <summary>Saves the settings of MenuConfiguracoes into the Config row pkConfig (created when missing).</summary>
+        ''' <summary>Saves the settings of MenuConfiguracoes into the Config row pkConfig (created when missing); a change of the IRS back-pay rate type is logged (JLogAlteracoesConfig).</summary>
         Public Sub GravaConfiguracoes(pkConfig As Integer, smtp As String, loginSMTP As String, passwSMTP As String, portaSMTP As String,
                                       ssl As Boolean, gestaoProcessos As Boolean, gestaoProcessosVenc As Boolean, fkResponsavelVenc As Integer,
                                       webServiceSIGE3 As String, utilizadorLog As String, emailsComunicacaoFaltas As String,
@@ -40,6 +40,10 @@ Namespace Global.InovarServices.Pessoal
             c.ComunFaltaGestorSupervisor = comunFaltaGestorSupervisor
             c.EmailAniversarioConfigHora = aniversarioConfigHora
             c.EmailAniversarioHoraEnvio = aniversarioHora
+            If c.TipoTaxaIRSRetroativos <> tipoTaxaIRSRetroativos Then
+                SQL.X(SQL.BdItem.Pessoal, "INSERT INTO ConfigLogAlteracoes (Chave, ValorAnterior, ValorNovo, Utilizador, Data) VALUES ('TIPO_TAXA_IRS_RETROATIVOS', @a, @n, @u, NOW())",
+                      SQL.Parameter("a", If(c.TipoTaxaIRSRetroativosHasValue, CStr(c.TipoTaxaIRSRetroativos), "")), SQL.Parameter("n", CStr(tipoTaxaIRSRetroativos)), SQL.Parameter("u", utilizadorLog))
+            End If
             c.TipoTaxaIRSRetroativos = tipoTaxaIRSRetroativos
             c.EmailResponderPara = Trim(responderPara)
             c.TemposDoHorarioCompl22Horas = temposEmDias
