@@ -10,6 +10,7 @@ Public Class MenuDiversos
     ''' selection made by HideShowTabs, which already populates that page itself.
     ''' </summary>
     Private Inicio As Boolean = True
+    Private ucPanelInovar As New PanelInovar
 
     Public Event PessoalSeleccionadoChanged(ByVal IDFuncionario As Integer)
 

@@ -6,6 +6,7 @@ Public Class MenuGestao
     Inherits UserControlWithAnoLectivo
 
     Dim M As MenuDocumentos = Nothing
+    Private ucPanelInovar As New PanelInovar
     Dim Inicio As Boolean = True
     Dim needRefreshMapasDGAEP As Boolean = True
     Dim needRefreshFiltros As Boolean = True

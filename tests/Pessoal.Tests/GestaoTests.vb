@@ -259,6 +259,35 @@ Public Class GestaoTests
         End Try
     End Sub
 
+    ''' <summary>Diversos » Fotos: a photo stored for a staff member is kept at 200 pixels wide and shown when the person is picked.</summary>
+    <Fact>
+    Public Sub Fotos_GravaEMostra()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc = -911; INSERT INTO Pessoal (Nome, Numproc) VALUES ('Foto Teste', -911)")
+        Dim pk = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal FROM Pessoal WHERE Numproc = -911").Rows(0)(0))
+        Try
+            Dim ecra As New MenuFotos
+            Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(700, 500)}
+            janela.Controls.Add(ecra)
+            janela.Show()
+            ecra.PopulateForm()
+            Using img As New Drawing.Bitmap(800, 600), ms As New IO.MemoryStream
+                img.Save(ms, Drawing.Imaging.ImageFormat.Png)
+                ecra.GravaFoto(pk, ms.ToArray())
+            End Using
+            Dim grelha = ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.DataGridView)().Single()
+            grelha.CurrentCell = grelha.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(r) CInt(r.Cells("PK_Pessoal").Value) = pk).Cells("Nome")
+            Dim foto = ecra.Controls.OfType(Of Gizmox.WebGUI.Forms.PictureBox)().Single().Image
+            Assert.Equal(200, foto.Width)
+            Assert.Equal(150, foto.Height)
+            janela.Close()
+        Finally
+            SQL.X(SQL.BdItem.Imagens, "DELETE FROM ImagemPessoal WHERE FK_Pessoal = @p", SQL.Parameter("p", pk))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc = -911")
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
