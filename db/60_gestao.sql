@@ -161,3 +161,20 @@ CREATE TABLE IF NOT EXISTS `PontosAcessoSIGE` (
   `Entrada` TINYINT(1) NOT NULL DEFAULT 1
 );
 ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `ExportarParaSIGA` TINYINT(1) NULL;
+
+-- Cycle directors and the teachers of their cycle (MenuDiretorCiclo).
+CREATE TABLE IF NOT EXISTS `DiretoresCiclo` (
+  `Pk_DiretorCiclo` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Pessoal` INT NOT NULL
+);
+CREATE TABLE IF NOT EXISTS `DiretoresCicloDocentes` (
+  `Pk_DiretorCicloDocente` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_DiretorCiclo` INT NOT NULL,
+  `Fk_Pessoal` INT NOT NULL
+);
+
+-- The extra rights the users' screen gives beyond the absences' ones (PessoalServiceNew.SaveUtilizadorComPermissaoExtra).
+ALTER TABLE IF EXISTS `PermissoesExtraUtilizador`
+  ADD COLUMN IF NOT EXISTS `IgnoraGestaoProcessos` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `AcessoAvaliacaoDesempenho` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `PodeVerBotaoFNaListaPessoal` TINYINT(1) NULL;

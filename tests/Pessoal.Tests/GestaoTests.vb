@@ -289,6 +289,45 @@ Public Class GestaoTests
     End Sub
 
     ''' <summary>
+    ''' Diversos » Utilizadores: a user created by hand gets its profile and name and counts as manual;
+    ''' the sync button (AtualizaUtilizadores) creates a user for a staff member with an e-mail, in the
+    ''' teachers' profile, and links the record.
+    ''' </summary>
+    <Fact>
+    Public Sub Utilizadores_CriaSincronizaPermissoes()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Dim s As New PessoalService
+        For Each l In {"manual.teste@escola.example", "docente.teste@escola.example"}
+            If System.Web.Security.Membership.GetUser(l) IsNot Nothing Then System.Web.Security.Membership.DeleteUser(l)
+        Next
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc = -921; INSERT INTO Pessoal (Nome, Numproc, Docente, Email) VALUES ('Docente Teste', -921, 'S', 'docente.teste@escola.example')")
+        Dim ultimoUtilizador = CInt(SQL.Q(SQL.BdItem.Utilizadores, "SELECT IFNULL(MAX(PK_Utilizador), 0) FROM Utilizador").Rows(0)(0))
+        Try
+            s.CreateUtilizador("manual.teste@escola.example", "Segredo1!", "Manual Teste", New List(Of String) From {"Consulta"}, "manual.teste@escola.example", "admin")
+            Dim pkManual = InovarServices.InovarMembership.GetPkUtilizador("manual.teste@escola.example")
+            Assert.True(System.Web.Security.Roles.IsUserInRole("manual.teste@escola.example", "Consulta"))
+            Assert.True(s.CheckUtilizadorCriadoManual(pkManual))
+            Assert.Equal("Manual Teste", s.GetListaNomesUtilizadoresInseridoManual()(pkManual))
+
+            s.AtualizaUtilizadores("admin")
+            Dim pkDocente = InovarServices.InovarMembership.GetPkUtilizador("docente.teste@escola.example")
+            Assert.True(System.Web.Security.Roles.IsUserInRole("docente.teste@escola.example", "Docente"))
+            Dim pkPessoal = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal FROM Pessoal WHERE Numproc = -921").Rows(0)(0))
+            Assert.Equal(pkPessoal, PessoalService.DaIDPessoalPeloIDUtilizador(pkDocente))
+            Assert.False(s.CheckPodeMudarUtilizadorParaUmJaExistente(pkDocente))
+
+        Finally
+            ' The sync works on every staff record: the users it made for others go too.
+            For Each r As DataRow In SQL.Q(SQL.BdItem.Utilizadores, "SELECT PK_Utilizador, Login FROM Utilizador WHERE PK_Utilizador > @u", SQL.Parameter("u", ultimoUtilizador)).Rows
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Fk_TabelaUtilizadores = NULL WHERE Fk_TabelaUtilizadores = @u", SQL.Parameter("u", r(0)))
+                System.Web.Security.Membership.DeleteUser(CStr(r(1)))
+            Next
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc = -921")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
     ''' a personal document is found by its recipient; a deleted one is gone.

@@ -100,12 +100,24 @@ Namespace Global.InovarDal
         Public Overrides ReadOnly Property MinRequiredNonAlphanumericCharacters As Integer = 0
         Public Overrides ReadOnly Property PasswordStrengthRegularExpression As String = ""
 
+        ''' <summary>A new user with its own salt; DuplicateUserName when the login is taken.</summary>
         Public Overrides Function CreateUser(username As String, password As String, email As String, passwordQuestion As String, passwordAnswer As String, isApproved As Boolean, providerUserKey As Object, ByRef status As MembershipCreateStatus) As MembershipUser
-            Throw New NotSupportedException()
+            If GetUser(username, False) IsNot Nothing Then
+                status = MembershipCreateStatus.DuplicateUserName
+                Return Nothing
+            End If
+            Dim salt = Guid.NewGuid().ToString("N").Substring(0, 8)
+            SQL.X(_connectionString, "INSERT INTO Utilizador (Login, Email, PasswordSalt, PasswordHash, Ativo) VALUES (@login, @email, @salt, @hash, @ativo)",
+                  SQL.Parameter("login", username), SQL.Parameter("email", email), SQL.Parameter("salt", salt), SQL.Parameter("hash", Hash(salt, If(password, ""))), SQL.Parameter("ativo", isApproved))
+            status = MembershipCreateStatus.Success
+            Return GetUser(username, False)
         End Function
 
+        ''' <summary>Changes the password when the old one matches.</summary>
         Public Overrides Function ChangePassword(username As String, oldPassword As String, newPassword As String) As Boolean
-            Throw New NotSupportedException()
+            Dim dt = SQL.Q(_connectionString, "SELECT PasswordSalt, PasswordHash FROM Utilizador WHERE Login = @login", SQL.Parameter("login", username))
+            If dt.Rows.Count = 0 OrElse Hash(CStr(dt.Rows(0)(0)), If(oldPassword, "")) <> CStr(dt.Rows(0)(1)) Then Return False
+            Return SQL.X(_connectionString, "UPDATE Utilizador SET PasswordHash = @hash WHERE Login = @login", SQL.Parameter("hash", Hash(CStr(dt.Rows(0)(0)), If(newPassword, ""))), SQL.Parameter("login", username)) > 0
         End Function
 
         Public Overrides Function ChangePasswordQuestionAndAnswer(username As String, password As String, newPasswordQuestion As String, newPasswordAnswer As String) As Boolean
@@ -116,8 +128,13 @@ Namespace Global.InovarDal
             Throw New NotSupportedException()
         End Function
 
+        ''' <summary>Gives the user a new random password and returns it.</summary>
         Public Overrides Function ResetPassword(username As String, answer As String) As String
-            Throw New NotSupportedException()
+            Dim dt = SQL.Q(_connectionString, "SELECT PasswordSalt FROM Utilizador WHERE Login = @login", SQL.Parameter("login", username))
+            If dt.Rows.Count = 0 Then Throw New MembershipPasswordException("O utilizador não existe.")
+            Dim nova = Guid.NewGuid().ToString("N").Substring(0, 10)
+            SQL.X(_connectionString, "UPDATE Utilizador SET PasswordHash = @hash WHERE Login = @login", SQL.Parameter("hash", Hash(CStr(dt.Rows(0)(0)), nova)), SQL.Parameter("login", username))
+            Return nova
         End Function
 
         Public Overrides Function UnlockUser(userName As String) As Boolean

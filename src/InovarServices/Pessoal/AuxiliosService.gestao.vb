@@ -26,6 +26,17 @@ Namespace Global.InovarServices.Pessoal
             Return SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Numproc = @novo WHERE Numproc = @antigo", SQL.Parameter("novo", novo), SQL.Parameter("antigo", antigo)) > 0
         End Function
 
+        ''' <summary>Joins the program's profiles that share a name: their users go to the first one and the others are removed.</summary>
+        Public Sub RepairDuplicacaoPerfis()
+            Dim dups = SQL.Q(SQL.BdItem.Utilizadores, "SELECT d.PK_PerfilDaAplicacao, (SELECT MIN(o.PK_PerfilDaAplicacao) FROM PerfilDaAplicacao o WHERE o.FK_Aplicacao = d.FK_Aplicacao AND o.Nome = d.Nome) " &
+                                                      "FROM PerfilDaAplicacao d WHERE EXISTS (SELECT 1 FROM PerfilDaAplicacao o WHERE o.FK_Aplicacao = d.FK_Aplicacao AND o.Nome = d.Nome AND o.PK_PerfilDaAplicacao < d.PK_PerfilDaAplicacao)")
+            For Each r As DataRow In dups.Rows
+                SQL.X(SQL.BdItem.Utilizadores, "INSERT IGNORE INTO UtilizadorNoPerfil (FK_Utilizador, FK_PerfilDaAplicacao) SELECT FK_Utilizador, @k FROM UtilizadorNoPerfil WHERE FK_PerfilDaAplicacao = @d; " &
+                      "DELETE FROM UtilizadorNoPerfil WHERE FK_PerfilDaAplicacao = @d; DELETE FROM PerfisManuais WHERE FK_PerfilDaAplicacao = @d; DELETE FROM PerfilDaAplicacao WHERE PK_PerfilDaAplicacao = @d",
+                      SQL.Parameter("k", r(1)), SQL.Parameter("d", r(0)))
+            Next
+        End Sub
+
     End Class
 
 End Namespace
