@@ -7,14 +7,16 @@ Imports System.Web.SessionState
 
 ''' <summary>
 ''' The program's start: the settings, a session for UserHelper (which keeps its state in
-''' HttpContext.Current.Session), the signed-in user named by the settings, then the main window.
+''' HttpContext.Current.Session), then the sign-in form, which opens the main window.
 ''' </summary>
 Public Module Programa
     <STAThread>
     Sub Main()
+        Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        Threading.Thread.CurrentThread.CurrentUICulture = Threading.Thread.CurrentThread.CurrentCulture
         If Environment.GetCommandLineArgs().Contains("--web") Then WebHost.Servidor.Corre(New WebAPI.CustomBootstrapper()) : Return
         HttpContext.Current = CriaContexto()
-        HttpContext.Current.Session("MyUserName") = ConfigurationManager.AppSettings("UtilizadorSessao")
+        System.Windows.Forms.Application.Run(New frmLogin)
     End Sub
 
     ''' <summary>
@@ -26,7 +28,7 @@ Public Module Programa
         Dim cm = GetType(ConfigurationManager)
         Dim proprias = cm.GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim lidos = Roles.Provider IsNot Nothing AndAlso Membership.Provider IsNot Nothing
-        Dim ctx As New HttpContext(New Hosting.SimpleWorkerRequest("", "", TextWriter.Null))
+        Dim ctx As New HttpContext(New Hosting.SimpleWorkerRequest("/", AppDomain.CurrentDomain.BaseDirectory, "", "", TextWriter.Null))
         Dim sessao As New HttpSessionStateContainer(Guid.NewGuid().ToString("N"), New SessionStateItemCollection(),
             New HttpStaticObjectsCollection(), 20, True, HttpCookieMode.UseCookies, SessionStateMode.InProc, False)
         SessionStateUtility.AddHttpSessionStateToContext(ctx, sessao)
