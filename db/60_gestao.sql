@@ -178,3 +178,41 @@ ALTER TABLE IF EXISTS `PermissoesExtraUtilizador`
   ADD COLUMN IF NOT EXISTS `IgnoraGestaoProcessos` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `AcessoAvaliacaoDesempenho` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `PodeVerBotaoFNaListaPessoal` TINYINT(1) NULL;
+
+-- The Ministry of Finance's collection (Gestão » Min. Finanças): one per school and month, its supplements, ratings and exported files.
+CREATE TABLE IF NOT EXISTS `ExpMinFinancas` (
+  `Pk_ExpMinFinancas` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `CodigoSIOE` VARCHAR(50) NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `DataAlteracao` DATETIME NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
+);
+CREATE TABLE IF NOT EXISTS `ExpMinSuplementos` (
+  `Pk_ExpMinSuplemento` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_ExpMinFinancas` INT NOT NULL,
+  `Fk_Pessoal` INT NOT NULL,
+  `Designacao` VARCHAR(255) NULL,
+  `Frequencia` INT NOT NULL DEFAULT 12,
+  `Montante` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `TipoMovimento` VARCHAR(20) NOT NULL DEFAULT 'Fixo'
+);
+CREATE TABLE IF NOT EXISTS `ExpMinDesempenho` (
+  `Pk_ExpMinDesempenho` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_ExpMinFinancas` INT NOT NULL,
+  `Fk_Pessoal` INT NOT NULL,
+  `Avaliacao2011` VARCHAR(50) NULL,
+  `Avaliacao2012` VARCHAR(50) NULL,
+  `Avaliacao2013` VARCHAR(50) NULL
+);
+CREATE TABLE IF NOT EXISTS `ExpMinLOG` (
+  `Pk_ExpMinLOG` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_ExpMinFinancas` INT NOT NULL,
+  `FicheiroRemuneracoes` LONGBLOB NULL,
+  `FicheiroSuplementos` LONGBLOB NULL,
+  `FicheiroDesempenho` LONGBLOB NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `Data` DATETIME NOT NULL
+);

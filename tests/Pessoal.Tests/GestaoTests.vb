@@ -328,6 +328,36 @@ Public Class GestaoTests
     End Sub
 
     ''' <summary>
+    ''' Gestão » Min. Finanças: the month's collection keeps its SIOE code; the supplements saved are
+    ''' read back for their staff member, and a paid staff member with none gets a blank line to fill.
+    ''' </summary>
+    <Fact>
+    Public Sub MinFinancas_SuplementosGravadosERelidos()
+        Dim s As New DGAEPService
+        SQL.X(SQL.BdItem.Pessoal, "DELETE x FROM ExpMinSuplementos x JOIN ExpMinFinancas f ON f.Pk_ExpMinFinancas = x.Fk_ExpMinFinancas WHERE f.Fk_Escola = 901; DELETE FROM ExpMinFinancas WHERE Fk_Escola = 901")
+        Try
+            Dim pk = s.SaveExpMinFinancas(901, 2026, 2, "12345", "admin")
+            Assert.Equal(pk, s.SaveExpMinFinancas(901, 2026, 2, "54321", "admin"))
+            Assert.Equal("54321", s.GetExpFinancasCodigoSIOE(901, 2026, 2))
+            Dim pagos As New List(Of InovarServices.DALDTOsPESSOAL.DTOFinancasRemuneracao) From {
+                New InovarServices.DALDTOsPESSOAL.DTOFinancasRemuneracao With {._PKPessoal = -1, ._NumProcesso = 1, ._Nome = "Ana"},
+                New InovarServices.DALDTOsPESSOAL.DTOFinancasRemuneracao With {._PKPessoal = -2, ._NumProcesso = 2, ._Nome = "Rui"}}
+            Dim linhas = s.GetFinancasSuplementos(901, 2026, 2, pagos)
+            Assert.True(linhas.All(Function(l) l._PKExpMinSuplemento = 0))
+            linhas(0)._DesignacaoSuplemento = "Direção"
+            linhas(0)._Montante = 120.5
+            s.SaveExpMinSuplementos(pk, {linhas(0)}.ToList(), "admin")
+            Dim lidas = s.GetFinancasSuplementos(901, 2026, 2, pagos)
+            Assert.Equal("Direção", lidas.Single(Function(l) l._PKPessoal = -1)._DesignacaoSuplemento)
+            Assert.Equal(120.5, lidas.Single(Function(l) l._PKPessoal = -1)._Montante)
+            Assert.NotEqual(0, lidas.Single(Function(l) l._PKPessoal = -1)._PKExpMinSuplemento)
+            Assert.Equal(0, lidas.Single(Function(l) l._PKPessoal = -2)._PKExpMinSuplemento)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE x FROM ExpMinSuplementos x JOIN ExpMinFinancas f ON f.Pk_ExpMinFinancas = x.Fk_ExpMinFinancas WHERE f.Fk_Escola = 901; DELETE FROM ExpMinFinancas WHERE Fk_Escola = 901")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
     ''' a personal document is found by its recipient; a deleted one is gone.
