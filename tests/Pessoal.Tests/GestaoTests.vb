@@ -62,6 +62,17 @@ Public Class GestaoTests
             Assert.Equal("501442600", caixa(e2, "txtNIF").Text)
             Assert.Equal("PT50003501230000000000026", caixa(e2, "txtIban").Text)
             Assert.Equal("Vila Nova Teste", caixa(e2, "txtCodigoPostalLocalidade").Text)
+
+            ' The postal-code picker opens on the code typed, and the code picked fills the three boxes.
+            caixa(e2, "txt2ParteCodigoPostalEscola").Text = ""
+            caixa(e2, "txtCodigoPostalLocalidade").Text = ""
+            CType(caixa(e2, "btProcurarLocalidade"), Gizmox.WebGUI.Forms.Button).PerformClick()
+            Dim picker = Windows.Forms.Application.OpenForms.OfType(Of JLocalidades)().Single()
+            Assert.Equal(1, picker.Controls.OfType(Of Gizmox.WebGUI.Forms.DataGridView)().Single().Rows.Count)
+            picker.Controls.OfType(Of Gizmox.WebGUI.Forms.Button)().Single(Function(b) b.Text = "OK").PerformClick()
+            Assert.Equal("9901", caixa(e2, "txt1ParteCodigoPostalEscola").Text)
+            Assert.Equal("123", caixa(e2, "txt2ParteCodigoPostalEscola").Text)
+            Assert.Equal("Vila Nova Teste", caixa(e2, "txtCodigoPostalLocalidade").Text)
         Finally
             UserHelper.IDDaEscola = 1
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Escola WHERE PK_Escola = 901")
