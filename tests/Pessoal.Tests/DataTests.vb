@@ -200,4 +200,20 @@ Public Class DataTests
         repo.ExecutaTexto("DELETE FROM Orgao WHERE Pk_Orgao = " & pk)
     End Sub
 
+    ''' <summary>UserNameCache: a manual profile created, listed, renamed and deleted (with its links) by name, case ignored.</summary>
+    <Fact>
+    Public Sub UserNameCache_PerfisManuais()
+        UserNameCache.CriaNovoTipoUtilizadorPrograma("Perfil Teste")
+        Try
+            Assert.Contains("Perfil Teste", UserNameCache.GetListaPerfisManuais())
+            Assert.False(UserNameCache.TemUtilizadoresAssociados("perfil teste"))
+            UserNameCache.AlteraTipoUtilizadorPrograma("perfil teste", "Perfil Novo")
+            Assert.Contains("Perfil Novo", UserNameCache.GetListaPerfisManuais())
+        Finally
+            UserNameCache.ApagaTipoUtilizadorPrograma("perfil novo")
+            UserNameCache.ApagaTipoUtilizadorPrograma("perfil teste")
+        End Try
+        Assert.DoesNotContain("Perfil Novo", UserNameCache.GetListaPerfisManuais())
+    End Sub
+
 End Class
