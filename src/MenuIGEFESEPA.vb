@@ -4,7 +4,6 @@ Imports InovarDal
 Imports InovarDiretorHelper
 Imports InovarMais.Core
 Imports InovarMais.Core.Web
-Imports InovarDiretorHelper
 Imports InovarServices
 Imports InovarServices.DALDTOs
 Imports InovarServices.DALDTOsPESSOAL

@@ -8,6 +8,9 @@ Namespace WebAPI
     ''' <summary>The sends to the municipality's absences platform (SIGA), with the token SetToken keeps in the instance.</summary>
     Partial Public Class Send_FaltasPessoal
 
+        ''' <summary>The token SetToken got; the sends use it.</summary>
+        Public Property Token As String = ""
+
         Friend Shared Function PedidoSIGA(url As String, metodo As String, Optional corpo As Object = Nothing, Optional token As String = "") As Tuple(Of Integer, String)
             Dim req = DirectCast(WebRequest.Create(url), HttpWebRequest)
             req.Method = metodo

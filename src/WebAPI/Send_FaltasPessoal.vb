@@ -25,7 +25,8 @@ Namespace WebAPI
                     Dim resposta = wc.UploadString(url.TrimEnd("/"c) & "/token", corpo)
                     Dim m = Text.RegularExpressions.Regex.Match(resposta, """access_token""\s*:\s*""([^""]+)""")
                     If Not m.Success Then Return Tuple.Create("Resposta sem token: " & resposta, "")
-                    Return Tuple.Create("", m.Groups(1).Value)
+                    Token = m.Groups(1).Value
+                    Return Tuple.Create("", Token)
                 End Using
             Catch ex As WebException
                 Return Tuple.Create(ex.Message, "")

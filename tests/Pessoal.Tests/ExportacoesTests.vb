@@ -187,10 +187,10 @@ Public Class ExportacoesTests
         End Try
     End Sub
 
-    ''' <summary>MenuMunicipioSIGA_V2's send, in the school's culture (pt-PT dates): the chosen staff member's absence of the year goes to SIGA (directory, token, absence) through the stand-in, the log keeps the success and the spreadsheet is downloaded; a second search finds nothing left to send.</summary>
+    ''' <summary>MenuMunicipioSIGA_V2's send, in the school's culture (pt-PT dates): the chosen staff member's absence of the year goes to SIGA (token, absence) through the stand-in, the log keeps the success and the spreadsheet is downloaded; a second search finds nothing left to send.</summary>
     <Fact>
     Public Sub SIGA_FaltaEnviadaERegistada()
-        Dim siga As New ServidorSIGA(ConfigurationManager.AppSettings("SIGAUrl"))
+        Dim siga As New ServidorSIGA(ConfigurationManager.AppSettings("SIGA_UrlBase"))
         siga.Start()
         Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("pt-PT")
@@ -198,7 +198,6 @@ Public Class ExportacoesTests
         Try
             Sessao("Escola SIGA")
             UserHelper.EscolaCodigoEscolaMISI = "165000"
-            UserHelper.Escola_EndPointFaltasSIGA = ""
             UserHelper.Escola_LoginFaltasSIGA = "escola"
             UserHelper.Escola_PasswFaltasSIGA = "segredo"
             For Each s In {"DELETE e FROM LogFaltasEnviadasSIGA e JOIN FaltasFuncionario ff ON ff.PK_FaltaFuncionario = e.FKFaltaFuncionario JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome LIKE 'TesteSiga %'",
