@@ -298,4 +298,32 @@ Public Class ExportacoesTests
             FechaTudo()
         End Try
     End Sub
+
+    ''' <summary>MenuSIOE's workers' register: the staff in functions at the month's end with their pay of the month's bank file; one who left before is not in it.</summary>
+    <Fact>
+    Public Sub SIOE_RegistoDeTrabalhadoresDoMes()
+        EscolaDeTeste()
+        For Each s In {"DELETE FROM Pessoal WHERE Nome LIKE 'TesteSioe %'",
+                       "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte) VALUES (9401, 'TesteSioe Ana', 'S', '212345678')",
+                       "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, Data_CessacaoFuncao) VALUES (9402, 'TesteSioe Luis', 'N', '223456789', '2026-02-15')",
+                       "UPDATE LinhaFicheiroBanco l JOIN FicheiroBanco b ON b.PK_FicheiroBanco = l.FK_FicheiroBanco SET l.FK_Pessoal = (SELECT PK_Pessoal FROM Pessoal WHERE Nome = 'TesteSioe Ana'), l.Valor_Abonos = 1500 " &
+                       "WHERE b.FK_Escola = 9650 AND l.Nome_Funcionario = 'Ana Sepa'"}
+            SQL.X(SQL.BdItem.Pessoal, s)
+        Next
+        Dim xlsx = Download("SIOE_RegistoTrabalhadores.xlsx")
+        File.Delete(xlsx)
+        Using ecra As New MenuSIOE
+            ecra.PopulateForm()
+            Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAno").SelectedValue = 2026
+            Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbMes").SelectedValue = 3
+            Chama(ecra, "btnExportarExcel_Click")
+            EsperaDownload(xlsx)
+        End Using
+        Dim folha = New NPOI.XSSF.UserModel.XSSFWorkbook(New MemoryStream(File.ReadAllBytes(xlsx))).GetSheetAt(0)
+        Dim linhas = Enumerable.Range(1, folha.LastRowNum).Select(Function(i) folha.GetRow(i).Cells.Select(Function(c) c.ToString).ToList).ToList
+        Dim ana = Assert.Single(linhas, Function(l) l.Contains("TesteSioe Ana"))
+        Assert.Equal({"212345678", "9401", "TesteSioe Ana"}, ana.Take(3))
+        Assert.Equal("1500", ana.Last)
+        Assert.DoesNotContain(linhas, Function(l) l.Contains("TesteSioe Luis"))
+    End Sub
 End Class
