@@ -3,7 +3,8 @@ Imports System.IO
 Imports System.Runtime.CompilerServices
 Imports NPOI.HSSF.UserModel
 
-Namespace Global.InovarMais.Core.Extensions
+' The program's files call these with no import of the extensions' namespace: they live where the project imports reach them.
+Namespace Global.InovarMais
 
     Public Module SqlDates
         ''' <summary>The date as yyyy-MM-dd.</summary>
