@@ -202,3 +202,50 @@ CREATE TABLE IF NOT EXISTS `ExportacaoIGEFELOGPessoal` (
   `FichTempoServico` TINYINT(1) NOT NULL DEFAULT 0,
   `FichCessacao` TINYINT(1) NOT NULL DEFAULT 0
 );
+
+-- The React project (PessoalReactService): the school's axes, the staff of each axis with their monthly hours, the FSE03 cost lines
+-- and the general accounting accounts they are charged to (the school's own list).
+ALTER TABLE `Pessoal`
+  ADD COLUMN IF NOT EXISTS `DescontoEntidade_CGA` DOUBLE NULL,
+  ADD COLUMN IF NOT EXISTS `DescontoEntidade_SS` DOUBLE NULL;
+
+CREATE TABLE IF NOT EXISTS `ReactEixo` (
+  `PK_ReactEixo` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `Descricao` VARCHAR(255) NOT NULL
+);
+
+CREATE TABLE IF NOT EXISTS `PessoalReact` (
+  `PK_PessoalReact` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `AnoLetivo` INT NOT NULL,
+  `FK_ReactEixo` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `TotalHoras` DOUBLE NOT NULL DEFAULT 0,
+  `Setembro` DOUBLE NOT NULL DEFAULT 0, `Outubro` DOUBLE NOT NULL DEFAULT 0, `Novembro` DOUBLE NOT NULL DEFAULT 0, `Dezembro` DOUBLE NOT NULL DEFAULT 0,
+  `Janeiro` DOUBLE NOT NULL DEFAULT 0, `Fevereiro` DOUBLE NOT NULL DEFAULT 0, `Marco` DOUBLE NOT NULL DEFAULT 0, `Abril` DOUBLE NOT NULL DEFAULT 0,
+  `Maio` DOUBLE NOT NULL DEFAULT 0, `Junho` DOUBLE NOT NULL DEFAULT 0, `Julho` DOUBLE NOT NULL DEFAULT 0, `Agosto` DOUBLE NOT NULL DEFAULT 0,
+  `DataAlteracao` DATETIME NULL,
+  `UtilizadorLog` VARCHAR(255) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `PessoalReactFSE03` (
+  `PK_PessoalReactFSE03` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_ReactEixo` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `Vencimento` DOUBLE NULL, `TaxaSSCGA` DOUBLE NULL, `ValorSSCGA` DOUBLE NULL,
+  `SubRefeicaoDia` DOUBLE NULL, `SubRefeicaoNumDias` INT NULL, `SubRefeicaoTotal` DOUBLE NULL,
+  `HorasVencimento` DOUBLE NULL, `CHPOPH` DOUBLE NULL, `HorasMensais` DOUBLE NULL, `TotalImputado` DOUBLE NULL,
+  `Tipo` VARCHAR(100) NULL, `ContaContabGeral` VARCHAR(50) NULL, `NumLancContabGeral` VARCHAR(50) NULL,
+  `NDocComprovDespesa` VARCHAR(50) NULL, `DataDocComprovDespesa` VARCHAR(20) NULL, `TipoDocDespesa` VARCHAR(100) NULL,
+  `NDocComprovPagamento` VARCHAR(50) NULL, `DataComprovPagamento` VARCHAR(20) NULL, `TipoDocPagamento` VARCHAR(100) NULL,
+  `DataAlteracao` DATETIME NULL,
+  `UtilizadorLog` VARCHAR(255) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `ReactContasContab` (
+  `Conta` VARCHAR(50) NOT NULL PRIMARY KEY,
+  `Descricao` VARCHAR(255) NULL,
+  `Tipo` VARCHAR(100) NULL
+);

@@ -182,7 +182,7 @@ Public Class MenuMisiLog
         End If
     End Sub
 
-    Private Sub DefineAcesso() Implements IConfigureAccess.DefineAcesso
+    Private Sub DefineAcesso()
         If Not UserHelper.TipoUtilizadorProgramaInovar Then
             Dim _Acesso As InovarServices.DALDTOs.configuracaodeAcesso
             _Acesso = UserHelper.LPerfis_Acesso_.Find(Function(x) (x.DescMenuPai = Grupo And x.DescSubMenu = NomeDescritivo))

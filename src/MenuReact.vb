@@ -20,7 +20,7 @@ Public Class MenuReact
         End Get
     End Property
 
-    Public Sub PopulateForm() Implements IConfigureAccess.PopulateForm
+    Public Sub PopulateForm()
 
         ' Inicio stops both handlers from loading while the combo is filled.
         Inicio = True

@@ -326,4 +326,46 @@ Public Class ExportacoesTests
         Assert.Equal("1500", ana.Last)
         Assert.DoesNotContain(linhas, Function(l) l.Contains("TesteSioe Luis"))
     End Sub
+
+    ''' <summary>MenuFSE03 on an axis: the month's line of the assigned staff member comes from the month's pay, the entity's SS rate and the month's React hours; once saved it goes into the Excel of the chosen months.</summary>
+    <Fact>
+    Public Sub React_FSE03DoMesGravadoEExportado()
+        EscolaDeTeste()
+        UserHelper.AnoLectivoTexto = "2025/2026"
+        UserHelper.EscolaCodigoEscolaMISI = "165000"
+        For Each s In {"DELETE f FROM PessoalReactFSE03 f JOIN ReactEixo e ON e.PK_ReactEixo = f.FK_ReactEixo WHERE e.FK_Escola = 9650",
+                       "DELETE r FROM PessoalReact r JOIN ReactEixo e ON e.PK_ReactEixo = r.FK_ReactEixo WHERE e.FK_Escola = 9650",
+                       "DELETE FROM ReactEixo WHERE FK_Escola = 9650", "DELETE FROM Pessoal WHERE Nome LIKE 'TesteReact %'",
+                       "INSERT INTO ReactEixo (FK_Escola, Descricao) VALUES (9650, 'Eixo Teste')",
+                       "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, DescontoEntidade_SS) VALUES (9501, 'TesteReact Ana', 'S', '256789012', 23.75)",
+                       "INSERT INTO PessoalReact (AnoLetivo, FK_ReactEixo, FK_Pessoal, TotalHoras, Marco) SELECT 2025, e.PK_ReactEixo, p.PK_Pessoal, 100, 20 FROM ReactEixo e, Pessoal p WHERE e.FK_Escola = 9650 AND p.Nome = 'TesteReact Ana'",
+                       "UPDATE LinhaFicheiroBanco l JOIN FicheiroBanco b ON b.PK_FicheiroBanco = l.FK_FicheiroBanco SET l.FK_Pessoal = (SELECT PK_Pessoal FROM Pessoal WHERE Nome = 'TesteReact Ana'), l.Valor_Abonos = 1200 " &
+                       "WHERE b.FK_Escola = 9650 AND l.Nome_Funcionario = 'Ana Sepa'"}
+            SQL.X(SQL.BdItem.Pessoal, s)
+        Next
+        Dim eixo = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_ReactEixo FROM ReactEixo WHERE FK_Escola = 9650").Rows(0)(0))
+        Dim xls = Download("165000_Eixo_Teste_2025_2026.xls")
+        File.Delete(xls)
+        Using ecra As New MenuFSE03
+            ecra.PopulateForm(eixo, "Eixo Teste")
+            Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAnoMes").SelectedValue = "2026##3"
+            Dim grelha = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(ecra, "DGPessoal")
+            Dim linha = Assert.Single(grelha.Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow))
+            ' ((1200 + 23,75 % of it) x 14) / (35 h x 48) = 12,38 an hour, 20 hours in March.
+            Assert.Equal(12.38, CDbl(linha.Cells(Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtPOCH").Index).Value))
+            Assert.Equal(247.6, CDbl(linha.Cells(Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtTotalImputado").Index).Value))
+            Chama(ecra, "btnGravar_Click")
+            Chama(ecra, "btExportar_Click")
+            Dim j = Assert.Single(Abertos(Of JExportaExcelFSE03)())
+            Dim meses = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(j, "DGMeses")
+            Dim mes = Assert.Single(meses.Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow))
+            mes.Cells(Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(j, "dgtExcel").Index).Value = True
+            Chama(j, "btImprimir_Click")
+        End Using
+        FechaTudo()
+        Dim folha = New NPOI.HSSF.UserModel.HSSFWorkbook(New MemoryStream(File.ReadAllBytes(xls))).GetSheetAt(0)
+        Dim l = folha.GetRow(1).Cells.Select(Function(c) c.ToString).ToList
+        Assert.Equal({"Março/2026", "165000", "Escola", "256789012", "TesteReact Ana"}, l.Take(5))
+        Assert.Contains("247.6", l)
+    End Sub
 End Class
