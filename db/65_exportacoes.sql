@@ -249,3 +249,19 @@ CREATE TABLE IF NOT EXISTS `ReactContasContab` (
   `Descricao` VARCHAR(255) NULL,
   `Tipo` VARCHAR(100) NULL
 );
+
+-- The staff files sent to MISI (MenuMISI's log rows).
+CREATE TABLE IF NOT EXISTS `ExportacaoMISILOG` (
+  `PK_ExportacaoMISILOG` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Ano` INT NOT NULL,
+  `DataEnvio` DATETIME NOT NULL,
+  `VersaoSoftware` VARCHAR(100) NULL,
+  `EnviouFicheiro` TINYINT(1) NOT NULL DEFAULT 0,
+  `EnvioSucesso` TINYINT(1) NOT NULL DEFAULT 0,
+  `RelatorioEnvio` TEXT NULL,
+  `ErrosPDF` LONGBLOB NULL,
+  `Ficheiro` LONGBLOB NULL,
+  `NomeFicheiro` VARCHAR(255) NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `EnderecoIP` VARCHAR(100) NULL
+);

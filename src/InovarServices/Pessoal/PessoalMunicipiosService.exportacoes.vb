@@ -203,5 +203,14 @@ Namespace Global.InovarServices.Pessoal
                     .Ficheiro_ZIP = If(IsDBNull(r("Ficheiro")), Nothing, CType(r("Ficheiro"), Byte())), .Nome_FicheiroZIP = Txt(r("NomeFicheiro")), .Utilizador_Programa = Txt(r("UtilizadorLog"))}).ToList
         End Function
 
+        ''' <summary>The files generated for the municipality in a month (Mes 0: the whole year), newest first.</summary>
+        Public Function GetLOGFicheirosGerados(Ano As Integer, Mes As Integer) As List(Of DTOExpPessoalMISILOG)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM LogMunicipioExpFaltas WHERE YEAR(DataEnvio) = @a AND (@m = 0 OR MONTH(DataEnvio) = @m) ORDER BY PK_LogMunicipioExpFaltas DESC",
+                         SQL.Parameter("a", Ano), SQL.Parameter("m", Mes)).Rows.Cast(Of DataRow).Select(
+                Function(r) New DTOExpPessoalMISILOG With {.PK_ExpPessoalMISILOG = CInt(r("PK_LogMunicipioExpFaltas")), .Data_Envio = CDate(r("DataEnvio")).ToString("dd-MM-yyyy HH:mm"),
+                    .Enviou_Ficheiro = True, .Envio_Sucesso = CBool(r("Sucesso")), .Relatorio_Envio = If(Txt(r("Erros")) = "", "Enviado com sucesso", Txt(r("Erros"))),
+                    .Ficheiro_ZIP = If(IsDBNull(r("Ficheiro")), Nothing, CType(r("Ficheiro"), Byte())), .Nome_FicheiroZIP = Txt(r("NomeFicheiro")), .Utilizador_Programa = Txt(r("UtilizadorLog"))}).ToList
+        End Function
+
     End Class
 End Namespace
