@@ -51,6 +51,7 @@ Namespace Global.TaskBarEx
             Threading.Tasks.Task.Run(
                 Sub()
                     Try
+                        System.Web.HttpContext.Current = sessao
                         job()
                     Catch ex As Exception
                         Trace.TraceError(ex.ToString())
@@ -59,7 +60,7 @@ Namespace Global.TaskBarEx
                             Running.Remove(_taskName)
                         End SyncLock
                         ui.Post(Sub(state)
-                                    ' The program's session (UserHelper) goes with the screen's thread, which Mono's posting does not carry.
+                                    ' The program's session (UserHelper) goes with the job and the screen's thread, which Mono does not carry.
                                     System.Web.HttpContext.Current = sessao
                                     Ended()
                                 End Sub, Nothing)

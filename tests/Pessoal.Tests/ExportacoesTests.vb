@@ -368,4 +368,44 @@ Public Class ExportacoesTests
         Assert.Equal({"Março/2026", "165000", "Escola", "256789012", "TesteReact Ana"}, l.Take(5))
         Assert.Contains("247.6", l)
     End Sub
+
+    ''' <summary>JControloAcessosSIGE (municipal portal): the staff member's accesses of the period, as the school's access control (the stand-in the setting names) received them from the readers, fill the grid; one outside the period does not.</summary>
+    <Fact>
+    Public Sub SIGE_AcessosDoPeriodo()
+        Dim sige As New ServidorSIGE(ConfigurationManager.AppSettings("SIGEUrl"))
+        sige.Start()
+        Try
+            Sessao("Escola SIGE")
+            UserHelper.PortalUnicardSIGE = ConfigurationManager.AppSettings("SIGEUrl")
+            Using c As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}
+                c.Headers("Content-Type") = "application/json"
+                For Each a In {"{""nif"":""267890123"",""data"":""2026-03-09T08:15:00"",""pontoAcesso"":""Portaria"",""sentido"":""Entrada""}",
+                               "{""nif"":""267890123"",""data"":""2026-03-09T17:40:00"",""pontoAcesso"":""Portaria"",""sentido"":""Saída""}",
+                               "{""nif"":""267890123"",""data"":""2026-04-01T08:00:00"",""pontoAcesso"":""Portaria"",""sentido"":""Entrada""}"}
+                    c.UploadString(ConfigurationManager.AppSettings("SIGEUrl") & "api/acessos", a)
+                Next
+            End Using
+            FechaTudo()
+            Using j As New JControloAcessosSIGE
+                j.PopulateForm(New List(Of InovarServices.DALDTOs.DTOListaPessoal) From {New InovarServices.DALDTOs.DTOListaPessoal With {.PK_Pessoal = 1, .NumProcesso = 9601, .Nome = "TesteSige Rita", .NIF_Funcionario = "267890123"}})
+                Membro(Of Gizmox.WebGUI.Forms.DateTimePicker)(j, "dtpDataInicioFalta").Value = #3/1/2026#
+                Membro(Of Gizmox.WebGUI.Forms.DateTimePicker)(j, "dtpDataFimFalta").Value = #3/31/2026#
+                Chama(j, "btProcurar_Click")
+                Dim grelha = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(j, "DGAcessos")
+                Dim limite = Date.Now.AddSeconds(20)
+                While grelha.Rows.Count = 0 AndAlso Date.Now < limite
+                    System.Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                Dim linhas = grelha.Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of Gizmox.WebGUI.Forms.DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))).ToList
+                Assert.Equal(2, linhas.Count)
+                Assert.StartsWith("9601|TesteSige Rita|", linhas(0))
+                Assert.EndsWith("|Portaria|Saída", linhas(0))
+                Assert.EndsWith("|Portaria|Entrada", linhas(1))
+            End Using
+        Finally
+            sige.Stop()
+            FechaTudo()
+        End Try
+    End Sub
 End Class

@@ -94,6 +94,14 @@ Namespace Global.InovarServices.Pessoal
             Return res
         End Function
 
+        ''' <summary>The staff with the NIF the IGEFE portal searches for (the portal opens the program on that person).</summary>
+        Public Function GetListaPessoal_PortalIGEFE_NIF(NIF As String) As List(Of DALDTOs.DTOListaPessoal)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, Numproc, Nome, Docente, NumContribuinte, NumeroIdentificacao, (Data_CessacaoFuncao IS NULL OR Data_CessacaoFuncao >= CURDATE()) AS Ativo " &
+                         "FROM Pessoal WHERE NumContribuinte = @nif ORDER BY Nome", SQL.Parameter("nif", Trim(NIF))).Rows.Cast(Of DataRow).Select(Function(r) New DALDTOs.DTOListaPessoal With {
+                            .PK_Pessoal = CInt(r(0)), .NumProcesso = CInt(If(IsDBNull(r(1)), 0, r(1))), .Nome = Txt(r(2)), .Docente = Txt(r(3)), .NIF_Funcionario = Txt(r(4)),
+                            .Campo_Extra = Txt(r(5)), ._FuncionarioAtivo = CBool(r(6))}).ToList
+        End Function
+
     End Class
 
 End Namespace

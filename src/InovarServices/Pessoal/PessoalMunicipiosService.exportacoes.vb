@@ -212,5 +212,32 @@ Namespace Global.InovarServices.Pessoal
                     .Ficheiro_ZIP = If(IsDBNull(r("Ficheiro")), Nothing, CType(r("Ficheiro"), Byte())), .Nome_FicheiroZIP = Txt(r("NomeFicheiro")), .Utilizador_Programa = Txt(r("UtilizadorLog"))}).ToList
         End Function
 
+        ''' <summary>The staff for the municipality's portal: active ones, or those who left.</summary>
+        Public Function GetListaPessoal_PortalMunicipio(Ativos As Boolean) As List(Of DTOListaPessoal)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal, p.Numproc, p.Nome, p.Docente, p.NumContribuinte, p.NumeroFuncionarioMunicipio FROM Pessoal p WHERE " & FuncionarioAtivo & " = @ativo ORDER BY p.Nome",
+                         SQL.Parameter("ativo", Ativos)).Rows.Cast(Of DataRow).Select(Function(r) New DTOListaPessoal With {.PK_Pessoal = CInt(r(0)), .NumProcesso = CInt(If(IsDBNull(r(1)), 0, r(1))),
+                            .Nome = Txt(r(2)), .Docente = Txt(r(3)), .NIF_Funcionario = Txt(r(4)), .Campo_Extra = Txt(r(5)), ._FuncionarioAtivo = Ativos}).ToList
+        End Function
+
+        ''' <summary>
+        ''' The accesses of each staff member between two dates, asked of the school's access control (UserHelper.PortalUnicardSIGE):
+        ''' GET api/assiduidade?nif=&amp;inicio=&amp;fim= answers [{data, pontoAcesso, sentido}].
+        ''' </summary>
+        Public Function GetControloAcessosSIGE_PortalMunicipio(DataInicio As Date, DataFim As Date, progress As Object, ListaPessoal As List(Of DTOListaPessoal)) As Dictionary(Of DTOListaPessoal, List(Of API.SIGEWeb.Models.ApiSigeAssiduidade))
+            Dim res As New Dictionary(Of DTOListaPessoal, List(Of API.SIGEWeb.Models.ApiSigeAssiduidade))
+            If progress IsNot Nothing Then progress.SetMinMax(0, ListaPessoal.Count)
+            Using c As New Net.WebClient With {.Encoding = Encoding.UTF8}
+                For i = 0 To ListaPessoal.Count - 1
+                    Dim f = ListaPessoal(i)
+                    If progress IsNot Nothing Then progress.ReportProgress(i + 1, f.Nome, "")
+                    Dim url = Global.Pessoal.UserHelper.PortalUnicardSIGE.TrimEnd("/"c) & "/api/assiduidade?nif=" & Uri.EscapeDataString(f.NIF_Funcionario) & "&inicio=" & DataInicio.ToString("yyyy-MM-dd") & "&fim=" & DataFim.ToString("yyyy-MM-dd")
+                    Dim acessos = Newtonsoft.Json.Linq.JArray.Parse(c.DownloadString(url)).Select(Function(a) New API.SIGEWeb.Models.ApiSigeAssiduidade With {
+                        .Data = a("data").ToObject(Of Date)(), .PontoAcesso = CStr(a("pontoAcesso")), .Sentido = CStr(a("sentido"))}).ToList
+                    If acessos.Count > 0 Then res(f) = acessos
+                Next
+            End Using
+            Return res
+        End Function
+
     End Class
 End Namespace

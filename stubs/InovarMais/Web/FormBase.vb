@@ -119,6 +119,7 @@ Namespace Global.InovarMais.Core.Web
             Threading.Tasks.Task.Run(
                 Sub()
                     Try
+                        System.Web.HttpContext.Current = _sessao
                         work()
                     Catch ex As Exception
                         Trace.TraceError(ex.ToString())
@@ -130,7 +131,7 @@ Namespace Global.InovarMais.Core.Web
 
         Public Sub Finish()
             Dim done = Threading.Interlocked.Exchange(_done, Nothing)
-            ' The program's session (UserHelper) goes with the screen's thread, which Mono's posting does not carry.
+            ' The program's session (UserHelper) goes with the work and the screen's thread, which Mono does not carry.
             If done IsNot Nothing Then _ui.Post(Sub(state)
                                                     System.Web.HttpContext.Current = _sessao
                                                     done()
