@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the program: MariaDB loaded from db/, the build, then Pessoal.exe under Mono
-# (under Xvfb where there is no display), with the local stand-ins of the outside services (SIOE, IGEFE, SIGA).
+# (under Xvfb where there is no display), with the local stand-ins of the outside services (SIOE, IGEFE, SIGA, SIGE).
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
