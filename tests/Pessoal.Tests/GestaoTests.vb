@@ -369,6 +369,40 @@ Public Class GestaoTests
     End Sub
 
     ''' <summary>
+    ''' Gestão » Balanço Social, table 2 as the user sees it: the staff made in a category are counted
+    ''' in their age brackets by sex, and a double-click on the category lists them.
+    ''' </summary>
+    <Fact>
+    Public Sub BalancoSocial_Quadro2ContaEListaOPessoal()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc IN (-941, -942); DELETE FROM CategoriasProfissionais WHERE PK_Categoria = 9941; " &
+              "INSERT INTO CategoriasProfissionais (PK_Categoria, Categoria) VALUES (9941, 'Categoria Teste Gestão'); " &
+              "INSERT INTO Pessoal (Nome, Numproc, Sexo, DataNascimento, FK_CategoriaProfissional) VALUES ('Ana Teste', -941, 'F', '1980-05-01', 9941), ('Rui Teste', -942, 'M', '1999-05-01', 9941)")
+        Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
+        Try
+            Dim ecra As New TabBalSocQ2
+            janela.Controls.Add(ecra)
+            janela.Show()
+            ecra.PopulateForm(2026, 12, False, Date.MinValue)
+            Dim grelha = ecra.Controls.Find("DGPessoal", True).OfType(Of Gizmox.WebGUI.Forms.DataGridView)().Single()
+            Dim linha = grelha.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOMapaDGAEPQuadro4).Nome_Categoria = "Categoria Teste Gestão")
+            Dim q = CType(linha.Tag, InovarServices.DALDTOsPESSOAL.DTOMapaDGAEPQuadro4)
+            Assert.Equal(1, q.I4549_F)
+            Assert.Equal(1, q.I2529_M)
+            Assert.Equal(2, q.Total_Total)
+            grelha.CurrentCell = linha.Cells(0)
+            ecra.GetType().GetMethod("DGPessoal_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ecra, {grelha, New Gizmox.WebGUI.Forms.DataGridViewCellEventArgs(0, linha.Index)})
+            Dim lista = Windows.Forms.Application.OpenForms.OfType(Of JRelFuncionarios)().Single()
+            Assert.Equal({"Ana Teste", "Rui Teste"}, lista.Controls.Find("DGFuncionarios", True).OfType(Of Gizmox.WebGUI.Forms.DataGridView)().Single().Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+            lista.Close()
+        Finally
+            janela.Close()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc IN (-941, -942); DELETE FROM CategoriasProfissionais WHERE PK_Categoria = 9941")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
     ''' a personal document is found by its recipient; a deleted one is gone.
