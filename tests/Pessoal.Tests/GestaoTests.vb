@@ -403,6 +403,37 @@ Public Class GestaoTests
     End Sub
 
     ''' <summary>
+    ''' Gestão » SIOE, map 3.1 as the user sees it: the month's salaries of the staff made are summed
+    ''' per category (staff, base pay, hours) and the totals show under the grid.
+    ''' </summary>
+    <Fact>
+    Public Sub SIOE_Quadro31SomaOsVencimentosDoMes()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Numproc IN (-951, -952); DELETE FROM CategoriasProfissionais WHERE PK_Categoria = 9951; " &
+              "INSERT INTO CategoriasProfissionais (PK_Categoria, Categoria) VALUES (9951, 'Categoria SIOE Teste'); " &
+              "INSERT INTO Pessoal (Nome, Numproc, Sexo, Docente, FK_CategoriaProfissional) VALUES ('Eva Teste', -951, 'F', 'N', 9951), ('Luís Teste', -952, 'M', 'N', 9951)")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, VencimentoBase, HorarioSemanal, DataCriacao) " &
+              "SELECT 1, PK_Pessoal, 2031, 3, 111, 1, 1000.5, 35, NOW() FROM Pessoal WHERE Numproc IN (-951, -952)")
+        Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
+        Try
+            Dim ecra As New TabQuadro31
+            janela.Controls.Add(ecra)
+            janela.Show()
+            ecra.PopulateForm(2031, 3, 1)
+            Dim grelha = ecra.Controls.Find("DGPessoal", True).OfType(Of Gizmox.WebGUI.Forms.DataGridView)().Single()
+            Dim q = grelha.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOMapaDGAEPQuadro31)).Single(Function(x) x.Nome_Categoria = "Categoria SIOE Teste")
+            Assert.Equal(2, q.Numero_Func)
+            Assert.Equal(2001.0, q.Total_RemunBase)
+            Assert.Equal(303.34, q.Total_HorasRemun, 2)
+            Assert.Equal("2", ecra.Controls.Find("txtTotalFunc", True)(0).Text)
+        Finally
+            janela.Close()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE v FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE p.Numproc IN (-951, -952); DELETE FROM Pessoal WHERE Numproc IN (-951, -952); DELETE FROM CategoriasProfissionais WHERE PK_Categoria = 9951")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
     ''' a personal document is found by its recipient; a deleted one is gone.
