@@ -433,6 +433,30 @@ Public Class GestaoTests
         End Try
     End Sub
 
+    ''' <summary>Gestão as the user opens it: the menu loads its first tables, and the Documentos tab, opened, holds the documents' screens.</summary>
+    <Fact>
+    Public Sub MenuGestao_AbreEOsDocumentos()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        UserHelper.AnoCivilAtivoNaSessao = UserHelper.AnoCivilPrograma   ' as the window's header sets it
+        Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
+        Try
+            Dim menu As New MenuGestao
+            janela.Controls.Add(menu)
+            janela.Show()
+            menu.PopulateForm()
+            Dim separadores = menu.Controls.Find("TabGestao", True).OfType(Of Gizmox.WebGUI.Forms.TabControl)().Single()
+            Dim documentos = menu.Controls.Find("tabDocumentos", True).OfType(Of Windows.Forms.TabPage)().Single()
+            separadores.SelectedTab = documentos
+            Dim hub = documentos.Controls.OfType(Of MenuDocumentos)().Single()
+            Assert.NotEmpty(hub.Controls.Find("Categorias", True))
+        Finally
+            janela.Close()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Gestão » Documentos: a document saved in a category (GestorDocumentos.btnSave) takes the next
     ''' number, is listed under its category and found by SearchDocumentos by title, number and issuer;
