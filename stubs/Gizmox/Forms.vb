@@ -4510,6 +4510,20 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Function
     End Class
 
+    ''' <summary>A grid's rows: under no filter the first row is the first row, as in WinForms (Mono's answers -1).</summary>
+    Public Class DataGridViewRowCollection
+        Inherits SWF.DataGridViewRowCollection
+
+        Public Sub New(grid As SWF.DataGridView)
+            MyBase.New(grid)
+        End Sub
+
+        Public Shadows Function GetFirstRow(includeFilter As DataGridViewElementStates) As Integer
+            If includeFilter = DataGridViewElementStates.None Then Return If(Count > 0, 0, -1)
+            Return MyBase.GetFirstRow(CType(includeFilter, SWF.DataGridViewElementStates))
+        End Function
+    End Class
+
     Public Class DataGridView
         Inherits SWF.DataGridView
         Implements Control
@@ -4534,6 +4548,17 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Sub New()
             RowTemplate = New DataGridViewRow()
         End Sub
+
+        Protected Overrides Function CreateRowsInstance() As SWF.DataGridViewRowCollection
+            Return New DataGridViewRowCollection(Me)
+        End Function
+
+        ''' <summary>The rows, with WinForms' answer to GetFirstRow.</summary>
+        Public Shadows ReadOnly Property Rows As DataGridViewRowCollection
+            Get
+                Return DirectCast(MyBase.Rows, DataGridViewRowCollection)
+            End Get
+        End Property
 
         ''' <summary>Whether the grid pages its rows itself.</summary>
         Public Property UseInternalPaging As Boolean
