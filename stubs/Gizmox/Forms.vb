@@ -4737,14 +4737,16 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Height = value
             End Set
         End Property
+        ''' <summary>A grid holds no controls of the screen: the WinForms scroll bars inside it are not WebGUI controls.</summary>
+        Private ReadOnly _semControlos As New Control.ControlCollection(New SWF.Control())
         Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
             Get
-                Return Controls
+                Return _semControlos
             End Get
         End Property
         Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
             Get
-                Return HasChildren
+                Return False
             End Get
         End Property
         Private Property Control_Parent As SWF.Control Implements Control.Parent
