@@ -244,3 +244,6 @@ CREATE TABLE IF NOT EXISTS `GuiasDescontoVencimento` (
   `TipoRendimentoIRS` VARCHAR(5) NULL,
   `Utilizador` VARCHAR(255) NULL
 );
+
+-- A funds request's payment date (the month's salaries are paid once it has one).
+ALTER TABLE `RequisicaoFundos` ADD COLUMN IF NOT EXISTS `Data_Pagamento` DATETIME NULL;

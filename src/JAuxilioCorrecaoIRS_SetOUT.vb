@@ -111,7 +111,7 @@ Partial Public Class JAuxilioCorrecaoIRS_SetOUT
         If (DGAbonos.Rows.Count <> 0) Then
             Me.Cursor = Cursors.WaitCursor
 
-            Dim dt As data.DataTable = New data.DataTable()
+            Dim dt As System.Data.DataTable = New System.Data.DataTable()
             dt.Columns.Add("Processo", GetType(System.Int32))
             dt.Columns.Add("Nome", GetType(System.String))
             dt.Columns.Add("Desconto_do_Tributavel_atual", GetType(System.String))
