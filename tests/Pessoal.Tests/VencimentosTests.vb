@@ -1,4 +1,6 @@
+Imports System.Web
 Imports InovarMais.Core
+Imports Pessoal.Vars
 Imports InovarServices.DALDTOs
 Imports InovarServices.GLOBAL_
 Imports InovarServices.Pessoal
@@ -221,7 +223,7 @@ Public Class VencimentosTests
         Assert.Equal(1, folhas.DaUltimoNumeroGuia(Escola, Ano, 111))
         folhas.CriaGuiasDescontoVencimentosAutomaticas(Escola, Ano, 3, New List(Of Integer) From {111}, #2091-03-23#, 7, "")
         Dim guias = folhas.DaGuiasDescontosVencimentos(Escola, Ano, 3, 111)
-        Assert.Equal("7:3:57.27,8:5:160,9:12:180", String.Join(",", guias.Select(Function(g) g.Numero_Guia & ":" & g.FK_Desconto & ":" & g.Valor_Guia.ToString(Globalization.CultureInfo.InvariantCulture))))
+        Assert.Equal("7:3:57.27,8:5:160,9:12:180", String.Join(",", guias.Select(Function(g) g.Numero_Guia & ":" & g.FK_Desconto & ":" & g.Valor_Guia.ToString(System.Globalization.CultureInfo.InvariantCulture))))
         Assert.Equal("23-03-2091", guias(0).Data_Guia)
         Assert.Equal(10, folhas.DaUltimoNumeroGuia(Escola, Ano, 111))
         Assert.True(folhas.VerificaNumeroGuiaJaExiste(0, Escola, Ano, 111, 8))
@@ -253,6 +255,41 @@ Public Class VencimentosTests
         Assert.Equal(180.0, v.Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 12).Valor_Desconto)
         Assert.Empty(New VencimentosService().DaVencimentoFuncionario(Escola, Pessoa, Ano, 3, 242, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False).Vencimentos_Abonos.Where(Function(a) a.Tipo_Abono = 2))
         Assert.Equal(22, VencimentosService.DiasUteis(2026, 4))
+    End Sub
+
+    ''' <summary>TabVencimento through its own buttons: computed on opening, saved by Gravar, deleted by Apagar after the Sim.</summary>
+    <Fact>
+    Public Sub TabVencimento_CalculaGravaEApagaPelosBotoes()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Variaveis.CarregaVariaveisGlobais()
+        Dim escola = UserHelper.IDDaEscola
+        Const P As Integer = 95101
+        SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM VencimentosAbonos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
+            "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
+            "DELETE FROM Vencimentos WHERE FK_Pessoal = @p; DELETE FROM PessoalDescontos WHERE IDFuncionario = @p; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p;" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Rui Teste', 9101, 'S', 1, 9167, 0, 2);" &
+            "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2025-09-01', 22, 22);" &
+            "DELETE FROM TabelaIndices WHERE Indice = 9167; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2026, 1, 9167, 2000);" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 12);", SQL.Parameter("p", P))
+        Dim util As New UtilVencimentosService
+        util.GravaMesActivoVencimento(escola, 2026, 3)
+        UserHelper.VencimentosAnoActivo = 2026 : UserHelper.VencimentosMesActivo = 3
+        Dim tv As New TabVencimento With {.FK_Pessoal = P, .PessoalDocente = True, .HorarioRegBioFF111 = 22}
+        tv.PreencheComboAnos()
+        tv.PopulateForm(2026, 3)
+        Dim txt = Function(n As String) tv.Controls.Find(n, True).Single().Text
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(1780), txt("txtTotalReceber"))
+        Assert.Equal("(Vencimento Não Processado)", txt("lbGravacao"))
+        CType(tv.Controls.Find("btnGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Assert.True(util.CheckVencimentoJaProcessado(escola, P, 2026, 3))
+        Assert.StartsWith("(Criado em ", txt("lbGravacao"))
+        CType(tv.Controls.Find("btnApagar", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim msg = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
+        msg.Controls.OfType(Of System.Windows.Forms.Control)().SelectMany(Function(c) c.Controls.OfType(Of System.Windows.Forms.Button)().Concat({TryCast(c, System.Windows.Forms.Button)})).First(Function(b) b IsNot Nothing AndAlso b.Text.Contains("Sim")).PerformClick()
+        Assert.False(util.CheckVencimentoJaProcessado(escola, P, 2026, 3))
     End Sub
 
 End Class
