@@ -4316,6 +4316,16 @@ Namespace Global.Gizmox.WebGUI.Forms
     Public Class MaskedTextBox
         Inherits SWF.MaskedTextBox
         Implements Control
+
+        ''' <summary>The text; an empty value bound to the box (a NULL column) shows as no text, as in WebGUI.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = If(value, "")
+            End Set
+        End Property
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
@@ -5149,6 +5159,13 @@ Namespace Global.Gizmox.WebGUI.Forms
 
     Public Class TreeNode
         Inherits SWF.TreeNode
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(text As String)
+            MyBase.New(text)
+        End Sub
     End Class
 
     Public Class ToolTip
