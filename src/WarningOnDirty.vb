@@ -8,11 +8,8 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class WarningOnDirty
 
-    ''' <summary>The warning look; the stand-in of the web skins has no templates, so it is a colour.</summary>
-    Private Shared ReadOnly CorAviso As Color = Color.LightCoral
-
-    Private _ControloAviso As Control
-    Private _CorOriginal As Color
+    Private _ControloAviso As Gizmox.WebGUI.Forms.Control
+    Private _TemplateOriginal As String
     Private _Template As String = "AlertGravar"
     Private _AvisosAtivos As Boolean = True
     Private _IsInEditMode As Boolean
@@ -27,12 +24,12 @@ Public Class WarningOnDirty
         End Set
     End Property
 
-    Public Sub SetWarningControl(ByVal Controlo As Control)
+    Public Sub SetWarningControl(ByVal Controlo As Gizmox.WebGUI.Forms.Control)
         _ControloAviso = Controlo
-        _CorOriginal = Controlo.BackColor
+        _TemplateOriginal = Controlo.CustomTemplate
     End Sub
 
-    ''' <summary>The name of the warning look ("AlertGravarOK", ...); here every look is the warning colour.</summary>
+    ''' <summary>The name of the warning look, a routine of the control's styler ("AlertGravarOK", ...).</summary>
     Public Sub SetWarningCostumeTemplate(ByVal Template As String)
         _Template = Template
     End Sub
@@ -40,7 +37,7 @@ Public Class WarningOnDirty
     ''' <summary>Back to no unsaved changes: the save control gets its own look again.</summary>
     Public Sub SetOriginalWarningControlTemplate()
         _IsInEditMode = False
-        If _ControloAviso IsNot Nothing Then _ControloAviso.BackColor = _CorOriginal
+        MostraTemplate(_TemplateOriginal)
     End Sub
 
     Public Sub SetWarningsToEnableTo(ByVal Ativos As Boolean)
@@ -103,6 +100,12 @@ Public Class WarningOnDirty
 
     Private Sub MarcaAlterado()
         _IsInEditMode = True
-        If _ControloAviso IsNot Nothing Then _ControloAviso.BackColor = CorAviso
+        MostraTemplate(_Template)
+    End Sub
+
+    Private Sub MostraTemplate(ByVal Template As String)
+        If _ControloAviso Is Nothing Then Return
+        _ControloAviso.CustomTemplate = Template
+        _ControloAviso.ForceApply()
     End Sub
 End Class

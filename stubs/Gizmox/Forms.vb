@@ -17,9 +17,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -194,9 +194,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -413,9 +413,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -632,9 +632,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -851,9 +851,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1066,9 +1066,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
         End Sub
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1254,9 +1254,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1442,9 +1442,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1630,9 +1630,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1814,9 +1814,9 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2002,9 +2002,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2178,9 +2178,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2367,9 +2367,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2568,9 +2568,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2759,9 +2759,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             ResumeLayout()
         End Sub
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2953,9 +2953,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3175,9 +3175,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3408,9 +3408,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3595,9 +3595,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3773,9 +3773,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3950,9 +3950,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -4149,9 +4149,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -4356,9 +4356,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -4650,9 +4650,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -4945,9 +4945,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>

@@ -138,13 +138,14 @@ Public Class UiHelpersTests
         Dim Nome As New Gizmox.WebGUI.Forms.TextBox
         Dim Ativo As New Gizmox.WebGUI.Forms.CheckBox
         Dim Grupo As New Gizmox.WebGUI.Forms.GroupBox
-        Dim Gravar As New Gizmox.WebGUI.Forms.Button
+        Dim Gravar As New Gizmox.WebGUI.Forms.Button With {.CustomTemplate = "BtGravarComTexto_Style"}
         Grupo.Controls.Add(Ativo)
         Ecra.Controls.AddRange(New Control() {Nome, Grupo, Gravar})
-        Dim CorOriginal As Color = Gravar.BackColor
+        Gravar.ForceApply()
 
         Dim Aviso As New WarningOnDirty
         Aviso.SetWarningControl(Gravar)
+        Aviso.SetWarningCostumeTemplate("AlertGravarComTexto")
         Aviso.SetControlsToHandlerWhenDirty(Ecra)
 
         ' Filling the screen in code does not count.
@@ -152,17 +153,18 @@ Public Class UiHelpersTests
         Nome.Text = "Ana"
         Aviso.SetWarningsToEnableTo(True)
         Assert.False(Aviso.IsInEditMode)
-        Assert.Equal(CorOriginal, Gravar.BackColor)
+        Assert.Equal(Color.White, Gravar.BackColor)
 
         ' A field inside a group box counts.
         Ativo.Checked = True
         Assert.True(Aviso.IsInEditMode)
-        Assert.NotEqual(CorOriginal, Gravar.BackColor)
+        Assert.Equal(Color.Red, Gravar.BackColor)
 
         ' After saving, the save button looks as before.
         Aviso.SetOriginalWarningControlTemplate()
         Assert.False(Aviso.IsInEditMode)
-        Assert.Equal(CorOriginal, Gravar.BackColor)
+        Assert.Equal(Color.White, Gravar.BackColor)
+        Assert.Equal("Guardar", Gravar.Text)
 
         ' A field no longer watched does not count.
         Aviso.RemoveControlToHandlerWhenDirty(Nome)

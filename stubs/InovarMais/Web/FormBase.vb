@@ -9,6 +9,12 @@ Namespace Global.InovarMais.Core.Web
         Inherits Gizmox.WebGUI.Forms.Form
         Private ReadOnly _tasks As New AsyncTasks()
 
+        ''' <summary>On opening, each control takes the look its CustomTemplate names.</summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            Style.Estilos.AplicaATodos(Me)
+            MyBase.OnLoad(e)
+        End Sub
+
         Public Sub SendFile(path As String, Optional fileName As String = Nothing, Optional contentType As DownloadContentType = DownloadContentType.Default)
             Downloads.Save(File.ReadAllBytes(path), If(fileName, IO.Path.GetFileName(path)))
         End Sub
@@ -46,6 +52,12 @@ Namespace Global.InovarMais.Core.Web
     Public Class UserControlBase
         Inherits Gizmox.WebGUI.Forms.UserControl
         Private ReadOnly _tasks As New AsyncTasks()
+
+        ''' <summary>On opening, each control takes the look its CustomTemplate names.</summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            Style.Estilos.AplicaATodos(Me)
+            MyBase.OnLoad(e)
+        End Sub
 
         Public Sub SendFile(path As String, Optional fileName As String = Nothing, Optional contentType As DownloadContentType = DownloadContentType.Default)
             Downloads.Save(File.ReadAllBytes(path), If(fileName, IO.Path.GetFileName(path)))
