@@ -17,9 +17,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -194,9 +194,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -413,9 +413,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -632,9 +632,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -851,9 +851,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1066,9 +1066,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             BorderStyles.Paint(Me, e.Graphics, _borderStyle, _borderColor, _borderWidth)
         End Sub
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1254,9 +1254,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1442,9 +1442,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1630,9 +1630,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -1814,9 +1814,9 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Property
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2002,9 +2002,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2178,9 +2178,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2367,9 +2367,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2568,9 +2568,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2759,9 +2759,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             ResumeLayout()
         End Sub
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -2953,9 +2953,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3175,9 +3175,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3408,9 +3408,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3595,9 +3595,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3773,9 +3773,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -3950,9 +3950,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -4149,9 +4149,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -4316,6 +4316,16 @@ Namespace Global.Gizmox.WebGUI.Forms
     Public Class MaskedTextBox
         Inherits SWF.MaskedTextBox
         Implements Control
+
+        ''' <summary>The text; an empty value bound to the box (a NULL column) shows as no text, as in WebGUI.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = If(value, "")
+            End Set
+        End Property
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
@@ -4346,9 +4356,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -4510,6 +4520,20 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Function
     End Class
 
+    ''' <summary>A grid's rows: under no filter the first row is the first row, as in WinForms (Mono's answers -1).</summary>
+    Public Class DataGridViewRowCollection
+        Inherits SWF.DataGridViewRowCollection
+
+        Public Sub New(grid As SWF.DataGridView)
+            MyBase.New(grid)
+        End Sub
+
+        Public Shadows Function GetFirstRow(includeFilter As DataGridViewElementStates) As Integer
+            If includeFilter = DataGridViewElementStates.None Then Return If(Count > 0, 0, -1)
+            Return MyBase.GetFirstRow(CType(includeFilter, SWF.DataGridViewElementStates))
+        End Function
+    End Class
+
     Public Class DataGridView
         Inherits SWF.DataGridView
         Implements Control
@@ -4534,6 +4558,17 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Sub New()
             RowTemplate = New DataGridViewRow()
         End Sub
+
+        Protected Overrides Function CreateRowsInstance() As SWF.DataGridViewRowCollection
+            Return New DataGridViewRowCollection(Me)
+        End Function
+
+        ''' <summary>The rows, with WinForms' answer to GetFirstRow.</summary>
+        Public Shadows ReadOnly Property Rows As DataGridViewRowCollection
+            Get
+                Return DirectCast(MyBase.Rows, DataGridViewRowCollection)
+            End Get
+        End Property
 
         ''' <summary>Whether the grid pages its rows itself.</summary>
         Public Property UseInternalPaging As Boolean
@@ -4615,9 +4650,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -4712,14 +4747,16 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Height = value
             End Set
         End Property
+        ''' <summary>A grid holds no controls of the screen: the WinForms scroll bars inside it are not WebGUI controls.</summary>
+        Private ReadOnly _semControlos As New Control.ControlCollection(New SWF.Control())
         Private ReadOnly Property Control_Controls As SWF.Control.ControlCollection Implements Control.Controls
             Get
-                Return Controls
+                Return _semControlos
             End Get
         End Property
         Private ReadOnly Property Control_HasChildren As Boolean Implements Control.HasChildren
             Get
-                Return HasChildren
+                Return False
             End Get
         End Property
         Private Property Control_Parent As SWF.Control Implements Control.Parent
@@ -4908,9 +4945,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
-        ''' <summary>Applies the control's template again (the stand-in draws no templates, so it repaints).</summary>
+        ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
-            Invalidate()
+            InovarMais.Core.Web.Style.Estilos.Aplica(Me)
         End Sub
 
         ''' <summary>Drops the actions the browser side had registered for the control (there are none on the desktop).</summary>
@@ -5122,6 +5159,13 @@ Namespace Global.Gizmox.WebGUI.Forms
 
     Public Class TreeNode
         Inherits SWF.TreeNode
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(text As String)
+            MyBase.New(text)
+        End Sub
     End Class
 
     Public Class ToolTip
