@@ -408,4 +408,46 @@ Public Class ExportacoesTests
             FechaTudo()
         End Try
     End Sub
+
+    ''' <summary>MenuFuncionariosEVVOTOR's staff export: the ticked staff go into the V08 and ADM workbooks of the school's zip; a ticked one with no municipality number stops it with the list of such staff.</summary>
+    <Fact>
+    Public Sub EVVOTOR_LivrosV08EADM()
+        Sessao("Escola EVVOTOR")
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteEvv %'")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, NumeroFuncionarioMunicipio) VALUES (9701, 'TesteEvv Ines', 'N', '278901234', '812'), (9702, 'TesteEvv Joao', 'N', '289012345', NULL)")
+        Dim zip = Download("Escola_EVVOTOR.zip")
+        File.Delete(zip)
+        FechaTudo()
+        Using ecra As New MenuFuncionariosEVVOTOR
+            ecra.PopulateForm()
+            Dim grelha = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(ecra, "DGFuncionarios")
+            Dim coluna = Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtExpImp").Index
+            For Each sem In {True, False}
+                For Each r As Gizmox.WebGUI.Forms.DataGridViewRow In grelha.Rows
+                    Dim n = CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).Nome
+                    r.Cells(coluna).Value = (n = "TesteEvv Ines" OrElse (sem AndAlso n = "TesteEvv Joao"))
+                Next
+                Chama(ecra, "btListagemFunc_Click")
+                Dim limite = Date.Now.AddSeconds(20)
+                While Not File.Exists(zip) AndAlso Abertos(Of MyOKMessageBox)().Count = 0 AndAlso Date.Now < limite
+                    System.Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                If sem Then
+                    Assert.Contains("Sem número de município: TesteEvv Joao", Assert.Single(Abertos(Of MyOKMessageBox)()).ConteudoMensagem)
+                    Assert.False(File.Exists(zip))
+                    FechaTudo()
+                End If
+            Next
+        End Using
+        Using z As New ZipFile(zip)
+            Dim nomes = z.Cast(Of ZipEntry).Select(Function(e) e.Name).OrderBy(Function(n) n).ToList
+            Assert.Equal(2, nomes.Count)
+            Assert.StartsWith("ADM_Entidade_", nomes(0))
+            Assert.StartsWith("V08_Entidade_", nomes(1))
+            Dim v08 = New NPOI.XSSF.UserModel.XSSFWorkbook(z.GetInputStream(z.GetEntry(nomes(1)))).GetSheetAt(0)
+            Assert.Equal(1, v08.LastRowNum)
+            Assert.Equal({"812", "TesteEvv Ines", "278901234"}, v08.GetRow(1).Cells.Take(3).Select(Function(c) c.ToString))
+        End Using
+    End Sub
 End Class
