@@ -450,4 +450,40 @@ Public Class ExportacoesTests
             Assert.Equal({"812", "TesteEvv Ines", "278901234"}, v08.GetRow(1).Cells.Take(3).Select(Function(c) c.ToString))
         End Using
     End Sub
+
+    ''' <summary>The LORRIRIA absences file (MenuFuncionariosMunicipios): each absence goes with the code the link table gives its type, the Social Security one for staff with an 11-digit SS number and the CGA one for the others.</summary>
+    <Fact>
+    Public Sub LORRIRIA_FaltasComCodigoSSouCGA()
+        Sessao("Escola LORRIRIA")
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("pt-PT")
+        Try
+            For Each s In {"DELETE ff FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome LIKE 'TesteLor %'",
+                           "DELETE FROM Pessoal WHERE Nome LIKE 'TesteLor %'",
+                           "INSERT INTO Pessoal (Numproc, Nome, Docente, NumeroFuncionarioMunicipio, NumeroSS_DescontaCGA) VALUES (9801, 'TesteLor SS', 'N', '901', '12345678901'), (9802, 'TesteLor CGA', 'S', '902', '7654321')",
+                           "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Horas) SELECT PK_Pessoal, 56, '2026-03-10', 0 FROM Pessoal WHERE Nome LIKE 'TesteLor %'",
+                           "REPLACE INTO LigacaoFaltasLORRIRIA (FK_Falta, CodigoSS, CodigoCGA) VALUES (56, 'SS-FER', 'CGA-FER')"}
+                SQL.X(SQL.BdItem.Pessoal, s)
+            Next
+            Dim txt = Download("Escola_LORRIRIA_Faltas_2026-03-01_2026-03-31.txt")
+            File.Delete(txt)
+            FechaTudo()
+            Using ecra As New MenuFuncionariosMunicipios
+                ecra.PopulateForm()
+                Dim grelha = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(ecra, "DGFuncionarios")
+                Dim coluna = Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtExpImp").Index
+                For Each r As Gizmox.WebGUI.Forms.DataGridViewRow In grelha.Rows
+                    r.Cells(coluna).Value = CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).Nome.StartsWith("TesteLor ")
+                Next
+                Membro(Of Gizmox.WebGUI.Forms.MaskedTextBox)(ecra, "txtDataInicioLORRIRIA").Text = "01-03-2026"
+                Membro(Of Gizmox.WebGUI.Forms.MaskedTextBox)(ecra, "txtDataFimLORRIRIA").Text = "31-03-2026"
+                Chama(ecra, "btListagemFaltasLORRIRIA_Click")
+                Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+            End Using
+            Assert.Equal({"901;10-03-2026;SS-FER;1;0", "902;10-03-2026;CGA-FER;1;0"}, File.ReadAllText(txt).Split({vbCrLf}, StringSplitOptions.None).OrderBy(Function(l) l))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            FechaTudo()
+        End Try
+    End Sub
 End Class

@@ -51,7 +51,7 @@ Namespace Global.InovarServices.LocalServiceAgent
                     "WHERE ff.Id_Funcionario IN (" & pks & ") AND DATE(ff.Data_Falta) BETWEEN @d1 AND @d2 ORDER BY p.Nome, ff.Data_Falta", SQL.Parameter("d1", DataIni.Date), SQL.Parameter("d2", DataFim.Date))
                 ficheiros.Add(Tuple.Create("Assiduidade.txt", Ficheiro("NIF;Data;CodigoFalta;Dias;Horas", f.Rows.Cast(Of DataRow).Select(Function(r)
                     enviados(CInt(r("Id_Funcionario")))._FichFaltas = True
-                    Return String.Join(";", Txt(r("NumContribuinte")), Dt(r("Data_Falta")), Txt(r("Letra")), CDec(r("Dias")).ToString(Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString(Globalization.CultureInfo.InvariantCulture))
+                    Return String.Join(";", Txt(r("NumContribuinte")), Dt(r("Data_Falta")), Txt(r("Letra")), CDec(r("Dias")).ToString("0.##", Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString("0.##", Globalization.CultureInfo.InvariantCulture))
                 End Function).ToList)))
             End If
             If Vencimentos Then

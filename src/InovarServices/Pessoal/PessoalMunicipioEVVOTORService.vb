@@ -96,7 +96,7 @@ Namespace Global.InovarServices.Pessoal
                 Dim codigo = If(cga, Txt(r("CodigoCGA")), Txt(r("CodigoSS")))
                 If AusEvsJust AndAlso codigo = "" Then Continue For
                 res.Add(String.Join(";", Txt(r("NumeroFuncionarioMunicipio")), CDate(r("Data")).ToString("dd-MM-yyyy"), If(codigo = "", Txt(r("Letra")), codigo),
-                                    CDec(r("Dias")).ToString(Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString(Globalization.CultureInfo.InvariantCulture)))
+                                    CDec(r("Dias")).ToString("0.##", Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString("0.##", Globalization.CultureInfo.InvariantCulture)))
                 enviadas.Add(CInt(r("PK_FaltaFuncionario")))
             Next
             If Atualiza AndAlso enviadas.Count > 0 Then

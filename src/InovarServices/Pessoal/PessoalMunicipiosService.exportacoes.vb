@@ -118,7 +118,7 @@ Namespace Global.InovarServices.Pessoal
             Dim linhas As New List(Of String) From {"NumeroMunicipio;NIF;Data;CodigoFalta;Falta;Dias;Horas"}
             For Each r As DataRow In FaltasDe(LFunc.Select(Function(f) f.PK_Pessoal), DataInicio, DataFim, Atualiza).Rows
                 linhas.Add(String.Join(";", Txt(r("NumeroMunicipio")), Txt(r("NIF")), CDate(r("Data")).ToString("yyyy-MM-dd"), Txt(r("CodigoFalta")), Txt(r("Falta")),
-                                       CDec(r("Dias")).ToString(Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString(Globalization.CultureInfo.InvariantCulture)))
+                                       CDec(r("Dias")).ToString("0.##", Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString("0.##", Globalization.CultureInfo.InvariantCulture)))
             Next
             Return linhas
         End Function
@@ -127,7 +127,7 @@ Namespace Global.InovarServices.Pessoal
         Public Function GetFaltasParaMunicipio_ELO(LFunc As List(Of DTOListaPessoal), DataInicio As Date, DataFim As Date, Atualiza As Boolean) As List(Of String)
             Return FaltasDe(LFunc.Select(Function(f) f.PK_Pessoal), DataInicio, DataFim, Atualiza).Rows.Cast(Of DataRow).Select(Function(r) String.Join(";",
                 Txt(r("NumeroMunicipio")), Txt(r("Nome")), CDate(r("Data")).ToString("dd-MM-yyyy"), Txt(r("CodigoFalta")),
-                CDec(r("Dias")).ToString(Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString(Globalization.CultureInfo.InvariantCulture))).ToList
+                CDec(r("Dias")).ToString("0.##", Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString("0.##", Globalization.CultureInfo.InvariantCulture))).ToList
         End Function
 
         ''' <summary>The staff list for Medidata: the staff (Item1, sheet Modelo_V1) and their children (Item2).</summary>
