@@ -486,4 +486,20 @@ Public Class ExportacoesTests
             FechaTudo()
         End Try
     End Sub
+
+    ''' <summary>MenuIGEFESEPA for a month whose bank file was not saved: the code's message names the month and nothing is built or logged.</summary>
+    <Fact>
+    Public Sub SEPA_SemFicheiroDoBancoNaoExporta()
+        Using ecra = EcraSEPA()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE l FROM LinhaFicheiroBanco l JOIN FicheiroBanco f ON f.PK_FicheiroBanco = l.FK_FicheiroBanco WHERE f.FK_Escola = 9650")
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FicheiroBanco WHERE FK_Escola = 9650")
+            Membro(Of Gizmox.WebGUI.Forms.DateTimePicker)(ecra, "dtpDiaTransferencia").Value = #4/6/2026#
+            Chama(ecra, "BtEnviar_Click")
+            Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+            Assert.Equal("Ainda não gravou o ficheiro para o banco do mês " & Utils.DaNomeMes(3, False) & " (verifique o menu 'Banco')", Assert.Single(Abertos(Of MyOKMessageBox)()).ConteudoMensagem)
+            Assert.Empty(Abertos(Of JIGEFESepaDetails)())
+        End Using
+        Assert.Equal(0, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM ExportacaoIGEFESepa WHERE FK_Escola = 9650").Rows(0)(0)))
+        FechaTudo()
+    End Sub
 End Class
