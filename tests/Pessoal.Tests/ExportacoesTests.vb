@@ -502,4 +502,43 @@ Public Class ExportacoesTests
         Assert.Equal(0, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM ExportacaoIGEFESepa WHERE FK_Escola = 9650").Rows(0)(0)))
         FechaTudo()
     End Sub
+
+    ''' <summary>MenuIGEFE's service time validation: the school's active teachers go to IGEFE (the stand-in) for the year and its answer opens in JIGEFEValidPessoalDetails; a teacher whose NIF IGEFE refuses shows its message.</summary>
+    <Fact>
+    Public Sub IGEFE_ValidacaoDoTempoDeServico()
+        Dim igefe As New ServidorIGEFE(ConfigurationManager.AppSettings("IGEFEUrl"))
+        igefe.Start()
+        Try
+            EscolaDeTeste()
+            UserHelper.EscolaNIFEscola = "600000001"
+            UserHelper.EscolaCodigoEscolaMISI = "165000"
+            For Each s In {"DELETE FROM Pessoal WHERE Nome LIKE 'TesteVal %'",
+                           "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte) VALUES (9901, 'TesteVal Sara', 'S', '290123456'), (9902, 'TesteVal Tiago', 'S', '12345')"}
+                SQL.X(SQL.BdItem.Pessoal, s)
+            Next
+            FechaTudo()
+            Using ecra As New MenuIGEFE
+                ecra.PopulateForm()
+                Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAno").SelectedValue = 2026
+                Chama(ecra, "btValidacao_Click")
+                Dim limite = Date.Now.AddSeconds(20)
+                While Abertos(Of JIGEFEValidPessoalDetails)().Count = 0 AndAlso Date.Now < limite
+                    System.Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                Dim j = Assert.Single(Abertos(Of JIGEFEValidPessoalDetails)())
+                Dim linhas = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(j, "DGPessoal").Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow).Select(
+                    Function(r) String.Join("|", r.Cells.Cast(Of Gizmox.WebGUI.Forms.DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))).ToList
+                Assert.Contains("9901|TesteVal Sara|||Ano: 2026 - Em análise|", linhas)
+                Assert.Contains("0|12345|NIF inválido|||", linhas)
+            End Using
+            Dim pedido = Newtonsoft.Json.Linq.JObject.Parse(Assert.Single(igefe.Recebidos).Texto)
+            Assert.Equal("165000", CStr(pedido("codigoEscola")))
+            Assert.Equal("600000001", CStr(pedido("nifEscola")))
+            Assert.Equal(2026, CInt(pedido("ano")))
+        Finally
+            igefe.Stop()
+            FechaTudo()
+        End Try
+    End Sub
 End Class

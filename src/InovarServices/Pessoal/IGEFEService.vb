@@ -69,14 +69,13 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>
-        ''' Asks IGEFE (POST validacao at the setting IGEFEUrl) to check the service time of the school's active teachers (or of the one
-        ''' teacher whose NIF is given, when not 0) for a year; IGEFE answers per teacher with the years' states and reasons.
+        ''' Asks IGEFE (POST validacao at the setting IGEFEUrl), for the school (code and NIF), to check the service time of its active
+        ''' teachers for a year; IGEFE answers per teacher with the years' states and reasons.
         ''' </summary>
-        Public Function GetValidacoesTempoServico(CodigoEscola As String, NIF As Integer, Ano As Integer, progress As Object) As List(Of DTOIGEFEValidacaoPessoal)
-            Dim docentes = SQL.Q(SQL.BdItem.Pessoal, "SELECT Numproc, Nome, NumContribuinte FROM Pessoal WHERE Docente = 'S' AND (Data_CessacaoFuncao IS NULL OR Data_CessacaoFuncao >= CURDATE()) " &
-                                 "AND (@nif = 0 OR NumContribuinte = @nifs) ORDER BY Nome", SQL.Parameter("nif", NIF), SQL.Parameter("nifs", CStr(NIF)))
+        Public Function GetValidacoesTempoServico(CodigoEscola As String, NIFEscola As Integer, Ano As Integer, progress As Object) As List(Of DTOIGEFEValidacaoPessoal)
+            Dim docentes = SQL.Q(SQL.BdItem.Pessoal, "SELECT Numproc, Nome, NumContribuinte FROM Pessoal WHERE Docente = 'S' AND (Data_CessacaoFuncao IS NULL OR Data_CessacaoFuncao >= CURDATE()) ORDER BY Nome")
             If progress IsNot Nothing Then progress.SetMinMax(0, docentes.Rows.Count)
-            Dim pedido As New JObject From {{"codigoEscola", CodigoEscola}, {"ano", Ano},
+            Dim pedido As New JObject From {{"codigoEscola", CodigoEscola}, {"nifEscola", CStr(NIFEscola)}, {"ano", Ano},
                 {"docentes", New JArray(docentes.Rows.Cast(Of DataRow).Select(Function(r) New JObject From {{"nif", Txt(r("NumContribuinte"))}, {"nome", Txt(r("Nome"))}, {"processo", CInt(If(IsDBNull(r("Numproc")), 0, r("Numproc")))}}))}}
             Dim res As New List(Of DTOIGEFEValidacaoPessoal)
             Using c As New WebClient
