@@ -541,4 +541,28 @@ Public Class ExportacoesTests
             FechaTudo()
         End Try
     End Sub
+
+    ''' <summary>MenuIGEFE's pre-export checks: a staff member to export with no NIF and no IBAN is reported in Erros_Validação_IGEFE.pdf.</summary>
+    <Fact>
+    Public Sub IGEFE_ValidadorAntesDaExportacao()
+        EscolaDeTeste()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteVld %'")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Numproc, Nome, Docente, NumeroSS_DescontaCGA) VALUES (9951, 'TesteVld Bruno', 'N', '11111111111')")
+        Dim pdf = Download("Erros_Validação_IGEFE.pdf")
+        File.Delete(pdf)
+        FechaTudo()
+        Using ecra As New MenuIGEFE
+            ecra.PopulateForm()
+            Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAno").SelectedValue = 2026
+            Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbMes").SelectedValue = 3
+            Chama(ecra, "btValidador_Click")
+        End Using
+        Using d = UglyToad.PdfPig.PdfDocument.Open(pdf)
+            Dim texto = String.Join(" ", d.GetPages().Select(Function(p) p.Text))
+            Assert.Contains("TesteVldBruno", texto.Replace(" ", ""))
+            Assert.Contains("NIFemfaltaouinválido", texto.Replace(" ", ""))
+            Assert.Contains("IBANemfalta", texto.Replace(" ", ""))
+        End Using
+        FechaTudo()
+    End Sub
 End Class
