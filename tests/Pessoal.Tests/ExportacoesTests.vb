@@ -565,4 +565,28 @@ Public Class ExportacoesTests
         End Using
         FechaTudo()
     End Sub
+
+    ''' <summary>JNumMunicipio: a municipality number another staff member holds is refused naming that person; a free one is saved on confirmation.</summary>
+    <Fact>
+    Public Sub NumMunicipio_RecusaNumeroDeOutroEGravaLivre()
+        Sessao("Escola NumMun")
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteNum %'")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Numproc, Nome, Docente, NumeroFuncionarioMunicipio) VALUES (9961, 'TesteNum Vera', 'N', '4401'), (9962, 'TesteNum Hugo', 'N', NULL)")
+        Dim hugo = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal FROM Pessoal WHERE Nome = 'TesteNum Hugo'").Rows(0)(0))
+        FechaTudo()
+        Using j As New JNumMunicipio
+            j.PopulateForm(New InovarServices.DALDTOs.DTOListaPessoal With {.PK_Pessoal = hugo, .Nome = "TesteNum Hugo", .NumProcesso = 9962})
+            Dim numero = Membro(Of Gizmox.WebGUI.Forms.TextBox)(j, "txtNumero")
+            numero.Text = "4401"
+            Chama(j, "CmdGravar_Click")
+            Assert.Equal("Este número já está associado a 'TesteNum Vera'", Assert.Single(Abertos(Of MyOKMessageBox)()).ConteudoMensagem)
+            Assert.Empty(Abertos(Of MyYesOrNoMessageBox)())
+            FechaTudo()
+            numero.Text = "4402"
+            Chama(j, "CmdGravar_Click")
+            Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+        End Using
+        FechaTudo()
+        Assert.Equal("4402", SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroFuncionarioMunicipio FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", hugo)).Rows(0)(0).ToString)
+    End Sub
 End Class
