@@ -589,4 +589,25 @@ Public Class ExportacoesTests
         FechaTudo()
         Assert.Equal("4402", SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroFuncionarioMunicipio FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", hugo)).Rows(0)(0).ToString)
     End Sub
+
+    ''' <summary>The Medidata import (MenuFuncionariosMunicipios): each line "x;SS;mechanographic nº;municipality nº" sets the number of the staff member found by SS or mechanographic number; the result lists the ones not found.</summary>
+    <Fact>
+    Public Sub Medidata_ImportaNumerosDeMunicipio()
+        Sessao("Escola Medidata")
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteMed %'")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Numproc, Nome, Docente, NumeroSS_DescontaCGA, Numero_Mecanografico) VALUES (9971, 'TesteMed Luz', 'N', '19283746501', NULL), (9972, 'TesteMed Rosa', 'N', NULL, 'M-9972')")
+        Dim csv = Path.Combine(Path.GetTempPath(), "medidata_teste.csv")
+        File.WriteAllLines(csv, {"Linha;SS;Mecanografico;Municipio", "1;19283746501;;7701", "2;0;M-9972;7702", "3;55555555555;;7703"})
+        FechaTudo()
+        Using ecra As New MenuFuncionariosMunicipios
+            ecra.PopulateForm()
+            ecra.GetType().GetMethod("AbreFicheiroMedidata", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ecra, {csv})
+            Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+            Dim resultado = Assert.Single(Abertos(Of MyOKMessageBox)()).ConteudoMensagem
+            Assert.Contains("Não encontrado: SS 55555555555", resultado)
+        End Using
+        FechaTudo()
+        Dim numeros = SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroFuncionarioMunicipio FROM Pessoal WHERE Nome LIKE 'TesteMed %' ORDER BY Nome").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToList
+        Assert.Equal({"7701", "7702"}, numeros)
+    End Sub
 End Class
