@@ -614,3 +614,42 @@ CREATE TABLE IF NOT EXISTS `PessoalHorarioNaoDocente` (
   `SaidaTarde` VARCHAR(5) NULL,
   PRIMARY KEY (`IDFuncionario`, `DiaSemana`)
 );
+
+-- Data-update requests of staff (AtualizacaoDadosService): the request, its fields (table and column as the request
+-- screens name them) and (Imagens) its documents.
+CREATE TABLE IF NOT EXISTS `PedidosAtualizacaoDados` (
+  `PK_PedidoAtualizacaoDados` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Pessoal` INT NOT NULL,
+  `DataSubmissao` DATETIME NOT NULL,
+  `Tratado` TINYINT(1) NOT NULL DEFAULT 0,
+  `DataTratado` DATETIME NULL,
+  `MotivoRecusa` TEXT NULL,
+  `Observacoes` TEXT NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `UtilizadorTratou` VARCHAR(255) NULL
+);
+CREATE TABLE IF NOT EXISTS `PedidosAtualizacaoDadosDetalhe` (
+  `PK_PedidoAtualizacaoDadosDetalhe` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_PedidoAtualizacaoDados` INT NOT NULL,
+  `DescricaoCampo` VARCHAR(255) NOT NULL,
+  `TabelaBD` VARCHAR(100) NOT NULL,
+  `CampoBD` VARCHAR(100) NOT NULL,
+  `TipoCampo` INT NOT NULL,
+  `PKRegisto` INT NOT NULL,
+  `ValorInicialTexto` TEXT NULL, `ValorInicialBit` TINYINT(1) NOT NULL DEFAULT 0, `ValorInicialINT` INT NOT NULL DEFAULT 0,
+  `ValorInicialFloat` DOUBLE NOT NULL DEFAULT 0, `ValorInicialDate` DATETIME NOT NULL,
+  `ValorTexto` TEXT NULL, `ValorBit` TINYINT(1) NOT NULL DEFAULT 0, `ValorINT` INT NOT NULL DEFAULT 0,
+  `ValorFloat` DOUBLE NOT NULL DEFAULT 0, `ValorDate` DATETIME NOT NULL,
+  `Aceite` TINYINT(1) NOT NULL DEFAULT 0
+);
+USE Imagens;
+CREATE TABLE IF NOT EXISTS `AnexosPedidoAtualizacaoDados` (
+  `PK_AnexoPedido` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_PedidoAtualizacaoDados` INT NOT NULL,
+  `Tipo` VARCHAR(30) NOT NULL,
+  `FKRegisto` INT NOT NULL DEFAULT 0,
+  `NomeAnexo` VARCHAR(255) NOT NULL,
+  `DescricaoAnexo` VARCHAR(255) NULL,
+  `Anexo` LONGBLOB NULL
+);
+USE Pessoal;

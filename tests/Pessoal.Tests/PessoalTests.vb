@@ -160,6 +160,47 @@ Public Class PessoalTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A data-update request as TabAtualizacaoDados submits it (the fields named as the screen names them): accepted, its
+    ''' changed fields reach the record; another refused with a reason leaves the record as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub AtualizacaoDados_AceiteAlteraFichaRecusadoNao()
+        Dim id = Grava(NovoFuncionario("Teste Pedido " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", "", "P1"))
+        Dim s As New AtualizacaoDadosService
+        Dim nada = New Date(1900, 1, 1)
+        Try
+            Dim campos As New List(Of AtualizacaoDadosService.DtoAtualizaDadosDetail) From {
+                New AtualizacaoDadosService.DtoAtualizaDadosDetail(0, "Morada", "Pessoal", "MORADA", AtualizacaoDadosService.TipodeCampoBD.String_, id,
+                                                                   "Rua A", False, 0, 0, nada, "Rua Nova", False, 0, 0, nada, False),
+                New AtualizacaoDadosService.DtoAtualizaDadosDetail(0, "Dependentes", "Pessoal", "NUMFIL", AtualizacaoDadosService.TipodeCampoBD.Numero, id,
+                                                                   "", False, 0, 0, nada, "", False, 2, 0, nada, False),
+                New AtualizacaoDadosService.DtoAtualizaDadosDetail(0, "Telemóvel", "Pessoal", "Telemovel", AtualizacaoDadosService.TipodeCampoBD.String_, id,
+                                                                   "912345678", False, 0, 0, nada, "912345678", False, 0, 0, nada, False)}
+            Dim pedido = s.SavePedidoAtualizacaoDados(0, id, campos, "", Nothing, Nothing, "teste", "", False, Nothing)
+            Assert.Equal(2, s.GetPedidoAtualizacaoDadosDetails(pedido).Count)
+            Assert.False(Assert.Single(s.GetPedidoAtualizacaoDados(0, id, nada))._DadosForamAtualizados)
+
+            s.SavePedidoAtualizacaoDados_Validacao(pedido, True, False, "", Nothing, Nothing, "revisor", Nothing)
+            Dim ficha = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026)
+            Assert.Equal("Rua Nova", ficha.DTO_DadosFuncIdentificacao.Morada)
+            Assert.Equal(2, ficha.DTO_DadosFuncFiscaisBancarios.TotalDependentes)
+            Assert.True(s.GetPedidoAtualizacaoDados(pedido, 0, nada).Single()._DadosForamAtualizados)
+
+            campos(0)._ValorInicialTexto = "Rua Nova" : campos(0)._ValorTexto = "Rua Recusada"
+            Dim recusado = s.SavePedidoAtualizacaoDados(0, id, campos.Take(1).ToList(), "", Nothing, Nothing, "teste", "", False, Nothing)
+            s.SavePedidoAtualizacaoDados_Validacao(recusado, True, True, "Sem comprovativo", Nothing, Nothing, "revisor", Nothing)
+            Assert.Equal("Rua Nova", New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.Morada)
+            Assert.Equal("Sem comprovativo", s.GetPedidoAtualizacaoDados(recusado, 0, nada).Single()._MotivoRecusouPedido)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE d FROM PedidosAtualizacaoDadosDetalhe d JOIN PedidosAtualizacaoDados p ON p.PK_PedidoAtualizacaoDados = d.FK_PedidoAtualizacaoDados WHERE p.FK_Pessoal = @id",
+                  SQL.Parameter("id", id))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PedidosAtualizacaoDados WHERE FK_Pessoal = @id", SQL.Parameter("id", id))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalLogAlteracoes WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
     ''' <summary>The ID checksum that SaveDadosPessoais runs for a BI (type 1) or a citizen card (type 6).</summary>
     <Fact>
     Public Sub Validador_DigitoDeControloBIeCC()

@@ -118,6 +118,7 @@ Namespace Global.InovarServices.Pessoal
             dto.DTO_DadosFuncFiscaisBancarios.DTO_SubRefDiasSemana = New DTOPessoalDiasSemanaSubRef
             Le(r, dto.DTO_DadosFuncFiscaisBancarios.DTO_SubRefDiasSemana)
             dto._DtoMaterialEscola._FKPessoal = IDFuncionario
+            dto.DTO_DadosFuncSubFamiliar.PK_PessoalSubsidioFamiliar = IDFuncionario
             dto.DTO_DadosFuncSitProfissional._ProfessorEstagiario = LeLista(Of DTODadosFuncSitProfissional.DTODadosFuncSitPEstagiario)("PessoalProfEstagiario", "PK_PessoalProfEstagiario", "_PKPessoalProfEstagiario", IDFuncionario, "PK_PessoalProfEstagiario")
             Return dto
         End Function
@@ -142,7 +143,7 @@ Namespace Global.InovarServices.Pessoal
                                                       SitProfissional, ActivProfissional, Cessacao, SubsidioFamiliar, MaterialEscola, TempoServRecuperacao}
                 If parte IsNot Nothing Then Junta(parte, valores)
             Next
-            For Each k In {"PK_Pessoal", "_FKPessoal", "_PKPessoalMaterialEscola", "PK_PessoalDiasSemanaSubRef", "PK_PessoalTempoServRecuperacao"}
+            For Each k In {"PK_Pessoal", "_FKPessoal", "_PKPessoalMaterialEscola", "PK_PessoalDiasSemanaSubRef", "PK_PessoalTempoServRecuperacao", "PK_PessoalSubsidioFamiliar"}
                 valores.Remove(k)
             Next
             valores("UltimaAlteracao") = LogUtilizadorIP
