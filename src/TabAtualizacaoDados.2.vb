@@ -46,7 +46,7 @@ Partial Public Class TabAtualizacaoDados
         _dadosSubsidioFamiliar = dadosSubsidioFamiliar
         _dtoAtiv = dtoAtiv
         _AlteracaoPeloProprio = AlteracaoPeloProprio
-        _LogUser = InovarServices.UserHelper.LogUtilizadorIP
+        _LogUser = UserHelper.LogUtilizadorIP
         ' Emptied so that attachments held from an employee shown earlier do not carry over to
         ' this one.
         _dtoAnexos.Clear()

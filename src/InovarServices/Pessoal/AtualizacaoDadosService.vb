@@ -27,7 +27,7 @@ Namespace Global.InovarServices.Pessoal
             Public Property _FKPessoal As Integer
             Public Property _DataSubmissao As Date
             Public Property _DadosForamAtualizados As Boolean
-            Public Property _DataAtualizouDados As String = ""
+            Public Property _DataAtualizouDados As Date
             Public Property _MotivoRecusouPedido As String = ""
             Public Property _Observacoes As String = ""
         End Class
@@ -97,7 +97,7 @@ Namespace Global.InovarServices.Pessoal
         Private Shared Function Le(r As DataRow) As DtoAtualizacaoDados
             Return New DtoAtualizacaoDados With {._PKAtualizacaoDados = CInt(r("PK_PedidoAtualizacaoDados")), ._FKPessoal = CInt(r("FK_Pessoal")),
                 ._DataSubmissao = CDate(r("DataSubmissao")), ._DadosForamAtualizados = CBool(r("Tratado")),
-                ._DataAtualizouDados = If(IsDBNull(r("DataTratado")), "", CDate(r("DataTratado")).ToString("dd-MM-yyyy")),
+                ._DataAtualizouDados = If(IsDBNull(r("DataTratado")), Date.MinValue, CDate(r("DataTratado"))),
                 ._MotivoRecusouPedido = If(IsDBNull(r("MotivoRecusa")), "", CStr(r("MotivoRecusa"))), ._Observacoes = If(IsDBNull(r("Observacoes")), "", CStr(r("Observacoes")))}
         End Function
 
