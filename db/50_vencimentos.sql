@@ -1,0 +1,246 @@
+-- Payroll (Vencimentos): the salaries saved per person, year, month and funding source, their
+-- allowances, deductions and change log; the pay of each pay position; the IRS withholding tables;
+-- the deduction rates; and the staff-record columns the salary is computed from.
+USE Pessoal;
+
+-- Staff record columns a salary reads (fiscal data; hours and deductions of the person, keyed by
+-- IDFuncionario as the staff record keeps them).
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `TotalDependentes` INT NULL;
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `TitularesIRS` INT NULL;
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `Isento_IRS` TINYINT(1) NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `IDFuncionario` INT NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_Completo` DOUBLE NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF111` DOUBLE NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF123` DOUBLE NULL;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `Horario_FF242` DOUBLE NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `IDFuncionario` INT NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `FK_Desconto` INT NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Data_Limite` DATETIME NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Tipo_ValorPercentagem` VARCHAR(255) NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `Valor_Percentagem` DOUBLE NULL;
+
+-- A deduction's type code (3/33 ADSE, 4 CGA, 5 IRS, 12 social security, others general), its
+-- rate on the person's pay (percent) and the employer's rate.
+ALTER TABLE `Descontos` ADD COLUMN IF NOT EXISTS `Tipo` INT NULL;
+ALTER TABLE `Descontos` ADD COLUMN IF NOT EXISTS `Taxa` DECIMAL(9,5) NULL;
+ALTER TABLE `Descontos` ADD COLUMN IF NOT EXISTS `TaxaEntidade` DECIMAL(9,5) NULL;
+
+-- Monthly pay of each pay position (índice for teachers, nível for non-teaching staff) per year.
+CREATE TABLE IF NOT EXISTS `TabelaIndices` (
+  `PK_TabelaIndices` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Ano` INT NOT NULL,
+  `Docente` TINYINT(1) NOT NULL,
+  `Indice` INT NOT NULL,
+  `Valor` DECIMAL(18,2) NOT NULL,
+  UNIQUE KEY (`Ano`, `Docente`, `Indice`)
+);
+
+-- IRS withholding tables: for a monthly taxable pay up to Limite, withholding =
+-- pay x Taxa - ParcelaAbater - dependents x ParcelaDependente. Tabela 1: single or married with
+-- two earners, 2: single with dependents, 3: married, one earner.
+CREATE TABLE IF NOT EXISTS `TabelaIRS` (
+  `PK_TabelaIRS` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Ano` INT NOT NULL,
+  `Tabela` INT NOT NULL,
+  `Limite` DECIMAL(18,2) NOT NULL,
+  `Taxa` DECIMAL(9,5) NOT NULL,
+  `ParcelaAbater` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `ParcelaDependente` DECIMAL(18,2) NOT NULL DEFAULT 0
+);
+
+CREATE TABLE IF NOT EXISTS `Vencimentos` (
+  `PK_Vencimento` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FonteFinanciamento` INT NOT NULL,
+  `Actividade` INT NOT NULL,
+  `FK_Vinculo` INT NULL,
+  `Indice` INT NULL,
+  `VencimentoBase` DECIMAL(18,2) NULL,
+  `HorarioSemanal` DECIMAL(9,2) NULL,
+  `HorarioCompleto` DECIMAL(9,2) NULL,
+  `VencimentoHorario` DECIMAL(18,2) NULL,
+  `TotalAbonos` DECIMAL(18,2) NULL,
+  `TotalDescontos` DECIMAL(18,2) NULL,
+  `TotalReceber` DECIMAL(18,2) NULL,
+  `TaxaReducaoSalarial` DECIMAL(9,5) NULL,
+  `Observacoes` TEXT NULL,
+  `GravouSemRecalcularDescontos` TINYINT(1) NOT NULL DEFAULT 0,
+  `DataCriacao` DATETIME NOT NULL,
+  `DataAlteracao` DATETIME NULL,
+  `NumeroAlteracao` INT NOT NULL DEFAULT 0,
+  UNIQUE KEY (`FK_Escola`, `FK_Pessoal`, `Ano`, `Mes`, `FonteFinanciamento`)
+);
+
+CREATE TABLE IF NOT EXISTS `VencimentosAbonos` (
+  `PK_VencimentoAbonos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Vencimento` INT NOT NULL,
+  `FK_Abono` INT NOT NULL,
+  `Valor` DECIMAL(18,2) NOT NULL,
+  `ValorAntesReducao` DECIMAL(18,2) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `VencimentosDescontos` (
+  `PK_VencimentoDescontos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Vencimento` INT NOT NULL,
+  `FK_Desconto` INT NOT NULL,
+  `FK_PessoalDesconto` INT NULL,
+  `Valor` DECIMAL(18,2) NOT NULL,
+  `Incidencia` DECIMAL(18,2) NULL,
+  `Taxa` DECIMAL(9,5) NULL,
+  `ValorEntidade` DECIMAL(18,2) NULL,
+  `Observacoes` VARCHAR(255) NULL
+);
+
+-- Change history of the salaries (JVencimentosLog) and extra operations on one.
+CREATE TABLE IF NOT EXISTS `VencimentosLOG` (
+  `PK_VencimentosLOG` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FonteFinanciamento` INT NULL,
+  `TipoLog` VARCHAR(100) NOT NULL,
+  `DataLog` DATETIME NOT NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  `EnderecoIP` VARCHAR(100) NULL
+);
+ALTER TABLE `VencimentosLOG` ADD COLUMN IF NOT EXISTS `VencBaseAnterior` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `VencBaseActual` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `AbonosAnterior` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `AbonosActual` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `DescontosAnterior` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `DescontosActual` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `ReceberAnterior` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `ReceberActual` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `GravouSemRecalcDescontos` TINYINT(1) NULL;
+
+-- Reference data: the base-pay rubrics (TipoAbono 1; D for teaching, ND for non-teaching staff, the
+-- retroactive ones for earlier years), the meal allowance (TipoAbono 2) and the standard
+-- deductions with their rates.
+INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Designacao`, `CodigoInterno`, `TipoAbono`, `Retroactivo`, `Docente`) VALUES
+  (1, '01.01.03', 'Vencimento Base', 'D10', 1, 0, 1),
+  (2, '01.01.03', 'Vencimento Base (Anos Anteriores)', 'D20', 1, 1, 1),
+  (3, '01.01.04', 'Vencimento Base', 'ND10', 1, 0, 0),
+  (4, '01.01.04', 'Vencimento Base (Anos Anteriores)', 'ND20', 1, 1, 0),
+  (5, '01.02.05', 'Subsídio de Refeição', 'D30', 2, 0, 1),
+  (6, '01.02.05', 'Subsídio de Refeição', 'ND50', 2, 0, 0)
+ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `Retroactivo` = VALUES(`Retroactivo`), `Docente` = VALUES(`Docente`);
+INSERT INTO `Descontos` (`PK_Desconto`, `Desconto`, `Descricao`, `TipoDesconto`, `ValorDescontar`, `Tipo`, `Taxa`, `TaxaEntidade`) VALUES
+  (3, 'ADSE', 'ADSE - Direção-Geral de Proteção Social', '3', 0, 3, 3.5, 2.5),
+  (4, 'CGA', 'Caixa Geral de Aposentações', '4', 0, 4, 11, 23.75),
+  (5, 'IRS', 'IRS Retido na Fonte', '5', 0, 5, 0, 0),
+  (12, 'SS', 'Segurança Social', '12', 0, 12, 11, 23.75)
+ON DUPLICATE KEY UPDATE `Tipo` = VALUES(`Tipo`), `Taxa` = VALUES(`Taxa`), `TaxaEntidade` = VALUES(`TaxaEntidade`);
+
+-- The school's general payroll values of each year (TabGerais, DTOTabelaDadosGeraisVenc).
+CREATE TABLE IF NOT EXISTS `TabelaDadosGeraisVencimentos` (
+  `PK_TabelaDadosGeraisVencimentos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Subsidio_Refeicao` DOUBLE NULL,
+  `Valor_AbonoFalhas` DOUBLE NULL,
+  `AbonoFalhas_ValorIsencaoIRS` DOUBLE NULL,
+  `Indice100_Docentes` DOUBLE NULL,
+  `Indice100_NDocentes` DOUBLE NULL,
+  `Indice100_HorasExtras` DOUBLE NULL,
+  `Horario_Docente` DOUBLE NULL,
+  `HorarioNaoDocente` DOUBLE NULL,
+  `CoefD_1Diurno` DOUBLE NULL,
+  `CoefD_2Diurno` DOUBLE NULL,
+  `CoefD_1Nocturno` DOUBLE NULL,
+  `CoefD_2Nocturno` DOUBLE NULL,
+  `CoefND_1Diurno` DOUBLE NULL,
+  `CoefND_2Diurno` DOUBLE NULL,
+  `CoefND_1Nocturno` DOUBLE NULL,
+  `CoefND_2Nocturno` DOUBLE NULL,
+  `Familias_Monoparentais` DOUBLE NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`)
+);
+
+-- The staff record's data the payroll reads: awaiting retirement; the beneficiary number of each
+-- of the person's deductions (SS, CGA, ADSE).
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `AguardaAposentacao` TINYINT(1) NULL;
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `NumBeneficiario` VARCHAR(50) NULL;
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `Fk_PessoalGestor` INT NULL;
+
+-- Overtime retroactives saved from a salary month (JHorasExtraRetroativos).
+CREATE TABLE IF NOT EXISTS `VencimentosHorasExtraRetroativos` (
+  `PK_VencimentosHorasExtraRetroativos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Escola` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `AnoVencimento` INT NOT NULL,
+  `MesVencimento` INT NOT NULL,
+  `AnoRetroativo` INT NOT NULL,
+  `MesRetroativo` INT NOT NULL,
+  `IndiceAnterior` INT NULL,
+  `VencimentoAtual` DECIMAL(18,2) NULL,
+  `NumHoras` DECIMAL(9,2) NULL,
+  `ValorRecebido` DECIMAL(18,2) NULL,
+  `ValorRetroativo` DECIMAL(18,2) NULL,
+  `EnderecoIP` VARCHAR(100) NULL
+);
+ALTER TABLE `TabelaRubrica` ADD COLUMN IF NOT EXISTS `AplicaTaxaReducao` TINYINT(1) NULL;
+
+-- Monthly notes of the payroll (NotasMensaisService).
+CREATE TABLE IF NOT EXISTS `NotasMensais` (
+  `PK_NotasMensais` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Fk_Pessoal` INT NULL,
+  `Nome` VARCHAR(255) NULL,
+  `Processo` VARCHAR(50) NULL,
+  `Local` VARCHAR(50) NULL,
+  `Descricao` TEXT NULL,
+  `Montante` DECIMAL(18,2) NULL,
+  `Mes` INT NOT NULL,
+  `Conclusao` DATETIME NULL,
+  `TipoNota` INT NOT NULL,
+  `Sistema` TINYINT(1) NOT NULL DEFAULT 0,
+  `Utilizador` VARCHAR(255) NULL
+);
+
+-- Multi-currency schools: the exchange rate of each month, and the deductions a person pays in
+-- the other currency.
+CREATE TABLE IF NOT EXISTS `VencimentosTaxaCambio` (
+  `PK_VencimentosTaxaCambio` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `Taxa` DECIMAL(18,6) NOT NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
+);
+ALTER TABLE `PessoalDescontos` ADD COLUMN IF NOT EXISTS `_RecebeMultiMoeda` TINYINT(1) NULL;
+
+-- Payroll sheets of each month and funding source (DTOFolhaVencimentos); one with a payment date
+-- closes its salaries.
+CREATE TABLE IF NOT EXISTS `FolhasVencimentos` (
+  `PK_FolhaVencimentos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FonteFinanciamento` INT NOT NULL,
+  `NumeroFolha` INT NULL,
+  `Descricao` VARCHAR(255) NULL,
+  `DataPagamento` DATETIME NULL,
+  `ValorIliquido` DECIMAL(18,2) NULL,
+  `TotalDescontos` DECIMAL(18,2) NULL,
+  `ValorLiquido` DECIMAL(18,2) NULL
+);
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `NumContribuinte` VARCHAR(20) NULL;
+
+-- Deduction slips (guias) of each payroll month and funding source.
+CREATE TABLE IF NOT EXISTS `GuiasDescontoVencimento` (
+  `PK_GuiaDescontoVencimento` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `FonteFinanciamento` INT NOT NULL,
+  `FK_Desconto` INT NULL,
+  `FK_PessoalDesconto` INT NULL,
+  `NumeroGuia` INT NOT NULL,
+  `Descricao` VARCHAR(255) NULL,
+  `DataGuia` DATETIME NULL,
+  `DataPagamento` DATETIME NULL,
+  `Valor` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `TipoRendimentoIRS` VARCHAR(5) NULL,
+  `Utilizador` VARCHAR(255) NULL
+);
