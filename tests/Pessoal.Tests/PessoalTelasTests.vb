@@ -10,6 +10,64 @@ Public Class PessoalTelasTests
         Return DirectCast(CObj(Ecra.Controls.Find(Nome, True).Single()), T)
     End Function
 
+    ''' <summary>The identification tab of a record (0: a new one) in a window, as TabsPessoal fills it.</summary>
+    Private Shared Function AbreIdentificacao(IDFuncionario As Integer) As TabDadosPessoais
+        Dim ecra As New TabDadosPessoais
+        Dim janela As New Form
+        janela.Controls.Add(ecra)
+        janela.Show()
+        ecra.Identificacao = New PessoalService().LeDadosFuncionarioIdentificacao(IDFuncionario, 2026).DTO_DadosFuncIdentificacao
+        ecra.PopulateForm(IDFuncionario)
+        Return ecra
+    End Function
+
+    ''' <summary>
+    ''' A new record's identification (TabDadosPessoais, as btnGravar saves it): an empty name is refused with the code's
+    ''' message; filled in, the record gets the next process number, is saved, and reopened shows what was typed.
+    ''' </summary>
+    <Fact>
+    Public Sub TabDadosPessoais_NovoRecusaNomeVazioGravaERecarrega()
+        System.Web.HttpContext.Current = Programa.CriaContexto()
+        System.Web.HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        Dim servico As New PessoalService
+        Dim nome = "Teste Ecra " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim id = 0
+        Try
+            Dim ecra = AbreIdentificacao(0)
+            Controlo(Of ComboBox)(ecra, "CmbSexo").SelectedValue = 1
+            Controlo(Of ComboBox)(ecra, "cmbDocente").SelectedValue = 1
+            Controlo(Of ComboBox)(ecra, "CmbTipoIdentificacao").SelectedValue = 1
+            Controlo(Of TextBox)(ecra, "TxtNumeroIdentificacao").Text = "7" & Guid.NewGuid().GetHashCode().ToString("D8").Substring(1, 7)
+            Controlo(Of System.Windows.Forms.Control)(ecra, "TxtDataNascimento").Text = "03-04-1980"
+
+            Assert.Null(ecra.SaveDadosPessoais(""))
+            Dim aviso = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Last()
+            Assert.Contains("Nome inválido.", aviso.ConteudoMensagem)
+            aviso.Close()
+
+            Controlo(Of TextBox)(ecra, "txtNome").Text = nome
+            Dim ident = ecra.SaveDadosPessoais("")
+            Assert.NotNull(ident)
+            Assert.Equal(servico.DaUltimoNumeroProcesso() + 1, ident.NumProc)
+            id = servico.GravaPessoal(ident, Nothing, Nothing, New DTODadosFuncSitProfissional, Nothing, New DTODadosFuncActivProfissional, Nothing,
+                                      New DTODadosFuncFiscaisBancarios, Nothing, New DTODadosFuncCessacaoFuncoes, Nothing, Nothing, Nothing,
+                                      New DTOPessoalSubsidioFamiliar, New DTOPessoalMaterialEscola, "teste", Nothing, New DTOPessoalTempoServRecuperacao, Nothing)
+
+            Dim reaberto = AbreIdentificacao(id)
+            Assert.Equal(nome, Controlo(Of TextBox)(reaberto, "txtNome").Text)
+            Assert.Equal("03-04-1980", Controlo(Of System.Windows.Forms.Control)(reaberto, "TxtDataNascimento").Text)
+            Assert.Equal(1, CInt(Controlo(Of ComboBox)(reaberto, "cmbDocente").SelectedValue))
+            Assert.Equal(CStr(ident.NumProc), Controlo(Of TextBox)(reaberto, "txtProcesso").Text)
+        Finally
+            For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList()
+                m.Close()
+            Next
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The professional tab's timetable (DadosHorario): the record's hours are shown with their totals, a change typed in
     ''' is returned by SaveDadosHorario, saved with the record and read back.
