@@ -201,6 +201,27 @@ Public Class PessoalTests
         End Try
     End Sub
 
+    ''' <summary>The validator (MenuValidacaoPessoal.btValidar): a record without IBAN and with a wrong NIF is listed under those errors; a complete one is not.</summary>
+    <Fact>
+    Public Sub Validador_ListaFuncionariosComErros()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim errado = Grava(NovoFuncionario("Teste Validar Errado " & marca, "N", "123456788", "V1" & marca))
+        Dim certo = NovoFuncionario("Teste Validar Certo " & marca, "N", "123456789", "V2" & marca)
+        certo.DTO_DadosFuncFiscaisBancarios.IBAN = "PT50003501230000000000026"
+        Dim idCerto = Grava(certo)
+        Try
+            Dim erros = New ValidadorPessoalService().RunValidadorPessoal(1, 2026, "2026/2027", 2026, False, True)
+            Dim pks = Function(t As InovarServices.DALDTOsPESSOAL.TipoErroValidacaoPessoal) erros.Single(Function(e) e.Tipo_Erro = t).Lista_Funcionarios.Select(Function(f) f.PK_Pessoal).ToList()
+            Assert.Contains(errado, pks(InovarServices.DALDTOsPESSOAL.TipoErroValidacaoPessoal.Funcionarios_Sem_NIF))
+            Assert.Contains(errado, pks(InovarServices.DALDTOsPESSOAL.TipoErroValidacaoPessoal.Funcionarios_Sem_IBAN))
+            Assert.DoesNotContain(idCerto, pks(InovarServices.DALDTOsPESSOAL.TipoErroValidacaoPessoal.Funcionarios_Sem_NIF))
+            Assert.DoesNotContain(idCerto, pks(InovarServices.DALDTOsPESSOAL.TipoErroValidacaoPessoal.Funcionarios_Sem_IBAN))
+            Assert.True(erros.Single(Function(e) e.Tipo_Erro = InovarServices.DALDTOsPESSOAL.TipoErroValidacaoPessoal.Funcionarios_Sem_NIF).Tem_Erro)
+        Finally
+            Apaga(errado, idCerto)
+        End Try
+    End Sub
+
     ''' <summary>The ID checksum that SaveDadosPessoais runs for a BI (type 1) or a citizen card (type 6).</summary>
     <Fact>
     Public Sub Validador_DigitoDeControloBIeCC()

@@ -1,3 +1,6 @@
+Imports InovarMais.Core
+Imports InovarServices.DALDTOsPESSOAL
+
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>The checks the staff validator and the identification tab run on staff data.</summary>
@@ -47,6 +50,48 @@ Namespace Global.InovarServices.Pessoal
             Next
             Return soma Mod 10 = 0
         End Function
+
+        ''' <summary>
+        ''' Runs the checks on the school's active staff and returns one entry per kind of error checked, with the staff found:
+        ''' no NIF or an invalid one, no IBAN, no social security number while discounting to social security, no
+        ''' professional category, no birth date, younger than 18, a declared disability without its degree, and both or
+        ''' neither of CGA and social security discounted.
+        ''' </summary>
+        Public Function RunValidadorPessoal(IDEscola As Integer, AnoLetivo As Integer, AnoLetivoTexto As String, AnoCivil As Integer,
+                                            UtilizadorInovar As Boolean, EscolaContinente As Boolean) As List(Of DTOValidadorPessoal)
+            Dim pessoas = SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT PK_Pessoal, COALESCE(Numproc, 0) AS Numproc, COALESCE(Nome, '') AS Nome, Docente, COALESCE(NumContribuinte, '') AS NIF, " &
+                "COALESCE(IBAN, '') AS IBAN, COALESCE(NumeroSS_DescontaCGA, '') AS NISS, COALESCE(FK_CategoriaProfissional, 0) AS Categoria, DataNascimento, " &
+                "COALESCE(DeclaranteDeficiente, 0) AS Deficiente, COALESCE(_GrauIncapacidade, 0) AS Grau, COALESCE(DescontoEntidade_CGA, 0) AS CGA, " &
+                "COALESCE(DescontoEntidade_SS, 0) AS SS FROM Pessoal WHERE Data_CessacaoFuncao IS NULL OR Data_CessacaoFuncao >= CURDATE() ORDER BY Nome").Rows.Cast(Of DataRow).ToList()
+            Dim verificacoes As New List(Of Tuple(Of TipoErroValidacaoPessoal, String, Func(Of DataRow, Boolean))) From {
+                Tuple.Create(TipoErroValidacaoPessoal.Funcionarios_Sem_NIF, "Funcionários sem NIF ou com NIF inválido",
+                             New Func(Of DataRow, Boolean)(Function(r) Not (IsNumeric(r("NIF")) AndAlso CStr(r("NIF")).Trim().Length = 9 AndAlso GLOBAL_.UtilService.ValidaNIF(CInt(r("NIF")))))),
+                Tuple.Create(TipoErroValidacaoPessoal.Funcionarios_Sem_IBAN, "Funcionários sem IBAN", New Func(Of DataRow, Boolean)(Function(r) Trim(CStr(r("IBAN"))) = "")),
+                Tuple.Create(TipoErroValidacaoPessoal.Funcionarios_Sem_NISS, "Funcionários da Segurança Social sem NISS",
+                             New Func(Of DataRow, Boolean)(Function(r) CDbl(r("SS")) > 0 AndAlso Trim(CStr(r("NISS"))) = "")),
+                Tuple.Create(TipoErroValidacaoPessoal.Funcionarios_Sem_Categoria_Carreira, "Funcionários sem categoria", New Func(Of DataRow, Boolean)(Function(r) CInt(r("Categoria")) = 0)),
+                Tuple.Create(TipoErroValidacaoPessoal.Dia_Nascimento_Invalido, "Funcionários sem data de nascimento", New Func(Of DataRow, Boolean)(Function(r) IsDBNull(r("DataNascimento")))),
+                Tuple.Create(TipoErroValidacaoPessoal.Idade_Minima_Inferior, "Funcionários com menos de 18 anos",
+                             New Func(Of DataRow, Boolean)(Function(r) Not IsDBNull(r("DataNascimento")) AndAlso CDate(r("DataNascimento")).AddYears(18) > Date.Today)),
+                Tuple.Create(TipoErroValidacaoPessoal.Deficientes_Sem_Deficiencia, "Declarantes deficientes sem grau de incapacidade",
+                             New Func(Of DataRow, Boolean)(Function(r) CBool(r("Deficiente")) AndAlso CInt(r("Grau")) = 0)),
+                Tuple.Create(TipoErroValidacaoPessoal.Funcionarios_CGA_SS_Erro, "Funcionários com CGA e Segurança Social (ou nenhum)",
+                             New Func(Of DataRow, Boolean)(Function(r) (CDbl(r("CGA")) > 0) = (CDbl(r("SS")) > 0)))}
+            Dim resultado As New List(Of DTOValidadorPessoal)
+            For Each v In verificacoes
+                Dim erro As New DTOValidadorPessoal With {.Tipo_Erro = v.Item1, .Descricao_Erro = v.Item2}
+                For Each r In pessoas.Where(v.Item3)
+                    erro.Lista_Funcionarios.Add(New DTOValidadorPessoalDadosFunc With {.PK_Pessoal = CInt(r("PK_Pessoal")), .Numero_Processo = CInt(r("Numproc")),
+                                                .Nome_Funcionario = CStr(r("Nome")), .Pessoal_Docente = Not IsDBNull(r("Docente")) AndAlso CStr(r("Docente")) = "S"})
+                Next
+                erro.Tem_Erro = erro.Lista_Funcionarios.Count > 0
+                resultado.Add(erro)
+            Next
+            Return resultado
+        End Function
+
+
 
     End Class
 
