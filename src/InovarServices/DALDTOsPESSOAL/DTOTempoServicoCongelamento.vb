@@ -6,8 +6,8 @@ Namespace Global.InovarServices.DALDTOsPESSOAL
         Public Property _Nome As String = ""
         Public Property _ValorP1 As Integer
         Public Property _ValorP2 As Integer
-        Public Property _DetalheP1 As String = ""
-        Public Property _DetalheP2 As String = ""
+        Public Property _DetalheP1 As New List(Of DTOTempoServicoCongDetalhe)
+        Public Property _DetalheP2 As New List(Of DTOTempoServicoCongDetalhe)
     End Class
 
 End Namespace
