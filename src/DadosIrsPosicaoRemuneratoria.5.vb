@@ -343,15 +343,12 @@ End Sub
   ''' <summary>A QZP teacher is placed in a zone board: the placement lists the boards, and the new board is asked too.</summary>
   Private Sub CarregaComboProvimentoQZP()
     Dim t = TabelaIDDescricao()
-    For Each r As DataRow In ServicoComboBox.DaListaQZP().Rows
-      t.Rows.Add(r("ID") & "#" & r("ID"), r("Descricao"))
-    Next
-    Liga(CmbProvimento, t)
     Dim novo As New DataTable
     novo.Columns.Add("ID", GetType(Integer))
     novo.Columns.Add("Descricao", GetType(String))
-    For Each r As DataRow In ServicoComboBox.DaListaQZP().Rows
-      novo.Rows.Add(r("ID"), r("Descricao"))
+    For Each q In ServicoComboBox.DaListaQZP(UserHelper.EscolaEscolaContinente)
+      t.Rows.Add(q.PK_QZP & "#" & q.CodQZP, "(" & q._NumeroQZP & ") " & q.QZP)
+      novo.Rows.Add(q.PK_QZP, "(" & q._NumeroQZP & ") " & q.QZP)
     Next
     Liga(cmbQZPNovo, novo)
     cmbQZPNovo.Visible = True

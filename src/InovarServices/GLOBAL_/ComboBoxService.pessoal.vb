@@ -118,9 +118,11 @@ Namespace Global.InovarServices.GLOBAL_
                 Select(Function(r) New DTOClassifAvaliacaoDesempenho With {.PK_TabelaAvaliacaoDesempenho = CInt(r(0)), .Nota_Avaliacao = CStr(r(1))}).ToList()
         End Function
 
-        ''' <summary>The pedagogical zone boards (QZP) of teachers, as a table of ID and Descricao.</summary>
-        Public Function DaListaQZP() As DataTable
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_QZP AS ID, CONCAT('QZP ', LPAD(PK_QZP, 2, '0'), ' - ', Descricao) AS Descricao FROM QZP ORDER BY PK_QZP")
+        ''' <summary>The pedagogical zone boards (QZP) of teachers; the mainland's (the islands have none).</summary>
+        Public Function DaListaQZP(EscolaContinente As Boolean) As List(Of DTOQZP)
+            If Not EscolaContinente Then Return New List(Of DTOQZP)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_QZP, Descricao FROM QZP ORDER BY PK_QZP").Rows.Cast(Of DataRow).
+                Select(Function(r) New DTOQZP With {.PK_QZP = CInt(r(0)), .CodQZP = CInt(r(0)).ToString("00"), ._NumeroQZP = CInt(r(0)), .QZP = CStr(r(1))}).ToList()
         End Function
 
     End Class
