@@ -235,4 +235,40 @@ Public Class PessoalTests
         Assert.False(v.ValidaCC("123456788"))
     End Sub
 
+    ''' <summary>
+    ''' The check of training hours still to use, as JValidaAccaoHorasPUtil calls it (PopulateForm, then Gravar on the ticked rows):
+    ''' an action of 30 hours with 10 + 12 used per step and 0 saved is listed with 8 correct hours; saved, the record holds 8
+    ''' and the check no longer lists it.
+    ''' </summary>
+    <Fact>
+    Public Sub AccaoFormacao_HorasPorUtilizarVerificaECorrige()
+        Dim nome = "Teste Horas " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim f = NovoFuncionario(nome, "S", "123456789", "H" & nome.Substring(12))
+        Dim accao As New DTOPessoalAccaoFormacao(0, "2024", "Formação " & nome, 30, "", 1.2, New List(Of DTODocumentoPessoalAccaoFormacao), "CFAE", "", "", "",
+                                                 False, False, 0, False, New List(Of DTOPessoalAcaoFormHorasEscalao) From {
+                                                     New DTOPessoalAcaoFormHorasEscalao(0, "3", 10), New DTOPessoalAcaoFormHorasEscalao(0, "4", 12)})
+        Dim id = Servico.GravaPessoal(f.DTO_DadosFuncIdentificacao, Nothing, Nothing, f.DTO_DadosFuncSitProfissional, Nothing, f.DTO_DadosFuncActivProfissional, Nothing,
+                                      f.DTO_DadosFuncFiscaisBancarios, Nothing, f.DTO_DadosFuncCessacaoFuncoes, Nothing,
+                                      New List(Of DTOPessoalAccaoFormacao) From {accao}, Nothing, f.DTO_DadosFuncSubFamiliar,
+                                      f._DtoMaterialEscola, "teste", Nothing, f._DTOPessoalTempoServRecuperacao, Nothing)
+        Try
+            Dim validador As New ValidadorPessoalService
+            Dim dto = validador.Check_AccaoFormacaoHorasPorUtilizar().Single(Function(a) a._Nome = nome)
+            Assert.Equal(f.DTO_DadosFuncIdentificacao.NumProc, dto._Processo)
+            Assert.Equal("2024", dto._AnoFormacao)
+            Assert.Equal(30.0, dto._Horas)
+            Assert.Equal(22.0, dto._HorasEscalao)
+            Assert.Equal(0.0, dto._HorasPorUtilizar)
+            Assert.Equal(8.0, dto._HorasCorretas)
+
+            Call New AuxiliosServiceNew().UpdateAcoesFormacaoHorasPorUtilizar(New List(Of InovarServices.DALDTOsPESSOAL.DTOAccaoFormacaoHorasPUtilizar) From {dto}, "teste (127.0.0.1)")
+            Assert.Equal(8.0, Servico.DaListaPessoalAccaoFormacao(id).Single()._NumHorasPorUtilizar)
+            Assert.DoesNotContain(validador.Check_AccaoFormacaoHorasPorUtilizar(), Function(a) a._Nome = nome)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalAcaoFormacaoHorasEscalao WHERE FK_RegBioAccaoFormacao IN (SELECT Pk_RegBioAccaoFormacao FROM RegBioAccaoFormacao WHERE IDFuncionario = @id)", SQL.Parameter("id", id))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM RegBioAccaoFormacao WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
 End Class
