@@ -271,4 +271,42 @@ Public Class PessoalTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The validator's schools of service periods without a valid school code (MenuValidacaoPessoal → TabValidacaoTempoServicoCodEscola):
+    ''' a period at a school with code "0" lists the school, JFuncionariosTempoServ's list shows who served there, and the code saved
+    ''' from the tab clears it.
+    ''' </summary>
+    <Fact>
+    Public Sub Validador_CodigoEscolaTempoServicoListaECorrige()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim nome = "Teste Cod Escola " & marca
+        Dim escola = "Escola Sem Codigo " & marca
+        Dim id = Grava(NovoFuncionario(nome, "S", "", "C" & marca))
+        Try
+            Dim ts As New DTOPessoalTempoServico(0, 2023, "2023/2024", escola, "01-09-2023", "31-08-2024", 360, 360, 360, 0, 0, "", 365, 0, False, 1,
+                                                 "QA", "Quadro", "110", 7, "1.º Ciclo", "", 0, 0, 0, 25, 0, "", New List(Of DTOPessoalTempoServFaltas), 25, 0, 22, 3,
+                                                 False, False, False, False, "0", 1)
+            Servico.GravaPessoalTempoServico(id, ts, "teste")
+            Dim validador As New ValidadorPessoalService
+            Dim semCodigo = Function() validador.RunValidadorPessoal(1, 2026, "2026/2027", 2026, False, True).
+                                Single(Function(e) e.Tipo_Erro = InovarServices.DALDTOsPESSOAL.TipoErroValidacaoPessoal.Formato_Codigo_Escola_Invalido_CGA)
+            Dim linha = semCodigo().Lista_Funcionarios.Single(Function(f) f.Nome_Funcionario = escola)
+            Assert.Equal("1 registo", linha.Outras_Observacoes)
+
+            Dim aux As New AuxiliosServiceNew
+            Dim pessoas = aux.GetPessoalRegistos_TempoServico(escola)
+            Dim p = Assert.Single(pessoas)
+            Assert.Equal(nome, p.Item2)
+            Assert.Equal("Sim", p.Item3)
+            Assert.Equal("2023/2024", p.Item4)
+
+            aux.UpdateCodigosEscola_TempoServico(New Dictionary(Of String, String) From {{escola, "1234"}}, "teste")
+            Assert.DoesNotContain(semCodigo().Lista_Funcionarios, Function(f) f.Nome_Funcionario = escola)
+            Assert.Equal("1234", Servico.DaListaPessoalTempoServico(id, True).Single()._CodigoEscolaME)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
 End Class

@@ -55,8 +55,28 @@ Namespace Global.InovarServices.Pessoal
         ''' Runs the checks on the school's active staff and returns one entry per kind of error checked, with the staff found:
         ''' no NIF or an invalid one, no IBAN, no social security number while discounting to social security, no
         ''' professional category, no birth date, younger than 18, a declared disability without its degree, and both or
-        ''' neither of CGA and social security discounted.
+        ''' neither of CGA and social security discounted; and the schools of service periods without a valid school code.
         ''' </summary>
+        ''' <summary>
+        ''' The schools named in service periods whose school code (for CGA) is missing or not a number of at least 4 digits:
+        ''' one entry per school name (in Nome_Funcionario, as TabValidacaoTempoServicoCodEscola shows it), with the number of
+        ''' periods in Outras_Observacoes.
+        ''' </summary>
+        Private Shared Function EscolasTempoServicoSemCodigoCGA() As DTOValidadorPessoal
+            Dim erro As New DTOValidadorPessoal With {.Tipo_Erro = TipoErroValidacaoPessoal.Formato_Codigo_Escola_Invalido_CGA,
+                                                     .Descricao_Erro = "Escolas do tempo de serviço sem código de escola válido (CGA)"}
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT TRIM(Escola) AS Escola, COUNT(*) AS N FROM PessoalTempoServico WHERE TRIM(COALESCE(Escola, '')) <> '' " &
+                "AND NOT (TRIM(COALESCE(_CodigoEscolaME, '')) REGEXP '^[0-9]{4,}$') GROUP BY TRIM(Escola) ORDER BY TRIM(Escola)")
+            For Each r As DataRow In dt.Rows
+                Dim n = CInt(r("N"))
+                erro.Lista_Funcionarios.Add(New DTOValidadorPessoalDadosFunc With {.Nome_Funcionario = CStr(r("Escola")),
+                                            .Outras_Observacoes = n & If(n = 1, " registo", " registos")})
+            Next
+            erro.Tem_Erro = erro.Lista_Funcionarios.Count > 0
+            Return erro
+        End Function
+
         Public Function RunValidadorPessoal(IDEscola As Integer, AnoLetivo As Integer, AnoLetivoTexto As String, AnoCivil As Integer,
                                             UtilizadorInovar As Boolean, EscolaContinente As Boolean) As List(Of DTOValidadorPessoal)
             Dim pessoas = SQL.Q(SQL.BdItem.Pessoal,
@@ -88,6 +108,7 @@ Namespace Global.InovarServices.Pessoal
                 erro.Tem_Erro = erro.Lista_Funcionarios.Count > 0
                 resultado.Add(erro)
             Next
+            resultado.Add(EscolasTempoServicoSemCodigoCGA())
             Return resultado
         End Function
 
