@@ -653,3 +653,25 @@ CREATE TABLE IF NOT EXISTS `AnexosPedidoAtualizacaoDados` (
   `Anexo` LONGBLOB NULL
 );
 USE Pessoal;
+
+-- The school's table of teaching-staff posts (CargosService; TabCargosEscola, JCargo, JMigrarCargos): official posts
+-- (RegistoManual = 0, valid AnoInicio..AnoFim, exported by CodCargo) and the school's own (RegistoManual = 1).
+CREATE TABLE IF NOT EXISTS `CargosSituacaoDocente` (
+  `PKCargoSitucaoPD` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `CodCargo` VARCHAR(20) NOT NULL DEFAULT '0',
+  `CargoSituacao` VARCHAR(255) NULL,
+  `DescricaoEscola` VARCHAR(255) NULL,
+  `RegistoManual` TINYINT(1) NOT NULL DEFAULT 0,
+  `Inativo` TINYINT(1) NOT NULL DEFAULT 0,
+  `AnoInicio` INT NULL,
+  `AnoFim` INT NULL,
+  `UltimaAlteracao` VARCHAR(255) NULL
+);
+-- A few official posts as a starting table (the school adds its own in TabCargosEscola).
+INSERT IGNORE INTO CargosSituacaoDocente (PKCargoSitucaoPD, CodCargo, CargoSituacao, DescricaoEscola, RegistoManual, AnoInicio) VALUES
+  (1, '01', 'Diretor', 'Diretor', 0, 2000),
+  (2, '02', 'Subdiretor', 'Subdiretor', 0, 2000),
+  (3, '03', 'Adjunto do diretor', 'Adjunto do diretor', 0, 2000),
+  (4, '04', 'Coordenador de departamento curricular', 'Coordenador de departamento curricular', 0, 2000),
+  (5, '05', 'Diretor de turma', 'Diretor de turma', 0, 2000),
+  (6, '06', 'Coordenador de estabelecimento', 'Coordenador de estabelecimento', 0, 2000);

@@ -309,4 +309,53 @@ Public Class PessoalTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The school's posts and their yearly hand-over: a post added as TabCargosEscola/JEditarCargoEscola save it is offered to
+    ''' JCargo, refused as a duplicate, and, once held in 2023/24 (saved with the record), listed with its holder; JMigrarCargos
+    ''' gives it again for 2024/25 with new hours, after which the holder counts as already having it.
+    ''' </summary>
+    <Fact>
+    Public Sub Cargos_TabelaDaEscolaAtribuiEMigraAnoLetivo()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim cargos As New CargosService
+        Dim novo As New DTOCargosDocente(0, "05", "Diretor de turma", "Diretor de turma 5.º A " & marca, True, False)
+        Dim pkCargo = cargos.SaveCargoSituacaoDocente(novo, "teste")
+        Dim f = NovoFuncionario("Teste Cargo " & marca, "S", "", "K" & marca)
+        Dim cargo As New DTOPessoalCargos(0, 0, pkCargo, False, pkCargo, novo._DescricaoEscola, "05", "2023/24", "01-09-2023", "31-08-2024", 2, 1)
+        cargo.Ano_Civil = 2023
+        Dim id = Servico.GravaPessoal(f.DTO_DadosFuncIdentificacao, Nothing, Nothing, f.DTO_DadosFuncSitProfissional, Nothing, f.DTO_DadosFuncActivProfissional,
+                                      New List(Of DTOPessoalCargos) From {cargo}, f.DTO_DadosFuncFiscaisBancarios, Nothing, f.DTO_DadosFuncCessacaoFuncoes, Nothing,
+                                      Nothing, Nothing, f.DTO_DadosFuncSubFamiliar, f._DtoMaterialEscola, "teste", Nothing, f._DTOPessoalTempoServRecuperacao, Nothing)
+        Try
+            Assert.Equal(0, novo.PKCargoSitucaoPD)
+            Assert.Contains(cargos.GetListaCargosSituacaoDocente(2024, True), Function(c) c.PKCargoSitucaoPD = pkCargo AndAlso c._RegistoManual AndAlso c.CodCargo = "05")
+            Assert.Contains(cargos.GetListaCargosSituacaoDocenteParaEquivalencia(2024), Function(c) c.CodCargo = "05" AndAlso Not c._RegistoManual)
+            Assert.True(cargos.CheckJaExisteCargo(0, novo._DescricaoEscola))
+            Assert.False(cargos.CheckJaExisteCargo(pkCargo, novo._DescricaoEscola))
+            Assert.Contains("Teste Cargo " & marca, Assert.Single(cargos.CheckJaExisteCargoAssociado(pkCargo)))
+
+            Dim sNew As New PessoalServiceNew
+            Assert.Contains(sNew.GetListaCargosDoAno("2023/24"), Function(c) c.PKCargoSitucaoPD = pkCargo AndAlso c.CargoSituacao = novo._DescricaoEscola)
+            Dim titular = Assert.Single(sNew.GetListaPessoalCargosDoAno("2023/24", pkCargo))
+            Assert.Equal(id, titular.FK_Pessoal)
+            Assert.Equal(2.0, titular.Num_Horas)
+            Assert.Empty(sNew.CheckCargoJaExisteAnoLetivoPessoal(New List(Of Integer) From {id}, pkCargo, "2024/25"))
+
+            titular.Num_Horas = 3 : titular.Reducao_CL = 2
+            sNew.MigrateCargosDocentesAnoLetivo(New List(Of DTOPessoalCargos) From {titular}, pkCargo, 2024, "2024/25", "teste")
+            Assert.Equal(New List(Of Integer) From {id}, sNew.CheckCargoJaExisteAnoLetivoPessoal(New List(Of Integer) From {id}, pkCargo, "2024/25"))
+            Dim novoAno = Servico.DaListaPessoalCargos(id).Single(Function(c) c.Ano_Lectivo = "2024/25")
+            Assert.Equal(3.0, novoAno.Num_Horas)
+            Assert.Equal(2.0, novoAno.Reducao_CL)
+            Assert.Equal("01-09-2024", novoAno.Data_Inicio)
+            Assert.Equal("31-08-2025", novoAno.Data_Termo)
+            Assert.Equal(pkCargo, novoAno.FK_Cargo)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalCargos WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            cargos.DeleteCargoSituacaoDocente(pkCargo, "teste")
+            Apaga(id)
+        End Try
+        Assert.DoesNotContain(cargos.GetListaCargosSituacaoDocente(2024, False), Function(c) c.PKCargoSitucaoPD = pkCargo)
+    End Sub
+
 End Class

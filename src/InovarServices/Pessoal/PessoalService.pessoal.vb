@@ -327,6 +327,23 @@ Namespace Global.InovarServices.Pessoal
             Return l
         End Function
 
+        ''' <summary>Like LeLista, for the rows matching a condition whose parameters come as name, value pairs.</summary>
+        Friend Shared Function LeListaOnde(Of T As New)(Tabela As String, ColunaChave As String, PropriedadeChave As String, Condicao As String, Parametros As Object()) As List(Of T)
+            Dim ps As New List(Of MySqlConnector.MySqlParameter)
+            For i = 0 To Parametros.Length - 2 Step 2
+                ps.Add(SQL.Parameter(CStr(Parametros(i)), Parametros(i + 1)))
+            Next
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM `" & Tabela & "` WHERE " & Condicao & " ORDER BY `" & ColunaChave & "`", ps.ToArray())
+            Dim l As New List(Of T)
+            For Each r As DataRow In dt.Rows
+                Dim item As New T
+                Le(r, item)
+                GetType(T).GetProperty(PropriedadeChave).SetValue(item, CInt(r(ColunaChave)))
+                l.Add(item)
+            Next
+            Return l
+        End Function
+
         ''' <summary>Fills the DTO's properties from the row's columns of the same name; dates become dd-MM-yyyy text.</summary>
         Private Shared Sub Le(r As DataRow, dto As Object)
             For Each p In Propriedades(dto.GetType())
