@@ -358,4 +358,14 @@ Public Class PessoalTests
         Assert.DoesNotContain(cargos.GetListaCargosSituacaoDocente(2024, False), Function(c) c.PKCargoSitucaoPD = pkCargo)
     End Sub
 
+    ''' <summary>The evaluation grades JAvalDesempenhoIgefe offers: the grades of the record's evaluations, keyed as JAvalDesempenho saves them.</summary>
+    <Fact>
+    Public Sub AvaliacaoDesempenho_TiposComoCodigoENota()
+        Dim tipos = New TabelasGeraisService().GetTiposAvaliacaoDesempenho()
+        Assert.Contains(Tuple.Create("1", "Excelente"), tipos)
+        Assert.Contains(Tuple.Create("5", "Insuficiente"), tipos)
+        Dim notas = New InovarServices.GLOBAL_.ComboBoxService().DaListaNotasAvaliacaoDesempenho(0, True)
+        Assert.All(notas, Sub(n) Assert.Contains(Tuple.Create(CStr(n.PK_TabelaAvaliacaoDesempenho), n.Nota_Avaliacao), tipos))
+    End Sub
+
 End Class

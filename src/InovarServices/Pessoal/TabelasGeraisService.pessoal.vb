@@ -42,6 +42,12 @@ Namespace Global.InovarServices.Pessoal
             Return l.FindIndex(Function(t) t.Item1 = Trim(Indice)) + 1
         End Function
 
+        ''' <summary>All performance-evaluation grades as (code as text, grade), in code order (JAvalDesempenhoIgefe's combo).</summary>
+        Public Function GetTiposAvaliacaoDesempenho() As List(Of Tuple(Of String, String))
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_TabelaAvaliacaoDesempenho, COALESCE(Nota, '') FROM TabelaAvaliacaoDesempenho ORDER BY PK_TabelaAvaliacaoDesempenho").
+                Rows.Cast(Of DataRow)().Select(Function(r) Tuple.Create(CStr(r(0)), CStr(r(1)))).ToList()
+        End Function
+
     End Class
 
 End Namespace
