@@ -368,4 +368,42 @@ Public Class PessoalTests
         Assert.All(notas, Sub(n) Assert.Contains(Tuple.Create(CStr(n.PK_TabelaAvaliacaoDesempenho), n.Nota_Avaliacao), tipos))
     End Sub
 
+    ''' <summary>
+    ''' Frozen-time recovery (MenuValidacaoPessoal → JRecuperacaoCongelamento): a teacher with a half timetable in 2006/07 (inside the
+    ''' first freeze) and a full one from September 2010 to August 2012 (partly inside the second) is listed with the freeze days
+    ''' worked out per period; saved, the record holds them and the teacher is no longer listed.
+    ''' </summary>
+    <Fact>
+    Public Sub Congelamento_CalculaListaEGravaNaFicha()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim nome = "Teste Congelamento " & marca
+        Dim id = Grava(NovoFuncionario(nome, "S", "", "G" & marca))
+        Try
+            Dim s As New PessoalService
+            s.GravaPessoalTempoServico(id, New DTOPessoalTempoServico With {.Ano = 2006, .AnoDescricao = "2006/2007", .Escola = "Escola A", .DataInicio = "01-09-2006",
+                                       .DataFim = "31-08-2007", .Tempo_Decorrido = 365, .Antiguidade = 365, .Horario_FF111 = 11, .Horario_Completo = 22}, "teste")
+            s.GravaPessoalTempoServico(id, New DTOPessoalTempoServico With {.Ano = 2010, .AnoDescricao = "2010/2012", .Escola = "Escola B", .DataInicio = "01-09-2010",
+                                       .DataFim = "31-08-2012", .Tempo_Decorrido = 730, .Antiguidade = 730, .Horario_FF111 = 22, .Horario_Completo = 22}, "teste")
+            Dim ts As New TempoServicoService
+            Dim item = ts.GetDocentesTratarCongelamento(2026).Single(Function(d) d._Nome = nome)
+            Dim p1 = Assert.Single(item._DetalheP1)
+            Assert.Equal("Escola A", p1._Escola)
+            Assert.Equal(365, p1._DecorridoCalculado)
+            Assert.Equal(182.5, p1._CalculoFinal)
+            Assert.Equal(183, item._ValorP1)
+            Dim p2 = Assert.Single(item._DetalheP2)
+            Assert.Equal(CInt((New Date(2012, 8, 31) - New Date(2011, 1, 1)).TotalDays) + 1, p2._DecorridoCalculado)
+            Assert.Equal(p2._DecorridoCalculado, item._ValorP2)
+
+            ts.UpdateRegistosCongelamentoProgressao(New List(Of InovarServices.DALDTOsPESSOAL.DTOTempoServicoCongelamento) From {item}, "teste")
+            Dim rec = s.LeDadosFuncionarioIdentificacao(id, 2026)._DTOPessoalTempoServRecuperacao
+            Assert.Equal(183, rec._CalculoCongelamento1P)
+            Assert.Equal(item._ValorP2, rec._CalculoCongelamento2P)
+            Assert.DoesNotContain(ts.GetDocentesTratarCongelamento(2026), Function(d) d._Nome = nome)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
 End Class

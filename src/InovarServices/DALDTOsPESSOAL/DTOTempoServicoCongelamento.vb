@@ -2,6 +2,7 @@ Namespace Global.InovarServices.DALDTOsPESSOAL
 
     ''' <summary>A teacher's frozen-time recovery in its two periods: the days recovered and how they were worked out.</summary>
     Public Class DTOTempoServicoCongelamento
+        Public Property _PKPessoal As Integer
         Public Property _Processo As Integer
         Public Property _Nome As String = ""
         Public Property _ValorP1 As Integer
