@@ -346,9 +346,9 @@ End Sub
     Dim novo As New DataTable
     novo.Columns.Add("ID", GetType(Integer))
     novo.Columns.Add("Descricao", GetType(String))
-    For Each q In ServicoComboBox.DaListaQZP(UserHelper.EscolaEscolaContinente)
-      t.Rows.Add(q.PK_QZP & "#" & q.CodQZP, "(" & q._NumeroQZP & ") " & q.QZP)
-      novo.Rows.Add(q.PK_QZP, "(" & q._NumeroQZP & ") " & q.QZP)
+    For Each zona As InovarServices.DALDTOs.DTOQZP In ServicoComboBox.DaListaQZP(UserHelper.EscolaEscolaContinente)
+      t.Rows.Add(zona.PK_QZP & "#" & zona.CodQZP, "(" & zona._NumeroQZP & ") " & zona.QZP)
+      novo.Rows.Add(zona.PK_QZP, "(" & zona._NumeroQZP & ") " & zona.QZP)
     Next
     Liga(cmbQZPNovo, novo)
     cmbQZPNovo.Visible = True

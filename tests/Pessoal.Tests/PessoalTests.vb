@@ -151,6 +151,8 @@ Public Class PessoalTests
             Dim falta = Assert.Single(lido.Lista_Faltas)
             Assert.Equal("Doença", falta.Nome_Falta)
             Assert.Equal(5.0, falta.Descontar_Dias)
+            servico.ApagaPessoalTempoServicoFalta(falta.PK_PessoalTempoServFaltas, "teste")
+            Assert.Empty(servico.DaListaPessoalTempoServicoFaltas(pk))
 
             servico.ApagaPessoalTempoServico(pk, "teste")
             Assert.Empty(servico.DaListaPessoalTempoServico(id, True))

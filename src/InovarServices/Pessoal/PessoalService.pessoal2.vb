@@ -66,6 +66,11 @@ Namespace Global.InovarServices.Pessoal
             Apaga("PessoalTempoServico", "PK_PessoalTempoServico", PK_PessoalTempoServico)
         End Sub
 
+        ''' <summary>Deletes one absence of a service period (JTempoServicoIgefe's delete).</summary>
+        Public Sub ApagaPessoalTempoServicoFalta(PK_PessoalTempoServFaltas As Integer, LogUtilizadorIP As String)
+            Apaga("PessoalTempoServicoFaltas", "PK_PessoalTempoServicoFaltas", PK_PessoalTempoServFaltas)
+        End Sub
+
         Public Sub ApagaPessoalCargo(PK_PessoalCargo As Integer, IDFuncionario As Integer, LogUtilizadorIP As String)
             Apaga("PessoalCargos", "PK_PessoalCargo", PK_PessoalCargo)
         End Sub
