@@ -105,4 +105,45 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An accumulated service record between dates (TabTempoServico → JTempoAcumulado): the days start as the whole period; changed
+    ''' and saved, the record holds it as an accumulated one (year -1) and GravouDados is raised.
+    ''' </summary>
+    <Fact>
+    Public Sub JTempoAcumulado_GravaRegistoEntreDatas()
+        System.Web.HttpContext.Current = Programa.CriaContexto()
+        System.Web.HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Dim servico As New PessoalService
+        Dim ident As New DTODadosFuncIdentificacao With {.Nome = "Teste Acumulado " & Guid.NewGuid().ToString("N").Substring(0, 8), .Docente = "S",
+                                                          .NumProc = servico.DaUltimoNumeroProcesso() + 1}
+        Dim id = servico.GravaPessoal(ident, Nothing, Nothing, New DTODadosFuncSitProfissional, Nothing, New DTODadosFuncActivProfissional, Nothing,
+                                      New DTODadosFuncFiscaisBancarios, Nothing, New DTODadosFuncCessacaoFuncoes, Nothing, Nothing, Nothing,
+                                      New DTOPessoalSubsidioFamiliar, New DTOPessoalMaterialEscola, "teste", Nothing, New DTOPessoalTempoServRecuperacao, Nothing)
+        Try
+            Dim tsac As New DTOPessoalTempoServico(0, -1, "", "", "01-09-2000", "31-08-2001", 0, 0, 0, 0, 0, "", 0, 0, True, 1, "", "", "", 0, "", "", 0.0, 0.0, 0.0, 0, 0, "",
+                                                   New List(Of DTOPessoalTempoServFaltas), 0, 0, 0, 0.0, False, False, False, False, "", 0)
+            Dim ecra As New JTempoAcumulado With {.Text = "TEMPO DE SERVIÇO ACUMULADO"}
+            Dim gravou = False
+            AddHandler ecra.GravouDados, Sub() gravou = True
+            ecra.PopulateForm(id, tsac)
+            ecra.Show()
+            Assert.Equal("365", Controlo(Of TextBox)(ecra, "txtAntiguidade").Text)
+            Assert.Equal("365", Controlo(Of TextBox)(ecra, "txtProgressao").Text)
+            Controlo(Of TextBox)(ecra, "txtEscola").Text = "Escola Antiga"
+            Controlo(Of TextBox)(ecra, "txtProgressao").Text = "300"
+            Controlo(Of Button)(ecra, "btGravar").PerformClick()
+
+            Assert.True(gravou)
+            Dim lido = Assert.Single(servico.DaListaPessoalTempoServico(id, True))
+            Assert.Equal(-1, lido.Ano)
+            Assert.Equal("Escola Antiga", lido.Escola)
+            Assert.Equal("01-09-2000", lido.DataInicio)
+            Assert.Equal(365, lido.Antiguidade)
+            Assert.Equal(300, lido.Progressao)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
+        End Try
+    End Sub
+
 End Class

@@ -408,4 +408,21 @@ Public Class PessoalTests
         End Try
     End Sub
 
+    ''' <summary>TabTempoServico's freeze recalculation per period: a year of the first freeze counts its days there (by timetable), one of the second its days there.</summary>
+    <Fact>
+    Public Sub Congelamento_ValoresPorPeriodoDoSeparador()
+        Dim ts As New TempoServicoService
+        Dim congelados As New List(Of Integer) From {2004, 2005, 2006, 2007}
+        Dim descongelados As New List(Of Integer) From {2010, 2011, 2012, 2013, 2014, 2015, 2016, 2017}
+        Dim r1 = ts.GetValuesCongelamentoProgressao(New Date(2006, 9, 1), New Date(2007, 8, 31), 2006, 365, 365, 22, 11, congelados, descongelados, 0, "2006/2007", "Escola A", 365, False)
+        Assert.Equal(182.5, r1.Item1)
+        Assert.Equal(365, r1.Item2._DecorridoCalculado)
+        Assert.Equal(0.0, r1.Item3)
+        Dim r2 = ts.GetValuesCongelamentoProgressao(New Date(2011, 9, 1), New Date(2012, 8, 31), 2011, 366, 366, 22, 22, congelados, descongelados, 0, "2011/2012", "Escola B", 366, False)
+        Assert.Equal(0.0, r2.Item1)
+        Assert.Equal(366.0, r2.Item3)
+        Dim r3 = ts.GetValuesCongelamentoProgressao(New Date(2008, 9, 1), New Date(2009, 8, 31), 2008, 365, 365, 22, 22, congelados, descongelados, 0, "2008/2009", "Escola C", 365, False)
+        Assert.Equal(0.0, r3.Item1 + r3.Item3)
+    End Sub
+
 End Class

@@ -62,6 +62,35 @@ Namespace Global.InovarServices.Pessoal
             Return l
         End Function
 
+        ''' <summary>
+        ''' One service period's share in the two freezes (TabTempoServico's recalculation): when its year is one of AnosCongelados,
+        ''' its days inside the first freeze (Item1, with their detail in Item2); when one of AnosDescongelados, its days inside the
+        ''' second (Item3, detail in Item4); each in proportion to the weekly timetable against a full one when incomplete, as
+        ''' GetDocentesTratarCongelamento counts them. A period outside both gives 0 and an empty detail. Validador is accepted
+        ''' as the callers pass it and changes nothing.
+        ''' </summary>
+        Public Function GetValuesCongelamentoProgressao(DataInicio As Date, DataFim As Date, Ano As Integer, Progressao As Integer, Antiguidade As Integer,
+                                                        HorarioCompleto As Double, HorarioSemanal As Double, AnosCongelados As List(Of Integer),
+                                                        AnosDescongelados As List(Of Integer), PK_PessoalTempoServico As Integer, AnoDescricao As String,
+                                                        Escola As String, TempoDecorrido As Integer, Validador As Boolean) As Tuple(Of Double, DTOTempoServicoCongDetalhe, Double, DTOTempoServicoCongDetalhe)
+            Dim parte = Function(congelamento As Tuple(Of Date, Date), conta As Boolean) As DTOTempoServicoCongDetalhe
+                            Dim d As New DTOTempoServicoCongDetalhe With {._AnoLetivo = If(AnoDescricao, ""), ._Escola = If(Escola, ""), ._Inicio = DataInicio,
+                                ._Termo = DataFim.ToString("dd-MM-yyyy"), ._HorarioSemanal = HorarioSemanal, ._HorarioCompleto = HorarioCompleto,
+                                ._Antiguidade = Antiguidade, ._DecorridoInicial = TempoDecorrido, ._Progressao = Progressao}
+                            If Not conta Then Return d
+                            Dim de = If(DataInicio > congelamento.Item1, DataInicio, congelamento.Item1)
+                            Dim ate = If(DataFim < congelamento.Item2, DataFim, congelamento.Item2)
+                            If ate < de Then Return d
+                            d._DecorridoCalculado = CInt((ate - de).TotalDays) + 1
+                            Dim fator = If(HorarioCompleto > 0 AndAlso HorarioSemanal > 0 AndAlso HorarioSemanal < HorarioCompleto, HorarioSemanal / HorarioCompleto, 1.0)
+                            d._CalculoFinal = Math.Round(d._DecorridoCalculado * fator, 2)
+                            Return d
+                        End Function
+            Dim p1 = parte(PeriodosCongelamento(0), AnosCongelados IsNot Nothing AndAlso AnosCongelados.Contains(Ano))
+            Dim p2 = parte(PeriodosCongelamento(1), AnosDescongelados IsNot Nothing AndAlso AnosDescongelados.Contains(Ano))
+            Return Tuple.Create(p1._CalculoFinal, p1, p2._CalculoFinal, p2)
+        End Function
+
         ''' <summary>Saves, for each teacher listed, the frozen time worked out as the record's values (JRecuperacaoCongelamento's save).</summary>
         Public Sub UpdateRegistosCongelamentoProgressao(Lista As List(Of DTOTempoServicoCongelamento), LogUtilizadorIP As String)
             If Lista Is Nothing Then Return
