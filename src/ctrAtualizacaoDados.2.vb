@@ -28,6 +28,11 @@ Partial Public Class ctrAtualizacaoDados
         ctr.BorderColor = Red
         ToolTip1.SetToolTip(ctr, "Valor existente atualmente: " & ValorToolTip)
     End Sub
+    Private Sub AplicaEstiloTextBox(ByVal ctr As MaskedTextBox, ValorToolTip As String)
+        ctr.BorderWidth = 3
+        ctr.BorderColor = Red
+        ToolTip1.SetToolTip(ctr, "Valor existente atualmente: " & ValorToolTip)
+    End Sub
     ''' <summary>
     ''' Check boxes are marked only with a red background: no border and no tooltip, so the stored
     ''' value is never shown for them.
