@@ -118,6 +118,7 @@ Namespace Global.InovarServices.Pessoal
             dto.DTO_DadosFuncFiscaisBancarios.DTO_SubRefDiasSemana = New DTOPessoalDiasSemanaSubRef
             Le(r, dto.DTO_DadosFuncFiscaisBancarios.DTO_SubRefDiasSemana)
             dto._DtoMaterialEscola._FKPessoal = IDFuncionario
+            dto.DTO_DadosFuncSubFamiliar.PK_PessoalSubsidioFamiliar = IDFuncionario
             dto.DTO_DadosFuncSitProfissional._ProfessorEstagiario = LeLista(Of DTODadosFuncSitProfissional.DTODadosFuncSitPEstagiario)("PessoalProfEstagiario", "PK_PessoalProfEstagiario", "_PKPessoalProfEstagiario", IDFuncionario, "PK_PessoalProfEstagiario")
             Return dto
         End Function
@@ -142,7 +143,7 @@ Namespace Global.InovarServices.Pessoal
                                                       SitProfissional, ActivProfissional, Cessacao, SubsidioFamiliar, MaterialEscola, TempoServRecuperacao}
                 If parte IsNot Nothing Then Junta(parte, valores)
             Next
-            For Each k In {"PK_Pessoal", "_FKPessoal", "_PKPessoalMaterialEscola", "PK_PessoalDiasSemanaSubRef", "PK_PessoalTempoServRecuperacao"}
+            For Each k In {"PK_Pessoal", "_FKPessoal", "_PKPessoalMaterialEscola", "PK_PessoalDiasSemanaSubRef", "PK_PessoalTempoServRecuperacao", "PK_PessoalSubsidioFamiliar"}
                 valores.Remove(k)
             Next
             valores("UltimaAlteracao") = LogUtilizadorIP
@@ -316,6 +317,23 @@ Namespace Global.InovarServices.Pessoal
         Friend Shared Function LeLista(Of T As New)(Tabela As String, ColunaChave As String, PropriedadeChave As String, IDFuncionario As Integer, Ordem As String) As List(Of T)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM `" & Tabela & "` WHERE " & DoFuncionario(Tabela) & " ORDER BY `" & Ordem & "`, `" & ColunaChave & "`",
                            SQL.Parameter("id", IDFuncionario))
+            Dim l As New List(Of T)
+            For Each r As DataRow In dt.Rows
+                Dim item As New T
+                Le(r, item)
+                GetType(T).GetProperty(PropriedadeChave).SetValue(item, CInt(r(ColunaChave)))
+                l.Add(item)
+            Next
+            Return l
+        End Function
+
+        ''' <summary>Like LeLista, for the rows matching a condition whose parameters come as name, value pairs.</summary>
+        Friend Shared Function LeListaOnde(Of T As New)(Tabela As String, ColunaChave As String, PropriedadeChave As String, Condicao As String, Parametros As Object()) As List(Of T)
+            Dim ps As New List(Of MySqlConnector.MySqlParameter)
+            For i = 0 To Parametros.Length - 2 Step 2
+                ps.Add(SQL.Parameter(CStr(Parametros(i)), Parametros(i + 1)))
+            Next
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM `" & Tabela & "` WHERE " & Condicao & " ORDER BY `" & ColunaChave & "`", ps.ToArray())
             Dim l As New List(Of T)
             For Each r As DataRow In dt.Rows
                 Dim item As New T
