@@ -122,13 +122,16 @@ Namespace Global.InovarMais.Core.Web
     Friend Class AsyncTasks
         Private _ui As Threading.SynchronizationContext
         Private _done As Action
+        Private _sessao As System.Web.HttpContext
 
         Public Sub Start(work As Action, done As Action)
             _ui = If(Threading.SynchronizationContext.Current, New System.Windows.Forms.WindowsFormsSynchronizationContext())
+            _sessao = System.Web.HttpContext.Current
             _done = done
             Threading.Tasks.Task.Run(
                 Sub()
                     Try
+                        System.Web.HttpContext.Current = _sessao
                         work()
                     Catch ex As Exception
                         Trace.TraceError(ex.ToString())
@@ -140,7 +143,11 @@ Namespace Global.InovarMais.Core.Web
 
         Public Sub Finish()
             Dim done = Threading.Interlocked.Exchange(_done, Nothing)
-            If done IsNot Nothing Then _ui.Post(Sub(state) done(), Nothing)
+            ' The program's session (UserHelper) goes with the work and the screen's thread, which Mono does not carry.
+            If done IsNot Nothing Then _ui.Post(Sub(state)
+                                                    System.Web.HttpContext.Current = _sessao
+                                                    done()
+                                                End Sub, Nothing)
         End Sub
     End Class
 
