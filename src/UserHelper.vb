@@ -1884,4 +1884,5 @@ Public Class UserHelper
 
 #End Region
 
+    Public Const BreakLine As String = vbNewLine
 End Class

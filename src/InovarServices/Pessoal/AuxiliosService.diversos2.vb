@@ -1,0 +1,167 @@
+Imports InovarMais.Core
+Imports InovarServices.DALDTOs
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.GLOBAL_
+
+Namespace Global.InovarServices.Pessoal
+
+    Partial Public Class AuxiliosService
+
+        ''' <summary>The school years "A/A+1" of the civil years the program has (VencimentosAnosCivis) that no civil year carries; key: A.</summary>
+        Public Function GetAnosLetivosEmFalta(IDEscola As Integer) As Dictionary(Of Integer, String)
+            Dim anos = SQL.Q(SQL.BdItem.Pessoal, "SELECT AnoCivil, AnoLectivo FROM VencimentosAnosCivis ORDER BY AnoCivil").Rows.Cast(Of DataRow)().ToList()
+            Dim existentes = anos.Select(Function(r) CStr(r("AnoLectivo"))).ToList()
+            Dim falta As New Dictionary(Of Integer, String)
+            For Each r In anos
+                Dim a = CInt(r("AnoCivil")), texto = a & "/" & (a + 1)
+                If Not existentes.Contains(texto) Then falta.Add(a, texto)
+            Next
+            Return falta
+        End Function
+
+        ''' <summary>Gives civil year Ano the school year Texto ("A/A+1"), creating the civil year when it is missing.</summary>
+        Public Sub CreateAnoLetivoEmFalta(Ano As Integer, Texto As String, LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAnosCivis (AnoCivil, AnoActivo, AnoLectivo, AnoLectivoActivo) VALUES (@a, 0, @l, 0) ON DUPLICATE KEY UPDATE AnoLectivo = @l",
+                  SQL.Parameter("a", Ano), SQL.Parameter("l", Texto))
+        End Sub
+
+        ''' <summary>Gives each person's step (PessoalEscaloes) the índice and name of the pay-table step it points at (Escaloes) where they differ; returns how many changed.</summary>
+        Public Function CorrigeEscaloesComIndicesErrados(IDEscola As Integer, LogUtilizadorIP As String) As Integer
+            Return SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalEscaloes pe JOIN Escaloes e ON e.Pk_Escalao = pe.FK_Escalao SET pe.Indice = e.Indice, pe.Escalao = e.Escalao " &
+                         "WHERE e.Indice IS NOT NULL AND NOT (pe.Indice <=> e.Indice AND pe.Escalao <=> e.Escalao)")
+        End Function
+
+        ''' <summary>Gives the school's deduction slips numbered Antiga the number Nova; returns how many changed.</summary>
+        Public Function AlteraNumeroGuia(IDEscola As Integer, Antiga As Integer, Nova As Integer, LogUtilizadorIP As String) As Integer
+            Return SQL.X(SQL.BdItem.Pessoal, "UPDATE GuiasDescontoVencimento SET NumeroGuia = @nova WHERE Fk_Escola = @escola AND NumeroGuia = @antiga",
+                         SQL.Parameter("nova", Nova), SQL.Parameter("escola", IDEscola), SQL.Parameter("antiga", Antiga))
+        End Function
+
+        ''' <summary>The additional months (above 12) that have salaries of the school, latest first.</summary>
+        Public Function GetMesesAdicionaisRecalculoIRS(IDEscola As Integer) As List(Of DTOMesAdicionalDisponivel)
+            Dim u As New UtilVencimentosService
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT Ano, Mes FROM Vencimentos WHERE FK_Escola = @escola AND Mes > 12 ORDER BY Ano DESC, Mes DESC", SQL.Parameter("escola", IDEscola)).Rows.Cast(Of DataRow)() _
+                .Select(Function(r) New DTOMesAdicionalDisponivel With {.Ano = CInt(r("Ano")), .Mes = CInt(r("Mes")), .Descricao = u.DaNomeMesVencimento(CInt(r("Mes")), False, False) & " (" & CInt(r("Mes")) & ") " & CInt(r("Ano"))}).ToList()
+        End Function
+
+        ''' <summary>
+        ''' The IRS of the salaries of the chosen additional months as saved and as the IRS tables give it now, for those where they differ.
+        ''' With Grava, the salaries in LPKVencimentos get the new IRS and totals; Item2 holds the errors.
+        ''' </summary>
+        Public Function RecalculaIRSMesesAdicionais(IDEscola As Integer, Meses As List(Of DTOMesAdicionalDisponivel), LPKVencimentos As List(Of Integer), Grava As Boolean, EscolaContinente As Boolean,
+                                                    TratarDiasHorarioIncompleto As Boolean, LogUtilizadorIP As String, NIFEscola As String, pr As ProgressReporter) As Tuple(Of List(Of DTORecalculoIRSMesAdicional), List(Of String))
+            Dim lista As New List(Of DTORecalculoIRSMesAdicional), erros As New List(Of String)
+            Dim pks As New List(Of Integer)
+            For Each m In Meses
+                pks.AddRange(SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Vencimento FROM Vencimentos WHERE FK_Escola = @escola AND Ano = @ano AND Mes = @mes",
+                                   SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", m.Ano), SQL.Parameter("mes", m.Mes)).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))))
+            Next
+            If Grava Then pks = pks.Where(Function(pk) LPKVencimentos.Contains(pk)).ToList()
+            For Each pk In pks
+                Try
+                    Dim r = RecalculaIRS(pk, Grava, "Auxilio Recalculo IRS Mes Adicional", LogUtilizadorIP)
+                    If r Is Nothing OrElse (Not Grava AndAlso r.Item2 = r.Item3) Then Continue For
+                    Dim df = r.Item1.Vencimentos_DadosFunc
+                    lista.Add(New DTORecalculoIRSMesAdicional With {.PK_Vencimento = pk, .Numero_Processo = Processo(df.FK_Pessoal), .Nome = df.Nome_Pessoal,
+                              .Fonte_Financiamento = CStr(df.Fonte_Financiamento), .IRS_Atual = r.Item2, .IRS_Recalculado = r.Item3})
+                Catch ex As Exception
+                    erros.Add("Vencimento " & pk & ": " & ex.Message)
+                End Try
+            Next
+            Return Tuple.Create(lista, erros)
+        End Function
+
+        ''' <summary>The salaries of a month that the operation Descricao has not yet corrected (no VencimentosLOG entry of that name for the person).</summary>
+        Public Function GetFKVencimentoParaRecalcularVenc(Ano As Integer, Mes As Integer, Descricao As String) As List(Of Integer)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT v.PK_Vencimento FROM Vencimentos v WHERE v.Ano = @ano AND v.Mes = @mes AND NOT EXISTS " &
+                         "(SELECT 1 FROM VencimentosLOG l WHERE l.FK_Pessoal = v.FK_Pessoal AND l.Ano = v.Ano AND l.Mes = v.Mes AND l.FonteFinanciamento = v.FonteFinanciamento AND l.TipoLog = @op)",
+                         SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes), SQL.Parameter("op", Descricao)).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
+        End Function
+
+        ''' <summary>
+        ''' The IRS of the salaries LPKVencimentos of months MesDe..MesAte recalculated with the year's IRS tables: those whose IRS changes, with
+        ''' Nome_Funcionario "name##FF" and Outras_Observacoes "saved IRS##new IRS". With Grava the new IRS and totals are saved and the operation logged as Descricao.
+        ''' </summary>
+        Public Function RecalculaIRS_NovasTabelasIRS(IDEscola As Integer, Ano As Integer, MesDe As Integer, MesAte As Integer, LPKVencimentos As List(Of Integer), Grava As Boolean,
+                                                     Utilizador As String, Descricao As String, pr As ProgressReporter, NIFEscola As String) As List(Of DTOValidadorDadosFunc)
+            Dim lista As New List(Of DTOValidadorDadosFunc)
+            For Each pk In LPKVencimentos
+                Dim r = RecalculaIRS(pk, Grava, Descricao, Utilizador)
+                If r Is Nothing Then Continue For
+                Dim df = r.Item1.Vencimentos_DadosFunc
+                If df.Ano_Vencimento <> Ano OrElse df.Mes_Vencimento < MesDe OrElse df.Mes_Vencimento > MesAte OrElse (Not Grava AndAlso r.Item2 = r.Item3) Then Continue For
+                lista.Add(New DTOValidadorDadosFunc With {.PK_Vencimento = pk, .PK_Pessoal = df.FK_Pessoal, .Numero_Processo = Processo(df.FK_Pessoal),
+                          .Nome_Funcionario = df.Nome_Pessoal & "##" & df.Fonte_Financiamento, .Valor_Abonos = df.Total_Abonos, .Valor_Descontos = df.Total_Descontos,
+                          .Valor_Receber = df.Total_Receber, .Outras_Observacoes = r.Item2 & "##" & r.Item3})
+            Next
+            Return lista
+        End Function
+
+        ''' <summary>
+        ''' A person's IRS of the year (2012): per the saved salaries, the taxable pay the IRS deduction recorded (Rendimentos_Ano), the IRS withheld
+        ''' (Retencao_Ano) and the taxable pay recomputed from the allowances, all but the meal allowance (AnosAnteriores_Valor).
+        ''' </summary>
+        Public Function RecalculaTributavelIRS2012(FK_Pessoal As Integer, IDEscola As Integer, Ano As Integer, NIFEscola As String) As List(Of DTOLinhaFicheiroIRS)
+            Dim vs As New VencimentosService
+            Dim p = SQL.Q(SQL.BdItem.Pessoal, "SELECT Nome, Numproc, NumContribuinte FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
+            If p.Rows.Count = 0 Then Return New List(Of DTOLinhaFicheiroIRS)
+            Dim linha As New DTOLinhaFicheiroIRS With {.FK_Pessoal = FK_Pessoal, .Nome_Funcionario = CStr(If(IsDBNull(p.Rows(0)("Nome")), "", p.Rows(0)("Nome"))),
+                .Numero_Processo = If(IsDBNull(p.Rows(0)("Numproc")), 0, CInt(p.Rows(0)("Numproc"))), .NIF_Funcionario = CStr(If(IsDBNull(p.Rows(0)("NumContribuinte")), "", p.Rows(0)("NumContribuinte"))), .Tipo_Rendimento = "A"}
+            For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @pk AND Ano = @ano", SQL.Parameter("pk", FK_Pessoal), SQL.Parameter("ano", Ano)).Rows
+                Dim v = vs.LeVencimentoGravado(CInt(r(0)))
+                For Each d In v.Vencimentos_Descontos.Where(Function(x) x.Tipo_Desconto = VencimentosService.TipoDescontoIRS)
+                    linha.Rendimentos_Ano += d._ValorIncidenciaDesconto
+                    linha.Retencao_Ano += d.Valor_Desconto
+                Next
+                linha.AnosAnteriores_Valor += v.Vencimentos_Abonos.Where(Function(a) a.Tipo_Abono <> VencimentoDTO.TipoAbono.Subsidio_Refeicao).Sum(Function(a) a.Valor_Abono)
+            Next
+            linha.Rendimentos_Ano = UtilService.Arredonda(linha.Rendimentos_Ano, 2)
+            linha.Retencao_Ano = UtilService.Arredonda(linha.Retencao_Ano, 2)
+            linha.AnosAnteriores_Valor = UtilService.Arredonda(linha.AnosAnteriores_Valor, 2)
+            Return New List(Of DTOLinhaFicheiroIRS) From {linha}
+        End Function
+
+        ''' <summary>The salaries of the chosen additional months of the year get activity 519; a month without salaries is reported back, and nothing else is.</summary>
+        Public Function AplicaAtividade519(IDEscola As Integer, Ano As Integer, Meses As List(Of Integer), EscolaContinente As Boolean, TratarDiasHorarioIncompleto As Boolean,
+                                           LogUtilizadorIP As String, NIFEscola As String) As List(Of String)
+            Dim erros As New List(Of String)
+            Dim u As New UtilVencimentosService
+            For Each m In Meses
+                If SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET Actividade = 519 WHERE FK_Escola = @escola AND Ano = @ano AND Mes = @mes",
+                         SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", m)) = 0 Then
+                    erros.Add(u.DaNomeMesVencimento(m, False, False) & " (" & m & "): não tem vencimentos de " & Ano)
+                End If
+            Next
+            Return erros
+        End Function
+
+        ''' <summary>A saved salary, its IRS as saved and as the IRS tables give it now; with Grava the new value and totals are saved and Operacao logged.</summary>
+        Private Function RecalculaIRS(PKVencimento As Integer, Grava As Boolean, Operacao As String, LogUtilizadorIP As String) As Tuple(Of DTOVencimento, Double, Double)
+            Dim vs As New VencimentosService
+            Dim v = vs.LeVencimentoGravado(PKVencimento)
+            If v Is Nothing Then Return Nothing
+            Dim df = v.Vencimentos_DadosFunc
+            Dim d = v.Vencimentos_Descontos.FirstOrDefault(Function(x) x.Tipo_Desconto = VencimentosService.TipoDescontoIRS)
+            If d Is Nothing Then Return Nothing
+            Dim atual As Double = UtilService.Arredonda(d.Valor_Desconto, 2)
+            Dim n = vs.CalculaDesconto_IRS(PKVencimento, 0, df.FK_Pessoal, df.Ano_Vencimento, df.Mes_Vencimento, df.Vencimentos_Base, df.Vencimento_Horario, v.Vencimentos_Abonos,
+                                           v.Vencimento_RubricaPrincipal, v.Vencimento_SFN, v.Vencimento_CessacaoFunc, Nothing, v.Vencimento_SubRefeicao, 0, v)
+            Dim novo As Double = UtilService.Arredonda(n.Valor_Desconto, 2)
+            If Grava Then
+                d.Valor_Desconto = novo : d.TaxaIRS_Vencimento = n.TaxaIRS_Vencimento : d._ValorIncidenciaDesconto = n._ValorIncidenciaDesconto : d.DTO_DescIRS = n.DTO_DescIRS
+                VencimentosService.ActualizaTotais(v)
+                vs.GravaVencimento(v, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT FK_Escola FROM Vencimentos WHERE PK_Vencimento = @pk", SQL.Parameter("pk", PKVencimento)).Rows(0)(0)),
+                                   df.Ano_Vencimento, df.Mes_Vencimento, df.Fonte_Financiamento, df.Actividade_Vencimentos, "", LogUtilizadorIP)
+                vs.GravaVencimento_OperacoesExtra(PKVencimento, df.FK_Pessoal, df.Ano_Vencimento, df.Mes_Vencimento, df.Fonte_Financiamento, Operacao, LogUtilizadorIP)
+            End If
+            Return Tuple.Create(v, atual, novo)
+        End Function
+
+        Private Shared Function Processo(FK_Pessoal As Integer) As Integer
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Numproc FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
+            Return If(dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)), 0, CInt(dt.Rows(0)(0)))
+        End Function
+
+    End Class
+
+End Namespace
