@@ -121,16 +121,30 @@ Namespace Global.InovarServices.Pessoal
             Return New List(Of DTOLinhaFicheiroIRS) From {linha}
         End Function
 
-        ''' <summary>The salaries of the chosen additional months of the year get activity 519; a month without salaries is reported back, and nothing else is.</summary>
+        ''' <summary>
+        ''' The salaries of the chosen additional months of the year not yet in activity 519 get it, and the months' payroll sheets their totals again.
+        ''' Nothing changes when a month has no salaries or is paid already (sheet or funds request with a payment date): those are reported back.
+        ''' </summary>
         Public Function AplicaAtividade519(IDEscola As Integer, Ano As Integer, Meses As List(Of Integer), EscolaContinente As Boolean, TratarDiasHorarioIncompleto As Boolean,
                                            LogUtilizadorIP As String, NIFEscola As String) As List(Of String)
             Dim erros As New List(Of String)
-            Dim u As New UtilVencimentosService
+            Dim u As New UtilVencimentosService, folhas As New UtilVencimentosFolhas
+            Dim p = Function(m As Integer) {SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", m)}
             For Each m In Meses
-                If SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET Actividade = 519 WHERE FK_Escola = @escola AND Ano = @ano AND Mes = @mes",
-                         SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", m)) = 0 Then
-                    erros.Add(u.DaNomeMesVencimento(m, False, False) & " (" & m & "): não tem vencimentos de " & Ano)
+                Dim nome = u.DaNomeMesVencimento(m, False, False) & " (" & m & ")"
+                Dim ffs = SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT FonteFinanciamento FROM Vencimentos WHERE FK_Escola = @escola AND Ano = @ano AND Mes = @mes", p(m)).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
+                If ffs.Count = 0 Then erros.Add(nome & ": não tem vencimentos de " & Ano) : Continue For
+                If ffs.Any(Function(ff) folhas.CheckFolhasVencimentosJaTemPagamento(IDEscola, Ano, m, ff)) OrElse New RequisicaoFundosService().CheckRequisicaoFundosJaTemDataPagamento(IDEscola, Ano, m) Then
+                    erros.Add(nome & ": já tem data de pagamento")
                 End If
+            Next
+            If erros.Count > 0 Then Return erros
+            For Each m In Meses
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET Actividade = 519 WHERE FK_Escola = @escola AND Ano = @ano AND Mes = @mes AND Actividade <> 519", p(m))
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE FolhasVencimentos f SET ValorIliquido = (SELECT COALESCE(SUM(v.TotalAbonos), 0) FROM Vencimentos v WHERE v.FK_Escola = f.Fk_Escola AND v.Ano = f.Ano AND v.Mes = f.Mes AND v.FonteFinanciamento = f.FonteFinanciamento), " &
+                      "TotalDescontos = (SELECT COALESCE(SUM(v.TotalDescontos), 0) FROM Vencimentos v WHERE v.FK_Escola = f.Fk_Escola AND v.Ano = f.Ano AND v.Mes = f.Mes AND v.FonteFinanciamento = f.FonteFinanciamento), " &
+                      "ValorLiquido = (SELECT COALESCE(SUM(v.TotalReceber), 0) FROM Vencimentos v WHERE v.FK_Escola = f.Fk_Escola AND v.Ano = f.Ano AND v.Mes = f.Mes AND v.FonteFinanciamento = f.FonteFinanciamento) " &
+                      "WHERE f.Fk_Escola = @escola AND f.Ano = @ano AND f.Mes = @mes", p(m))
             Next
             Return erros
         End Function
