@@ -90,4 +90,53 @@ Public Class DiversosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' btVencJan2013 → JRecalculaVencNovasTabelasIRS: after the year's IRS table changes, the January salary shows its saved and new IRS;
+    ''' ticked and saved, it holds the new IRS and totals and is no longer offered for that fix.
+    ''' </summary>
+    <Fact>
+    Public Sub RecalculoIRS_NovasTabelas()
+        Sessao()
+        Limpa()
+        Dim escola = UserHelper.IDDaEscola
+        Const Op As String = "Auxilio Recalculo IRS JANEIRO 2013"
+        SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013;" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Rui Auxilio', 96001, 'S', 1, 96167, 0, 2);" &
+            "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2012-09-01', 22, 20);" &
+            "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2013, 1, 96167, 1800);" &
+            "INSERT INTO TabelaIRS (Ano, Tabela, Limite, Taxa, ParcelaAbater, ParcelaDependente) VALUES (2013, 1, 900, 0, 0, 0), (2013, 1, 2000, 22, 200, 20), (2013, 1, 999999, 35, 450, 20);" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5);", SQL.Parameter("p", Pessoa))
+        Dim vs As New VencimentosService
+        Dim v = vs.DaVencimentoFuncionario(escola, Pessoa, 2013, 1, FFService.GetFF_111(2013, ""), Nothing, -1, True, "PROCESSAMENTO NORMAL", 0, "", False, -1, False, Nothing, "", False)
+        Dim pk = vs.GravaVencimento(v, escola, 2013, 1, 111, 190, "admin", "")
+        Dim irs = Function() vs.LeVencimentoGravado(pk).Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 5).Valor_Desconto
+        Assert.Equal(160.0, irs())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE TabelaIRS SET Taxa = 25 WHERE Ano = 2013 AND Limite = 2000")
+        Try
+            Dim s As New AuxiliosService
+            Dim lista = s.RecalculaIRS_NovasTabelasIRS(escola, 2013, 1, 1, s.GetFKVencimentoParaRecalcularVenc(2013, 1, Op), False, "", "", Nothing, UserHelper.EscolaNIFEscola)
+            Dim dto = lista.Single(Function(x) x.PK_Vencimento = pk)
+            Assert.Equal("160##209.09", dto.Outras_Observacoes.Replace(",", "."))
+            Dim j As New JRecalculaVencNovasTabelasIRS
+            j.PopulateForm(2013, 1, lista)
+            j.Show()
+            For Each r As Gizmox.WebGUI.Forms.DataGridViewRow In Grelha(j, "DGAbonos").Rows
+                r.Cells(r.Cells.Count - 1).Value = (r.Tag Is dto)
+            Next
+            Botao(j, "btnGravar").PerformClick()
+            Sim()
+            Dim ate = Date.Now.AddSeconds(20)
+            Do While irs() <> 209.09 AndAlso Date.Now < ate
+                System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal(209.09, irs())
+            Assert.Equal(1636.36 - 209.09, vs.LeVencimentoGravado(pk).Vencimentos_DadosFunc.Total_Receber, 2)
+            Assert.DoesNotContain(pk, s.GetFKVencimentoParaRecalcularVenc(2013, 1, Op))
+        Finally
+            Limpa()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013")
+        End Try
+    End Sub
+
 End Class
