@@ -100,16 +100,8 @@ Public Class DiversosTests
         Limpa()
         Dim escola = UserHelper.IDDaEscola
         Const Op As String = "Auxilio Recalculo IRS JANEIRO 2013"
-        SQL.X(SQL.BdItem.Pessoal,
-            "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013;" &
-            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Rui Auxilio', 96001, 'S', 1, 96167, 0, 2);" &
-            "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2012-09-01', 22, 20);" &
-            "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2013, 1, 96167, 1800);" &
-            "INSERT INTO TabelaIRS (Ano, Tabela, Limite, Taxa, ParcelaAbater, ParcelaDependente) VALUES (2013, 1, 900, 0, 0, 0), (2013, 1, 2000, 22, 200, 20), (2013, 1, 999999, 35, 450, 20);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5);", SQL.Parameter("p", Pessoa))
         Dim vs As New VencimentosService
-        Dim v = vs.DaVencimentoFuncionario(escola, Pessoa, 2013, 1, FFService.GetFF_111(2013, ""), Nothing, -1, True, "PROCESSAMENTO NORMAL", 0, "", False, -1, False, Nothing, "", False)
-        Dim pk = vs.GravaVencimento(v, escola, 2013, 1, 111, 190, "admin", "")
+        Dim pk = VencimentoComIRS(escola, 1)
         Dim irs = Function() vs.LeVencimentoGravado(pk).Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 5).Valor_Desconto
         Assert.Equal(160.0, irs())
         SQL.X(SQL.BdItem.Pessoal, "UPDATE TabelaIRS SET Taxa = 25 WHERE Ano = 2013 AND Limite = 2000")
@@ -136,6 +128,60 @@ Public Class DiversosTests
         Finally
             Limpa()
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013")
+        End Try
+    End Sub
+
+    ''' <summary>A teacher's salary of month Mes of 2013 saved with 160 of IRS (22% less 200 on 1636.36) by the payroll's own calculation.</summary>
+    Private Shared Function VencimentoComIRS(escola As Integer, Mes As Integer) As Integer
+        SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013;" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Rui Auxilio', 96001, 'S', 1, 96167, 0, 2);" &
+            "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2012-09-01', 22, 20);" &
+            "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2013, 1, 96167, 1800);" &
+            "INSERT INTO TabelaIRS (Ano, Tabela, Limite, Taxa, ParcelaAbater, ParcelaDependente) VALUES (2013, 1, 900, 0, 0, 0), (2013, 1, 2000, 22, 200, 20), (2013, 1, 999999, 35, 450, 20);" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5);", SQL.Parameter("p", Pessoa))
+        Dim vs As New VencimentosService
+        Dim v = vs.DaVencimentoFuncionario(escola, Pessoa, 2013, 1, FFService.GetFF_111(2013, ""), Nothing, -1, True, "PROCESSAMENTO NORMAL", 0, "", False, -1, False, Nothing, "", False)
+        Return vs.GravaVencimento(v, escola, 2013, Mes, 111, 190, "admin", "")
+    End Function
+
+    ''' <summary>
+    ''' btRecalcularIRSMesAdicionalExames → JRecalculaIRSMesAdicionalExames as JSelecionaMesesRecalculoIRSExames opens it: the additional month
+    ''' with salaries is offered; after the IRS table changes, its salary shows the new IRS and, ticked and saved, holds it, and the month's sheet its totals.
+    ''' </summary>
+    <Fact>
+    Public Sub RecalculoIRS_MesAdicional()
+        Sessao()
+        Limpa()
+        Dim escola = UserHelper.IDDaEscola
+        Dim vs As New VencimentosService
+        Dim pk = VencimentoComIRS(escola, 14)
+        Dim irs = Function() vs.LeVencimentoGravado(pk).Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 5).Valor_Desconto
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE TabelaIRS SET Taxa = 25 WHERE Ano = 2013 AND Limite = 2000; DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2013;" &
+              "INSERT INTO FolhasVencimentos (Fk_Escola, Ano, Mes, FonteFinanciamento, ValorLiquido) VALUES (@e, 2013, 14, 111, 0)", SQL.Parameter("e", escola))
+        Try
+            Dim s As New AuxiliosService
+            Dim meses = s.GetMesesAdicionaisRecalculoIRS(escola).Where(Function(m) m.Ano = 2013 AndAlso m.Mes = 14).ToList()
+            Assert.Single(meses)
+            Dim res As New JRecalculaIRSMesAdicionalExames()
+            res.PopulateForm(meses, s.RecalculaIRSMesesAdicionais(escola, meses, New List(Of Integer), False, True, True, "", "", Nothing).Item1)
+            res.Show()
+            Dim linha = Grelha(res, "DGResultado").Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTORecalculoIRSMesAdicional).PK_Vencimento = pk)
+            Assert.Equal(209.09, CType(linha.Tag, InovarServices.DALDTOsPESSOAL.DTORecalculoIRSMesAdicional).IRS_Recalculado)
+            linha.Cells(linha.Cells.Count - 1).Value = True
+            Botao(res, "btnGravar").PerformClick()
+            Sim()
+            Dim folha = Function() CDec(SQL.Q(SQL.BdItem.Pessoal, "SELECT ValorLiquido FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2013 AND Mes = 14", SQL.Parameter("e", escola)).Rows(0)(0))
+            Dim ate = Date.Now.AddSeconds(20)
+            Do While folha() = 0 AndAlso Date.Now < ate
+                System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal(209.09, irs())
+            Assert.Equal(CDec(Math.Round(1636.36 - 209.09, 2)), folha())
+            res.Close()
+        Finally
+            Limpa()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013; DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2013", SQL.Parameter("e", escola))
         End Try
     End Sub
 

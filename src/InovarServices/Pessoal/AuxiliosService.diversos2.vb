@@ -46,7 +46,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>
         ''' The IRS of the salaries of the chosen additional months as saved and as the IRS tables give it now, for those where they differ.
-        ''' With Grava, the salaries in LPKVencimentos get the new IRS and totals; Item2 holds the errors.
+        ''' With Grava, the salaries in LPKVencimentos get the new IRS and totals, and the months' payroll sheets their totals again; Item2 holds the errors.
         ''' </summary>
         Public Function RecalculaIRSMesesAdicionais(IDEscola As Integer, Meses As List(Of DTOMesAdicionalDisponivel), LPKVencimentos As List(Of Integer), Grava As Boolean, EscolaContinente As Boolean,
                                                     TratarDiasHorarioIncompleto As Boolean, LogUtilizadorIP As String, NIFEscola As String, pr As ProgressReporter) As Tuple(Of List(Of DTORecalculoIRSMesAdicional), List(Of String))
@@ -68,6 +68,11 @@ Namespace Global.InovarServices.Pessoal
                     erros.Add("Vencimento " & pk & ": " & ex.Message)
                 End Try
             Next
+            If Grava Then
+                For Each m In Meses
+                    RecalculaFolhas(IDEscola, m.Ano, m.Mes)
+                Next
+            End If
             Return Tuple.Create(lista, erros)
         End Function
 
@@ -141,10 +146,7 @@ Namespace Global.InovarServices.Pessoal
             If erros.Count > 0 Then Return erros
             For Each m In Meses
                 SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET Actividade = 519 WHERE FK_Escola = @escola AND Ano = @ano AND Mes = @mes AND Actividade <> 519", p(m))
-                SQL.X(SQL.BdItem.Pessoal, "UPDATE FolhasVencimentos f SET ValorIliquido = (SELECT COALESCE(SUM(v.TotalAbonos), 0) FROM Vencimentos v WHERE v.FK_Escola = f.Fk_Escola AND v.Ano = f.Ano AND v.Mes = f.Mes AND v.FonteFinanciamento = f.FonteFinanciamento), " &
-                      "TotalDescontos = (SELECT COALESCE(SUM(v.TotalDescontos), 0) FROM Vencimentos v WHERE v.FK_Escola = f.Fk_Escola AND v.Ano = f.Ano AND v.Mes = f.Mes AND v.FonteFinanciamento = f.FonteFinanciamento), " &
-                      "ValorLiquido = (SELECT COALESCE(SUM(v.TotalReceber), 0) FROM Vencimentos v WHERE v.FK_Escola = f.Fk_Escola AND v.Ano = f.Ano AND v.Mes = f.Mes AND v.FonteFinanciamento = f.FonteFinanciamento) " &
-                      "WHERE f.Fk_Escola = @escola AND f.Ano = @ano AND f.Mes = @mes", p(m))
+                RecalculaFolhas(IDEscola, Ano, m)
             Next
             Return erros
         End Function
@@ -170,6 +172,13 @@ Namespace Global.InovarServices.Pessoal
             End If
             Return Tuple.Create(v, atual, novo)
         End Function
+
+        ''' <summary>The month's payroll sheets get the totals of their salaries again.</summary>
+        Private Shared Sub RecalculaFolhas(IDEscola As Integer, Ano As Integer, Mes As Integer)
+            Dim soma = Function(campo As String) "(SELECT COALESCE(SUM(v." & campo & "), 0) FROM Vencimentos v WHERE v.FK_Escola = f.Fk_Escola AND v.Ano = f.Ano AND v.Mes = f.Mes AND v.FonteFinanciamento = f.FonteFinanciamento)"
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE FolhasVencimentos f SET ValorIliquido = " & soma("TotalAbonos") & ", TotalDescontos = " & soma("TotalDescontos") & ", ValorLiquido = " & soma("TotalReceber") &
+                  " WHERE f.Fk_Escola = @escola AND f.Ano = @ano AND f.Mes = @mes", SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes))
+        End Sub
 
         Private Shared Function Processo(FK_Pessoal As Integer) As Integer
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Numproc FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
