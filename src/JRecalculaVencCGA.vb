@@ -136,7 +136,7 @@ Public Class JRecalculaVencCGA
     Private Sub Recalcula_CGA()
 
         ' The description is cut to 50 characters.
-        Dim Descricao As String = Left("Aux.CGA_052023-" & _UtilizadorLOG, 50)
+        Dim Descricao As String = Strings.Left("Aux.CGA_052023-" & _UtilizadorLOG, 50)
 
         Dim progressReporter = New ProgressReporter With {
          .OnReportProgress = Sub(x, y, z) PBar.ReportProgress(x, y, z),

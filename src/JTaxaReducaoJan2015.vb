@@ -78,7 +78,7 @@ Public Class JTaxaReducaoJan2015
 
         Next
 
-        SendFile(i9.Library.Legacy.UiExtensions.ExportToNewByteArrayExcel(dt), "DiferencaTaxasReducao.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
+        SendFile(UiExtensions.ExportToNewByteArrayExcel(dt), "DiferencaTaxasReducao.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
         Me.Cursor = Cursors.Default
     End Sub
 
