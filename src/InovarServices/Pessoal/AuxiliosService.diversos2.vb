@@ -151,6 +151,30 @@ Namespace Global.InovarServices.Pessoal
             Return erros
         End Function
 
+        ''' <summary>
+        ''' The allowances of the month's salaries whose reduced value differs from the value before the reduction less the year's
+        ''' salary-reduction rate (on the salary's pay before the reduction): Nome_Funcionario "name##FF", Outras_Observacoes
+        ''' "code » allowance", Valor_Receber the difference owed.
+        ''' </summary>
+        Public Function GetVencimentosDiferencaTaxaReducaoJan2015(IDEscola As Integer, Ano As Integer, Mes As Integer) As List(Of DTOValidadorDadosFunc)
+            Dim vs As New VencimentosService
+            Dim lista As New List(Of DTOValidadorDadosFunc)
+            For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Vencimento FROM Vencimentos WHERE FK_Escola = @escola AND Ano = @ano AND Mes = @mes",
+                                           SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes)).Rows
+                Dim v = vs.LeVencimentoGravado(CInt(r(0)))
+                Dim df = v.Vencimentos_DadosFunc
+                Dim antes = v.Vencimentos_Abonos.Where(Function(a) a.Valor_AntesReducaoSalarial > 0).ToList()
+                Dim taxa = VencimentosService.TaxaReducao(antes.Sum(Function(a) a.Valor_AntesReducaoSalarial), Ano)
+                For Each a In antes
+                    Dim dif = UtilService.Arredonda(a.Valor_AntesReducaoSalarial * (1 - taxa) - a.Valor_Abono, 2)
+                    If dif = 0 Then Continue For
+                    lista.Add(New DTOValidadorDadosFunc With {.PK_Vencimento = df.PK_Vencimento, .PK_Pessoal = df.FK_Pessoal, .Numero_Processo = Processo(df.FK_Pessoal),
+                              .Nome_Funcionario = df.Nome_Pessoal & "##" & df.Fonte_Financiamento, .Outras_Observacoes = a.Codigo_Abono & " » " & a.Nome_Abono, .Valor_Receber = dif})
+                Next
+            Next
+            Return lista
+        End Function
+
         ''' <summary>A saved salary, its IRS as saved and as the IRS tables give it now; with Grava the new value and totals are saved and Operacao logged.</summary>
         Private Function RecalculaIRS(PKVencimento As Integer, Grava As Boolean, Operacao As String, LogUtilizadorIP As String) As Tuple(Of DTOVencimento, Double, Double)
             Dim vs As New VencimentosService
