@@ -131,18 +131,18 @@ Public Class DiversosTests
         End Try
     End Sub
 
-    ''' <summary>A teacher's salary of month Mes of 2013 saved with 160 of IRS (22% less 200 on 1636.36) by the payroll's own calculation.</summary>
-    Private Shared Function VencimentoComIRS(escola As Integer, Mes As Integer) As Integer
+    ''' <summary>A teacher's salary of month Mes (of 2013: 160 of IRS, 22% less 200 on 1636.36) saved with deduction Desconto by the payroll's own calculation.</summary>
+    Private Shared Function VencimentoComIRS(escola As Integer, Mes As Integer, Optional Ano As Integer = 2013, Optional Desconto As Integer = 5) As Integer
         SQL.X(SQL.BdItem.Pessoal,
-            "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013;" &
+            "DELETE FROM TabelaIndices WHERE Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013;" &
             "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Rui Auxilio', 96001, 'S', 1, 96167, 0, 2);" &
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2012-09-01', 22, 20);" &
-            "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2013, 1, 96167, 1800);" &
+            "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 96167, 1800);" &
             "INSERT INTO TabelaIRS (Ano, Tabela, Limite, Taxa, ParcelaAbater, ParcelaDependente) VALUES (2013, 1, 900, 0, 0, 0), (2013, 1, 2000, 22, 200, 20), (2013, 1, 999999, 35, 450, 20);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5);", SQL.Parameter("p", Pessoa))
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, @d);", SQL.Parameter("p", Pessoa), SQL.Parameter("ano", Ano), SQL.Parameter("d", Desconto))
         Dim vs As New VencimentosService
-        Dim v = vs.DaVencimentoFuncionario(escola, Pessoa, 2013, 1, FFService.GetFF_111(2013, ""), Nothing, -1, True, "PROCESSAMENTO NORMAL", 0, "", False, -1, False, Nothing, "", False)
-        Return vs.GravaVencimento(v, escola, 2013, Mes, 111, 190, "admin", "")
+        Dim v = vs.DaVencimentoFuncionario(escola, Pessoa, Ano, 1, FFService.GetFF_111(Ano, ""), Nothing, -1, True, "PROCESSAMENTO NORMAL", 0, "", False, -1, False, Nothing, "", False)
+        Return vs.GravaVencimento(v, escola, Ano, Mes, 111, 190, "admin", "")
     End Function
 
     ''' <summary>
@@ -182,6 +182,47 @@ Public Class DiversosTests
         Finally
             Limpa()
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013; DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2013", SQL.Parameter("e", escola))
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' btRecalcularCGA → JRecalculaVencCGA: after the CGA rate changes, the May 2023 salary shows its saved and recalculated CGA;
+    ''' ticked and saved, it holds the new CGA and is no longer offered by the fix.
+    ''' </summary>
+    <Fact>
+    Public Sub RecalculoCGA_Maio2023()
+        Sessao()
+        Limpa()
+        Dim escola = UserHelper.IDDaEscola
+        Dim vs As New VencimentosService
+        Dim pk = VencimentoComIRS(escola, 5, 2023, 4)
+        Dim cga = Function() vs.LeVencimentoGravado(pk).Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 4).Valor_Desconto
+        Assert.Equal(180.0, cga())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Descontos SET Taxa = 12 WHERE PK_Desconto = 4")
+        Try
+            Dim s As New AuxiliosServiceNew
+            Dim lista = s.Recalcula_CGA(escola, 2023, 5, New InovarMais.Core.Shared.ProgressReporter, False, New List(Of Integer), "", "Aux.CGA_052023_V2", "")
+            Dim dto = lista.Single(Function(x) x._FKVencimentoParaCorrigir = pk)
+            Assert.Equal(-16.36, dto._ListaMeses(0)._ValorDiferenca)
+            Dim j As New JRecalculaVencCGA
+            j.PopulateForm(2023, 5, lista)
+            j.Show()
+            For Each r As Gizmox.WebGUI.Forms.DataGridViewRow In Grelha(j, "DGAbonos").Rows
+                r.Cells(r.Cells.Count - 1).Value = (r.Tag Is dto)
+            Next
+            Botao(j, "btnGravar").PerformClick()
+            Sim()
+            Dim ate = Date.Now.AddSeconds(20)
+            Do While cga() <> 196.36 AndAlso Date.Now < ate
+                System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal(196.36, cga())
+            Assert.DoesNotContain(s.Recalcula_CGA(escola, 2023, 5, Nothing, False, New List(Of Integer), "", "Aux.CGA_052023_V2", ""), Function(x) x._FKVencimentoParaCorrigir = pk)
+            j.Close()
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Descontos SET Taxa = 11 WHERE PK_Desconto = 4")
+            Limpa()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaIndices WHERE Indice = 96167")
         End Try
     End Sub
 

@@ -177,18 +177,29 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>A saved salary, its IRS as saved and as the IRS tables give it now; with Grava the new value and totals are saved and Operacao logged.</summary>
         Private Function RecalculaIRS(PKVencimento As Integer, Grava As Boolean, Operacao As String, LogUtilizadorIP As String) As Tuple(Of DTOVencimento, Double, Double)
+            Return RecalculaDesconto(PKVencimento, VencimentosService.TipoDescontoIRS, Grava, Operacao, LogUtilizadorIP)
+        End Function
+
+        ''' <summary>
+        ''' A saved salary, its deduction of the given type (IRS or CGA) as saved and as the payroll computes it now; Nothing when it has none.
+        ''' With Grava the new value and totals are saved and Operacao logged.
+        ''' </summary>
+        Friend Shared Function RecalculaDesconto(PKVencimento As Integer, Tipo As Integer, Grava As Boolean, Operacao As String, LogUtilizadorIP As String) As Tuple(Of DTOVencimento, Double, Double)
             Dim vs As New VencimentosService
             Dim v = vs.LeVencimentoGravado(PKVencimento)
             If v Is Nothing Then Return Nothing
             Dim df = v.Vencimentos_DadosFunc
-            Dim d = v.Vencimentos_Descontos.FirstOrDefault(Function(x) x.Tipo_Desconto = VencimentosService.TipoDescontoIRS)
+            Dim d = v.Vencimentos_Descontos.FirstOrDefault(Function(x) x.Tipo_Desconto = Tipo)
             If d Is Nothing Then Return Nothing
             Dim atual As Double = UtilService.Arredonda(d.Valor_Desconto, 2)
-            Dim n = vs.CalculaDesconto_IRS(PKVencimento, 0, df.FK_Pessoal, df.Ano_Vencimento, df.Mes_Vencimento, df.Vencimentos_Base, df.Vencimento_Horario, v.Vencimentos_Abonos,
-                                           v.Vencimento_RubricaPrincipal, v.Vencimento_SFN, v.Vencimento_CessacaoFunc, Nothing, v.Vencimento_SubRefeicao, 0, v)
+            Dim n = If(Tipo = VencimentosService.TipoDescontoCGA,
+                       vs.CalculaDesconto_CGA(0, df.FK_Pessoal, df.Ano_Vencimento, df.Mes_Vencimento, PKVencimento, v.Vencimentos_Abonos, v, False),
+                       vs.CalculaDesconto_IRS(PKVencimento, 0, df.FK_Pessoal, df.Ano_Vencimento, df.Mes_Vencimento, df.Vencimentos_Base, df.Vencimento_Horario, v.Vencimentos_Abonos,
+                                              v.Vencimento_RubricaPrincipal, v.Vencimento_SFN, v.Vencimento_CessacaoFunc, Nothing, v.Vencimento_SubRefeicao, 0, v))
             Dim novo As Double = UtilService.Arredonda(n.Valor_Desconto, 2)
             If Grava Then
-                d.Valor_Desconto = novo : d.TaxaIRS_Vencimento = n.TaxaIRS_Vencimento : d._ValorIncidenciaDesconto = n._ValorIncidenciaDesconto : d.DTO_DescIRS = n.DTO_DescIRS
+                d.Valor_Desconto = novo : d.TaxaIRS_Vencimento = n.TaxaIRS_Vencimento : d._ValorIncidenciaDesconto = n._ValorIncidenciaDesconto
+                d.DTO_DescIRS = n.DTO_DescIRS : d.DTO_DescCGA = n.DTO_DescCGA
                 VencimentosService.ActualizaTotais(v)
                 vs.GravaVencimento(v, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT FK_Escola FROM Vencimentos WHERE PK_Vencimento = @pk", SQL.Parameter("pk", PKVencimento)).Rows(0)(0)),
                                    df.Ano_Vencimento, df.Mes_Vencimento, df.Fonte_Financiamento, df.Actividade_Vencimentos, "", LogUtilizadorIP)
@@ -204,7 +215,7 @@ Namespace Global.InovarServices.Pessoal
                   " WHERE f.Fk_Escola = @escola AND f.Ano = @ano AND f.Mes = @mes", SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes))
         End Sub
 
-        Private Shared Function Processo(FK_Pessoal As Integer) As Integer
+        Friend Shared Function Processo(FK_Pessoal As Integer) As Integer
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Numproc FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
             Return If(dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)), 0, CInt(dt.Rows(0)(0)))
         End Function
