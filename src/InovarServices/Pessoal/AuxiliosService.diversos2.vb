@@ -175,6 +175,11 @@ Namespace Global.InovarServices.Pessoal
             Return lista
         End Function
 
+        ''' <summary>The salary's IRS recalculated with the year's tables and saved with its totals, logged as the November 2013 fix.</summary>
+        Public Sub CorrigeVencimentoAuxilioRecalculaIRSNOV2013(Vencimento As DTOVencimento)
+            RecalculaDesconto(Vencimento.Vencimentos_DadosFunc.PK_Vencimento, VencimentosService.TipoDescontoIRS, True, "Auxilio Recalculo IRS NOVEMBRO 2013", "")
+        End Sub
+
         ''' <summary>A saved salary, its IRS as saved and as the IRS tables give it now; with Grava the new value and totals are saved and Operacao logged.</summary>
         Private Function RecalculaIRS(PKVencimento As Integer, Grava As Boolean, Operacao As String, LogUtilizadorIP As String) As Tuple(Of DTOVencimento, Double, Double)
             Return RecalculaDesconto(PKVencimento, VencimentosService.TipoDescontoIRS, Grava, Operacao, LogUtilizadorIP)
