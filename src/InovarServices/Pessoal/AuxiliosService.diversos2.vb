@@ -180,6 +180,20 @@ Namespace Global.InovarServices.Pessoal
             RecalculaDesconto(Vencimento.Vencimentos_DadosFunc.PK_Vencimento, VencimentosService.TipoDescontoIRS, True, "Auxilio Recalculo IRS NOVEMBRO 2013", "")
         End Sub
 
+        ''' <summary>The staff with a CGA deduction and no employer's CGA rate get the rate of the CGA deduction (Descontos.TaxaEntidade).</summary>
+        Public Sub SetTaxaEntidadeCGA(LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal p SET p.DescontoEntidade_CGA = (SELECT MAX(d.TaxaEntidade) FROM Descontos d WHERE d.Tipo = @cga) " &
+                  "WHERE COALESCE(p.DescontoEntidade_CGA, 0) = 0 AND EXISTS (SELECT 1 FROM PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto WHERE pd.IDFuncionario = p.PK_Pessoal AND d.Tipo = @cga)",
+                  SQL.Parameter("cga", VencimentosService.TipoDescontoCGA))
+        End Sub
+
+        ''' <summary>The January 2015 salaries' ADSE deductions lose the employer's part.</summary>
+        Public Sub DeleteEntidadePatronalADSEVencimentosJaneiro2015(LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE VencimentosDescontos vd JOIN Vencimentos v ON v.PK_Vencimento = vd.FK_Vencimento JOIN Descontos d ON d.PK_Desconto = vd.FK_Desconto " &
+                  "SET vd.ValorEntidade = 0 WHERE v.Ano = 2015 AND v.Mes = 1 AND d.Tipo IN (@a, @a2)",
+                  SQL.Parameter("a", VencimentosService.TipoDescontoADSE), SQL.Parameter("a2", VencimentosService.TipoDescontoADSE2))
+        End Sub
+
         ''' <summary>A saved salary, its IRS as saved and as the IRS tables give it now; with Grava the new value and totals are saved and Operacao logged.</summary>
         Private Function RecalculaIRS(PKVencimento As Integer, Grava As Boolean, Operacao As String, LogUtilizadorIP As String) As Tuple(Of DTOVencimento, Double, Double)
             Return RecalculaDesconto(PKVencimento, VencimentosService.TipoDescontoIRS, Grava, Operacao, LogUtilizadorIP)
