@@ -194,6 +194,11 @@ Namespace Global.InovarServices.Pessoal
                   SQL.Parameter("a", VencimentosService.TipoDescontoADSE), SQL.Parameter("a2", VencimentosService.TipoDescontoADSE2))
         End Sub
 
+        ''' <summary>The non-teacher with that process number loses the recruitment group a teacher has.</summary>
+        Public Sub DeleteGrupoNaoDocentes(Processo As Integer, LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET FK_CodigoGrupo = NULL WHERE Numproc = @n AND COALESCE(Docente, '') <> 'S'", SQL.Parameter("n", Processo))
+        End Sub
+
         ''' <summary>A saved salary, its IRS as saved and as the IRS tables give it now; with Grava the new value and totals are saved and Operacao logged.</summary>
         Private Function RecalculaIRS(PKVencimento As Integer, Grava As Boolean, Operacao As String, LogUtilizadorIP As String) As Tuple(Of DTOVencimento, Double, Double)
             Return RecalculaDesconto(PKVencimento, VencimentosService.TipoDescontoIRS, Grava, Operacao, LogUtilizadorIP)
