@@ -199,6 +199,11 @@ Namespace Global.InovarServices.Pessoal
             SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET FK_CodigoGrupo = NULL WHERE Numproc = @n AND COALESCE(Docente, '') <> 'S'", SQL.Parameter("n", Processo))
         End Sub
 
+        ''' <summary>The teachers' posts (PessoalCargos) get the civil year that carries their school year (VencimentosAnosCivis) where they have another; returns how many changed.</summary>
+        Public Function UpdateAnosCivisCargosDocentes(LogUtilizadorIP As String) As Integer
+            Return SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalCargos c JOIN VencimentosAnosCivis a ON a.AnoLectivo = c.Ano_Lectivo SET c.Ano_Civil = a.AnoCivil WHERE NOT (c.Ano_Civil <=> a.AnoCivil)")
+        End Function
+
         ''' <summary>A saved salary, its IRS as saved and as the IRS tables give it now; with Grava the new value and totals are saved and Operacao logged.</summary>
         Private Function RecalculaIRS(PKVencimento As Integer, Grava As Boolean, Operacao As String, LogUtilizadorIP As String) As Tuple(Of DTOVencimento, Double, Double)
             Return RecalculaDesconto(PKVencimento, VencimentosService.TipoDescontoIRS, Grava, Operacao, LogUtilizadorIP)
