@@ -226,4 +226,42 @@ Public Class DiversosTests
         End Try
     End Sub
 
+    ''' <summary>btApagarVencimentos → JApagarVencimentos: the month's ticked salary is deleted, but not while its payroll sheet is paid.</summary>
+    <Fact>
+    Public Sub ApagarVencimentos_DoMes()
+        Sessao()
+        Limpa()
+        Dim escola = UserHelper.IDDaEscola
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2026 AND Mes = 14;" &
+              "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc) VALUES (@p, 'Ana Auxilio', 96001);" &
+              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalReceber, DataCriacao) VALUES (@e, @p, 2026, 14, 111, 190, 800, NOW());" &
+              "INSERT INTO FolhasVencimentos (Fk_Escola, Ano, Mes, FonteFinanciamento, DataPagamento) VALUES (@e, 2026, 14, 111, NOW())", SQL.Parameter("e", escola), SQL.Parameter("p", Pessoa))
+        Dim existe = Function() SQL.Q(SQL.BdItem.Pessoal, "SELECT 1 FROM Vencimentos WHERE FK_Pessoal = @p", SQL.Parameter("p", Pessoa)).Rows.Count = 1
+        Try
+            Dim j As New JApagarVencimentos
+            j.PopulateForm()
+            j.Show()
+            CType(j.Controls.Find("cmbAno", True).Single(), Gizmox.WebGUI.Forms.ComboBox).SelectedValue = 2026
+            CType(j.Controls.Find("cmbMes", True).Single(), Gizmox.WebGUI.Forms.ComboBox).SelectedValue = 14
+            Dim apaga = Sub()
+                            For Each r As Gizmox.WebGUI.Forms.DataGridViewRow In Grelha(j, "DGVencimentos").Rows
+                                r.Cells("dgtApagar").Value = CStr(r.Cells("dgtNome").Value) = "Ana Auxilio"
+                            Next
+                            Botao(j, "btApagar").PerformClick()
+                            Sim()
+                        End Sub
+            apaga()
+            Assert.True(EsperaMensagem("Não foram apagados"))
+            Assert.True(existe())
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE FolhasVencimentos SET DataPagamento = NULL WHERE Fk_Escola = @e AND Ano = 2026 AND Mes = 14", SQL.Parameter("e", escola))
+            apaga()
+            Assert.True(EsperaMensagem("Vencimentos apagados"))
+            Assert.False(existe())
+            j.Close()
+        Finally
+            Limpa()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2026 AND Mes = 14", SQL.Parameter("e", escola))
+        End Try
+    End Sub
+
 End Class
