@@ -343,15 +343,12 @@ End Sub
   ''' <summary>A QZP teacher is placed in a zone board: the placement lists the boards, and the new board is asked too.</summary>
   Private Sub CarregaComboProvimentoQZP()
     Dim t = TabelaIDDescricao()
-    For Each r As DataRow In ServicoComboBox.DaListaQZP().Rows
-      t.Rows.Add(r("ID") & "#" & r("ID"), r("Descricao"))
-    Next
-    Liga(CmbProvimento, t)
     Dim novo As New DataTable
     novo.Columns.Add("ID", GetType(Integer))
     novo.Columns.Add("Descricao", GetType(String))
-    For Each r As DataRow In ServicoComboBox.DaListaQZP().Rows
-      novo.Rows.Add(r("ID"), r("Descricao"))
+    For Each zona As InovarServices.DALDTOs.DTOQZP In ServicoComboBox.DaListaQZP(UserHelper.EscolaEscolaContinente)
+      t.Rows.Add(zona.PK_QZP & "#" & zona.CodQZP, "(" & zona._NumeroQZP & ") " & zona.QZP)
+      novo.Rows.Add(zona.PK_QZP, "(" & zona._NumeroQZP & ") " & zona.QZP)
     Next
     Liga(cmbQZPNovo, novo)
     cmbQZPNovo.Visible = True
