@@ -16,7 +16,7 @@ Partial Public Class MenuSS
     Implements InovarServices.IConfigureAccess
 
     'Nome Descritivo do Módulo que deve ser adicionado ao nome do browser
-    Public ReadOnly Property NomeDescritivo() As String
+    Public ReadOnly Property NomeDescritivo() As String Implements IConfigureAccess.NomeDescritivo
         Get
             Return "Segurança Social"
         End Get

@@ -248,7 +248,7 @@ Partial Class MenuSS
         Cursor = Cursors.Default
     End Sub
 
-    Public Sub PreencheComboAnos() Implements IConfigureAccess.PreencheComboAnos
+    Public Sub PreencheComboAnos()
         cmbAno.DataSource = Nothing    'tive de o por a nothing para poder limpar.. estava a dar erro dato que ainda é databinded
         cmbAno.Items.Clear()
 
@@ -272,7 +272,7 @@ Partial Class MenuSS
         cmbAno.Tag = -1000
     End Sub
 
-    Public Sub PreencheComboMeses(ByVal Ano As Integer) Implements IConfigureAccess.PreencheComboMeses
+    Public Sub PreencheComboMeses(ByVal Ano As Integer)
         cmbMes.DataSource = Nothing
 
         cmbMes.Items.Clear()

@@ -68,7 +68,7 @@ Namespace Global.TaskBarEx
         End Sub
 
         ''' <summary>Moves the bar to value and shows the text (with the operation's name before it when given).</summary>
-        Public Sub ReportProgress(value As Integer, text As Object, operation As String)
+        Public Sub ReportProgress(value As Integer, Optional text As Object = Nothing, Optional operation As String = "")
             OnScreen(Sub()
                          _bar.Value = Math.Min(_bar.Maximum, Math.Max(_bar.Minimum, value))
                          _message.Text = If(String.IsNullOrEmpty(operation), "", operation & ": ") & Convert.ToString(text)

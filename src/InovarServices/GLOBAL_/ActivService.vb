@@ -1,7 +1,7 @@
 Namespace Global.InovarServices.GLOBAL_
 
     ''' <summary>The budget activities (actividades) a salary is booked under: 190 general, 191 teaching of the school's network, 197, 198 and 199 the other programmes.</summary>
-    Public Class ActivService
+    Partial Public Class ActivService
 
         Public Shared Function GetAtiv_190(Ano As Integer) As Integer
             Return 190

@@ -4,7 +4,7 @@ Imports InovarServices.DALDTOsPESSOAL
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>The payroll's monthly notes of each school and year (NotasMensais of the Pessoal database).</summary>
-    Public Class NotasMensaisService
+    Partial Public Class NotasMensaisService
 
         Public Function GetNotasMensais(IDEscola As Integer, Ano As Integer) As List(Of DTONotasMensais)
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM NotasMensais WHERE Fk_Escola = @escola AND Ano = @ano ORDER BY Mes, Processo, PK_NotasMensais",

@@ -54,6 +54,22 @@ Namespace Global.InovarServices.Pessoal
             Return d
         End Function
 
+        ''' <summary>The employer's social security rate of the person: their own (DescontoEntidade_SS) or the social security deduction's.</summary>
+        Public Function GetValorTaxaEntidadeSS(IDFuncionario As Integer) As Double
+            Return VencimentosService.Numero(SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE((SELECT DescontoEntidade_SS FROM Pessoal WHERE PK_Pessoal = @p), (SELECT TaxaEntidade FROM Descontos WHERE Tipo = 12 ORDER BY PK_Desconto LIMIT 1))",
+                SQL.Parameter("p", IDFuncionario)).Rows(0)(0))
+        End Function
+
+        Public Sub ActualizaDataNascimentoFuncionario(IDFuncionario As Integer, Data As Date, LogUtilizador As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET DataNascimento = @d WHERE PK_Pessoal = @p", SQL.Parameter("d", Data), SQL.Parameter("p", IDFuncionario))
+        End Sub
+
+        ''' <summary>A person's beneficiary number of a deduction type (12 social security, 4 CGA, 3 ADSE, 80 INSS) in their deductions.</summary>
+        Public Sub ActualizaNumeroSS_CGA_ADSE(IDFuncionario As Integer, TipoNumero As Integer, Numero As String, LogUtilizador As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto SET pd.NumBeneficiario = @n WHERE pd.IDFuncionario = @p AND d.Tipo = @t",
+                  SQL.Parameter("n", Numero), SQL.Parameter("p", IDFuncionario), SQL.Parameter("t", TipoNumero))
+        End Sub
+
     End Class
 
     Partial Public Class TempoServicoService

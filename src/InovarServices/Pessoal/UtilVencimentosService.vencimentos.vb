@@ -8,7 +8,7 @@ Namespace Global.InovarServices.Pessoal
         Private Shared ReadOnly NomesMeses As String() = {"Janeiro", "Fevereiro", "Março", "Abril", "Maio", "Junho", "Julho", "Agosto", "Setembro", "Outubro", "Novembro", "Dezembro"}
 
         ''' <summary>The funding source 242 (own revenue).</summary>
-        Public Shared Function GetFF242(Ano As Integer) As Integer
+        Public Shared Function GetFF242(Ano As Integer) As String
             Return 242
         End Function
 

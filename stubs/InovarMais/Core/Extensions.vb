@@ -190,6 +190,12 @@ Namespace Global.InovarMais.Core.Extensions.Collections
         Public Function Distinct(Of T, TKey)(source As IEnumerable(Of T), selector As Func(Of T, TKey)) As IEnumerable(Of TKey)
             Return source.Select(selector).Distinct()
         End Function
+
+        ''' <summary>A new list with the same items (the items themselves are not copied).</summary>
+        <Extension>
+        Public Function Clone(Of T)(source As List(Of T)) As List(Of T)
+            Return New List(Of T)(source)
+        End Function
     End Module
 
 End Namespace
