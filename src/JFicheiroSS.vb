@@ -147,17 +147,17 @@ Public Class JFicheiroSS
             End If
         Next
 
-        Dim CaminhoRaiz As String = GetPhysicalWebPath(Me) & "\FICHEIROS VENCIMENTOS"
+        Dim CaminhoRaiz As String = GetPhysicalWebPath(Me) & "/FICHEIROS VENCIMENTOS"
         VerificaExisteDirectoriaECria(CaminhoRaiz)
 
-        CaminhoRaiz = GetPhysicalWebPath(Me) & "\FICHEIROS VENCIMENTOS\SS"
+        CaminhoRaiz = GetPhysicalWebPath(Me) & "/FICHEIROS VENCIMENTOS/SS"
         VerificaExisteDirectoriaECria(CaminhoRaiz)
 
-        CaminhoRaiz = GetPhysicalWebPath(Me) & "\FICHEIROS VENCIMENTOS\SS\" & NomeMesVencimento & "-" & AnoVencimento & ""
+        CaminhoRaiz = GetPhysicalWebPath(Me) & "/FICHEIROS VENCIMENTOS/SS/" & NomeMesVencimento & "-" & AnoVencimento & ""
         VerificaExisteDirectoriaECria(CaminhoRaiz)
 
         If (CodigoFonte <> 0) Then
-            CaminhoRaiz = CaminhoRaiz & "\" & CodigoFonte & ""
+            CaminhoRaiz = CaminhoRaiz & "/" & CodigoFonte & ""
             VerificaExisteDirectoriaECria(CaminhoRaiz)
         End If
 
@@ -191,7 +191,7 @@ Public Class JFicheiroSS
 
         If chkFicheiroPorTaxas.Checked = True Then
 
-            Caminho = Caminho & "\Taxas"
+            Caminho = Caminho & "/Taxas"
             VerificaExisteDirectoriaECria(Caminho)
 
             For Cont As Integer = 0 To Ltaxas.Count - 1
@@ -207,7 +207,7 @@ Public Class JFicheiroSS
                 CriaFicheiroSS(Caminho, NomeFicheiro, MesCompleto, CodigoSS, NomeSS, NumeroSS, txtNIF.Text, FF, LtaxasTemp, True)
             Next
 
-            Dim ZipFullFileName As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\FicheiroSS.zip"
+            Dim ZipFullFileName As String = My.Computer.FileSystem.SpecialDirectories.Temp & "/FicheiroSS.zip"
             Dim fz As New ICSharpCode.SharpZipLib.Zip.FastZip()
             fz.CreateZip(ZipFullFileName, Caminho, True, "")
 
@@ -236,7 +236,7 @@ Public Class JFicheiroSS
 
         If chkFicheiroPorTaxas.Checked = True Then
 
-            pasta &= "\Taxas"
+            pasta &= "/Taxas"
 
             VerificaExisteDirectoriaECria(pasta)
 
@@ -261,10 +261,10 @@ Public Class JFicheiroSS
             ' The "##" in a key becomes a space in the file name.
             NomeFicheiro = "SS " & Replace(Key, "##", " ") & ".txt"
             ' Encoding.Default is the system ANSI code page, not UTF-8.
-            System.IO.File.WriteAllText(pasta & "\" & NomeFicheiro, FicheirosSS(Key).ToString(), System.Text.Encoding.Default)
+            System.IO.File.WriteAllText(pasta & "/" & NomeFicheiro, FicheirosSS(Key).ToString(), System.Text.Encoding.Default)
         Next
 
-        Dim ZipFullFileName As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\FicheiroSS.zip"
+        Dim ZipFullFileName As String = My.Computer.FileSystem.SpecialDirectories.Temp & "/FicheiroSS.zip"
         Dim fz As New ICSharpCode.SharpZipLib.Zip.FastZip()
         fz.CreateZip(ZipFullFileName, pasta, True, "")
 
@@ -310,17 +310,17 @@ Public Class JFicheiroSS
 
         Dim MesAno As String = AnoVencimento & MesCompleto
 
-        If Dir(Caminho & "\" & NomeFicheiro) <> "" Then
-            Kill(Caminho & "\" & NomeFicheiro)
+        If Dir(Caminho & "/" & NomeFicheiro) <> "" Then
+            Kill(Caminho & "/" & NomeFicheiro)
         End If
 
         Dim FicheirosSS As System.Text.StringBuilder = ServicoExp.CriaFicheiroExportacaoSS(FicheiroSS.Ano_Ficheiro, FicheiroSS.Mes_Ficheiro, MesAno, CodigoSS, NumeroSS, DescricaoSS, NIFEscola, FonteFinanc, ListaTaxas, FicheiroSS.FicheiroSS_Valores)
 
-        System.IO.File.WriteAllText(Caminho & "\" & NomeFicheiro, FicheirosSS.ToString(), System.Text.Encoding.Default)
+        System.IO.File.WriteAllText(Caminho & "/" & NomeFicheiro, FicheirosSS.ToString(), System.Text.Encoding.Default)
 
         ' In per-rate mode the caller sends a zip instead of this file.
         If Not FicheiroPorTaxas Then
-            SendFile(Caminho & "\" & NomeFicheiro, NomeFicheiro, InovarMais.Core.Shared.DownloadContentType.Application_txt)
+            SendFile(Caminho & "/" & NomeFicheiro, NomeFicheiro, InovarMais.Core.Shared.DownloadContentType.Application_txt)
         End If
 
     End Sub

@@ -29,7 +29,7 @@ Namespace Global.InovarServices.Pessoal
             Dim Linhas As New Dictionary(Of Integer, DTOLinhaFicheiroSS)
             For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT v.FK_Pessoal, p.Numproc, p.Nome, COALESCE(pd.NumBeneficiario, (SELECT x.NumBeneficiario FROM PessoalDescontos x WHERE x.IDFuncionario = v.FK_Pessoal AND x.FK_Desconto = vd.FK_Desconto LIMIT 1)), " &
-                "p.DataNascimento, v.FonteFinanciamento, vd.Incidencia, vd.Taxa, vd.Valor, d.TaxaEntidade, p.DescontoEntidade_SS, v.HorarioSemanal, v.HorarioCompleto " &
+                "p.DataNascimento, v.FonteFinanciamento, vd.Incidencia, COALESCE(NULLIF(vd.Taxa, 0), d.Taxa), vd.Valor, d.TaxaEntidade, p.DescontoEntidade_SS, v.HorarioSemanal, v.HorarioCompleto " &
                 "FROM Vencimentos v JOIN VencimentosDescontos vd ON vd.FK_Vencimento = v.PK_Vencimento JOIN Descontos d ON d.PK_Desconto = vd.FK_Desconto JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal LEFT JOIN PessoalDescontos pd ON pd.Pk_PessoalDescontos = vd.FK_PessoalDesconto " &
                 "WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND d.Tipo = 12 ORDER BY p.Nome, v.FonteFinanciamento",
                 SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes)).Rows

@@ -1,0 +1,118 @@
+Imports System.Configuration
+Imports System.IO
+Imports System.Web
+Imports InovarMais.Core
+Imports Pessoal.Vars
+Imports InovarServices.DALDTOs
+Imports InovarServices.Pessoal
+
+''' <summary>The payroll's output files (Vencimentos menu): each tab loads the month's lines from the salaries the user saved and writes its file through its own buttons.</summary>
+Public Class FicheirosTests
+
+    Private Const Ano As Integer = 2097
+    Private Const Mes As Integer = 5
+
+    ''' <summary>A session as the start gives it, the school's active month, and two teachers with social security whose salaries of the month are saved (the second without a NISS when asked).</summary>
+    Private Shared Function Prepara(Optional SemNISS As Boolean = False) As Integer
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Variaveis.CarregaVariaveisGlobais()
+        Dim escola = UserHelper.IDDaEscola
+        SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM FicheiroSSLinhas WHERE FK_FicheiroSS IN (SELECT PK_FicheiroSS FROM FicheiroSS WHERE Fk_Escola = @e AND Ano = @ano);" &
+            "DELETE FROM FicheiroSS WHERE Fk_Escola = @e AND Ano = @ano;" &
+            "DELETE FROM VencimentosAbonos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Escola = @e AND Ano = @ano);" &
+            "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Escola = @e AND Ano = @ano);" &
+            "DELETE FROM Vencimentos WHERE FK_Escola = @e AND Ano = @ano;" &
+            "DELETE FROM PessoalDescontos WHERE IDFuncionario IN (95201, 95202); DELETE FROM PessoalTempoServico WHERE IDFuncionario IN (95201, 95202); DELETE FROM Pessoal WHERE PK_Pessoal IN (95201, 95202);" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS, DataNascimento) VALUES " &
+            "(95201, 'Ana Ficheiro', 9201, 'S', 1, 9267, 0, 2, '1980-02-03'), (95202, 'Bruno Ficheiro', 9202, 'S', 1, 9268, 0, 2, '1975-06-07');" &
+            "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (95201, '2096-09-01', 22, 22), (95202, '2096-09-01', 22, 22);" &
+            "DELETE FROM TabelaIndices WHERE Ano = @ano; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 9267, 2000), (@ano, 1, 9268, 1500);" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95201, 12, '11111111111'), (95202, 12, @niss);",
+            SQL.Parameter("e", escola), SQL.Parameter("ano", Ano), SQL.Parameter("niss", If(SemNISS, "", "22222222222")))
+        Call New UtilVencimentosService().GravaMesActivoVencimento(escola, Ano, Mes)
+        UserHelper.VencimentosAnoActivo = Ano : UserHelper.VencimentosMesActivo = Mes
+        For Each p In {95201, 95202}
+            Dim v = New VencimentosService().DaVencimentoFuncionario(escola, p, Ano, Mes, 111, Nothing, -1, True, "PROCESSAMENTO NORMAL", 0, "127.0.0.1", False, -1, False, Nothing, "600000000", False)
+            Call New VencimentosService().GravaVencimento(v, escola, Ano, Mes, 111, 190, "admin", "127.0.0.1")
+        Next
+        Return escola
+    End Function
+
+    Private Shared Function Pasta() As String
+        Dim setting = ConfigurationManager.AppSettings("PastaDownloads")
+        Return Directory.CreateDirectory(Path.Combine(Environment.CurrentDirectory, If(String.IsNullOrEmpty(setting), "downloads", setting))).FullName
+    End Function
+
+    Private Shared Sub Clica(c As System.Windows.Forms.Control, Nome As String)
+        CType(c.Controls.Find(Nome, True).Single(), System.Windows.Forms.Button).PerformClick()
+    End Sub
+
+    ''' <summary>MenuSS: the month's lines come from the saved salaries (pay and rates), and Gerar + JFicheiroSS's Gravar write the month's zipped SS file with both workers.</summary>
+    <Fact>
+    Public Sub SS_LinhasDosVencimentosEFicheiro()
+        Prepara()
+        For Each f In Directory.GetFiles(Pasta(), "FicheiroSS.zip") : File.Delete(f) : Next
+        Dim ms As New MenuSS
+        ms.PopulateForm()
+        Dim grelha = CType(ms.Controls.Find("DGFicheirosSS", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linhas = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOLinhaFicheiroSS)).Where(Function(l) l IsNot Nothing).ToList()
+        Assert.Equal({"11111111111", "22222222222"}, linhas.Select(Function(l) l.Numero_SS).OrderBy(Function(x) x))
+        Assert.Equal({1500.0, 2000.0}, linhas.Select(Function(l) l.Remuneracao_Final).OrderBy(Function(x) x))
+        Assert.All(linhas, Sub(l) Assert.Equal(34.75, l.Taxa_Funcionario + l.Taxa_Entidade))
+        Assert.Equal("209705", linhas(0).AnoMes_Referencia)
+
+        Clica(ms, "btGerarFicheiro")
+        Dim jf = System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroSS)().Last()
+        Dim txt = Sub(n As String, v As String) jf.Controls.Find(n, True).Single().Text = v
+        txt("txtCodigoSS", "1234") : txt("txtNumeroSS", "20000000001") : txt("txtNomeSS", "Escola Teste") : txt("txtNIF", "600000001")
+        Clica(jf, "BtGravar")
+        jf.Close()
+
+        Using zip As New ICSharpCode.SharpZipLib.Zip.ZipFile(Path.Combine(Pasta(), "FicheiroSS.zip"))
+            Dim entrada = zip.Cast(Of ICSharpCode.SharpZipLib.Zip.ZipEntry)().Single()
+            Assert.Equal("SS 209705 3475.txt", entrada.Name)
+            Dim texto = New StreamReader(zip.GetInputStream(entrada), System.Text.Encoding.Default).ReadToEnd()
+            Dim reg = texto.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.Equal("1209705123420000000001600000001Escola Teste", reg(0).TrimEnd())
+            Assert.Equal(4, reg.Length)
+            Dim ana = reg.Single(Function(r) r.StartsWith("211111111111Ana Ficheiro"))
+            Assert.Equal("209705P +0000002000003003475", ana.Substring(72))
+            Assert.Contains(reg, Function(r) r.StartsWith("222222222222Bruno Ficheiro"))
+            Assert.Equal("9000002000000000350000", reg(3))
+        End Using
+    End Sub
+
+    ''' <summary>MenuSS's Gerar on a worker without a NISS gives the code's error report (PE070) and opens no file dialog.</summary>
+    <Fact>
+    Public Sub SS_SemNISS_RelatorioDeErros()
+        Prepara(SemNISS:=True)
+        Dim pdf = Path.Combine(Pasta(), "ErrosFicheiroSS.pdf")
+        If File.Exists(pdf) Then File.Delete(pdf)
+        Dim abertos = System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroSS)().Count()
+        Dim ms As New MenuSS
+        ms.PopulateForm()
+        Clica(ms, "btGerarFicheiro")
+        Assert.True(File.Exists(pdf))
+        Assert.Equal(abertos, System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroSS)().Count())
+    End Sub
+
+    ''' <summary>A line edited by hand (JSS) is kept over reloads and marked manual; Recalcular (ApagaFicheiroSS) rebuilds it from the salaries.</summary>
+    <Fact>
+    Public Sub SS_LinhaEditadaERecalculo()
+        Dim escola = Prepara()
+        Dim s As New SegurancaSocialService
+        Dim f = s.DaFicheiroSS(escola, Ano, Mes, False, False, "admin", False)
+        Dim ana = f.FicheiroSS_Valores.Single(Function(l) l.FK_Pessoal = 95201)
+        ana.Remuneracao_111 = 2100 : ana.Remuneracao_Final = 2100
+        s.GravaLinhaFicheiroSS(f.PK_FicheiroSS, ana, False, True, "admin", "127.0.0.1")
+        Dim lido = s.DaFicheiroSS(escola, Ano, Mes, False, False, "admin", False).FicheiroSS_Valores.Single(Function(l) l.FK_Pessoal = 95201)
+        Assert.Equal(2100.0, lido.Remuneracao_Final)
+        Assert.True(lido._AlteracaoManual)
+        s.ApagaFicheiroSS(f.PK_FicheiroSS, "admin")
+        Assert.Equal(2000.0, s.DaFicheiroSS(escola, Ano, Mes, False, False, "admin", False).FicheiroSS_Valores.Single(Function(l) l.FK_Pessoal = 95201).Remuneracao_Final)
+    End Sub
+
+End Class
