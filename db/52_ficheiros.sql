@@ -55,3 +55,45 @@ CREATE TABLE IF NOT EXISTS `FolhasVencDescrRubricas` (
   `Activ957_Valor` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `Activ519_Valor` DECIMAL(18,2) NOT NULL DEFAULT 0
 );
+
+-- The ADSE file of each month (header as the XML carries it) and its lines, built from the saved
+-- salaries' ADSE deductions.
+CREATE TABLE IF NOT EXISTS `FicheiroADSE` (
+  `PK_FicheiroADSE` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `Codigo_Servico` VARCHAR(6) NULL,
+  `NIPC_Escola` VARCHAR(9) NULL,
+  `Nome_Escola` VARCHAR(255) NULL,
+  `Referencia_DUC` VARCHAR(50) NULL,
+  `Retencao_OE` VARCHAR(50) NULL,
+  `Numero_Ficheiro` INT NOT NULL DEFAULT 1,
+  `DataCriacao` DATETIME NOT NULL,
+  `DataAlteracao` DATETIME NULL,
+  `DataGeracao` DATETIME NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
+);
+
+CREATE TABLE IF NOT EXISTS `FicheiroADSELinhas` (
+  `PK_LinhaFicheiroADSE` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_FicheiroADSE` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `FK_Vencimento` INT NULL,
+  `Numero_Processo` INT NULL,
+  `Nome_Beneficiario` VARCHAR(255) NULL,
+  `NIF_Beneficiario` VARCHAR(9) NULL,
+  `NUB_Beneficiario` VARCHAR(20) NULL,
+  `AnoMes_Reporte` VARCHAR(6) NULL,
+  `Tipo_Movimento` VARCHAR(5) NULL,
+  `Fonte_Financiamento` VARCHAR(50) NULL,
+  `Remun111_Valor` DECIMAL(18,2) NULL, `Remun123_Valor` DECIMAL(18,2) NULL, `Remun242_Valor` DECIMAL(18,2) NULL, `Remuneracao_Final` DECIMAL(18,2) NULL,
+  `Desconto111_Valor` DECIMAL(18,2) NULL, `Desconto123_Valor` DECIMAL(18,2) NULL, `Desconto242_Valor` DECIMAL(18,2) NULL, `Desconto_Final` DECIMAL(18,2) NULL,
+  `Contrib111_Valor` DECIMAL(18,2) NULL, `Contrib123_Valor` DECIMAL(18,2) NULL, `Contrib242_Valor` DECIMAL(18,2) NULL, `Contribuicao_Final` DECIMAL(18,2) NULL,
+  `Remun_Entidade` DECIMAL(18,2) NULL,
+  `Taxa_Beneficiario` DECIMAL(9,5) NULL,
+  `Taxa_Entidade` DECIMAL(9,5) NULL,
+  `Registo_Manual` TINYINT(1) NOT NULL DEFAULT 0,
+  `AlteracaoManual` TINYINT(1) NOT NULL DEFAULT 0
+);

@@ -360,4 +360,119 @@ Partial Public Class MenuADSE
         JListar.PopulateForm(Fd)
         JListar.ShowDialog()
     End Sub
+
+    Private Sub CalculaTotalRemunDescontoEntidade()
+        Dim L = FichADSE.FicheiroADSE_Valores
+        Dim T = Sub(txt As Control, v As Double) txt.Text = Utils.FormatarTexto2CasaDecimais(UtilService.Arredonda(v, 2))
+        T(txtTotalRemun111, L.Sum(Function(x) x.Remun111_Valor)) : T(txtTotalRemun123, L.Sum(Function(x) x.Remun123_Valor)) : T(txtTotalRemun242, L.Sum(Function(x) x.Remun242_Valor))
+        T(txtTotalDesconto111, L.Sum(Function(x) x.Desconto111_Valor)) : T(txtTotalDesconto123, L.Sum(Function(x) x.Desconto123_Valor)) : T(txtTotalDesconto242, L.Sum(Function(x) x.Desconto242_Valor))
+        T(txtTotalContribuicao111, L.Sum(Function(x) x.Contrib111_Valor)) : T(txtTotalContribuicao123, L.Sum(Function(x) x.Contrib123_Valor)) : T(txtTotalContribuicao242, L.Sum(Function(x) x.Contrib242_Valor))
+        T(txtTotalRemuneracao, L.Sum(Function(x) x.Remuneracao_Final)) : T(txtTotalDesconto, L.Sum(Function(x) x.Desconto_Final)) : T(txtTotalContribuicao, L.Sum(Function(x) x.Contribuicao_Final))
+        txtTotalRemuneracao.ForeColor = If(L.Any(Function(x) UtilService.Arredonda(x.Remun111_Valor + x.Remun123_Valor + x.Remun242_Valor, 2) <> x.Remuneracao_Final), Color.Red, Color.DimGray)
+        txtTotalDesconto.ForeColor = If(L.Any(Function(x) UtilService.Arredonda(x.Desconto111_Valor + x.Desconto123_Valor + x.Desconto242_Valor, 2) <> x.Desconto_Final), Color.Red, Color.DimGray)
+        txtTotalContribuicao.ForeColor = If(L.Any(Function(x) UtilService.Arredonda(x.Contrib111_Valor + x.Contrib123_Valor + x.Contrib242_Valor, 2) <> x.Contribuicao_Final), Color.Red, Color.DimGray)
+        PreencheDiferencaFolhasDescontos()
+    End Sub
+
+    Private Sub PreencheDiferencaFolhasDescontos()
+        If cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing Then Exit Sub
+        Dim Ano As Integer = cmbAno.SelectedValue, Mes As Integer = cmbMes.SelectedValue
+        Dim f111 = ServicoADSE.DaValorTotalDescontosADSE(UserHelper.IDDaEscola, Ano, Mes, FFService.GetFF_111(Ano, ""))
+        Dim f123 = ServicoADSE.DaValorTotalDescontosADSE(UserHelper.IDDaEscola, Ano, Mes, FFService.GetFF_123(Ano, Mes, ""))
+        Dim f242 = ServicoADSE.DaValorTotalDescontosADSE(UserHelper.IDDaEscola, Ano, Mes, UtilVencimentosService.GetFF242(Ano))
+        txtDescontosFolhas111.Text = Utils.FormatarTexto2CasaDecimais(f111)
+        txtDescontosFolhas123.Text = Utils.FormatarTexto2CasaDecimais(f123)
+        txtDescontoFolhas242.Text = Utils.FormatarTexto2CasaDecimais(f242)
+        txtTotalDescontosFolhas.Text = Utils.FormatarTexto2CasaDecimais(UtilService.Arredonda(f111 + f123 + f242, 2))
+        Dim Dif = UtilService.Arredonda(FichADSE.FicheiroADSE_Valores.Sum(Function(x) x.Desconto_Final) - (f111 + f123 + f242), 2)
+        txtDiferenca.Text = Utils.FormatarTexto2CasaDecimais(Dif)
+        txtDiferenca.ForeColor = If(Dif <> 0, Color.Red, Color.DimGray)
+    End Sub
+
+    Private Sub PreencheGridFicheiro(IdNome As Integer, IdFF As Integer)
+        Cursor = Cursors.WaitCursor
+        DGListaFicheirosADSE.Clear()
+        For Each ItmLin As DTOLinhaFicheiroADSE In FichADSE.FicheiroADSE_Valores
+            If IdNome <> 0 AndAlso ItmLin.Numero_Processo <> IdNome Then Continue For
+            If IdFF <> 0 AndAlso DictFF.ContainsKey(IdFF) AndAlso ItmLin.Fonte_Financiamento <> DictFF(IdFF) Then Continue For
+            DGListaFicheirosADSE.Rows.Add(ItmLin.NUB_Beneficiario, ItmLin.Nome_Beneficiario & If(ItmLin.Registo_Manual, " (M)", ""), ItmLin.Tipo_Movimento, ItmLin.AnoMes_Reporte, ItmLin.Fonte_Financiamento, ItmLin.Remuneracao_Final, ItmLin.Desconto_Final, ItmLin.Contribuicao_Final, " ")
+            DGListaFicheirosADSE.LastRow().Tag = ItmLin
+        Next
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub DGListaFicheirosADSE_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGListaFicheirosADSE.CellClick
+        If e.RowIndex <> -1 Then RaiseEvent PessoalSelecionadoChanged(CType(DGListaFicheirosADSE.Rows(e.RowIndex).Tag, DTOLinhaFicheiroADSE).FK_Pessoal)
+    End Sub
+
+    Private Sub AbreLinha(Linha As DTOLinhaFicheiroADSE)
+        Dim F As New JADSE With {.AnoVencimento = CInt(cmbAno.SelectedValue), .MesVencimento = CInt(cmbMes.SelectedValue), .linhaFicheiro = Linha, .pkFicheiroADSE = FichADSE.PK_FicheriroADSE}
+        If BloquearJanela Then F.BloquearDados()
+        AddHandler F.GravouDados, AddressOf GravouJanelaFicheiro
+        F.PopulateForm()
+        F.ShowDialog()
+    End Sub
+
+    Private Sub DGListaFicheirosADSE_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGListaFicheirosADSE.CellDoubleClick
+        If DGListaFicheirosADSE.CurrentRow IsNot Nothing Then AbreLinha(CType(DGListaFicheirosADSE.CurrentRow.Tag, DTOLinhaFicheiroADSE))
+    End Sub
+
+    Private Sub GravouJanelaFicheiro(NovoRegisto As Boolean, L As DTOLinhaFicheiroADSE)
+        Dim Txt = String.Format("Linha {0}, ano/mês: {1}, tipo: {2}, remuneração: {3}", If(NovoRegisto, "adicionada", "alterada"), L.AnoMes_Reporte, L.Tipo_Movimento, L.Remuneracao_Final.ToString("0.00"))
+        Dim nota As New DTONotasMensais(0, L.FK_Pessoal, L.Nome_Beneficiario, L.Numero_Processo.ToString, "ADSE", Txt, L.Desconto_Final, cmbMes.SelectedValue, Nothing, DTONotasMensais.Tipo.Automatica, True)
+        Call New NotasMensaisService().SaveNotaMensal(UserHelper.IDDaEscola, cmbAno.SelectedValue, nota, UserHelper.LogUtilizadorIP)
+        If Not FichADSE.FicheiroADSE_Valores.Contains(L) Then FichADSE.FicheiroADSE_Valores.Add(L)
+        PreencheGridFicheiro()
+    End Sub
+
+    Private Sub btApagarFicheiroADSE_Click(sender As Object, e As EventArgs) Handles btApagarFicheiroADSE.Click
+        If DGListaFicheirosADSE.CurrentRow Is Nothing Then
+            MostraMessageBox("Apagar Registo", "Não indicou o registo que pretende Apagar.")
+            Exit Sub
+        End If
+        Dim JYesNo As New MyYesOrNoMessageBox With {.TituloMensagem = "Apagar Registo", .ConteudoMensagem = "Apagar o registo seleccionado?"}
+        AddHandler JYesNo.BotaoSimClicked, AddressOf ApagaRegisto
+        JYesNo.ShowDialog()
+    End Sub
+
+    Private Sub btNovoFicheiroADSE_Click(sender As Object, e As EventArgs) Handles btNovoFicheiroADSE.Click
+        If FichADSE Is Nothing OrElse FichADSE.PK_FicheriroADSE = 0 Then
+            MostraMessageBox("Nova Linha", "Não é possivel acrescentar registos (Ficheiro não gravado)")
+            Exit Sub
+        End If
+        AbreLinha(New DTOLinhaFicheiroADSE With {.AnoMes_Reporte = cmbAno.GetItemText(cmbAno.SelectedItem) & Format(CInt(cmbMes.SelectedValue), "00"), .Registo_Manual = True, .Tipo_Movimento = "0"})
+    End Sub
+
+    Private Sub btRecalcular_Click(sender As Object, e As EventArgs) Handles btRecalcular.Click
+        If cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing OrElse FichADSE Is Nothing Then
+            MostraMessageBox("Recalcular", "Não é possível recalcular.")
+            Exit Sub
+        End If
+        Dim JYesNo As New MyYesOrNoMessageBox With {.TituloMensagem = "Recalcular", .ConteudoMensagem = "Recalcular Ficheiro para a ADSE?" & vbNewLine & vbNewLine & " - Ao recalcular irá eliminar os dados já gravados"}
+        AddHandler JYesNo.BotaoSimClicked, AddressOf RecalculaValores
+        JYesNo.ShowDialog()
+    End Sub
+
+    Private Sub RecalculaValores()
+        Cursor = Cursors.WaitCursor
+        ServicoADSE.ApagaFicheiroADSE(FichADSE.PK_FicheriroADSE, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Context)))
+        PreencheADSE(CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue))
+        Call New NotasMensaisService().ApagarNotasMensais(UserHelper.IDDaEscola, CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue), "ADSE", True)
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub cmbAno_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbAno.SelectedValueChanged
+        If Inicio OrElse cmbAno.SelectedItem Is Nothing OrElse CInt(cmbAno.Tag) = CInt(cmbAno.SelectedValue) Then Exit Sub
+        LimpaRegistos()
+        cmbAno.Tag = cmbAno.SelectedValue
+        PreencheComboMeses(CInt(cmbAno.SelectedValue))
+    End Sub
+
+    Private Sub cmbMes_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbMes.SelectedValueChanged
+        If Inicio OrElse cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing OrElse cmbMes.Tag Is Nothing OrElse CInt(cmbMes.Tag) = CInt(cmbMes.SelectedValue) Then Exit Sub
+        LimpaRegistos()
+        cmbMes.Tag = cmbMes.SelectedValue
+        PreencheADSE(CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue))
+    End Sub
+
 End Class

@@ -193,7 +193,7 @@ Public Class Utils
 
     ''' <summary>The program's own folder, where the site's files live (Manuais, *_Util, ...), ending in a separator.</summary>
     Public Shared Function GetPhysicalWebPath(Optional ByVal Controlo As Object = Nothing) As String
-        Return AppDomain.CurrentDomain.BaseDirectory
+        Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
     End Function
 
     ''' <summary>The folder for files being put together before a download, created when missing.</summary>

@@ -30,7 +30,9 @@ Public Class FicheirosTests
             "(95201, 'Ana Ficheiro', 9201, 'S', 1, 9267, 0, 2, '1980-02-03'), (95202, 'Bruno Ficheiro', 9202, 'S', 1, 9268, 0, 2, '1975-06-07');" &
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (95201, '2096-09-01', 22, 22), (95202, '2096-09-01', 22, 22);" &
             "DELETE FROM TabelaIndices WHERE Ano = @ano; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 9267, 2000), (@ano, 1, 9268, 1500);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95201, 12, '11111111111'), (95202, 12, @niss);",
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95201, 12, '11111111111'), (95202, 12, @niss), (95201, 3, '123456789'), (95202, 3, '987654321');" &
+            "UPDATE Pessoal SET NumContribuinte = IF(PK_Pessoal = 95201, '123456789', '234567899') WHERE PK_Pessoal IN (95201, 95202);" &
+            "DELETE FROM FicheiroADSELinhas WHERE FK_FicheiroADSE IN (SELECT PK_FicheiroADSE FROM FicheiroADSE WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroADSE WHERE Fk_Escola = @e AND Ano = @ano;",
             SQL.Parameter("e", escola), SQL.Parameter("ano", Ano), SQL.Parameter("niss", If(SemNISS, "", "22222222222")))
         Call New UtilVencimentosService().GravaMesActivoVencimento(escola, Ano, Mes)
         UserHelper.VencimentosAnoActivo = Ano : UserHelper.VencimentosMesActivo = Mes
@@ -113,6 +115,29 @@ Public Class FicheirosTests
         Assert.True(lido._AlteracaoManual)
         s.ApagaFicheiroSS(f.PK_FicheiroSS, "admin")
         Assert.Equal(2000.0, s.DaFicheiroSS(escola, Ano, Mes, False, False, "admin", False).FicheiroSS_Valores.Single(Function(l) l.FK_Pessoal = 95201).Remuneracao_Final)
+    End Sub
+
+    ''' <summary>MenuADSE: the month's lines from the saved salaries' ADSE deductions, and Gerar + JFicheiroADSE (all funding sources) write FD_AAAAMM_cod_NN.xml, valid against the XSD that ships with the program.</summary>
+    <Fact>
+    Public Sub ADSE_LinhasDosVencimentosEFicheiroXML()
+        Prepara()
+        Dim xml = Path.Combine(Pasta(), "FD_209705_000123_01.xml")
+        If File.Exists(xml) Then File.Delete(xml)
+        Dim ma As New MenuADSE
+        ma.PopulateForm()
+        Dim grelha = CType(ma.Controls.Find("DGListaFicheirosADSE", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linhas = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOLinhaFicheiroADSE)).ToList()
+        Assert.Equal({"123456789", "987654321"}, linhas.Select(Function(l) l.NUB_Beneficiario).OrderBy(Function(x) x))
+        Assert.Equal({52.5, 70.0}, linhas.Select(Function(l) l.Desconto_Final).OrderBy(Function(x) x))
+        Dim txt = Sub(n As String, v As String) ma.Controls.Find(n, True).Single().Text = v
+        txt("txtCodigoServico", "123") : txt("txtNIPC", "600000001") : txt("txtNome", "Escola Teste") : txt("txtReferenciaDUC", "DUC1") : txt("txtNumFicheiro", "1")
+        Clica(ma, "btGerarFicheiro")
+        Dim jf = System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroADSE)().Last()
+        CType(jf.Controls.Find("rbtFFTodas", True).Single(), System.Windows.Forms.RadioButton).Checked = True
+        jf.Close()
+        Dim doc = XDocument.Load(xml)
+        Assert.Equal("122.50", doc.Root.Element("Cabecalho").Element("TotalDescontos").Value)
+        Assert.Equal({"123456789", "987654321"}, doc.Root.Elements("Linha").Select(Function(l) l.Element("NUB").Value).OrderBy(Function(x) x))
     End Sub
 
 End Class

@@ -17,7 +17,7 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Tipo_Transferencia As String = ""
         Public Property NIPC_Transferencia As String = ""
         Public Property Data_Transferencia As String = ""
-        Public Property Fonte_Financiamento As Integer
+        Public Property Fonte_Financiamento As String = ""
         Public Property Remun111_Valor As Double
         Public Property Remun123_Valor As Double
         Public Property Remun242_Valor As Double

@@ -28,6 +28,11 @@ Namespace Global.InovarServices.GLOBAL_
             Return CInt(Math.Truncate(CDouble(Texto)))
         End Function
 
+        ''' <summary>The text's digits only (a beneficiary number typed with letters or separators).</summary>
+        Public Shared Function RetiraLetrasDaString(Texto As String) As String
+            Return New String(If(Texto, "").Where(Function(c) Char.IsDigit(c)).ToArray())
+        End Function
+
     End Class
 
 End Namespace

@@ -70,6 +70,14 @@ Namespace Global.InovarServices.Pessoal
                   SQL.Parameter("n", Numero), SQL.Parameter("p", IDFuncionario), SQL.Parameter("t", TipoNumero))
         End Sub
 
+        Public Function GetNIFPessoal(IDFuncionario As Integer) As String
+            Return VencimentosService.Texto(SQL.Q(SQL.BdItem.Pessoal, "SELECT NumContribuinte FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", IDFuncionario)).Rows.Cast(Of DataRow).Select(Function(r) r(0)).FirstOrDefault())
+        End Function
+
+        Public Sub ActualizaNIFFuncionario(IDFuncionario As Integer, NIF As Integer, LogUtilizador As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumContribuinte = @n WHERE PK_Pessoal = @p", SQL.Parameter("n", CStr(NIF)), SQL.Parameter("p", IDFuncionario))
+        End Sub
+
     End Class
 
     Partial Public Class TempoServicoService
