@@ -97,3 +97,45 @@ CREATE TABLE IF NOT EXISTS `FicheiroADSELinhas` (
   `Registo_Manual` TINYINT(1) NOT NULL DEFAULT 0,
   `AlteracaoManual` TINYINT(1) NOT NULL DEFAULT 0
 );
+
+-- The CGA file of each month and its lines, built from the saved salaries' CGA deductions.
+CREATE TABLE IF NOT EXISTS `FicheiroCGA` (
+  `PK_FicheiroCGA` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `DataCriacao` DATETIME NOT NULL,
+  `DataAlteracao` DATETIME NULL,
+  `DataGeracao` DATETIME NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
+);
+
+CREATE TABLE IF NOT EXISTS `FicheiroCGALinhas` (
+  `PK_FicheiroCGAValor` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_FicheiroCGA` INT NOT NULL,
+  `FK_Pessoal` INT NOT NULL,
+  `FK_Vencimento` INT NULL,
+  `FK_Desconto` INT NULL,
+  `FK_CodigoSituacao` VARCHAR(20) NULL,
+  `PK_CodigoSituacaoCGA` VARCHAR(20) NULL,
+  `Numero_Processo` INT NULL,
+  `Nome_Beneficiario` VARCHAR(255) NULL,
+  `Numero_CGA` DOUBLE NULL,
+  `NumBeneficiario` DOUBLE NULL,
+  `Categoria_Profissional` DOUBLE NULL,
+  `Codigo_Situacao` VARCHAR(20) NULL,
+  `Descricao_Codigo` VARCHAR(255) NULL,
+  `Designacao_Codigo` VARCHAR(255) NULL,
+  `Codigo_Movimento` VARCHAR(20) NULL,
+  `Data_Efeito` VARCHAR(10) NULL,
+  `Numero_Dias` INT NULL,
+  `Horario_Completo` DOUBLE NULL,
+  `Horario_Parcial` DOUBLE NULL,
+  `Fonte_Financiamento` VARCHAR(50) NULL,
+  `Remuneracao_111` DOUBLE NULL, `Remuneracao_242` DOUBLE NULL, `_Remuneracao123` DOUBLE NULL, `Remuneracao_Final` DOUBLE NULL,
+  `Quota_111` DOUBLE NULL, `Quota_242` DOUBLE NULL, `_Quota123` DOUBLE NULL, `Quota_Final` DOUBLE NULL,
+  `Contribuicao_111` DOUBLE NULL, `Contribuicao_242` DOUBLE NULL, `_Contribuicao123` DOUBLE NULL, `Contribuicao_Final` DOUBLE NULL,
+  `Registo_Manual` TINYINT(1) NOT NULL DEFAULT 0,
+  `_AlteracaoManual` TINYINT(1) NOT NULL DEFAULT 0
+);

@@ -523,7 +523,7 @@ Public Class JCGA
     CalculaQuotaContribuicao(FFService.GetFF_123(AnoVencimento, MesVencimento, ""))
   End Sub
   Private Sub txtRemuneracao242_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As Gizmox.WebGUI.Forms.KeyEventArgs) Handles txtRemuneracao242.EnterKeyDown
-    CalculaQuotaContribuicao(FFService.GetFF_243(AnoVencimento, ""))
+    CalculaQuotaContribuicao(InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento))
   End Sub
 
   Private Sub txtRemuneracao_EnterKeyDown(ByVal objSender As Object, ByVal objArgs As Gizmox.WebGUI.Forms.KeyEventArgs) Handles txtRemuneracao.EnterKeyDown

@@ -172,4 +172,112 @@ Partial Public Class MenuCGA
         End Using
     End Sub
 
+    Private Sub DGFicheirosCGA_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGFicheirosCGA.CellClick
+        If e.RowIndex <> -1 Then RaiseEvent PessoalSelecionadoChanged(CType(DGFicheirosCGA.Rows(e.RowIndex).Tag, DTOLinhaFicheiroCGA).FK_Pessoal)
+    End Sub
+
+    Private Sub AbreLinha(Linha As DTOLinhaFicheiroCGA)
+        Dim F As New JCGA With {.AnoVencimento = CInt(cmbAno.SelectedValue), .MesVencimento = CInt(cmbMes.SelectedValue), .linhaFicheiro = Linha, .pkFicheiroCGA = FichCGA.PK_FicheiroCGA}
+        If BloquearJanela Then F.BloquearDados()
+        AddHandler F.GravouDados, AddressOf GravouJanelaFicheiro
+        F.PopulateForm()
+        F.ShowDialog()
+    End Sub
+
+    Private Sub DGFicheirosCGA_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGFicheirosCGA.CellDoubleClick
+        If DGFicheirosCGA.CurrentRow IsNot Nothing Then AbreLinha(CType(DGFicheirosCGA.CurrentRow.Tag, DTOLinhaFicheiroCGA))
+    End Sub
+
+    Private Sub GravouJanelaFicheiro(NovoRegisto As Boolean, L As DTOLinhaFicheiroCGA)
+        Dim Txt = String.Format("Linha {0}, código: {1}, remuneração: {2}", If(NovoRegisto, "adicionada", "alterada"), L.Codigo_Situacao, L.Remuneracao_Final.ToString("0.00"))
+        Dim nota As New DALDTOsPESSOAL.DTONotasMensais(0, L.FK_Pessoal, L.Nome_Beneficiario, L.Numero_Processo.ToString, "CGA", Txt, L.Quota_Final, cmbMes.SelectedValue, Nothing, DALDTOsPESSOAL.DTONotasMensais.Tipo.Automatica, True)
+        Call New NotasMensaisService().SaveNotaMensal(UserHelper.IDDaEscola, cmbAno.SelectedValue, nota, UserHelper.LogUtilizadorIP)
+        If Not FichCGA.FicheiroCGA_Valores.Contains(L) Then FichCGA.FicheiroCGA_Valores.Add(L)
+        PreencheGridFicheiro()
+    End Sub
+
+    Private Sub btApagarFicheiroCGA_Click(sender As Object, e As EventArgs) Handles btApagarFicheiroCGA.Click
+        If DGFicheirosCGA.CurrentRow Is Nothing Then
+            Utils.MostraMessageBox("Apagar Registo", "Não indicou o registo que pretende Apagar.")
+            Exit Sub
+        End If
+        Dim JYesNo As New MyYesOrNoMessageBox With {.TituloMensagem = "Apagar Registo", .ConteudoMensagem = "Apagar o registo seleccionado?"}
+        AddHandler JYesNo.BotaoSimClicked, AddressOf ApagaRegisto
+        JYesNo.ShowDialog()
+    End Sub
+
+    Private Sub ApagaRegisto()
+        Cursor = Cursors.WaitCursor
+        Dim L As DTOLinhaFicheiroCGA = CType(DGFicheirosCGA.CurrentRow.Tag, DTOLinhaFicheiroCGA)
+        Dim Utilizador = Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Context))
+        ServicoCGA.ApagaLinhaFicheiroCGA(L.PK_FicheiroCGAValor, Utilizador)
+        Dim nota As New DALDTOsPESSOAL.DTONotasMensais(0, L.FK_Pessoal, L.Nome_Beneficiario, L.Numero_Processo.ToString, "CGA", String.Format("Linha apagada, código: {0}, remuneração: {1}", L.Codigo_Situacao, L.Remuneracao_Final.ToString("0.00")),
+                                        -L.Quota_Final, cmbMes.SelectedValue, Nothing, DALDTOsPESSOAL.DTONotasMensais.Tipo.Automatica, True)
+        Call New NotasMensaisService().SaveNotaMensal(UserHelper.IDDaEscola, cmbAno.SelectedValue, nota, Utilizador)
+        FichCGA.FicheiroCGA_Valores.Remove(L)
+        PreencheGridFicheiro()
+        PreencheDescontosFolhas(CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue))
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub btGerarFicheiro_Click(sender As Object, e As EventArgs) Handles btGerarFicheiro.Click
+        If cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing OrElse FichCGA Is Nothing OrElse FichCGA.PK_FicheiroCGA = 0 Then
+            Utils.MostraMessageBox("Gerar Ficheiro para a CGA", "Não é possível gerar o ficheiro")
+            Exit Sub
+        End If
+        Dim dt As New DataTable
+        dt.Columns.Add("Tipo", GetType(String)) : dt.Columns.Add("Processo", GetType(Integer)) : dt.Columns.Add("Nome", GetType(String)) : dt.Columns.Add("Observacoes", GetType(String))
+        For Each L In FichCGA.FicheiroCGA_Valores
+            If L.Numero_CGA = 0 Then dt.Rows.Add("Beneficiários sem Número da CGA", L.Numero_Processo, L.Nome_Beneficiario, "")
+            If L.Quota_Final < 0 OrElse L.Contribuicao_Final < 0 OrElse L.Remuneracao_Final < 0 Then dt.Rows.Add("Beneficiários com Valores Negativos", L.Numero_Processo, L.Nome_Beneficiario, "")
+            If L.Numero_CGA <> 0 AndAlso FichCGA.FicheiroCGA_Valores.Any(Function(x) x IsNot L AndAlso x.Numero_CGA = L.Numero_CGA AndAlso x.FK_Pessoal <> L.FK_Pessoal) Then
+                dt.Rows.Add("Beneficiários com Número da CGA Repetido", L.Numero_Processo, L.Nome_Beneficiario, CStr(L.Numero_CGA))
+            End If
+        Next
+        If dt.Rows.Count <> 0 Then
+            Using rpt As New PE069_Relatorio_ErrosFicheiroCGA
+                rpt.Database.Tables(0).SetDataSource(dt)
+                SendFile(rpt.ExportToStream(CrystalReportsExtensions.CrystalReportsExtensions.ToCrystalFormat(InovarMais.Core.[Shared].DownloadContentType.Pdf)), "ErrosFicheiroCGA.pdf", InovarMais.Core.[Shared].DownloadContentType.Pdf)
+            End Using
+            Exit Sub
+        End If
+        Dim F As New JFicheiroCGA With {.AnoVencimento = CInt(cmbAno.SelectedValue), .MesVencimento = CInt(cmbMes.SelectedValue), .NomeMesVencimento = cmbMes.GetItemText(cmbMes.SelectedItem), .FicheiroCGA = FichCGA}
+        F.PopulateForm()
+        F.ShowDialog()
+    End Sub
+
+    Private Sub btNovoFicheiroCGA_Click(sender As Object, e As EventArgs) Handles btNovoFicheiroCGA.Click
+        If FichCGA Is Nothing OrElse FichCGA.PK_FicheiroCGA = 0 Then
+            Utils.MostraMessageBox("Nova Linha", "Não é possivel acrescentar registos (Ficheiro não gravado)")
+            Exit Sub
+        End If
+        AbreLinha(New DTOLinhaFicheiroCGA With {.Registo_Manual = True, .Numero_Dias = 30})
+    End Sub
+
+    Private Sub btRecalcular_Click(sender As Object, e As EventArgs) Handles btRecalcular.Click
+        If cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing OrElse FichCGA Is Nothing Then
+            Utils.MostraMessageBox("Recalcular", "Não é possível recalcular.")
+            Exit Sub
+        End If
+        Dim JYesNo As New MyYesOrNoMessageBox With {.TituloMensagem = "Recalcular", .ConteudoMensagem = "Recalcular Ficheiro para a CGA?" & vbNewLine & vbNewLine & " - Ao recalcular irá eliminar os dados já gravados"}
+        AddHandler JYesNo.BotaoSimClicked, AddressOf RecalculaValores
+        JYesNo.ShowDialog()
+    End Sub
+
+    Private Sub RecalculaValores()
+        Cursor = Cursors.WaitCursor
+        ServicoCGA.ApagaFicheiroCGA(FichCGA.PK_FicheiroCGA, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Context)))
+        PreencheCGA(CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue))
+        Call New NotasMensaisService().ApagarNotasMensais(UserHelper.IDDaEscola, CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue), "CGA", True)
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub Filtros_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbCodigo.SelectedValueChanged, cmbFF.SelectedValueChanged, cmbMovimento.SelectedValueChanged, cmbNome.SelectedValueChanged
+        Dim cmb = CType(sender, ComboBox)
+        If Inicio OrElse cmb.SelectedItem Is Nothing OrElse CStr(cmb.Tag) = CStr(cmb.SelectedValue) Then Exit Sub
+        cmb.Tag = cmb.SelectedValue
+        Dim V = Function(c As ComboBox) If(c.SelectedItem Is Nothing, "", CStr(c.SelectedValue))
+        PreencheGridFicheiro(CInt(Val(V(cmbNome))), V(cmbCodigo), V(cmbMovimento), CInt(Val(V(cmbFF))), V(cmbNumCGA), V(cmbDataEfeito))
+    End Sub
+
 End Class

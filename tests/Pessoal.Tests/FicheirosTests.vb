@@ -30,7 +30,8 @@ Public Class FicheirosTests
             "(95201, 'Ana Ficheiro', 9201, 'S', 1, 9267, 0, 2, '1980-02-03'), (95202, 'Bruno Ficheiro', 9202, 'S', 1, 9268, 0, 2, '1975-06-07');" &
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (95201, '2096-09-01', 22, 22), (95202, '2096-09-01', 22, 22);" &
             "DELETE FROM TabelaIndices WHERE Ano = @ano; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 9267, 2000), (@ano, 1, 9268, 1500);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95201, 12, '11111111111'), (95202, 12, @niss), (95201, 3, '123456789'), (95202, 3, '987654321');" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95201, 12, '11111111111'), (95202, 12, @niss), (95201, 3, '123456789'), (95202, 3, '987654321'), (95201, 4, '1234567');" &
+            "DELETE FROM FicheiroCGALinhas WHERE FK_FicheiroCGA IN (SELECT PK_FicheiroCGA FROM FicheiroCGA WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroCGA WHERE Fk_Escola = @e AND Ano = @ano;" &
             "UPDATE Pessoal SET NumContribuinte = IF(PK_Pessoal = 95201, '123456789', '234567899') WHERE PK_Pessoal IN (95201, 95202);" &
             "DELETE FROM FicheiroADSELinhas WHERE FK_FicheiroADSE IN (SELECT PK_FicheiroADSE FROM FicheiroADSE WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroADSE WHERE Fk_Escola = @e AND Ano = @ano;",
             SQL.Parameter("e", escola), SQL.Parameter("ano", Ano), SQL.Parameter("niss", If(SemNISS, "", "22222222222")))
@@ -138,6 +139,32 @@ Public Class FicheirosTests
         Dim doc = XDocument.Load(xml)
         Assert.Equal("122.50", doc.Root.Element("Cabecalho").Element("TotalDescontos").Value)
         Assert.Equal({"123456789", "987654321"}, doc.Root.Elements("Linha").Select(Function(l) l.Element("NUB").Value).OrderBy(Function(x) x))
+    End Sub
+
+    ''' <summary>MenuCGA: the month's lines from the saved salaries' CGA deductions, and Gerar + JFicheiroCGA's Gravar write the fixed-width CQF200 with the worker's quota.</summary>
+    <Fact>
+    Public Sub CGA_LinhasDosVencimentosEFicheiro()
+        Prepara()
+        Dim cqf = Path.Combine(Pasta(), "CQF200")
+        If File.Exists(cqf) Then File.Delete(cqf)
+        Dim mc As New MenuCGA
+        mc.PopulateForm()
+        Dim grelha = CType(mc.Controls.Find("DGFicheirosCGA", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOLinhaFicheiroCGA)).Single()
+        Assert.Equal(1234567.0, linha.Numero_CGA)
+        Assert.Equal(2000.0, linha.Remuneracao_Final)
+        Clica(mc, "btGerarFicheiro")
+        Dim jf = System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroCGA)().Last()
+        Dim txt = Sub(n As String, v As String) jf.Controls.Find(n, True).Single().Text = v
+        txt("txtNCGA", "4321") : txt("txtNomeCGA", "Escola Teste") : txt("txtNIF", "600000001")
+        CType(jf.Controls.Find("rbtFFTodas", True).Single(), System.Windows.Forms.RadioButton).Checked = True
+        Clica(jf, "BtGravar")
+        jf.Close()
+        Dim reg = File.ReadAllLines(cqf, System.Text.Encoding.Default)
+        Assert.Equal("1209705004321600000001Escola Teste", reg(0).TrimEnd())
+        Assert.StartsWith("21234567Ana Ficheiro", reg(1))
+        Assert.Equal("000000200000000000022000000000047500", reg(1).Substring(reg(1).Length - 36))
+        Assert.Equal("9000001000000000022000000000000047500", reg(2))
     End Sub
 
 End Class

@@ -17,12 +17,12 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Codigo_Situacao As String = ""
         Public Property Descricao_Codigo As String = ""
         Public Property Designacao_Codigo As String = ""
-        Public Property Codigo_Movimento As String = ""
+        Public Property Codigo_Movimento As String = "0"
         Public Property Data_Efeito As String = ""
         Public Property Numero_Dias As Integer
         Public Property Horario_Completo As Double
         Public Property Horario_Parcial As Double
-        Public Property Fonte_Financiamento As Integer
+        Public Property Fonte_Financiamento As String = ""
         Public Property Remuneracao_111 As Double
         Public Property Remuneracao_242 As Double
         Public Property _Remuneracao123 As Double

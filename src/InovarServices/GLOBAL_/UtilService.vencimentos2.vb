@@ -14,7 +14,7 @@ Namespace Global.InovarServices.GLOBAL_
         End Function
 
         ''' <summary>The dictionary's entries ordered by their values (names in a combo).</summary>
-        Public Shared Function SortDictionary(Dict As Dictionary(Of Integer, String)) As Dictionary(Of Integer, String)
+        Public Shared Function SortDictionary(Of TChave)(Dict As Dictionary(Of TChave, String)) As Dictionary(Of TChave, String)
             Return Dict.OrderBy(Function(k) k.Value).ToDictionary(Function(k) k.Key, Function(k) k.Value)
         End Function
 
@@ -31,6 +31,11 @@ Namespace Global.InovarServices.GLOBAL_
         ''' <summary>The text's digits only (a beneficiary number typed with letters or separators).</summary>
         Public Shared Function RetiraLetrasDaString(Texto As String) As String
             Return New String(If(Texto, "").Where(Function(c) Char.IsDigit(c)).ToArray())
+        End Function
+
+        ''' <summary>A value padded on the right with a character up to a length.</summary>
+        Public Shared Function ColocaValoresParaPreencheString_Direita(Valor As String, Tamanho As Integer, Caracter As String) As String
+            Return If(Valor, "").PadRight(Tamanho, CChar(Caracter))
         End Function
 
     End Class
