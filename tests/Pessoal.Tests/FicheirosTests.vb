@@ -8,6 +8,7 @@ Imports InovarServices.Pessoal
 
 ''' <summary>The payroll's output files (Vencimentos menu): each tab loads the month's lines from the salaries the user saved and writes its file through its own buttons.</summary>
 Public Class FicheirosTests
+    Implements IDisposable
 
     Private Const Ano As Integer = 2097
     Private Const Mes As Integer = 5
@@ -18,6 +19,7 @@ Public Class FicheirosTests
         HttpContext.Current.Session("MyUserName") = "admin@escola.example"
         Variaveis.CarregamentoInfoAcessosPorPerfil()
         Variaveis.CarregaVariaveisGlobais()
+        UserHelper.TipoUtilizadorProgramaInovar = True
         Dim escola = UserHelper.IDDaEscola
         SQL.X(SQL.BdItem.Pessoal,
             "DELETE FROM FicheiroSSLinhas WHERE FK_FicheiroSS IN (SELECT PK_FicheiroSS FROM FicheiroSS WHERE Fk_Escola = @e AND Ano = @ano);" &
@@ -43,6 +45,11 @@ Public Class FicheirosTests
         Next
         Return escola
     End Function
+
+    ''' <summary>The next tests run with no session, as they expect.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        HttpContext.Current = Nothing
+    End Sub
 
     Private Shared Function Pasta() As String
         Dim setting = ConfigurationManager.AppSettings("PastaDownloads")
