@@ -139,3 +139,40 @@ CREATE TABLE IF NOT EXISTS `FicheiroCGALinhas` (
   `Registo_Manual` TINYINT(1) NOT NULL DEFAULT 0,
   `_AlteracaoManual` TINYINT(1) NOT NULL DEFAULT 0
 );
+
+-- The INSS file of each month (multi-currency schools) and its lines; the event types a line carries.
+CREATE TABLE IF NOT EXISTS `FicheiroINSS` (
+  `PK_FicheiroINSS` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `NISSEntidade` VARCHAR(20) NULL,
+  `DataCriacao` DATETIME NOT NULL,
+  `DataAlteracao` DATETIME NULL,
+  `Utilizador` VARCHAR(255) NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
+);
+
+CREATE TABLE IF NOT EXISTS `FicheiroINSSLinhas` (
+  `PK_LinhaFicheiroINSS` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_FicheiroINSS` INT NOT NULL,
+  `_FKPessoal` INT NOT NULL,
+  `_NumeroProcesso` INT NULL,
+  `_NumeroDias` INT NULL,
+  `_NomeBeneficiario` VARCHAR(255) NULL,
+  `_NumeroINSS` VARCHAR(20) NULL,
+  `_ValorRemuneracao` DOUBLE NULL, `_ValorSubFerias` DOUBLE NULL, `_ValorComissaoBonus` DOUBLE NULL, `_ValorTotal` DOUBLE NULL,
+  `_TipoEvento` VARCHAR(10) NULL,
+  `_DataEvento` VARCHAR(10) NULL,
+  `_DescricaoEvento` VARCHAR(255) NULL,
+  `_Observacoes` TEXT NULL,
+  `_RegistoManual` TINYINT(1) NOT NULL DEFAULT 0,
+  `_CategoriaProfissional` VARCHAR(255) NULL,
+  `_ValorDescontoFuncionario` DOUBLE NULL, `_ValorDescontoEntidade` DOUBLE NULL, `_TaxaFuncionario` DOUBLE NULL, `_TaxaEntidade` DOUBLE NULL
+);
+
+CREATE TABLE IF NOT EXISTS `TiposEventosINSS` (
+  `Codigo` VARCHAR(10) NOT NULL PRIMARY KEY,
+  `Descricao` VARCHAR(255) NOT NULL
+);
+INSERT IGNORE INTO `TiposEventosINSS` (`Codigo`, `Descricao`) VALUES ('0', 'Sem evento');

@@ -33,6 +33,9 @@ Public Class FicheirosTests
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (95201, '2096-09-01', 22, 22), (95202, '2096-09-01', 22, 22);" &
             "DELETE FROM TabelaIndices WHERE Ano = @ano; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 9267, 2000), (@ano, 1, 9268, 1500);" &
             "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95201, 12, '11111111111'), (95202, 12, @niss), (95201, 3, '123456789'), (95202, 3, '987654321'), (95201, 4, '1234567');" &
+            "DELETE FROM Descontos WHERE PK_Desconto = 9580; INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, TipoDesconto, ValorDescontar, Tipo, Taxa, TaxaEntidade) VALUES (9580, 'INSS', 'INSS', '80', 0, 80, 3, 4);" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario, Tipo_ValorPercentagem, Valor_Percentagem) VALUES (95201, 9580, '555000111', 'P', 3);" &
+            "DELETE FROM FicheiroINSSLinhas WHERE FK_FicheiroINSS IN (SELECT PK_FicheiroINSS FROM FicheiroINSS WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroINSS WHERE Fk_Escola = @e AND Ano = @ano;" &
             "DELETE FROM FicheiroCGALinhas WHERE FK_FicheiroCGA IN (SELECT PK_FicheiroCGA FROM FicheiroCGA WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroCGA WHERE Fk_Escola = @e AND Ano = @ano;" &
             "UPDATE Pessoal SET NumContribuinte = IF(PK_Pessoal = 95201, '123456789', '234567899') WHERE PK_Pessoal IN (95201, 95202);" &
             "DELETE FROM FicheiroADSELinhas WHERE FK_FicheiroADSE IN (SELECT PK_FicheiroADSE FROM FicheiroADSE WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroADSE WHERE Fk_Escola = @e AND Ano = @ano;",
@@ -172,6 +175,22 @@ Public Class FicheirosTests
         Assert.StartsWith("21234567Ana Ficheiro", reg(1))
         Assert.Equal("000000200000000000022000000000047500", reg(1).Substring(reg(1).Length - 36))
         Assert.Equal("9000001000000000022000000000000047500", reg(2))
+    End Sub
+
+    ''' <summary>MenuINSS: the month's lines from the saved salaries' INSS deductions, and Gerar writes NISS+MM+AAAA.txt (UTF-8) with the worker's pay.</summary>
+    <Fact>
+    Public Sub INSS_LinhasDosVencimentosEFicheiro()
+        Prepara()
+        Dim txt = Path.Combine(Pasta(), "900123052097.txt")
+        If File.Exists(txt) Then File.Delete(txt)
+        Dim mi As New MenuINSS
+        mi.PopulateForm()
+        Dim grelha = CType(mi.Controls.Find("DGFicheirosINSS", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOLinhaFicheiroINSS)).Single()
+        Assert.Equal(60.0, linha._ValorDescontoFuncionario)
+        mi.Controls.Find("txtINSS", True).Single().Text = "900123"
+        Clica(mi, "btGerarFicheiro")
+        Assert.Equal({"555000111;Ana Ficheiro;30;2000.00;0.00;0.00;2000.00;0;"}, File.ReadAllLines(txt, System.Text.Encoding.UTF8))
     End Sub
 
 End Class
