@@ -85,6 +85,7 @@ Public Class DiversosTests
             Assert.Equal(519, actividade())
             Assert.Equal(1000D, CDec(SQL.Q(SQL.BdItem.Pessoal, "SELECT ValorIliquido FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2026 AND Mes = 14", SQL.Parameter("e", escola)).Rows(0)(0)))
         Finally
+            For Each f In System.Windows.Forms.Application.OpenForms.OfType(Of JAlterarAtividade519)().ToList() : f.Close() : Next
             Limpa()
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2026 AND Mes IN (14, 15)", SQL.Parameter("e", escola))
         End Try
@@ -125,6 +126,7 @@ Public Class DiversosTests
             Assert.Equal(209.09, irs())
             Assert.Equal(1636.36 - 209.09, vs.LeVencimentoGravado(pk).Vencimentos_DadosFunc.Total_Receber, 2)
             Assert.DoesNotContain(pk, s.GetFKVencimentoParaRecalcularVenc(2013, 1, Op))
+            j.Close()
         Finally
             Limpa()
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaIndices WHERE Ano = 2013 AND Indice = 96167; DELETE FROM TabelaIRS WHERE Ano = 2013")
@@ -186,7 +188,7 @@ Public Class DiversosTests
     End Sub
 
     ''' <summary>
-    ''' btRecalcularCGA → JRecalculaVencCGA: after the CGA rate changes, the May 2023 salary shows its saved and recalculated CGA;
+    ''' btRecalcularCGA → JRecalculaVencCGA: a May 2023 salary saved with a CGA other than today's rate shows its saved and recalculated CGA;
     ''' ticked and saved, it holds the new CGA and is no longer offered by the fix.
     ''' </summary>
     <Fact>
@@ -198,12 +200,12 @@ Public Class DiversosTests
         Dim pk = VencimentoComIRS(escola, 5, 2023, 4)
         Dim cga = Function() vs.LeVencimentoGravado(pk).Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 4).Valor_Desconto
         Assert.Equal(180.0, cga())
-        SQL.X(SQL.BdItem.Pessoal, "UPDATE Descontos SET Taxa = 12 WHERE PK_Desconto = 4")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE VencimentosDescontos SET Valor = 170 WHERE FK_Vencimento = @v AND FK_Desconto = 4", SQL.Parameter("v", pk))
         Try
             Dim s As New AuxiliosServiceNew
             Dim lista = s.Recalcula_CGA(escola, 2023, 5, New InovarMais.Core.Shared.ProgressReporter, False, New List(Of Integer), "", "Aux.CGA_052023_V2", "")
             Dim dto = lista.Single(Function(x) x._FKVencimentoParaCorrigir = pk)
-            Assert.Equal(-16.36, dto._ListaMeses(0)._ValorDiferenca)
+            Assert.Equal(-10.0, dto._ListaMeses(0)._ValorDiferenca)
             Dim j As New JRecalculaVencCGA
             j.PopulateForm(2023, 5, lista)
             j.Show()
@@ -213,14 +215,13 @@ Public Class DiversosTests
             Botao(j, "btnGravar").PerformClick()
             Sim()
             Dim ate = Date.Now.AddSeconds(20)
-            Do While cga() <> 196.36 AndAlso Date.Now < ate
+            Do While cga() <> 180.0 AndAlso Date.Now < ate
                 System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
             Loop
-            Assert.Equal(196.36, cga())
+            Assert.Equal(180.0, cga())
             Assert.DoesNotContain(s.Recalcula_CGA(escola, 2023, 5, Nothing, False, New List(Of Integer), "", "Aux.CGA_052023_V2", ""), Function(x) x._FKVencimentoParaCorrigir = pk)
             j.Close()
         Finally
-            SQL.X(SQL.BdItem.Pessoal, "UPDATE Descontos SET Taxa = 11 WHERE PK_Desconto = 4")
             Limpa()
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaIndices WHERE Indice = 96167")
         End Try
