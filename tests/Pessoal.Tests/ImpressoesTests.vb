@@ -1,0 +1,74 @@
+Imports System.Configuration
+Imports System.IO
+Imports System.Reflection
+Imports System.Web
+Imports InovarMais.Core
+Imports Pessoal
+Imports UglyToad.PdfPig
+
+''' <summary>The report bars' screens, from their button through the chooser to the file in the downloads folder.</summary>
+<Collection("Sessao")>
+Public Class ImpressoesTests
+
+    Private Shared Sub Entrar()
+        HttpContext.Current = Programa.CriaContexto()
+        Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
+    End Sub
+
+    Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
+        Return DirectCast(ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(ecra), T)
+    End Function
+
+    ''' <summary>The report button's click, as the user's.</summary>
+    Private Shared Sub Clica(ecra As Object, nome As String)
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Campo(Of Object)(ecra, nome), {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The chooser the button opened.</summary>
+    Private Shared Function Escolha(Of T As System.Windows.Forms.Form)() As T
+        Return System.Windows.Forms.Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>The downloads folder of the settings, emptied of the file the report will send.</summary>
+    Private Shared Function Ficheiro(nome As String) As String
+        Dim f = Path.Combine(Path.GetFullPath(Path.Combine(Environment.CurrentDirectory, ConfigurationManager.AppSettings("PastaDownloads"))), nome)
+        If File.Exists(f) Then File.Delete(f)
+        Return f
+    End Function
+
+    Private Shared Function TextoPdf(f As String) As String
+        Using Doc = PdfDocument.Open(f)
+            Return String.Join(" ", Doc.GetPages().Select(Function(p) p.Text)).Replace(" ", "")
+        End Using
+    End Function
+
+    ''' <summary>A staff record as the staff screens save it; returns its key.</summary>
+    Private Shared Function Funcionario(nome As String, docente As String, Optional cessacao As Object = Nothing, Optional nif As String = "") As Integer
+        Return CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc, NumContribuinte, Data_CessacaoFuncao) VALUES (@n, @d, 900, @nif, @c); SELECT LAST_INSERT_ID()",
+                          SQL.Parameter("n", nome), SQL.Parameter("d", docente), SQL.Parameter("nif", nif), SQL.Parameter("c", If(cessacao, DBNull.Value))).Rows(0)(0))
+    End Function
+
+    ''' <summary>PE001 from its button: all schools, PDF; the teachers in office are listed, the others not, and the access log names them.</summary>
+    <Fact>
+    Public Sub PE01_RelacaoGeralProfessores_PdfComOsDocentes()
+        Entrar()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Funcionario("Ana " & marca, "S", nif:="123456789")
+        Funcionario("Eva " & marca, "N")
+        Funcionario("Rui " & marca, "S", New Date(2020, 1, 1))
+        Dim pdf = Ficheiro("PE001.pdf")
+
+        Clica(New PE01, "cmdReport")
+        Campo(Of Gizmox.WebGUI.Forms.RadioButton)(Escolha(Of EscolherDadosP001)(), "rbtPDF").Checked = True
+
+        Dim texto = TextoPdf(pdf)
+        Assert.Contains("Ana" & marca, texto)
+        Assert.DoesNotContain("Eva" & marca, texto)
+        Assert.DoesNotContain("Rui" & marca, texto)
+        Assert.Contains("2026/2027", texto)
+        Dim log = SQL.Q(SQL.BdItem.RGPD, "SELECT Vista, TitularesDados FROM RGPD_Log WHERE FIND_IN_SET(@pk, PKsTitulares) ORDER BY PK_RGPD_Log DESC LIMIT 1", SQL.Parameter("pk", pk))
+        Assert.StartsWith("PE001-", CStr(log.Rows(0)("Vista")))
+        Assert.Contains("Ana " & marca & " (123456789)", CStr(log.Rows(0)("TitularesDados")))
+    End Sub
+
+End Class
