@@ -19,6 +19,33 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("e", FKEscola))
         End Function
 
+        ''' <summary>PE002: the teachers on contract (bond not of the board) whose contract runs in the school year that starts in AnoLectivo, by name.</summary>
+        Public Function ImprimirMapa002(AnoLectivo As Integer) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, ColunasRelacao.Replace(" p.Indice ", " p.Indice, p.Data_InicioContrato AS InicioContrato, p.Data_TermoContrato AS TermoContrato ") &
+                         "WHERE p.Docente = 'S' AND IFNULL(v.DoQuadro, 0) = 0 AND IFNULL(p.Data_InicioContrato, @i) <= @f AND IFNULL(p.Data_TermoContrato, @f) >= @i ORDER BY p.Nome",
+                         SQL.Parameter("i", New Date(AnoLectivo, 9, 1)), SQL.Parameter("f", New Date(AnoLectivo + 1, 8, 31)))
+        End Function
+
+        ''' <summary>
+        ''' PE003/PE004: the teachers of the board (bond DoQuadro) in office, of the school NomeEscola; PE03 by name, PE04 by
+        ''' recruitment group then name.
+        ''' </summary>
+        Public Function ImprimirMapa003(NomeEscola As String, Mapa As String) As DataTable
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, ColunasRelacao & "WHERE p.Docente = 'S' AND IFNULL(v.DoQuadro, 0) = 1 AND " & NaoCessados &
+                           If(Mapa = "PE04", " ORDER BY Grupo, p.Nome", " ORDER BY p.Nome"))
+            dt.Columns.Add("Escola", GetType(String)).DefaultValue = NomeEscola
+            For Each r As DataRow In dt.Rows
+                r("Escola") = NomeEscola
+            Next
+            Return dt
+        End Function
+
+        ''' <summary>PE046: the non-teaching staff in office with one bond (IDVinculo, 0 for all), by name. The database is the school's own (IDEscola).</summary>
+        Public Function PrintMapa046(IDEscola As Integer, IDVinculo As Integer) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, ColunasRelacao & "WHERE p.Docente = 'N' AND " & NaoCessados & " AND (@v = 0 OR p.Vinculo = @v) ORDER BY p.Nome",
+                         SQL.Parameter("v", IDVinculo))
+        End Function
+
     End Class
 
 End Namespace
