@@ -46,6 +46,59 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("v", IDVinculo))
         End Function
 
+        ''' <summary>PE092: the hour reductions of the school year (the posts held with a reduction of the teaching component), by name. The database is the school's own (IDEscola).</summary>
+        Public Function PrintMapa092(IDEscola As Integer, AnoLectivo As String) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, IFNULL(c.Nome_Cargo, '') AS Cargo, c.Num_Horas AS Horas, c.Reducao_CL AS Reducao " &
+                         "FROM PessoalCargos c JOIN Pessoal p ON p.PK_Pessoal = c.IDFuncionario WHERE c.Ano_Lectivo = @a AND IFNULL(c.Reducao_CL, 0) > 0 ORDER BY p.Nome, c.Nome_Cargo",
+                         SQL.Parameter("a", AnoLectivo))
+        End Function
+
+        ''' <summary>PE100: the teachers in a temporary substitution running on DataTermo, with whom they replace, by name.</summary>
+        Public Function PrintMapa100(DataTermo As Date) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, IFNULL(p.NomeDocente_Substituicao, '') AS Substituido, " &
+                         "DATE_FORMAT(p.Inicio_Substituicao, '%d-%m-%Y') AS Inicio, DATE_FORMAT(p.Fim_Substituicao, '%d-%m-%Y') AS Fim FROM Pessoal p " &
+                         "WHERE p.Docente = 'S' AND IFNULL(p.Substituicao_Temporaria, 0) = 1 AND IFNULL(p.Inicio_Substituicao, @d) <= @d AND IFNULL(p.Fim_Substituicao, @d) >= @d ORDER BY p.Nome",
+                         SQL.Parameter("d", DataTermo.Date))
+        End Function
+
+        ''' <summary>
+        ''' PE077 (teachers): the seniority list on DataAntiguidade of the chosen staff, most senior first: days since entering the
+        ''' public service and the school, less the absences that discount seniority. The school year of the biographical register
+        ''' (RegistoBiografico) names the list only; with ValidarDataEntradaEscola, staff with no school entry date by then are left out.
+        ''' </summary>
+        Public Function PrintMapa077_Docente(DataAntiguidade As Date, ListaPKPessoal As List(Of Integer), RegistoBiografico As String, ValidarDataEntradaEscola As Boolean) As DataTable
+            Return Antiguidade(DataAntiguidade, ListaPKPessoal, ValidarDataEntradaEscola)
+        End Function
+
+        ''' <summary>PE077 (other staff): as the teachers' list.</summary>
+        Public Function PrintMapa077_NaoDocente(DataAntiguidade As Date, ListaPKPessoal As List(Of Integer), ValidarDataEntradaEscola As Boolean) As DataTable
+            Return Antiguidade(DataAntiguidade, ListaPKPessoal, ValidarDataEntradaEscola)
+        End Function
+
+        ''' <summary>
+        ''' Absences of a type marked AntigTotal discount every day; of a type marked Antig30Mais only the days past 30 in a civil
+        ''' year. Half days count half.
+        ''' </summary>
+        Private Function Antiguidade(Data As Date, LPK As List(Of Integer), ValidarDataEntradaEscola As Boolean) As DataTable
+            Dim pks = If(LPK Is Nothing OrElse LPK.Count = 0, "0", String.Join(",", LPK.Select(Function(pk) CInt(pk))))
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, IFNULL(g.CodGrupo, '') AS Grupo, " &
+                           "DATEDIFF(@d, p.Data_EntradaFuncaoPublica) + 1 AS DiasFuncaoPublica, DATEDIFF(@d, p.DataEntradaEscola) + 1 AS DiasEscola, 0.0 AS FaltasDescontadas " &
+                           "FROM Pessoal p LEFT JOIN CodigosGrupo g ON g.PK_CodigoGrupo = p.FK_CodigoGrupo WHERE p.PK_Pessoal IN (" & pks & ")" &
+                           If(ValidarDataEntradaEscola, " AND p.DataEntradaEscola <= @d", ""), SQL.Parameter("d", Data.Date))
+            Dim faltas = SQL.Q(SQL.BdItem.Pessoal, "SELECT f.Id_Funcionario, YEAR(f.Data_Falta) AS Ano, IFNULL(d.AntigTotal, 0) AS Total, SUM(IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1)) AS Dias " &
+                             "FROM FaltasFuncionario f JOIN Faltas_Desconta_TempoServico d ON d.Fk_Falta = f.Id_Falta WHERE f.Id_Funcionario IN (" & pks & ") AND f.Data_Falta <= @d " &
+                             "AND (d.AntigTotal = 1 OR d.Antig30Mais = 1) GROUP BY f.Id_Funcionario, YEAR(f.Data_Falta), IFNULL(d.AntigTotal, 0)", SQL.Parameter("d", Data.Date))
+            For Each r As DataRow In dt.Rows
+                Dim desconto = faltas.Select("Id_Funcionario = " & CInt(r("FKPessoal"))).Sum(Function(f) If(CBool(f("Total")), CDec(f("Dias")), Math.Max(0D, CDec(f("Dias")) - 30D)))
+                r("FaltasDescontadas") = desconto
+                For Each c In {"DiasFuncaoPublica", "DiasEscola"}
+                    If Not IsDBNull(r(c)) Then r(c) = Math.Max(0D, CDec(r(c)) - desconto)
+                Next
+            Next
+            dt.DefaultView.Sort = "DiasFuncaoPublica DESC, DiasEscola DESC, Nome"
+            Return dt.DefaultView.ToTable()
+        End Function
+
     End Class
 
 End Namespace
