@@ -99,6 +99,50 @@ Namespace Global.InovarServices.Pessoal
             Return dt.DefaultView.ToTable()
         End Function
 
+        ''' <summary>
+        ''' PE044: the teachers' absences of a month (school FKEscola where they teach, 0 for all), one row per teacher with days of
+        ''' each holiday type (Ferias1-5) and of each other type (Falta1-16) in the order given, and the total; refused absences
+        ''' are left out, half days count half. With IncluirNumeroProcesso the name is preceded by the process number.
+        ''' </summary>
+        Public Function PrintMapa044(AnoCivil As Integer, Mes As Integer, LFaltasFerias As List(Of DALDTOs.DTOFaltas), LFaltas As List(Of DALDTOs.DTOFaltas), FKEscola As Integer, IncluirNumeroProcesso As Boolean) As DataTable
+            Return MapaFaltasMes("S", AnoCivil, Mes, LFaltasFerias, LFaltas, FKEscola, IncluirNumeroProcesso, "Numproc")
+        End Function
+
+        ''' <summary>PE045: the same for the non-teaching staff; the number shown is the municipal one.</summary>
+        Public Function PrintMapa045(AnoCivil As Integer, Mes As Integer, LFaltasFerias As List(Of DALDTOs.DTOFaltas), LFaltas As List(Of DALDTOs.DTOFaltas), FKEscola As Integer, IncluirNumeroProcessoMunic As Boolean) As DataTable
+            Return MapaFaltasMes("N", AnoCivil, Mes, LFaltasFerias, LFaltas, FKEscola, IncluirNumeroProcessoMunic, "NumeroFuncionarioMunicipio")
+        End Function
+
+        Private Function MapaFaltasMes(Docente As String, Ano As Integer, Mes As Integer, Ferias As List(Of DALDTOs.DTOFaltas), Faltas As List(Of DALDTOs.DTOFaltas), FKEscola As Integer, ComNumero As Boolean, ColunaNumero As String) As DataTable
+            Dim registos = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal, p.Nome, IFNULL(p." & ColunaNumero & ", '') AS Numero, f.Id_Falta, SUM(IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1)) AS Dias " &
+                                 "FROM FaltasFuncionario f JOIN Pessoal p ON p.PK_Pessoal = f.Id_Funcionario WHERE p.Docente = @d AND YEAR(f.Data_Falta) = @a AND MONTH(f.Data_Falta) = @m " &
+                                 "AND (@e = 0 OR p.FK_EscolaLecciona = @e) AND NOT (f.DataDeferido IS NOT NULL AND IFNULL(f.Deferido, 0) = 0 AND IFNULL(f.RectificarRegistoFalta, 0) = 0) " &
+                                 "GROUP BY p.PK_Pessoal, p.Nome, Numero, f.Id_Falta ORDER BY p.Nome",
+                                 SQL.Parameter("d", Docente), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("e", FKEscola))
+            Dim dt As New DataTable
+            dt.Columns.Add("FKPessoal", GetType(Integer))
+            dt.Columns.Add("Nome", GetType(String))
+            Dim colunas = Ferias.Select(Function(f, i) New With {.Nome = "Ferias" & (i + 1), .PK = f.PK_Falta}).Concat(Faltas.Select(Function(f, i) New With {.Nome = "Falta" & (i + 1), .PK = f.PK_Falta})).ToList
+            For Each c In colunas
+                dt.Columns.Add(c.Nome, GetType(Decimal))
+            Next
+            dt.Columns.Add("Total", GetType(Decimal))
+            For Each pessoa In registos.Rows.Cast(Of DataRow).GroupBy(Function(r) CInt(r("PK_Pessoal")))
+                Dim linha = dt.NewRow
+                linha("FKPessoal") = pessoa.Key
+                linha("Nome") = If(ComNumero, pessoa.First()("Numero") & " - ", "") & pessoa.First()("Nome")
+                Dim total = 0D
+                For Each c In colunas.Where(Function(x) x.PK <> 0)
+                    Dim dias = pessoa.Where(Function(r) CInt(r("Id_Falta")) = c.PK).Sum(Function(r) CDec(r("Dias")))
+                    If dias <> 0 Then linha(c.Nome) = dias : total += dias
+                Next
+                If total = 0 Then Continue For
+                linha("Total") = total
+                dt.Rows.Add(linha)
+            Next
+            Return dt
+        End Function
+
     End Class
 
 End Namespace
