@@ -143,6 +143,15 @@ Namespace Global.InovarServices.Pessoal
             Return dt
         End Function
 
+        ''' <summary>PE042: the salaries processed in a month for the chosen staff, one row per funding source: base pay, allowances, deductions and net pay, by name.</summary>
+        Public Function ImprimirMapa042(IDEscola As Integer, Ano As Integer, Mes As Integer, ListaPKPessoal As List(Of Integer)) As DataTable
+            Dim pks = If(ListaPKPessoal Is Nothing OrElse ListaPKPessoal.Count = 0, "0", String.Join(",", ListaPKPessoal.Select(Function(pk) CInt(pk))))
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, v.FonteFinanciamento AS FF, v.VencimentoBase, " &
+                         "v.TotalAbonos, v.TotalDescontos, v.TotalReceber FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
+                         "WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND v.FK_Pessoal IN (" & pks & ") ORDER BY p.Nome, v.FonteFinanciamento",
+                         SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes))
+        End Function
+
     End Class
 
 End Namespace
