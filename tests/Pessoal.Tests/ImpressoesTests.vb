@@ -71,4 +71,30 @@ Public Class ImpressoesTests
         Assert.Contains("Ana " & marca & " (123456789)", CStr(log.Rows(0)("TitularesDados")))
     End Sub
 
+    ''' <summary>PE077 from its button: the chosen teacher's seniority on 31 August of the school year, less the absences of a type that discounts seniority.</summary>
+    <Fact>
+    Public Sub PE077_ListaAntiguidade_DescontaFaltasDeAntiguidade()
+        Entrar()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Funcionario("Ana " & marca, "S")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Data_EntradaFuncaoPublica = '2020-09-01', DataEntradaEscola = '2025-09-01' WHERE PK_Pessoal = @pk", SQL.Parameter("pk", pk))
+        Dim falta = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Faltas (Letra, Descr) VALUES (@l, 'Licença sem vencimento'); SELECT LAST_INSERT_ID()", SQL.Parameter("l", "T" & marca)).Rows(0)(0))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Faltas_Desconta_TempoServico (Fk_Falta, AntigTotal, Antig30Mais) VALUES (@f, 1, 0)", SQL.Parameter("f", falta))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta) VALUES (@pk, @f, '2026-01-12'), (@pk, @f, '2026-01-13'), (@pk, @f, '2026-09-14')",
+              SQL.Parameter("pk", pk), SQL.Parameter("f", falta))
+        Dim pdf = Ficheiro("ListaAntiguidadeDocentes.pdf")
+
+        Clica(New PE077, "cmdReport")
+        Dim dlg = Escolha(Of EscolherFuncionariosAntiguidade)()
+        Dim lista = Campo(Of Gizmox.WebGUI.Forms.CheckedListBox)(dlg, "LstPessoal")
+        lista.SetItemChecked(Enumerable.Range(0, lista.Items.Count).Single(Function(i) CInt(CType(lista.Items(i), DataRowView)("ID")) = pk), True)
+        Clica(dlg, "BtImprimir")
+
+        Dim texto = TextoPdf(pdf)
+        Assert.Contains("Ana" & marca, texto)
+        ' 2020-09-01 to 2026-08-31 is 2191 days, the school 365; the two January absences count, the September one is later.
+        Assert.Contains("2189", texto)
+        Assert.Contains("363", texto)
+    End Sub
+
 End Class

@@ -12,6 +12,17 @@ Namespace Global.InovarServices.Pessoal
                          "ORDER BY MONTH(p.DataNascimento), DAY(p.DataNascimento), p.Nome", SQL.Parameter("m", Mes))
         End Function
 
+        ''' <summary>PE011: what the declaration says of each chosen staff member: identification, NIF, address with postal code, category, teacher or not and group; by name.</summary>
+        Public Function ImprimeMapaPE011(ListaFKPessoal As List(Of Integer)) As DataTable
+            Dim pks = If(ListaFKPessoal Is Nothing OrElse ListaFKPessoal.Count = 0, "0", String.Join(",", ListaFKPessoal.Select(Function(pk) CInt(pk))))
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, CAST(IFNULL(p.Numproc, '') AS CHAR) AS Processo, IFNULL(p.Nome, '') AS Nome, IFNULL(t.Descricao, '') AS TipoIdentificacao, " &
+                         "IFNULL(p.NumeroIdentificacao, '') AS NumeroIdentificacao, IFNULL(p.NumContribuinte, '') AS NIF, " &
+                         "TRIM(CONCAT(IFNULL(p.Morada, ''), IFNULL(CONCAT(', ', c.Codigo, '-', c.CP3, ' ', c.Localidade), ''))) AS Morada, IFNULL(k.Categoria, '') AS CategoriaProfissional, " &
+                         "IFNULL(p.Docente, '') AS Docente, IFNULL(g.CodGrupo, '') AS Grupo FROM Pessoal p LEFT JOIN ME_TipoIdentificacao t ON t.PK_ME_TipoIdentificacao = p.FK_TipoIdentificacao " &
+                         "LEFT JOIN T_Codigos_Postais c ON c.Id_Codigo_Postal = p.Id_CodPostal LEFT JOIN CategoriasProfissionais k ON k.PK_Categoria = p.FK_CategoriaProfissional " &
+                         "LEFT JOIN CodigosGrupo g ON g.PK_CodigoGrupo = p.FK_CodigoGrupo WHERE p.PK_Pessoal IN (" & pks & ") ORDER BY p.Nome")
+        End Function
+
     End Class
 
 End Namespace
