@@ -97,4 +97,30 @@ Public Class ImpressoesTests
         Assert.Contains("363", texto)
     End Sub
 
+    ''' <summary>PE042 from its button: the chosen staff member's salary of the school's active month, with its totals.</summary>
+    <Fact>
+    Public Sub PE42_VencimentosProcessados_PdfComOsTotais()
+        Entrar()
+        Dim servico As New InovarServices.Pessoal.UtilVencimentosService
+        If servico.DaAnoActivoVencimento(1) = 0 Then SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (1, 2026, 3, 1)")
+        Dim ano = servico.DaAnoActivoVencimento(1), mes = servico.DaMesActivoVencimento(1)
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Funcionario("Rita " & marca, "N")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, VencimentoBase, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) " &
+              "VALUES (1, @pk, @a, @m, 111, 1, 987.65, 1111.11, 222.22, 888.89, NOW())", SQL.Parameter("pk", pk), SQL.Parameter("a", ano), SQL.Parameter("m", mes))
+        Dim pdf = Ficheiro("RelatorioVencimProcessados.pdf")
+
+        Clica(New PE42, "cmdReport")
+        Dim dlg = Escolha(Of EscolherFuncionarios)()
+        Dim lista = Campo(Of Gizmox.WebGUI.Forms.CheckedListBox)(dlg, "LstPessoal")
+        lista.SetItemChecked(Enumerable.Range(0, lista.Items.Count).Single(Function(i) CInt(CType(lista.Items(i), DataRowView)("ID")) = pk), True)
+        Clica(dlg, "BtImprimir")
+
+        Dim texto = TextoPdf(pdf)
+        Assert.Contains("Rita" & marca, texto)
+        For Each valor In {"987", "1111", "222", "888"}
+            Assert.Contains(valor, texto)
+        Next
+    End Sub
+
 End Class
