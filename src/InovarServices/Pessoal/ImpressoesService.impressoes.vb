@@ -152,6 +152,28 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes))
         End Function
 
+        ''' <summary>PE035: the ADSE deductions of a month (funding source FF, 0 for all), per staff member: beneficiary number, base, rate, deduction and employer's share.</summary>
+        Public Function ImprimirMapa035(IDEscola As Integer, Ano As Integer, Mes As Integer, FF As Integer) As DataTable
+            Return RelacaoDescontos("ADSE", IDEscola, Ano, Mes, FF, Nothing)
+        End Function
+
+        ''' <summary>PE037: the CGA deductions of a month of the chosen staff, as PE035.</summary>
+        Public Function ImprimirMapa037(IDEscola As Integer, Ano As Integer, Mes As Integer, ListaPKPessoal As List(Of Integer)) As DataTable
+            Return RelacaoDescontos("CGA", IDEscola, Ano, Mes, 0, If(ListaPKPessoal, New List(Of Integer)))
+        End Function
+
+        ''' <summary>The month's deductions of one kind (Descontos.Desconto) on the salaries saved, by name; LPK limits them to those staff.</summary>
+        Friend Shared Function RelacaoDescontos(Desconto As String, IDEscola As Integer, Ano As Integer, Mes As Integer, FF As Integer, LPK As List(Of Integer)) As DataTable
+            Dim filtro = If(LPK Is Nothing, "", " AND v.FK_Pessoal IN (" & If(LPK.Count = 0, "0", String.Join(",", LPK.Select(Function(pk) CInt(pk)))) & ")")
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, IFNULL(pd.NumBeneficiario, '') AS NumBeneficiario, v.FonteFinanciamento AS FF, " &
+                         "SUM(vd.Incidencia) AS Incidencia, MAX(vd.Taxa) AS Taxa, SUM(vd.Valor) AS Valor, SUM(vd.ValorEntidade) AS ValorEntidade " &
+                         "FROM VencimentosDescontos vd JOIN Vencimentos v ON v.PK_Vencimento = vd.FK_Vencimento JOIN Descontos d ON d.PK_Desconto = vd.FK_Desconto " &
+                         "JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal LEFT JOIN PessoalDescontos pd ON pd.Pk_PessoalDescontos = vd.FK_PessoalDesconto " &
+                         "WHERE d.Desconto = @d AND v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND (@ff = 0 OR v.FonteFinanciamento = @ff)" & filtro &
+                         " GROUP BY p.PK_Pessoal, p.Numproc, p.Nome, NumBeneficiario, v.FonteFinanciamento ORDER BY p.Nome, v.FonteFinanciamento",
+                         SQL.Parameter("d", Desconto), SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("ff", FF))
+        End Function
+
     End Class
 
 End Namespace

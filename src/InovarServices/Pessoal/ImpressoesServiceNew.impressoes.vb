@@ -12,15 +12,30 @@ Namespace Global.InovarServices.Pessoal
                          "ORDER BY MONTH(p.DataNascimento), DAY(p.DataNascimento), p.Nome", SQL.Parameter("m", Mes))
         End Function
 
-        ''' <summary>PE011: what the declaration says of each chosen staff member: identification, NIF, address with postal code, category, teacher or not and group; by name.</summary>
+        ''' <summary>PE011: what the declaration says of each chosen staff member: identification, NIF, address with postal code (MISI list), category, teacher or not and group; by name.</summary>
         Public Function ImprimeMapaPE011(ListaFKPessoal As List(Of Integer)) As DataTable
             Dim pks = If(ListaFKPessoal Is Nothing OrElse ListaFKPessoal.Count = 0, "0", String.Join(",", ListaFKPessoal.Select(Function(pk) CInt(pk))))
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, CAST(IFNULL(p.Numproc, '') AS CHAR) AS Processo, IFNULL(p.Nome, '') AS Nome, IFNULL(t.Descricao, '') AS TipoIdentificacao, " &
-                         "IFNULL(p.NumeroIdentificacao, '') AS NumeroIdentificacao, IFNULL(p.NumContribuinte, '') AS NIF, " &
-                         "TRIM(CONCAT(IFNULL(p.Morada, ''), IFNULL(CONCAT(', ', c.Codigo, '-', c.CP3, ' ', c.Localidade), ''))) AS Morada, IFNULL(k.Categoria, '') AS CategoriaProfissional, " &
-                         "IFNULL(p.Docente, '') AS Docente, IFNULL(g.CodGrupo, '') AS Grupo FROM Pessoal p LEFT JOIN ME_TipoIdentificacao t ON t.PK_ME_TipoIdentificacao = p.FK_TipoIdentificacao " &
-                         "LEFT JOIN T_Codigos_Postais c ON c.Id_Codigo_Postal = p.Id_CodPostal LEFT JOIN CategoriasProfissionais k ON k.PK_Categoria = p.FK_CategoriaProfissional " &
-                         "LEFT JOIN CodigosGrupo g ON g.PK_CodigoGrupo = p.FK_CodigoGrupo WHERE p.PK_Pessoal IN (" & pks & ") ORDER BY p.Nome")
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, CAST(IFNULL(p.Numproc, '') AS CHAR) AS Processo, IFNULL(p.Nome, '') AS Nome, IFNULL(t.Descricao, '') AS TipoIdentificacao, " &
+                           "IFNULL(p.NumeroIdentificacao, '') AS NumeroIdentificacao, IFNULL(p.NumContribuinte, '') AS NIF, IFNULL(p.Morada, '') AS Morada, IFNULL(p.Id_CodPostal, 0) AS Id_CodPostal, " &
+                           "IFNULL(k.Categoria, '') AS CategoriaProfissional, IFNULL(p.Docente, '') AS Docente, IFNULL(g.CodGrupo, '') AS Grupo FROM Pessoal p " &
+                           "LEFT JOIN ME_TipoIdentificacao t ON t.PK_ME_TipoIdentificacao = p.FK_TipoIdentificacao LEFT JOIN CategoriasProfissionais k ON k.PK_Categoria = p.FK_CategoriaProfissional " &
+                           "LEFT JOIN CodigosGrupo g ON g.PK_CodigoGrupo = p.FK_CodigoGrupo WHERE p.PK_Pessoal IN (" & pks & ") ORDER BY p.Nome")
+            Dim Util As New GLOBAL_.UtilService
+            For Each r As DataRow In dt.Rows
+                Dim cp = Util.DaDadosCodigoPostal(CInt(r("Id_CodPostal")))
+                If cp.CP4 <> "" Then r("Morada") = Trim(r("Morada") & ", " & cp.CP4 & "-" & cp.CP3 & " " & cp.Localidade)
+            Next
+            Return dt
+        End Function
+
+        ''' <summary>PE101: the ADM deductions of a month (funding source FF, 0 for all), as PE035, with the school's NIF as the paying entity; the school in Angola files them alike.</summary>
+        Public Function ImprimirMapa101(IDEscola As Integer, Ano As Integer, Mes As Integer, FF As Integer, EscolaPortuguesaAngola As Boolean, NIFEscola As String) As DataTable
+            Dim dt = ImpressoesService.RelacaoDescontos("ADM", IDEscola, Ano, Mes, FF, Nothing)
+            dt.Columns.Add("NIFEntidade", GetType(String))
+            For Each r As DataRow In dt.Rows
+                r("NIFEntidade") = NIFEscola
+            Next
+            Return dt
         End Function
 
     End Class
