@@ -174,6 +174,46 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("d", Desconto), SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("ff", FF))
         End Function
 
+        ''' <summary>
+        ''' PE097: each absence type (the old ones too with IncluirAntigas) and how it discounts service time: seniority, career
+        ''' progression, competitions and retirement, all days ("Total") or past 30 a year ("+30 dias"). The school's currency
+        ''' (EscolaMultiMoeda) does not change the rules.
+        ''' </summary>
+        Public Function PrintMapa097(IncluirAntigas As Boolean, EscolaMultiMoeda As Boolean) As DataTable
+            Dim Regra = Function(total As String, mais30 As String) "IF(IFNULL(d." & total & ", 0) = 1, 'Total', IF(IFNULL(d." & mais30 & ", 0) = 1, '+30 dias', ''))"
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT f.Letra AS Codigo, f.Descr AS Falta, " & Regra("AntigTotal", "Antig30Mais") & " AS Antiguidade, " & Regra("ProgTotal", "Prog30Mais") & " AS Progressao, " &
+                         Regra("ConcTotal", "Conc30Mais") & " AS Concurso, IF(IFNULL(d.AposentTotal, 0) = 1, 'Total', '') AS Aposentacao " &
+                         "FROM Faltas f LEFT JOIN Faltas_Desconta_TempoServico d ON d.Fk_Falta = f.Pk_Falta WHERE @antigas OR IFNULL(f.Antigas, 0) = 0 ORDER BY f.Letra",
+                         SQL.Parameter("antigas", IncluirAntigas))
+        End Function
+
+        ''' <summary>PE098: each absence type and what it discounts in the salary of staff in the CGA and in Social Security regimes. The database is the school's own (IDEscola).</summary>
+        Public Function PrintMapa098(IDEscola As Integer) As DataTable
+            Dim Sim = Function(c As String) "IF(IFNULL(d." & c & ", 0) = 1, 'Sim', '')"
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT f.Letra AS Codigo, f.Descr AS Falta, " & Sim("Rc_Vencimento") & " AS CGA_Vencimento, " & Sim("Rc_SubRef") & " AS CGA_SubRefeicao, " &
+                         Sim("Rc_Cga") & " AS CGA_Desconto, " & Sim("Rss_Vencimento") & " AS SS_Vencimento, " & Sim("Rss_SubRef") & " AS SS_SubRefeicao, " & Sim("Rss_Ss") & " AS SS_Desconto " &
+                         "FROM Faltas f LEFT JOIN Faltas_Desconta_Vencimento d ON d.Fk_Falta = f.Pk_Falta ORDER BY f.Letra")
+        End Function
+
+        ''' <summary>
+        ''' PE095: the teachers in office whose teaching component is reduced by article 79 in the school year AnoLectivo
+        ''' ("2026/2027"), by age and years of service on 31 August before it: 2 hours at 50 years of age and 15 of service,
+        ''' 4 at 55 and 20, 8 at 60 and 25; by name.
+        ''' </summary>
+        Public Function PrintMapa095(AnoLectivo As String) As DataTable
+            Dim Data = New Date(CInt(Left(AnoLectivo, 4)), 8, 31)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, IFNULL(g.CodGrupo, '') AS Grupo, " &
+                           "TIMESTAMPDIFF(YEAR, p.DataNascimento, @d) AS Idade, TIMESTAMPDIFF(YEAR, p.Data_EntradaFuncaoPublica, @d) AS AnosServico, 0 AS Reducao " &
+                           "FROM Pessoal p LEFT JOIN CodigosGrupo g ON g.PK_CodigoGrupo = p.FK_CodigoGrupo WHERE p.Docente = 'S' AND " & NaoCessados &
+                           " AND p.DataNascimento IS NOT NULL AND p.Data_EntradaFuncaoPublica IS NOT NULL ORDER BY p.Nome", SQL.Parameter("d", Data))
+            For Each r As DataRow In dt.Rows
+                Dim Idade = CInt(r("Idade")), Anos = CInt(r("AnosServico"))
+                r("Reducao") = If(Idade >= 60 AndAlso Anos >= 25, 8, If(Idade >= 55 AndAlso Anos >= 20, 4, If(Idade >= 50 AndAlso Anos >= 15, 2, 0)))
+            Next
+            dt.DefaultView.RowFilter = "Reducao > 0"
+            Return dt.DefaultView.ToTable()
+        End Function
+
     End Class
 
 End Namespace
