@@ -106,7 +106,7 @@ Public Class BarraImpressoesIdentificacao
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btListagemReports_Click(sender As Object, e As System.EventArgs) Handles btListagemReports.Click
-        Dim pesquisarPor As PrintHelper.ReportFilters() = Nothing
+        Dim pesquisarPor As List(Of String) = Nothing
 
         PrintHelper.ListagemRelatorios(Me.Controls, pesquisarPor)
 
