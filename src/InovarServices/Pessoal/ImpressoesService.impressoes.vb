@@ -214,6 +214,31 @@ Namespace Global.InovarServices.Pessoal
             Return dt.DefaultView.ToTable()
         End Function
 
+        ''' <summary>
+        ''' PE099: the service time of each staff member in the list (table 0): a row per service period with its days for
+        ''' seniority, retirement, progression and competitions, holidays granted and taken, and the absence days of the period by
+        ''' kind (illness, family assistance, unjustified, other loss of pay). The region (EscolaContinente) does not change them.
+        ''' </summary>
+        Public Function PrintMapa099(ListaPKPessoal As List(Of Integer), EscolaContinente As Boolean) As List(Of DataTable)
+            Return New List(Of DataTable) From {TempoServico(ListaPKPessoal)}
+        End Function
+
+        ''' <summary>The service periods of the staff (PessoalTempoServico) with the absences of each period counted by kind, by name and date.</summary>
+        Friend Shared Function TempoServico(LPK As List(Of Integer)) As DataTable
+            Dim pks = If(LPK Is Nothing OrElse LPK.Count = 0, "0", String.Join(",", LPK.Select(Function(pk) CInt(pk))))
+            Dim Tipo = "CASE WHEN t.Descr LIKE '%Injustificad%' THEN 'Injust' WHEN t.Descr LIKE '%Doen%' OR t.Descr LIKE '%Consulta%' OR t.Descr LIKE '%Tratamento%' THEN 'Doenca' " &
+                       "WHEN t.Descr LIKE '%Assist%' THEN 'AssistFam' WHEN IFNULL(v.Rc_Vencimento, 0) = 1 OR IFNULL(v.Rss_Vencimento, 0) = 1 THEN 'PerdaVenc' ELSE '' END"
+            Dim SomaFaltas = Function(k As String) "(SELECT IFNULL(SUM(IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1)), 0) FROM FaltasFuncionario f JOIN Faltas t ON t.Pk_Falta = f.Id_Falta " &
+                                                   "LEFT JOIN Faltas_Desconta_Vencimento v ON v.Fk_Falta = t.Pk_Falta WHERE f.Id_Funcionario = p.PK_Pessoal " &
+                                                   "AND DATE(f.Data_Falta) BETWEEN DATE(ts.DataInicio) AND DATE(IFNULL(ts.DataFim, NOW())) AND " & Tipo & " = '" & k & "') AS " & k
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Nome, p.Numproc AS Processo, IFNULL(NULLIF(ts.AnoDescricao, ''), ts.Ano) AS Ano, IFNULL(ts.Escola, '') AS Escola, " &
+                         "DATE_FORMAT(ts.DataInicio, '%d-%m-%Y') AS Inicio, DATE_FORMAT(ts.DataFim, '%d-%m-%Y') AS Fim, IFNULL(ts.Antiguidade, 0) AS Antiguidade, IFNULL(ts.Aposentacao, 0) AS Aposentacao, " &
+                         "IFNULL(ts.Progressao, 0) AS Progressao, IFNULL(ts.ConcursoDepois, IFNULL(ts.ConcursoAntes, 0)) AS Concurso, IF(IFNULL(ts.Esta_Escola, 0) = 1, '', 'Sim') AS NaoProf, " &
+                         "IFNULL(ts.Ferias_Concedidas, 0) AS Concedidas, IFNULL(ts.Ferias_Gozadas, 0) AS Gozadas, " & String.Join(", ", {"Doenca", "AssistFam", "Injust", "PerdaVenc"}.Select(SomaFaltas)) &
+                         ", IFNULL(ts.Observacoes, '') AS Observacoes FROM PessoalTempoServico ts JOIN Pessoal p ON p.PK_Pessoal = ts.IDFuncionario WHERE p.PK_Pessoal IN (" & pks & ") " &
+                         "ORDER BY p.Nome, ts.DataInicio")
+        End Function
+
     End Class
 
 End Namespace

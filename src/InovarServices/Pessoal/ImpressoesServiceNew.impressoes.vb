@@ -38,6 +38,22 @@ Namespace Global.InovarServices.Pessoal
             Return dt
         End Function
 
+        ''' <summary>
+        ''' PE013: for each chosen staff member, by name: the name, the identification number, its validity (dd-MM-yyyy, "" when
+        ''' none or it does not expire) and the service periods as PE099 lists them. The region (EscolaContinente) does not change them.
+        ''' </summary>
+        Public Function ImprimeMapaPE013(ListaFKPessoal As List(Of Integer), EscolaContinente As Boolean) As List(Of Tuple(Of String, String, String, DataTable))
+            Dim Periodos = ImpressoesService.TempoServico(ListaFKPessoal)
+            Dim pks = If(ListaFKPessoal Is Nothing OrElse ListaFKPessoal.Count = 0, "0", String.Join(",", ListaFKPessoal.Select(Function(pk) CInt(pk))))
+            Dim Lista As New List(Of Tuple(Of String, String, String, DataTable))
+            For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, IFNULL(Nome, '') AS Nome, IFNULL(NumeroIdentificacao, '') AS BI, " &
+                                              "IF(IFNULL(ValidadeTipoIdentNaoAplica, 0) = 1, '', IFNULL(DATE_FORMAT(Data_Val, '%d-%m-%Y'), '')) AS Validade FROM Pessoal WHERE PK_Pessoal IN (" & pks & ") ORDER BY Nome").Rows
+                Periodos.DefaultView.RowFilter = "FKPessoal = " & CInt(r("PK_Pessoal"))
+                Lista.Add(Tuple.Create(CStr(r("Nome")), CStr(r("BI")), CStr(r("Validade")), Periodos.DefaultView.ToTable()))
+            Next
+            Return Lista
+        End Function
+
     End Class
 
 End Namespace
