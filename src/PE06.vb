@@ -81,7 +81,7 @@ Public Class PE06
         Dim TituloLista = NomeReduzidoRelatorio & "-" & NomeExtensoRelatorio
         LRGPD_Log.Add(RGPD_Helper.BuildLog(IPFrom, TituloLista, LEntidadesConsultadas, LCamposConsulta, UserHelper.TipoUtilizadorProgramaNome, UserHelper.TipoIDUtilizadorProgramaPKUtilizador, UserHelper.TipoIDUtilizadorProgramaPKPessoal))
         If LRGPD_Log.Any Then
-            RGPD_Helper.SaveRGPDLogsAsParallel(LRGPD_Log)
+            InovarServices.RGPD_Helper.SaveRGPDLogsAsParallel(LRGPD_Log)
         End If
     End Sub
 
