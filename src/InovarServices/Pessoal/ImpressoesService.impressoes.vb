@@ -239,6 +239,37 @@ Namespace Global.InovarServices.Pessoal
                          "ORDER BY p.Nome, ts.DataInicio")
         End Function
 
+        ''' <summary>
+        ''' PE094, the biographical register of a civil year of the staff in the list, as nine tables: 0 the person (Docente 1/0),
+        ''' 1 the steps, 2 the posts held in the year, 3 the year's absences, 4 their days per type, 5 the licences of the year
+        ''' (Lic6Texto with pay, Lic7Texto without), 6 the service periods in the year (Antig, Aposent, Prog, ConcAntes,
+        ''' ConcDepois), 7 the remarks, 8 the legend of the absence types. The region (EscolaContinente) does not change them.
+        ''' </summary>
+        Public Function PrintMapa094(ListaPKPessoal As List(Of Integer), AnoCivil As Integer, EscolaContinente As Boolean) As List(Of DataTable)
+            Dim pks = If(ListaPKPessoal Is Nothing OrElse ListaPKPessoal.Count = 0, "0", String.Join(",", ListaPKPessoal.Select(Function(pk) CInt(pk))))
+            Dim Ano = Function() SQL.Parameter("a", AnoCivil)
+            Dim Faltas = "FROM FaltasFuncionario f JOIN Faltas t ON t.Pk_Falta = f.Id_Falta WHERE f.Id_Funcionario IN (" & pks & ") AND YEAR(f.Data_Falta) = @a "
+            Dim Tabelas As New List(Of DataTable) From {
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, p.Docente = 'S' AS Docente, DATE_FORMAT(p.DataNascimento, '%d-%m-%Y') AS DataNascimento, " &
+                      "p.NumeroIdentificacao, p.NumContribuinte AS NIF, p.NumeroSS_DescontaCGA AS NumeroSS, p.Morada, p.Telef AS Telefone, p.Telemovel, p.Email, " &
+                      "DATE_FORMAT(p.Data_EntradaFuncaoPublica, '%d-%m-%Y') AS DataFuncaoPublica, @a AS Ano FROM Pessoal p WHERE p.PK_Pessoal IN (" & pks & ")", Ano()),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT Escalao, Indice, DATE_FORMAT(DataMudanca, '%d-%m-%Y') AS Data FROM PessoalEscaloes WHERE IDFuncionario IN (" & pks & ") ORDER BY DataMudanca"),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT Nome_Cargo AS Cargo, Ano_Lectivo AS AnoLetivo, DATE_FORMAT(Data_Inicio, '%d-%m-%Y') AS Inicio, DATE_FORMAT(Data_Termo, '%d-%m-%Y') AS Termo, Num_Horas AS Horas " &
+                      "FROM PessoalCargos WHERE IDFuncionario IN (" & pks & ") AND (Ano_Civil = @a OR YEAR(Data_Inicio) = @a OR YEAR(Data_Termo) = @a) ORDER BY Data_Inicio", Ano()),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT DATE_FORMAT(f.Data_Falta, '%d-%m-%Y') AS Data, t.Letra AS Codigo, t.Descr AS Falta, IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1) AS Dias " & Faltas & "ORDER BY f.Data_Falta", Ano()),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT t.Letra AS Codigo, t.Descr AS Falta, SUM(IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1)) AS Dias " & Faltas & "GROUP BY t.Letra, t.Descr ORDER BY t.Letra", Ano()),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT IFNULL(GROUP_CONCAT(IF(t.Descr LIKE '%sem vencimento%', NULL, CONCAT(t.Descr, ': ', d.Dias, ' dias')) SEPARATOR '; '), '') AS Lic6Texto, " &
+                      "IFNULL(GROUP_CONCAT(IF(t.Descr LIKE '%sem vencimento%', CONCAT(t.Descr, ': ', d.Dias, ' dias'), NULL) SEPARATOR '; '), '') AS Lic7Texto " &
+                      "FROM (SELECT f.Id_Falta, SUM(IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1)) AS Dias FROM FaltasFuncionario f WHERE f.Id_Funcionario IN (" & pks & ") AND YEAR(f.Data_Falta) = @a GROUP BY f.Id_Falta) d " &
+                      "JOIN Faltas t ON t.Pk_Falta = d.Id_Falta WHERE t.Descr LIKE 'Licen%'", Ano()),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT IFNULL(NULLIF(AnoDescricao, ''), Ano) AS Ano, Escola, DATE_FORMAT(DataInicio, '%d-%m-%Y') AS Inicio, DATE_FORMAT(DataFim, '%d-%m-%Y') AS Fim, " &
+                      "IFNULL(Antiguidade, 0) AS Antig, IFNULL(Aposentacao, 0) AS Aposent, IFNULL(Progressao, 0) AS Prog, IFNULL(ConcursoAntes, 0) AS ConcAntes, IFNULL(ConcursoDepois, 0) AS ConcDepois " &
+                      "FROM PessoalTempoServico WHERE IDFuncionario IN (" & pks & ") AND YEAR(DataInicio) <= @a AND YEAR(IFNULL(DataFim, NOW())) >= @a ORDER BY DataInicio", Ano()),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT IFNULL(Observacoes, '') AS Observacoes FROM Pessoal WHERE PK_Pessoal IN (" & pks & ")"),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT CONCAT(t.Letra, ' » ', t.Descr) AS Legenda " & Faltas & "ORDER BY Legenda", Ano())}
+            Return Tabelas
+        End Function
+
     End Class
 
 End Namespace
