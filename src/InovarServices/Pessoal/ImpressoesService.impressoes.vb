@@ -270,6 +270,35 @@ Namespace Global.InovarServices.Pessoal
             Return Tabelas
         End Function
 
+        ''' <summary>PE038: the CGA relation of a month (funding source FF, 0 for all) as PE035, with the month's totals of the employer's share (TotalEP) and of the deductions (TotalDesconto) on each row.</summary>
+        Public Function ImprimirMapa038(IDEscola As Integer, Ano As Integer, Mes As Integer, FF As Integer) As DataTable
+            Dim dt = RelacaoDescontos("CGA", IDEscola, Ano, Mes, FF, Nothing)
+            Dim TotalEP = dt.Rows.Cast(Of DataRow).Sum(Function(r) If(IsDBNull(r("ValorEntidade")), 0D, CDec(r("ValorEntidade"))))
+            Dim TotalDesconto = dt.Rows.Cast(Of DataRow).Sum(Function(r) If(IsDBNull(r("Valor")), 0D, CDec(r("Valor"))))
+            dt.Columns.Add("TotalEP", GetType(Decimal)).DefaultValue = TotalEP
+            dt.Columns.Add("TotalDesconto", GetType(Decimal)).DefaultValue = TotalDesconto
+            For Each r As DataRow In dt.Rows
+                r("TotalEP") = TotalEP : r("TotalDesconto") = TotalDesconto
+            Next
+            Return dt
+        End Function
+
+        ''' <summary>
+        ''' PE029/PE029a, the yearly IRS relation: per staff member paid in the year, the taxable income (allowances) with the IRS,
+        ''' social security (SS or CGA) and union deductions; what was paid for previous years (retroactive items) in a row of its
+        ''' own marked AnosAnteriores; by name.
+        ''' </summary>
+        Public Function ImprimirMapaRelacaoAnualIRS(IDEscola As Integer, Ano As Integer) As DataTable
+            Dim Desconto = Function(Filtro As String) "(SELECT IFNULL(SUM(x.Valor), 0) FROM VencimentosDescontos x JOIN Vencimentos w ON w.PK_Vencimento = x.FK_Vencimento JOIN Descontos d ON d.PK_Desconto = x.FK_Desconto " &
+                                                      "WHERE w.FK_Pessoal = p.PK_Pessoal AND w.FK_Escola = @e AND w.Ano = @a AND " & Filtro & ")"
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, IFNULL(p.NumContribuinte, '') AS NIF, p.Nome, IFNULL(r.Retroactivo, 0) = 1 AS AnosAnteriores, SUM(a.Valor) AS Tributavel, " &
+                         "IF(IFNULL(r.Retroactivo, 0) = 1, 0, " & Desconto("d.Desconto = 'IRS'") & ") AS IRS, IF(IFNULL(r.Retroactivo, 0) = 1, 0, " & Desconto("d.Desconto IN ('SS', 'CGA')") & ") AS SS, " &
+                         "IF(IFNULL(r.Retroactivo, 0) = 1, 0, " & Desconto("d.Desconto LIKE 'Sindicato%'") & ") AS Sindicato, 0.0 AS TaxaSuplementar_Tributavel, 0.0 AS TaxaSuplementar_IRS " &
+                         "FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
+                         "LEFT JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE v.FK_Escola = @e AND v.Ano = @a " &
+                         "GROUP BY p.PK_Pessoal, p.NumContribuinte, p.Nome, AnosAnteriores ORDER BY p.Nome, AnosAnteriores", SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano))
+        End Function
+
     End Class
 
 End Namespace
