@@ -299,6 +299,36 @@ Namespace Global.InovarServices.Pessoal
                          "GROUP BY p.PK_Pessoal, p.NumContribuinte, p.Nome, AnosAnteriores ORDER BY p.Nome, AnosAnteriores", SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano))
         End Function
 
+        ''' <summary>
+        ''' PE031, the yearly declaration of income and IRS withheld: for each chosen staff member paid in the year, keyed
+        ''' "key#name#NIF#address", a table of the months paid with income (allowances), IRS, social security (SS or CGA) and
+        ''' union deductions.
+        ''' </summary>
+        Public Function ImprimirMapa031(IDEscola As Integer, Ano As Integer, ListaPKPessoal As List(Of Integer)) As Dictionary(Of String, List(Of DataTable))
+            Return ImprimirMapa031_Novo(IDEscola, Ano, ListaPKPessoal, False, False, False)
+        End Function
+
+        ''' <summary>
+        ''' As ImprimirMapa031; with ImpressaoGlobal the year is one row of totals. All income is of category A, so the A3/A4 split
+        ''' and the layout from 2014 (Desde2014) leave the figures as they are.
+        ''' </summary>
+        Public Function ImprimirMapa031_Novo(IDEscola As Integer, Ano As Integer, ListaPKPessoal As List(Of Integer), Desde2014 As Boolean, DividirA3A4 As Boolean, ImpressaoGlobal As Boolean) As Dictionary(Of String, List(Of DataTable))
+            Dim pks = If(ListaPKPessoal Is Nothing OrElse ListaPKPessoal.Count = 0, "0", String.Join(",", ListaPKPessoal.Select(Function(pk) CInt(pk))))
+            Dim Desconto = Function(Filtro As String) "(SELECT IFNULL(SUM(x.Valor), 0) FROM VencimentosDescontos x JOIN Descontos d ON d.PK_Desconto = x.FK_Desconto WHERE x.FK_Vencimento = v.PK_Vencimento AND " & Filtro & ")"
+            Dim Linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal, IFNULL(p.Nome, '') AS Nome, IFNULL(p.NumContribuinte, '') AS NIF, IFNULL(p.Morada, '') AS Morada, " &
+                               If(ImpressaoGlobal, "'" & Ano & "'", "v.Mes") & " AS Mes, SUM(IFNULL(v.TotalAbonos, 0)) AS Rendimento, SUM(" & Desconto("d.Desconto = 'IRS'") & ") AS IRS, " &
+                               "SUM(" & Desconto("d.Desconto IN ('SS', 'CGA')") & ") AS SS, SUM(" & Desconto("d.Desconto LIKE 'Sindicato%'") & ") AS Sindicato " &
+                               "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a AND p.PK_Pessoal IN (" & pks & ") " &
+                               "GROUP BY p.PK_Pessoal, p.Nome, p.NumContribuinte, p.Morada, " & If(ImpressaoGlobal, "5", "v.Mes") & " ORDER BY p.Nome, 5",
+                               SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano))
+            Dim Dic As New Dictionary(Of String, List(Of DataTable))
+            For Each Pessoa In Linhas.Rows.Cast(Of DataRow).GroupBy(Function(r) CInt(r("PK_Pessoal")))
+                Dim p = Pessoa.First()
+                Dic(Pessoa.Key & "#" & CStr(p("Nome")).Replace("#", " ") & "#" & CStr(p("NIF")) & "#" & CStr(p("Morada")).Replace("#", " ")) = New List(Of DataTable) From {Pessoa.CopyToDataTable()}
+            Next
+            Return Dic
+        End Function
+
     End Class
 
 End Namespace
