@@ -329,6 +329,22 @@ Namespace Global.InovarServices.Pessoal
             Return Dic
         End Function
 
+        ''' <summary>
+        ''' PE010, the individual map of absences between two dates of the staff in the list: a row per absence (of type FKFalta,
+        ''' 0 for all; with PorDescontarNoVencimento only those not yet discounted in a salary) with whole days, periods, half
+        ''' days and hours; refused absences are left out; by name and date.
+        ''' </summary>
+        Public Function ImprimirMapa010(ListaPKPessoal As List(Of Integer), DataInicio As Date, DataFim As Date, FKFalta As Integer, PorDescontarNoVencimento As Boolean) As DataTable
+            Dim pks = If(ListaPKPessoal Is Nothing OrElse ListaPKPessoal.Count = 0, "0", String.Join(",", ListaPKPessoal.Select(Function(pk) CInt(pk))))
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT CAST(IFNULL(p.Numproc, '') AS CHAR) AS Processo, p.Nome, p.Docente, DATE_FORMAT(f.Data_Falta, '%d-%m-%Y') AS Data, " &
+                         "CONCAT(IFNULL(t.Letra, ''), ' - ', IFNULL(t.Descr, '')) AS Falta, IF(IFNULL(f.Tempo, 0) = 0 AND IFNULL(f.Horas, 0) = 0 AND IFNULL(f.MeioDia, 0) = 0, 1, 0) AS Dias, " &
+                         "IFNULL(f.Tempo, 0) AS Tempos, IFNULL(f.MeioDia, 0) AS MeioDia, CEIL(IFNULL(f.Horas, 0)) AS Horas, p.PK_Pessoal AS FKPessoal " &
+                         "FROM FaltasFuncionario f JOIN Pessoal p ON p.PK_Pessoal = f.Id_Funcionario LEFT JOIN Faltas t ON t.Pk_Falta = f.Id_Falta " &
+                         "WHERE f.Id_Funcionario IN (" & pks & ") AND DATE(f.Data_Falta) BETWEEN @i AND @f AND (@t = 0 OR f.Id_Falta = @t) AND (NOT @d OR IFNULL(f.DescontouVencimento, 0) = 0) " &
+                         "AND NOT (f.DataDeferido IS NOT NULL AND IFNULL(f.Deferido, 0) = 0 AND IFNULL(f.RectificarRegistoFalta, 0) = 0) ORDER BY p.Nome, f.Data_Falta",
+                         SQL.Parameter("i", DataInicio.Date), SQL.Parameter("f", DataFim.Date), SQL.Parameter("t", FKFalta), SQL.Parameter("d", PorDescontarNoVencimento))
+        End Function
+
     End Class
 
 End Namespace
