@@ -345,6 +345,19 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("i", DataInicio.Date), SQL.Parameter("f", DataFim.Date), SQL.Parameter("t", FKFalta), SQL.Parameter("d", PorDescontarNoVencimento))
         End Function
 
+        ''' <summary>
+        ''' PE047: the staff paid one allowance (FKAbono) in the year, on the funding sources listed (all when none): a row per
+        ''' month with the amount, by name. Incomplete timetables (TratarDiasHorarioIncompleto) are already in the amounts saved;
+        ''' the school's NIF (NIFEscola) names the paying entity on each row.
+        ''' </summary>
+        Public Function PrintMapa047(IDEscola As Integer, Ano As Integer, FKAbono As Integer, ListaFF As List(Of Integer), TratarDiasHorarioIncompleto As Boolean, NIFEscola As String) As DataTable
+            Dim ffs = If(ListaFF Is Nothing OrElse ListaFF.Count = 0, "", " AND v.FonteFinanciamento IN (" & String.Join(",", ListaFF.Select(Function(f) CInt(f))) & ")")
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, IFNULL(p.NumContribuinte, '') AS NIF, v.Mes, v.FonteFinanciamento AS FF, SUM(a.Valor) AS Valor, @nif AS NIFEntidade " &
+                         "FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
+                         "WHERE v.FK_Escola = @e AND v.Ano = @a AND a.FK_Abono = @r" & ffs & " GROUP BY p.PK_Pessoal, p.Numproc, p.Nome, p.NumContribuinte, v.Mes, v.FonteFinanciamento ORDER BY p.Nome, v.Mes",
+                         SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("r", FKAbono), SQL.Parameter("nif", NIFEscola))
+        End Function
+
     End Class
 
 End Namespace
