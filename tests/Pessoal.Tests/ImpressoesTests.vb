@@ -123,4 +123,24 @@ Public Class ImpressoesTests
         Next
     End Sub
 
+    ''' <summary>PE046 from its button: the non-teaching staff of the bond chosen, not those of another bond nor teachers.</summary>
+    <Fact>
+    Public Sub PE046_PessoalNaoDocentePorVinculo()
+        Entrar()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim termo = Funcionario("Ivo " & marca, "N"), efetivo = Funcionario("Ema " & marca, "N"), docente = Funcionario("Rui " & marca, "S")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Vinculo = IF(PK_Pessoal = @b, 5, 4) WHERE PK_Pessoal IN (@a, @b, @c)", SQL.Parameter("a", termo), SQL.Parameter("b", efetivo), SQL.Parameter("c", docente))
+        Dim pdf = Ficheiro("PE046.pdf")
+
+        Clica(New PE046, "cmdReport")
+        Dim dlg = Escolha(Of EscolherVinculo)()
+        Campo(Of Gizmox.WebGUI.Forms.ComboBox)(dlg, "CmbVinculo").SelectedValue = 4
+        Clica(dlg, "BtImprimir")
+
+        Dim texto = TextoPdf(pdf)
+        Assert.Contains("Ivo" & marca, texto)
+        Assert.DoesNotContain("Ema" & marca, texto)
+        Assert.DoesNotContain("Rui" & marca, texto)
+    End Sub
+
 End Class
