@@ -223,8 +223,8 @@ Public Class Utils
         Return If(File.Exists(Ficheiro), Ficheiro, "")
     End Function
 
-    ''' <summary>All pages of the PDFs, in order, in one PDF, ready to download.</summary>
-    Public Shared Function JuntarVariosPDFsNumSo(ByVal Controlo As Object, ByVal PDFs As List(Of Stream)) As Stream
+    ''' <summary>All pages of the PDFs, in order, in one PDF, ready to download or return as the file's bytes.</summary>
+    Public Shared Function JuntarVariosPDFsNumSo(ByVal Controlo As Object, ByVal PDFs As List(Of Stream)) As Byte()
         Using Documento As New PdfSharp.Pdf.PdfDocument()
             For Each PDF As Stream In PDFs
                 If PDF.CanSeek Then PDF.Position = 0
@@ -236,8 +236,7 @@ Public Class Utils
             Next
             Dim Resultado As New MemoryStream()
             Documento.Save(Resultado, False)
-            Resultado.Position = 0
-            Return Resultado
+            Return Resultado.ToArray()
         End Using
     End Function
 

@@ -358,6 +358,16 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("r", FKAbono), SQL.Parameter("nif", NIFEscola))
         End Function
 
+        ''' <summary>PE048: the unjustified absences between two dates (of one staff member, or of all with 0): date, person, type, periods or hours; refused ones left out; by name and date.</summary>
+        Public Function ImprimirMapa048(DataInicio As Date, DataFim As Date, FKPessoal As Integer) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, CAST(IFNULL(p.Numproc, '') AS CHAR) AS Processo, p.Nome, DATE_FORMAT(f.Data_Falta, '%d-%m-%Y') AS Data, " &
+                         "CONCAT(IFNULL(t.Letra, ''), ' - ', IFNULL(t.Descr, '')) AS Falta, IFNULL(f.Tempo, 0) AS Tempos, IFNULL(f.Horas, 0) AS Horas, IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1) AS Dias " &
+                         "FROM FaltasFuncionario f JOIN Pessoal p ON p.PK_Pessoal = f.Id_Funcionario JOIN Faltas t ON t.Pk_Falta = f.Id_Falta " &
+                         "WHERE t.Descr LIKE '%Injustificad%' AND DATE(f.Data_Falta) BETWEEN @i AND @f AND (@p = 0 OR f.Id_Funcionario = @p) " &
+                         "AND NOT (f.DataDeferido IS NOT NULL AND IFNULL(f.Deferido, 0) = 0 AND IFNULL(f.RectificarRegistoFalta, 0) = 0) ORDER BY p.Nome, f.Data_Falta",
+                         SQL.Parameter("i", DataInicio.Date), SQL.Parameter("f", DataFim.Date), SQL.Parameter("p", FKPessoal))
+        End Function
+
     End Class
 
 End Namespace
