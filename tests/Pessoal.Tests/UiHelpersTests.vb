@@ -106,7 +106,7 @@ Public Class UiHelpersTests
             Documento.Save(Fluxo, False)
             PDFs.Add(Fluxo)
         Next
-        Dim Junto = PdfSharp.Pdf.IO.PdfReader.Open(Utils.JuntarVariosPDFsNumSo(Nothing, PDFs), PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
+        Dim Junto = PdfSharp.Pdf.IO.PdfReader.Open(New IO.MemoryStream(Utils.JuntarVariosPDFsNumSo(Nothing, PDFs)), PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
         Assert.Equal(Larguras, Junto.Pages.Cast(Of PdfSharp.Pdf.PdfPage)().Select(Function(p) CInt(p.Width.Point)).ToArray())
     End Sub
 
