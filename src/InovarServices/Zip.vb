@@ -21,6 +21,11 @@ Namespace Global.InovarServices
             End Using
         End Function
 
+        ''' <summary>A zip holding the streams in order, each named by its position and the extension given (".doc" gives 001.doc, 002.doc...).</summary>
+        Public Shared Function CompressStreamsToByteArray(Streams As List(Of Stream), Extensao As String) As Byte()
+            Return CompressStreamsToByteArray(Streams, Enumerable.Range(1, Streams.Count).Select(Function(i) i.ToString("000") & Extensao).ToList())
+        End Function
+
     End Class
 
 End Namespace
