@@ -382,4 +382,172 @@ Partial Public Class MenuBanco
 
 #End Region
 
+    Private Sub LimpaRegistos()
+        DGBancos.Clear()
+        lbLog.Text = ""
+        For Each t In {txtTotalAbonos, txtTotalDescontos, txtTotalReceber, txtTotalAbonos111, txtTotalDescontos111, txtTotalReceber111,
+                       txtTotalAbonos123, txtTotalDescontos123, txtTotalReceber123, txtTotalAbonos242, txtTotalDescontos242, txtTotalReceber242}
+            t.Text = "0,00"
+        Next
+    End Sub
+
+    Private Sub DefineAcesso()
+        If UserHelper.TipoUtilizadorProgramaInovar Then
+            confp = New DALDTOs.configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")
+        Else
+            confp = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
+        End If
+        btGerarFicheiro.Visible = confp.PCriar
+    End Sub
+
+    Private Sub MenuBanco_Load(sender As Object, e As EventArgs) Handles Me.Load
+        dirtyWarning.SetWarningControl(btGerarFicheiro)
+        dirtyWarning.SetControlsToHandlerWhenDirty({GroupBox1})
+    End Sub
+
+    Private Sub cmbFF_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbFF.SelectedValueChanged
+        If Inicio OrElse FichBanco Is Nothing OrElse cmbFF.SelectedItem Is Nothing OrElse CStr(cmbFF.Tag) = CStr(cmbFF.SelectedValue) Then Exit Sub
+        cmbFF.Tag = cmbFF.SelectedValue
+        PreencheGridFicheiro(If(cmbBancos.SelectedItem Is Nothing, "-99999", CStr(cmbBancos.SelectedValue)), True, FichBanco.Lista_Vencimentos)
+    End Sub
+
+    Private Sub txtNIBEscola_EnterKeyDown(sender As Object, e As Gizmox.WebGUI.Forms.KeyEventArgs) Handles txtNIBEscola.EnterKeyDown
+        Dim NIB = Replace(Replace(Trim(txtNIBEscola.Text), ".", ""), "-", "")
+        If Len(NIB) < 21 Then Exit Sub
+        txtIban.Text = ServicoBanco.GetIBAN(NIB)
+        txtSwift.Text = ServicoBanco.GetSwift(NIB)
+    End Sub
+
+    Private Sub txtProcuraNome_EnterKeyDown(sender As Object, e As Gizmox.WebGUI.Forms.KeyEventArgs) Handles txtProcuraNome.EnterKeyDown
+        If FichBanco Is Nothing Then Exit Sub
+        If Trim(txtProcuraNome.Text) = "" Then
+            PreencheGridFicheiro("-99999", True, FichBanco.Lista_Vencimentos)
+            Exit Sub
+        End If
+        Dim Encontrados = FichBanco.Lista_Vencimentos.Where(Function(d) If(IsNumeric(txtProcuraNome.Text), d.Numero_Processo = CInt(txtProcuraNome.Text),
+                                                                          UCase(d.Nome_Funcionario).Contains(UCase(Trim(txtProcuraNome.Text))))).ToList()
+        PreencheGridFicheiro("-99999", False, Encontrados)
+    End Sub
+
+    ''' <summary>One SEPA XML of the month's lines (for the DGT when DGT), checked against its XSD: the errors are shown, else the file is sent.</summary>
+    Private Sub GeraFicheiroSEPA(ByVal Ano As Integer, ByVal Mes As Integer, ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DescrBancoEscola As String, ByVal DataRD As Date,
+                                 ByVal IBANEscola As String, ByVal SWIFTEscola As String, ByVal DGT As Boolean, ByVal CodigoDGT As String, ByVal NumeroFicheiroDGT As String,
+                                 ByVal NIFEscola As String, ByVal Urgente As Boolean)
+        Dim NomeFicheiro As String = "SEPA" & cmbMes.GetItemText(cmbMes.SelectedItem).StripAccents() & Ano & ".xml"
+        Dim CaminhoFich As String = Caminho & "\" & NomeFicheiro
+        Dim Erros = ServicoExportacao.BuildXml_SEPA(Ano, Mes, NIFEscola, DescrBancoEscola, IBANEscola, SWIFTEscola, DataRD, FichBanco.Lista_Vencimentos, ListaFF, CaminhoFich,
+                                                    GetPhysicalWebPath(Me) & "SEPA_Util\pain.001.001.03.xsd", 1, Urgente, DGT)
+        If Trim(Erros) <> "" Then
+            OpenPopupErrosProgressBar(Erros, "ERROS")
+            If Dir(CaminhoFich) <> "" Then Kill(CaminhoFich)
+            Exit Sub
+        End If
+        ServicoBanco.GravaRegistoGerouFicheiroBanco(If(DGT, "Ficheiro SEPA - DGT", "Ficheiro SEPA"), FichBanco, Nothing, ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
+        SendFile(CaminhoFich, NomeFicheiro, DownloadContentType.Default)
+    End Sub
+
+    ''' <summary>The lines split in list order into SEPA XMLs of at most 500 000 (240 000 for one school) each, zipped into Bancos.Zip.</summary>
+    Private Sub GeraFicheiroSEPA_Partido(ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DescrBancoEscola As String, ByVal DataRD As Date, ByVal IBANEscola As String,
+                                         ByVal SWIFTEscola As String, ByVal DGT As Boolean, ByVal CodigoDGT As String, ByVal NumeroFicheiroDGT As String, ByVal NIFEscola As String,
+                                         ByVal Urgente As Boolean, ByVal ApagaPastaTemporaria As Boolean, ByVal Linhas As List(Of DTOLinhaFicheiroBanco))
+        Dim DirTMP As String = Caminho & "\TMP_Ficheiros"
+        If ApagaPastaTemporaria AndAlso IO.Directory.Exists(DirTMP) Then
+            For Each f In IO.Directory.GetFiles(DirTMP) : File.Delete(f) : Next
+        End If
+        VerificaExisteDirectoriaECria(DirTMP)
+        Dim ValorMaximo As Double = If(NIFEscola = "600021793", 240000, 500000)
+        Dim Partes As New List(Of List(Of DTOLinhaFicheiroBanco)) From {New List(Of DTOLinhaFicheiroBanco)}
+        Dim Acumulado As Double = 0
+        For Each L In Linhas
+            Acumulado += Math.Round(L.Valor_Receber, 2)
+            If Acumulado > ValorMaximo AndAlso Partes.Last.Count > 0 Then
+                Partes.Add(New List(Of DTOLinhaFicheiroBanco)) : Acumulado = Math.Round(L.Valor_Receber, 2)
+            End If
+            Partes.Last.Add(L)
+        Next
+        For Seq = 1 To Partes.Count
+            Dim CaminhoFich As String = DirTMP & "\" & Seq & "SEPA" & cmbMes.GetItemText(cmbMes.SelectedItem).StripAccents() & cmbAno.SelectedValue & ".xml"
+            Dim Erros = ServicoExportacao.BuildXml_SEPA(cmbAno.SelectedValue, cmbMes.SelectedValue, NIFEscola, DescrBancoEscola, IBANEscola, SWIFTEscola, DataRD, Partes(Seq - 1), ListaFF,
+                                                        CaminhoFich, GetPhysicalWebPath(Me) & "SEPA_Util\pain.001.001.03.xsd", Seq, Urgente, DGT)
+            If Trim(Erros) <> "" Then
+                OpenPopupErrosProgressBar(Erros, "ERROS")
+                If Dir(CaminhoFich) <> "" Then Kill(CaminhoFich)
+                Exit Sub
+            End If
+        Next
+        ZipaEEnvia(DirTMP, "Ficheiro SEPA")
+    End Sub
+
+    Private Sub ZipaEEnvia(ByVal DirTMP As String, ByVal Descricao As String)
+        Dim NomeZIP As String = Replace(DirTMP, "TMP_Ficheiros", "") & "\Bancos.Zip"
+        File.Delete(NomeZIP)
+        Call New ICSharpCode.SharpZipLib.Zip.FastZip().CreateZip(NomeZIP, DirTMP, True, "")
+        ServicoBanco.GravaRegistoGerouFicheiroBanco(Descricao, FichBanco, Nothing, ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
+        SendFile(NomeZIP, "Bancos.Zip", DownloadContentType.Default)
+    End Sub
+
+    ''' <summary>One SEPA XML per bank, named after it, zipped into Bancos.Zip.</summary>
+    Private Sub GeraFicheiroSepaPorBancos(ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DescrBancoEscola As String, ByVal Urgente As Boolean)
+        GeraFicheiroSepaBancos(FichBanco.Lista_Vencimentos.Select(Function(l) l.Codigo_Banco).Distinct().ToList(), Caminho, ListaFF, DescrBancoEscola, Urgente)
+    End Sub
+
+    Private Sub GeraFicheiroSepaPorBancos_Selecionar(ByVal ListaBancos As List(Of String), ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DescrBancoEscola As String)
+        GeraFicheiroSepaBancos(ListaBancos, Caminho, ListaFF, DescrBancoEscola, False)
+    End Sub
+
+    Private Sub GeraFicheiroSepaBancos(ByVal Bancos As List(Of String), ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DescrBancoEscola As String, ByVal Urgente As Boolean)
+        Dim DirTMP As String = Caminho & "\TMP_Ficheiros"
+        If IO.Directory.Exists(DirTMP) Then
+            For Each f In IO.Directory.GetFiles(DirTMP) : File.Delete(f) : Next
+        End If
+        VerificaExisteDirectoriaECria(DirTMP)
+        For Each Banco In Bancos
+            Dim Linhas = FichBanco.Lista_Vencimentos.Where(Function(l) l.Codigo_Banco = Banco).ToList()
+            If Linhas.Count = 0 Then Continue For
+            Dim CaminhoFich As String = DirTMP & "\" & Replace(DaNomeBancoParaFicheiro(Linhas(0).Nome_Banco), ".DAT", ".xml")
+            Dim Erros = ServicoExportacao.BuildXml_SEPA(cmbAno.SelectedValue, cmbMes.SelectedValue, UserHelper.EscolaNIFEscola, DescrBancoEscola, txtIban.Text, txtSwift.Text,
+                                                        dtpDiaTransferencia.Value.Date, Linhas, ListaFF, CaminhoFich, GetPhysicalWebPath(Me) & "SEPA_Util\pain.001.001.03.xsd", 1, Urgente, False)
+            If Trim(Erros) <> "" Then
+                OpenPopupErrosProgressBar(Erros, "ERROS")
+                If Dir(CaminhoFich) <> "" Then Kill(CaminhoFich)
+                Exit Sub
+            End If
+        Next
+        ZipaEEnvia(DirTMP, "Ficheiro SEPA Por Bancos")
+    End Sub
+
+    ''' <summary>The DGT's SEPA file (JFicheiroDGT's EnvioSEPA): the month's lines, split when above the limit.</summary>
+    Private Sub EnviarFicheiroDGT_SEPA(ByVal CodigoDGT As String, ByVal NumeroFicheiro As String)
+        Dim Caminho = GetPhysicalWebPath(Me) & "\FICHEIROS VENCIMENTOS\BANCO\" & cmbMes.GetItemText(cmbMes.SelectedItem) & "-" & cmbAno.SelectedValue
+        VerificaExisteDirectoriaECria(Caminho)
+        Dim ListaFF As New List(Of Integer)
+        If chkFF111.Checked Then ListaFF.Add(InovarServices.GLOBAL_.FFService.GetFF_111(cmbAno.SelectedValue, ""))
+        If chkFF123.Checked Then ListaFF.Add(InovarServices.GLOBAL_.FFService.GetFF_123(cmbAno.SelectedValue, cmbMes.SelectedValue, ""))
+        If chkFF242.Checked Then ListaFF.Add(GetFF242(cmbAno.SelectedValue))
+        If FichBanco.Lista_Vencimentos.Sum(Function(x) x.Valor_Receber) > If(UserHelper.EscolaNIFEscola = "600021793", 240000, 500000) Then
+            GeraFicheiroSEPA_Partido(Caminho, ListaFF, txtReferenciaEscola.Text, dtpDiaTransferencia.Value.Date, txtIban.Text, txtSwift.Text, True, CodigoDGT, NumeroFicheiro, UserHelper.EscolaNIFEscola, False, True, FichBanco.Lista_Vencimentos)
+        Else
+            GeraFicheiroSEPA(cmbAno.SelectedValue, cmbMes.SelectedValue, Caminho, ListaFF, txtReferenciaEscola.Text, dtpDiaTransferencia.Value.Date, txtIban.Text, txtSwift.Text, True, CodigoDGT, NumeroFicheiro, UserHelper.EscolaNIFEscola, False)
+        End If
+    End Sub
+
+    ''' <summary>The month's lines as an Excel sheet.</summary>
+    Private Sub GeraFicheiroXLS(ByVal Caminho As String, ByVal ListaFF As List(Of Integer))
+        Dim dt As New DataTable
+        For Each c In {"Processo", "Nome", "NIB", "IBAN", "BIC/SWIFT", "Banco", "FF", "Abonos", "Descontos", "Receber"} : dt.Columns.Add(c) : Next
+        For Each L In FichBanco.Lista_Vencimentos
+            dt.Rows.Add(L.Numero_Processo, L.Nome_Funcionario, L.NIB_Funcionario, L._IBANFuncionario, L._BICSWIFTFuncionario, L.Nome_Banco, L.Fonte_Financiamento, L.Valor_Abonos, L.Valor_Descontos, L.Valor_Receber)
+        Next
+        ServicoBanco.GravaRegistoGerouFicheiroBanco("Ficheiro Excel", FichBanco, Nothing, ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
+        SendFile(dt.ExportToNewByteArrayExcel(), "FicheiroBanco_" & cmbMes.GetItemText(cmbMes.SelectedItem) & ".xls", DownloadContentType.Excel)
+    End Sub
+
+    ''' <summary>The PS2 file: the fixed-width transfer file of every bank in one text file, PS2.TXT.</summary>
+    Private Sub GeraFicheiroPS2(ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DescrBancoEscola As String, ByVal DataRD As String, ByVal NIBEscola As String)
+        Dim Ficheiro = ServicoExportacao.CriaFicheiroBanco_FicheiroNormal(cmbAno.SelectedValue, cmbMes.SelectedValue, ListaFF, Mid(NIBEscola, 1, 4), DescrBancoEscola, DataRD, NIBEscola, FichBanco.Lista_Vencimentos)
+        File.WriteAllText(Caminho & "\PS2.TXT", Ficheiro.ToString, System.Text.Encoding.Default)
+        ServicoBanco.GravaRegistoGerouFicheiroBanco("Ficheiro PS2", FichBanco, Nothing, ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
+        SendFile(Caminho & "\PS2.TXT", "PS2.TXT", DownloadContentType.Default)
+    End Sub
+
 End Class

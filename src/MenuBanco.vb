@@ -15,6 +15,7 @@ Partial Public Class MenuBanco
 
     Friend WithEvents lblFolhasFF123 As Gizmox.WebGUI.Forms.Label
 
+    Public Delegate Sub PessoalSelecionadoChangedEventHandler(ByVal IDFuncionario As Integer)
     Public Event PessoalSelecionadoChanged As PessoalSelecionadoChangedEventHandler
 
     ' Declaracao servicos

@@ -7,8 +7,8 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Ano_Ficheiro As Integer
         Public Property Mes_Ficheiro As Integer
         Public Property NIB_Escola As String = ""
-        Public Property IBAN_Escola As String = ""
-        Public Property SWIFT_Escola As String = ""
+        Public Property _IBANEscola As String = ""
+        Public Property _SWIFTEscola As String = ""
         Public Property Referencia_Escola As String = ""
         Public Property Data_Transferencia As String = ""
         Public Property Lista_Vencimentos As New List(Of DTOLinhaFicheiroBanco)
@@ -19,7 +19,7 @@ Namespace Global.InovarServices.DALDTOs
         Public Sub New(PK As Integer, FKEscola As Integer, Ano As Integer, Mes As Integer, NIB As String, IBAN As String, SWIFT As String,
                        Referencia As String, DataTransferencia As String, Linhas As List(Of DTOLinhaFicheiroBanco))
             PK_FicheiroBanco = PK : FK_Escola = FKEscola : Ano_Ficheiro = Ano : Mes_Ficheiro = Mes
-            NIB_Escola = NIB : IBAN_Escola = IBAN : SWIFT_Escola = SWIFT : Referencia_Escola = Referencia : Data_Transferencia = DataTransferencia
+            NIB_Escola = NIB : _IBANEscola = IBAN : _SWIFTEscola = SWIFT : Referencia_Escola = Referencia : Data_Transferencia = DataTransferencia
             Lista_Vencimentos = If(Linhas, New List(Of DTOLinhaFicheiroBanco))
         End Sub
     End Class

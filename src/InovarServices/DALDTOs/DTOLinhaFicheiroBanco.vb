@@ -11,7 +11,7 @@ Namespace Global.InovarServices.DALDTOs
         Public Property _BICSWIFTFuncionario As String = ""
         Public Property Codigo_Banco As String = ""
         Public Property Nome_Banco As String = ""
-        Public Property Fonte_Financiamento As Integer
+        Public Property Fonte_Financiamento As String = ""
         Public Property Valor_Abonos As Double
         Public Property Valor_Descontos As Double
         Public Property Valor_Receber As Double
@@ -24,6 +24,10 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Valor_242Abonos As Double
         Public Property Valor_242Descontos As Double
         Public Property Valor_242Receber As Double
+        ''' <summary>The values the month's salaries give now (a saved line in red when they differ).</summary>
+        Public Property ValorAbonos_Atual As Double
+        Public Property ValorDescontos_Atual As Double
+        Public Property ValorReceber_Atual As Double
     End Class
 
 End Namespace

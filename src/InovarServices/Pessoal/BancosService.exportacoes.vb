@@ -28,13 +28,20 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>
-        ''' The bank file of the school's month with its lines; a file with PK 0 and no lines when none is saved.
-        ''' ListaBancos (bank code → name), when not empty, keeps only the lines of those banks.
+        ''' The bank file of the school's month with its lines and their current values in the salaries; when none is saved, one line
+        ''' per worker of the month's saved salaries (ListaBancos names their banks), saved unless BloquearJanela.
         ''' </summary>
         Public Function DaFicheiroBanco(IDEscola As Integer, Ano As Integer, Mes As Integer, BloquearJanela As Boolean, ListaBancos As Dictionary(Of String, String), LogUtilizador As String) As DTOFicheiroBanco
             Dim f As New DTOFicheiroBanco(0, IDEscola, Ano, Mes, "", "", "", "", "", Nothing)
             Dim cab = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM FicheiroBanco WHERE PK_FicheiroBanco = @pk", SQL.Parameter("pk", DaIDFicheiroBanco(IDEscola, Ano, Mes)))
-            If cab.Rows.Count = 0 Then Return f
+            If cab.Rows.Count = 0 Then
+                f.Lista_Vencimentos = LinhasDosVencimentos(IDEscola, Ano, Mes, ListaBancos)
+                If BloquearJanela OrElse f.Lista_Vencimentos.Count = 0 Then Return f
+                f.PK_FicheiroBanco = GravaRegistoFicheiroBanco(0, IDEscola, Ano, Mes, "", "", "", "", Date.Today, LogUtilizador)
+                f.Data_Transferencia = Date.Today.ToShortDateString
+                For Each l In f.Lista_Vencimentos : GravaLinhaFicheiroBanco(f.PK_FicheiroBanco, l, False, LogUtilizador, LogUtilizador) : Next
+                Return f
+            End If
             Dim c = cab.Rows(0)
             f = New DTOFicheiroBanco(CInt(c("PK_FicheiroBanco")), IDEscola, Ano, Mes, c("NIB_Escola").ToString, c("IBAN_Escola").ToString, c("SWIFT_Escola").ToString,
                                      c("Referencia_Escola").ToString, If(IsDBNull(c("Data_Transferencia")), "", CDate(c("Data_Transferencia")).ToShortDateString), Nothing)
@@ -43,7 +50,11 @@ Namespace Global.InovarServices.Pessoal
                 For Each p In GetType(DTOLinhaFicheiroBanco).GetProperties()
                     If r.Table.Columns.Contains(p.Name) AndAlso Not IsDBNull(r(p.Name)) Then p.SetValue(l, Convert.ChangeType(r(p.Name), p.PropertyType))
                 Next
-                If ListaBancos Is Nothing OrElse ListaBancos.Count = 0 OrElse ListaBancos.ContainsKey(l.Codigo_Banco) Then f.Lista_Vencimentos.Add(l)
+                f.Lista_Vencimentos.Add(l)
+            Next
+            For Each a In LinhasDosVencimentos(IDEscola, Ano, Mes, ListaBancos)
+                Dim l = f.Lista_Vencimentos.Find(Function(x) x.FK_Pessoal = a.FK_Pessoal)
+                If l IsNot Nothing Then l.ValorAbonos_Atual = a.Valor_Abonos : l.ValorDescontos_Atual = a.Valor_Descontos : l.ValorReceber_Atual = a.Valor_Receber
             Next
             Return f
         End Function
