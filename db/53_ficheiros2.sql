@@ -1,4 +1,5 @@
 -- The month's bank file (MenuBanco), as db/65_exportacoes.sql makes it (this file loads first), and when it was made, changed and last turned into a bank file, and by whom.
+USE Pessoal;
 CREATE TABLE IF NOT EXISTS `FicheiroBanco` (
   `PK_FicheiroBanco` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `FK_Escola` INT NOT NULL,

@@ -38,13 +38,13 @@ Namespace Global.InovarServices.Pessoal
                 f.Lista_Vencimentos = LinhasDosVencimentos(IDEscola, Ano, Mes, ListaBancos)
                 If BloquearJanela OrElse f.Lista_Vencimentos.Count = 0 Then Return f
                 f.PK_FicheiroBanco = GravaRegistoFicheiroBanco(0, IDEscola, Ano, Mes, "", "", "", "", Date.Today, LogUtilizador)
-                f.Data_Transferencia = Date.Today.ToShortDateString
+                f.Data_Transferencia = Date.Today.ToString("dd-MM-yyyy")
                 For Each l In f.Lista_Vencimentos : GravaLinhaFicheiroBanco(f.PK_FicheiroBanco, l, False, LogUtilizador, LogUtilizador) : Next
                 Return f
             End If
             Dim c = cab.Rows(0)
             f = New DTOFicheiroBanco(CInt(c("PK_FicheiroBanco")), IDEscola, Ano, Mes, c("NIB_Escola").ToString, c("IBAN_Escola").ToString, c("SWIFT_Escola").ToString,
-                                     c("Referencia_Escola").ToString, If(IsDBNull(c("Data_Transferencia")), "", CDate(c("Data_Transferencia")).ToShortDateString), Nothing)
+                                     c("Referencia_Escola").ToString, If(IsDBNull(c("Data_Transferencia")), "", CDate(c("Data_Transferencia")).ToString("dd-MM-yyyy")), Nothing)
             For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM LinhaFicheiroBanco WHERE FK_FicheiroBanco = @pk ORDER BY Nome_Funcionario", SQL.Parameter("pk", f.PK_FicheiroBanco)).Rows
                 Dim l As New DTOLinhaFicheiroBanco
                 For Each p In GetType(DTOLinhaFicheiroBanco).GetProperties()

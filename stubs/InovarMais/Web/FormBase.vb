@@ -45,7 +45,7 @@ Namespace Global.InovarMais.Core.Web
 
         ''' <summary>The folder the site's files live in (ends with a separator); callers may name the screen asking.</summary>
         Public Function GetPhysicalWebPath(Optional screen As Object = Nothing) As String
-            Return AppDomain.CurrentDomain.BaseDirectory
+            Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
         End Function
     End Class
 
@@ -89,7 +89,7 @@ Namespace Global.InovarMais.Core.Web
 
         ''' <summary>The folder the site's files live in (ends with a separator); callers may name the screen asking.</summary>
         Public Function GetPhysicalWebPath(Optional screen As Object = Nothing) As String
-            Return AppDomain.CurrentDomain.BaseDirectory
+            Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
         End Function
     End Class
 
