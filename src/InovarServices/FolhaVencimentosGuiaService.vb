@@ -34,7 +34,7 @@ Namespace Global.InovarServices
             Dim r = LinhaFolha(FF)
             If r Is Nothing Then Return Nothing
             Return New DTOFolhaVencimentos With {.PK_FolhaVencimentos = CInt(r("PK_FolhaVencimentos")), .Ano_Folha = _ano, .Mes_Folha = _mes, .Fonte_Financiamento = FF,
-                .Numero_Folha = Pessoal.VencimentosService.Inteiro(r("NumeroFolha")), .FolhaVenc_Descricao = Pessoal.VencimentosService.Texto(r("Descricao")),
+                .Numero_Folha = Pessoal.VencimentosService.Inteiro(r("NumeroFolha")), .FolhaVenc_Descricao = New List(Of DTOFolhaVencimentosDescricao) From {New DTOFolhaVencimentosDescricao With {.Numero_Folha = Pessoal.VencimentosService.Inteiro(r("NumeroFolha")), .Descricao_Folha = Pessoal.VencimentosService.Texto(r("Descricao"))}},
                 .Data_Pagamento = If(IsDBNull(r("DataPagamento")), "", CDate(r("DataPagamento")).ToString("dd-MM-yyyy")), .Valor_Iliquido = Pessoal.VencimentosService.Numero(r("ValorIliquido")),
                 .Total_Descontos = Pessoal.VencimentosService.Numero(r("TotalDescontos")), .Valor_Liquido = Pessoal.VencimentosService.Numero(r("ValorLiquido"))}
         End Function

@@ -9,7 +9,7 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Fonte_Financiamento As Integer
         Public Property Numero_Folha As Integer
         Public Property Descricao_Folha As Double
-        Public Property FolhaVenc_Descricao As String = ""
+        Public Property FolhaVenc_Descricao As New List(Of DTOFolhaVencimentosDescricao)
         Public Property Folha_Unica As Boolean
         Public Property Data_Pagamento As String = ""
         Public Property Valor_Iliquido As Double
