@@ -7,8 +7,8 @@ Namespace Global.InovarServices.GLOBAL_
 
         ''' <summary>The districts (Me_Distrito), by name.</summary>
         Public Function DaListaDistritos() As List(Of DALDTOs.DTODistrito)
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_MEDistrito, Distrito FROM Me_Distrito ORDER BY Distrito")
-            Return dt.Rows.Cast(Of DataRow).Select(Function(r) New DALDTOs.DTODistrito With {.PK_Distrito = CInt(r(0)), .Distrito = If(IsDBNull(r(1)), "", CStr(r(1)))}).ToList()
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_MEDistrito, Distrito, Codigo FROM Me_Distrito ORDER BY Distrito")
+            Return dt.Rows.Cast(Of DataRow).Select(Function(r) New DALDTOs.DTODistrito With {.PK_Distrito = CInt(r(0)), .Distrito = If(IsDBNull(r(1)), "", CStr(r(1))), .Codigo_ME = If(IsDBNull(r(2)), "", CStr(r(2)))}).ToList()
         End Function
 
         ''' <summary>The municipalities of a district (Me_Concelho), by name.</summary>
