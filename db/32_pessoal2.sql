@@ -6,3 +6,14 @@ CREATE TABLE IF NOT EXISTS `OutrasEscolasEscolhidas` (
   `Fk_AgrupamentoMISI` INT NOT NULL,
   PRIMARY KEY (`Fk_EscolaMISI`, `Fk_AgrupamentoMISI`)
 );
+
+-- The months of pay from which a garnishment (a PessoalDescontos row of type 9) was discounted, and how much.
+CREATE TABLE IF NOT EXISTS `PessoalPenhoraValoresDescontados` (
+  `Pk_PessoalPenhoraValoresDescontados` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_PessoalDesconto` INT NOT NULL,
+  `Fk_Pessoal` INT NOT NULL,
+  `AnoVencimento` INT NOT NULL,
+  `MesVencimento` INT NOT NULL,
+  `ValorDescontado` DECIMAL(12,2) NOT NULL DEFAULT 0,
+  KEY (`Fk_PessoalDesconto`)
+);

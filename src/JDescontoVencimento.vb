@@ -36,7 +36,7 @@ Public Class JDescontoVencimento
             Controls.Add(New Label With {.Text = t, .AutoSize = True, .Location = New System.Drawing.Point(8, y)})
             y += 28
         Next
-        Controls.AddRange(New Control() {cmbDesconto, cmbTipoValor, txtValor, txtNumBeneficiario, txtDataLimite, txtObservacoes, btGravar})
+        Controls.AddRange(New System.Windows.Forms.Control() {cmbDesconto, cmbTipoValor, txtValor, txtNumBeneficiario, txtDataLimite, txtObservacoes, btGravar})
     End Sub
 
     Public Sub PopulateForm()
