@@ -17,3 +17,22 @@ CREATE TABLE IF NOT EXISTS `PessoalPenhoraValoresDescontados` (
   `ValorDescontado` DECIMAL(12,2) NOT NULL DEFAULT 0,
   KEY (`Fk_PessoalDesconto`)
 );
+
+-- Changes to and deletions of a service period's absences (JTempoServico), what they were and what they became.
+CREATE TABLE IF NOT EXISTS `LogFaltasTempoServico` (
+  `PK_LogFaltasTempoServico` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Data` DATETIME NOT NULL,
+  `IDFuncionario` INT NOT NULL,
+  `AnoDescricao` VARCHAR(20) NULL,
+  `FK_PessoalTempoServicoFaltas` INT NULL,
+  `Acao` VARCHAR(20) NOT NULL,
+  `FaltaAntes` VARCHAR(255) NULL,
+  `DiasAntes` DOUBLE NULL,
+  `TemposAntes` DOUBLE NULL,
+  `DescontarAntes` DOUBLE NULL,
+  `FaltaDepois` VARCHAR(255) NULL,
+  `DiasDepois` DOUBLE NULL,
+  `TemposDepois` DOUBLE NULL,
+  `DescontarDepois` DOUBLE NULL,
+  `Utilizador` VARCHAR(255) NULL
+);

@@ -11,7 +11,7 @@ Namespace Global.InovarServices.GLOBAL_
             Return 123
         End Function
 
-        Public Shared Function GetFF_243(Ano As Integer) As Integer
+        Public Shared Function GetFF_243(Ano As Integer, Optional NIFEscola As String = "") As Integer
             Return 243
         End Function
 
