@@ -70,4 +70,44 @@ Public Class Pessoal2Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' JTempoServico's calculation: elapsed days (in proportion on a partial schedule, less the freezes for progression), the
+    ''' absences that discount (all days, or those beyond 30), and the calculated absences saved under the period and deleted again.
+    ''' </summary>
+    <Fact>
+    Public Sub TempoServico_CalculaDecorridoEFaltasADescontar()
+        Dim s As New InovarServices.Pessoal.TempoServicoService
+        Assert.Equal(366, s.DaTempoDecorrido(#9/1/2023#, #8/31/2024#, 22, 22, True, 2023))
+        Assert.Equal(183, s.DaTempoDecorrido(#9/1/2023#, #8/31/2024#, 22, 11, True, 2023))
+        Assert.Equal(366, s.DaTempoDecorrido_MeiaJornada(99902, #9/1/2023#, #8/31/2024#, 22, 11, 183))
+        Assert.Equal(0, s.GetDecorridoParaProgressao(2012, True, #9/1/2012#, #8/31/2013#, 99902, 22, 22))
+        Assert.Equal(243, s.GetDecorridoParaProgressao(2017, True, #9/1/2017#, #8/31/2018#, 99902, 22, 22))
+
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FaltasFuncionario WHERE Id_Funcionario = 99902; DELETE FROM Faltas_Desconta_TempoServico WHERE Fk_Falta IN (99990, 99991); " &
+              "INSERT INTO Faltas_Desconta_TempoServico (Fk_Falta, Antig30Mais, AntigTotal, Prog30Mais, ProgTotal, Conc30Mais, ConcTotal, AposentTotal) VALUES (99990, 1, 0, 1, 0, 0, 0, 0), (99991, 0, 1, 0, 1, 0, 1, 1)")
+        For i = 0 To 31
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Tempo, MeioDia) VALUES (99902, 99990, @d, 0, 0)", SQL.Parameter("d", #10/1/2023#.AddDays(i)))
+        Next
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Tempo, MeioDia) VALUES (99902, 99991, '2024-02-01', 0, 1), (99902, 99991, '2024-02-02', 0, 0), (99902, 99991, '2025-02-02', 0, 0)")
+        Try
+            Dim lista = s.CalculaFaltasADescontar(99902, 2023, #9/1/2023#, #8/31/2024#, True, 99903)
+            Dim doenca = lista.Single(Function(f) f.PK_Falta = 99990)
+            Assert.Equal(32.0, doenca.Dias_Faltas)
+            Assert.Equal(2.0, doenca.Descontar_Antiguidade)
+            Assert.Equal(0.0, doenca.Descontar_Aposentacao)
+            Dim outra = lista.Single(Function(f) f.PK_Falta = 99991)
+            Assert.Equal(1.5, outra.Descontar_Antiguidade)
+            Assert.Equal(1.5, outra.Descontar_Aposentacao)
+            Assert.All(lista, Sub(f) Assert.Equal(99903, f.FK_PessoalTempoServico))
+
+            s.GravaPessoalTempoServ_CalculouTempoServ(99902, True, 99903, 2023, 2023, lista, "teste")
+            Assert.Equal(2, New InovarServices.Pessoal.PessoalService().DaListaPessoalTempoServicoFaltas(99903).Count)
+            s.ApagaFaltasTempoServico(99903)
+            Assert.Empty(New InovarServices.Pessoal.PessoalService().DaListaPessoalTempoServicoFaltas(99903))
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FaltasFuncionario WHERE Id_Funcionario = 99902; DELETE FROM Faltas_Desconta_TempoServico WHERE Fk_Falta IN (99990, 99991); " &
+                  "DELETE FROM PessoalTempoServicoFaltas WHERE FK_PessoalTempoServico = 99903")
+        End Try
+    End Sub
+
 End Class
