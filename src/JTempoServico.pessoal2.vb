@@ -657,4 +657,20 @@ Partial Public Class JTempoServico
 
     End Sub
 
+    ''' <summary>Splits the stored accumulated period into one period a year, once the user confirms; the tab then reloads its list.</summary>
+    Private Sub btAcumulado_Click(sender As Object, e As EventArgs) Handles btAcumulado.Click
+        Dim Pergunta As New MyYesOrNoMessageBox With {.TituloMensagem = "Tempo Serviço", .ConteudoMensagem = "Desdobrar o registo acumulado num registo por ano?"}
+        AddHandler Pergunta.BotaoSimClicked, AddressOf DesdobraAcumulado
+        Pergunta.ShowDialog()
+    End Sub
+
+    Private Sub DesdobraAcumulado()
+        If ServicoTempoServico.DesdobraRegistoAcumulado(_PK_PessoalTempoServico, Docente, UserHelper.LogUtilizadorIP) = 0 Then
+            MostraMessageBox("Tempo Serviço", "O registo acumulado precisa das datas de início e de termo.")
+            Exit Sub
+        End If
+        Me.Close()
+        RaiseEvent DesdobrouTempoServicoAcumulado()
+    End Sub
+
 End Class

@@ -110,4 +110,27 @@ Public Class Pessoal2Tests
         End Try
     End Sub
 
+    ''' <summary>JTempoServico's "Desdobrar registo acumulado": a teacher's accumulated period becomes one period a school year, the days shared by calendar days, and is deleted.</summary>
+    <Fact>
+    Public Sub TempoServico_DesdobraAcumuladoPorAnoLetivo()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario = 99904")
+        Dim pk = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServico (IDFuncionario, Ano, AnoDescricao, Escola, DataInicio, DataFim, Antiguidade, Tempo_Decorrido) " &
+                            "VALUES (99904, -1, 'Acumulado', 'Escola A', '2019-09-01', '2021-08-31', 700, 731); SELECT LAST_INSERT_ID()").Rows(0)(0))
+        Try
+            Dim s As New InovarServices.Pessoal.TempoServicoService
+            Assert.Equal(2, s.DesdobraRegistoAcumulado(pk, True, "teste"))
+            Dim anos = SQL.Q(SQL.BdItem.Pessoal, "SELECT Ano, AnoDescricao, DataInicio, DataFim, Antiguidade, Tempo_Decorrido, Escola FROM PessoalTempoServico WHERE IDFuncionario = 99904 ORDER BY Ano").Rows
+            Assert.Equal(2, anos.Count)
+            Assert.Equal("2019/20", anos(0)("AnoDescricao"))
+            Assert.Equal(#8/31/2020#, CDate(anos(0)("DataFim")))
+            Assert.Equal(#9/1/2020#, CDate(anos(1)("DataInicio")))
+            Assert.Equal(366, CInt(anos(0)("Tempo_Decorrido")))
+            Assert.Equal(700, CInt(anos(0)("Antiguidade")) + CInt(anos(1)("Antiguidade")))
+            Assert.Equal("Escola A", anos(1)("Escola"))
+            Assert.Equal(0, s.DesdobraRegistoAcumulado(pk, True, "teste"))
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario = 99904")
+        End Try
+    End Sub
+
 End Class

@@ -138,6 +138,56 @@ Namespace Global.InovarServices.Pessoal
             Next
         End Sub
 
+        ''' <summary>
+        ''' Splits an accumulated period (Ano -1) into one period a school year (teachers, 1 Sep-31 Aug, "2019/20") or calendar
+        ''' year (other staff): each part keeps the period's data, its dates clipped to the year, and its share of each count of days
+        ''' in proportion to its calendar days (the last part takes what rounding leaves). The accumulated period is deleted.
+        ''' Gives the number of periods made (0 when the period is not an accumulated one with dates).
+        ''' </summary>
+        Public Function DesdobraRegistoAcumulado(PK_PessoalTempoServico As Integer, Docente As Boolean, LogUtilizadorIP As String) As Integer
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM PessoalTempoServico WHERE PK_PessoalTempoServico = @pk AND Ano = -1 AND DataInicio IS NOT NULL AND DataFim IS NOT NULL",
+                           SQL.Parameter("pk", PK_PessoalTempoServico))
+            If dt.Rows.Count = 0 Then Return 0
+            Dim r = dt.Rows(0)
+            Dim de = CDate(r("DataInicio")).Date, ate = CDate(r("DataFim")).Date
+            If ate < de Then Return 0
+            Dim total = Dias(de, ate)
+            Dim contagens = {"Tempo_Decorrido", "Tempo_Descontar", "Antiguidade", "Aposentacao", "Progressao", "ConcursoAntes", "ConcursoDepois"}
+            Dim restos = contagens.ToDictionary(Function(c) c, Function(c) If(IsDBNull(r(c)), 0, CInt(r(c))))
+            Dim colunas = dt.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).Where(Function(c) c <> "PK_PessoalTempoServico").ToList()
+            Dim ano = If(Docente, If(de.Month >= 9, de.Year, de.Year - 1), de.Year)
+            Dim feitos = 0
+            Do
+                Dim inicioAno = If(Docente, New Date(ano, 9, 1), New Date(ano, 1, 1)), fimAno = If(Docente, New Date(ano + 1, 8, 31), New Date(ano, 12, 31))
+                Dim i = If(de > inicioAno, de, inicioAno), f = If(ate < fimAno, ate, fimAno)
+                Dim ultimo = f >= ate
+                Dim ps As New List(Of MySqlConnector.MySqlParameter)
+                For Each c In colunas
+                    Dim v As Object = r(c)
+                    Select Case c
+                        Case "Ano" : v = ano
+                        Case "AnoDescricao" : v = If(Docente, ano & "/" & ((ano + 1) Mod 100).ToString("00"), CStr(ano))
+                        Case "DataInicio" : v = i
+                        Case "DataFim" : v = f
+                    End Select
+                    If contagens.Contains(c) Then
+                        Dim parte = If(ultimo, restos(c), CInt(Math.Round(If(IsDBNull(r(c)), 0, CInt(r(c))) * Dias(i, f) / total, MidpointRounding.AwayFromZero)))
+                        restos(c) -= parte
+                        v = parte
+                    End If
+                    ps.Add(SQL.Parameter("p" & ps.Count, v))
+                Next
+                SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServico (" & String.Join(", ", colunas.Select(Function(c) "`" & c & "`")) & ") VALUES (" &
+                      String.Join(", ", Enumerable.Range(0, colunas.Count).Select(Function(n) "@p" & n)) & ")", ps.ToArray())
+                feitos += 1
+                ano += 1
+                If ultimo Then Exit Do
+            Loop
+            ApagaFaltasTempoServico(PK_PessoalTempoServico)
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE PK_PessoalTempoServico = @pk", SQL.Parameter("pk", PK_PessoalTempoServico))
+            Return feitos
+        End Function
+
     End Class
 
 End Namespace
