@@ -47,7 +47,7 @@ Public Class DadosHabilitacoesProfissionalizacao
         For Each b In {CmdAdicionarHabilitacaoAcademica, CmdRemoverHabilitacaoAcademica, CmdAdicionarHabilitacaoProfissional, CmdRemoverHabilitacaoProfissional}
             b.Size = New System.Drawing.Size(26, 26)
         Next
-        Controls.AddRange(New Control() {DGHabilitacoesAcademicas, DGHabilitacoesProfissionais, CmdAdicionarHabilitacaoAcademica,
+        Controls.AddRange(New System.Windows.Forms.Control() {DGHabilitacoesAcademicas, DGHabilitacoesProfissionais, CmdAdicionarHabilitacaoAcademica,
                                          CmdRemoverHabilitacaoAcademica, CmdAdicionarHabilitacaoProfissional, CmdRemoverHabilitacaoProfissional})
     End Sub
 

@@ -402,7 +402,7 @@ Partial Class TabFiscal
         Me.DGDescontos.ReadOnly = True : Me.DGDescontos.AllowUserToAddRows = False : Me.DGDescontos.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.CmdAdicionarDesconto.Text = "+" : Me.CmdAdicionarDesconto.Location = New System.Drawing.Point(574, 18) : Me.CmdAdicionarDesconto.Size = New System.Drawing.Size(26, 26) : Me.CmdAdicionarDesconto.Name = "CmdAdicionarDesconto"
         Me.CmdRemoverDesconto.Text = "-" : Me.CmdRemoverDesconto.Location = New System.Drawing.Point(574, 48) : Me.CmdRemoverDesconto.Size = New System.Drawing.Size(26, 26) : Me.CmdRemoverDesconto.Name = "CmdRemoverDesconto"
-        GB_DGDescontos.Controls.AddRange(New Gizmox.WebGUI.Forms.Control() {Me.DGDescontos, Me.CmdAdicionarDesconto, Me.CmdRemoverDesconto})
+        GB_DGDescontos.Controls.AddRange(New System.Windows.Forms.Control() {Me.DGDescontos, Me.CmdAdicionarDesconto, Me.CmdRemoverDesconto})
         Me.FlowLayoutPanel1.Controls.Add(GB_DGDescontos)
         Me.dgtDataNascimento.HeaderText = "Nascimento" : Me.dgtDataNascimento.Name = "dgtDataNascimento"
         Me.dgtIdade.HeaderText = "Idade" : Me.dgtIdade.Name = "dgtIdade"
@@ -415,7 +415,7 @@ Partial Class TabFiscal
         Me.DGDescendentes.ReadOnly = True : Me.DGDescendentes.AllowUserToAddRows = False : Me.DGDescendentes.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.CmdAdicionarDescendente.Text = "+" : Me.CmdAdicionarDescendente.Location = New System.Drawing.Point(574, 18) : Me.CmdAdicionarDescendente.Size = New System.Drawing.Size(26, 26) : Me.CmdAdicionarDescendente.Name = "CmdAdicionarDescendente"
         Me.CmdRemoverDescendente.Text = "-" : Me.CmdRemoverDescendente.Location = New System.Drawing.Point(574, 48) : Me.CmdRemoverDescendente.Size = New System.Drawing.Size(26, 26) : Me.CmdRemoverDescendente.Name = "CmdRemoverDescendente"
-        GB_DGDescendentes.Controls.AddRange(New Gizmox.WebGUI.Forms.Control() {Me.DGDescendentes, Me.CmdAdicionarDescendente, Me.CmdRemoverDescendente})
+        GB_DGDescendentes.Controls.AddRange(New System.Windows.Forms.Control() {Me.DGDescendentes, Me.CmdAdicionarDescendente, Me.CmdRemoverDescendente})
         Me.FlowLayoutPanel1.Controls.Add(GB_DGDescendentes)
         Me.LLLog.Text = "Alterações (LOG)" : Me.LLLog.AutoSize = True : Me.LLLog.Name = "LLLog"
         Me.FlowLayoutPanel1.Controls.Add(Me.LLLog)
