@@ -133,4 +133,31 @@ Public Class Pessoal2Tests
         End Try
     End Sub
 
+    ''' <summary>The validator's placement fix (CtrProvimentoEscola): the list holds the municipality's schools and those picked elsewhere (JEscolherEscola), and the placement and school taught at are saved and read back.</summary>
+    <Fact>
+    Public Sub Provimento_ListaEscolhidasEGravaCorrecao()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Me_Concelho WHERE Pk_MEConcelho = 99905; INSERT INTO Me_Concelho (Pk_MEConcelho, Fk_MEDistrito, Codigo, Concelho) VALUES (99905, 13, '9997', 'Concelho Teste'); DELETE FROM OutrasEscolasEscolhidas")
+        SQL.X(SQL.BdItem.Misi, "DELETE FROM EscolasMISI WHERE Codigo IN ('T99971', 'T99961'); INSERT INTO EscolasMISI (Codigo, Agrup_ID, Nome, Sede, Freguesia) VALUES ('T99971', 'TX', 'Escola Local', 'N', '999701'), ('T99961', 'TX', 'Escola Distante', 'N', '999601')")
+        Dim id = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome) VALUES ('Teste Provimento'); SELECT LAST_INSERT_ID()").Rows(0)(0))
+        Try
+            Dim c As New ComboBoxService
+            Assert.DoesNotContain(c.DaListaEscolasProvimento(99905), Function(e) e.CodEscola = "T99961")
+            Dim distante = CInt(SQL.Q(SQL.BdItem.Misi, "SELECT Pk_EscolaMISI FROM EscolasMISI WHERE Codigo = 'T99961'").Rows(0)(0))
+            Call New EscolaService().InsereRegistoOutrasEscolasEscolhidas_InovarPessoal(distante, 0)
+            Dim lista = c.DaListaEscolasProvimento(99905)
+            Assert.Equal({"Escola Distante", "Escola Local"}, lista.Where(Function(e) e.CodEscola.StartsWith("T999")).OrderBy(Function(e) e, New InovarServices.DALDTOs.ComparadorDTOEscolas).Select(Function(e) e.Nome).ToArray())
+
+            Dim s As New InovarServices.Pessoal.PessoalServiceNew
+            s.SaveDadosFuncProvimento_Escola(id, distante, "T99961", False, distante, "teste")
+            Dim sit = s.GetDadosIdentificacao_Profissional(id)
+            Assert.Equal(distante, sit.FK_Provimento)
+            Assert.Equal("T99961", sit.CodigoProvimento_ME)
+            Assert.Equal(distante, sit.FK_EscolaLecciona)
+            Assert.False(sit.EscolaExerce_Agrupamento)
+        Finally
+            SQL.X(SQL.BdItem.Misi, "DELETE FROM EscolasMISI WHERE Codigo IN ('T99971', 'T99961')")
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Me_Concelho WHERE Pk_MEConcelho = 99905; DELETE FROM OutrasEscolasEscolhidas; DELETE FROM Pessoal WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
+        End Try
+    End Sub
+
 End Class
