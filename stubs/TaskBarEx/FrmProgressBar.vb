@@ -46,10 +46,12 @@ Namespace Global.TaskBarEx
                 If _unique AndAlso Not Running.Add(_taskName) Then Throw New InvalidOperationException("A tarefa " & _taskName & " já está a correr.")
             End SyncLock
             Dim ui = If(Threading.SynchronizationContext.Current, New WindowsFormsSynchronizationContext())
+            Dim sessao = System.Web.HttpContext.Current
             Show(Form.ActiveForm)
             Threading.Tasks.Task.Run(
                 Sub()
                     Try
+                        System.Web.HttpContext.Current = sessao
                         job()
                     Catch ex As Exception
                         Trace.TraceError(ex.ToString())
@@ -57,7 +59,11 @@ Namespace Global.TaskBarEx
                         SyncLock Running
                             Running.Remove(_taskName)
                         End SyncLock
-                        ui.Post(Sub(state) Ended(), Nothing)
+                        ui.Post(Sub(state)
+                                    ' The program's session (UserHelper) goes with the job and the screen's thread, which Mono does not carry.
+                                    System.Web.HttpContext.Current = sessao
+                                    Ended()
+                                End Sub, Nothing)
                     End Try
                 End Sub)
         End Sub
@@ -68,7 +74,7 @@ Namespace Global.TaskBarEx
         End Sub
 
         ''' <summary>Moves the bar to value and shows the text (with the operation's name before it when given).</summary>
-        Public Sub ReportProgress(value As Integer, text As Object, operation As String)
+        Public Sub ReportProgress(value As Integer, Optional text As Object = Nothing, Optional operation As String = "")
             OnScreen(Sub()
                          _bar.Value = Math.Min(_bar.Maximum, Math.Max(_bar.Minimum, value))
                          _message.Text = If(String.IsNullOrEmpty(operation), "", operation & ": ") & Convert.ToString(text)
