@@ -24,7 +24,7 @@ Public Class JAssociarUtilizador
         DGUtilizadores.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         btAssociar.Location = New System.Drawing.Point(256, 226)
         btFechar.Location = New System.Drawing.Point(337, 226)
-        Controls.AddRange(New Control() {DGUtilizadores, btAssociar, btFechar})
+        Controls.AddRange(New System.Windows.Forms.Control() {DGUtilizadores, btAssociar, btFechar})
     End Sub
 
     ''' <summary>Lists the users free to link; the title names the staff member.</summary>

@@ -32,7 +32,7 @@ Public Class JAvalDesempenho
             Controls.Add(New Label With {.Text = t, .AutoSize = True, .Location = New System.Drawing.Point(8, y)})
             y += 28
         Next
-        Controls.AddRange(New Control() {CmbAnoLectivo, cmbAvaliacao, TxtAvalQuantitiva, dtpData, cmbIndice, cmbMobiliza, CmdGravar})
+        Controls.AddRange(New System.Windows.Forms.Control() {CmbAnoLectivo, cmbAvaliacao, TxtAvalQuantitiva, dtpData, cmbIndice, cmbMobiliza, CmdGravar})
     End Sub
 
     Private Shared Sub Liga(Combo As ComboBox, Tabela As DataTable)

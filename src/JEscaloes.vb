@@ -37,7 +37,7 @@ Public Class JEscaloes
         txtIndice.Location = New System.Drawing.Point(8, 238)
         txtVencimento.Location = New System.Drawing.Point(120, 238)
         btGravar.Location = New System.Drawing.Point(337, 266)
-        Controls.AddRange(New Control() {lblCategoria, DGEscaloes, txtIndice, txtVencimento, btGravar})
+        Controls.AddRange(New System.Windows.Forms.Control() {lblCategoria, DGEscaloes, txtIndice, txtVencimento, btGravar})
     End Sub
 
     ''' <summary>Shows the pay table of _ID_Categoria with the current step selected; a contract may type the index and pay.</summary>

@@ -19,7 +19,7 @@ Public Class JGrupoMusicaDanca
     Public Sub New()
         Text = "Grupos de Música e Dança"
         ClientSize = New System.Drawing.Size(410, 100)
-        Controls.AddRange(New Control() {lblMusica, cmbMusica, lblDanca, cmbDanca, btGravar})
+        Controls.AddRange(New System.Windows.Forms.Control() {lblMusica, cmbMusica, lblDanca, cmbDanca, btGravar})
     End Sub
 
     Private Shared Sub Preenche(Combo As ComboBox, Grupos As List(Of DTOGrupoDocencia), Valor As Integer)

@@ -16,7 +16,7 @@ Public Class JRecusouPedido
         Text = "Recusar pedido"
         ClientSize = New System.Drawing.Size(400, 154)
         Controls.Add(New Label With {.Text = "Motivo da recusa", .AutoSize = True, .Location = New System.Drawing.Point(8, 8)})
-        Controls.AddRange(New Control() {txtMotivo, btGravar})
+        Controls.AddRange(New System.Windows.Forms.Control() {txtMotivo, btGravar})
     End Sub
 
     ''' <summary>The request to refuse; the other arguments are the refusal's context that the dialog does not need.</summary>

@@ -21,7 +21,7 @@ Public Class JResultadosDaPesquisa
         DGResultados.AllowUserToAddRows = False
         DGResultados.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         btEscolher.Location = New System.Drawing.Point(437, 246)
-        Controls.AddRange(New Control() {DGResultados, btEscolher})
+        Controls.AddRange(New System.Windows.Forms.Control() {DGResultados, btEscolher})
     End Sub
 
     ''' <summary>One row per hit: process number, name, teacher S/N and what matched.</summary>

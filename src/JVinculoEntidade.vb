@@ -17,7 +17,7 @@ Public Class JVinculoEntidade
     Public Sub New()
         Text = "Vínculo à entidade"
         ClientSize = New System.Drawing.Size(410, 70)
-        Controls.AddRange(New Control() {lblVinculo, cmbVinculo, btGravar})
+        Controls.AddRange(New System.Windows.Forms.Control() {lblVinculo, cmbVinculo, btGravar})
     End Sub
 
     ''' <summary>The non-teaching bonds, the record's own selected.</summary>

@@ -33,7 +33,7 @@ Public Class MenuPessoal
         DGListaProfessores.Columns.Add("Processo", "Proc.")
         DGListaProfessores.Columns.Add("Nome", "Nome")
         DGListaProfessores.Columns.Add("Docente", "D")
-        SplitContainer1.Panel1.Controls.AddRange(New Control() {Label1, TxtNumeroProcesso, btnPesquisa, btNovo, chkInativo, DGListaProfessores})
+        SplitContainer1.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Label1, TxtNumeroProcesso, btnPesquisa, btNovo, chkInativo, DGListaProfessores})
         SplitContainer1.Panel2.Controls.Add(TabPPessoal1)
         SplitContainer1.Panel2.Controls.Add(BarraImpressoesIdentificacao1)
         Controls.Add(SplitContainer1)

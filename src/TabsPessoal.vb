@@ -62,7 +62,7 @@ Public Class TabsPessoal
         TabPFiscal.Controls.Add(TabFiscal1)
         TabPCurriculo.Controls.Add(TabCurriculo)
         TabPTempoServico.Controls.Add(TabTempoServico)
-        PAFaltas.Controls.AddRange(New Control() {TabRegistoDocente1, TabRegistoNaoDocente1})
+        PAFaltas.Controls.AddRange(New System.Windows.Forms.Control() {TabRegistoDocente1, TabRegistoNaoDocente1})
         TabPFaltas.Controls.Add(PAFaltas)
         TabPAbonos.Controls.Add(TabAbonosVencimento1)
         TabPAtualizacaoDados.Controls.Add(TabAtualizacaoDados1)
@@ -70,7 +70,7 @@ Public Class TabsPessoal
         TabPHorarioND.Controls.Add(MenuHorarioPessoalNaoDocente1)
         TabPProgCarreira.Controls.Add(TabProgCarreira1)
         TabValidacao.Controls.Add(MenuValidacaoPessoal1)
-        TabPTransferenciaPessoal.Controls.AddRange(New Control() {btEnviarProcessos, btPedirProcesso})
+        TabPTransferenciaPessoal.Controls.AddRange(New System.Windows.Forms.Control() {btEnviarProcessos, btPedirProcesso})
         TabControl1.TabPages.AddRange(New TabPage() {TabPIdentificacao, TabPProfissional, TabPFiscal, TabPCurriculo, TabPTempoServico, TabPFaltas,
                                                      TabPAbonos, TabPAtualizacaoDados, TabPDocumentos, TabPHorarioND, TabPHoraioD, TabPProgCarreira, TabValidacao,
                                                      TabPTransferenciaPessoal, TabPTransferenciaDocenteIGEFE})
