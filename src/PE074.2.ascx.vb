@@ -77,30 +77,30 @@ Partial Public Class PE074
         Dim dic As New Dictionary(Of String, Double)
         ' Keys are the first 3 characters of each FF code. Add throws if two of these first four
         ' codes share a prefix.
-        dic.Add(Left(FFService.GetFF_111(Ano, ""), 3), RR)
-        dic.Add(Left(FFService.GetFF_113(Ano, ""), 3), 0)
-        dic.Add(Left(FFService.GetFF_119(Ano, ""), 3), EC)
-        dic.Add(Left(FFService.GetFF_121(Ano, ""), 3), SI)
+        dic.Add(Strings.Left(FFService.GetFF_111(Ano, ""), 3), RR)
+        dic.Add(Strings.Left(FFService.GetFF_113(Ano, ""), 3), 0)
+        dic.Add(Strings.Left(FFService.GetFF_119(Ano, ""), 3), EC)
+        dic.Add(Strings.Left(FFService.GetFF_121(Ano, ""), 3), SI)
         ' The FF_123 code can share its 3-character prefix with a key already added. In that case
         ' its amount is summed into that entry instead of being added again.
-        If dic.ContainsKey(Left(FFService.GetFF_123(Ano, NumMes, ""), 3)) Then
-            dic(Left(FFService.GetFF_123(Ano, NumMes, ""), 3)) += R2
+        If dic.ContainsKey(Strings.Left(FFService.GetFF_123(Ano, NumMes, ""), 3)) Then
+            dic(Strings.Left(FFService.GetFF_123(Ano, NumMes, ""), 3)) += R2
         Else
-            dic.Add(Left(FFService.GetFF_123(Ano, NumMes, ""), 3), R2)
+            dic.Add(Strings.Left(FFService.GetFF_123(Ano, NumMes, ""), 3), R2)
         End If
 
-        CheckValoresParaQRCode(dic, Left(FFService.GetFF_129(Ano, ""), 3), FO)  'Cooperativismo
-        CheckValoresParaQRCode(dic, Left(FFService.GetFF_153(Ano, ""), 3), BR)  'SOLIDARIEDADE
-        CheckValoresParaQRCode(dic, Left(FFService.GetFF_243(Ano, ""), 3), R4)  'Fundos Europeus CO2
-        CheckValoresParaQRCode(dic, Left(FFService.GetFF_282(Ano, ""), 3), 0.0)  'Subsídio de seguro
-        CheckValoresParaQRCode(dic, Left(FFService.GetFF_288(Ano, ""), 3), 0.0)  'Projeto GPS
+        CheckValoresParaQRCode(dic, Strings.Left(FFService.GetFF_129(Ano, ""), 3), FO)  'Cooperativismo
+        CheckValoresParaQRCode(dic, Strings.Left(FFService.GetFF_153(Ano, ""), 3), BR)  'SOLIDARIEDADE
+        CheckValoresParaQRCode(dic, Strings.Left(FFService.GetFF_243(Ano, ""), 3), R4)  'Fundos Europeus CO2
+        CheckValoresParaQRCode(dic, Strings.Left(FFService.GetFF_282(Ano, ""), 3), 0.0)  'Subsídio de seguro
+        CheckValoresParaQRCode(dic, Strings.Left(FFService.GetFF_288(Ano, ""), 3), 0.0)  'Projeto GPS
         '==============================================
 
         Dim NotasD As Decimal = New ContabilidadeService().GetTotalNotasReceita(UserHelper.IDDaEscola, Ano, NumeroRequisicao, FF)
         Dim SN As String = "M017"
         ' SN switches to M096 only when R2 is nonzero, which means FF equals the FF_123 code, and
         ' that code ends in "096". Otherwise it stays M017.
-        If R2 > 0 AndAlso Right(FFService.GetFF_123(Ano, NumMes, ""), 3) = "096" Then SN = "M096"
+        If R2 > 0 AndAlso Strings.Right(FFService.GetFF_123(Ano, NumMes, ""), 3) = "096" Then SN = "M096"
         Dim RF As New RequisicaoFundosService
 
         '======== String para o Código QRBarCode ========
@@ -164,7 +164,7 @@ Partial Public Class PE074
             rpt.DataDefinition.FormulaFields("Sub").Text = "'" & UserHelper.EscolaClassifOrg_SUB & "'"
             ' Before 2021 only the first 3 digits of FF are printed. From 2021 the full code is
             ' printed.
-            rpt.DataDefinition.FormulaFields("FF").Text = "'" & If(Ano < 2021, Left(FF, 3), CStr(FF)) & "'"
+            rpt.DataDefinition.FormulaFields("FF").Text = "'" & If(Ano < 2021, Strings.Left(FF, 3), CStr(FF)) & "'"
             rpt.DataDefinition.FormulaFields("C1").Text = "'190'"
             rpt.DataDefinition.FormulaFields("C2").Text = "'191'"
             rpt.DataDefinition.FormulaFields("C3").Text = "'192'"
@@ -225,7 +225,7 @@ Partial Public Class PE074
                 rpt.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
                 rpt.DataDefinition.FormulaFields("Programa").Text = "'" & ProgramaSTR & "'"
                 rpt.DataDefinition.FormulaFields("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"
-                rpt.DataDefinition.FormulaFields("FF").Text = "'" & If(Ano < 2021, Left(FF, 3), CStr(FF)) & "'"
+                rpt.DataDefinition.FormulaFields("FF").Text = "'" & If(Ano < 2021, Strings.Left(FF, 3), CStr(FF)) & "'"
                 rpt.DataDefinition.FormulaFields("C1").Text = "'190'"
                 rpt.DataDefinition.FormulaFields("C2").Text = "'191'"
                 rpt.DataDefinition.FormulaFields("C3").Text = "'192'"
@@ -309,7 +309,7 @@ Partial Public Class PE074
                     rpt.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
                     rpt.DataDefinition.FormulaFields("Programa").Text = "'" & ProgramaSTR & "'"
                     rpt.DataDefinition.FormulaFields("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"
-                    rpt.DataDefinition.FormulaFields("FF").Text = "'" & If(Ano < 2021, Left(FF, 3), CStr(FF)) & "'"
+                    rpt.DataDefinition.FormulaFields("FF").Text = "'" & If(Ano < 2021, Strings.Left(FF, 3), CStr(FF)) & "'"
                     rpt.DataDefinition.FormulaFields("C1").Text = "'190'"
                     rpt.DataDefinition.FormulaFields("C2").Text = "'191'"
                     rpt.DataDefinition.FormulaFields("C3").Text = "'192'"

@@ -73,27 +73,27 @@ Partial Public Class PE074
             ' summed into an existing key instead, and the rest go through CheckValoresParaQRCode
             ' rather than Add.
             Dim DicionarioFF As New Dictionary(Of String, Double)
-            DicionarioFF.Add(Left(FFService.GetFF_111(Ano, ""), 3), T111)
-            DicionarioFF.Add(Left(FFService.GetFF_113(Ano, ""), 3), 0.0)
-            DicionarioFF.Add(Left(FFService.GetFF_119(Ano, ""), 3), T119)
-            DicionarioFF.Add(Left(FFService.GetFF_121(Ano, ""), 3), T121)
-            If DicionarioFF.ContainsKey(Left(FFService.GetFF_123(Ano, NumMes, ""), 3)) Then
-                DicionarioFF(Left(FFService.GetFF_123(Ano, NumMes, ""), 3)) += T123
+            DicionarioFF.Add(Strings.Left(FFService.GetFF_111(Ano, ""), 3), T111)
+            DicionarioFF.Add(Strings.Left(FFService.GetFF_113(Ano, ""), 3), 0.0)
+            DicionarioFF.Add(Strings.Left(FFService.GetFF_119(Ano, ""), 3), T119)
+            DicionarioFF.Add(Strings.Left(FFService.GetFF_121(Ano, ""), 3), T121)
+            If DicionarioFF.ContainsKey(Strings.Left(FFService.GetFF_123(Ano, NumMes, ""), 3)) Then
+                DicionarioFF(Strings.Left(FFService.GetFF_123(Ano, NumMes, ""), 3)) += T123
             Else
-                DicionarioFF.Add(Left(FFService.GetFF_123(Ano, NumMes, ""), 3), T123)
+                DicionarioFF.Add(Strings.Left(FFService.GetFF_123(Ano, NumMes, ""), 3), T123)
             End If
-            CheckValoresParaQRCode(DicionarioFF, Left(FFService.GetFF_129(Ano, ""), 3), T129)
-            CheckValoresParaQRCode(DicionarioFF, Left(FFService.GetFF_153(Ano, ""), 3), T153)
-            CheckValoresParaQRCode(DicionarioFF, Left(FFService.GetFF_243(Ano, ""), 3), T242)
-            CheckValoresParaQRCode(DicionarioFF, Left(FFService.GetFF_282(Ano, ""), 3), 0.0)
-            CheckValoresParaQRCode(DicionarioFF, Left(FFService.GetFF_288(Ano, ""), 3), 0.0)
+            CheckValoresParaQRCode(DicionarioFF, Strings.Left(FFService.GetFF_129(Ano, ""), 3), T129)
+            CheckValoresParaQRCode(DicionarioFF, Strings.Left(FFService.GetFF_153(Ano, ""), 3), T153)
+            CheckValoresParaQRCode(DicionarioFF, Strings.Left(FFService.GetFF_243(Ano, ""), 3), T242)
+            CheckValoresParaQRCode(DicionarioFF, Strings.Left(FFService.GetFF_282(Ano, ""), 3), 0.0)
+            CheckValoresParaQRCode(DicionarioFF, Strings.Left(FFService.GetFF_288(Ano, ""), 3), 0.0)
 
             'Validar TotalReceita Com o campo no Anexo 2 -> Linha Receita para UMA requisicao
             Dim TotalCalculado As Decimal = New ContabilidadeService().GetTotalNotasReceita(UserHelper.IDDaEscola, Ano, NumeroRequisicao, FF)
             Dim CodigoRubrica As String = "M017"
             ' M096 is chosen only when T123 carries the total and the CGA FF code ends in "096".
             ' Otherwise the code stays M017.
-            If T123 > 0.00 AndAlso Right(FFService.GetFF_123(Ano, NumMes, ""), 3) = "096" Then CodigoRubrica = "M096"
+            If T123 > 0.00 AndAlso Strings.Right(FFService.GetFF_123(Ano, NumMes, ""), 3) = "096" Then CodigoRubrica = "M096"
 
 
             ContentQRCodeAX = GeraStringQrBarCode_Apartir2017(UserHelper.EscolaNIFEscola, UserHelper.EscolaCodigoEscolaMISI, Ano, NumMes, NumeroRequisicao, TotalRequisicao, 0.00, TotalCalculado, DicionarioFF,
@@ -103,9 +103,9 @@ Partial Public Class PE074
             ' NumMes is above 12. For example, 13 becomes Mid("13", 2, 2) = "3", which is 3, and
             ' 112 becomes 12.
             ContentQRCodeAX = GeraStringQrBarCode(UserHelper.EscolaCodigoEscolaMISI, Ano, If(NumMes > 12, CInt(Mid(NumMes, 2, Len(NumMes))), NumMes), NumeroRequisicao,
-                                                  Left(FFService.GetFF_111(Ano, ""), 3), T111, "119", T119, "121", T121,
-                                                  Left(FFService.GetFF_123(Ano, NumMes, ""), 3), T123, "129", T129, "153", T153,
-                                                  Left(UtilVencimentosService.GetFF242(Ano), 3), T242, "280", T280, TotalRequisicao)
+                                                  Strings.Left(FFService.GetFF_111(Ano, ""), 3), T111, "119", T119, "121", T121,
+                                                  Strings.Left(FFService.GetFF_123(Ano, NumMes, ""), 3), T123, "129", T129, "153", T153,
+                                                  Strings.Left(UtilVencimentosService.GetFF242(Ano), 3), T242, "280", T280, TotalRequisicao)
         End If
 
 
@@ -189,7 +189,7 @@ Partial Public Class PE074
             r.DataDefinition.FormulaFields.Item("Sub").Text = "'" & UserHelper.EscolaClassifOrg_SUB & "'"
             ' Before 2021 only the first three digits of FF are printed. For example, 311096
             ' prints as "311".
-            r.DataDefinition.FormulaFields.Item("FF").Text = "'" & If(Ano < 2021, Left(FF, 3), CStr(FF)) & "'"
+            r.DataDefinition.FormulaFields.Item("FF").Text = "'" & If(Ano < 2021, Strings.Left(FF, 3), CStr(FF)) & "'"
 
             'definição das rubricas
             'DESPESA
@@ -273,7 +273,7 @@ Partial Public Class PE074
                 r1.DataDefinition.FormulaFields.Item("Ano").Text = "'" & Ano & "'"
                 r1.DataDefinition.FormulaFields.Item("Programa").Text = "'" & Programa & "'"
                 r1.DataDefinition.FormulaFields.Item("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"
-                r1.DataDefinition.FormulaFields.Item("FF").Text = "'" & If(Ano < 2021, Left(FF, 3), CStr(FF)) & "'"
+                r1.DataDefinition.FormulaFields.Item("FF").Text = "'" & If(Ano < 2021, Strings.Left(FF, 3), CStr(FF)) & "'"
 
                 r1.DataDefinition.FormulaFields.Item("C1").Text = "'190'"
                 r1.DataDefinition.FormulaFields.Item("C2").Text = "'191'"
@@ -386,7 +386,7 @@ Partial Public Class PE074
                     r2.DataDefinition.FormulaFields.Item("Ano").Text = "'" & Ano & "'"
                     r2.DataDefinition.FormulaFields.Item("Programa").Text = "'" & Programa & "'"
                     r2.DataDefinition.FormulaFields.Item("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"
-                    r2.DataDefinition.FormulaFields.Item("FF").Text = "'" & If(Ano < 2021, Left(FF, 3), CStr(FF)) & "'"
+                    r2.DataDefinition.FormulaFields.Item("FF").Text = "'" & If(Ano < 2021, Strings.Left(FF, 3), CStr(FF)) & "'"
 
                     r2.DataDefinition.FormulaFields.Item("C1").Text = "'190'"
                     r2.DataDefinition.FormulaFields.Item("C2").Text = "'191'"
@@ -546,7 +546,7 @@ Partial Public Class PE074
 
         ' The streams are disposed only after the merge and SendFile have run, since the merged
         ' file is built from them.
-        For Each ms In ListaStream
+        For Each ms As IO.Stream In ListaStream
             ms.Dispose()
         Next
 
