@@ -1,0 +1,82 @@
+Imports System.Configuration
+Imports System.IO
+Imports System.Reflection
+Imports System.Web
+Imports InovarMais.Core
+Imports Pessoal
+Imports UglyToad.PdfPig
+
+''' <summary>The report buttons PE05 (staff bar) and PE074 (payroll bar), from their button to the file in the downloads folder.</summary>
+<Collection("Sessao")>
+Public Class Relatorios3Tests
+
+    Private Shared Sub Entrar()
+        HttpContext.Current = Programa.CriaContexto()
+        Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
+    End Sub
+
+    Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
+        Return DirectCast(ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(ecra), T)
+    End Function
+
+    Private Shared Sub Clica(ecra As Object, nome As String)
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Campo(Of Object)(ecra, nome), {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Ficheiro(nome As String) As String
+        Dim f = Path.Combine(Path.GetFullPath(Path.Combine(Environment.CurrentDirectory, ConfigurationManager.AppSettings("PastaDownloads"))), nome)
+        If File.Exists(f) Then File.Delete(f)
+        Return f
+    End Function
+
+    Private Shared Function TextoPdf(f As String) As String
+        Using Doc = PdfDocument.Open(f)
+            Return String.Join(" ", Doc.GetPages().Select(Function(p) p.Text)).Replace(" ", "")
+        End Using
+    End Function
+
+    ''' <summary>PE005 from the staff bar's button: the chosen staff member's name and qualifications in the PDF, and the access in the RGPD log.</summary>
+    <Fact>
+    Public Sub PE05_FichaBiografica_DaBarraComHabilitacoes()
+        Entrar()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc) VALUES (@n, 'S', 901); SELECT LAST_INSERT_ID()", SQL.Parameter("n", "Ines " & marca)).Rows(0)(0))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalHabilitacoes (IDFuncionario, Habilitacao, Curso) VALUES (@pk, 'Mestrado', @c)", SQL.Parameter("pk", pk), SQL.Parameter("c", "Fisica" & marca))
+        ReportingHelper.Reporting_PK_Pessoal_ListaPessoal = pk
+        Dim pdf = Ficheiro("PE005.pdf")
+
+        Clica(Campo(Of Object)(New BarraImpressoesIdentificacao, "PE051"), "cmdReport")
+
+        Dim texto = TextoPdf(pdf)
+        Assert.Contains("Ines" & marca, texto)
+        Assert.Contains("Fisica" & marca, texto)
+        Dim log = SQL.Q(SQL.BdItem.RGPD, "SELECT Vista FROM RGPD_Log WHERE FIND_IN_SET(@pk, PKsTitulares) ORDER BY PK_RGPD_Log DESC LIMIT 1", SQL.Parameter("pk", pk))
+        Assert.StartsWith("PE005-", CStr(log.Rows(0)("Vista")))
+    End Sub
+
+    ''' <summary>PE074 from its button: the month's allowances of the funding source by economic classification, in the activity's column, with the total in words.</summary>
+    <Fact>
+    Public Sub PE074_ModRF3_AbonosPorClassificacaoETotalPorExtenso()
+        Entrar()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim ano = 2031, mes = 1 + CInt(Rnd() * 11)
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE Ano = @a AND Mes = @m AND FonteFinanciamento = 111", SQL.Parameter("a", ano), SQL.Parameter("m", mes))
+        Dim pk = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc) VALUES (@n, 'S', 902); SELECT LAST_INSERT_ID()", SQL.Parameter("n", "Luis " & marca)).Rows(0)(0))
+        Dim rubrica = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO TabelaRubrica (ClassificacaoEconomica, Designacao) VALUES ('01.01.03', @d); SELECT LAST_INSERT_ID()", SQL.Parameter("d", "Base" & marca)).Rows(0)(0))
+        Dim venc = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) " &
+                              "VALUES (1, @pk, @a, @m, 111, 197, 1234.5, 0, 1234.5, NOW()); SELECT LAST_INSERT_ID()", SQL.Parameter("pk", pk), SQL.Parameter("a", ano), SQL.Parameter("m", mes)).Rows(0)(0))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) VALUES (@v, @r, 1234.5)", SQL.Parameter("v", venc), SQL.Parameter("r", rubrica))
+        ReportingHelper.Reporting_ReqFundos_Ano = ano
+        ReportingHelper.Reporting_ReqFundos_Mes = mes
+        ReportingHelper.Reporting_ReqFundos_Numero = 7
+        ReportingHelper.Reporting_ReqFundos_FF = 111
+        Dim pdf = Ficheiro(New InovarServices.Pessoal.RequisicaoFundosService().DaNomeFicheiroRFundos(UserHelper.EscolaCodigoEscolaMISI, 7))
+
+        Clica(New PE074, "cmdReport")
+
+        Dim texto = TextoPdf(pdf)
+        Assert.Contains("Base" & marca, texto)
+        Assert.Contains("MilDuzentoseTrintaeQuatroeuroseCinquentacêntimos", texto)
+    End Sub
+
+End Class
