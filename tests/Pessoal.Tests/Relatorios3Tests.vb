@@ -62,7 +62,7 @@ Public Class Relatorios3Tests
         Dim ano = 2031, mes = 1 + CInt(Rnd() * 11)
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE Ano = @a AND Mes = @m AND FonteFinanciamento = 111", SQL.Parameter("a", ano), SQL.Parameter("m", mes))
         Dim pk = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc) VALUES (@n, 'S', 902); SELECT LAST_INSERT_ID()", SQL.Parameter("n", "Luis " & marca)).Rows(0)(0))
-        Dim rubrica = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO TabelaRubrica (ClassificacaoEconomica, Designacao) VALUES ('01.01.03', @d); SELECT LAST_INSERT_ID()", SQL.Parameter("d", "Base" & marca)).Rows(0)(0))
+        Dim rubrica = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO TabelaRubrica (ClassificacaoEconomica, Designacao) VALUES ('01.01.03', @d); SELECT LAST_INSERT_ID()", SQL.Parameter("d", marca)).Rows(0)(0))
         Dim venc = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) " &
                               "VALUES (1, @pk, @a, @m, 111, 197, 1234.5, 0, 1234.5, NOW()); SELECT LAST_INSERT_ID()", SQL.Parameter("pk", pk), SQL.Parameter("a", ano), SQL.Parameter("m", mes)).Rows(0)(0))
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) VALUES (@v, @r, 1234.5)", SQL.Parameter("v", venc), SQL.Parameter("r", rubrica))
@@ -75,7 +75,9 @@ Public Class Relatorios3Tests
         Clica(New PE074, "cmdReport")
 
         Dim texto = TextoPdf(pdf)
-        Assert.Contains("Base" & marca, texto)
+        ' The line of its classification: 0.00 under activities 190, 191 and 192, the amount under 197 (C4).
+        Assert.Contains(marca & "0.000.000.001234.50", texto)
+        Assert.Contains("D1:1", texto)
         Assert.Contains("MilDuzentoseTrintaeQuatroeuroseCinquentacêntimos", texto)
     End Sub
 

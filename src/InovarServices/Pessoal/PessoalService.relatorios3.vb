@@ -11,9 +11,9 @@ Namespace Global.InovarServices.Pessoal
         Public Function GetTotalFuncionariosModRF3(IDEscola As Integer, Ano As Integer, Mes As Integer, FF As Integer) As DataTable
             Dim Com = Function(Nome As String) "COUNT(DISTINCT IF(EXISTS(SELECT 1 FROM VencimentosDescontos x JOIN Descontos d ON d.PK_Desconto = x.FK_Desconto " &
                                                "WHERE x.FK_Vencimento = v.PK_Vencimento AND d.Desconto = '" & Nome & "'), v.FK_Pessoal, NULL)) AS " & Nome
-            Dim Contagem = Function(Docente As Integer) "SELECT COUNT(DISTINCT v.FK_Pessoal) AS Total, " & Com("CGA") & ", " & Com("SS") & ", " & Com("ADSE") & ", " & Docente & " AS Ordem " &
-                                                        "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND v.FonteFinanciamento = @ff AND IFNULL(p.Docente, 0) = " & Docente
-            Return SQL.Q(SQL.BdItem.Pessoal, Contagem(1) & " UNION ALL " & Contagem(0),
+            Dim Contagem = Function(Docente As String) "SELECT COUNT(DISTINCT v.FK_Pessoal) AS Total, " & Com("CGA") & ", " & Com("SS") & ", " & Com("ADSE") & ", " & "'" & Docente & "' AS Ordem " &
+                                                        "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND v.FonteFinanciamento = @ff AND IFNULL(p.Docente, 'N') = '" & Docente & "'"
+            Return SQL.Q(SQL.BdItem.Pessoal, Contagem("S") & " UNION ALL " & Contagem("N") & " ORDER BY Ordem DESC",
                          SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("ff", FF))
         End Function
 
