@@ -81,4 +81,37 @@ Public Class Relatorios3Tests
         Assert.Contains("MilDuzentoseTrintaeQuatroeuroseCinquentacêntimos", texto)
     End Sub
 
+    ''' <summary>PE033 from its button, every FF: a page per bank (by the IBAN's bank code) with its staff's net pay, and the summary.</summary>
+    <Fact>
+    Public Sub PE33_RelacaoBancaria_UmaPaginaPorBanco()
+        Entrar()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim ano = 2032, mes = 2
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE Ano = @a AND Mes = @m", SQL.Parameter("a", ano), SQL.Parameter("m", mes))
+        For Each f In {Tuple.Create("Ana", "PT50003500000000000000001", 1111.11), Tuple.Create("Rui", "PT50001000000000000000002", 777.77)}
+            Dim pk = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc, IBAN) VALUES (@n, 'S', 903, @i); SELECT LAST_INSERT_ID()", SQL.Parameter("n", f.Item1 & marca), SQL.Parameter("i", f.Item2)).Rows(0)(0))
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES (1, @pk, @a, @m, 111, 190, @v, 0, @v, NOW())",
+                  SQL.Parameter("pk", pk), SQL.Parameter("a", ano), SQL.Parameter("m", mes), SQL.Parameter("v", f.Item3))
+        Next
+        ReportingHelper.Reporting_Bancos_AnoSeleccionado = ano
+        ReportingHelper.Reporting_Bancos_MesSeleccionado = mes
+        Dim pdf = Ficheiro("RelacaoBancaria.pdf")
+
+        Clica(New PE33, "cmdReport")
+        Campo(Of Gizmox.WebGUI.Forms.RadioButton)(System.Windows.Forms.Application.OpenForms.OfType(Of EscolherFF)().Last(), "rbtTodas").Checked = True
+        Dim limite = Date.Now.AddSeconds(30)
+        While Not File.Exists(pdf) AndAlso Date.Now < limite
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+
+        Using Doc = PdfDocument.Open(pdf)
+            Dim paginas = Doc.GetPages().Select(Function(p) p.Text.Replace(" ", "")).ToList
+            Dim cgd = paginas.Single(Function(t) t.Contains("Ana" & marca))
+            Assert.Contains("CaixaGeraldeDepósitos", cgd)
+            Assert.DoesNotContain("Rui" & marca, cgd)
+            Assert.Contains("BancoBPI", paginas.Single(Function(t) t.Contains("Rui" & marca)))
+        End Using
+    End Sub
+
 End Class

@@ -21,6 +21,38 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("ff", FF))
         End Function
 
+        ''' <summary>
+        ''' PE033/PE034, the month's bank relation: a table per bank (staff member, bank, IBAN, net pay and the part of it from
+        ''' FF 111, 123 and 242), then the summary: per bank, the staff paid and the amount. FF 0 takes every funding source.
+        ''' </summary>
+        Public Function ImprimirMapa033(IDEscola As Integer, Ano As Integer, Mes As Integer, FF As Integer) As List(Of DataTable)
+            Return RelacaoBancos(IDEscola, Ano, Mes, "IFNULL(p.IBAN, '')", If(FF = 0, "", " AND v.FonteFinanciamento = " & FF), 1, Ano)
+        End Function
+
+        ''' <summary>PE033 of a multi-currency school: "EURO" the staff paid in euros, else those with an account in the other currency, at the month's exchange rate (whole units).</summary>
+        Public Function ImprimirMapa033MultiMoeda(IDEscola As Integer, Ano As Integer, Mes As Integer, Moeda As String) As List(Of DataTable)
+            If Moeda = "EURO" Then Return RelacaoBancos(IDEscola, Ano, Mes, "IFNULL(p.IBAN, '')", " AND IFNULL(p._IBANMultiMoeda, '') = ''", 1, Ano)
+            Return RelacaoBancos(IDEscola, Ano, Mes, "p._IBANMultiMoeda", " AND IFNULL(p._IBANMultiMoeda, '') <> ''", New VencimentoMultiMoedaService().GetTaxaCambioMultiMoeda(IDEscola, Ano, Mes), Ano)
+        End Function
+
+        Private Shared Function RelacaoBancos(IDEscola As Integer, Ano As Integer, Mes As Integer, Conta As String, Filtro As String, Taxa As Double, AnoFF As Integer) As List(Of DataTable)
+            Dim Parte = Function(Fonte As String) "ROUND(SUM(IF(v.FonteFinanciamento = " & Fonte & ", v.TotalReceber, 0)) * @t, 2)"
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.Nome AS NomeFuncionario, IFNULL(b.NomeBanco, '') AS NomeBanco, " & Conta & " AS IBAN, ROUND(SUM(v.TotalReceber) * @t, 2) AS Importancia, " &
+                           Parte(GLOBAL_.FFService.GetFF_111(AnoFF, "")) & " AS FF111, " & Parte(GLOBAL_.FFService.GetFF_123(AnoFF, Mes, "")) & " AS FF123, " & Parte(GLOBAL_.FFService.GetFF_243(AnoFF, "")) & " AS FF242 " &
+                           "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal LEFT JOIN Bancos b ON b.CodigoBanco = SUBSTRING(REPLACE(" & Conta & ", ' ', ''), 5, 4) " &
+                           "WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m" & Filtro & " GROUP BY p.PK_Pessoal, p.Nome, b.NomeBanco, " & Conta & " ORDER BY NomeBanco, p.Nome",
+                           SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("t", Taxa))
+            If Taxa <> 1 Then dt.Rows.Cast(Of DataRow).ToList.ForEach(Sub(r) r("Importancia") = Math.Round(CDbl(r("Importancia"))))
+            Dim Lista = dt.AsEnumerable.GroupBy(Function(r) CStr(r("NomeBanco"))).Select(Function(g) g.CopyToDataTable).ToList
+            Dim Resumo As New DataTable
+            Resumo.Columns.Add("NomeBanco", GetType(String)) : Resumo.Columns.Add("NumFuncionarios", GetType(Integer)) : Resumo.Columns.Add("Importancia", GetType(Double))
+            For Each t In Lista
+                Resumo.Rows.Add(t.Rows(0)("NomeBanco"), t.Rows.Count, t.AsEnumerable.Sum(Function(r) CDbl(r("Importancia"))))
+            Next
+            Lista.Add(Resumo)
+            Return Lista
+        End Function
+
     End Class
 
 End Namespace
