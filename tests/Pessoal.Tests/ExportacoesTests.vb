@@ -365,7 +365,7 @@ Public Class ExportacoesTests
         FechaTudo()
         Dim folha = New NPOI.HSSF.UserModel.HSSFWorkbook(New MemoryStream(File.ReadAllBytes(xls))).GetSheetAt(0)
         Dim l = folha.GetRow(1).Cells.Select(Function(c) c.ToString).ToList
-        Assert.Equal({"Março/2026", "165000", "Escola", "256789012", "TesteReact Ana"}, l.Take(5))
+        Assert.Equal({"Março/2026", "165000", CStr(SQL.Q(SQL.BdItem.Pessoal, "SELECT NomeEscola FROM Escola WHERE PK_Escola = 1").Rows(0)(0)), "256789012", "TesteReact Ana"}, l.Take(5))
         Assert.Contains("247.6", l)
     End Sub
 
