@@ -108,7 +108,7 @@ Public Class JPedirProcesso
 
         Try
 
-            Dim result As Tuple(Of Boolean, InovarServices.ApiModels.ResultEscolaTransf) = InovarServices.ApiService.GetEscolasParaTransferencia(Trim(txtCodigoMISI.Text), Trim(Me.txtEscolaMISI.Text))
+            Dim result As Tuple(Of Boolean, WebAPI.ResultEscolaTransf) = InovarServices.ApiService.GetEscolasParaTransferencia(Trim(txtCodigoMISI.Text), Trim(Me.txtEscolaMISI.Text))
             If PBar IsNot Nothing Then PBar.ReportProgress(3, "", "A procurar escolas")
 
 

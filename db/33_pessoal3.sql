@@ -1,0 +1,26 @@
+-- Staff transfers between schools (TransferenciaDePessoal): records sent and records asked for.
+USE Pessoal;
+
+CREATE TABLE IF NOT EXISTS `TransferenciasPessoal` (
+  `PK` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Enviado` TINYINT(1) NOT NULL,
+  `CodMISI` VARCHAR(20) NULL,
+  `NomeEscola` VARCHAR(255) NULL,
+  `FK_Pessoal` INT NULL,
+  `Nome` VARCHAR(255) NULL,
+  `Observacoes` TEXT NULL,
+  `Ficheiro` LONGBLOB NULL,
+  `Data` DATETIME NULL,
+  `LogUser` VARCHAR(255) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `PedidosTransferenciaPessoal` (
+  `PK` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Enviado` TINYINT(1) NOT NULL,
+  `CodMISI` VARCHAR(20) NULL,
+  `NomeEscola` VARCHAR(255) NULL,
+  `NIF` VARCHAR(20) NULL,
+  `Texto` TEXT NULL,
+  `Data` DATETIME NULL,
+  `LogUser` VARCHAR(255) NULL
+);
