@@ -120,7 +120,7 @@ Public Class JPedirProcesso
                     _ErroBarraProgresso = result.Item2.Message
                 End If
 
-                For Each sc As InovarServices.ApiModels.ResultEscolaTransf.SchoolData In result.Item2.Data
+                For Each sc As WebAPI.ResultEscolaTransf.SchoolData In result.Item2.Data
                     ' Each destination gets id 0. Only the code, name and URL come from the
                     ' service.
                     _LResultEscolas.Add(New InovarServices.Pessoal.TransferenciaDePessoal.DtoEscolaDestino(0, sc.CodMISI, sc.SchoolName, sc.URL))
