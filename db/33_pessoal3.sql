@@ -24,3 +24,15 @@ CREATE TABLE IF NOT EXISTS `PedidosTransferenciaPessoal` (
   `Data` DATETIME NULL,
   `LogUser` VARCHAR(255) NULL
 );
+
+-- Career progression (TabProgCarreira): the staff listed for progression and their new pay position.
+CREATE TABLE IF NOT EXISTS `ProgressaoCarreira` (
+  `FK_Pessoal` INT NOT NULL PRIMARY KEY,
+  `IDEscola` INT NOT NULL,
+  `AtivoParaVencimento` TINYINT(1) NOT NULL,
+  `NovoIndice` INT NULL,
+  `NovoVencimentoBase` DECIMAL(18,2) NULL,
+  `NovaDataEscalao` DATE NULL,
+  `DataGravacao` DATETIME NULL,
+  `LogUser` VARCHAR(255) NULL
+);
