@@ -4563,6 +4563,13 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New DataGridViewRowCollection(Me)
         End Function
 
+        ''' <summary>The current row as the stand-in's row type.</summary>
+        Public Shadows ReadOnly Property CurrentRow As DataGridViewRow
+            Get
+                Return TryCast(MyBase.CurrentRow, DataGridViewRow)
+            End Get
+        End Property
+
         ''' <summary>The rows, with WinForms' answer to GetFirstRow.</summary>
         Public Shadows ReadOnly Property Rows As DataGridViewRowCollection
             Get
