@@ -36,3 +36,13 @@ CREATE TABLE IF NOT EXISTS `ProgressaoCarreira` (
   `DataGravacao` DATETIME NULL,
   `LogUser` VARCHAR(255) NULL
 );
+
+-- Print groups of a report (JGrupoImpressao): the salary keys printed together.
+CREATE TABLE IF NOT EXISTS `GruposImpressao` (
+  `PK_GrupoImpressao` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `CodigoReport` VARCHAR(20) NOT NULL,
+  `NomeGrupo` VARCHAR(255) NOT NULL,
+  `Observacoes` TEXT NULL,
+  `Registos` TEXT NULL,
+  `LogUser` VARCHAR(255) NULL
+);
