@@ -22,8 +22,9 @@ Namespace Global.InovarServices.Pessoal
                 For Each c In {"PKPessoal", "PKVencimento", "Processo", "Nome", "NIF", "NIB", "NISS", "Categoria", "Indice", "VencimentoBase", "Horario", "Vencimento", "TotalReceber", "SituacaoFiscal", "TxIRS", "Observacoes", "MesTexto", "FF", "Codigo", "Descricao", "Abono", "Desconto"}
                     dt.Columns.Add(c, If(c = "Abono" OrElse c = "Desconto", GetType(Double), GetType(Object)))
                 Next
-                Dim cab As Object() = {df.FK_Pessoal, df.PK_Vencimento, r("Numproc"), r("Nome"), r("NumContribuinte"), If(IsDBNull(r("IBAN")), r("NIB"), r("IBAN")), r("NumeroSS_DescontaCGA"), r("Categoria"),
-                                       df.Indice_Vencimento, df.Vencimentos_Base, df.Horario_Semanal, df.Vencimento_Horario, df.Total_Receber, r("TipoRendimento_IRS"), r("TaxaIRS"), df.Observacoes_Vencimento, MesTexto, df.Fonte_Financiamento}
+                Dim t = Function(c As String) VencimentosService.Texto(r(c))
+                Dim cab As Object() = {df.FK_Pessoal, df.PK_Vencimento, t("Numproc"), t("Nome"), t("NumContribuinte"), If(t("IBAN") = "", t("NIB"), t("IBAN")), t("NumeroSS_DescontaCGA"), t("Categoria"),
+                                       df.Indice_Vencimento, df.Vencimentos_Base, df.Horario_Semanal, df.Vencimento_Horario, df.Total_Receber, t("TipoRendimento_IRS"), t("TaxaIRS"), df.Observacoes_Vencimento, MesTexto, df.Fonte_Financiamento}
                 For Each a In v.Vencimentos_Abonos
                     dt.Rows.Add(cab.Concat({a.Codigo_Abono, a.Nome_Abono, a.Valor_Abono, 0.0}).ToArray())
                 Next
