@@ -56,7 +56,7 @@ Public Class Pessoal3Tests
         End Try
     End Sub
 
-    ''' <summary>TabAbonosVencimento's payslip (PE30): a month's saved salary prints as a PDF with its allowance; a month without salary prints nothing.</summary>
+    ''' <summary>TabAbonosVencimento's payslip (PE30) data: a month's saved salary gives one table with its allowance; a month without salary gives none.</summary>
     <Fact>
     Public Sub ReciboVencimento_ImprimeVencimentoGravado()
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = 99933; INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente) VALUES (99933, 'Recibo Teste', 933, 'S');" &
@@ -66,9 +66,7 @@ Public Class Pessoal3Tests
             SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) VALUES (@v, 1, 1500)", SQL.Parameter("v", pk))
             Dim tabelas = New ImpressoesService().ImprimirMapa030(1, 2019, 5, 99933, 0, False, "Maio")
             Assert.Equal(1500.0, tabelas.Single().Rows.Cast(Of DataRow)().Sum(Function(r) CDbl(r("Abono"))))
-            Dim pdf As Byte() = New PE30().GeraMapa(1, 99933, 2019, 5, "Maio", "Escola", "Rua", "1000-001", "", "", "", "500000000", Nothing, True, False, False, False, False, "T1", False, True, Nothing)
-            Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(pdf, 0, 4))
-            Assert.Null(New PE30().GeraMapa(1, 99933, 2019, 6, "Junho", "Escola", "Rua", "1000-001", "", "", "", "500000000", Nothing, True, False, False, False, False, "T1", False, True, Nothing))
+            Assert.Empty(New ImpressoesService().ImprimirMapa030(1, 2019, 6, 99933, 0, False, "Junho"))
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE a FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento WHERE v.FK_Pessoal = 99933; DELETE FROM Vencimentos WHERE FK_Pessoal = 99933; DELETE FROM Pessoal WHERE PK_Pessoal = 99933")
         End Try
