@@ -16,7 +16,7 @@ Namespace Global.InovarServices.DALDTOsPESSOAL
         Public Property _TipoTransferencia As String = ""
         Public Property _NIPCTransferencia As String = ""
         Public Property _DataTransferencia As String = ""
-        Public Property _FonteFinanciamento As Integer
+        Public Property _FonteFinanciamento As String = ""
         Public Property _Remun111Valor As Double
         Public Property _Remun123Valor As Double
         Public Property _Remun242Valor As Double
