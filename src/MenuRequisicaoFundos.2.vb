@@ -7,6 +7,18 @@ Imports InovarServices.Pessoal
 Partial Public Class MenuRequisicaoFundos
     Inherits InovarMais.Core.Web.UserControlBase
 
+    Public ReadOnly Property Grupo As String Implements IConfigureAccess.Grupo
+        Get
+            Return "Vencimentos"
+        End Get
+    End Property
+
+    Public ReadOnly Property NomeDescritivo As String Implements IConfigureAccess.NomeDescritivo
+        Get
+            Return "Requisição de Fundos"
+        End Get
+    End Property
+
 #Region "Folhas de Vencimentos"
 
     Private Sub GravouDadosFolhaVenc(ByVal FDescr As DTOFolhaVencimentosDescricao,

@@ -1,0 +1,8 @@
+Namespace Global.InovarServices.DALDTOs
+
+    ''' <summary>A month's funds application plan of one funding source (MenuRequisicaoFundos).</summary>
+    Public Class DTOPlanoAplicacaoVerbas
+        Public Property PK_PlanoAplicacaoVerbas As Integer
+    End Class
+
+End Namespace
