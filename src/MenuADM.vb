@@ -44,13 +44,13 @@ Public Class MenuADM
         For Each c In {New With {.T = "Ano", .X = 10}, New With {.T = "Mês", .X = 150}, New With {.T = "Cód. Serviço", .X = 360}}
             Controls.Add(New Gizmox.WebGUI.Forms.Label With {.Text = c.T, .Location = New Point(c.X, y + 2), .Size = New Size(If(c.X = 360, 75, 35), 23)})
         Next
-        cmbAno = New Gizmox.WebGUI.Forms.ComboBox With {.Location = New Point(50, y), .Size = New Size(80, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
-        cmbMes = New Gizmox.WebGUI.Forms.ComboBox With {.Location = New Point(190, y), .Size = New Size(150, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
-        txtCodigoServico = New Gizmox.WebGUI.Forms.TextBox With {.Location = New Point(440, y), .Size = New Size(70, 21), .MaxLength = 6}
-        btNovoFicheiroADM = New Gizmox.WebGUI.Forms.Button With {.Text = "Nova Linha", .Location = New Point(530, y - 2), .Size = New Size(100, 24)}
-        btApagarFicheiroADM = New Gizmox.WebGUI.Forms.Button With {.Text = "Apagar Linha", .Location = New Point(635, y - 2), .Size = New Size(100, 24)}
-        btGerarFicheiro = New Gizmox.WebGUI.Forms.Button With {.Text = "Gerar Ficheiro", .Location = New Point(740, y - 2), .Size = New Size(110, 24)}
-        DGListaFicheirosADM = New Gizmox.WebGUI.Forms.DataGridView With {.Location = New Point(10, 42), .Size = New Size(960, 280), .AllowUserToAddRows = False, .RowHeadersVisible = False, .ReadOnly = True,
+        cmbAno = New Gizmox.WebGUI.Forms.ComboBox With {.Name = "cmbAno", .Location = New Point(50, y), .Size = New Size(80, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
+        cmbMes = New Gizmox.WebGUI.Forms.ComboBox With {.Name = "cmbMes", .Location = New Point(190, y), .Size = New Size(150, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
+        txtCodigoServico = New Gizmox.WebGUI.Forms.TextBox With {.Name = "txtCodigoServico", .Location = New Point(440, y), .Size = New Size(70, 21), .MaxLength = 6}
+        btNovoFicheiroADM = New Gizmox.WebGUI.Forms.Button With {.Name = "btNovoFicheiroADM", .Text = "Nova Linha", .Location = New Point(530, y - 2), .Size = New Size(100, 24)}
+        btApagarFicheiroADM = New Gizmox.WebGUI.Forms.Button With {.Name = "btApagarFicheiroADM", .Text = "Apagar Linha", .Location = New Point(635, y - 2), .Size = New Size(100, 24)}
+        btGerarFicheiro = New Gizmox.WebGUI.Forms.Button With {.Name = "btGerarFicheiro", .Text = "Gerar Ficheiro", .Location = New Point(740, y - 2), .Size = New Size(110, 24)}
+        DGListaFicheirosADM = New Gizmox.WebGUI.Forms.DataGridView With {.Name = "DGListaFicheirosADM", .Location = New Point(10, 42), .Size = New Size(960, 280), .AllowUserToAddRows = False, .RowHeadersVisible = False, .ReadOnly = True,
                                                                          .Anchor = Gizmox.WebGUI.Forms.AnchorStyles.Top Or Gizmox.WebGUI.Forms.AnchorStyles.Left Or Gizmox.WebGUI.Forms.AnchorStyles.Right Or Gizmox.WebGUI.Forms.AnchorStyles.Bottom}
         For Each c In {"Processo", "Nome", "NIF", "NUB", "Ano/Mês", "Mov.", "FF", "Remuneração", "Desconto"}
             DGListaFicheirosADM.Columns.Add(c, c)

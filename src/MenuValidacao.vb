@@ -35,12 +35,12 @@ Public Class MenuValidacao
 
     Public Sub New()
         Controls.Add(New Gizmox.WebGUI.Forms.Label With {.Text = "Ano", .Location = New Point(10, 12), .Size = New Size(40, 23)})
-        cmbAno = New Gizmox.WebGUI.Forms.ComboBox With {.Location = New Point(55, 10), .Size = New Size(80, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
+        cmbAno = New Gizmox.WebGUI.Forms.ComboBox With {.Name = "cmbAno", .Location = New Point(55, 10), .Size = New Size(80, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
         Controls.Add(New Gizmox.WebGUI.Forms.Label With {.Text = "Mês", .Location = New Point(150, 12), .Size = New Size(40, 23)})
-        cmbMes = New Gizmox.WebGUI.Forms.ComboBox With {.Location = New Point(195, 10), .Size = New Size(150, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
+        cmbMes = New Gizmox.WebGUI.Forms.ComboBox With {.Name = "cmbMes", .Location = New Point(195, 10), .Size = New Size(150, 21), .DropDownStyle = Gizmox.WebGUI.Forms.ComboBoxStyle.DropDownList}
         TabValidacoes = New Gizmox.WebGUI.Forms.TabControl With {.Location = New Point(10, 40), .Size = New Size(960, 310),
                                                                   .Anchor = Gizmox.WebGUI.Forms.AnchorStyles.Top Or Gizmox.WebGUI.Forms.AnchorStyles.Left Or Gizmox.WebGUI.Forms.AnchorStyles.Right Or Gizmox.WebGUI.Forms.AnchorStyles.Bottom}
-        TabValidacaoDadosFuncBanco1 = New TabValidacaoDadosFuncBanco With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
+        TabValidacaoDadosFuncBanco1 = New TabValidacaoDadosFuncBanco With {.Name = "TabValidacaoDadosFuncBanco1", .Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
         TabValidacaoDadosFuncDescontos1 = New TabValidacaoDadosFuncDescontos With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
         TabValidacaoDadosFuncGeral1 = New TabValidacaoDadosFuncGeral With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
         For Each t In {New With {.T = "Vencimentos", .C = CType(TabValidacaoDadosFuncBanco1, System.Windows.Forms.Control)},

@@ -1,0 +1,93 @@
+Imports System.Configuration
+Imports System.IO
+Imports System.Web
+Imports InovarMais.Core
+Imports Pessoal.Vars
+Imports InovarServices.DALDTOsPESSOAL
+Imports InovarServices.Pessoal
+
+''' <summary>The Vencimentos menu's ADM and validator tabs (MenuADM, MenuValidacao).</summary>
+Public Class Ficheiros3Tests
+    Implements IDisposable
+
+    Private Const Ano As Integer = 2096
+    Private Const Mes As Integer = 4
+
+    ''' <summary>A session as the start gives it, the school's active month, and the ADM file of the month emptied.</summary>
+    Private Shared Function Prepara() As Integer
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Variaveis.CarregaVariaveisGlobais()
+        UserHelper.TipoUtilizadorProgramaInovar = True
+        Dim escola = UserHelper.IDDaEscola
+        SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM FicheiroADMLinhas WHERE FK_FicheiroADM IN (SELECT PK_FicheiroADM FROM FicheiroADM WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroADM WHERE Fk_Escola = @e AND Ano = @ano;" &
+            "UPDATE Escola SET Nc = '600000001' WHERE PK_Escola = @e AND COALESCE(Nc, '') = '';", SQL.Parameter("e", escola), SQL.Parameter("ano", Ano))
+        Call New UtilVencimentosService().GravaMesActivoVencimento(escola, Ano, Mes)
+        UserHelper.VencimentosAnoActivo = Ano : UserHelper.VencimentosMesActivo = Mes
+        Return escola
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        HttpContext.Current = Nothing
+    End Sub
+
+    Private Shared Function Pasta() As String
+        Dim setting = ConfigurationManager.AppSettings("PastaDownloads")
+        Return Directory.CreateDirectory(Path.Combine(Environment.CurrentDirectory, If(String.IsNullOrEmpty(setting), "downloads", setting))).FullName
+    End Function
+
+    Private Shared Function Linha(Nome As String, NUB As String, NIF As String, Mov As Integer, Desconto As Double) As DTOLinhaFicheiroADM
+        Return New DTOLinhaFicheiroADM With {._FKPessoal = 1, ._NumeroProcesso = 1, ._NomeBeneficiario = Nome, ._NUBBeneficiario = NUB, ._NIFBeneficiario = NIF, ._AnoMesReporte = Ano & "04",
+                                             ._TipoMovimento = Mov, ._FonteFinanciamento = "111", ._Remun111Valor = 1000, ._RemuneracaoFinal = 1000, ._Desconto111Valor = Desconto, ._DescontoFinal = Desconto}
+    End Function
+
+    ''' <summary>MenuADM: the month's saved lines are listed, and Gerar + JFicheiroADM (all funding sources) write FD_AAAAMM_cod_NN.xml, valid against the shipped XSD,
+    ''' with the movement-9 line subtracted from the total.</summary>
+    <Fact>
+    Public Sub ADM_LinhasEFicheiroXML()
+        Dim escola = Prepara()
+        Dim s As New ADMService
+        Dim F = s.DaFicheiroADM(escola, Ano, Mes)
+        s.GravaRegistoFicheiroADM(escola, F, "admin")
+        s.GravaLinhaFicheiroADM(F._PKFicheiroADM, Linha("Ana ADM", "123456789", "123456789", 0, 35), False, "admin")
+        s.GravaLinhaFicheiroADM(F._PKFicheiroADM, Linha("Bruno ADM", "987654321", "234567899", 9, 10), False, "admin")
+        Dim xml = Path.Combine(Pasta(), "FD_209604_000321_01.xml")
+        If File.Exists(xml) Then File.Delete(xml)
+        Dim ma As New MenuADM
+        ma.PopulateForm()
+        Dim grelha = CType(ma.Controls.Find("DGListaFicheirosADM", True).Single(), System.Windows.Forms.DataGridView)
+        Assert.Equal({"123456789", "987654321"}, grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOLinhaFicheiroADM)._NUBBeneficiario).OrderBy(Function(x) x))
+        ma.Controls.Find("txtCodigoServico", True).Single().Text = "000321"
+        CType(ma.Controls.Find("btGerarFicheiro", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim jf = System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroADM)().Last()
+        CType(jf.Controls.Find("rbtFFTodas", True).Single(), System.Windows.Forms.RadioButton).Checked = True
+        jf.Close()
+        Dim doc = XDocument.Load(xml)
+        Assert.Equal("25.00", doc.Root.Element("Cabecalho").Element("TotalDescontos").Value)
+        Assert.Equal(2, doc.Root.Elements("Linha").Count())
+        Assert.Equal("000321", s.DaFicheiroADM(escola, Ano, Mes)._CodigoServico)
+    End Sub
+
+    ''' <summary>MenuADM: a line whose NIF the XSD refuses leaves no file.</summary>
+    <Fact>
+    Public Sub ADM_FicheiroInvalidoNaoFica()
+        Dim escola = Prepara()
+        Dim s As New ADMService
+        Dim F = s.DaFicheiroADM(escola, Ano, Mes)
+        s.GravaRegistoFicheiroADM(escola, F, "admin")
+        s.GravaLinhaFicheiroADM(F._PKFicheiroADM, Linha("Ana ADM", "123456789", "012345678", 0, 35), False, "admin")
+        Dim xml = Path.Combine(Pasta(), "FD_209604_000321_01.xml")
+        If File.Exists(xml) Then File.Delete(xml)
+        Dim ma As New MenuADM
+        ma.PopulateForm()
+        ma.Controls.Find("txtCodigoServico", True).Single().Text = "000321"
+        CType(ma.Controls.Find("btGerarFicheiro", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim jf = System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroADM)().Last()
+        CType(jf.Controls.Find("rbtFFTodas", True).Single(), System.Windows.Forms.RadioButton).Checked = True
+        jf.Close()
+        Assert.False(File.Exists(xml))
+    End Sub
+
+End Class
