@@ -90,4 +90,22 @@ Public Class Ficheiros3Tests
         Assert.False(File.Exists(xml))
     End Sub
 
+    ''' <summary>MenuValidacao: the chosen month's saved salaries reach the transfers tab, one per worker and funding source, with their totals.</summary>
+    <Fact>
+    Public Sub Validador_VencimentosDoMes()
+        Dim escola = Prepara()
+        SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM Vencimentos WHERE FK_Escola = @e AND Ano = @ano; DELETE FROM Pessoal WHERE PK_Pessoal = 95401;" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente) VALUES (95401, 'Carla Validador', 9401, 'S');" &
+            "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES " &
+            "(@e, 95401, @ano, @mes, 111, 190, 2000, 500, 1500, NOW()), (@e, 95401, @ano, @mes, 123, 190, 300, 50, 250, NOW()), (@e, 95401, @ano, @mes + 1, 111, 190, 9, 9, 9, NOW());",
+            SQL.Parameter("e", escola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes))
+        Dim mv As New MenuValidacao
+        mv.PopulateForm()
+        Dim grelha = CType(mv.Controls.Find("DGFuncionarios", True).First(), System.Windows.Forms.DataGridView)
+        Dim linhas = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOValidadorDadosFunc)).OrderBy(Function(l) l.Valor_Receber).ToList()
+        Assert.Equal({250.0, 1500.0}, linhas.Select(Function(l) l.Valor_Receber))
+        Assert.All(linhas, Sub(l) Assert.Equal(9401, l.Numero_Processo))
+    End Sub
+
 End Class
