@@ -456,13 +456,13 @@ Partial Public Class MenuRequisicaoFundos
         End If
     End Sub
 
-    Private Sub btResumo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btResumo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btResumo.Click
         Dim _form As JRequisicaoFundosResumo = New JRequisicaoFundosResumo
         _form.PopulateForm(Requisicao.PK_RequisicaoFundos)
         _form.ShowDialog()
     End Sub
 
-    Private Sub btNotasMensais_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btNotasMensais_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNotasMensais.Click
         Dim _form As JListarNotasMensais = New JListarNotasMensais
         ' Lists the "R. Fundos" monthly notes in the Errado state.
         Dim _filtro = New InovarServices.DALDTOsPESSOAL.DTONotasMensais.FiltroDados("R. Fundos", Nothing, Nothing)
@@ -471,7 +471,7 @@ Partial Public Class MenuRequisicaoFundos
         _form.ShowDialog()
     End Sub
 
-    Private Sub btnCriarEditarGuia_Click(sender As Object, e As EventArgs)
+    Private Sub btnCriarEditarGuia_Click(sender As Object, e As EventArgs) Handles btnCriarEditarGuia.Click
         Using _formField As New JCriarEditarGuiaReceita()
             _formField.PopulateForm(_guiaReceita, cmbAno.SelectedValue, cmbMes.SelectedValue)
             AddHandler _formField.GravouGuiaReceita, AddressOf HandleGuiaReceita
@@ -482,7 +482,7 @@ Partial Public Class MenuRequisicaoFundos
     Private Sub HandleGuiaReceita()
         ' After a save, the note is read again using the source, the requisition number (0 when
         ' the text is not an integer), the total, the session year and the school.
-        _guiaReceita = (New ContabilidadeService()).GetGuiaReceita(cmbFF.SelectedValue, Utils.CInteger(txtNumeroRequisicao.Text, 0), EnsinoBasico.UtilService.CDouble(txtTotalRequisicao.Text), True, UserHelper.AnoCivilAtivoNaSessao, UserHelper.IDDaEscola)
+        _guiaReceita = (New ContabilidadeService()).GetGuiaReceita(cmbFF.SelectedValue, Utils.CInteger(txtNumeroRequisicao.Text, 0), (New UtilService).CDouble(txtTotalRequisicao.Text), True, UserHelper.AnoCivilAtivoNaSessao, UserHelper.IDDaEscola)
         ' A _PKGuia of zero means no note exists yet, so the button offers to create one and the
         ' number box is cleared.
         btnCriarEditarGuia.Text = String.Format("{0} nota de receita", If(_guiaReceita._PKGuia = 0, "Criar", "Editar"))

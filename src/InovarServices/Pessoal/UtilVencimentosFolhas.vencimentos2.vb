@@ -45,13 +45,14 @@ Namespace Global.InovarServices.Pessoal
             Return F
         End Function
 
-        Public Sub ActualizaRegistoFolhaVencimentosDescricaoRubrica(PK_FolhaDescricao As Integer, PK_Rubrica As Integer, FK_Rubrica As Integer, Sigla As String, V190 As Double, V191 As Double, V192 As Double,
-                                                                    V197 As Double, V198 As Double, V199 As Double, V957 As Double, V519 As Double, NomeUtilizador As String, LogUtilizador As String)
+        Public Function ActualizaRegistoFolhaVencimentosDescricaoRubrica(PK_FolhaDescricao As Integer, PK_Rubrica As Integer, FK_Rubrica As Integer, Sigla As String, V190 As Double, V191 As Double, V192 As Double,
+                                                                    V197 As Double, V198 As Double, V199 As Double, V957 As Double, V519 As Double, NomeUtilizador As String, LogUtilizador As String) As Integer
             SQL.X(SQL.BdItem.Pessoal, "UPDATE FolhasVencDescrRubricas SET FK_Rubrica = @r, Sigla_Rubrica = @s, Activ190_Valor = @a, Activ191_Valor = @b, Activ192_Valor = @c, Activ197_Valor = @d, " &
                   "Activ198_Valor = @e2, Activ199_Valor = @f2, Activ957_Valor = @g, Activ519_Valor = @h WHERE PK_FolhaVencDescrRubricas = @pk AND FK_FolhaVencimentos = @f",
                   SQL.Parameter("r", FK_Rubrica), SQL.Parameter("s", Sigla), SQL.Parameter("a", V190), SQL.Parameter("b", V191), SQL.Parameter("c", V192), SQL.Parameter("d", V197),
                   SQL.Parameter("e2", V198), SQL.Parameter("f2", V199), SQL.Parameter("g", V957), SQL.Parameter("h", V519), SQL.Parameter("pk", PK_Rubrica), SQL.Parameter("f", PK_FolhaDescricao))
-        End Sub
+            Return PK_Rubrica
+        End Function
 
         ''' <summary>A sheet's value is the sum of its rubrics; its net value keeps its deductions.</summary>
         Public Sub ActualizaValorTotalFolhaDescricao(PK_FolhaDescricao As Integer, Valor As Double, LogUtilizador As String)
