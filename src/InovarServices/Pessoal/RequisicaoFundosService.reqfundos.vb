@@ -12,6 +12,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>The funding sources of the month's salaries, for the screen's FF combo.</summary>
         Public Function DaListaFFRequisicao(IDEscola As Integer, Ano As Integer, Mes As Integer) As List(Of Integer)
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT FonteFinanciamento FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a AND Mes = @m AND FonteFinanciamento IS NOT NULL " &
+                         "UNION SELECT DISTINCT FonteFinanciamento FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = @m AND FonteFinanciamento IS NOT NULL " &
                          "UNION SELECT DISTINCT FF_Requisicao FROM RequisicaoFundos WHERE FK_Escola = @e AND Ano_Requisicao = @a AND Mes_Requisicao = @m ORDER BY 1",
                          SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes)).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList
         End Function
