@@ -5,7 +5,7 @@ Namespace Global.InovarServices.DALDTOs
     ''' date and payment date, its value and the split by funding source (teaching D and non-teaching
     ''' ND staff).
     ''' </summary>
-    Public Class DTOGuiaDescontoVencimento
+    Partial Public Class DTOGuiaDescontoVencimento
 
         Public Property PK_GuiaDescontoVencimento As Integer
         Public Property FK_Desconto As Integer

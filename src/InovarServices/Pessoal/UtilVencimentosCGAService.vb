@@ -4,7 +4,7 @@ Imports InovarServices.DALDTOs
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>The month's CGA file (MenuCGA, JCGA, JFicheiroCGA): built from the saved salaries' CGA deductions (type 4), saved, edited line by line.</summary>
-    Public Class UtilVencimentosCGAService
+    Partial Public Class UtilVencimentosCGAService
 
         Private Shared ReadOnly Colunas As String() = {"FK_Pessoal", "FK_Vencimento", "FK_Desconto", "FK_CodigoSituacao", "PK_CodigoSituacaoCGA", "Numero_Processo", "Nome_Beneficiario", "Numero_CGA",
             "NumBeneficiario", "Categoria_Profissional", "Codigo_Situacao", "Descricao_Codigo", "Designacao_Codigo", "Codigo_Movimento", "Data_Efeito", "Numero_Dias", "Horario_Completo", "Horario_Parcial",

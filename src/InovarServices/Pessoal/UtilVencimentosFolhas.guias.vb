@@ -50,7 +50,7 @@ Namespace Global.InovarServices.Pessoal
                 .Rows.Cast(Of DataRow)().Select(Function(r) New DTOGuiaDescontoVencimento With {.PK_GuiaDescontoVencimento = CInt(r("PK_GuiaDescontoVencimento")), .FK_Desconto = VencimentosService.Inteiro(r("FK_Desconto")),
                     .Tipo_Desconto = VencimentosService.Inteiro(r("Tipo")), .Abreviatura = VencimentosService.Texto(r("Desconto")), .Numero_Guia = VencimentosService.Inteiro(r("NumeroGuia")),
                     .Descricao_Guia = VencimentosService.Texto(r("Descricao")), .Data_Guia = DataTexto(r("DataGuia")), .Data_Pagamento = DataTexto(r("DataPagamento")), .Valor_Guia = VencimentosService.Numero(r("Valor")),
-                    ._FKPessoalDesconto = VencimentosService.Inteiro(r("FK_PessoalDesconto")), ._TipoRendimentoIRS = VencimentosService.Texto(r("TipoRendimentoIRS"))}).ToList()
+                    ._FKPessoalDesconto = VencimentosService.Inteiro(r("FK_PessoalDesconto")), ._TipoRendimentoIRS = VencimentosService.Texto(r("TipoRendimentoIRS")), .Registo_Manual = VencimentosService.Texto(r("Utilizador")) <> "AUTOMATICA"}).ToList()
         End Function
 
         ''' <summary>
