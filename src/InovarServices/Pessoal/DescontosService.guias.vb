@@ -16,6 +16,14 @@ Namespace Global.InovarServices.Pessoal
                 .NumCF = VencimentosService.Texto(r("NumCF")), .NumConta = VencimentosService.Texto(r("NumConta"))}
         End Function
 
+        ''' <summary>The CPFAE file (Cofre de Previdência): a line per staff member with a CPFAE deduction (type 7) in the month's salaries, with the amount discounted.</summary>
+        Public Function GeraFicheiroCPFAE(Ano As Integer, Mes As Integer) As DataTable
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.Numproc AS NumProcesso, p.Nome, IFNULL(MAX(pd.NumBeneficiario), '') AS NumBeneficiario, SUM(vd.Valor) AS Valor " &
+                         "FROM Vencimentos v JOIN VencimentosDescontos vd ON vd.FK_Vencimento = v.PK_Vencimento JOIN Descontos d ON d.PK_Desconto = vd.FK_Desconto JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
+                         "LEFT JOIN PessoalDescontos pd ON pd.Pk_PessoalDescontos = vd.FK_PessoalDesconto WHERE v.Ano = @a AND v.Mes = @m AND d.Tipo = @t GROUP BY p.PK_Pessoal, p.Numproc, p.Nome ORDER BY p.Nome",
+                         SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("t", CInt(TiposDescontosVencimentos.CPFAE)))
+        End Function
+
     End Class
 
 End Namespace

@@ -39,18 +39,18 @@ Namespace Global.InovarServices.Pessoal
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM GuiasDescontoVencimento WHERE PK_GuiaDescontoVencimento = @pk", SQL.Parameter("pk", PKGuia))
         End Sub
 
-        ''' <summary>The slips of a month and funding source, by number, with their deduction.</summary>
-        Public Function DaGuiasDescontosVencimentos(IDEscola As Integer, Ano As Integer, Mes As Integer, FonteFinanc As Integer) As List(Of DTOGuiaDescontoVencimento)
-            Return Guias("g.Fk_Escola = @escola AND g.Ano = @ano AND g.Mes = @mes AND g.FonteFinanciamento = @ff",
+        ''' <summary>The slips of a month and funding source (of every source with TodasFontes), by number, with their deduction.</summary>
+        Public Function DaGuiasDescontosVencimentos(IDEscola As Integer, Ano As Integer, Mes As Integer, FonteFinanc As Integer, Optional TodasFontes As Boolean = False) As List(Of DTOGuiaDescontoVencimento)
+            Return Guias("g.Fk_Escola = @escola AND g.Ano = @ano AND g.Mes = @mes AND (g.FonteFinanciamento = @ff OR @todas)", SQL.Parameter("todas", TodasFontes),
                          SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes), SQL.Parameter("ff", FonteFinanc))
         End Function
 
         Friend Shared Function Guias(Filtro As String, ParamArray ps As MySqlConnector.MySqlParameter()) As List(Of DTOGuiaDescontoVencimento)
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT g.*, d.Desconto, d.Tipo FROM GuiasDescontoVencimento g LEFT JOIN Descontos d ON d.PK_Desconto = g.FK_Desconto WHERE " & Filtro & " ORDER BY g.NumeroGuia", ps) _
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT g.*, d.Desconto, d.Tipo, d.Email FROM GuiasDescontoVencimento g LEFT JOIN Descontos d ON d.PK_Desconto = g.FK_Desconto WHERE " & Filtro & " ORDER BY g.NumeroGuia", ps) _
                 .Rows.Cast(Of DataRow)().Select(Function(r) New DTOGuiaDescontoVencimento With {.PK_GuiaDescontoVencimento = CInt(r("PK_GuiaDescontoVencimento")), .FK_Desconto = VencimentosService.Inteiro(r("FK_Desconto")),
                     .Tipo_Desconto = VencimentosService.Inteiro(r("Tipo")), .Abreviatura = VencimentosService.Texto(r("Desconto")), .Numero_Guia = VencimentosService.Inteiro(r("NumeroGuia")),
                     .Descricao_Guia = VencimentosService.Texto(r("Descricao")), .Data_Guia = DataTexto(r("DataGuia")), .Data_Pagamento = DataTexto(r("DataPagamento")), .Valor_Guia = VencimentosService.Numero(r("Valor")),
-                    ._FKPessoalDesconto = VencimentosService.Inteiro(r("FK_PessoalDesconto")), ._TipoRendimentoIRS = VencimentosService.Texto(r("TipoRendimentoIRS")), .Registo_Manual = VencimentosService.Texto(r("Utilizador")) <> "AUTOMATICA"}).ToList()
+                    ._FKPessoalDesconto = VencimentosService.Inteiro(r("FK_PessoalDesconto")), ._TipoRendimentoIRS = VencimentosService.Texto(r("TipoRendimentoIRS")), .Registo_Manual = VencimentosService.Texto(r("Utilizador")) <> "AUTOMATICA", ._EmailEntidadeGuia = VencimentosService.Texto(r("Email"))}).ToList()
         End Function
 
         ''' <summary>
