@@ -131,6 +131,8 @@ CREATE TABLE IF NOT EXISTS `EmailsEnviados` (
   `Erro` TEXT NULL,
   `EnderecoIP` VARCHAR(255) NULL
 );
+-- The deduction slip (GuiasDescontoVencimento) an e-mail delivered (PE36).
+ALTER TABLE `EmailsEnviados` ADD COLUMN IF NOT EXISTS `Fk_Guia` INT NULL;
 CREATE TABLE IF NOT EXISTS `EmailsEnviadosAnexos` (
   `Pk_EmailEnviadoAnexo` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Fk_EmailEnviado` INT NOT NULL,

@@ -104,15 +104,15 @@ Namespace Global.InovarServices.Pessoal
             Next
         End Sub
 
-        ''' <summary>Records an e-mail sent (or not) to a staff member, with its attachments' names and bytes (EmailsEnviados, EmailsEnviadosAnexos).</summary>
+        ''' <summary>Records an e-mail sent (or not) to a staff member, with its attachments' names and bytes (EmailsEnviados, EmailsEnviadosAnexos) and the deduction slip it delivered, if any.</summary>
         Public Sub GravaEmailEnviado(email As DALDTOs.DTOEmailEnviado, guia As Object, pkUtilizador As Integer, utilizador As String, enderecoIP As String)
             Dim id = CInt(SQL.Q(SQL.BdItem.Pessoal,
-                "INSERT INTO EmailsEnviados (Fk_Pessoal, Fk_Utilizador, Utilizador, DataEnvio, Remetente, Destinatario, NomeDestinatario, Assunto, Texto, Enviado, Erro, EnderecoIP) " &
-                "VALUES (@p, @u, @nu, @d, @r, @de, @nd, @a, @t, @e, @er, @ip); SELECT LAST_INSERT_ID();",
+                "INSERT INTO EmailsEnviados (Fk_Pessoal, Fk_Utilizador, Utilizador, DataEnvio, Remetente, Destinatario, NomeDestinatario, Assunto, Texto, Enviado, Erro, EnderecoIP, Fk_Guia) " &
+                "VALUES (@p, @u, @nu, @d, @r, @de, @nd, @a, @t, @e, @er, @ip, @g); SELECT LAST_INSERT_ID();",
                 SQL.Parameter("p", email.FK_Pessoal), SQL.Parameter("u", pkUtilizador), SQL.Parameter("nu", utilizador), SQL.Parameter("d", email.DataEnvio),
                 SQL.Parameter("r", email.Remetente), SQL.Parameter("de", email.Destinatario), SQL.Parameter("nd", email.NomeDestinatario),
                 SQL.Parameter("a", email.Assunto), SQL.Parameter("t", email.Texto), SQL.Parameter("e", email.Enviado), SQL.Parameter("er", email.Erro),
-                SQL.Parameter("ip", enderecoIP)).Rows(0)(0))
+                SQL.Parameter("ip", enderecoIP), SQL.Parameter("g", If(TypeOf guia Is DALDTOs.DTOGuiaDescontoVencimento, CType(guia, DALDTOs.DTOGuiaDescontoVencimento).PK_GuiaDescontoVencimento, email.FK_Guia))).Rows(0)(0))
             If email.Anexos Is Nothing Then Exit Sub
             For Each a In email.Anexos
                 SQL.X(SQL.BdItem.Pessoal, "INSERT INTO EmailsEnviadosAnexos (Fk_EmailEnviado, Nome_Anexo, Anexo) VALUES (@id, @n, @b)",
