@@ -9,3 +9,7 @@ CREATE TABLE IF NOT EXISTS `PessoalDuplicacaoAEC` (
   `LogUser` VARCHAR(255) NULL,
   `Data` DATETIME NOT NULL
 );
+
+-- Processes taken out of the lists (JFuncionariosApagados brings them back) and the service-time records whose holidays the auxílio already set.
+ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `Apagado` TINYINT(1) NOT NULL DEFAULT 0;
+ALTER TABLE `PessoalTempoServico` ADD COLUMN IF NOT EXISTS `FeriasAuxilio` VARCHAR(50) NULL;

@@ -71,6 +71,16 @@ Namespace Global.InovarServices.Pessoal
             Throw New NotSupportedException("Auxílio não disponível: o formato do ficheiro de cartões QUALATIA não está no programa.")
         End Function
 
+        ''' <summary>Brings a deleted process back into the lists.</summary>
+        Public Sub UnDeleteProcessoPeloPK(PK_Pessoal As Integer, LogUser As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Apagado = 0 WHERE PK_Pessoal = @pk", SQL.Parameter("pk", PK_Pessoal))
+        End Sub
+
+        ''' <summary>The rule that recovers the teachers' índices is not in the program.</summary>
+        Public Sub RecuperaIndicesPessoalDocente(LogUser As String)
+            Throw New NotSupportedException("Auxílio não disponível: a regra de recuperação dos índices não está no programa.")
+        End Sub
+
     End Class
 
 End Namespace
