@@ -81,6 +81,15 @@ Namespace Global.InovarServices.Pessoal
             Throw New NotSupportedException("Auxílio não disponível: a regra de recuperação dos índices não está no programa.")
         End Sub
 
+        ''' <summary>The rule that recalculates the IRS file's optional ADSE contributions is not in the program: reported through the caller's error text.</summary>
+        Public Function CheckRecalculoFicheiroIRS_ContribFacult_ADSE(Ano As Integer, Mes As Integer) As List(Of DTOLinhaFicheiroIRS)
+            Throw New NotSupportedException("Auxílio não disponível: a regra das contribuições facultativas (ADSE) do ficheiro IRS não está no programa.")
+        End Function
+
+        Public Sub UpdateFicheiroIRS_ContribFacult_ADSE(L As List(Of DTOLinhaFicheiroIRS), LogUser As String)
+            Throw New NotSupportedException("Auxílio não disponível: a regra das contribuições facultativas (ADSE) do ficheiro IRS não está no programa.")
+        End Sub
+
     End Class
 
 End Namespace
