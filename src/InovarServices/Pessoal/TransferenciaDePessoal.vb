@@ -5,7 +5,7 @@ Imports ICSharpCode.SharpZipLib.Zip
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>Transfers of staff records between schools: the record's file, its zip, and the log of what was sent and asked for.</summary>
-    Public Class TransferenciaDePessoal
+    Partial Public Class TransferenciaDePessoal
 
         ''' <summary>A school that can receive a record: its MISI code, name and the address of its staff program.</summary>
         Public Class DtoEscolaDestino
