@@ -1,4 +1,5 @@
 -- One-off fixes (Diversos » Auxílios): the CGA situation code set on a month's payroll, and the AEC record duplications.
+USE Pessoal;
 ALTER TABLE `Vencimentos` ADD COLUMN IF NOT EXISTS `CodigoSituacaoCGA` VARCHAR(2) NULL;
 
 CREATE TABLE IF NOT EXISTS `PessoalDuplicacaoAEC` (
