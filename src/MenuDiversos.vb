@@ -205,7 +205,7 @@ Public Class MenuDiversos
     End Sub
 
     Private Function DaVisibilidadeTab(ByVal nomeMenu As String, ByVal nomeSubMenu As String) As Boolean
-        With UserHelper
+        With New UserHelper
 
             ' The match needs the exact menu and submenu text, and the first matching profile
             ' entry is used.
