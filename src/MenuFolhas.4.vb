@@ -546,6 +546,25 @@ Partial Public Class MenuFolhas
 
     End Sub
 
+    Private Sub GravouDadosFolhaDescricaoRubrica(ByVal FDescr As DTOFolhaVencimentosDescricao, ByVal FDescrRubrica As DTOFolhaVencDescrRubricas, ByVal NovoRegisto As Boolean)
+        dirtyWarning.IsInEditMode = True
+        If NovoRegisto Then FDescr.FolhaVencDescr_Rubricas.Add(FDescrRubrica)
+        PreencheRubricasFolha(FDescr.Descricao_Folha, FDescr.FolhaVencDescr_Rubricas)
+        CalculaTotalRubricas()
+        FDescr.Valor_Folha = txtTotalRubricas.Text
+        DGDescricaoFolhas.CurrentRow.Cells(dgtValorFolha.Name).Value = FDescr.Valor_Folha
+        If FolhaVenc.PK_FolhaVencimentos <> 0 AndAlso FDescr.PK_FolhaVencDescricao <> 0 Then ServicoFolhasVenc.ActualizaValorTotalFolhaDescricao(FDescr.PK_FolhaVencDescricao, FDescr.Valor_Folha, UserHelper.LogUtilizadorIP)
+        CalculaTotalFolhas()
+    End Sub
+
+    Private Sub DefineAcesso()
+        If UserHelper.TipoUtilizadorProgramaInovar Then
+            confp = New DALDTOs.configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")
+        Else
+            confp = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
+        End If
+    End Sub
+
 #End Region
 
 End Class

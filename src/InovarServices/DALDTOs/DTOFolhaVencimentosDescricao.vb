@@ -11,6 +11,8 @@ Namespace Global.InovarServices.DALDTOs
         Public Property EntidadePatronal_CGA As Boolean
         Public Property EntidadePatronal_ADSE As Boolean
         Public Property FolhaVencDescr_Rubricas As New List(Of DTOFolhaVencDescrRubricas)
+        Public Property FK_Vinculo As Integer = -1
+        Public Property _RegistoManual As Boolean
     End Class
 
 End Namespace

@@ -3,7 +3,7 @@ Imports InovarMais.Core
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>The school's accounting seen from the payroll: the revenue notes of a funds request.</summary>
-    Public Class ContabilidadeService
+    Partial Public Class ContabilidadeService
 
         ''' <summary>The total of the revenue notes (NotasReceita) of a funds request and funding source.</summary>
         Public Function GetTotalNotasReceita(IDEscola As Integer, Ano As Integer, NumeroRequisicao As Integer, FF As Integer) As Decimal
