@@ -1,3 +1,4 @@
+USE Pessoal;
 -- Payroll sheets (MenuFolhas): the contract type a computed sheet comes from (-1 for the others), whether the
 -- user added it by hand, whether it was imported, and when it was created and last changed.
 ALTER TABLE `FolhasVencimentos` ADD COLUMN IF NOT EXISTS `FK_Vinculo` INT NOT NULL DEFAULT -1;
