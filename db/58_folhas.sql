@@ -8,3 +8,7 @@ ALTER TABLE `FolhasVencimentos` ADD COLUMN IF NOT EXISTS `DataCriacao` DATETIME 
 ALTER TABLE `FolhasVencimentos` ADD COLUMN IF NOT EXISTS `DataAlteracao` DATETIME NULL;
 -- An employer's social security sheet whose value the SS file corrected.
 ALTER TABLE `FolhasVencimentos` ADD COLUMN IF NOT EXISTS `CorrigidaFicheiroSS` TINYINT(1) NOT NULL DEFAULT 0;
+
+-- A multi-currency school's bank file line: the worker's NIF and the currency paid in.
+ALTER TABLE `LinhaFicheiroBanco` ADD COLUMN IF NOT EXISTS `NIF_Funcionario` VARCHAR(50) NULL;
+ALTER TABLE `LinhaFicheiroBanco` ADD COLUMN IF NOT EXISTS `Moeda` VARCHAR(20) NULL;
