@@ -614,7 +614,7 @@ Public Class MenuBancoAngola
     End Sub
 
     Private Sub EnviarFicheiroDGT_SEPA(ByVal CodigoDGT As String, ByVal NumeroFicheiro As String)
-        Dim sbErrosValidacaoXML As New Text.StringBuilder
+        Dim sbErrosValidacaoXML As New System.Text.StringBuilder
         Dim Caminho As String = ""
         Dim NomeFicheiro As String = "Ficheiro_IGCP"
         Dim AnoVencimento As Integer = CInt(cmbAno.GetItemText(cmbAno.SelectedItem))
