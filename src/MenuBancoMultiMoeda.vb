@@ -814,7 +814,7 @@ Public Class MenuBancoMultiMoeda
             Dim Processo As String = "f" & InovarServices.UtilXml.ColocaZerosAEsquerda(Lin._NumeroProcesso, 5)
             ' Drops the first four characters, e.g. PT50. Replace removes every occurrence of
             ' them, not only the leading one.
-            Dim Apcb = Replace(Lin._IBANFuncionario, Left(Lin._IBANFuncionario, 4), "")
+            Dim Apcb = Replace(Lin._IBANFuncionario, Strings.Left(Lin._IBANFuncionario, 4), "")
             Dt.Rows.Add(Lin._NomeFuncionario, Lin._ValorReceber, Lin._IBANFuncionario, Lin._BICSWIFTFuncionario, Lin._NIFFuncionario, Processo, "SALA", "", Lin._NumeroProcesso, Apcb)
         Next
         '--- RELEASE OPERADORAS
@@ -910,8 +910,8 @@ Public Class MenuBancoMultiMoeda
         For Each Lin In Ldto.OrderBy(Function(x) x._NomeFuncionario)
             ' Bank is characters 3 and 4 of the IBAN. Acct drops the last 2 characters and keeps
             ' the 11 before them. For a 25-character IBAN that is characters 13 to 23.
-            Dim Bank As String = Right(Left(Lin._IBANFuncionario, 4), 2)
-            Dim Acct As String = Left(Right(Lin._IBANFuncionario, 13), 11)
+            Dim Bank As String = Strings.Right(Strings.Left(Lin._IBANFuncionario, 4), 2)
+            Dim Acct As String = Strings.Left(Strings.Right(Lin._IBANFuncionario, 13), 11)
             Dt.Rows.Add(ContaOrdenador, "INSTITUTO MODELO", Lin._ValorReceber, 0, Descricao, "T", Moeda, Lin._NomeFuncionario, "RUA DAS FLORES NR.10-CIDADE", Bank, Acct, Lin._IBANFuncionario)
         Next
         '--- RELEASE OPERADORAS
