@@ -49,7 +49,7 @@ Public Class JINSS_Angola
         ' as changed.
         dirtyWarning.SetWarningsToEnableTo(False)
         dirtyWarning.SetOriginalWarningControlTemplate()
-        If (UserHelper.ObvaVio) Then
+        If (UserHelper.EscolaPortuguesaCaboVerde) Then
             Me.Text = "FICHEIRO INPS"
         End If
 
