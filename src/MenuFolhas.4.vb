@@ -546,6 +546,19 @@ Partial Public Class MenuFolhas
 
     End Sub
 
+    Private Sub btApagarFolha_Click(sender As Object, e As EventArgs) Handles btApagarFolha.Click
+        If DGDescricaoFolhas.CurrentRow Is Nothing Then Exit Sub
+        Dim sim As New MyYesOrNoMessageBox With {.TituloMensagem = "Apagar Folha", .ConteudoMensagem = "Apagar a Folha seleccionada?"}
+        AddHandler sim.BotaoSimClicked, AddressOf ApagaFolha
+        sim.ShowDialog()
+    End Sub
+
+    Private Sub ApagaFolha()
+        Dim d As DTOFolhaVencimentosDescricao = DirectCast(DGDescricaoFolhas.CurrentRow.Tag, DTOFolhaVencimentosDescricao)
+        If d.PK_FolhaVencDescricao <> 0 Then ServicoFolhasVenc.ApagaFolhaVencimentosDescricao(d.PK_FolhaVencDescricao)
+        PreencheFolhaVencimentos(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
+    End Sub
+
     Private Sub GravouDadosFolhaDescricaoRubrica(ByVal FDescr As DTOFolhaVencimentosDescricao, ByVal FDescrRubrica As DTOFolhaVencDescrRubricas, ByVal NovoRegisto As Boolean)
         dirtyWarning.IsInEditMode = True
         If NovoRegisto Then FDescr.FolhaVencDescr_Rubricas.Add(FDescrRubrica)
