@@ -559,6 +559,20 @@ Partial Public Class MenuFolhas
         PreencheFolhaVencimentos(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
     End Sub
 
+    Private Sub DGRubricasPorFolha_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGRubricasPorFolha.CellDoubleClick
+        If DGRubricasPorFolha.CurrentRow Is Nothing OrElse DGDescricaoFolhas.CurrentRow Is Nothing OrElse BloquearJanela OrElse Not confp.PEditar Then Exit Sub
+        Dim mys As New JFolhaVencimentoRubrica With {
+            .FDescricao = DirectCast(DGDescricaoFolhas.CurrentRow.Tag, DTOFolhaVencimentosDescricao),
+            .FDescrRubrica = DirectCast(DGRubricasPorFolha.CurrentRow.Tag, DTOFolhaVencDescrRubricas),
+            .idFolhaVenc = FolhaVenc.PK_FolhaVencimentos,
+            .ListaRubricas = ServicoFolhasVenc.DaListaRubricasPodeInserirFolhaVencimentos(New List(Of Integer), New List(Of Integer), False, UserHelper.EscolaMultiMoeda),
+            .NovoRegisto = False
+        }
+        AddHandler mys.GravouDados, AddressOf GravouDadosFolhaDescricaoRubrica
+        mys.PopulateForm(cmbAno.SelectedValue, False, cmbMes.SelectedValue)
+        mys.ShowDialog()
+    End Sub
+
     Private Sub GravouDadosFolhaDescricaoRubrica(ByVal FDescr As DTOFolhaVencimentosDescricao, ByVal FDescrRubrica As DTOFolhaVencDescrRubricas, ByVal NovoRegisto As Boolean)
         dirtyWarning.IsInEditMode = True
         If NovoRegisto Then FDescr.FolhaVencDescr_Rubricas.Add(FDescrRubrica)
