@@ -546,6 +546,52 @@ Partial Public Class MenuFolhas
 
     End Sub
 
+    Private Sub btApagarFolha_Click(sender As Object, e As EventArgs) Handles btApagarFolha.Click
+        If DGDescricaoFolhas.CurrentRow Is Nothing Then Exit Sub
+        Dim sim As New MyYesOrNoMessageBox With {.TituloMensagem = "Apagar Folha", .ConteudoMensagem = "Apagar a Folha seleccionada?"}
+        AddHandler sim.BotaoSimClicked, AddressOf ApagaFolha
+        sim.ShowDialog()
+    End Sub
+
+    Private Sub ApagaFolha()
+        Dim d As DTOFolhaVencimentosDescricao = DirectCast(DGDescricaoFolhas.CurrentRow.Tag, DTOFolhaVencimentosDescricao)
+        If d.PK_FolhaVencDescricao <> 0 Then ServicoFolhasVenc.ApagaFolhaVencimentosDescricao(d.PK_FolhaVencDescricao)
+        PreencheFolhaVencimentos(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
+    End Sub
+
+    Private Sub DGRubricasPorFolha_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGRubricasPorFolha.CellDoubleClick
+        If DGRubricasPorFolha.CurrentRow Is Nothing OrElse DGDescricaoFolhas.CurrentRow Is Nothing OrElse BloquearJanela OrElse Not confp.PEditar Then Exit Sub
+        Dim mys As New JFolhaVencimentoRubrica With {
+            .FDescricao = DirectCast(DGDescricaoFolhas.CurrentRow.Tag, DTOFolhaVencimentosDescricao),
+            .FDescrRubrica = DirectCast(DGRubricasPorFolha.CurrentRow.Tag, DTOFolhaVencDescrRubricas),
+            .idFolhaVenc = FolhaVenc.PK_FolhaVencimentos,
+            .ListaRubricas = ServicoFolhasVenc.DaListaRubricasPodeInserirFolhaVencimentos(New List(Of Integer), New List(Of Integer), False, UserHelper.EscolaMultiMoeda),
+            .NovoRegisto = False
+        }
+        AddHandler mys.GravouDados, AddressOf GravouDadosFolhaDescricaoRubrica
+        mys.PopulateForm(cmbAno.SelectedValue, False, cmbMes.SelectedValue)
+        mys.ShowDialog()
+    End Sub
+
+    Private Sub GravouDadosFolhaDescricaoRubrica(ByVal FDescr As DTOFolhaVencimentosDescricao, ByVal FDescrRubrica As DTOFolhaVencDescrRubricas, ByVal NovoRegisto As Boolean)
+        dirtyWarning.IsInEditMode = True
+        If NovoRegisto Then FDescr.FolhaVencDescr_Rubricas.Add(FDescrRubrica)
+        PreencheRubricasFolha(FDescr.Descricao_Folha, FDescr.FolhaVencDescr_Rubricas)
+        CalculaTotalRubricas()
+        FDescr.Valor_Folha = txtTotalRubricas.Text
+        DGDescricaoFolhas.CurrentRow.Cells(dgtValorFolha.Name).Value = FDescr.Valor_Folha
+        If FolhaVenc.PK_FolhaVencimentos <> 0 AndAlso FDescr.PK_FolhaVencDescricao <> 0 Then ServicoFolhasVenc.ActualizaValorTotalFolhaDescricao(FDescr.PK_FolhaVencDescricao, FDescr.Valor_Folha, UserHelper.LogUtilizadorIP)
+        CalculaTotalFolhas()
+    End Sub
+
+    Private Sub DefineAcesso()
+        If UserHelper.TipoUtilizadorProgramaInovar Then
+            confp = New DALDTOs.configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")
+        Else
+            confp = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
+        End If
+    End Sub
+
 #End Region
 
 End Class
