@@ -40,3 +40,8 @@ CREATE TABLE IF NOT EXISTS `MfaUtilizador` (
   `Forcado` TINYINT(1) NOT NULL DEFAULT 0,
   PRIMARY KEY (`FK_Utilizador`, `FK_Aplicacao`)
 );
+
+USE Pessoal;
+
+-- The date from which an evaluation lets the teacher move to a step (MenuPessoalIgefe, PE016).
+ALTER TABLE `PessoalAvalDesempenhoMobilizaEsc` ADD COLUMN IF NOT EXISTS `DataEscalaoMobiliza` DATETIME NULL;

@@ -74,7 +74,7 @@ Public Class JAvalDesempenho
         TxtAvalQuantitiva.Text = If(_Aval._AvaliacaoQuantitativa = 0, "", CStr(_Aval._AvaliacaoQuantitativa))
         dtpData.Value = _Aval._DataAvaliacao
         cmbIndice.SelectedValue = _Aval._EscalaoAtual
-        cmbMobiliza.SelectedValue = _Aval._MobilizaEscalao
+        cmbMobiliza.SelectedValue = If(_Aval._MobilizaEscalao.LastOrDefault()?._EscalaoMobiliza, "")
     End Sub
 
     Private Sub CmdGravar_Click(sender As Object, e As EventArgs) Handles CmdGravar.Click
@@ -96,7 +96,8 @@ Public Class JAvalDesempenho
         _Aval._AvaliacaoQuantitativa = If(IsNumeric(TxtAvalQuantitiva.Text), CDbl(TxtAvalQuantitiva.Text), 0)
         _Aval._DataAvaliacao = dtpData.Value.Date
         _Aval._EscalaoAtual = If(cmbIndice.SelectedValue Is Nothing, "", CStr(cmbIndice.SelectedValue))
-        _Aval._MobilizaEscalao = If(cmbMobiliza.SelectedValue Is Nothing, "", CStr(cmbMobiliza.SelectedValue))
+        _Aval._MobilizaEscalao = If(cmbMobiliza.SelectedValue Is Nothing OrElse CStr(cmbMobiliza.SelectedValue) = "", New List(Of DTOPessoalAvalDesempenhoMobilizaEsc),
+            New List(Of DTOPessoalAvalDesempenhoMobilizaEsc) From {New DTOPessoalAvalDesempenhoMobilizaEsc With {._EscalaoMobiliza = CStr(cmbMobiliza.SelectedValue), ._DataEscalaoMobiliza = _Aval._DataAvaliacao}})
         Close()
         RaiseEvent AvaliacaoAdicionada(_Aval, _Editado)
     End Sub

@@ -650,7 +650,7 @@ Partial Public Class JTempoServicoIgefe
 
         Me.Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
 
-        Dim EscolaService As New GLOBAL_.EscolaService
+        Dim EscolaService As New DadosEscolaService
         Dim NomeEscola As List(Of String) = EscolaService.DaDadosEscolaPeloCodigo(txtCodEscola.Text)
 
         ' The school name is the second element of the returned list.

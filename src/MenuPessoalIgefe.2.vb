@@ -102,7 +102,7 @@ Partial Public Class MenuPessoalIgefe
         Cursor = Cursors.Default
     End Sub
     Private Sub CheckRGPD()
-        Dim infoUtilizador As RGPD_Sessao = RGPD_Helper.GetEntidadeUtilizador(
+        Dim infoUtilizador As RGPD_LOG_Entidade = RGPD_Helper.GetEntidadeUtilizador(
             UserHelper.TipoUtilizadorProgramaNome, UserHelper.TipoIDUtilizadorProgramaPKUtilizador, UserHelper.TipoIDUtilizadorProgramaPKPessoal)
         Dim FinalidadesRGPD As List(Of String) = {"Portal IGEFE"}.ToList()
         Dim ip As String = UserHelper.GetCallerIp(Me.Context)

@@ -177,7 +177,7 @@ Partial Public Class TabCurriculo
         DGAvaliacao.Clear()
         For Each a In SP2.GetPessoalAvaliacaoDesempenho(IDFuncionario)
             DGAvaliacao.Rows.Add(a._AnoLetivo & "/" & (a._AnoLetivo + 1), a._Avaliacao, a._AvaliacaoQuantitativa, a._DataAvaliacao.ToString("dd-MM-yyyy"),
-                                 a._EscalaoAtual, a._MobilizaEscalao, a._PKPessoalAvalDesempenho)
+                                 a._EscalaoAtual, String.Join("; ", a._MobilizaEscalao.Select(Function(m) m._EscalaoMobiliza)), a._PKPessoalAvalDesempenho)
             DGAvaliacao.LastRow.Tag = a
         Next
     End Sub

@@ -10,7 +10,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
-        Public Property BorderStyle As BorderStyle
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
@@ -187,7 +187,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
-        Public Property BorderStyle As BorderStyle
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
@@ -369,7 +369,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Private _borderWidth As BorderWidth
 
         ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -588,7 +588,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Private _borderWidth As BorderWidth
 
         ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -807,7 +807,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Private _borderWidth As BorderWidth
 
         ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -1026,7 +1026,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Private _borderWidth As BorderWidth
 
         ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -1239,7 +1239,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -1427,7 +1427,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -1615,7 +1615,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -1803,7 +1803,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -1987,7 +1987,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -2169,6 +2169,7 @@ Namespace Global.Gizmox.WebGUI.Forms
     Public Class RadioButton
         Inherits SWF.RadioButton
         Implements Control
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
@@ -2345,6 +2346,7 @@ Namespace Global.Gizmox.WebGUI.Forms
     Public Class LinkLabel
         Inherits SWF.LinkLabel
         Implements Control
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
@@ -2540,7 +2542,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -2736,6 +2738,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.TabControl
         Implements Control
         Implements System.ComponentModel.ISupportInitialize
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
@@ -2932,7 +2935,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -3126,7 +3129,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -3364,7 +3367,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Private _borderWidth As BorderWidth
 
         ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -3575,6 +3578,7 @@ Namespace Global.Gizmox.WebGUI.Forms
     Public Class MonthCalendar
         Inherits SWF.MonthCalendar
         Implements Control
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
@@ -3765,7 +3769,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
-        Public Property BorderStyle As BorderStyle
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property CustomStyle As String = ""
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
@@ -3943,7 +3947,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
-        Public Property BorderStyle As BorderStyle
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
@@ -4120,7 +4124,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
-        Public Property BorderStyle As BorderStyle
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         Private _firstDay As Day = Day.Default
@@ -4333,7 +4337,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -4544,7 +4548,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Private _borderStyle As BorderStyle
         ''' <summary>The border; WinForms draws the nearest of its own three.</summary>
-        Public Shadows Property BorderStyle As BorderStyle
+        Public Shadows Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -4909,7 +4913,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Private _borderWidth As BorderWidth
 
         ''' <summary>The border, drawn in BorderColor and BorderWidth when they are given, else as the nearest WinForms border.</summary>
-        Public Property BorderStyle As BorderStyle
+        Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
             Get
                 Return _borderStyle
             End Get
@@ -5521,6 +5525,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Sub SendToBack()
         Sub BringToFront()
         Function Focus() As Boolean
+        Property BorderStyle As BorderStyle
         Property CustomTemplate As String
         Sub ForceApply()
         Sub UnregisterClientAction()

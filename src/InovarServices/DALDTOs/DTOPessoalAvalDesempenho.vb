@@ -9,7 +9,14 @@ Namespace Global.InovarServices.DALDTOs
         Public Property _AvaliacaoQuantitativa As Double
         Public Property _DataAvaliacao As Date = Date.Today
         Public Property _EscalaoAtual As String = ""
-        Public Property _MobilizaEscalao As String = ""
+        ''' <summary>The steps (index) the evaluation lets the teacher move to, each with its date (table PessoalAvalDesempenhoMobilizaEsc).</summary>
+        Public Property _MobilizaEscalao As New List(Of DTOPessoalAvalDesempenhoMobilizaEsc)
+        ''' <summary>The grade's text (_Avaliacao).</summary>
+        Public ReadOnly Property _DescricaoAvaliacao As String
+            Get
+                Return _Avaliacao
+            End Get
+        End Property
     End Class
 
 End Namespace

@@ -165,6 +165,7 @@ Namespace Global.InovarServices.Pessoal
             Next
             GravaLista("PessoalDescendentes", "Pk_PessoalDescendentes", "PK_PessoalDescendentes", id, Descendentes)
             GravaLista("PessoalAvaliacaoDesempenho", "Pk_PessoalAvalDesempenho", "_PKPessoalAvalDesempenho", id, AvalDesempenho)
+            PessoalServiceNew.GravaMobilizaEscalao(AvalDesempenho)
             GravaLista("PessoalAulasObservadas", "Pk_PessoalAulasObservada", "_PKPessoalAulaOBS", id, AulasObservadas)
             Return id
         End Function

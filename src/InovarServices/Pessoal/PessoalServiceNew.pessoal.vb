@@ -7,7 +7,9 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>The staff member's performance evaluations, by school year.</summary>
         Public Function GetPessoalAvaliacaoDesempenho(IDFuncionario As Integer) As List(Of DTOPessoalAvalDesempenho)
-            Return PessoalService.LeLista(Of DTOPessoalAvalDesempenho)("PessoalAvaliacaoDesempenho", "Pk_PessoalAvalDesempenho", "_PKPessoalAvalDesempenho", IDFuncionario, "_AnoLetivo")
+            Dim l = PessoalService.LeLista(Of DTOPessoalAvalDesempenho)("PessoalAvaliacaoDesempenho", "Pk_PessoalAvalDesempenho", "_PKPessoalAvalDesempenho", IDFuncionario, "_AnoLetivo")
+            LeMobilizaEscalao(l)
+            Return l
         End Function
 
         ''' <summary>The staff member's observed lessons, by date.</summary>
@@ -55,6 +57,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>Saves a performance evaluation of the staff member (key 0: a new one).</summary>
         Public Sub GravaPessoalAvaliacaoDesempenho(IDFuncionario As Integer, Avaliacao As DTOPessoalAvalDesempenho)
             PessoalService.GravaItem("PessoalAvaliacaoDesempenho", "Pk_PessoalAvalDesempenho", "_PKPessoalAvalDesempenho", IDFuncionario, Avaliacao)
+            GravaMobilizaEscalao(New List(Of DTOPessoalAvalDesempenho) From {Avaliacao})
         End Sub
 
         Public Sub ApagaPessoalAvaliacaoDesempenho(PK As Integer)
