@@ -9,7 +9,8 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>
         ''' The holiday map of a civil year: table 0 a line per staff member and holiday day, table 1 the days per staff member.
-        ''' With SoListaPK only the staff of LPK; IDCategoria 1/2 keeps teachers/non-teaching staff. A period other than
+        ''' With SoListaPK only the staff of LPK, else the non-teaching staff (PE086) of the category (FK_CategoriaProfissional) and
+        ''' school (FK_EscolaLecciona) chosen, 0 for all. A period other than
         ''' 1900-01-01 limits the days to it.
         ''' </summary>
         Public Function PrintMapa086(AnoCivil As Integer, IDCategoria As Integer, PKEscolaImpressao As Integer, LPK As List(Of Integer), SoListaPK As Boolean,
@@ -21,8 +22,8 @@ Namespace Global.InovarServices.Pessoal
                 "SELECT p.Numproc AS Processo, p.Nome, IF(p.Docente = 'S', 'Docente', 'Não Docente') AS Categoria, DATE(ff.Data_Falta) AS Data, f.Letra AS Tipo, " &
                 "IF(COALESCE(ff.MeioDia, 0) = 1, 0.5, 1) AS Dias FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario " &
                 "JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta WHERE f.Letra IN (" & letras & ") AND YEAR(ff.Data_Falta) = @ano " &
-                "AND (@cat NOT IN (1, 2) OR p.Docente = IF(@cat = 1, 'S', 'N'))" & filtroPK & periodo & " ORDER BY p.Nome, ff.Data_Falta",
-                SQL.Parameter("ano", AnoCivil), SQL.Parameter("cat", IDCategoria), SQL.Parameter("d1", DataInicio.Date), SQL.Parameter("d2", DataFim.Date))
+                "AND (@cat = 0 OR p.FK_CategoriaProfissional = @cat) AND (@escola = 0 OR p.FK_EscolaLecciona = @escola)" & If(SoListaPK, "", " AND p.Docente = 'N'") & filtroPK & periodo & " ORDER BY p.Nome, ff.Data_Falta",
+                SQL.Parameter("ano", AnoCivil), SQL.Parameter("cat", IDCategoria), SQL.Parameter("escola", PKEscolaImpressao), SQL.Parameter("d1", DataInicio.Date), SQL.Parameter("d2", DataFim.Date))
             dt.TableName = "MapaFerias"
             Dim resumo As New DataTable("ResumoFerias")
             resumo.Columns.Add("Processo", GetType(String))
