@@ -11,3 +11,6 @@ CREATE TABLE IF NOT EXISTS `NotasReceita` (
   `FF` INT NOT NULL,
   `Valor` DECIMAL(18,2) NOT NULL DEFAULT 0
 );
+
+-- An ADM file line entered by hand in JADM (PEADMex's "Registo Manual").
+ALTER TABLE `FicheiroADMLinhas` ADD COLUMN IF NOT EXISTS `RegistoManual` TINYINT(1) NOT NULL DEFAULT 0;

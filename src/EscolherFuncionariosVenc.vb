@@ -12,7 +12,7 @@ Public Class EscolherFuncionariosVenc
     Inherits InovarMais.Core.Web.FormBase
 
     ''' <summary>
-    ''' L maps each ticked PK_Vencimento to whether its Nome_Vinculo is "S". FF is 0 when no funding
+    ''' L maps each ticked staff member (FK_Pessoal) to whether its Nome_Vinculo is "S". FF is 0 when no funding
     ''' source is chosen or "&lt;Todas&gt;" is chosen.
     ''' </summary>
     Public Event PodeImprimir(ByVal L As System.Collections.Generic.Dictionary(Of Integer, Boolean), ByVal FF As Integer, ByVal Ano As Integer, ByVal Mes As Integer,
@@ -24,7 +24,7 @@ Public Class EscolherFuncionariosVenc
 
     Private LVenc As New List(Of DALDTOs.DTOVencimentosDadosFunc)
     ''' <summary>
-    ''' Group PK to the PK_Vencimento values of its members, stored as strings. Rebuilt each time
+    ''' Group PK to the FK_Pessoal values of its members, stored as strings. Rebuilt each time
     ''' the group combo is refilled.
     ''' </summary>
     Private _ListaGrupos As New Dictionary(Of Int32, List(Of String))
@@ -157,7 +157,7 @@ Public Class EscolherFuncionariosVenc
             End If
 
             ' Only the row for idFuncionario starts ticked.
-            PodeAdicionar = (item.PK_Vencimento = idFuncionario)
+            PodeAdicionar = (item.FK_Pessoal = idFuncionario)
 
             Me.DGListaProfessores.Rows.Add(item.Indice_Vencimento, item.Nome_Pessoal, item.Nome_Vinculo, PodeAdicionar)
             ' Later code reads the DTO back from the row Tag to find PK_Vencimento.
@@ -168,7 +168,7 @@ Public Class EscolherFuncionariosVenc
         ' leaves the group combo as it was.
         If Me.DGListaProfessores.Rows.Count <> 0 Then
             For Each drv As DataGridViewRow In Me.DGListaProfessores.Rows
-                If CType(drv.Tag, DALDTOs.DTOVencimentosDadosFunc).PK_Vencimento = idFuncionario Then
+                If CType(drv.Tag, DALDTOs.DTOVencimentosDadosFunc).FK_Pessoal = idFuncionario Then
                     Me.DGListaProfessores.MoveRowAndSelect(drv.Index, 0)
                     Exit Sub
                 End If
@@ -264,8 +264,7 @@ Public Class EscolherFuncionariosVenc
             ' Column 3 is dgtImprimir, from the column order set in the designer.
             If CBool(item.Cells(3).Value) Then
                 Dim q As DALDTOs.DTOVencimentosDadosFunc = CType(item.Tag, DALDTOs.DTOVencimentosDadosFunc)
-                ' Add throws if two ticked rows share a PK_Vencimento.
-                ListaF.Add(q.PK_Vencimento, (q.Nome_Vinculo = "S"))
+                ListaF(q.FK_Pessoal) = (q.Nome_Vinculo = "S")
             End If
         Next
 
@@ -370,7 +369,7 @@ Public Class EscolherFuncionariosVenc
 
             q = CType(item.Tag, DALDTOs.DTOVencimentosDadosFunc)
             ' Applying a group replaces the whole selection: rows outside the group are unticked.
-            If ListaRegistos.Contains(CStr(q.PK_Vencimento)) Then
+            If ListaRegistos.Contains(CStr(q.FK_Pessoal)) Then
                 item.Cells(dgtImprimir.Name).Value = True
             Else
                 item.Cells(dgtImprimir.Name).Value = False
@@ -397,7 +396,7 @@ Public Class EscolherFuncionariosVenc
             If CBool(item.Cells(dgtImprimir.Name).Value) = True Then
                 Dim q As DALDTOs.DTOVencimentosDadosFunc = CType(item.Tag, DALDTOs.DTOVencimentosDadosFunc)
                 ' Stored as strings to match the format of the group lists in _ListaGrupos.
-                L.Add(CStr(q.PK_Vencimento))
+                L.Add(CStr(q.FK_Pessoal))
             End If
         Next
         Return L

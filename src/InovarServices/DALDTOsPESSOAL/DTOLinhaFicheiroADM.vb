@@ -27,6 +27,7 @@ Namespace Global.InovarServices.DALDTOsPESSOAL
         Public Property _DescontoFinal As Double
         Public Property _TaxaBeneficiario As Double
         Public Property _AlteracaoManual As Boolean
+        Public Property _RegistoManual As Boolean
 
     End Class
 

@@ -9,7 +9,7 @@ Namespace Global.InovarServices.Pessoal
 
         Private Shared ReadOnly Colunas As String() = {"Numero_Processo", "Nome_Beneficiario", "NIF_Beneficiario", "NISS_Beneficiario", "NCGA_Beneficiario", "NUB_Beneficiario", "AnoMes_Reporte",
             "Tipo_Movimento", "Tipo_Transferencia", "NIPC_Transferencia", "Data_Transferencia", "Fonte_Financiamento", "Remun111_Valor", "Remun123_Valor", "Remun242_Valor", "Remuneracao_Final",
-            "Desconto111_Valor", "Desconto123_Valor", "Desconto242_Valor", "Desconto_Final", "Taxa_Beneficiario", "AlteracaoManual"}
+            "Desconto111_Valor", "Desconto123_Valor", "Desconto242_Valor", "Desconto_Final", "Taxa_Beneficiario", "AlteracaoManual", "RegistoManual"}
 
         ''' <summary>The DTO property of a column: Nome_Beneficiario → _NomeBeneficiario, Remun111_Valor → _Remun111Valor.</summary>
         Private Shared Function Propriedade(Coluna As String) As String
@@ -52,6 +52,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>Saves a line of the file (a new one when its key is 0) and returns its key.</summary>
         Public Function GravaLinhaFicheiroADM(PK_Ficheiro As Integer, L As DTOLinhaFicheiroADM, Manual As Boolean, LogUtilizador As String) As Integer
             If Manual Then L._AlteracaoManual = True
+            If Manual AndAlso L._PKLinhaFicheiroADM = 0 Then L._RegistoManual = True
             Dim ps As New List(Of MySqlConnector.MySqlParameter) From {SQL.Parameter("pk", L._PKLinhaFicheiroADM), SQL.Parameter("f", PK_Ficheiro), SQL.Parameter("p", L._FKPessoal)}
             ps.AddRange(Colunas.Select(Function(c) SQL.Parameter(c, CallByName(L, Propriedade(c), CallType.Get))))
             If L._PKLinhaFicheiroADM > 0 Then
