@@ -201,3 +201,65 @@ ALTER TABLE `Pessoal` ADD COLUMN IF NOT EXISTS `ExportarParaSIGA` TINYINT(1) NUL
 -- The school's address notices are sent from, and who gets the notices (Diversos » Configurações changes both).
 UPDATE `Escola` SET `Email` = 'escola@escola.example' WHERE `PK_Escola` = 1 AND `Email` IS NULL;
 UPDATE `Config` SET `EmailsParaComunicacaoFaltas` = 'direcao@escola.example' WHERE `EmailsParaComunicacaoFaltas` IS NULL;
+
+-- Workers' exits sent to SIOE (JAddSaidaTrabalhador): the sub-motives of each cessation motive and the exits saved.
+CREATE TABLE IF NOT EXISTS `SubMotivosCessacaoFuncoes` (
+  `PK_SubMotivoCessacao` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_MotivoCessacaoFuncoes` INT NOT NULL,
+  `SubMotivo` VARCHAR(150) NOT NULL
+);
+INSERT INTO `SubMotivosCessacaoFuncoes` (`FK_MotivoCessacaoFuncoes`, `SubMotivo`)
+  SELECT m.`PK_MotivoCessacaoFuncoes`, 'Outro' FROM `MotivosCessacaoFuncoes` m
+  WHERE NOT EXISTS (SELECT 1 FROM `SubMotivosCessacaoFuncoes` s WHERE s.`FK_MotivoCessacaoFuncoes` = m.`PK_MotivoCessacaoFuncoes`);
+CREATE TABLE IF NOT EXISTS `SaidasTrabalhadorSIOE` (
+  `Id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `NIF` VARCHAR(20) NULL,
+  `DataSaida` DATE NOT NULL,
+  `MotivoSaida` INT NOT NULL,
+  `SubMotivoSaida` INT NOT NULL,
+  `DataEntrada` DATE NULL,
+  `CodigoSIOE` VARCHAR(50) NULL,
+  `Designacao` VARCHAR(255) NULL,
+  `LogUser` VARCHAR(255) NULL
+);
+
+-- The kinds of a staff member's documents (JAdicionarFicheiros, JTipoCategoriaDocumento); Ativo: offered for new documents.
+CREATE TABLE IF NOT EXISTS `TipoCategoriaDocumento` (
+  `PK_TipoCategoriaDocumento` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `CategoriaDocumento` VARCHAR(255) NOT NULL,
+  `Ativo` TINYINT(1) NOT NULL DEFAULT 1
+);
+
+-- The process-number prefixes of the staff exported to SIGE 3.0 (JExportaSige3).
+ALTER TABLE `Config`
+  ADD COLUMN IF NOT EXISTS `PrefixoProcessoSigeD` VARCHAR(20) NULL,
+  ADD COLUMN IF NOT EXISTS `PrefixoProcessoSigeND` VARCHAR(20) NULL;
+
+-- The access-control checks for absences (JFaltasProgramaExternoSIGE): each run, and the days already turned into absences.
+CREATE TABLE IF NOT EXISTS `LogControloAcessosSIGE` (
+  `PK` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Data` DATETIME NOT NULL,
+  `DataInicio` DATE NOT NULL,
+  `DataFim` DATE NOT NULL,
+  `EndPoint` VARCHAR(255) NULL,
+  `Erro` TINYINT(1) NOT NULL,
+  `Mensagem` TEXT NULL,
+  `LogUser` VARCHAR(255) NULL
+);
+CREATE TABLE IF NOT EXISTS `LogControloAcessosSIGETratados` (
+  `PK` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_Pessoal` INT NOT NULL,
+  `Dia` DATE NOT NULL,
+  `Hora` VARCHAR(50) NULL,
+  `UltimaEntrada` VARCHAR(10) NULL,
+  `UltimaSaida` VARCHAR(10) NULL,
+  `Data` DATETIME NOT NULL,
+  `LogUser` VARCHAR(255) NULL
+);
+
+-- The school's professional courses and whether their lesson summaries carry hours (JFaltasProgramaExternoSIGE).
+ALTER TABLE `Config`
+  ADD COLUMN IF NOT EXISTS `TemProfissional` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `ProfissionalSumariosHoraInicioFim` TINYINT(1) NULL;

@@ -31,7 +31,7 @@ Public Class JAddSaidaTrabalhador
         _ano = ano
         _mes = mes
 
-        _userIp = EnsinoBasico.UtilService.BuildBySubSonic(ConstroiNomeUtilizadorParaLOGS(), UserHelper.GetCallerIp(Context), 50)
+        _userIp = InovarServices.GLOBAL_.UtilService.BuildBySubSonic(ConstroiNomeUtilizadorParaLOGS(), UserHelper.GetCallerIp(Context), 50)
 
         FillComboMotivos()
     End Sub

@@ -5496,8 +5496,13 @@ Namespace Global.Gizmox.WebGUI.Forms
     End Interface
 
     ''' <summary>What every control of a screen has; each control of the stand-in implements it.</summary>
+    ''' <summary>A component the client redraws on Update(); every control is one.</summary>
+    Public Interface RegisteredComponent
+        Sub Update()
+    End Interface
+
     Public Interface Control
-        Inherits ComponentBase
+        Inherits ComponentBase, RegisteredComponent
         Property Enabled As Boolean
         Property Visible As Boolean
         Property Text As String
@@ -5517,7 +5522,6 @@ Namespace Global.Gizmox.WebGUI.Forms
         Property Location As System.Drawing.Point
         Property Font As System.Drawing.Font
         Sub Dispose()
-        Sub Update()
         Sub SendToBack()
         Sub BringToFront()
         Function Focus() As Boolean

@@ -7,6 +7,8 @@ Namespace Global.ServidoresLocais
         Inherits ServidorLocal
         ''' <summary>The accesses received: (NIF, when, access point, direction).</summary>
         Public ReadOnly Acessos As New List(Of Tuple(Of String, Date, String, String))
+        ''' <summary>The staff received, by NIF (the last one sent wins).</summary>
+        Public ReadOnly Pessoal As New Dictionary(Of String, JObject)
 
         Public Sub New(endereco As String)
             MyBase.New(endereco, "SIGE")
@@ -32,6 +34,13 @@ Namespace Global.ServidoresLocais
                     End Try
                     If CStr(a("sentido")) <> "Entrada" AndAlso CStr(a("sentido")) <> "Saída" Then Return Erro("Sentido inválido")
                     Acessos.Add(Tuple.Create(CStr(a("nif")), d, CStr(a("pontoAcesso")), CStr(a("sentido"))))
+                    Return Tuple.Create(200, "application/json; charset=utf-8", "{}")
+                End If
+                If p.Metodo = "POST" AndAlso caminho = "/api/pessoal" Then
+                    Dim f = JObject.Parse(p.Texto)
+                    If CStr(f("nif")).Length <> 9 Then Return Erro("NIF inválido")
+                    If Trim(CStr(f("processo"))) = "" OrElse Trim(CStr(f("nome"))) = "" Then Return Erro("Processo e nome obrigatórios")
+                    Pessoal(CStr(f("nif"))) = f
                     Return Tuple.Create(200, "application/json; charset=utf-8", "{}")
                 End If
                 If p.Metodo = "GET" AndAlso caminho = "/api/assiduidade" Then

@@ -10,6 +10,12 @@ Namespace Global.InovarServices.GLOBAL_
             Return CDate(d)
         End Function
 
+        ''' <summary>Who made a change, as the log columns keep it: "user (ip)", cut to the column's size.</summary>
+        Public Shared Function BuildBySubSonic(Utilizador As String, IP As String, Tamanho As Integer) As String
+            Dim s = If(Trim(IP) = "" OrElse Utilizador.Contains("(" & IP & ")"), Utilizador, Utilizador & " (" & IP & ")")
+            Return If(s.Length > Tamanho, s.Substring(0, Tamanho), s)
+        End Function
+
     End Class
 
 End Namespace

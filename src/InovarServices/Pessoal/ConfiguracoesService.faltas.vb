@@ -17,6 +17,17 @@ Namespace Global.InovarServices.Pessoal
             Return GetUtilizadoresDespachoFaltas(IDEscola).Any(Function(u) u._FKUtilizador = PKUtilizador)
         End Function
 
+        ''' <summary>The process-number prefixes of the teachers and of the non-teaching staff exported to SIGE 3.0.</summary>
+        Public Function GetPrefixoProcessoExportarSige() As Tuple(Of String, String)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT PrefixoProcessoSigeD, PrefixoProcessoSigeND FROM Config WHERE Pk_Config = 1")
+            If dt.Rows.Count = 0 Then Return Tuple.Create("", "")
+            Return Tuple.Create(FaltasService.Txt(dt.Rows(0), "PrefixoProcessoSigeD"), FaltasService.Txt(dt.Rows(0), "PrefixoProcessoSigeND"))
+        End Function
+
+        Public Sub SavePrefixoProcessoExportarSige(PrefixoD As String, PrefixoND As String, LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET PrefixoProcessoSigeD = @d, PrefixoProcessoSigeND = @nd WHERE Pk_Config = 1", SQL.Parameter("d", Trim(PrefixoD)), SQL.Parameter("nd", Trim(PrefixoND)))
+        End Sub
+
     End Class
 
 End Namespace

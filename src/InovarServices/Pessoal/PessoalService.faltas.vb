@@ -25,6 +25,13 @@ Namespace Global.InovarServices.Pessoal
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, Nome FROM Pessoal WHERE Docente = 'S' ORDER BY Nome").Rows.Cast(Of DataRow).ToDictionary(Function(r) CInt(r(0)), Function(r) FaltasService.Txt(r, "Nome"))
         End Function
 
+        ''' <summary>The NIFs of these staff members (those with one).</summary>
+        Public Function GetListaPKPessoalPeloNIF(PKsPessoal As List(Of Integer)) As List(Of String)
+            If PKsPessoal.Count = 0 Then Return New List(Of String)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT NumContribuinte FROM Pessoal WHERE PK_Pessoal IN (" & String.Join(",", PKsPessoal.Select(Function(p) CInt(p))) & ") AND COALESCE(NumContribuinte, '') <> ''").
+                Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToList
+        End Function
+
     End Class
 
 End Namespace

@@ -1,4 +1,4 @@
-' Starts the local stand-ins of the outside services (SIOE, IGEFE, SIGA, SIGE access control) on the addresses the program's settings name, for a run of the program (start.sh).
+' Starts the local stand-ins of the outside services (SIOE, IGEFE, SIGA, SIGE access control, lesson summaries) on the addresses the program's settings name, for a run of the program (start.sh).
 Imports System.Configuration
 
 Module Arranque
@@ -10,11 +10,12 @@ Module Arranque
             New ServidoresLocais.ServidorSIOE(cfg("SIOEPublicServiceUrl").Value),
             New ServidoresLocais.ServidorIGEFE(cfg("IGEFEUrl").Value),
             New ServidoresLocais.ServidorSIGA(cfg("SIGA_UrlBase").Value),
-            New ServidoresLocais.ServidorSIGE(cfg("SIGEUrl").Value)}
+            New ServidoresLocais.ServidorSIGE(cfg("SIGEUrl").Value),
+            New ServidoresLocais.ServidorSumarios(cfg("SumariosUrl").Value)}
         For Each s In servidores
             s.Start()
         Next
-        Console.WriteLine("SIOE " & cfg("SIOEPublicServiceUrl").Value & ", IGEFE " & cfg("IGEFEUrl").Value & ", SIGA " & cfg("SIGA_UrlBase").Value & ", SIGE " & cfg("SIGEUrl").Value)
+        Console.WriteLine("SIOE " & cfg("SIOEPublicServiceUrl").Value & ", IGEFE " & cfg("IGEFEUrl").Value & ", SIGA " & cfg("SIGA_UrlBase").Value & ", SIGE " & cfg("SIGEUrl").Value & ", sumários " & cfg("SumariosUrl").Value)
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 
