@@ -167,6 +167,11 @@ Public Class Utils
         Throw New InvalidCastException("Data inválida: '" & CStr(Data) & "'")
     End Function
 
+    ''' <summary>The date day first, as the date boxes show it: "31-08-2024".</summary>
+    Public Shared Function CDateddMMyyyy(ByVal Data As Date) As String
+        Return Data.ToString("dd-MM-yyyy", CultureInfo.InvariantCulture)
+    End Function
+
     Private Shared Function TentaConverterData(ByVal Texto As String, ByRef Data As Date) As Boolean
         Return Date.TryParseExact(Trim(Texto), FormatosData, CultureInfo.InvariantCulture, DateTimeStyles.None, Data)
     End Function
