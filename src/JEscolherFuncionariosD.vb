@@ -20,9 +20,10 @@ Public Class JEscolherFuncionariosD
         Controls.AddRange({LstPessoal, ChkTodos, ChkWord, BtImprimir})
     End Sub
 
-    Public Sub PopulateForm(ByVal IdFuncionario As Integer, ByVal MostraWord As Boolean)
+    ''' <summary>Tipo 2 lists the non-teaching staff instead (JEscolherFuncionariosND).</summary>
+    Public Sub PopulateForm(ByVal IdFuncionario As Integer, ByVal MostraWord As Boolean, Optional ByVal Tipo As Integer = 1)
         ChkWord.Visible = MostraWord
-        _Pessoal = New PessoalService().DaListaPessoal(True, 1)
+        _Pessoal = New PessoalService().DaListaPessoal(True, Tipo)
         LstPessoal.Items.Clear()
         For Each p In _Pessoal
             LstPessoal.Items.Add(p.NumProcesso & " - " & p.Nome, p.PK_Pessoal = IdFuncionario)

@@ -1,46 +1,18 @@
-Imports Gizmox.WebGUI.Forms
 Imports InovarServices.DALDTOs
-Imports InovarServices.Pessoal
 
-''' <summary>Asks which non-teaching staff a report covers (the one chosen on the screen behind comes checked).</summary>
+''' <summary>Asks which non-teaching staff a report covers (the one chosen on the screen behind comes checked): the teachers' chooser over the non-teaching staff.</summary>
 Public Class JEscolherFuncionariosND
-    Inherits InovarMais.Core.Web.FormBase
+    Inherits JEscolherFuncionariosD
 
-    Friend WithEvents LstPessoal As New CheckedListBox With {.Left = 10, .Top = 10, .Width = 360, .Height = 260, .CheckOnClick = True}
-    Friend WithEvents ChkTodos As New CheckBox With {.Left = 10, .Top = 276, .Width = 100, .Text = "Todos"}
-    Friend WithEvents BtImprimir As New Button With {.Left = 290, .Top = 276, .Width = 80, .Text = "Imprimir"}
-    Private _Pessoal As New List(Of DTOListaPessoal)
-
-    Event PodeImprimir(ByVal ListaPessoal As List(Of DTOListaPessoal))
+    Shadows Event PodeImprimir(ByVal ListaPessoal As List(Of DTOListaPessoal))
 
     Public Sub New()
         Text = "Escolher Não Docentes"
-        ClientSize = New Size(380, 310)
-        Controls.AddRange({LstPessoal, ChkTodos, BtImprimir})
+        AddHandler MyBase.PodeImprimir, Sub(Lista As List(Of DTOListaPessoal), ImpWord As Boolean) RaiseEvent PodeImprimir(Lista)
     End Sub
 
-    Public Sub PopulateForm(ByVal IdFuncionario As Integer)
-        _Pessoal = New PessoalService().DaListaPessoal(True, 2)
-        LstPessoal.Items.Clear()
-        For Each p In _Pessoal
-            LstPessoal.Items.Add(p.NumProcesso & " - " & p.Nome, p.PK_Pessoal = IdFuncionario)
-        Next
-    End Sub
-
-    Private Sub ChkTodos_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkTodos.CheckedChanged
-        For i = 0 To LstPessoal.Items.Count - 1
-            LstPessoal.SetItemChecked(i, ChkTodos.Checked)
-        Next
-    End Sub
-
-    Private Sub BtImprimir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtImprimir.Click
-        Dim Escolhidos = LstPessoal.CheckedIndices.Cast(Of Integer).Select(Function(i) _Pessoal(i)).ToList
-        If Escolhidos.Count = 0 Then
-            MostraMessageBox("Impressões", "Não indicou nenhum funcionário")
-            Exit Sub
-        End If
-        Close()
-        RaiseEvent PodeImprimir(Escolhidos)
+    Public Overloads Sub PopulateForm(ByVal IdFuncionario As Integer)
+        PopulateForm(IdFuncionario, False, 2)
     End Sub
 
 End Class

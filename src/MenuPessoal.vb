@@ -68,6 +68,7 @@ Public Class MenuPessoal
 
     Private Sub AbreFicha(IDFuncionario As Integer)
         Cursor = Cursors.WaitCursor
+        ReportingHelper.Reporting_PK_Pessoal_ListaPessoal = IDFuncionario
         TabPPessoal1.AnoCivil = UserHelper.AnoCivilAtivoNaSessao
         TabPPessoal1.Anolectivo = Anolectivo
         TabPPessoal1.PopulateForm(IDFuncionario, False)

@@ -1,8 +1,15 @@
+Imports System.Configuration
+Imports System.IO
+Imports System.Reflection
+Imports System.Web
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Imports DocumentFormat.OpenXml.Packaging
+Imports InovarMais.Core
 Imports UglyToad.PdfPig
+Imports WinForms = System.Windows.Forms
 
+<Collection("Sessao")>
 Public Class ReportsTests
 
     ''' <summary>PE01 fills its report so: logos and school in the header, the rows, formulas in the report and its footer.</summary>
@@ -81,4 +88,219 @@ Public Class ReportsTests
             Assert.Throws(Of InvalidArgumentException)(Sub() Rpt.Subreports("RegBioLicenca.rpt").Database.Tables(0).SetDataSource(New DataTable))
         End Using
     End Sub
+
+#Region "The staff menu's report bar (BarraImpressoesIdentificacao)"
+
+    Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
+        Return DirectCast(ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(ecra), T)
+    End Function
+
+    Private Shared Sub Clica(ecra As Object, nome As String)
+        GetType(WinForms.Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Campo(Of Object)(ecra, nome), {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A record as the staff screens save it, with the columns given; returns its key.</summary>
+    Private Shared Function Ficha(nome As String, docente As String, Optional colunas As String = "") As Integer
+        Dim pk = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc, _GrauIncapacidade) VALUES (@n, @d, 901, 0); SELECT LAST_INSERT_ID()",
+                            SQL.Parameter("n", nome), SQL.Parameter("d", docente)).Rows(0)(0))
+        If colunas <> "" Then SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET " & colunas & " WHERE PK_Pessoal = @pk", SQL.Parameter("pk", pk))
+        Return pk
+    End Function
+
+    Private Shared Sub Ferias(pk As Integer, ParamArray dias As Date())
+        For Each d In dias
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta) VALUES (@pk, 56, @d)", SQL.Parameter("pk", pk), SQL.Parameter("d", d))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The administrator signs in, opens the staff menu and picks the record from its list, then presses the report bar's button;
+    ''' returns the dialog it opened (or Nothing), after emptying the downloads folder of the file the report will send.
+    ''' </summary>
+    Private Shared Function Botao(pk As Integer, botaoNaBarra As String, ficheiro As String) As WinForms.Form
+        HttpContext.Current = Programa.CriaContexto()
+        Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
+        Call New IdentificaPessoal().PopulateForm()
+        Dim Menu As New MenuPessoal
+        Menu.PopulateForm()
+        Dim Grelha = Campo(Of WinForms.DataGridView)(Menu, "DGListaProfessores")
+        Dim Linha = Grelha.Rows.Cast(Of WinForms.DataGridViewRow).Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk).Index
+        GetType(WinForms.DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Grelha, {New WinForms.DataGridViewCellEventArgs(1, Linha)})
+        Dim Antes = WinForms.Application.OpenForms.Count
+        _Mensagens = WinForms.Application.OpenForms.OfType(Of MyOKMessageBox)().Count()
+        Dim f = Transferido(ficheiro)
+        If File.Exists(f) Then File.Delete(f)
+        Clica(Campo(Of Object)(Campo(Of Object)(Menu, "BarraImpressoesIdentificacao1"), botaoNaBarra), "cmdReport")
+        Return If(WinForms.Application.OpenForms.Count > Antes, WinForms.Application.OpenForms(WinForms.Application.OpenForms.Count - 1), Nothing)
+    End Function
+
+    Private Shared _Mensagens As Integer
+
+    ''' <summary>Lets the report's background task end (its end runs on the screen's thread): until the file is there or a message is shown.</summary>
+    Private Shared Function Espera(nome As String) As Boolean
+        Dim Fim = Date.Now.AddSeconds(30)
+        Do Until File.Exists(Transferido(nome)) OrElse WinForms.Application.OpenForms.OfType(Of MyOKMessageBox)().Count() > _Mensagens OrElse Date.Now > Fim
+            WinForms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return File.Exists(Transferido(nome))
+    End Function
+
+    Private Shared Function Transferido(nome As String) As String
+        Return Path.Combine(Path.GetFullPath(Path.Combine(Environment.CurrentDirectory, ConfigurationManager.AppSettings("PastaDownloads"))), nome)
+    End Function
+
+    Private Shared Function Pdf(nome As String) As String
+        Assert.True(Espera(nome), WinForms.Application.OpenForms.OfType(Of MyOKMessageBox)().LastOrDefault()?.ConteudoMensagem)
+        Using Doc = PdfDocument.Open(Transferido(nome))
+            Return String.Join(" ", Doc.GetPages().Select(Function(p) p.Text)).Replace(" ", "")
+        End Using
+    End Function
+
+    Private Shared Function Xls(nome As String) As List(Of String)
+        Assert.True(Espera(nome), WinForms.Application.OpenForms.OfType(Of MyOKMessageBox)().LastOrDefault()?.ConteudoMensagem)
+        Using f = File.OpenRead(Transferido(nome))
+            Dim Folha = New NPOI.HSSF.UserModel.HSSFWorkbook(f).GetSheetAt(0)
+            Return Enumerable.Range(0, Folha.LastRowNum + 1).Select(Function(i) Folha.GetRow(i)).Where(Function(r) r IsNot Nothing).
+                Select(Function(r) String.Join("|", r.Cells.Select(Function(c) c.ToString()))).ToList()
+        End Using
+    End Function
+
+    ''' <summary>The message box last shown.</summary>
+    Private Shared Function Mensagem() As String
+        Return WinForms.Application.OpenForms.OfType(Of MyOKMessageBox)().Last().ConteudoMensagem
+    End Function
+
+    ''' <summary>PE010 for the staff member picked in the menu (ticked in the chooser): the absences between the dates chosen, not those outside.</summary>
+    <Fact>
+    Public Sub PE010_FaltasEntreDatas_DoFuncionarioEscolhido()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Ana " & Marca, "S")
+        Dim Tipo = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Faltas (Letra, Descr) VALUES (@l, @d); SELECT LAST_INSERT_ID()", SQL.Parameter("l", "X" & Marca.Substring(0, 3)), SQL.Parameter("d", "Doença " & Marca)).Rows(0)(0))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta) VALUES (@pk, @t, '2026-11-03'), (@pk, @t, '2026-11-04'), (@pk, @t, '2026-10-01')",
+              SQL.Parameter("pk", pk), SQL.Parameter("t", Tipo))
+
+        Dim Dlg = Botao(pk, "PE010", "PE010.pdf")
+        Campo(Of WinForms.DateTimePicker)(Dlg, "dtpDataInicio").Value = New Date(2026, 11, 1)
+        Clica(Dlg, "btImprimir")
+
+        Dim Texto = Pdf("PE010.pdf")
+        Assert.Contains("Ana" & Marca, Texto)
+        Assert.Contains("03-11-2026", Texto)
+        Assert.Contains("04-11-2026", Texto)
+        Assert.DoesNotContain("01-10-2026", Texto)
+    End Sub
+
+    ''' <summary>PE012: the weekly timetable of the non-teaching staff member picked, morning and afternoon slots as the grid's rows; one with no timetable gives the no-data message.</summary>
+    <Fact>
+    Public Sub PE012_HorarioNaoDocente()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Rui " & Marca, "N")
+        Dim Servico As New InovarServices.Pessoal.PessoalServiceNew
+        Servico.GravaHorarioPessoalNaoDocente(pk, 1, "08:30", "12:30", "13:30", "17:00")
+        Servico.GravaHorarioPessoalNaoDocente(pk, 3, "09:00", "13:00", "", "")
+
+        Clica(Botao(pk, "PE0121", "PE012.pdf"), "BtImprimir")
+
+        Dim Texto = Pdf("PE012.pdf")
+        For Each Esperado In {"Rui" & Marca, "08:30-12:30", "13:30-17:00", "09:00-13:00"}
+            Assert.Contains(Esperado, Texto)
+        Next
+
+        Dim SemHorario = Ficha("Eva " & Marca, "N")
+        Clica(Botao(SemHorario, "PE0121", "PE012.pdf"), "BtImprimir")
+        Assert.False(Espera("PE012.pdf"))
+        Assert.Equal("Não existem dados para imprimir", Mensagem())
+    End Sub
+
+    ''' <summary>PE086: the non-teaching staff's holiday map of the category chosen; other categories and teachers are left out.</summary>
+    <Fact>
+    Public Sub PE086_MapaFeriasNaoDocentes_DaCategoria()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim Ano = Date.Today.Year
+        Dim Ema = Ficha("Ema " & Marca, "N", "FK_CategoriaProfissional = 21")
+        Dim Ivo = Ficha("Ivo " & Marca, "N", "FK_CategoriaProfissional = 20")
+        Dim Teo = Ficha("Teo " & Marca, "S", "FK_CategoriaProfissional = 21")
+        Ferias(Ema, New Date(Ano, 8, 3), New Date(Ano, 8, 4))
+        Ferias(Ivo, New Date(Ano, 8, 5))
+        Ferias(Teo, New Date(Ano, 8, 6))
+
+        Dim Dlg = Botao(Ema, "PE0861", "PE086.pdf")
+        Campo(Of WinForms.ComboBox)(Dlg, "CmbCategoriaProfissional").SelectedValue = 21
+        Clica(Dlg, "btImprimir")
+
+        Dim Texto = Pdf("PE086.pdf")
+        Assert.Contains("Ema" & Marca, Texto)
+        Assert.Contains("03", Texto)
+        Assert.DoesNotContain("Ivo" & Marca, Texto)
+        Assert.DoesNotContain("Teo" & Marca, Texto)
+    End Sub
+
+    ''' <summary>PE088: the teachers' summer holiday map of the group chosen, each teacher's days of the map; in Excel, a line per holiday day.</summary>
+    <Fact>
+    Public Sub PE088_MapaFeriasDocentes_DoGrupo()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim Ano = Date.Today.Year
+        Dim Lia = Ficha("Lia " & Marca, "S", "FK_CodigoGrupo = 6")
+        Dim Gil = Ficha("Gil " & Marca, "S", "FK_CodigoGrupo = 5")
+        Dim Dia = Enumerable.Range(1, 10).Select(Function(i) New Date(Ano, 7, 20 + i)).First(Function(d) d.DayOfWeek <> DayOfWeek.Saturday AndAlso d.DayOfWeek <> DayOfWeek.Sunday)
+        Ferias(Lia, Dia, New Date(Ano, 12, 28))
+        Ferias(Gil, Dia)
+
+        Dim Dlg = Botao(Lia, "PE0881", "PE088.pdf")
+        Campo(Of WinForms.ComboBox)(Dlg, "cmbGrupo").SelectedValue = 6
+        Clica(Dlg, "btImprimir")
+
+        Dim Texto = Pdf("PE088.pdf")
+        Assert.Contains("Lia" & Marca, Texto)
+        Assert.Contains(Dia.ToString("dd-MM"), Texto)
+        Assert.DoesNotContain("28-12", Texto)
+        Assert.DoesNotContain("Gil" & Marca, Texto)
+
+        Dlg = Botao(Lia, "PE0881", "MapaFeriasDocentes.xls")
+        Campo(Of WinForms.ComboBox)(Dlg, "cmbGrupo").SelectedValue = 6
+        Campo(Of WinForms.CheckBox)(Dlg, "chkExcel").Checked = True
+        Clica(Dlg, "btImprimir")
+        Assert.Equal(2, Xls("MapaFeriasDocentes.xls").Where(Function(l) l.Contains("Lia " & Marca)).Count())
+    End Sub
+
+    ''' <summary>PE096: the absence notice form of the teacher picked; for other staff the form is refused.</summary>
+    <Fact>
+    Public Sub PE096_ComunicacaoFalta_SoDocentes()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim Docente = Ficha("Sara " & Marca, "S")
+
+        Assert.Null(Botao(Docente, "PE0961", "PE096.pdf"))
+        Dim Texto = Pdf("PE096.pdf")
+        Assert.Contains("Sara" & Marca, Texto)
+        Assert.Contains("228º", Texto)
+
+        Botao(Ficha("Nuno " & Marca, "N"), "PE0961", "PE096.pdf")
+        Assert.False(Espera("PE096.pdf"))
+        Assert.Equal("Impresso apenas disponivel para pessoal Docente.", Mensagem())
+    End Sub
+
+    ''' <summary>DCexc: the service-time absences changed or deleted in the school year chosen, in Excel; no year chosen gives the no-data message.</summary>
+    <Fact>
+    Public Sub PEDCex_FaltasTempoServicoApagadas_DoAnoEscolhido()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Vera " & Marca, "S")
+        Dim Servico As New InovarServices.Pessoal.TempoServicoService
+        Servico.SaveLogFaltasTempoServico("2025/2026", New InovarServices.DALDTOs.DTOPessoalTempoServFaltas With {.Nome_Falta = "Doença " & Marca, .Dias_Falta = 3}, 0, "", 0, 0, 0, "Apagou", 0, "", pk, "admin")
+        Servico.SaveLogFaltasTempoServico("2024/2025", New InovarServices.DALDTOs.DTOPessoalTempoServFaltas With {.Nome_Falta = "Outra " & Marca}, 0, "", 0, 0, 0, "Apagou", 0, "", pk, "admin")
+
+        Dim Dlg = Botao(pk, "PEDCex1", "FaltasTempoServico.xls")
+        Campo(Of WinForms.ComboBox)(Dlg, "CmbAno").SelectedValue = "2025/2026"
+        Clica(Dlg, "btImprimir")
+
+        Dim Linhas = Xls("FaltasTempoServico.xls")
+        Assert.Contains(Linhas, Function(l) l.Contains("Vera " & Marca) AndAlso l.Contains("Doença " & Marca) AndAlso l.Contains("Apagou"))
+        Assert.DoesNotContain(Linhas, Function(l) l.Contains("Outra " & Marca))
+
+        Clica(Botao(pk, "PEDCex1", "FaltasTempoServico.xls"), "btImprimir")
+        Assert.False(Espera("FaltasTempoServico.xls"))
+        Assert.Equal("Não existem dados", Mensagem())
+    End Sub
+
+#End Region
 End Class
