@@ -119,6 +119,15 @@ Public Class Relatorios3Tests
         Return System.Windows.Forms.Application.OpenForms.OfType(Of T)().Last()
     End Function
 
+    ''' <summary>The report button's click, then the year and month chosen in the EscolherSoAnoMes it opened.</summary>
+    Private Shared Sub ClicaAnoMes(botao As Object, ano As Integer, mes As Integer)
+        Clica(botao, "cmdReport")
+        Dim dlg = Escolha(Of EscolherSoAnoMes)()
+        Campo(Of Gizmox.WebGUI.Forms.ComboBox)(dlg, "CmbAno").SelectedItem = ano
+        Campo(Of Gizmox.WebGUI.Forms.ComboBox)(dlg, "CmbMes").SelectedValue = mes
+        Clica(dlg, "BtImprimir")
+    End Sub
+
     ''' <summary>Waits for the file a report task sends; a message box instead fails the test with its text.</summary>
     Private Shared Sub Espera(f As String)
         Dim limite = Date.Now.AddSeconds(60)
@@ -315,13 +324,8 @@ Public Class Relatorios3Tests
         Vencimento(pk, 2025, 8, r, 1000, 12, 110)
         Dim linhas = Ficheiro("Abonos_Descontos_2025_" & Replace(Utils.DaNomeMes(8, True), ".", "") & ".xls"), comparacao = Ficheiro("AbonosDescontos_2025_" & Utils.DaNomeMes(8, True) & ".xls")
 
-        For Each b In {New PEADEx, CType(New PEADEx_2, Object)}
-            Clica(b, "cmdReport")
-            Dim dlg = Escolha(Of EscolherSoAnoMes)()
-            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(dlg, "CmbAno").SelectedItem = 2025
-            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(dlg, "CmbMes").SelectedValue = 8
-            Clica(dlg, "BtImprimir")
-        Next
+        ClicaAnoMes(New PEADEx, 2025, 8)
+        ClicaAnoMes(New PEADEx_2, 2025, 8)
 
         Dim doMes = LinhasXls(linhas).Where(Function(l) l.Contains("Luz " & marca)).ToList
         Assert.Contains(doMes, Function(l) l.Contains("Abono") AndAlso l.Contains("Base" & marca) AndAlso l.EndsWith("1000"))
@@ -378,13 +382,8 @@ Public Class Relatorios3Tests
         Vencimento(Funcionario("Ines " & marca, "S"), 2025, 10, Rubrica(marca), 2000, 80, 60)
         Dim inss = Ficheiro("Descontos_INSS_2025_" & Utils.DaNomeMes(10, True) & ".xls"), primavera = Ficheiro("DadosPrimavera.xls")
 
-        For Each b In {New PEINSSEx, CType(New PEPrimavera, Object)}
-            Clica(b, "cmdReport")
-            Dim dlg = Escolha(Of EscolherSoAnoMes)()
-            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(dlg, "CmbAno").SelectedItem = 2025
-            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(dlg, "CmbMes").SelectedValue = 10
-            Clica(dlg, "BtImprimir")
-        Next
+        ClicaAnoMes(New PEINSSEx, 2025, 10)
+        ClicaAnoMes(New PEPrimavera, 2025, 10)
 
         Assert.Contains("|2000|60|", LinhasXls(inss).Single(Function(l) l.Contains("Ines " & marca)))
         Assert.Contains(LinhasXls(primavera), Function(l) l.Contains("|" & marca & "|"))
