@@ -584,6 +584,67 @@ Partial Public Class MenuFolhas
         CalculaTotalFolhas()
     End Sub
 
+    Private Sub MenuFolhas_Load(sender As Object, e As EventArgs) Handles Me.Load
+        dirtyWarning.SetWarningControl(btGravar)
+        dirtyWarning.SetControlsToHandlerWhenDirty(New Control() {DGDescricaoFolhas, DGRubricasPorFolha})
+    End Sub
+
+    Private Sub btMudarFF_Click(sender As Object, e As EventArgs) Handles btMudarFF.Click
+        ContextMenu1.Show(btMudarFF, New System.Drawing.Point(0, btMudarFF.Height))
+    End Sub
+
+    Private Sub MenuItemMudarFF_Click(sender As Object, e As EventArgs) Handles MenuItemMudarFF.Click
+        If cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing OrElse cmbFF.SelectedItem Is Nothing Then Exit Sub
+        Dim frm As New JRelFuncMudarFF
+        AddHandler frm.MudouFF, AddressOf AtualizaFolha
+        frm.PopulateForm(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub MenuItemAjustarTotais_Click(sender As Object, e As EventArgs) Handles MenuItemAjustarTotais.Click
+        If cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing OrElse cmbFF.SelectedItem Is Nothing Then Exit Sub
+        Dim frm As New JAjustarTotaisMudaFF
+        AddHandler frm.AjustouFF, AddressOf AtualizaFolha
+        frm.PopulateForm(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub btReposicaoSetembro2014_Click(sender As Object, e As EventArgs) Handles btReposicaoSetembro2014.Click
+        Dim frm As New JAuxReporEntidadePatronalSet2014
+        AddHandler frm.GravouDados, Sub(NumMes) AtualizaFolha()
+        frm.PopulateForm()
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub AtualizaFolha()
+        PreencheFolhaVencimentos(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
+    End Sub
+
+    Private Sub btNotasMensais_Click(sender As Object, e As EventArgs) Handles btNotasMensais.Click
+        Dim frm As New JListarNotasMensais
+        frm.PopulateForm(New InovarServices.DALDTOsPESSOAL.DTONotasMensais.FiltroDados("Folhas", Nothing, Nothing))
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub btNovaFolha_Click(sender As Object, e As EventArgs) Handles btNovaFolha.Click
+        If FolhaVenc Is Nothing Then Exit Sub
+        Dim frm As New JFolhaVencimento With {
+            .FDescricao = New DTOFolhaVencimentosDescricao With {.Numero_Folha = 1, .Descricao_Folha = "Vencimentos", ._RegistoManual = True},
+            .idFolhaVenc = 0,
+            .ListaNumerosUsados = FolhaVenc.FolhaVenc_Descricao.Select(Function(x) x.Numero_Folha).ToList()
+        }
+        AddHandler frm.GravouDados, AddressOf CriouNovaFolha
+        frm.PopulateForm(cmbAno.SelectedValue)
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub CriouNovaFolha(ByVal F As DTOFolhaVencimentosDescricao)
+        dirtyWarning.IsInEditMode = True
+        FolhaVenc.FolhaVenc_Descricao.Add(F)
+        PreencheFolhasDescricao()
+        btNovaFolha.Visible = False
+    End Sub
+
     Private Sub DefineAcesso()
         If UserHelper.TipoUtilizadorProgramaInovar Then
             confp = New DALDTOs.configuracaodeAcesso(0, "", 0, "", "", True, True, True, False, "")

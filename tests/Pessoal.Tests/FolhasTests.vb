@@ -82,4 +82,178 @@ Public Class FolhasTests
         Assert.Single(s.GetFicheiroBanco(Escola, 2026, 3, True, "AKZ", "127.0.0.1")._ListaVencimentos)
     End Sub
 
+
+    Private Const AnoS As Integer = 2089
+
+    ''' <summary>A session as the start gives it (the signed-in school), with none of the year's salaries and sheets of that school.</summary>
+    Private Shared Function Sessao() As Integer
+        System.Web.HttpContext.Current = Global.Pessoal.Programa.CriaContexto()
+        System.Web.HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Global.Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Global.Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        Global.Pessoal.UserHelper.TipoUtilizadorProgramaInovar = True
+        Dim e = Global.Pessoal.UserHelper.IDDaEscola
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FolhasVencDescrRubricas WHERE FK_FolhaVencimentos IN (SELECT PK_FolhaVencimentos FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano IN (@a, 2014));" &
+              "DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano IN (@a, 2014); DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a);" &
+              "DELETE FROM VencimentosAbonos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a); DELETE FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a",
+              SQL.Parameter("e", e), SQL.Parameter("a", AnoS))
+        Return e
+    End Function
+
+    Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
+        Return DirectCast(ecra.GetType().GetProperty(nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(ecra), T)
+    End Function
+
+    Private Shared Sub Clica(ecra As Object, nome As String)
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Campo(Of Object)(ecra, nome), {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Answers "Sim" to the last question the program asked.</summary>
+    Private Shared Sub Sim()
+        Clica(System.Windows.Forms.Application.OpenForms.OfType(Of Global.Pessoal.MyYesOrNoMessageBox)().Last(), "btSim")
+    End Sub
+
+    Private Shared Function Valor(sql_ As String, e As Integer) As Double
+        Return CDbl(SQL.Q(SQL.BdItem.Pessoal, sql_, SQL.Parameter("e", e), SQL.Parameter("a", AnoS)).Rows(0)(0))
+    End Function
+
+    ''' <summary>A month with no salaries has no sheets: "+" opens the sheet's number dialog, the new sheet is listed and Gravar saves it as one added by hand.</summary>
+    <Fact>
+    Public Sub NovaFolha_MesSemFolhas()
+        Dim e = Sessao()
+        Call New UtilVencimentosService().GravaMesActivoVencimento(e, AnoS, 4)
+        Dim m As New Global.Pessoal.MenuFolhas
+        m.PopulateForm()
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbAno").SelectedValue = AnoS
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbMes").SelectedValue = 4
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbFF").SelectedValue = 111
+        Dim folhas = Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas")
+        Assert.Equal(0, folhas.Rows.Count)
+        Clica(m, "btNovaFolha")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of Global.Pessoal.JFolhaVencimento)().Last()
+        Campo(Of System.Windows.Forms.Control)(j, "txtNumeroFolha").Text = "3"
+        Clica(j, "BtGravar")
+        Assert.Equal(1, folhas.Rows.Count)
+        Clica(m, "btGravar")
+        Dim r = SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroFolha, RegistoManual FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 4 AND FonteFinanciamento = 111", SQL.Parameter("e", e), SQL.Parameter("a", AnoS))
+        Assert.Equal((3, True), (CInt(r.Rows.Cast(Of DataRow).Single()(0)), CBool(r.Rows(0)(1))))
+    End Sub
+
+    ''' <summary>Two salaries of FF 111 (a CGA and an SS worker) are offered to FF 123 with their employer's share; moving the SS one there
+    ''' charges it to 123 and recalculates FF 111's saved sheet without it.</summary>
+    <Fact>
+    Public Sub MudarFF_VencimentoPassaParaOutraFonte()
+        Dim e = Sessao()
+        Dim rubrica = Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FK_Escola = @e, Ano = @a, Mes = 5 WHERE FK_Escola = @x; DELETE FROM Descontos WHERE Desconto IN ('TSTCGA', 'TSTSS');" &
+              "INSERT INTO Descontos (Desconto, Tipo, Taxa, TaxaEntidade) VALUES ('TSTCGA', 4, 11, 23), ('TSTSS', 12, 11, 23.75);" &
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 110, 230 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p1 AND v.Ano = @a AND d.Desconto = 'TSTCGA';" &
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 55, 118.75 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p2 AND v.Ano = @a AND d.Desconto = 'TSTSS'",
+              SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("x", Escola), SQL.Parameter("p1", P1), SQL.Parameter("p2", P2))
+        Dim s As New UtilVencimentosFolhas
+        s.GravaFolhaVencimentos(e, AnoS, 5, 111, s.DaDadosFolhaVencimentos(e, AnoS, 5, 111, True, False, False, True, ""), "127.0.0.1")
+
+        Dim j As New Global.Pessoal.JRelFuncMudarFF
+        j.PopulateForm(AnoS, 5, 123)
+        Dim g = Campo(Of System.Windows.Forms.DataGridView)(j, "DGFuncionarios")
+        Assert.Equal(2, g.Rows.Count)
+        Dim l = g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(x) DirectCast(x.Tag, DTOVencimentosMudaFF)).OrderBy(Function(x) x._Processo).ToList()
+        Assert.Equal((111, "CGA", 1000.0, 230.0), (l(0)._FF, l(0)._TipoEntidadePatronal, l(0)._ValorIliquido, l(0)._ValorEntidadePatronal))
+        Assert.Equal(("SS", 118.75), (l(1)._TipoEntidadePatronal, l(1)._ValorEntidadePatronal))
+        Dim mudou = False
+        AddHandler j.MudouFF, Sub() mudou = True
+        g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(x) x.Tag Is l(1)).Cells(Campo(Of System.Windows.Forms.DataGridViewColumn)(j, "dgtChkImputar").Index).Value = True
+        Clica(j, "btGravar")
+        Sim()
+        Dim fim = Now.AddSeconds(20)
+        While Not mudou AndAlso Now < fim
+            System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
+        End While
+        Assert.True(mudou)
+        Assert.Equal(123.0, Valor("SELECT FonteFinanciamento FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a AND TotalAbonos = 500", e))
+        Assert.Equal(1000.0, Valor("SELECT SUM(ValorIliquido) FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 5 AND FonteFinanciamento = 111", e))
+        Assert.Equal(500.0, s.DaDadosFolhaVencimentos(e, AnoS, 5, 123, True, False, False, True, "").Valor_Iliquido)
+        Assert.Single(New UtilVencimentoFolhasNew().GetVencimentosParaMudarFF(AnoS, 5, 123))
+    End Sub
+
+    ''' <summary>FF 123's employer's CGA sheet is worth 100.00 and 150.00 are asked: 50.00 of activity 190 leave FF 111's employer's sheet for it.
+    ''' A removal larger than the activity's amount is refused.</summary>
+    <Fact>
+    Public Sub AjustarTotais_PassaValorDaFF111()
+        Dim e = Sessao()
+        For Each par In {(111, 300), (123, 100)}
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FolhasVencimentos (Fk_Escola, Ano, Mes, FonteFinanciamento, NumeroFolha, Descricao, ValorIliquido, TotalDescontos, ValorLiquido) VALUES (@e, @a, 6, @ff, 1, 'EntidadePatronal_CGA', @v, 0, @v);" &
+                  "INSERT INTO FolhasVencDescrRubricas (FK_FolhaVencimentos, FK_Rubrica, Sigla_Rubrica, Activ190_Valor) SELECT MAX(PK_FolhaVencimentos), 1, '01.03.05', @v FROM FolhasVencimentos WHERE Fk_Escola = @e",
+                  SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("ff", par.Item1), SQL.Parameter("v", par.Item2))
+        Next
+        Dim j As New Global.Pessoal.JAjustarTotaisMudaFF
+        j.PopulateForm(AnoS, 6, 123)
+        Assert.Equal(100.0, Double.Parse(Campo(Of System.Windows.Forms.Control)(j, "txtValorAtual").Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture))
+        Campo(Of System.Windows.Forms.Control)(j, "txtDiferenca").Text = "50"
+        Dim de = Campo(Of System.Windows.Forms.DataGridView)(j, "DGRubricasPorFolhaDe"), para = Campo(Of System.Windows.Forms.DataGridView)(j, "DGRubricasPorFolhaPara")
+        Dim ativ = Campo(Of System.Windows.Forms.DataGridViewColumn)(j, "dgtCmbAtivRemover").Index, val = Campo(Of System.Windows.Forms.DataGridViewColumn)(j, "dgtValorRemover").Index
+        de.Rows(1).Cells(ativ).Value = 190 : de.Rows(1).Cells(val).Value = "350"
+        para.Rows(1).Cells(ativ).Value = 190 : para.Rows(1).Cells(val).Value = "50"
+        Clica(j, "btGravar")
+        Assert.Equal(300.0, Valor("SELECT SUM(ValorIliquido) FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND FonteFinanciamento = 111", e))
+        de.Rows(1).Cells(val).Value = "50"
+        Clica(j, "btGravar")
+        Sim()
+        Assert.Equal(250.0, Valor("SELECT Activ190_Valor FROM FolhasVencDescrRubricas r JOIN FolhasVencimentos f ON f.PK_FolhaVencimentos = r.FK_FolhaVencimentos WHERE f.Fk_Escola = @e AND f.Ano = @a AND f.FonteFinanciamento = 111", e))
+        Assert.Equal(150.0, Valor("SELECT ValorIliquido FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND FonteFinanciamento = 123", e))
+    End Sub
+
+    ''' <summary>The refund of September 2014's employer's contributions makes one sheet added by hand in October 2014 per entity with an amount, once.</summary>
+    <Fact>
+    Public Sub ReposicaoSetembro2014_FolhasPorEntidade()
+        Dim e = Sessao()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FolhasVencimentos WHERE Ano = 2014 AND Mes = 10 AND Descricao LIKE 'Reposição Entidade Patronal%'")
+        Assert.False(New AuxiliosService().CheckJaCriouFolhasReposicaoEntidadePatrSet2014())
+        Dim j As New Global.Pessoal.JAuxReporEntidadePatronalSet2014
+        j.PopulateForm()
+        Campo(Of System.Windows.Forms.Control)(j, "txtEntidadeCGA").Text = "120"
+        Campo(Of System.Windows.Forms.Control)(j, "txtEntidadeSS").Text = "80"
+        Clica(j, "BtGravar")
+        Sim()
+        Dim r = SQL.Q(SQL.BdItem.Pessoal, "SELECT Descricao, ValorIliquido, RegistoManual FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2014 AND Mes = 10 ORDER BY NumeroFolha", SQL.Parameter("e", e))
+        Assert.Equal({"Reposição Entidade Patronal CGA|120.00|True", "Reposição Entidade Patronal SS|80.00|True"},
+                     r.Rows.Cast(Of DataRow).Select(Function(x) x(0) & "|" & CDec(x(1)).ToString(Globalization.CultureInfo.InvariantCulture) & "|" & CBool(x(2))).ToArray())
+        Assert.True(New AuxiliosService().CheckJaCriouFolhasReposicaoEntidadePatrSet2014())
+    End Sub
+
+    ''' <summary>QUALATIA amounts of a rubric and activity: two saved, one changed, one deleted; the month's QUALATIA sheet is worth what is left.</summary>
+    <Fact>
+    Public Sub QUALATIA_ValoresDaRubrica()
+        Dim e = Sessao()
+        Dim j As New Global.Pessoal.JAuxilioFolhasQUALATIARubrica
+        j.PopulateForm(1, "01.01.03", AnoS, 7, 111, 197)
+        Dim g = Campo(Of System.Windows.Forms.DataGridView)(j, "DGRubricasPorFolha")
+        Clica(j, "btNovaRubrica") : Clica(j, "btNovaRubrica")
+        g.Rows(0).Cells(0).Value = 40.5 : g.Rows(1).Cells(0).Value = 60
+        Clica(j, "BtGravar")
+        Dim s As New AuxiliosService
+        Dim l = s.GetValoresVencQUALATIA(AnoS, 7, 111, 1, 197)
+        Assert.Equal({40.5, 60.0}, l.Select(Function(x) x.Valor_Total).ToArray())
+        s.SaveFolhaQUALATIAValores(l(0).PK_FolhaVencDescrRubricas, AnoS, 7, 111, 197, 1, "01.01.03", 45)
+        s.DeleteFolhaQUALATIAValor(l(1).PK_FolhaVencDescrRubricas)
+        Assert.Equal(45.0, Assert.Single(s.GetValoresVencQUALATIA(AnoS, 7, 111, 1, 197)).Valor_Total)
+        Assert.Empty(s.GetValoresVencQUALATIA(AnoS, 7, 111, 1, 190))
+        Assert.Equal(45.0, Valor("SELECT ValorIliquido FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 7 AND Descricao = 'QUALATIA'", e))
+    End Sub
+
+    ''' <summary>The month's check lists only the sheets' rubrics with a negative amount.</summary>
+    <Fact>
+    Public Sub Validacao_RubricasNegativasDasFolhas()
+        Dim e = Sessao()
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FolhasVencimentos (Fk_Escola, Ano, Mes, FonteFinanciamento, NumeroFolha, Descricao, ValorIliquido) VALUES (@e, @a, 8, 111, 2, 'Docentes', 900);" &
+              "INSERT INTO FolhasVencDescrRubricas (FK_FolhaVencimentos, FK_Rubrica, Sigla_Rubrica, Activ190_Valor, Activ191_Valor) SELECT MAX(PK_FolhaVencimentos), 1, 'POS', 1000, 0 FROM FolhasVencimentos WHERE Fk_Escola = @e;" &
+              "INSERT INTO FolhasVencDescrRubricas (FK_FolhaVencimentos, FK_Rubrica, Sigla_Rubrica, Activ190_Valor, Activ191_Valor) SELECT MAX(PK_FolhaVencimentos), 2, 'NEG', 0, -100 FROM FolhasVencimentos WHERE Fk_Escola = @e",
+              SQL.Parameter("e", e), SQL.Parameter("a", AnoS))
+        Dim t As New Global.Pessoal.TabValidacaoFolhasReqNegativo
+        t.PopulateFormFolhas(AnoS, 8)
+        Dim g = Campo(Of System.Windows.Forms.DataGridView)(t, "DGRubricasPorFolha")
+        Assert.Equal(1, g.Rows.Count)
+        Assert.Equal(("2", "NEG"), (CStr(g.Rows(0).Cells(0).Value), CStr(g.Rows(0).Cells(1).Value)))
+    End Sub
+
 End Class
