@@ -12,3 +12,20 @@ ALTER TABLE `FolhasVencimentos` ADD COLUMN IF NOT EXISTS `CorrigidaFicheiroSS` T
 -- A multi-currency school's bank file line: the worker's NIF and the currency paid in.
 ALTER TABLE `LinhaFicheiroBanco` ADD COLUMN IF NOT EXISTS `NIF_Funcionario` VARCHAR(50) NULL;
 ALTER TABLE `LinhaFicheiroBanco` ADD COLUMN IF NOT EXISTS `Moeda` VARCHAR(20) NULL;
+
+-- A multi-currency month's processing (JProcessarMultiMoeda): the exchange rate's date, and each salary's split of its base pay
+-- and family allowance between euros and the other currency, with the base pay it was worked on.
+CREATE TABLE IF NOT EXISTS `VencimentosMultiMoeda` (
+  `PK_MultiMoeda` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL, `Ano` INT NOT NULL, `Mes` INT NOT NULL,
+  `DataTaxaCambio` DATE NULL, `DataCriacao` DATETIME NULL, `DataAlteracao` DATETIME NULL, `Utilizador` VARCHAR(255) NULL,
+  UNIQUE KEY (`Fk_Escola`, `Ano`, `Mes`)
+);
+CREATE TABLE IF NOT EXISTS `VencimentosMultiMoedaLinhas` (
+  `PK_MultiMoedaLinha` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_MultiMoeda` INT NOT NULL, `FK_Vencimento` INT NOT NULL,
+  `VencimentoBase` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `ValorReferencia` DECIMAL(18,2) NOT NULL DEFAULT 0, `ValorReferenciaTipo` VARCHAR(1) NULL,
+  `ValorReferenciaSFN` DECIMAL(18,2) NOT NULL DEFAULT 0, `ValorReferenciaTipoSFN` VARCHAR(1) NULL,
+  `ValorVencimentoEuro` DECIMAL(18,2) NOT NULL DEFAULT 0, `ValorVencimentoOutraMoeda` DECIMAL(18,2) NOT NULL DEFAULT 0
+);

@@ -256,4 +256,59 @@ Public Class FolhasTests
         Assert.Equal(("2", "NEG"), (CStr(g.Rows(0).Cells(0).Value), CStr(g.Rows(0).Cells(1).Value)))
     End Sub
 
+    ''' <summary>The signed-in school's two salaries of September (base pay 1000.00 and 500.00, rate 900) as a multi-currency month.</summary>
+    Private Shared Function MesMultiMoeda() As Integer
+        Dim e = Sessao()
+        Prepara()
+        Global.Pessoal.UserHelper.EscolaMultiMoedaSiglaMoeda = "AKZ"
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FK_Escola = @e, Ano = @a, Mes = 9, VencimentoHorario = TotalAbonos WHERE FK_Escola = @x;" &
+              "DELETE FROM VencimentosMultiMoedaLinhas WHERE FK_MultiMoeda IN (SELECT PK_MultiMoeda FROM VencimentosMultiMoeda WHERE Fk_Escola = @e AND Ano = @a); DELETE FROM VencimentosMultiMoeda WHERE Fk_Escola = @e AND Ano = @a;" &
+              "DELETE FROM VencimentosTaxaCambio WHERE Fk_Escola = @e AND Ano = @a; INSERT INTO VencimentosTaxaCambio (Fk_Escola, Ano, Mes, Taxa) VALUES (@e, @a, 9, 900)",
+              SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("x", Escola))
+        Return e
+    End Function
+
+    ''' <summary>40 % of the first worker's base pay stays in euros and the rest goes at the rate to the other currency; the processing is saved and read back,
+    ''' and once the salary's base pay changes the line shows the difference and can be dropped, to be worked out again.</summary>
+    <Fact>
+    Public Sub ProcessarMultiMoeda_ProporcaoGravada()
+        Dim e = MesMultiMoeda()
+        Dim j As New Global.Pessoal.JProcessarMultiMoeda
+        j.PopulateForm(AnoS, 9, False)
+        Dim g = Campo(Of System.Windows.Forms.DataGridView)(j, "DGVencimentos")
+        Dim col = Function(n As String) Campo(Of System.Windows.Forms.DataGridViewColumn)(j, n).Index
+        Assert.Equal(2, g.Rows.Count)
+        g.Rows(0).Cells(col("dgtValorReferencia")).Value = 40 : g.Rows(0).Cells(col("dgtcmbTipoReferencia")).Value = "%"
+        Clica(j, "btProcessar") : Sim()
+        Assert.Equal((400.0, 540000.0), (CDbl(g.Rows(0).Cells(col("dgtVencimentoEuro")).Value), CDbl(g.Rows(0).Cells(col("dgtVencimentoMT")).Value)))
+        Clica(j, "BtGravar") : Sim()
+        Assert.StartsWith("Criado em", Campo(Of System.Windows.Forms.Control)(j, "lblLog").Text)
+
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET VencimentoHorario = 1100 WHERE FK_Escola = @e AND Ano = @a AND FK_Pessoal = @p", SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("p", P1))
+        Dim s As New VencimentoMultiMoedaService
+        Dim l = s.GetVencimentoMultiMoeda(e, AnoS, 9, True, "AKZ", "", False)._LinhasVencimento.Single(Function(x) x._Processo = 95801)
+        Assert.Equal(("%", 40.0, 400.0, 540000.0, 1000.0, 1100.0), (l._ValorReferenciaTipo, l._ValorReferencia, l._ValorVencimentoEuro, l._ValorVencimentoOutraMoeda, l._VencimentoBase, l._VencimentoBaseAtual))
+        Dim j2 As New Global.Pessoal.JProcessarMultiMoeda
+        j2.PopulateForm(AnoS, 9, False)
+        Dim g2 = Campo(Of System.Windows.Forms.DataGridView)(j2, "DGVencimentos")
+        g2.CurrentCell = g2.Rows(0).Cells(1)
+        Clica(j2, "btApagarRegisto") : Sim()
+        l = s.GetVencimentoMultiMoeda(e, AnoS, 9, True, "AKZ", "", False)._LinhasVencimento.Single(Function(x) x._Processo = 95801)
+        Assert.Equal((1100.0, "V"), (l._VencimentoBase, l._ValorReferenciaTipo))
+    End Sub
+
+    ''' <summary>The month's salaries as paid: the worker with an account in the school's currency at the rate in it, the other in euros; the list goes to Excel.</summary>
+    <Fact>
+    Public Sub PrimaveraAngola_VencimentosPorMoeda()
+        MesMultiMoeda()
+        Dim j As New Global.Pessoal.JPrimaveraAngola
+        j.PopulateForm(AnoS, 9, False)
+        Dim g = Campo(Of System.Windows.Forms.DataGridView)(j, "DGVencimentos")
+        Assert.Equal({"Ana Folha|800|EUR", "Rui Folha|360000|AKZ"}, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & CDbl(r.Cells(5).Value) & "|" & r.Cells(6).Value).ToArray())
+        Dim xlsx = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, Configuration.ConfigurationManager.AppSettings("PastaDownloads"))), "Vencimentos.xlsx")
+        If IO.File.Exists(xlsx) Then IO.File.Delete(xlsx)
+        Clica(j, "btExcel")
+        Assert.True(IO.File.Exists(xlsx))
+    End Sub
+
 End Class

@@ -5,7 +5,7 @@ Namespace Global.InovarServices.DALDTOsPESSOAL
 
         Public Property _PKMultiMoeda As Integer
         Public Property _TaxaCambio As Double
-        Public Property _DataTaxaCambio As String = ""
+        Public Property _DataTaxaCambio As Date
         Public Property _LinhasVencimento As New List(Of DTOMultiMoedaLinha)
 
     End Class

@@ -110,6 +110,66 @@ Namespace Global.InovarServices.Pessoal
                   SQL.Parameter("d", Descricao), SQL.Parameter("u", NomeUtilizador), SQL.Parameter("f", F._PKFicheiroBanco))
         End Sub
 
+        ''' <summary>The month's processed values (JProcessarMultiMoeda) over the salaries' lines: the rate's date, and each saved line's base pay then, proportions and final amounts.</summary>
+        Private Shared Function AplicaGravado(dto As DTOMultiMoeda, IDEscola As Integer, Ano As Integer, Mes As Integer) As DTOMultiMoeda
+            Dim h = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_MultiMoeda, DataTaxaCambio FROM VencimentosMultiMoeda WHERE Fk_Escola = @e AND Ano = @a AND Mes = @m", SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes))
+            dto._DataTaxaCambio = If(h.Rows.Count = 0 OrElse IsDBNull(h.Rows(0)(1)), Date.Today, CDate(h.Rows(0)(1)))
+            For Each l In dto._LinhasVencimento
+                If l._ValorReferenciaTipo = "" Then l._ValorReferenciaTipo = "V"
+                If l._ValorReferenciaTipoSFN = "" Then l._ValorReferenciaTipoSFN = "V"
+            Next
+            If h.Rows.Count = 0 Then Return dto
+            dto._PKMultiMoeda = CInt(h.Rows(0)(0))
+            For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM VencimentosMultiMoedaLinhas WHERE FK_MultiMoeda = @pk", SQL.Parameter("pk", dto._PKMultiMoeda)).Rows
+                Dim l = dto._LinhasVencimento.Find(Function(x) x._PKMultiMoedaVecimentoLinha = CInt(r("FK_Vencimento")))
+                If l Is Nothing Then Continue For
+                l._VencimentoBase = VencimentosService.Numero(r("VencimentoBase"))
+                l._ValorReferencia = VencimentosService.Numero(r("ValorReferencia")) : l._ValorReferenciaTipo = VencimentosService.Texto(r("ValorReferenciaTipo"))
+                l._ValorReferenciaSFN = VencimentosService.Numero(r("ValorReferenciaSFN")) : l._ValorReferenciaTipoSFN = VencimentosService.Texto(r("ValorReferenciaTipoSFN"))
+                l._ValorVencimentoEuro = VencimentosService.Numero(r("ValorVencimentoEuro")) : l._ValorVencimentoOutraMoeda = VencimentosService.Numero(r("ValorVencimentoOutraMoeda"))
+            Next
+            Return dto
+        End Function
+
+        ''' <summary>Saves the month's processing: the exchange rate and its date, and each line's proportions and final amounts with the base pay they were worked on.</summary>
+        Public Sub SaveVencimentoOutraMoeda(Dto As DTOMultiMoeda, IDEscola As Integer, Ano As Integer, Mes As Integer, LogUtilizador As String)
+            Dim ps = {SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("t", Dto._TaxaCambio), SQL.Parameter("d", Dto._DataTaxaCambio), SQL.Parameter("u", LogUtilizador)}
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosTaxaCambio (Fk_Escola, Ano, Mes, Taxa) VALUES (@e, @a, @m, @t) ON DUPLICATE KEY UPDATE Taxa = @t;" &
+                  "INSERT INTO VencimentosMultiMoeda (Fk_Escola, Ano, Mes, DataTaxaCambio, DataCriacao, DataAlteracao, Utilizador) VALUES (@e, @a, @m, @d, NOW(), NOW(), @u) " &
+                  "ON DUPLICATE KEY UPDATE DataTaxaCambio = @d, DataAlteracao = NOW(), Utilizador = @u", ps)
+            Dto._PKMultiMoeda = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_MultiMoeda FROM VencimentosMultiMoeda WHERE Fk_Escola = @e AND Ano = @a AND Mes = @m", ps).Rows(0)(0))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM VencimentosMultiMoedaLinhas WHERE FK_MultiMoeda = @pk", SQL.Parameter("pk", Dto._PKMultiMoeda))
+            For Each l In Dto._LinhasVencimento
+                SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosMultiMoedaLinhas (FK_MultiMoeda, FK_Vencimento, VencimentoBase, ValorReferencia, ValorReferenciaTipo, ValorReferenciaSFN, ValorReferenciaTipoSFN, " &
+                      "ValorVencimentoEuro, ValorVencimentoOutraMoeda) VALUES (@pk, @v, @b, @r, @rt, @s, @st, @eu, @om)", SQL.Parameter("pk", Dto._PKMultiMoeda), SQL.Parameter("v", l._PKMultiMoedaVecimentoLinha),
+                      SQL.Parameter("b", l._VencimentoBaseAtual), SQL.Parameter("r", l._ValorReferencia), SQL.Parameter("rt", l._ValorReferenciaTipo), SQL.Parameter("s", l._ValorReferenciaSFN),
+                      SQL.Parameter("st", l._ValorReferenciaTipoSFN), SQL.Parameter("eu", l._ValorVencimentoEuro), SQL.Parameter("om", l._ValorVencimentoOutraMoeda))
+            Next
+        End Sub
+
+        ''' <summary>When the month's processing was saved and last changed, and by whom; empty when it never was.</summary>
+        Public Function GetTextoLogCriacaoAlteracao(PK_MultiMoeda As Integer) As String
+            Dim h = SQL.Q(SQL.BdItem.Pessoal, "SELECT DataCriacao, DataAlteracao, Utilizador FROM VencimentosMultiMoeda WHERE PK_MultiMoeda = @pk", SQL.Parameter("pk", PK_MultiMoeda))
+            If h.Rows.Count = 0 Then Return ""
+            Return "Criado em " & CDate(h.Rows(0)(0)).ToString("dd-MM-yyyy HH:mm") & ", ultima alteração em " & CDate(h.Rows(0)(1)).ToString("dd-MM-yyyy HH:mm") & " (" & VencimentosService.Texto(h.Rows(0)(2)) & ")"
+        End Function
+
+        ''' <summary>Drops a salary's saved processing: its line is worked out again from the salary.</summary>
+        Public Sub DeleteLinhaVencimentoMultiMoeda(PK_Linha As Integer, LogUtilizador As String)
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM VencimentosMultiMoedaLinhas WHERE FK_Vencimento = @pk", SQL.Parameter("pk", PK_Linha))
+        End Sub
+
+        ''' <summary>
+        ''' Splits the base pay and the family allowance (SFN) between euros and the other currency: a reference of type "%" keeps that
+        ''' percentage in euros, one of type "V" that amount; the rest goes at the exchange rate to the other currency. Returns (euros, other currency).
+        ''' </summary>
+        Public Function GenerateProporcao(VencimentoBase As Double, TaxaCambio As Double, ValorReferencia As Double, ValorReferenciaTipo As String, AbonoOutraMoeda As Double,
+                                          SFN As Double, SFNOutraMoeda As Double, ValorReferenciaSFN As Double, ValorReferenciaTipoSFN As String) As Tuple(Of Double, Double)
+            Dim Euro = Function(Total As Double, Valor As Double, Tipo As String) If(Tipo = "%", Total * Valor / 100, Valor)
+            Dim EuroBase = Euro(VencimentoBase, ValorReferencia, ValorReferenciaTipo), EuroSFN = Euro(SFN, ValorReferenciaSFN, ValorReferenciaTipoSFN)
+            Return Tuple.Create(UtilService.Arredonda(EuroBase + EuroSFN, 2), UtilService.Arredonda((VencimentoBase - EuroBase + SFN - EuroSFN) * TaxaCambio, 2))
+        End Function
+
     End Class
 
 End Namespace

@@ -44,12 +44,12 @@ Namespace Global.InovarServices.Pessoal
                 Dim base = VencimentosService.Numero(r("VencimentoHorario")), sfn = VencimentosService.Numero(r("SFN")), receber = VencimentosService.Numero(r("TotalReceber"))
                 dto._LinhasVencimento.Add(New DALDTOsPESSOAL.DTOMultiMoedaLinha With {._PKMultiMoedaVecimentoLinha = CInt(r("PK_Vencimento")), ._Processo = VencimentosService.Inteiro(r("Numproc")),
                     ._NomeFuncionario = VencimentosService.Texto(r("Nome")), ._Docente = VencimentosService.EDocente(r("Docente")), ._SiglaMoeda = SiglaMoeda,
-                    ._VencimentoBase = VencimentosService.Numero(r("VencimentoBase")), ._VencimentoBaseAtual = base, ._ValorVencBaseEuro = base, ._ValorVencimentoEuro = receber,
+                    ._VencimentoBase = base, ._VencimentoBaseAtual = base, ._ValorVencBaseEuro = base, ._ValorVencimentoEuro = receber,
                     ._ValorVencimentoOutraMoeda = UtilService.Arredonda(receber * taxa, 0), ._ValorSFNEuro = sfn, ._ValorSFNOutraMoeda = UtilService.Arredonda(sfn * taxa, 0),
                     ._ValorAbonoOutraMoeda = UtilService.Arredonda(VencimentosService.Numero(r("TotalAbonos")) * taxa, 0),
                     ._ValorDescontoOutraMoeda = UtilService.Arredonda(VencimentosService.Numero(r("TotalDescontos")) * taxa, 0), ._ValorReferencia = receber, ._ValorReferenciaSFN = sfn})
             Next
-            Return dto
+            Return AplicaGravado(dto, IDEscola, Ano, Mes)
         End Function
 
     End Class

@@ -5,7 +5,7 @@ Imports InovarServices.GLOBAL_
 Namespace Global.InovarServices.Pessoal
 
     ''' <summary>Deductions of the Portuguese schools abroad (Angola, Cabo Verde): INSS, IRT and the Portuguese social contributions.</summary>
-    Public Class VencimentosAngolaService
+    Partial Public Class VencimentosAngolaService
 
         ''' <summary>INSS: the deduction's rate (Descontos.Taxa) on all the month's pay.</summary>
         Public Function CalculaDesconto_INSS(FK_Pessoal As Integer, FK_Desconto As Integer, FKPessoalDesconto As Integer, Abonos As List(Of DTOVencimentoAbono)) As DTOVencimentoDesconto
