@@ -616,6 +616,18 @@ Partial Public Class MenuFolhas
         frm.ShowDialog()
     End Sub
 
+    Private Sub btQUALATIA_Click(sender As Object, e As EventArgs) Handles btQUALATIA.Click
+        If DGRubricasPorFolha.CurrentCell Is Nothing OrElse Not IsNumeric(DGRubricasPorFolha.Columns(DGRubricasPorFolha.CurrentCell.ColumnIndex).HeaderText) Then
+            Utils.MostraMessageBox("QUALATIA", "Não indicou a Rubrica e a Atividade.")
+            Exit Sub
+        End If
+        Dim r As DTOFolhaVencDescrRubricas = DGRubricasPorFolha.CurrentRow.Tag
+        Dim frm As New JAuxilioFolhasQUALATIARubrica
+        AddHandler frm.GravouDados, Sub(Ano, Mes, FF) AtualizaFolha()
+        frm.PopulateForm(r.FK_Rubrica, r.Sigla_Rubrica, cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue, CInt(DGRubricasPorFolha.Columns(DGRubricasPorFolha.CurrentCell.ColumnIndex).HeaderText))
+        frm.ShowDialog()
+    End Sub
+
     Private Sub AtualizaFolha()
         PreencheFolhaVencimentos(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
     End Sub

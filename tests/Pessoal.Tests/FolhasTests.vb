@@ -221,16 +221,29 @@ Public Class FolhasTests
         Assert.True(New AuxiliosService().CheckJaCriouFolhasReposicaoEntidadePatrSet2014())
     End Sub
 
-    ''' <summary>QUALATIA amounts of a rubric and activity: two saved, one changed, one deleted; the month's QUALATIA sheet is worth what is left.</summary>
+    ''' <summary>QUALATIA amounts of a sheet's rubric and activity (the cell chosen in MenuFolhas): two saved make the month's QUALATIA sheet, listed with the others;
+    ''' one changed, one deleted, the sheet is worth what is left.</summary>
     <Fact>
     Public Sub QUALATIA_ValoresDaRubrica()
         Dim e = Sessao()
-        Dim j As New Global.Pessoal.JAuxilioFolhasQUALATIARubrica
-        j.PopulateForm(1, "01.01.03", AnoS, 7, 111, 197)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FolhasVencimentos (Fk_Escola, Ano, Mes, FonteFinanciamento, NumeroFolha, Descricao, ValorIliquido) VALUES (@e, @a, 7, 111, 1, 'Docentes', 100);" &
+              "INSERT INTO FolhasVencDescrRubricas (FK_FolhaVencimentos, FK_Rubrica, Sigla_Rubrica, Activ197_Valor) SELECT MAX(PK_FolhaVencimentos), 1, '01.01.03', 100 FROM FolhasVencimentos WHERE Fk_Escola = @e",
+              SQL.Parameter("e", e), SQL.Parameter("a", AnoS))
+        Call New UtilVencimentosService().GravaMesActivoVencimento(e, AnoS, 7)
+        Dim m As New Global.Pessoal.MenuFolhas
+        m.PopulateForm()
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbAno").SelectedValue = AnoS
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbMes").SelectedValue = 7
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbFF").SelectedValue = 111
+        Dim rub = Campo(Of System.Windows.Forms.DataGridView)(m, "DGRubricasPorFolha")
+        rub.CurrentCell = rub.Rows(0).Cells(Campo(Of System.Windows.Forms.DataGridViewColumn)(m, "dgtValor197").Index)
+        Clica(m, "btQUALATIA")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of Global.Pessoal.JAuxilioFolhasQUALATIARubrica)().Last()
         Dim g = Campo(Of System.Windows.Forms.DataGridView)(j, "DGRubricasPorFolha")
         Clica(j, "btNovaRubrica") : Clica(j, "btNovaRubrica")
         g.Rows(0).Cells(0).Value = 40.5 : g.Rows(1).Cells(0).Value = 60
         Clica(j, "BtGravar")
+        Assert.Equal(2, Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas").Rows.Count)
         Dim s As New AuxiliosService
         Dim l = s.GetValoresVencQUALATIA(AnoS, 7, 111, 1, 197)
         Assert.Equal({40.5, 60.0}, l.Select(Function(x) x.Valor_Total).ToArray())
