@@ -117,16 +117,22 @@ Public Class FolhasTests
         Return CDbl(SQL.Q(SQL.BdItem.Pessoal, sql_, SQL.Parameter("e", e), SQL.Parameter("a", AnoS)).Rows(0)(0))
     End Function
 
+    ''' <summary>Vencimentos » Folhas on the year's month (made the active one), FF 111.</summary>
+    Private Shared Function AbreFolhas(e As Integer, Mes As Integer) As Global.Pessoal.MenuFolhas
+        Call New UtilVencimentosService().GravaMesActivoVencimento(e, AnoS, Mes)
+        Dim m As New Global.Pessoal.MenuFolhas
+        m.PopulateForm()
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbAno").SelectedValue = AnoS
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbMes").SelectedValue = Mes
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbFF").SelectedValue = 111
+        Return m
+    End Function
+
     ''' <summary>A month with no salaries has no sheets: "+" opens the sheet's number dialog, the new sheet is listed and Gravar saves it as one added by hand.</summary>
     <Fact>
     Public Sub NovaFolha_MesSemFolhas()
         Dim e = Sessao()
-        Call New UtilVencimentosService().GravaMesActivoVencimento(e, AnoS, 4)
-        Dim m As New Global.Pessoal.MenuFolhas
-        m.PopulateForm()
-        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbAno").SelectedValue = AnoS
-        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbMes").SelectedValue = 4
-        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbFF").SelectedValue = 111
+        Dim m = AbreFolhas(e, 4)
         Dim folhas = Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas")
         Assert.Equal(0, folhas.Rows.Count)
         Clica(m, "btNovaFolha")
@@ -229,12 +235,7 @@ Public Class FolhasTests
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FolhasVencimentos (Fk_Escola, Ano, Mes, FonteFinanciamento, NumeroFolha, Descricao, ValorIliquido) VALUES (@e, @a, 7, 111, 1, 'Docentes', 100);" &
               "INSERT INTO FolhasVencDescrRubricas (FK_FolhaVencimentos, FK_Rubrica, Sigla_Rubrica, Activ197_Valor) SELECT MAX(PK_FolhaVencimentos), 1, '01.01.03', 100 FROM FolhasVencimentos WHERE Fk_Escola = @e",
               SQL.Parameter("e", e), SQL.Parameter("a", AnoS))
-        Call New UtilVencimentosService().GravaMesActivoVencimento(e, AnoS, 7)
-        Dim m As New Global.Pessoal.MenuFolhas
-        m.PopulateForm()
-        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbAno").SelectedValue = AnoS
-        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbMes").SelectedValue = 7
-        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbFF").SelectedValue = 111
+        Dim m = AbreFolhas(e, 7)
         Dim rub = Campo(Of System.Windows.Forms.DataGridView)(m, "DGRubricasPorFolha")
         rub.CurrentCell = rub.Rows(0).Cells(Campo(Of System.Windows.Forms.DataGridViewColumn)(m, "dgtValor197").Index)
         Clica(m, "btQUALATIA")
