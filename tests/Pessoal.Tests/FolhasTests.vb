@@ -118,13 +118,13 @@ Public Class FolhasTests
     End Function
 
     ''' <summary>Vencimentos » Folhas on the year's month (made the active one), FF 111.</summary>
-    Private Shared Function AbreFolhas(e As Integer, Mes As Integer) As Global.Pessoal.MenuFolhas
+    Private Shared Function AbreFolhas(e As Integer, Mes As Integer, Optional FF As Integer = 111) As Global.Pessoal.MenuFolhas
         Call New UtilVencimentosService().GravaMesActivoVencimento(e, AnoS, Mes)
         Dim m As New Global.Pessoal.MenuFolhas
         m.PopulateForm()
         Campo(Of System.Windows.Forms.ComboBox)(m, "cmbAno").SelectedValue = AnoS
         Campo(Of System.Windows.Forms.ComboBox)(m, "cmbMes").SelectedValue = Mes
-        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbFF").SelectedValue = 111
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbFF").SelectedValue = FF
         Return m
     End Function
 
@@ -159,8 +159,9 @@ Public Class FolhasTests
         Dim s As New UtilVencimentosFolhas
         s.GravaFolhaVencimentos(e, AnoS, 5, 111, s.DaDadosFolhaVencimentos(e, AnoS, 5, 111, True, False, False, True, ""), "127.0.0.1")
 
-        Dim j As New Global.Pessoal.JRelFuncMudarFF
-        j.PopulateForm(AnoS, 5, 123)
+        Dim m = AbreFolhas(e, 5, 123)
+        Campo(Of Gizmox.WebGUI.Forms.MenuItem)(m, "MenuItemMudarFF").PerformClick()
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of Global.Pessoal.JRelFuncMudarFF)().Last()
         Dim g = Campo(Of System.Windows.Forms.DataGridView)(j, "DGFuncionarios")
         Assert.Equal(2, g.Rows.Count)
         Dim l = g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(x) DirectCast(x.Tag, DTOVencimentosMudaFF)).OrderBy(Function(x) x._Processo).ToList()
@@ -180,6 +181,7 @@ Public Class FolhasTests
         Assert.Equal(1000.0, Valor("SELECT SUM(ValorIliquido) FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 5 AND FonteFinanciamento = 111", e))
         Assert.Equal(500.0, s.DaDadosFolhaVencimentos(e, AnoS, 5, 123, True, False, False, True, "").Valor_Iliquido)
         Assert.Single(New UtilVencimentoFolhasNew().GetVencimentosParaMudarFF(AnoS, 5, 123))
+        Assert.Equal(500.0, CDbl(Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas").Rows(0).Cells(2).Value))
     End Sub
 
     ''' <summary>FF 123's employer's CGA sheet is worth 100.00 and 150.00 are asked: 50.00 of activity 190 leave FF 111's employer's sheet for it.
@@ -192,8 +194,9 @@ Public Class FolhasTests
                   "INSERT INTO FolhasVencDescrRubricas (FK_FolhaVencimentos, FK_Rubrica, Sigla_Rubrica, Activ190_Valor) SELECT MAX(PK_FolhaVencimentos), 1, '01.03.05', @v FROM FolhasVencimentos WHERE Fk_Escola = @e",
                   SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("ff", par.Item1), SQL.Parameter("v", par.Item2))
         Next
-        Dim j As New Global.Pessoal.JAjustarTotaisMudaFF
-        j.PopulateForm(AnoS, 6, 123)
+        Dim m = AbreFolhas(e, 6, 123)
+        Campo(Of Gizmox.WebGUI.Forms.MenuItem)(m, "MenuItemAjustarTotais").PerformClick()
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of Global.Pessoal.JAjustarTotaisMudaFF)().Last()
         Assert.Equal(100.0, Double.Parse(Campo(Of System.Windows.Forms.Control)(j, "txtValorAtual").Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture))
         Campo(Of System.Windows.Forms.Control)(j, "txtDiferenca").Text = "50"
         Dim de = Campo(Of System.Windows.Forms.DataGridView)(j, "DGRubricasPorFolhaDe"), para = Campo(Of System.Windows.Forms.DataGridView)(j, "DGRubricasPorFolhaPara")
@@ -207,6 +210,7 @@ Public Class FolhasTests
         Sim()
         Assert.Equal(250.0, Valor("SELECT Activ190_Valor FROM FolhasVencDescrRubricas r JOIN FolhasVencimentos f ON f.PK_FolhaVencimentos = r.FK_FolhaVencimentos WHERE f.Fk_Escola = @e AND f.Ano = @a AND f.FonteFinanciamento = 111", e))
         Assert.Equal(150.0, Valor("SELECT ValorIliquido FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND FonteFinanciamento = 123", e))
+        Assert.Equal(150.0, CDbl(Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas").Rows(0).Cells(2).Value))
     End Sub
 
     ''' <summary>The refund of September 2014's employer's contributions makes one sheet added by hand in October 2014 per entity with an amount, once.</summary>
