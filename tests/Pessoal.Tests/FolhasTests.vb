@@ -329,4 +329,18 @@ Public Class FolhasTests
         Assert.True(IO.File.Exists(xlsx))
     End Sub
 
+    ''' <summary>The sheets' notes button lists the year's notes of the payroll sheets, not those of the other tabs.</summary>
+    <Fact>
+    Public Sub NotasMensais_DasFolhas()
+        Dim e = Sessao()
+        Dim ano = Global.Pessoal.UserHelper.AnoCivilAtivoNaSessao
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM NotasMensais WHERE Fk_Escola = @e AND Ano = @a AND Descricao LIKE 'TSTFOLHA%';" &
+              "INSERT INTO NotasMensais (Fk_Escola, Ano, Nome, Local, Descricao, Montante, Mes, TipoNota) VALUES (@e, @a, 'Ana', 'Folhas', 'TSTFOLHA folha', 1, 1, 0), (@e, @a, 'Rui', 'SS', 'TSTFOLHA ss', 2, 1, 0)",
+              SQL.Parameter("e", e), SQL.Parameter("a", ano))
+        Clica(AbreFolhas(e, 4), "btNotasMensais")
+        Dim g = Campo(Of System.Windows.Forms.DataGridView)(System.Windows.Forms.Application.OpenForms.OfType(Of Global.Pessoal.JListarNotasMensais)().Last(), "DGNotas")
+        Dim notas = g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) CStr(r.Cells(3).Value)).Where(Function(d) d.StartsWith("TSTFOLHA")).ToArray()
+        Assert.Equal({"TSTFOLHA folha"}, notas)
+    End Sub
+
 End Class
