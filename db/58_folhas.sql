@@ -29,3 +29,10 @@ CREATE TABLE IF NOT EXISTS `VencimentosMultiMoedaLinhas` (
   `ValorReferenciaSFN` DECIMAL(18,2) NOT NULL DEFAULT 0, `ValorReferenciaTipoSFN` VARCHAR(1) NULL,
   `ValorVencimentoEuro` DECIMAL(18,2) NOT NULL DEFAULT 0, `ValorVencimentoOutraMoeda` DECIMAL(18,2) NOT NULL DEFAULT 0
 );
+
+-- Amounts added by hand to a sheet's rubric for staff whose salary does not carry it (JRelFuncFolhas, JFuncionariosVenc).
+CREATE TABLE IF NOT EXISTS `FolhasVencDescrRubricasExtra` (
+  `PK_FolhaVencDescrRubrExtra` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `FK_FolhaVencDescrRubricas` INT NOT NULL, `FK_Abono` INT NULL, `FK_Vencimento` INT NOT NULL,
+  `Valor` DECIMAL(18,2) NOT NULL DEFAULT 0, `Utilizador` VARCHAR(255) NULL, `DataAlteracao` DATETIME NULL
+);

@@ -343,4 +343,31 @@ Public Class FolhasTests
         Assert.Equal({"TSTFOLHA folha"}, notas)
     End Sub
 
+    ''' <summary>A sheet rubric's amount added by hand for a worker of the month not yet listed (JRelFuncFolhas' new record): saved with the worker's salary, listed, changed and deleted.</summary>
+    <Fact>
+    Public Sub RubricaFolha_ValorManualDeFuncionario()
+        Dim e = Sessao()
+        Dim rubrica = Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FK_Escola = @e, Ano = @a, Mes = 10 WHERE FK_Escola = @x", SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("x", Escola))
+        Dim s As New UtilVencimentosFolhas
+        s.GravaFolhaVencimentos(e, AnoS, 10, 111, s.DaDadosFolhaVencimentos(e, AnoS, 10, 111, True, False, False, True, ""), "127.0.0.1")
+        Dim pkRubr = s.DaDadosFolhaVencimentos(e, AnoS, 10, 111, True, False, False, True, "").FolhaVenc_Descricao(0).FolhaVencDescr_Rubricas(0).PK_FolhaVencDescrRubricas
+        Dim j As New Global.Pessoal.JFuncionariosVenc
+        Dim gravou = False
+        AddHandler j.Gravou, Sub() gravou = True
+        j.PopulateForm(AnoS, 10, 111, False, New List(Of Integer) From {P1}, pkRubr)
+        Dim g = Campo(Of System.Windows.Forms.DataGridView)(j, "DGFuncionarios")
+        Assert.Equal({"Rui Folha"}, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+        g.Rows(0).Cells(3).Value = "12,5"
+        Clica(j, "btGravar")
+        Assert.True(gravou)
+        Dim n As New UtilVencimentosNew
+        Dim x = Assert.Single(n.GetValoresFolhaVencDescrRubrVencimentosExtra(pkRubr, AnoS, ""))
+        Assert.Equal((CStr(P2), "Rui Folha", 191, rubrica, 12.5), (x.Classificacao_Economica, x.Nome_Abono, x.Tipo_Abono, x.FK_Abono, x.Valor_Abono))
+        n.SaveFolhaVencDescrRubrVencimentosExtra(x.PK_VencimentoAbonos, pkRubr, x.FK_Abono, x.FK_Vencimento, 20, "teste")
+        Assert.Equal(20.0, n.GetValoresFolhaVencDescrRubrVencimentosExtra(pkRubr, AnoS, "")(0).Valor_Abono)
+        n.DeleteFolhaVencDescrRubrVencimentosExtra(x.PK_VencimentoAbonos, "teste")
+        Assert.Empty(n.GetValoresFolhaVencDescrRubrVencimentosExtra(pkRubr, AnoS, ""))
+    End Sub
+
 End Class
