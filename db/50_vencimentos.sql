@@ -247,3 +247,56 @@ CREATE TABLE IF NOT EXISTS `GuiasDescontoVencimento` (
 
 -- A funds request's payment date (the month's salaries are paid once it has one).
 ALTER TABLE `RequisicaoFundos` ADD COLUMN IF NOT EXISTS `Data_Pagamento` DATETIME NULL;
+
+-- The payroll configuration screens: a deduction's entity and way (JEditarDesconto, JSegurosSindicatos),
+-- a rubric's deductions (JEditarRubricaDesconto), overtime hours per person and month (CtrConfHorasExtra),
+-- the family allowance's disability bonuses and single-parent increase (TabGerais), garnishment amounts
+-- entered by hand (JDescontoPenhoraAssocManual).
+ALTER TABLE `Descontos`
+  ADD COLUMN IF NOT EXISTS `DescontaValorPerc` VARCHAR(1) NULL,
+  ADD COLUMN IF NOT EXISTS `CasasArredondar` INT NULL,
+  ADD COLUMN IF NOT EXISTS `FK_CodigoPostal` INT NULL,
+  ADD COLUMN IF NOT EXISTS `BICSwift` VARCHAR(20) NULL,
+  ADD COLUMN IF NOT EXISTS `ClassifPOC_D` VARCHAR(50) NULL,
+  ADD COLUMN IF NOT EXISTS `ClassifPOC_ND` VARCHAR(50) NULL,
+  ADD COLUMN IF NOT EXISTS `Grupo` VARCHAR(50) NULL;
+ALTER TABLE `TabelaRubrica`
+  ADD COLUMN IF NOT EXISTS `Abreviatura` VARCHAR(50) NULL,
+  ADD COLUMN IF NOT EXISTS `DescontaADSE` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `DescontaCGA` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `DescontaIRS` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `DescontaSS` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `ClassificacaoEconAlternativa` VARCHAR(50) NULL,
+  ADD COLUMN IF NOT EXISTS `NomeRubricaAlternativa` VARCHAR(255) NULL,
+  ADD COLUMN IF NOT EXISTS `ClassificacaoPOC` VARCHAR(50) NULL,
+  ADD COLUMN IF NOT EXISTS `ClassificacaoOrgaosGestao` VARCHAR(50) NULL,
+  ADD COLUMN IF NOT EXISTS `ClassificacaoPOCOrgaosGestao` VARCHAR(50) NULL,
+  ADD COLUMN IF NOT EXISTS `DescontaIRT` TINYINT(1) NULL,
+  ADD COLUMN IF NOT EXISTS `DescontaINSS` TINYINT(1) NULL;
+CREATE TABLE IF NOT EXISTS `PessoalHorasExtra` (
+  `Pk_PessoalHorasExtra` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Mes` INT NOT NULL,
+  `Fk_Pessoal` INT NOT NULL,
+  `Horas1H_D` DOUBLE NOT NULL DEFAULT 0, `Horas2H_D` DOUBLE NOT NULL DEFAULT 0, `Horas1H_N` DOUBLE NOT NULL DEFAULT 0, `Horas2H_N` DOUBLE NOT NULL DEFAULT 0,
+  `Horas1H_D_AA` DOUBLE NOT NULL DEFAULT 0, `Horas2H_D_AA` DOUBLE NOT NULL DEFAULT 0, `Horas1H_N_AA` DOUBLE NOT NULL DEFAULT 0, `Horas2H_N_AA` DOUBLE NOT NULL DEFAULT 0,
+  `Horas1D_L` DOUBLE NOT NULL DEFAULT 0, `Horas2D_L` DOUBLE NOT NULL DEFAULT 0, `Horas1N_L` DOUBLE NOT NULL DEFAULT 0, `Horas2N_L` DOUBLE NOT NULL DEFAULT 0,
+  `Horas1D_LR` DOUBLE NOT NULL DEFAULT 0, `Horas2D_LR` DOUBLE NOT NULL DEFAULT 0, `Horas1N_LR` DOUBLE NOT NULL DEFAULT 0, `Horas2N_LR` DOUBLE NOT NULL DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS `TabelaBonificacoesDeficiencia` (
+  `PK_TabelaBonifDef` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_Escola` INT NOT NULL,
+  `Ano` INT NOT NULL,
+  `Descricao` VARCHAR(255) NOT NULL,
+  `Valor` DECIMAL(18,2) NOT NULL DEFAULT 0
+);
+ALTER TABLE `TabelaSubsidioFamiliar` ADD COLUMN IF NOT EXISTS `Majoracao_Monoparental` DECIMAL(9,5) NULL;
+CREATE TABLE IF NOT EXISTS `PessoalPenhoraValoresManuais` (
+  `Pk_PessoalPenhoraValoresManuais` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Fk_PessoalDesconto` INT NOT NULL,
+  `Fk_Pessoal` INT NOT NULL,
+  `AnoVencimento` INT NOT NULL,
+  `MesVencimento` INT NOT NULL,
+  `ValorDescontado` DECIMAL(12,2) NOT NULL DEFAULT 0
+);

@@ -49,7 +49,7 @@ Partial Public Class TabGerais
     ''' fill so the loaded values don't count as user edits. Access rules are applied only after
     ''' every grid and combo has been filled.
     ''' </summary>
-    Public Sub PopulateForm() Implements IConfigureAccess.PopulateForm
+    Public Sub PopulateForm()
 
         Me.Cursor = Cursors.WaitCursor
 

@@ -88,6 +88,11 @@ Namespace Global.Gizmox.WebGUI.Forms
             Me.Name = name : Me.Pattern = pattern : Me.Message = message
         End Sub
 
+        ''' <summary>A rule given as the browser's check, String(value).match(/regex/): the regex is the pattern.</summary>
+        Public Sub New(expression As String, message As String)
+            Me.New("", Regex.Match(expression, "/(.*)/").Groups(1).Value, message)
+        End Sub
+
         ''' <summary>True when the whole text matches the pattern.</summary>
         Public Function IsValid(text As String) As Boolean
             Return Regex.IsMatch(If(text, ""), "^(?:" & Pattern & ")$")

@@ -20,6 +20,20 @@ Namespace Global.InovarServices.DALDTOs
         Public Property _BICSwift As String = ""
         Public Property _ClassifPOC_D As String = ""
         Public Property _ClassifPOC_ND As String = ""
+        ''' <summary>The group of an insurer (SEGUROS) or union (SINDICATOS) deduction.</summary>
+        Public Property Grupo As String = ""
+
+        Public Sub New()
+        End Sub
+
+        ''' <summary>In the order JSegurosSindicatos passes them. The screen's own kind (1 insurer, else union) is not kept: the type says it.</summary>
+        Public Sub New(PK As Integer, Abreviatura As String, Desconto As String, NumConta As String, Morada As String, Morada2 As String, FKCodigoPostal As Integer, CodigoPostal As String,
+                       TipoEcra As Integer, Grupo As String, NumCF As String, Tipo As Integer, Email As String, ValorPerc As String, Valor As Double, Casas As Integer,
+                       POCD As String, POCND As String, BICSwift As String)
+            PK_Desconto = PK : Me.Abreviatura = Abreviatura : Me.Desconto = Desconto : Me.NumConta = NumConta : Me.Morada = Morada : Me.Morada2 = Morada2
+            FK_CodigoPostal = FKCodigoPostal : Codigo_Postal = CodigoPostal : Me.Grupo = Grupo : Me.NumCF = NumCF : TipoDesconto = Tipo : Me.Email = Email
+            Desconta_ValorPerc = ValorPerc : Valor_Descontar = Valor : Casas_Arredondar = Casas : _ClassifPOC_D = POCD : _ClassifPOC_ND = POCND : _BICSwift = BICSwift
+        End Sub
 
     End Class
 

@@ -9,6 +9,8 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Valor_Iliquido As Double
         Public Property Total_Descontos As Double
         Public Property Valor_Liquido As Double
+        ''' <summary>The employment link (vínculo) the sheet is of; 0: every link.</summary>
+        Public Property FK_Vinculo As Integer
         Public Property Descontos_Folha As New List(Of DTODescontos)
     End Class
 

@@ -21,6 +21,19 @@ Namespace Global.InovarServices.DALDTOs
         Public Property _RecebeMultiMoeda As Boolean
         Public Property _ValorMultiMoeda As Double
         Public Property _DescontoPenhoraDetalhes As Object
+
+        Public Sub New()
+        End Sub
+
+        ''' <summary>In the order JConfigDescontos passes them for a deduction a person does not have yet.</summary>
+        Public Sub New(PK As Integer, FKPessoal As Integer, FKDesconto As Integer, Tipo As String, Abreviatura As String, Descricao As String, NumBenef As String, FKTaxaSS As Integer,
+                       ADSEObrigatoria As Boolean, Valor As Double, DataLimite As String, TipoValorPercentagem As String, RecebeMultiMoeda As Boolean, ValorMultiMoeda As Double,
+                       Observacoes As String, PenhoraDetalhes As Object)
+            PK_PessoalDesconto = PK : FK_Pessoal = FKPessoal : FK_Desconto = FKDesconto : Tipo_Desconto = Tipo : AbreviaturaDesconto = Abreviatura : DescricaoDesconto = Descricao
+            NumBeneficiario = NumBenef : FK_TaxaSS = FKTaxaSS : ADSE_Obrigatoria = ADSEObrigatoria : Valor_Percentagem = Valor : Data_Limite = DataLimite
+            Tipo_ValorPercentagem = TipoValorPercentagem : _RecebeMultiMoeda = RecebeMultiMoeda : _ValorMultiMoeda = ValorMultiMoeda : _ObservacoesDesconto = Observacoes
+            _DescontoPenhoraDetalhes = PenhoraDetalhes
+        End Sub
     End Class
 
 End Namespace

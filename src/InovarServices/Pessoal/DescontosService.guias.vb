@@ -13,7 +13,7 @@ Namespace Global.InovarServices.Pessoal
             Return New DTODescontos With {.PK_Desconto = FK_Desconto, .Abreviatura = VencimentosService.Texto(r("Desconto")), .Desconto = VencimentosService.Texto(r("Descricao")),
                 .TipoDesconto = VencimentosService.DescontoDaLinha(r).Tipo_Desconto, .Valor_Descontar = VencimentosService.Numero(r("ValorDescontar")), .Morada = VencimentosService.Texto(r("Morada")),
                 .Morada2 = VencimentosService.Texto(r("Morada2")), .Codigo_Postal = VencimentosService.Texto(r("Codigo_Postal")), .Email = VencimentosService.Texto(r("Email")),
-                .NumCF = VencimentosService.Texto(r("NumCF")), .NumConta = VencimentosService.Texto(r("NumConta"))}
+                .NumCF = VencimentosService.Texto(r("NumCF")), .NumConta = VencimentosService.Texto(r("NumConta")), .Desconta_ValorPerc = VencimentosService.Texto(r("DescontaValorPerc"))}
         End Function
 
         ''' <summary>The CPFAE file (Cofre de Previdência): a line per staff member with a CPFAE deduction (type 7) in the month's salaries, with the amount discounted.</summary>

@@ -63,6 +63,25 @@ Namespace Global.InovarServices.Pessoal
             Return If(dt.Rows.Count = 0, "0", CStr(VencimentosService.Inteiro(dt.Rows(0)(0))))
         End Function
 
+        ''' <summary>
+        ''' Saves what JConfigDescontos edits of a staff member's deduction (beneficiary number, way and
+        ''' value, limit date dd-mm-aaaa, other currency); one the person does not have yet (key 0) is
+        ''' added and takes its key. The other columns of the row stay as the staff record keeps them.
+        ''' </summary>
+        Public Sub GravaPessoalDescontos(D As DALDTOs.DTOPessoalDescontos, FK_Pessoal As Integer, Origem As String)
+            Dim ps = {SQL.Parameter("pk", D.PK_PessoalDesconto), SQL.Parameter("p", FK_Pessoal), SQL.Parameter("d", D.FK_Desconto), SQL.Parameter("tipo", D.Tipo_Desconto),
+                      SQL.Parameter("ab", D.AbreviaturaDesconto), SQL.Parameter("nb", D.NumBeneficiario), SQL.Parameter("vp", D.Tipo_ValorPercentagem), SQL.Parameter("v", D.Valor_Percentagem),
+                      SQL.Parameter("lim", If(Trim(D.Data_Limite) = "", CType(Nothing, Object), GLOBAL_.UtilService.CDateMinha(D.Data_Limite))),
+                      SQL.Parameter("rmm", D._RecebeMultiMoeda), SQL.Parameter("vmm", D._ValorMultiMoeda)}
+            Const Valores = "NumBeneficiario = @nb, Tipo_ValorPercentagem = @vp, Valor_Percentagem = @v, Data_Limite = @lim, _RecebeMultiMoeda = @rmm, _ValorMultiMoeda = @vmm"
+            If D.PK_PessoalDesconto = 0 Then
+                D.PK_PessoalDesconto = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos SET IDFuncionario = @p, FK_Desconto = @d, Tipo_Desconto = @tipo, AbreviaturaDesconto = @ab, " & Valores &
+                                                  "; SELECT LAST_INSERT_ID();", ps).Rows(0)(0))
+            Else
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET " & Valores & " WHERE Pk_PessoalDescontos = @pk", ps)
+            End If
+        End Sub
+
     End Class
 
 End Namespace

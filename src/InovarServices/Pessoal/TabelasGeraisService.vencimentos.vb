@@ -37,6 +37,18 @@ Namespace Global.InovarServices.Pessoal
                   SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("Subsidio_Refeicao", Dados.Subsidio_Refeicao), SQL.Parameter("Valor_AbonoFalhas", Dados.Valor_AbonoFalhas), SQL.Parameter("AbonoFalhas_ValorIsencaoIRS", Dados.AbonoFalhas_ValorIsencaoIRS), SQL.Parameter("Indice100_Docentes", Dados.Indice100_Docentes), SQL.Parameter("Indice100_NDocentes", Dados.Indice100_NDocentes), SQL.Parameter("Indice100_HorasExtras", Dados.Indice100_HorasExtras), SQL.Parameter("Horario_Docente", Dados.Horario_Docente), SQL.Parameter("HorarioNaoDocente", Dados._HorarioNaoDocente), SQL.Parameter("CoefD_1Diurno", Dados.CoefD_1Diurno), SQL.Parameter("CoefD_2Diurno", Dados.CoefD_2Diurno), SQL.Parameter("CoefD_1Nocturno", Dados.CoefD_1Nocturno), SQL.Parameter("CoefD_2Nocturno", Dados.CoefD_2Nocturno), SQL.Parameter("CoefND_1Diurno", Dados.CoefND_1Diurno), SQL.Parameter("CoefND_2Diurno", Dados.CoefND_2Diurno), SQL.Parameter("CoefND_1Nocturno", Dados.CoefND_1Nocturno), SQL.Parameter("CoefND_2Nocturno", Dados.CoefND_2Nocturno), SQL.Parameter("Familias_Monoparentais", Dados.Familias_Monoparentais))
         End Sub
 
+        ''' <summary>The disability bonuses of the family allowance of the school's year (TabelaBonificacoesDeficiencia), by age group.</summary>
+        Public Function DaListaBonificacoesDeficiencia(IDEscola As Integer, Ano As Integer) As List(Of DTOTabelaBonifDeficiencia)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_TabelaBonifDef, Descricao, Valor FROM TabelaBonificacoesDeficiencia WHERE Fk_Escola = @e AND Ano = @a ORDER BY PK_TabelaBonifDef",
+                         SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano)).Rows.Cast(Of DataRow) _
+                .Select(Function(r) New DTOTabelaBonifDeficiencia With {.PK_TabelaBonifDef = CInt(r(0)), .Descricao_Valor = VencimentosService.Texto(r(1)), .Valor_Bonificacao = VencimentosService.Numero(r(2))}).ToList()
+        End Function
+
+        ''' <summary>Saves a bonus's amount.</summary>
+        Public Sub GravaTabelaBonificacoesDeficiencia(D As DTOTabelaBonifDeficiencia, LogUtilizadorIP As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE TabelaBonificacoesDeficiencia SET Valor = @v WHERE PK_TabelaBonifDef = @pk", SQL.Parameter("v", D.Valor_Bonificacao), SQL.Parameter("pk", D.PK_TabelaBonifDef))
+        End Sub
+
     End Class
 
 End Namespace

@@ -52,6 +52,22 @@ Namespace Global.InovarServices.Pessoal
             Return dto
         End Function
 
+        ''' <summary>Whether each listed staff member receives the meal allowance in the other currency, and how much (Pessoal._RecebeMultiMoeda/_ValorMultiMoeda).</summary>
+        Public Function GetPessoalConfigSubRefeicaoMultiMoeda(Lpks As List(Of Integer)) As List(Of DALDTOsPESSOAL.DTOPessoalSubRefMultiMoeda)
+            If Lpks Is Nothing OrElse Lpks.Count = 0 Then Return New List(Of DALDTOsPESSOAL.DTOPessoalSubRefMultiMoeda)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, Numproc, Nome, Docente, _RecebeMultiMoeda, _ValorMultiMoeda FROM Pessoal WHERE FIND_IN_SET(PK_Pessoal, @pks) ORDER BY Nome",
+                         SQL.Parameter("pks", String.Join(",", Lpks))).Rows.Cast(Of DataRow) _
+                .Select(Function(r) New DALDTOsPESSOAL.DTOPessoalSubRefMultiMoeda With {._PKPessoal = CInt(r(0)), ._NumeroProcesso = VencimentosService.Inteiro(r(1)), ._Nome = VencimentosService.Texto(r(2)),
+                    ._Docente = VencimentosService.EDocente(r(3)), ._RecebeMultiMoeda = VencimentosService.Inteiro(r(4)) <> 0, ._ValorMultiMoeda = VencimentosService.Numero(r(5))}).ToList()
+        End Function
+
+        Public Sub UpdateConfigSubRefeicaoMultiMoeda(Lista As List(Of DALDTOsPESSOAL.DTOPessoalSubRefMultiMoeda), LogUtilizadorIP As String)
+            For Each p In Lista
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET _RecebeMultiMoeda = @r, _ValorMultiMoeda = @v WHERE PK_Pessoal = @pk",
+                      SQL.Parameter("r", p._RecebeMultiMoeda), SQL.Parameter("v", p._ValorMultiMoeda), SQL.Parameter("pk", p._PKPessoal))
+            Next
+        End Sub
+
     End Class
 
 End Namespace
