@@ -263,3 +263,11 @@ CREATE TABLE IF NOT EXISTS `LogControloAcessosSIGETratados` (
 ALTER TABLE `Config`
   ADD COLUMN IF NOT EXISTS `TemProfissional` TINYINT(1) NULL,
   ADD COLUMN IF NOT EXISTS `ProfissionalSumariosHoraInicioFim` TINYINT(1) NULL;
+
+-- Transfers between schools of this database: the sending school of a record sent, and when (and into which record) the receiving school took it in.
+ALTER TABLE `TransferenciasPessoal`
+  ADD COLUMN IF NOT EXISTS `CodMISIOrigem` VARCHAR(20) NULL,
+  ADD COLUMN IF NOT EXISTS `NomeEscolaOrigem` VARCHAR(255) NULL,
+  ADD COLUMN IF NOT EXISTS `DataAceite` DATETIME NULL,
+  ADD COLUMN IF NOT EXISTS `FK_PessoalRecebido` INT NULL,
+  ADD COLUMN IF NOT EXISTS `LogUserAceite` VARCHAR(255) NULL;

@@ -7,7 +7,7 @@ Imports InovarServices.Pessoal
 ''' <summary>
 ''' The staff area (menu Pessoal) of the services and administrators: the staff list (active or inactive), the search by
 ''' process number, NIF, ID document or words of the name, a new record, the record itself (TabsPessoal) and the
-''' staff reports (BarraImpressoesIdentificacao).
+''' staff reports (BarraImpressoesIdentificacao; the absence maps, BarraImpressoesFaltas, for teachers and non-teaching staff).
 ''' </summary>
 Public Class MenuPessoal
     Inherits UserControlWithAnoLectivo
@@ -20,9 +20,10 @@ Public Class MenuPessoal
     Friend WithEvents btnPesquisa As New Button With {.Text = "?", .Location = New System.Drawing.Point(214, 2), .Width = 26}
     Friend WithEvents btNovo As New Button With {.Text = "Novo", .Location = New System.Drawing.Point(244, 2), .Width = 50}
     Friend WithEvents chkInativo As New CheckBox With {.Text = "Inactivos", .Location = New System.Drawing.Point(3, 28)}
-    Friend WithEvents DGListaProfessores As New DataGridView With {.Location = New System.Drawing.Point(3, 52), .Size = New System.Drawing.Size(292, 500),
+    Friend WithEvents DGListaProfessores As New DataGridView With {.Name = "DGListaProfessores", .Location = New System.Drawing.Point(3, 52), .Size = New System.Drawing.Size(292, 500),
                                                                    .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
     Friend WithEvents BarraImpressoesIdentificacao1 As New BarraImpressoesIdentificacao With {.Dock = DockStyle.Top}
+    Friend WithEvents BarraImpressoesFaltas1 As New BarraImpressoesFaltas With {.Dock = DockStyle.Top}
     Friend WithEvents TabPPessoal1 As New TabsPessoal With {.Dock = DockStyle.Fill}
 
     Private ReadOnly ServicoPessoal As New PessoalService
@@ -36,6 +37,7 @@ Public Class MenuPessoal
         SplitContainer1.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Label1, TxtNumeroProcesso, btnPesquisa, btNovo, chkInativo, DGListaProfessores})
         SplitContainer1.Panel2.Controls.Add(TabPPessoal1)
         SplitContainer1.Panel2.Controls.Add(BarraImpressoesIdentificacao1)
+        SplitContainer1.Panel2.Controls.Add(BarraImpressoesFaltas1)
         Controls.Add(SplitContainer1)
     End Sub
 
@@ -46,6 +48,9 @@ Public Class MenuPessoal
         Anolectivo = UserHelper.AnoLetivoAtivoNaSessao
         UserHelper.AnoCivilAtivoNaSessao = AnoCivil
         BarraImpressoesIdentificacao1.Populate()
+        ' Teachers and non-teaching staff (multi-currency schools) have the absence maps, which the identification bar hides from them.
+        BarraImpressoesFaltas1.Populate()
+        BarraImpressoesFaltas1.Visible = UserHelper.TipoUtilizadorProgramaProfessor OrElse UserHelper.TipoUtilizadorProgramaAuxiliarNaoDocente
         TabPPessoal1.Visible = False
         FillDGListaPessoal()
         Inicio = False

@@ -4,7 +4,8 @@ Imports InovarServices.Pessoal
 
 ''' <summary>
 ''' The individual record (menu "Ficha Individual") of a teacher or non-teaching staff member: their own record, which
-''' they change through data-update requests; one who has a record in each category switches between the two.
+''' they change through data-update requests, and the maps of their absences (BarraImpressoesFaltas); one who has a record
+''' in each category switches between the two.
 ''' </summary>
 Public Class MenuPessoalDND
     Inherits UserControlWithAnoLectivo
@@ -13,6 +14,7 @@ Public Class MenuPessoalDND
 
     Friend WithEvents btOutraFicha As New Button With {.Dock = DockStyle.Top, .Visible = False}
     Friend WithEvents TabPPessoal1 As New TabsPessoal With {.Dock = DockStyle.Fill}
+    Friend WithEvents BarraImpressoesFaltas1 As New BarraImpressoesFaltas With {.Dock = DockStyle.Top}
 
     Private ReadOnly ServicoPessoal As New PessoalService
     Private _IDFuncionario As Integer
@@ -21,6 +23,7 @@ Public Class MenuPessoalDND
     Public Sub New()
         Controls.Add(TabPPessoal1)
         Controls.Add(btOutraFicha)
+        Controls.Add(BarraImpressoesFaltas1)
     End Sub
 
     ''' <summary>Opens the signed-in staff member's own record.</summary>
@@ -29,6 +32,7 @@ Public Class MenuPessoalDND
         AnoCivil = UserHelper.AnoCivilPrograma
         Anolectivo = UserHelper.AnoLetivoAtivoNaSessao
         UserHelper.AnoCivilAtivoNaSessao = AnoCivil
+        BarraImpressoesFaltas1.Populate()
         AbreFicha(UserHelper.TipoIDUtilizadorProgramaPKPessoal)
     End Sub
 

@@ -40,8 +40,9 @@ Public Class TabsPessoal
     Friend WithEvents TabCurriculo As New TabCurriculo With {.Dock = DockStyle.Fill}
     Friend WithEvents TabTempoServico As New TabTempoServico With {.Dock = DockStyle.Fill}
     Friend WithEvents PAFaltas As New Panel With {.Dock = DockStyle.Fill}
-    Friend WithEvents TabRegistoDocente1 As New TabRegistoDocente With {.Dock = DockStyle.Fill}
-    Friend WithEvents TabRegistoNaoDocente1 As New TabRegistoNaoDocente With {.Dock = DockStyle.Fill}
+    Friend WithEvents TabRegistoDocente1 As New TabRegistoDocente With {.Name = "TabRegistoDocente1", .Dock = DockStyle.Fill}
+    Friend WithEvents TabRegistoNaoDocente1 As New TabRegistoNaoDocente With {.Name = "TabRegistoNaoDocente1", .Dock = DockStyle.Fill}
+    Friend WithEvents TabRegistoDocente_SoMarcacao1 As New TabRegistoDocente_SoMarcacao With {.Name = "TabRegistoDocente_SoMarcacao1", .Dock = DockStyle.Fill}
     Friend WithEvents TabAbonosVencimento1 As New TabAbonosVencimento With {.Dock = DockStyle.Fill}
     Friend WithEvents TabAtualizacaoDados1 As New TabAtualizacaoDados With {.Dock = DockStyle.Fill}
     Friend WithEvents TabProgCarreira1 As New TabProgCarreira With {.Dock = DockStyle.Fill}
@@ -50,6 +51,9 @@ Public Class TabsPessoal
     Friend WithEvents MenuHorarioPessoalNaoDocente1 As New MenuHorarioPessoalNaoDocente With {.Dock = DockStyle.Fill}
     Friend WithEvents btEnviarProcessos As New Button With {.Text = "Enviar processos para outra escola", .Width = 260}
     Friend WithEvents btPedirProcesso As New Button With {.Text = "Pedir processo a outra escola", .Width = 260, .Top = 30}
+    Friend WithEvents DGRecebidos As New DataGridView With {.Name = "DGRecebidos", .Top = 60, .Size = New System.Drawing.Size(900, 110), .ReadOnly = True, .AllowUserToAddRows = False,
+                                                          .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+    Friend WithEvents CtrTransf As ctrAtualizaDados_Transf
 
     Private ReadOnly ServicoPessoal As New PessoalService
     Private _IDFuncionario As Integer
@@ -62,7 +66,7 @@ Public Class TabsPessoal
         TabPFiscal.Controls.Add(TabFiscal1)
         TabPCurriculo.Controls.Add(TabCurriculo)
         TabPTempoServico.Controls.Add(TabTempoServico)
-        PAFaltas.Controls.AddRange(New System.Windows.Forms.Control() {TabRegistoDocente1, TabRegistoNaoDocente1})
+        PAFaltas.Controls.AddRange(New System.Windows.Forms.Control() {TabRegistoDocente1, TabRegistoNaoDocente1, TabRegistoDocente_SoMarcacao1})
         TabPFaltas.Controls.Add(PAFaltas)
         TabPAbonos.Controls.Add(TabAbonosVencimento1)
         TabPAtualizacaoDados.Controls.Add(TabAtualizacaoDados1)
@@ -70,7 +74,11 @@ Public Class TabsPessoal
         TabPHorarioND.Controls.Add(MenuHorarioPessoalNaoDocente1)
         TabPProgCarreira.Controls.Add(TabProgCarreira1)
         TabValidacao.Controls.Add(MenuValidacaoPessoal1)
-        TabPTransferenciaPessoal.Controls.AddRange(New System.Windows.Forms.Control() {btEnviarProcessos, btPedirProcesso})
+        DGRecebidos.Columns.Add("Escola", "Processos recebidos de")
+        DGRecebidos.Columns.Add("Nome", "Nome")
+        DGRecebidos.Columns.Add("Observacoes", "Observações")
+        DGRecebidos.Columns.Add("Data", "Data")
+        TabPTransferenciaPessoal.Controls.AddRange(New System.Windows.Forms.Control() {btEnviarProcessos, btPedirProcesso, DGRecebidos})
         TabControl1.TabPages.AddRange(New TabPage() {TabPIdentificacao, TabPProfissional, TabPFiscal, TabPCurriculo, TabPTempoServico, TabPFaltas,
                                                      TabPAbonos, TabPAtualizacaoDados, TabPDocumentos, TabPHorarioND, TabPHoraioD, TabPProgCarreira, TabValidacao,
                                                      TabPTransferenciaPessoal, TabPTransferenciaDocenteIGEFE})
@@ -106,13 +114,21 @@ Public Class TabsPessoal
                                      ServicoPessoal.DaListaEscaloesPessoalExistente(IDFuncionario, sit.FK_CategoriaProfissional),
                                      sit.FK_CategoriaProfissional, Nothing)
 
-        TabRegistoDocente1.Visible = _Docente
+        ' A teacher's own record only makes notices (TabRegistoDocente_SoMarcacao); the services' record registers and rules too.
+        TabRegistoDocente1.Visible = _Docente AndAlso Not PeloProprio
+        TabRegistoDocente_SoMarcacao1.Visible = _Docente AndAlso PeloProprio
         TabRegistoNaoDocente1.Visible = Not _Docente
         If IDFuncionario <> 0 Then
-            If _Docente Then
+            If _Docente AndAlso PeloProprio Then
+                TabRegistoDocente_SoMarcacao1.Anolectivo = Anolectivo
+                TabRegistoDocente_SoMarcacao1.PK_Pessoal = IDFuncionario
+                TabRegistoDocente_SoMarcacao1.PopulateForm(ident.NumProc, ident.Nome, ident.FK_FuncionarioResponsavel)
+            ElseIf _Docente Then
+                TabRegistoDocente1.Anolectivo = Anolectivo
                 TabRegistoDocente1.PK_Pessoal = IDFuncionario
                 TabRegistoDocente1.PopulateForm(ident.NumProc, ident.Nome, ident.FK_FuncionarioResponsavel)
             Else
+                TabRegistoNaoDocente1.AnoCivil = AnoCivil
                 TabRegistoNaoDocente1.PK_Pessoal = IDFuncionario
                 TabRegistoNaoDocente1.PopulateForm(ident.NumProc, ident.Nome, ident.FK_FuncionarioResponsavel)
             End If
@@ -137,6 +153,7 @@ Public Class TabsPessoal
         If Not PeloProprio Then
             TabProgCarreira1.PopulateForm()
             MenuValidacaoPessoal1.PopulateForm()
+            FillDGRecebidos()
         End If
         btnGravar.Visible = Not PeloProprio
         btnGravar.BackColor = System.Drawing.SystemColors.Control
@@ -193,6 +210,33 @@ Public Class TabsPessoal
         Dim j As New JEnviarProcessos
         j.PopulateForm()
         j.ShowDialog()
+    End Sub
+
+    ''' <summary>The records other schools sent to this one, waiting to be taken in.</summary>
+    Private Sub FillDGRecebidos()
+        DGRecebidos.Rows.Clear()
+        For Each r As DataRow In New TransferenciaDePessoal().GetTransferenciasRecebidas(UserHelper.EscolaCodigoEscolaMISI).Rows
+            DGRecebidos.Rows(DGRecebidos.Rows.Add(r("NomeEscolaOrigem").ToString, r("Nome").ToString, r("Observacoes").ToString, CDate(r("Data")).ToString("dd-MM-yyyy"))).Tag = r("PK")
+        Next
+    End Sub
+
+    ''' <summary>A received record opens compared with this school's record of the person (none: a new one), to be taken in.</summary>
+    Private Sub DGRecebidos_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGRecebidos.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim pedido = CInt(DGRecebidos.Rows(e.RowIndex).Tag)
+        Dim sTransf As New TransferenciaDePessoal
+        Dim recebido = sTransf.LeProcessoRecebido(pedido)
+        If CtrTransf IsNot Nothing Then TabPTransferenciaPessoal.Controls.Remove(CtrTransf)
+        CtrTransf = New ctrAtualizaDados_Transf With {.Name = "CtrTransf", .Top = 180, .Size = New System.Drawing.Size(960, 600), .AnoCivil = AnoCivil, .Anolectivo = Anolectivo}
+        TabPTransferenciaPessoal.Controls.Add(CtrTransf)
+        CtrTransf.PopulateForm(pedido, sTransf.DaPessoalAtualTransferido(recebido.Item1._ImportarRegisto, recebido.Item2), recebido.Item1, False, False)
+    End Sub
+
+    Private Sub CtrTransf_GravouDados(PedidoAceite As Boolean) Handles CtrTransf.GravouDados
+        TabPTransferenciaPessoal.Controls.Remove(CtrTransf)
+        CtrTransf = Nothing
+        FillDGRecebidos()
+        RaiseEvent ListaPessoalMudou()
     End Sub
 
     Private Sub btPedirProcesso_Click(sender As Object, e As EventArgs) Handles btPedirProcesso.Click

@@ -64,7 +64,7 @@ Partial Public Class ctrAtualizaDados_Transf
     ''' RaiseEvent on this with no handler attached does nothing, so raising it needs no check for
     ''' subscribers.
     ''' </summary>
-    Public Event GravouDados As GravouDadosEventHandler
+    Public Event GravouDados As ctrAtualizacaoDados.GravouDadosEventHandler
 
     ''' <summary>
     ''' These DTOs start as Nothing, just like _Pes below. Anything that reads their members has to

@@ -214,8 +214,12 @@ Namespace Global.SubSonic
             Dim s = r.GetSchema()
             For Each e In XElement.Parse(xml).Elements()
                 Dim c = s.GetColumn(e.Name.LocalName)
-                If c Is Nothing Then Continue For
                 Dim isNil = e.Attributes().Any(Function(a) a.Name.LocalName = "nil" AndAlso a.Value = "true")
+                If c Is Nothing Then
+                    ' A column the class does not declare is kept to be read (GetColumnValue), never saved.
+                    r._values(e.Name.LocalName) = If(isNil, DBNull.Value, CObj(e.Value))
+                    Continue For
+                End If
                 r.SetColumnValue(c.ColumnName, If(isNil, Nothing, CObj(e.Value)))
             Next
             Return r

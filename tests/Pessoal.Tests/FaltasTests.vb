@@ -1,3 +1,4 @@
+Imports Gizmox.WebGUI.Forms
 Imports InovarMais.Core
 Imports InovarServices.DALDTOs
 Imports InovarServices.Pessoal
@@ -15,7 +16,7 @@ Public Class FaltasTests
         Next
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FaltasFuncionario WHERE Id_Funcionario = @p", SQL.Parameter("@p", pk))
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("@p", pk))
-        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Email) VALUES (@p, @n, @p, @d, 'pessoa@escola.example')",
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Email, _GrauIncapacidade) VALUES (@p, @n, @p, @d, 'pessoa@escola.example', 0)",
               SQL.Parameter("@p", pk), SQL.Parameter("@n", "Pessoa " & pk), SQL.Parameter("@d", If(docente, "S", "N")))
         Return pk
     End Function
@@ -258,6 +259,134 @@ Public Class FaltasTests
         sF.MarcaDescontouVencimento(New List(Of Integer) From {linha.PK_FaltaFuncionario}, True, "vencimentos")
         Assert.Equal("Sim", Pagina(pk).Single.Descontou_Vencimento)
         Assert.True(New UtilVencimentosFaltasService().VerificaFaltaAssociadaVencimento(linha.PK_FaltaFuncionario))
+    End Sub
+
+    Private Shared Sub Sessao()
+        System.Web.HttpContext.Current = Programa.CriaContexto()
+        System.Web.HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        UserHelper.AnoLetivoAtivoNaSessao = 2026
+        UserHelper.AnoCivilAtivoNaSessao = UserHelper.AnoCivilPrograma
+    End Sub
+
+    Private Shared Function Controlo(Of T)(Ecra As System.Windows.Forms.Control, Nome As String) As T
+        Return DirectCast(CObj(Ecra.Controls.Find(Nome, True).Single()), T)
+    End Function
+
+    Private Shared Sub Dispara(Ecra As Object, Metodo As String, ParamArray Args As Object())
+        Ecra.GetType().GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ecra, Args)
+    End Sub
+
+    ''' <summary>Handles the screen's messages until the condition holds (at most 20 s).</summary>
+    Private Shared Function Espera(Condicao As Func(Of Boolean)) As Boolean
+        Dim ate = Date.Now.AddSeconds(20)
+        Do Until Condicao() OrElse Date.Now > ate
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return Condicao()
+    End Function
+
+    ''' <summary>MenuPessoal opens a teacher's and a non-teaching staff member's record on the absence page of their year, with their notice.</summary>
+    <Fact>
+    Public Sub MenuPessoal_FichaMostraFaltasDocenteENaoDocente()
+        Sessao()
+        Dim doc = NovaPessoa(91011, True), nd = NovaPessoa(91012, False)
+        sF.GravaComunicacaoFaltas(doc, New List(Of Date) From {New Date(UserHelper.AnoLetivoAtivoNaSessao, 10, 5)}, 0, Nothing, False, "Consulta", 0, False, "P", "prof")
+        sF.GravaComunicacaoFaltas(nd, New List(Of Date) From {New Date(UserHelper.AnoCivilPrograma, 3, 4)}, 0, Nothing, False, "Tribunal", 0, False, "P", "func")
+        Dim menu As New MenuPessoal With {.Dock = DockStyle.Fill}
+        Dim janela As New Form
+        janela.Controls.Add(menu)
+        janela.Show()
+        menu.PopulateForm()
+        Dim lista = Controlo(Of DataGridView)(menu, "DGListaProfessores")
+        For Each pk In {doc, nd}
+            Dim linha = lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal = pk)
+            Dispara(menu, "DGListaProfessores_CellClick", lista, New DataGridViewCellEventArgs(1, linha.Index))
+            Dim pagina As System.Windows.Forms.Control = If(pk = doc, menu.Controls.Find("TabRegistoDocente1", True).Single(), menu.Controls.Find("TabRegistoNaoDocente1", True).Single())
+            Assert.Equal(1, Controlo(Of DataGridView)(pagina, If(pk = doc, "DGListaFaltasDocente", "DGListaFaltasNaoDocente")).Rows.Count)
+        Next
+        janela.Close()
+    End Sub
+
+    ''' <summary>The other school of this database; the session's school is the sending one.</summary>
+    Private Shared Sub EscolaDestino()
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Escola (PK_Escola, NomeEscola, CodigoEscolaMISI) VALUES (91, 'Escola Destino', 'T2') ON DUPLICATE KEY UPDATE NomeEscola = 'Escola Destino', CodigoEscolaMISI = 'T2'")
+        UserHelper.EscolaCodigoEscolaMISI = "T1"
+        UserHelper.EscolaNomeEscola = "Escola Origem"
+    End Sub
+
+    ''' <summary>JEnviarProcessos: the school found by its MISI code is a school of this database; the ticked record is sent and waits there.</summary>
+    <Fact>
+    Public Sub Transferencia_EnviadaAOutraEscolaDaBase()
+        Sessao()
+        EscolaDestino()
+        Dim pk = NovaPessoa(91101, False)
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TransferenciasPessoal WHERE FK_Pessoal = @p", SQL.Parameter("p", pk))
+        Dim j As New JEnviarProcessos
+        j.PopulateForm()
+        j.Show()
+        Controlo(Of TextBox)(j, "txtCodigoMISI").Text = "T2"
+        Dispara(j, "txtCodigoMISI_EnterKeyDown", Nothing, Nothing)
+        Assert.True(Espera(Function() Controlo(Of Panel)(j, "pnlFuncionarios").Visible))
+        Assert.Equal("Escola Destino", Controlo(Of TextBox)(j, "txtEscolaMISI").Text)
+        Dim grelha = Controlo(Of DataGridView)(j, "DGListaProfessores")
+        grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal = pk).Cells("dgtExpImp").Value = True
+        Controlo(Of Button)(j, "btOk").PerformClick()
+        Dim pergunta = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
+        pergunta.Controls.Cast(Of System.Windows.Forms.Control).SelectMany(Function(c) c.Controls.OfType(Of System.Windows.Forms.Button)().Concat({TryCast(c, System.Windows.Forms.Button)})).
+            First(Function(b) b IsNot Nothing AndAlso b.Text.Contains("Sim")).PerformClick()
+        Assert.True(Espera(Function() System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Any(Function(m) m.ConteudoMensagem.Contains("Processo recebido: Pessoa 91101"))))
+        Dim recebidos = New TransferenciaDePessoal().GetTransferenciasRecebidas("T2").Rows.Cast(Of DataRow).Where(Function(r) CStr(r("Nome")) = "Pessoa 91101").ToList
+        Assert.Single(recebidos)
+        Assert.Equal("Escola Origem", recebidos(0)("NomeEscolaOrigem"))
+        For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList : m.Close() : Next
+        j.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The receiving school's transfer tab: the received record opens against its own record of the person (same NIF); the address
+    ''' differs and is marked; with identification and qualifications accepted, its record takes them, and the transfer leaves the list.
+    ''' </summary>
+    <Fact>
+    Public Sub Transferencia_RecebidaComparadaEAceite()
+        Sessao()
+        EscolaDestino()
+        Dim origem = NovaPessoa(91102, False), atual = NovaPessoa(91103, False)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumContribuinte = '291102003', Morada = IF(PK_Pessoal = @o, 'Rua Nova 1', 'Rua Velha') WHERE PK_Pessoal IN (@o, @a);" &
+              "DELETE FROM PessoalHabilitacoes WHERE IDFuncionario IN (@o, @a); INSERT INTO PessoalHabilitacoes (IDFuncionario, Habilitacao, Curso) VALUES (@o, 'Mestrado', 'Matemática');" &
+              "DELETE FROM TransferenciasPessoal WHERE FK_Pessoal = @o", SQL.Parameter("o", origem), SQL.Parameter("a", atual))
+        Dim t As New TransferenciaDePessoal
+        Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "faltastransf") : IO.Directory.CreateDirectory(pasta)
+        Dim bytes = IO.File.ReadAllBytes(t.CompactaFicheiro(t.GeraFicheiro(New Dictionary(Of Integer, Boolean) From {{origem, False}}), pasta))
+        t.SaveTransferenciaPessoal(True, "T2", "Escola Destino", origem, "Pessoa 91102", "Colocação", bytes, "teste")
+
+        UserHelper.EscolaCodigoEscolaMISI = "T2"
+        Dim fichas As New TabsPessoal With {.Dock = DockStyle.Fill, .AnoCivil = UserHelper.AnoCivilPrograma, .Anolectivo = UserHelper.AnoLetivoAtivoNaSessao}
+        Dim janela As New Form
+        janela.Controls.Add(fichas)
+        janela.Show()
+        fichas.PopulateForm(atual, False)
+        Dim recebidos = Controlo(Of DataGridView)(fichas, "DGRecebidos")
+        Dim linha = recebidos.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = "Pessoa 91102")
+        Assert.Equal("Escola Origem", linha.Cells(0).Value)
+        Dispara(fichas, "DGRecebidos_CellDoubleClick", recebidos, New DataGridViewCellEventArgs(0, linha.Index))
+
+        Dim comparacao = Controlo(Of ctrAtualizaDados_Transf)(fichas, "CtrTransf")
+        Dim morada = Controlo(Of TextBox)(comparacao, "TxtMorada")
+        Assert.Equal("Rua Nova 1", morada.Text)
+        Assert.Equal(3, morada.BorderWidth.Left)
+        Assert.Equal("Mestrado", Controlo(Of DataGridView)(comparacao, "DGHabilitacoesAcademicas").Rows(0).Cells(0).Value)
+        Controlo(Of CheckBox)(comparacao, "chkAceitarIdentificacao").Checked = True
+        Controlo(Of CheckBox)(comparacao, "chkAceitarHabilitacoes").Checked = True
+        Dispara(comparacao, "btAceitarPedido_Click", Nothing, EventArgs.Empty)
+
+        Assert.Equal("Rua Nova 1", SQL.Q(SQL.BdItem.Pessoal, "SELECT Morada FROM Pessoal WHERE PK_Pessoal = @a", SQL.Parameter("a", atual)).Rows(0)(0))
+        Assert.Equal("Matemática", SQL.Q(SQL.BdItem.Pessoal, "SELECT Curso FROM PessoalHabilitacoes WHERE IDFuncionario = @a", SQL.Parameter("a", atual)).Rows(0)(0))
+        Assert.Empty(fichas.Controls.Find("CtrTransf", True))
+        Assert.DoesNotContain(recebidos.Rows.Cast(Of System.Windows.Forms.DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "Pessoa 91102")
+        janela.Close()
     End Sub
 
 End Class

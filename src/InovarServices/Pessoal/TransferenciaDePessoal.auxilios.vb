@@ -7,9 +7,57 @@ Namespace Global.InovarServices.Pessoal
 
     Partial Public Class TransferenciaDePessoal
 
-        ''' <summary>A person's record as read from a transfer file (its Pessoal row).</summary>
+        ''' <summary>A person's record as read from a transfer file: its Pessoal row, and each of its rows as row XML by table.</summary>
         Public Class RegistoPessoal
             Public Property Dados As DataRow
+            Public Property Pessoal As New ObjPessoal
+            Public Property PessoalEscalo As New ObjEscaloes
+            Public Property TabelaEscaloes As New ObjEscaloes
+            Public Property PessoalDesconto As New ObjDescontos
+            Public Property PessoalDescendente As New ObjDescendentes
+            Public Property PessoalSubsidioFamiliar As New ObjSubFamiliar
+            Public Property PessoalAccaoFormacao As New ObjAccoesFormacao
+            Public Property PessoalHabilitaco As New ObjHabilitacoes
+            Public Property PessoalEstagio As New ObjEstagios
+            Public Property PessoalAvalDesempenho As New ObjAvalDesempenho
+            Public Property PessoalAulasObservadas As New ObjAulasObservadas
+            Public Property Tempo As New ObjTempoServico
+
+            Public Class ObjPessoal
+                Public Property PessoalXML As String = ""
+                Public Property PessoalDocumentosXML As New List(Of String)
+            End Class
+            Public Class ObjEscaloes
+                Public Property EscalaoXML As New List(Of String)
+            End Class
+            Public Class ObjDescontos
+                Public Property DescontoXML As New List(Of String)
+            End Class
+            Public Class ObjDescendentes
+                Public Property DescendentesXML As New List(Of String)
+            End Class
+            Public Class ObjSubFamiliar
+                Public Property SubFamiliarXML As New List(Of String)
+            End Class
+            Public Class ObjAccoesFormacao
+                Public Property AccaoFormacaoXML As New List(Of String)
+            End Class
+            Public Class ObjHabilitacoes
+                Public Property HabilXML As New List(Of String)
+            End Class
+            Public Class ObjEstagios
+                Public Property EstagioXML As New List(Of String)
+            End Class
+            Public Class ObjAvalDesempenho
+                Public Property AvalDesempenhoXML As New List(Of String)
+                Public Property AvalDesempenhoMobilEscXML As New List(Of String)
+            End Class
+            Public Class ObjAulasObservadas
+                Public Property AulasObservadasXML As New List(Of String)
+            End Class
+            Public Class ObjTempoServico
+                Public Property TServico As New List(Of ObjPessoalTempoServico)
+            End Class
         End Class
 
         ''' <summary>Extracts the transfer zip into the destination folder and lists the people of its record file.</summary>
@@ -25,7 +73,7 @@ Namespace Global.InovarServices.Pessoal
             If Not ds.Tables.Contains("Pessoal") Then Return L
             For Each r As DataRow In ds.Tables("Pessoal").Rows
                 L.Add(New DTOListaPessoalImportacaoInovar With {._DocIdentificacao = Campo(r, "NumeroIdentificacao"), ._Nome = Campo(r, "Nome"), ._Docente = Campo(r, "Docente"),
-                      ._ImportarRegisto = New RegistoPessoal With {.Dados = r}})
+                      ._ImportarRegisto = LeRegisto(ds, r)})
             Next
             Return L
         End Function

@@ -18,12 +18,13 @@ Namespace Global.InovarServices.Pessoal
             End Sub
         End Class
 
-        ''' <summary>Writes the records (key: PK_Pessoal) as a DataSet XML file in the temp folder and returns its path.</summary>
+        ''' <summary>Writes the records (key: PK_Pessoal; value: with the documents) and their tables as a DataSet XML file in the temp folder and returns its path.</summary>
         Public Function GeraFicheiro(IDs As Dictionary(Of Integer, Boolean)) As String
             Dim ds As New DataSet("ExpInov")
             For Each kv In IDs
                 Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", kv.Key))
                 dt.TableName = "Pessoal" : If ds.Tables.Contains("Pessoal") Then ds.Tables("Pessoal").Merge(dt) Else ds.Tables.Add(dt)
+                JuntaTabelasProcesso(ds, kv.Key, kv.Value)
             Next
             Dim f = Path.Combine(Path.GetTempPath(), "ExpInov_" & Guid.NewGuid().ToString("N") & ".xml")
             ds.WriteXml(f, XmlWriteMode.WriteSchema)
@@ -41,8 +42,9 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         Public Sub SaveTransferenciaPessoal(Enviado As Boolean, CodMISI As String, NomeEscola As String, FK_Pessoal As Integer, Nome As String, Observacoes As String, Ficheiro As Byte(), LogUser As String)
-            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO TransferenciasPessoal (Enviado, CodMISI, NomeEscola, FK_Pessoal, Nome, Observacoes, Ficheiro, Data, LogUser) VALUES (@e, @c, @n, @fk, @nome, @o, @f, NOW(), @l)",
-                  SQL.Parameter("e", Enviado), SQL.Parameter("c", CodMISI), SQL.Parameter("n", NomeEscola), SQL.Parameter("fk", FK_Pessoal), SQL.Parameter("nome", Nome), SQL.Parameter("o", Observacoes), SQL.Parameter("f", Ficheiro), SQL.Parameter("l", LogUser))
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO TransferenciasPessoal (Enviado, CodMISI, NomeEscola, FK_Pessoal, Nome, Observacoes, Ficheiro, Data, LogUser, CodMISIOrigem, NomeEscolaOrigem) VALUES (@e, @c, @n, @fk, @nome, @o, @f, NOW(), @l, @co, @no)",
+                  SQL.Parameter("e", Enviado), SQL.Parameter("c", CodMISI), SQL.Parameter("n", NomeEscola), SQL.Parameter("fk", FK_Pessoal), SQL.Parameter("nome", Nome), SQL.Parameter("o", Observacoes), SQL.Parameter("f", Ficheiro), SQL.Parameter("l", LogUser),
+                  SQL.Parameter("co", Global.Pessoal.UserHelper.EscolaCodigoEscolaMISI), SQL.Parameter("no", Global.Pessoal.UserHelper.EscolaNomeEscola))
         End Sub
 
         Public Sub SavePedidoTransferenciaProcesso(Enviado As Boolean, CodMISI As String, NomeEscola As String, NIF As String, Texto As String, LogUser As String)
