@@ -40,32 +40,41 @@ Namespace Global.TaskBarEx
             _finished = finished
         End Sub
 
-        ''' <summary>Shows the window and starts the job; returns at once.</summary>
+        ''' <summary>
+        ''' Shows the window and runs the job, keeping the screen alive until it ends; a job that fails throws its
+        ''' exception here, to the caller's Catch, and Terminou runs after the caller's handler, as the callers expect.
+        ''' </summary>
         Public Sub RunTask(job As Action)
             SyncLock Running
                 If _unique AndAlso Not Running.Add(_taskName) Then Throw New InvalidOperationException("A tarefa " & _taskName & " já está a correr.")
             End SyncLock
             Dim ui = If(Threading.SynchronizationContext.Current, New WindowsFormsSynchronizationContext())
             Dim sessao = System.Web.HttpContext.Current
+            Dim erro As Exception = Nothing
             Show(Form.ActiveForm)
-            Threading.Tasks.Task.Run(
+            Dim tarefa = Threading.Tasks.Task.Run(
                 Sub()
                     Try
                         System.Web.HttpContext.Current = sessao
                         job()
                     Catch ex As Exception
-                        Trace.TraceError(ex.ToString())
+                        erro = ex
                     Finally
                         SyncLock Running
                             Running.Remove(_taskName)
                         End SyncLock
-                        ui.Post(Sub(state)
-                                    ' The program's session (UserHelper) goes with the job and the screen's thread, which Mono does not carry.
-                                    System.Web.HttpContext.Current = sessao
-                                    Ended()
-                                End Sub, Nothing)
                     End Try
                 End Sub)
+            While Not tarefa.Wait(10)
+                Application.DoEvents()
+            End While
+            ' The program's session (UserHelper) goes with the job and the screen's thread, which Mono does not carry.
+            System.Web.HttpContext.Current = sessao
+            ui.Post(Sub(state)
+                        System.Web.HttpContext.Current = sessao
+                        Ended()
+                    End Sub, Nothing)
+            If erro IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(erro).Throw()
         End Sub
 
         Private Sub Ended()

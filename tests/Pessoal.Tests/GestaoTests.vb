@@ -496,4 +496,67 @@ Public Class GestaoTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Gestão » Documentos as the administrator works it: in a category of GestorDocumentos a document is added with the
+    ''' file picked (kept as DocumentRepository/&lt;Id&gt;_&lt;name&gt;), found by FrmDocumentos' search box, opened (its file
+    ''' lands in the downloads folder) and, confirmed, deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub Documentos_AdicionaComFicheiroProcuraAbreApaga()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        Dim cats As New CategoriasRepository, repo As New DocumentosRepository
+        Dim cat = cats.Save(New Categoria("Regulamentos Teste"))
+        Dim origem = IO.Path.Combine(IO.Path.GetTempPath(), "regulamento_qwzx.pdf")
+        IO.File.WriteAllText(origem, "%PDF regulamento qwzx")
+        Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
+        Dim doc As Documento = Nothing
+        Try
+            Dim gestor As New GestorDocumentos With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
+            janela.Controls.Add(gestor)
+            janela.Show()
+            Dim combo = CType(gestor.Controls.Find("cmbCategorias", True)(0), Windows.Forms.ComboBox)
+            combo.SelectedItem = combo.Items.Cast(Of Object)().Single(Function(i) combo.GetItemText(i) = "Regulamentos Teste")
+            gestor.Controls.Find("txtTitulo", True)(0).Text = "Regulamento qwzx interno"
+            gestor.Controls.Find("txtEmissor", True)(0).Text = "Direção"
+            ' The user picks the file in the upload dialog (its choice, as the dialog keeps it).
+            Dim picker = CType(GetType(GestorDocumentos).GetProperty("FilePickerForNewDocument", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(gestor), Gizmox.WebGUI.Forms.OpenFileDialog)
+            picker.Files.GetType().GetMethod("Add", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(picker.Files, {New Gizmox.WebGUI.Common.Resources.HttpPostedFileHandle(origem)})
+            picker.DialogResult = Windows.Forms.DialogResult.OK
+            gestor.Controls.Find("txtFicheiro", True)(0).Text = "regulamento_qwzx.pdf"
+            CType(gestor.Controls.Find("btnSave", True)(0), Windows.Forms.Button).PerformClick()
+
+            doc = repo.LoadAllFrom(cat).Single()
+            Assert.Equal("Regulamento qwzx interno", doc.Titulo)
+            Assert.Equal("/DocumentRepository/" & doc.Id & "_regulamento_qwzx.pdf", doc.Url)
+            Assert.Equal("%PDF regulamento qwzx", IO.File.ReadAllText(Utils.GetPhysicalWebPath() & doc.Url.TrimStart("/"c)))
+
+            Dim consulta As New FrmDocumentos With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
+            janela.Controls.Add(consulta)
+            consulta.Controls.Find("txtSearch", True)(0).Text = "qwzx interno"
+            Dim achado = consulta.Controls.Find("FlowPanelDocumentos", True)(0).Controls.OfType(Of DetalheDocumento)().Single()
+            Dim abrir = achado.Controls.OfType(Of Windows.Forms.LinkLabel)().Single(Function(l) l.Text = "Abrir")
+            GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(abrir, {EventArgs.Empty})
+            Dim pasta = If(System.Configuration.ConfigurationManager.AppSettings("PastaDownloads"), "downloads")
+            Dim aberto = IO.Path.Combine(If(IO.Path.IsPathRooted(pasta), pasta, IO.Path.Combine(Utils.GetPhysicalWebPath(), pasta)), doc.Id & "_regulamento_qwzx.pdf")
+            Assert.Equal("%PDF regulamento qwzx", IO.File.ReadAllText(aberto))
+
+            Dim naLista = gestor.Controls.Find("FlowLayoutPanel1", True)(0).Controls.OfType(Of DetalheDocumento)().Single()
+            naLista.Controls.OfType(Of Windows.Forms.Button)().Single(Function(b) b.Text = "Apagar").PerformClick()
+            Dim pergunta = Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
+            pergunta.Controls.OfType(Of Windows.Forms.Control)().SelectMany(Function(c) c.Controls.OfType(Of Windows.Forms.Button)().Concat({TryCast(c, Windows.Forms.Button)})).
+                First(Function(b) b IsNot Nothing AndAlso b.Text = "Sim").PerformClick()
+            Assert.Null(repo.LoadById(doc.Id))
+            Assert.Empty(gestor.Controls.Find("FlowLayoutPanel1", True)(0).Controls.OfType(Of DetalheDocumento)())
+            doc = Nothing
+        Finally
+            janela.Close()
+            If doc IsNot Nothing Then repo.Delete(doc)
+            cats.Delete(cat)
+            IO.File.Delete(origem)
+        End Try
+    End Sub
+
 End Class

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Net
 Imports System.Text
+Imports System.Web
 Imports System.Xml.Linq
 Imports InovarMais.Core
 Imports Newtonsoft.Json.Linq
@@ -175,6 +176,98 @@ Public Class WebTests
         Assert.Contains("data-sitekey=""local""", pagina.Item2)
         Assert.Contains("RaiseEvents();", envia(campo("g-Recaptcha-Response")))
         Assert.DoesNotContain("RaiseEvents();", envia(Nothing))
+    End Sub
+
+    ''' <summary>
+    ''' SOAP ExportaPrimavera for a month with a salary the program saved: the month's lines are that salary's
+    ''' allowances (A) and deductions (D), with the worker's name and tax number, the rubric's code and its value.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportaPrimavera_DevolveLinhasDosVencimentosGravados()
+        Const Ano As Integer = 2092, Mes As Integer = 2
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        Dim escola = UserHelper.IDDaEscola
+        Dim chaveAntes = SQL.Q(SQL.BdItem.Pessoal, "SELECT ChavePrimavera FROM Config WHERE Pk_Config = 1").Rows(0)(0)
+        Dim limpa = Sub() SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM VencimentosAbonos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE Ano = @ano);" &
+            "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE Ano = @ano);" &
+            "DELETE FROM Vencimentos WHERE Ano = @ano; DELETE FROM ExportaPrimavera WHERE CDU_SIG_Ano = @ano; DELETE FROM TabelaIndices WHERE Ano = @ano;" &
+            "DELETE FROM PessoalDescontos WHERE IDFuncionario = 95301; DELETE FROM PessoalTempoServico WHERE IDFuncionario = 95301; DELETE FROM Pessoal WHERE PK_Pessoal = 95301", SQL.Parameter("ano", Ano))
+        limpa()
+        SQL.X(SQL.BdItem.Pessoal,
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS, DataNascimento, NumContribuinte, IBAN) VALUES " &
+            "(95301, 'Rita Primavera', 9301, 'S', 1, 9367, 0, 2, '1980-02-03', '123456789', 'PT50003501230000000000026');" &
+            "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (95301, '2091-09-01', 22, 22);" &
+            "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 9367, 2000);" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95301, 12, '11111111111');" &
+            "UPDATE Config SET ChavePrimavera = 'chave-do-teste' WHERE Pk_Config = 1", SQL.Parameter("ano", Ano))
+        Try
+            Dim vs As New InovarServices.Pessoal.VencimentosService()
+            Dim v = vs.DaVencimentoFuncionario(escola, 95301, Ano, Mes, 111, Nothing, -1, True, "PROCESSAMENTO NORMAL", 0, "127.0.0.1", False, -1, False, Nothing, "600000000", False)
+            Dim pk = vs.GravaVencimento(v, escola, Ano, Mes, 111, 190, "admin", "127.0.0.1")
+            Dim gravadas = SQL.Q(SQL.BdItem.Pessoal, "SELECT 'A', r.CodigoInterno, CAST(a.Valor AS CHAR) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = @v " &
+                                   "UNION ALL SELECT 'D', d.Desconto, CAST(x.Valor AS CHAR) FROM VencimentosDescontos x JOIN Descontos d ON d.PK_Desconto = x.FK_Desconto WHERE x.FK_Vencimento = @v", SQL.Parameter("v", pk)).
+                                   Rows.Cast(Of DataRow)().Select(Function(g) g(0) & " " & g(1) & " " & g(2)).OrderBy(Function(x) x).ToArray()
+            Assert.Contains(gravadas, Function(x) x.StartsWith("A D10 "))
+            Assert.Contains(gravadas, Function(x) x.StartsWith("D SS "))
+
+            Dim envelope = "<?xml version=""1.0"" encoding=""utf-8""?><soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body>" &
+                           "<ExportaPrimavera xmlns=""http://tempuri.org/""><mes>" & Mes & "</mes><ano>" & Ano & "</ano><key>chave-do-teste</key></ExportaPrimavera></soap:Body></soap:Envelope>"
+            Dim r = Pede("webservice.asmx", soap:=envelope)
+            Assert.Equal(200, r.Item1)
+            Dim ns As XNamespace = "http://tempuri.org/"
+            Dim linhas = XDocument.Parse(r.Item2).Descendants(ns + "ExportaPrimavera").ToList()
+            Dim campo = Function(l As XElement, n As String) l.Element(ns + n).Value
+            Assert.Equal(gravadas, linhas.Select(Function(l) campo(l, "CDU_SIG_ABONDESC") & " " & campo(l, "CDU_SIG_CODIGOABONODESC") & " " & campo(l, "CDU_SIG_VALOR")).OrderBy(Function(x) x).ToArray())
+            Assert.All(linhas, Sub(l)
+                                   Assert.Equal("Rita Primavera", campo(l, "CDU_SIG_NOME"))
+                                   Assert.Equal("123456789", campo(l, "CDU_SIG_CONTRIBUINTEFUNCI"))
+                                   Assert.Equal("111", campo(l, "CDU_SIG_FonteFinan"))
+                               End Sub)
+            Assert.Equal(Enumerable.Range(1, linhas.Count), linhas.Select(Function(l) CInt(campo(l, "CDU_SIG_Linha"))))
+        Finally
+            limpa()
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET ChavePrimavera = @c WHERE Pk_Config = 1", SQL.Parameter("c", chaveAntes))
+            HttpContext.Current = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Diversos » Auxílios, a fix whose job fails (the DL 10/2021 recalculation, whose rule is not in the program): the
+    ''' progress window hands the job's error to the screen, which shows it, instead of opening the review as if done.
+    ''' </summary>
+    <Fact>
+    Public Sub BarraProgresso_FixQueFalhaMostraOErro()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        Dim menu As New MenuAuxilios
+        Try
+            menu.PopulateForm()
+            ' The one-off button is hidden in this version's screen; shown, it runs its handler as when it was offered.
+            Dim bt = CType(menu.Controls.Find("btRecalcularVencimentos", True).Single(), Windows.Forms.Button)
+            bt.Visible = True
+            bt.PerformClick()
+            Dim erros As List(Of MyOKMessageBox) = Nothing
+            For i = 1 To 200
+                Windows.Forms.Application.DoEvents()
+                erros = Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.TituloMensagem = "ERROS").ToList()
+                If erros.Any() Then Exit For
+                Threading.Thread.Sleep(20)
+            Next
+            Assert.Contains(erros, Function(m) m.ConteudoMensagem.Contains("Auxílio não disponível"))
+            Assert.Empty(Windows.Forms.Application.OpenForms.OfType(Of JRecalculaVencimentos)())
+        Finally
+            For Each f In Windows.Forms.Application.OpenForms.OfType(Of Windows.Forms.Form)().Where(Function(x) TypeOf x Is MyOKMessageBox OrElse TypeOf x Is JRecalculaVencimentos).ToList()
+                f.Close()
+            Next
+            menu.Dispose()
+            HttpContext.Current = Nothing
+        End Try
     End Sub
 
 End Class
