@@ -628,6 +628,15 @@ Partial Public Class MenuFolhas
         frm.ShowDialog()
     End Sub
 
+    Private Sub DGDescricaoTipoDesconto_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGDescricaoTipoDesconto.CellDoubleClick
+        If e.RowIndex = -1 OrElse DGDescricaoTipoDesconto.CurrentRow Is Nothing OrElse DGDescricaoFolhas.CurrentRow Is Nothing Then Exit Sub
+        Dim Folha As DTOFolhaVencimentosDescricao = DGDescricaoFolhas.CurrentRow.Tag
+        Dim Desconto As DTODescontos = DGDescricaoTipoDesconto.CurrentRow.Tag
+        Dim frm As New JRelDescontos With {.anoVenc = cmbAno.SelectedValue, .mesVenc = cmbMes.SelectedValue, .ffVenc = cmbFF.SelectedValue, .idVinculo = Folha.FK_Vinculo, .idDesconto = Desconto.PK_Desconto, .nomeDesconto = Desconto.Abreviatura}
+        frm.PopulateForm()
+        frm.ShowDialog()
+    End Sub
+
     Private Sub AtualizaFolha()
         PreencheFolhaVencimentos(cmbAno.SelectedValue, cmbMes.SelectedValue, cmbFF.SelectedValue)
     End Sub

@@ -370,4 +370,22 @@ Public Class FolhasTests
         Assert.Empty(n.GetValoresFolhaVencDescrRubrVencimentosExtra(pkRubr, AnoS, ""))
     End Sub
 
+    ''' <summary>A double click on a sheet's deduction lists the staff it was taken from, with the amount.</summary>
+    <Fact>
+    Public Sub DescontoFolha_FuncionariosDoDesconto()
+        Dim e = Sessao()
+        Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FK_Escola = @e, Ano = @a, Mes = 11 WHERE FK_Escola = @x; DELETE FROM Descontos WHERE Desconto = 'TSTCGA';" &
+              "INSERT INTO Descontos (Desconto, Descricao, Tipo, Taxa, TaxaEntidade) VALUES ('TSTCGA', 'CGA teste', 4, 11, 23);" &
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 110, 230 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p1 AND v.Ano = @a AND d.Desconto = 'TSTCGA'",
+              SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("x", Escola), SQL.Parameter("p1", P1))
+        Dim m = AbreFolhas(e, 11)
+        Dim g = Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoTipoDesconto")
+        Dim linha = g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "TSTCGA")
+        g.CurrentCell = linha.Cells(0)
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New System.Windows.Forms.DataGridViewCellEventArgs(0, linha.Index)})
+        Dim d = Campo(Of System.Windows.Forms.DataGridView)(System.Windows.Forms.Application.OpenForms.OfType(Of Global.Pessoal.JRelDescontos)().Last(), "DGDescontos")
+        Assert.Equal({"Ana Folha|110"}, d.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & CDbl(r.Cells(2).Value)).ToArray())
+    End Sub
+
 End Class
