@@ -2,8 +2,9 @@ Imports System.IO
 
 ''' <summary>
 ''' One document in a list: number, title, issuer and date, a link that opens its file (handed to
-''' the downloads folder the settings name, PastaDownloads) and, in administrator mode, a button
-''' that deletes a public document (raising DeleteDocumentPublico; the control then leaves the list).
+''' the downloads folder the settings name, PastaDownloads) and, in administrator mode, for a public document a
+''' link that edits it (frmAdicionarDocumento) and a button that deletes it (raising DeleteDocumentPublico; the
+''' control then leaves the list).
 ''' </summary>
 Public Class DetalheDocumento
     Inherits InovarMais.Core.Web.UserControlBase
@@ -15,10 +16,11 @@ Public Class DetalheDocumento
     Private WithEvents lblDocumento As New Gizmox.WebGUI.Forms.Label With {.Location = New Point(3, 3), .AutoSize = False, .Height = 34}
     Private WithEvents lnkAbrir As New Gizmox.WebGUI.Forms.LinkLabel With {.Text = "Abrir", .Width = 50, .Height = 17}
     Private WithEvents btApagar As New Gizmox.WebGUI.Forms.Button With {.Text = "Apagar", .Width = 60, .Visible = False}
+    Private WithEvents lnkEditar As New Gizmox.WebGUI.Forms.LinkLabel With {.Text = "Editar", .Width = 50, .Height = 17, .Visible = False}
 
     Public Sub New()
         Height = 40
-        Controls.AddRange({lblDocumento, lnkAbrir, btApagar})
+        Controls.AddRange({lblDocumento, lnkAbrir, btApagar, lnkEditar})
     End Sub
 
     Public WriteOnly Property DocumentoCorrente As Documento
@@ -41,6 +43,7 @@ Public Class DetalheDocumento
     Public WriteOnly Property AdministratorMode As Boolean
         Set(value As Boolean)
             btApagar.Visible = value AndAlso _Documento IsNot Nothing
+            lnkEditar.Visible = btApagar.Visible
         End Set
     End Property
 
@@ -49,6 +52,7 @@ Public Class DetalheDocumento
         lblDocumento.Width = Math.Max(50, Width - 130)
         lnkAbrir.Location = New Point(Width - 120, 3)
         btApagar.Location = New Point(Width - 65, 3)
+        lnkEditar.Location = New Point(Width - 120, 20)
     End Sub
 
     Private Sub lnkAbrir_Click(sender As Object, e As EventArgs) Handles lnkAbrir.Click
@@ -62,6 +66,13 @@ Public Class DetalheDocumento
         If Not Path.IsPathRooted(pasta) Then pasta = Path.Combine(Utils.GetPhysicalWebPath(Me), pasta)
         Directory.CreateDirectory(pasta)
         File.Copy(origem, Path.Combine(pasta, Path.GetFileName(origem)), True)
+    End Sub
+
+    Private Sub lnkEditar_Click(sender As Object, e As EventArgs) Handles lnkEditar.Click
+        Dim f As New frmAdicionarDocumento With {.Doc = _Documento}
+        AddHandler f.DocumentoGravado, Sub(janela, doc) DocumentoCorrente = doc
+        f.PopulateForm()
+        f.ShowDialog()
     End Sub
 
     Private Sub btApagar_Click(sender As Object, e As EventArgs) Handles btApagar.Click

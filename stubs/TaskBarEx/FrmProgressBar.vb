@@ -41,8 +41,9 @@ Namespace Global.TaskBarEx
         End Sub
 
         ''' <summary>
-        ''' Shows the window and runs the job, keeping the screen alive until it ends; a job that fails throws its
-        ''' exception here, to the caller's Catch, and Terminou runs after the caller's handler, as the callers expect.
+        ''' Shows the window and runs the job, keeping the screen alive until it ends, then closes and runs Terminou; a job
+        ''' that fails throws its exception here, to the caller's Catch, and Terminou runs after the caller's handler, as
+        ''' the callers expect.
         ''' </summary>
         Public Sub RunTask(job As Action)
             SyncLock Running
@@ -70,11 +71,15 @@ Namespace Global.TaskBarEx
             End While
             ' The program's session (UserHelper) goes with the job and the screen's thread, which Mono does not carry.
             System.Web.HttpContext.Current = sessao
+            If erro Is Nothing Then
+                Ended()
+                Return
+            End If
             ui.Post(Sub(state)
                         System.Web.HttpContext.Current = sessao
                         Ended()
                     End Sub, Nothing)
-            If erro IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(erro).Throw()
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(erro).Throw()
         End Sub
 
         Private Sub Ended()

@@ -498,8 +498,8 @@ Public Class GestaoTests
 
     ''' <summary>
     ''' Gestão » Documentos as the administrator works it: in a category of GestorDocumentos a document is added with the
-    ''' file picked (kept as DocumentRepository/&lt;Id&gt;_&lt;name&gt;), found by FrmDocumentos' search box, opened (its file
-    ''' lands in the downloads folder) and, confirmed, deleted.
+    ''' file picked (kept as DocumentRepository/&lt;Id&gt;_&lt;name&gt;), edited, found by FrmDocumentos' search box, opened
+    ''' (its file lands in the downloads folder) and, confirmed, deleted.
     ''' </summary>
     <Fact>
     Public Sub Documentos_AdicionaComFicheiroProcuraAbreApaga()
@@ -533,9 +533,21 @@ Public Class GestaoTests
             Assert.Equal("/DocumentRepository/" & doc.Id & "_regulamento_qwzx.pdf", doc.Url)
             Assert.Equal("%PDF regulamento qwzx", IO.File.ReadAllText(Utils.GetPhysicalWebPath() & doc.Url.TrimStart("/"c)))
 
+            ' Edited from its line of the list (frmAdicionarDocumento): the new title is saved and shown.
+            Dim naLista = gestor.Controls.Find("FlowLayoutPanel1", True)(0).Controls.OfType(Of DetalheDocumento)().Single()
+            GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(naLista.Controls.OfType(Of Windows.Forms.LinkLabel)().Single(Function(l) l.Text = "Editar"), {EventArgs.Empty})
+            Dim edicao = Windows.Forms.Application.OpenForms.OfType(Of frmAdicionarDocumento)().Single()
+            Assert.Equal("Regulamento qwzx interno", edicao.Controls.Find("txtAssunto", True)(0).Text)
+            edicao.Controls.Find("txtAssunto", True)(0).Text = "Regulamento qwzx revisto"
+            CType(edicao.Controls.Find("CmdGravar", True)(0), Windows.Forms.Button).PerformClick()
+            Assert.Equal("Regulamento qwzx revisto", repo.LoadById(doc.Id).Titulo)
+            Assert.Equal(doc.Url, repo.LoadById(doc.Id).Url)
+            Assert.Contains("Regulamento qwzx revisto", naLista.Controls.OfType(Of Windows.Forms.Label)().First(Function(l) TypeOf l IsNot Windows.Forms.LinkLabel).Text)
+
             Dim consulta As New FrmDocumentos With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
             janela.Controls.Add(consulta)
-            consulta.Controls.Find("txtSearch", True)(0).Text = "qwzx interno"
+            consulta.Controls.Find("txtSearch", True)(0).Text = "qwzx revisto"
             Dim achado = consulta.Controls.Find("FlowPanelDocumentos", True)(0).Controls.OfType(Of DetalheDocumento)().Single()
             Dim abrir = achado.Controls.OfType(Of Windows.Forms.LinkLabel)().Single(Function(l) l.Text = "Abrir")
             GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(abrir, {EventArgs.Empty})
@@ -543,7 +555,6 @@ Public Class GestaoTests
             Dim aberto = IO.Path.Combine(If(IO.Path.IsPathRooted(pasta), pasta, IO.Path.Combine(Utils.GetPhysicalWebPath(), pasta)), doc.Id & "_regulamento_qwzx.pdf")
             Assert.Equal("%PDF regulamento qwzx", IO.File.ReadAllText(aberto))
 
-            Dim naLista = gestor.Controls.Find("FlowLayoutPanel1", True)(0).Controls.OfType(Of DetalheDocumento)().Single()
             naLista.Controls.OfType(Of Windows.Forms.Button)().Single(Function(b) b.Text = "Apagar").PerformClick()
             Dim pergunta = Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
             pergunta.Controls.OfType(Of Windows.Forms.Control)().SelectMany(Function(c) c.Controls.OfType(Of Windows.Forms.Button)().Concat({TryCast(c, Windows.Forms.Button)})).
