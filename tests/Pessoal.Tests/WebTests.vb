@@ -270,4 +270,41 @@ Public Class WebTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Diversos » Exportação Dados as an Inovar user opens it: every sub-tab (MISI, IGEFE, IGEFE-SEPA, Município, EVVOTOR,
+    ''' SIGA, SIOE, React) is offered and loads its screen when chosen, with no error shown; the MISI tab lists the working staff.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportacaoDados_CadaSeparadorCarrega()
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+        UserHelper.TipoUtilizadorProgramaInovar = True
+        UserHelper.AnoCivilAtivoNaSessao = UserHelper.AnoCivilPrograma   ' as the window's header sets it
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = 95302; INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc) VALUES (95302, 'Tiago Exportação', 9302)")
+        Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
+        Try
+            Dim menu As New MenuExportacaoDados With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
+            janela.Controls.Add(menu)
+            janela.Show()
+            menu.PopulateForm()
+            Dim separadores = CType(menu.Controls.Find("TabPExp", True)(0), Windows.Forms.TabControl)
+            Dim paginas = separadores.TabPages.Cast(Of Windows.Forms.TabPage)().ToList()
+            Assert.Equal({"TabReqFundos", "tabPessoalDocenteND", "TabPSepa", "TabPMunicipio", "TabPMunicipioEVVOTOR", "TabPMunicipioSIGA", "TabSIOE", "TabPReact"}.OrderBy(Function(x) x),
+                         paginas.Select(Function(p) p.Name).OrderBy(Function(x) x))
+            For Each p In paginas
+                separadores.SelectedTab = p
+                Windows.Forms.Application.DoEvents()
+            Next
+            Assert.Empty(Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)())
+            Dim misi = menu.Controls.Find("MenuMisi1", True).OfType(Of MenuMISI)().Single()
+            Assert.Contains(misi.Controls.OfType(Of Windows.Forms.DataGridView)().Single().Rows.Cast(Of Windows.Forms.DataGridViewRow)(), Function(r) CStr(r.Cells(1).Value) = "Tiago Exportação")
+        Finally
+            janela.Close()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = 95302")
+            HttpContext.Current = Nothing
+        End Try
+    End Sub
+
 End Class
