@@ -310,6 +310,23 @@ Public Class FaltasTests
         janela.Close()
     End Sub
 
+    ''' <summary>A teacher's own record (MenuPessoalDND opens it through TabsPessoal): the absence page is the notices-only one, with the notice.</summary>
+    <Fact>
+    Public Sub FichaPropria_DocenteSoComunicacoes()
+        Sessao()
+        Dim doc = NovaPessoa(91013, True)
+        sF.GravaComunicacaoFaltas(doc, New List(Of Date) From {#2026-10-06#}, 0, Nothing, False, "Consulta", 0, False, "P", "prof")
+        Dim fichas As New TabsPessoal With {.Dock = DockStyle.Fill, .AnoCivil = UserHelper.AnoCivilPrograma, .Anolectivo = UserHelper.AnoLetivoAtivoNaSessao}
+        Dim janela As New Form
+        janela.Controls.Add(fichas)
+        janela.Show()
+        fichas.PopulateForm(doc, True)
+        Dim propria = fichas.Controls.Find("TabRegistoDocente_SoMarcacao1", True).Single()
+        Assert.Equal(1, Controlo(Of DataGridView)(propria, "DGListaFaltasDocente").Rows.Count)
+        Assert.Equal(0, Controlo(Of DataGridView)(fichas.Controls.Find("TabRegistoDocente1", True).Single(), "DGListaFaltasDocente").Rows.Count)
+        janela.Close()
+    End Sub
+
     ''' <summary>The other school of this database; the session's school is the sending one.</summary>
     Private Shared Sub EscolaDestino()
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Escola (PK_Escola, NomeEscola, CodigoEscolaMISI) VALUES (91, 'Escola Destino', 'T2') ON DUPLICATE KEY UPDATE NomeEscola = 'Escola Destino', CodigoEscolaMISI = 'T2'")
