@@ -406,4 +406,33 @@ Public Class FaltasTests
         janela.Close()
     End Sub
 
+    ''' <summary>A received person the school has no record of: the whole record is added as its next process, without the sending school's user link.</summary>
+    <Fact>
+    Public Sub Transferencia_PessoaNovaNaEscolaFicaComProcessoProprio()
+        Sessao()
+        Dim origem = NovaPessoa(91104, True)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumContribuinte = '291104005', Fk_TabelaUtilizadores = 7 WHERE PK_Pessoal = @o;" &
+              "DELETE FROM Pessoal WHERE NumContribuinte = '291104005' AND PK_Pessoal <> @o; DELETE FROM TransferenciasPessoal WHERE FK_Pessoal = @o;" &
+              "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @o; INSERT INTO PessoalTempoServico (IDFuncionario, Ano, AnoDescricao, Antiguidade) VALUES (@o, 2025, '2025/2026', 365)",
+              SQL.Parameter("o", origem))
+        Dim t As New TransferenciaDePessoal
+        Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "faltastransf") : IO.Directory.CreateDirectory(pasta)
+        t.SaveTransferenciaPessoal(True, "T2", "Escola Destino", origem, "Pessoa 91104", "",
+                                   IO.File.ReadAllBytes(t.CompactaFicheiro(t.GeraFicheiro(New Dictionary(Of Integer, Boolean) From {{origem, False}}), pasta)), "teste")
+        Dim pedido = CInt(t.GetTransferenciasRecebidas("T2").Select("Nome = 'Pessoa 91104'")(0)("PK"))
+        Dim recebido = t.LeProcessoRecebido(pedido)
+        Assert.Equal(0, t.DaPessoalAtualTransferido(recebido.Item1._ImportarRegisto, recebido.Item2))
+        Dim proximo = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT MAX(Numproc) + 1 FROM Pessoal").Rows(0)(0))
+
+        Dim novo = t.AceitaProcessoTransferido(pedido, 0, recebido.Item1._ImportarRegisto, New List(Of String), "teste")
+        Dim r = SQL.Q(SQL.BdItem.Pessoal, "SELECT Numproc, Nome, Docente, Fk_TabelaUtilizadores FROM Pessoal WHERE PK_Pessoal = @n", SQL.Parameter("n", novo)).Rows(0)
+        Assert.Equal(proximo, CInt(r("Numproc")))
+        Assert.Equal("Pessoa 91104", r("Nome"))
+        Assert.Equal("S", r("Docente"))
+        Assert.True(IsDBNull(r("Fk_TabelaUtilizadores")))
+        Assert.Equal(365, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT Antiguidade FROM PessoalTempoServico WHERE IDFuncionario = @n", SQL.Parameter("n", novo)).Rows(0)(0)))
+        Assert.Equal(origem, t.DaPessoalAtualTransferido(recebido.Item1._ImportarRegisto, novo))
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario IN (@o, @n); DELETE FROM Pessoal WHERE PK_Pessoal = @n", SQL.Parameter("o", origem), SQL.Parameter("n", novo))
+    End Sub
+
 End Class

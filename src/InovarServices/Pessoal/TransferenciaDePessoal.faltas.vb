@@ -135,7 +135,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>Inserts the row of the XML into the table (its key left to the database; the given columns set) and returns the new key.</summary>
         Private Shared Function InsereLinha(Bd As SQL.BdItem, Tabela As String, Chave As String, Xml As String, Fixos As Dictionary(Of String, Object)) As Integer
             Dim colunas = SQL.Q(Bd, "SELECT * FROM " & Tabela & " LIMIT 0").Columns
-            Dim vals As New Dictionary(Of String, Object)(Fixos)
+            Dim vals As New Dictionary(Of String, Object)(Fixos, StringComparer.OrdinalIgnoreCase)
             For Each e In XElement.Parse(Xml).Elements()
                 If colunas.Contains(e.Name.LocalName) AndAlso e.Name.LocalName <> Chave AndAlso Not vals.ContainsKey(e.Name.LocalName) Then vals(e.Name.LocalName) = Valor(e, colunas(e.Name.LocalName).DataType)
             Next
@@ -155,8 +155,10 @@ Namespace Global.InovarServices.Pessoal
             Dim pessoa = XElement.Parse(Registo.Pessoal.PessoalXML)
             If pk = 0 Then
                 Partes = {"Identificacao", "Profissional", "Fiscal", "TempoServico", "Curriculo", "Habilitacoes", "Estagios", "AvalDesempenho", "AulasObservadas", "Documentos"}.ToList
+                ' The sending school's user account and managers are not this school's.
                 pk = InsereLinha(SQL.BdItem.Pessoal, "Pessoal", "PK_Pessoal", Registo.Pessoal.PessoalXML, New Dictionary(Of String, Object) From {
-                                 {"Numproc", CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(MAX(Numproc), 0) + 1 FROM Pessoal").Rows(0)(0))}})
+                                 {"Numproc", CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(MAX(Numproc), 0) + 1 FROM Pessoal").Rows(0)(0))},
+                                 {"Fk_TabelaUtilizadores", DBNull.Value}, {"FK_FuncionarioResponsavel", DBNull.Value}, {"_FKFuncResponsavelVencimento", DBNull.Value}, {"Fk_PessoalGestor", DBNull.Value}})
             Else
                 Dim colunas = SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM Pessoal LIMIT 0").Columns
                 Dim sets = Partes.Where(Function(p) ColunasPessoal.ContainsKey(p)).SelectMany(Function(p) ColunasPessoal(p)).Where(Function(c) pessoa.Element(c) IsNot Nothing AndAlso colunas.Contains(c)).ToList
