@@ -310,6 +310,23 @@ Public Class FaltasTests
         janela.Close()
     End Sub
 
+    ''' <summary>A teacher's own record (MenuPessoalDND opens it through TabsPessoal): the absence page is the notices-only one, with the notice.</summary>
+    <Fact>
+    Public Sub FichaPropria_DocenteSoComunicacoes()
+        Sessao()
+        Dim doc = NovaPessoa(91013, True)
+        sF.GravaComunicacaoFaltas(doc, New List(Of Date) From {#2026-10-06#}, 0, Nothing, False, "Consulta", 0, False, "P", "prof")
+        Dim fichas As New TabsPessoal With {.Dock = DockStyle.Fill, .AnoCivil = UserHelper.AnoCivilPrograma, .Anolectivo = UserHelper.AnoLetivoAtivoNaSessao}
+        Dim janela As New Form
+        janela.Controls.Add(fichas)
+        janela.Show()
+        fichas.PopulateForm(doc, True)
+        Dim propria = fichas.Controls.Find("TabRegistoDocente_SoMarcacao1", True).Single()
+        Assert.Equal(1, Controlo(Of DataGridView)(propria, "DGListaFaltasDocente").Rows.Count)
+        Assert.Equal(0, Controlo(Of DataGridView)(fichas.Controls.Find("TabRegistoDocente1", True).Single(), "DGListaFaltasDocente").Rows.Count)
+        janela.Close()
+    End Sub
+
     ''' <summary>The other school of this database; the session's school is the sending one.</summary>
     Private Shared Sub EscolaDestino()
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Escola (PK_Escola, NomeEscola, CodigoEscolaMISI) VALUES (91, 'Escola Destino', 'T2') ON DUPLICATE KEY UPDATE NomeEscola = 'Escola Destino', CodigoEscolaMISI = 'T2'")
@@ -387,6 +404,35 @@ Public Class FaltasTests
         Assert.Empty(fichas.Controls.Find("CtrTransf", True))
         Assert.DoesNotContain(recebidos.Rows.Cast(Of System.Windows.Forms.DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "Pessoa 91102")
         janela.Close()
+    End Sub
+
+    ''' <summary>A received person the school has no record of: the whole record is added as its next process, without the sending school's user link.</summary>
+    <Fact>
+    Public Sub Transferencia_PessoaNovaNaEscolaFicaComProcessoProprio()
+        Sessao()
+        Dim origem = NovaPessoa(91104, True)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumContribuinte = '291104005', Fk_TabelaUtilizadores = 7 WHERE PK_Pessoal = @o;" &
+              "DELETE FROM Pessoal WHERE NumContribuinte = '291104005' AND PK_Pessoal <> @o; DELETE FROM TransferenciasPessoal WHERE FK_Pessoal = @o;" &
+              "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @o; INSERT INTO PessoalTempoServico (IDFuncionario, Ano, AnoDescricao, Antiguidade) VALUES (@o, 2025, '2025/2026', 365)",
+              SQL.Parameter("o", origem))
+        Dim t As New TransferenciaDePessoal
+        Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "faltastransf") : IO.Directory.CreateDirectory(pasta)
+        t.SaveTransferenciaPessoal(True, "T2", "Escola Destino", origem, "Pessoa 91104", "",
+                                   IO.File.ReadAllBytes(t.CompactaFicheiro(t.GeraFicheiro(New Dictionary(Of Integer, Boolean) From {{origem, False}}), pasta)), "teste")
+        Dim pedido = CInt(t.GetTransferenciasRecebidas("T2").Select("Nome = 'Pessoa 91104'")(0)("PK"))
+        Dim recebido = t.LeProcessoRecebido(pedido)
+        Assert.Equal(0, t.DaPessoalAtualTransferido(recebido.Item1._ImportarRegisto, recebido.Item2))
+        Dim proximo = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT MAX(Numproc) + 1 FROM Pessoal").Rows(0)(0))
+
+        Dim novo = t.AceitaProcessoTransferido(pedido, 0, recebido.Item1._ImportarRegisto, New List(Of String), "teste")
+        Dim r = SQL.Q(SQL.BdItem.Pessoal, "SELECT Numproc, Nome, Docente, Fk_TabelaUtilizadores FROM Pessoal WHERE PK_Pessoal = @n", SQL.Parameter("n", novo)).Rows(0)
+        Assert.Equal(proximo, CInt(r("Numproc")))
+        Assert.Equal("Pessoa 91104", r("Nome"))
+        Assert.Equal("S", r("Docente"))
+        Assert.True(IsDBNull(r("Fk_TabelaUtilizadores")))
+        Assert.Equal(365, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT Antiguidade FROM PessoalTempoServico WHERE IDFuncionario = @n", SQL.Parameter("n", novo)).Rows(0)(0)))
+        Assert.Equal(origem, t.DaPessoalAtualTransferido(recebido.Item1._ImportarRegisto, novo))
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario IN (@o, @n); DELETE FROM Pessoal WHERE PK_Pessoal = @n", SQL.Parameter("o", origem), SQL.Parameter("n", novo))
     End Sub
 
 End Class
