@@ -265,4 +265,36 @@ Public Class DiversosTests
         End Try
     End Sub
 
+    ''' <summary>Diversos » Tabelas » Tabelas Gerais: the year's meal allowance saved from the page reads back when the page opens again.</summary>
+    <Fact>
+    Public Sub TabelasGerais_GravaELeDeNovo()
+        Sessao()
+        Dim abre = Function()
+                       Dim f As New Gizmox.WebGUI.Forms.Form, tabs As New TabsFaltas
+                       f.Controls.Add(tabs) : f.Show() : tabs.PopulateForm(UserHelper.AnoCivilAtivoNaSessao)
+                       Dim paginas = tabs.Controls.OfType(Of Gizmox.WebGUI.Forms.TabControl)().Single()
+                       paginas.SelectedTab = paginas.TabPages.Cast(Of Gizmox.WebGUI.Forms.TabPage)().Single(Function(p) p.Name = "TabGerais")
+                       Return f
+                   End Function
+        Dim onde = Function() {SQL.Parameter("e", UserHelper.IDDaEscola), SQL.Parameter("a", UserHelper.AnoCivilAtivoNaSessao)}
+        Dim antes = SQL.Q(SQL.BdItem.Pessoal, "SELECT Subsidio_Refeicao FROM TabelaDadosGeraisVencimentos WHERE Fk_Escola = @e AND Ano = @a", onde())
+        Dim valor = If(antes.Rows.Count = 0, 1.25, CDbl(antes.Rows(0)(0)) + 1.25).ToString()
+        Try
+            Dim ecra = abre()
+            CType(ecra.Controls.Find("txtSubRefeicao", True).Single(), System.Windows.Forms.Control).Text = valor
+            Botao(ecra, "CmdGravar").PerformClick()
+            Assert.True(EsperaMensagem("Dados alterados"))
+            ecra.Close()
+            ecra = abre()
+            Assert.Equal(CDbl(valor), CDbl(ecra.Controls.Find("txtSubRefeicao", True).Single().Text))
+            ecra.Close()
+        Finally
+            If antes.Rows.Count = 0 Then
+                SQL.X(SQL.BdItem.Pessoal, "DELETE FROM TabelaDadosGeraisVencimentos WHERE Fk_Escola = @e AND Ano = @a", onde())
+            Else
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE TabelaDadosGeraisVencimentos SET Subsidio_Refeicao = @v WHERE Fk_Escola = @e AND Ano = @a", SQL.Parameter("v", antes.Rows(0)(0)), onde()(0), onde()(1))
+            End If
+        End Try
+    End Sub
+
 End Class
