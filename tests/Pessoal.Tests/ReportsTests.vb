@@ -302,5 +302,23 @@ Public Class ReportsTests
         Assert.Equal("Não existem dados", Mensagem())
     End Sub
 
+    ''' <summary>PE016: the performance evaluations of the teacher picked (ticked in the chooser), school year, grade and mark.</summary>
+    <Fact>
+    Public Sub PE016_AvaliacaoDesempenho_DoDocenteEscolhido()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Rita " & Marca, "S")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalAvaliacaoDesempenho (IDFuncionario, _AnoLetivo, _CodAvaliacao, _Avaliacao, _AvaliacaoQuantitativa, _DataAvaliacao, _EscalaoAtual) " &
+              "VALUES (@pk, 2024, 1, @a, 8.7, '2025-07-10', '5')", SQL.Parameter("pk", pk), SQL.Parameter("a", "Muito Bom " & Marca))
+
+        Clica(Botao(pk, "PE0161", "PE016.pdf"), "btImprimir")
+
+        Dim Texto = Pdf("PE016.pdf")
+        For Each Esperado In {"Rita" & Marca, "2024/25", "MuitoBom" & Marca}
+            Assert.Contains(Esperado, Texto)
+        Next
+        Assert.Matches("8[.,]7", Texto)
+        Assert.Matches("10[-/]07[-/]2025", Texto)
+    End Sub
+
 #End Region
 End Class
