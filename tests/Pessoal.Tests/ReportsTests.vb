@@ -217,21 +217,21 @@ Public Class ReportsTests
     <Fact>
     Public Sub PE086_MapaFeriasNaoDocentes_DaCategoria()
         Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
-        Dim Ano = Date.Today.Year
         Dim Ema = Ficha("Ema " & Marca, "N", "FK_CategoriaProfissional = 21")
         Dim Ivo = Ficha("Ivo " & Marca, "N", "FK_CategoriaProfissional = 20")
         Dim Teo = Ficha("Teo " & Marca, "S", "FK_CategoriaProfissional = 21")
+
+        Dim Dlg = Botao(Ema, "PE0861", "PE086.pdf")
+        Dim Ano = UserHelper.AnoCivilAtivoNaSessao
         Ferias(Ema, New Date(Ano, 8, 3), New Date(Ano, 8, 4))
         Ferias(Ivo, New Date(Ano, 8, 5))
         Ferias(Teo, New Date(Ano, 8, 6))
-
-        Dim Dlg = Botao(Ema, "PE0861", "PE086.pdf")
         Campo(Of WinForms.ComboBox)(Dlg, "CmbCategoriaProfissional").SelectedValue = 21
         Clica(Dlg, "btImprimir")
 
         Dim Texto = Pdf("PE086.pdf")
         Assert.Contains("Ema" & Marca, Texto)
-        Assert.Contains("03", Texto)
+        Assert.Matches("(03[-/]08|08[-/]03)[-/]" & Ano, Texto)
         Assert.DoesNotContain("Ivo" & Marca, Texto)
         Assert.DoesNotContain("Teo" & Marca, Texto)
     End Sub
@@ -240,14 +240,14 @@ Public Class ReportsTests
     <Fact>
     Public Sub PE088_MapaFeriasDocentes_DoGrupo()
         Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
-        Dim Ano = Date.Today.Year
         Dim Lia = Ficha("Lia " & Marca, "S", "FK_CodigoGrupo = 6")
         Dim Gil = Ficha("Gil " & Marca, "S", "FK_CodigoGrupo = 5")
+
+        Dim Dlg = Botao(Lia, "PE0881", "PE088.pdf")
+        Dim Ano = UserHelper.AnoCivilAtivoNaSessao
         Dim Dia = Enumerable.Range(1, 10).Select(Function(i) New Date(Ano, 7, 20 + i)).First(Function(d) d.DayOfWeek <> DayOfWeek.Saturday AndAlso d.DayOfWeek <> DayOfWeek.Sunday)
         Ferias(Lia, Dia, New Date(Ano, 12, 28))
         Ferias(Gil, Dia)
-
-        Dim Dlg = Botao(Lia, "PE0881", "PE088.pdf")
         Campo(Of WinForms.ComboBox)(Dlg, "cmbGrupo").SelectedValue = 6
         Clica(Dlg, "btImprimir")
 
