@@ -361,3 +361,14 @@ CREATE TABLE IF NOT EXISTS `TabelaSubsidioFamiliar` (
   `Entre12e36Meses` DECIMAL(18,2) NULL,
   `Maior12_Meses` DECIMAL(18,2) NULL
 );
+
+-- Funds requests (api/reqfundos, MenuRequisicaoFundos, PE074); the later files add their columns.
+CREATE TABLE IF NOT EXISTS `RequisicaoFundos` (
+  `PK_RequisicaoFundos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY
+);
+ALTER TABLE `RequisicaoFundos`
+  ADD COLUMN IF NOT EXISTS `Ano_Requisicao` INT NULL,
+  ADD COLUMN IF NOT EXISTS `Mes_Requisicao` INT NULL,
+  ADD COLUMN IF NOT EXISTS `Numero_Requisicao` INT NULL,
+  ADD COLUMN IF NOT EXISTS `FF_Requisicao` INT NULL,
+  ADD COLUMN IF NOT EXISTS `Valor_Requisicao` DECIMAL(18,2) NULL;

@@ -2,16 +2,6 @@
 -- Primavera ERP and its key (webservice.asmx), the program's log.
 USE Pessoal;
 
-CREATE TABLE IF NOT EXISTS `RequisicaoFundos` (
-  `PK_RequisicaoFundos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY
-);
-ALTER TABLE `RequisicaoFundos`
-  ADD COLUMN IF NOT EXISTS `Ano_Requisicao` INT NULL,
-  ADD COLUMN IF NOT EXISTS `Mes_Requisicao` INT NULL,
-  ADD COLUMN IF NOT EXISTS `Numero_Requisicao` INT NULL,
-  ADD COLUMN IF NOT EXISTS `FF_Requisicao` INT NULL,
-  ADD COLUMN IF NOT EXISTS `Valor_Requisicao` DECIMAL(18,2) NULL;
-
 ALTER TABLE `Config` ADD COLUMN IF NOT EXISTS `ChavePrimavera` VARCHAR(255) NULL;
 
 CREATE TABLE IF NOT EXISTS `ExportaPrimavera` (
