@@ -167,7 +167,7 @@ Public Class Relatorios3Tests
         Dim v = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, VencimentoBase, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) " &
                            "VALUES (1, @p, @a, @m, 111, 190, 1, @ab, @ab, @d, @ab - @d, NOW()); SELECT LAST_INSERT_ID()", SQL.Parameter("p", pk), SQL.Parameter("a", ano), SQL.Parameter("m", mes), SQL.Parameter("ab", abonos), SQL.Parameter("d", valor)).Rows(0)(0))
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) VALUES (@v, @r, @ab)", SQL.Parameter("v", v), SQL.Parameter("r", rubrica), SQL.Parameter("ab", abonos))
-        If desconto <> 0 Then SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, Incidencia, ValorEntidade) SELECT @v, PK_Desconto, @d, @ab, ROUND(@ab * TaxaEntidade / 100, 2) FROM Descontos WHERE Tipo = @t LIMIT 1",
+        If desconto <> 0 Then SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, Incidencia, ValorEntidade) SELECT @v, PK_Desconto, @d, @ab, ROUND(@ab * TaxaEntidade / 100, 2) FROM Descontos WHERE Tipo = @t ORDER BY PK_Desconto LIMIT 1",
                                     SQL.Parameter("v", v), SQL.Parameter("d", valor), SQL.Parameter("ab", abonos), SQL.Parameter("t", desconto))
     End Sub
 
@@ -387,6 +387,51 @@ Public Class Relatorios3Tests
 
         Assert.Contains("|2000|60|", LinhasXls(inss).Single(Function(l) l.Contains("Ines " & marca)))
         Assert.Contains(LinhasXls(primavera), Function(l) l.Contains("|" & marca & "|"))
+    End Sub
+
+    ''' <summary>PE031 from the allowances tab: the chosen person's statement heads the year's totals (taxable income, withholding) over its months.</summary>
+    <Fact>
+    Public Sub PE31_DeclaracaoIRS_TotaisDoAno()
+        Entrar()
+        SQL.X(SQL.BdItem.Pessoal, "INSERT IGNORE INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (1, 2026, 3, 0)")
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Funcionario("Olga " & marca, "S"), r = Rubrica(marca)
+        Vencimento(pk, 2026, 1, r, 1000, 5, 100)
+        Vencimento(pk, 2026, 2, r, 1200, 5, 150)
+        ReportingHelper.Reporting_PK_Pessoal_ListaPessoalVenc = pk
+        ReportingHelper.Reporting_ListaPKPessoal_MenuVencAbonos = New InovarServices.Pessoal.UtilVencimentosService().DaListaFuncionariosComVencimentoProcessado(1, 2026)
+        Dim pdf = Ficheiro("IRSRetencaoNaFonte.pdf")
+
+        Clica(New PE31, "cmdReport")
+        Dim dlg = Escolha(Of EscolherFuncionariosAno)()
+        Campo(Of Gizmox.WebGUI.Forms.ComboBox)(dlg, "cmbAno").SelectedValue = 2026
+        Clica(dlg, "btImprimir")
+
+        Espera(pdf)
+        Dim texto = TextoPdf(pdf)
+        Assert.Contains("Olga" & marca, texto)
+        Assert.Contains("TributavelH:2200", texto)
+        Assert.Contains("IRSH:250", texto)
+    End Sub
+
+    ''' <summary>PE035 from the ADSE tab, every FF: the month's ADSE deductions with the employer's total.</summary>
+    <Fact>
+    Public Sub PE35_RelacaoADSE_ComTotalDaEntidade()
+        Entrar()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE FK_Escola = 1 AND Ano = 2033 AND Mes = 7")
+        Vencimento(Funcionario("Sara " & marca, "N"), 2033, 7, Rubrica(marca), 1000, 3, 35)
+        ReportingHelper.Reporting_MenuADSE_AnoSeleccionado = 2033
+        ReportingHelper.Reporting_MenuADSE_MesSeleccionado = 7
+        Dim pdf = Ficheiro("RelDescontosADSE.pdf")
+
+        Clica(New PE35, "cmdReport")
+        Campo(Of Gizmox.WebGUI.Forms.RadioButton)(Escolha(Of EscolherFF)(), "rbtTodas").Checked = True
+
+        Espera(pdf)
+        Dim texto = TextoPdf(pdf)
+        Assert.Contains("Sara" & marca, texto)
+        Assert.Contains("TotalEP:" & (1000 * CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT TaxaEntidade FROM Descontos WHERE Tipo = 3 ORDER BY PK_Desconto LIMIT 1").Rows(0)(0)) / 100), texto)
     End Sub
 
 End Class

@@ -152,9 +152,12 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes))
         End Function
 
-        ''' <summary>PE035: the ADSE deductions of a month (funding source FF, 0 for all), per staff member: beneficiary number, base, rate, deduction and employer's share.</summary>
+        ''' <summary>PE035: the ADSE deductions of a month (funding source FF, 0 for all), per staff member: beneficiary number, base, rate, deduction and employer's share; TotalEP, the employer's total.</summary>
         Public Function ImprimirMapa035(IDEscola As Integer, Ano As Integer, Mes As Integer, FF As Integer) As DataTable
-            Return RelacaoDescontos("ADSE", IDEscola, Ano, Mes, FF, Nothing)
+            Dim dt = RelacaoDescontos("ADSE", IDEscola, Ano, Mes, FF, Nothing)
+            dt.Columns.Add("TotalEP", GetType(Decimal)).DefaultValue = dt.Rows.Cast(Of DataRow).Sum(Function(r) If(IsDBNull(r("ValorEntidade")), 0D, CDec(r("ValorEntidade"))))
+            dt.Rows.Cast(Of DataRow).ToList.ForEach(Sub(r) r("TotalEP") = dt.Columns("TotalEP").DefaultValue)
+            Return dt
         End Function
 
         ''' <summary>PE037: the CGA deductions of a month of the chosen staff, as PE035.</summary>
@@ -310,16 +313,18 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>
         ''' As ImprimirMapa031; with ImpressaoGlobal the year is one row of totals. All income is of category A, so the A3/A4 split
-        ''' and the layout from 2014 (Desde2014) leave the figures as they are.
+        ''' and the layout from 2014 (Desde2014) leave the figures as they are. Each row also carries the person's year totals the
+        ''' statement's header shows (T...H) and the category.
         ''' </summary>
         Public Function ImprimirMapa031_Novo(IDEscola As Integer, Ano As Integer, ListaPKPessoal As List(Of Integer), Desde2014 As Boolean, DividirA3A4 As Boolean, ImpressaoGlobal As Boolean) As Dictionary(Of String, List(Of DataTable))
             Dim pks = If(ListaPKPessoal Is Nothing OrElse ListaPKPessoal.Count = 0, "0", String.Join(",", ListaPKPessoal.Select(Function(pk) CInt(pk))))
             Dim Desconto = Function(Filtro As String) "(SELECT IFNULL(SUM(x.Valor), 0) FROM VencimentosDescontos x JOIN Descontos d ON d.PK_Desconto = x.FK_Desconto WHERE x.FK_Vencimento = v.PK_Vencimento AND " & Filtro & ")"
-            Dim Linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal, IFNULL(p.Nome, '') AS Nome, IFNULL(p.NumContribuinte, '') AS NIF, IFNULL(p.Morada, '') AS Morada, " &
+            Dim Linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT x.*, SUM(x.Rendimento) OVER w AS TTributavelH, SUM(x.IRS) OVER w AS TIRSH, SUM(x.SS) OVER w AS TContribuicoesH, SUM(x.Sindicato) OVER w AS TSindicatosH, " &
+                               "0.0 AS TAnosAnterioresH, 0.0 AS TIRSExtraH, 'A' AS Categoria, 'A' AS CategoriaH, FALSE AS TemPensoes FROM (SELECT p.PK_Pessoal, IFNULL(p.Nome, '') AS Nome, IFNULL(p.NumContribuinte, '') AS NIF, IFNULL(p.Morada, '') AS Morada, " &
                                If(ImpressaoGlobal, "'" & Ano & "'", "v.Mes") & " AS Mes, SUM(IFNULL(v.TotalAbonos, 0)) AS Rendimento, SUM(" & Desconto("d.Desconto = 'IRS'") & ") AS IRS, " &
                                "SUM(" & Desconto("d.Desconto IN ('SS', 'CGA')") & ") AS SS, SUM(" & Desconto("d.Desconto LIKE 'Sindicato%'") & ") AS Sindicato " &
                                "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a AND p.PK_Pessoal IN (" & pks & ") " &
-                               "GROUP BY p.PK_Pessoal, p.Nome, p.NumContribuinte, p.Morada, " & If(ImpressaoGlobal, "5", "v.Mes") & " ORDER BY p.Nome, 5",
+                               "GROUP BY p.PK_Pessoal, p.Nome, p.NumContribuinte, p.Morada, " & If(ImpressaoGlobal, "5", "v.Mes") & ") x WINDOW w AS (PARTITION BY x.PK_Pessoal) ORDER BY x.Nome, x.Mes",
                                SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano))
             Dim Dic As New Dictionary(Of String, List(Of DataTable))
             For Each Pessoa In Linhas.Rows.Cast(Of DataRow).GroupBy(Function(r) CInt(r("PK_Pessoal")))
