@@ -44,13 +44,29 @@ Namespace Global.InovarServices.Pessoal
                 Dim base = VencimentosService.Numero(r("VencimentoHorario")), sfn = VencimentosService.Numero(r("SFN")), receber = VencimentosService.Numero(r("TotalReceber"))
                 dto._LinhasVencimento.Add(New DALDTOsPESSOAL.DTOMultiMoedaLinha With {._PKMultiMoedaVecimentoLinha = CInt(r("PK_Vencimento")), ._Processo = VencimentosService.Inteiro(r("Numproc")),
                     ._NomeFuncionario = VencimentosService.Texto(r("Nome")), ._Docente = VencimentosService.EDocente(r("Docente")), ._SiglaMoeda = SiglaMoeda,
-                    ._VencimentoBase = VencimentosService.Numero(r("VencimentoBase")), ._VencimentoBaseAtual = base, ._ValorVencBaseEuro = base, ._ValorVencimentoEuro = receber,
+                    ._VencimentoBase = base, ._VencimentoBaseAtual = base, ._ValorVencBaseEuro = base, ._ValorVencimentoEuro = receber,
                     ._ValorVencimentoOutraMoeda = UtilService.Arredonda(receber * taxa, 0), ._ValorSFNEuro = sfn, ._ValorSFNOutraMoeda = UtilService.Arredonda(sfn * taxa, 0),
                     ._ValorAbonoOutraMoeda = UtilService.Arredonda(VencimentosService.Numero(r("TotalAbonos")) * taxa, 0),
                     ._ValorDescontoOutraMoeda = UtilService.Arredonda(VencimentosService.Numero(r("TotalDescontos")) * taxa, 0), ._ValorReferencia = receber, ._ValorReferenciaSFN = sfn})
             Next
-            Return dto
+            Return AplicaGravado(dto, IDEscola, Ano, Mes)
         End Function
+
+        ''' <summary>Whether each listed staff member receives the meal allowance in the other currency, and how much (Pessoal._RecebeMultiMoeda/_ValorMultiMoeda).</summary>
+        Public Function GetPessoalConfigSubRefeicaoMultiMoeda(Lpks As List(Of Integer)) As List(Of DALDTOsPESSOAL.DTOPessoalSubRefMultiMoeda)
+            If Lpks Is Nothing OrElse Lpks.Count = 0 Then Return New List(Of DALDTOsPESSOAL.DTOPessoalSubRefMultiMoeda)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, Numproc, Nome, Docente, _RecebeMultiMoeda, _ValorMultiMoeda FROM Pessoal WHERE FIND_IN_SET(PK_Pessoal, @pks) ORDER BY Nome",
+                         SQL.Parameter("pks", String.Join(",", Lpks))).Rows.Cast(Of DataRow) _
+                .Select(Function(r) New DALDTOsPESSOAL.DTOPessoalSubRefMultiMoeda With {._PKPessoal = CInt(r(0)), ._NumeroProcesso = VencimentosService.Inteiro(r(1)), ._Nome = VencimentosService.Texto(r(2)),
+                    ._Docente = VencimentosService.EDocente(r(3)), ._RecebeMultiMoeda = VencimentosService.Inteiro(r(4)) <> 0, ._ValorMultiMoeda = VencimentosService.Numero(r(5))}).ToList()
+        End Function
+
+        Public Sub UpdateConfigSubRefeicaoMultiMoeda(Lista As List(Of DALDTOsPESSOAL.DTOPessoalSubRefMultiMoeda), LogUtilizadorIP As String)
+            For Each p In Lista
+                SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET _RecebeMultiMoeda = @r, _ValorMultiMoeda = @v WHERE PK_Pessoal = @pk",
+                      SQL.Parameter("r", p._RecebeMultiMoeda), SQL.Parameter("v", p._ValorMultiMoeda), SQL.Parameter("pk", p._PKPessoal))
+            Next
+        End Sub
 
     End Class
 
