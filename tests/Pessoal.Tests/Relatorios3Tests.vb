@@ -228,6 +228,18 @@ Public Class Relatorios3Tests
         Assert.Contains("Segurança", texto)
         ' 1500 paid less 165 deducted.
         Assert.Contains("MilTrezentoseTrintaeCincoeuros", texto)
+
+        ' A teaching group ticked: that group's staff only.
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET FK_CodigoGrupo = (SELECT PK_CodigoGrupo FROM CodigosGrupo WHERE CodGrupo = '100') WHERE Nome = @n", SQL.Parameter("n", "Ana " & marca))
+        Ficheiro("FolhaVencimentos.pdf")
+        Clica(New PE25, "cmdReport")
+        Dim grupos = Campo(Of Gizmox.WebGUI.Forms.CheckedListBox)(Escolha(Of EscolherFolhaVenc)(), "LstGrupos")
+        grupos.SetItemChecked(Enumerable.Range(0, grupos.Items.Count).First(Function(i) CStr(grupos.Items(i)).StartsWith("100 ")), True)
+        Clica(Escolha(Of EscolherFolhaVenc)(), "BtImprimir")
+        Espera(pdf)
+        texto = TextoPdf(pdf)
+        Assert.Contains("Ana" & marca, texto)
+        Assert.DoesNotContain("Rui" & marca, texto)
     End Sub
 
     ''' <summary>PE089 and PE090 from the sheet bar: the rubric's and the deduction's value under the sheet's column, with the total.</summary>
