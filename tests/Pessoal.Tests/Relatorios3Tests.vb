@@ -289,7 +289,7 @@ Public Class Relatorios3Tests
         Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FicheiroSSLinhas WHERE FK_FicheiroSS IN (SELECT PK_FicheiroSS FROM FicheiroSS WHERE Fk_Escola = 1 AND Ano = 2033 AND Mes = 6); " &
               "DELETE FROM FicheiroSS WHERE Fk_Escola = 1 AND Ano = 2033 AND Mes = 6; DELETE FROM Vencimentos WHERE FK_Escola = 1 AND Ano = 2033 AND Mes = 6")
-        Vencimento(Funcionario("Vera " & marca, "N"), 2033, 6, Rubrica(marca), 1000, 12, 110)
+        Vencimento(Funcionario("Ve " & marca, "N"), 2033, 6, Rubrica(marca), 1000, 12, 110)
         ReportingHelper.Reporting_MenuSS_Ano = 2033
         ReportingHelper.Reporting_MenuSS_Mes = 6
         Dim pdf = Ficheiro("PE075.pdf")
@@ -297,7 +297,7 @@ Public Class Relatorios3Tests
         Clica(New PE075, "cmdReport")
 
         Dim texto = TextoPdf(pdf)
-        Assert.Contains("Vera" & marca, texto)
+        Assert.Contains("Ve" & marca, texto)
         Assert.Contains("34,75", texto)
         Assert.Contains("347", texto)
     End Sub
@@ -432,7 +432,7 @@ Public Class Relatorios3Tests
         Entrar()
         Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE FK_Escola = 1 AND Ano = 2033 AND Mes = 7")
-        Vencimento(Funcionario("Sara " & marca, "N"), 2033, 7, Rubrica(marca), 1000, 3, 35)
+        Vencimento(Funcionario("Sa " & marca, "N"), 2033, 7, Rubrica(marca), 1000, 3, 35)
         ReportingHelper.Reporting_MenuADSE_AnoSeleccionado = 2033
         ReportingHelper.Reporting_MenuADSE_MesSeleccionado = 7
         Dim pdf = Ficheiro("RelDescontosADSE.pdf")
@@ -442,7 +442,7 @@ Public Class Relatorios3Tests
 
         Espera(pdf)
         Dim texto = TextoPdf(pdf)
-        Assert.Contains("Sara" & marca, texto)
+        Assert.Contains("Sa" & marca, texto)
         Assert.Contains("TotalEP:" & (1000 * CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT TaxaEntidade FROM Descontos WHERE Tipo = 3 ORDER BY PK_Desconto LIMIT 1").Rows(0)(0)) / 100), texto)
     End Sub
 
