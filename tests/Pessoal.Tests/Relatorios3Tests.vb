@@ -10,9 +10,13 @@ Imports UglyToad.PdfPig
 <Collection("Sessao")>
 Public Class Relatorios3Tests
 
+    ''' <summary>The message boxes open before the test (other tests' ones), which are not the report's.</summary>
+    Private Shared Antigas As New List(Of MyOKMessageBox)
+
     Private Shared Sub Entrar()
         HttpContext.Current = Programa.CriaContexto()
         Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
+        Antigas = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList()
     End Sub
 
     Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
@@ -132,7 +136,7 @@ Public Class Relatorios3Tests
     Private Shared Sub Espera(f As String)
         Dim limite = Date.Now.AddSeconds(60)
         While Not File.Exists(f) AndAlso Date.Now < limite
-            Dim m = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().FirstOrDefault()
+            Dim m = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Except(Antigas).FirstOrDefault()
             If m IsNot Nothing Then m.Close() : Assert.Fail(m.ConteudoMensagem)
             System.Windows.Forms.Application.DoEvents()
             Threading.Thread.Sleep(50)
@@ -142,7 +146,7 @@ Public Class Relatorios3Tests
 
     ''' <summary>The message box the screen showed (closed here), or "".</summary>
     Private Shared Function Mensagem() As String
-        Dim m = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().LastOrDefault()
+        Dim m = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Except(Antigas).LastOrDefault()
         If m Is Nothing Then Return ""
         m.Close()
         Return m.ConteudoMensagem
