@@ -26,6 +26,11 @@ Public Class DiversosTests
 
     ''' <summary>The user answers Sim in the last confirmation box.</summary>
     Private Shared Sub Sim()
+        Dim ate = Date.Now.AddSeconds(10)
+        Do While Not System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Any() AndAlso Date.Now < ate
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
         Dim msg = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
         msg.Controls.OfType(Of System.Windows.Forms.Control)().SelectMany(Function(c) c.Controls.OfType(Of System.Windows.Forms.Button)().Concat({TryCast(c, System.Windows.Forms.Button)})).First(Function(b) b IsNot Nothing AndAlso b.Text.Contains("Sim")).PerformClick()
     End Sub
