@@ -4536,6 +4536,12 @@ Namespace Global.Gizmox.WebGUI.Forms
             If includeFilter = DataGridViewElementStates.None Then Return If(Count > 0, 0, -1)
             Return MyBase.GetFirstRow(CType(includeFilter, SWF.DataGridViewElementStates))
         End Function
+
+        ''' <summary>A row of these values; values beyond the grid's columns are left out, as in WinForms (Mono's throws).</summary>
+        Public Overrides Function Add(ParamArray values As Object()) As Integer
+            If values IsNot Nothing AndAlso DataGridView.Columns.Count > 0 AndAlso values.Length > DataGridView.Columns.Count Then values = values.Take(DataGridView.Columns.Count).ToArray()
+            Return MyBase.Add(values)
+        End Function
     End Class
 
     Public Class DataGridView

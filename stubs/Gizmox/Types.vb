@@ -203,11 +203,12 @@ Namespace Global.Gizmox.WebGUI.Forms
             previous.ForEach(Sub(f) f.Hide())
         End Sub
 
-        ''' <summary>Goes to the page url names ("Inicial.wgx"): the program's form of that name becomes the main form.</summary>
+        ''' <summary>Goes to the page url names ("Inicial.wgx"): the program's (or, when another program hosts it, the caller's) form of that name becomes the main form.</summary>
+        <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
         Public Sub Redirect(url As String) Implements Common.Interfaces.IContext.Redirect
             Dim page = IO.Path.GetFileNameWithoutExtension(url)
-            Dim program = If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetCallingAssembly())
-            Dim formType = program.GetTypes().FirstOrDefault(Function(t) t.Name = page AndAlso GetType(SWF.Form).IsAssignableFrom(t))
+            Dim programs = {Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetCallingAssembly()}.Where(Function(a) a IsNot Nothing)
+            Dim formType = programs.SelectMany(Function(a) a.GetTypes()).FirstOrDefault(Function(t) t.Name = page AndAlso GetType(SWF.Form).IsAssignableFrom(t))
             If formType IsNot Nothing Then Transfer(CType(Activator.CreateInstance(formType), SWF.Form))
         End Sub
     End Class

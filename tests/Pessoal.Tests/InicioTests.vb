@@ -25,7 +25,8 @@ Public Class InicioTests
 
     ''' <summary>A control of a screen by its name in the screen's code.</summary>
     Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
-        Return DirectCast(ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(ecra), T)
+        Dim p = ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return DirectCast(If(p IsNot Nothing, p.GetValue(ecra), ecra.GetType().GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(ecra)), T)
     End Function
 
     Private Shared Sub Clica(ecra As Object, nome As String)
@@ -102,5 +103,154 @@ Public Class InicioTests
         Assert.False(UserHelper.TipoUtilizadorProgramaAdministrador)
         Assert.Null(UserHelper.LPerfis_Acesso_)
         c.FindForm().Close()
+    End Sub
+
+    ''' <summary>Inicial as the start opens it: the sign-in form's button redirects to it once the password is right.</summary>
+    Private Shared Function AbreInicial() As Inicial
+        HttpContext.Current = Programa.CriaContexto()
+        Dim login As New frmLogin
+        login.Show()
+        Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtPassword").Text = "admin"
+        Clica(login, "BtEntrar")
+        Return System.Windows.Forms.Application.OpenForms.OfType(Of Inicial)().Last()
+    End Function
+
+    ''' <summary>The screen Inicial shows in front, in its right-hand panel.</summary>
+    Private Shared Function EmFrente(inicial As Inicial) As System.Windows.Forms.Control
+        Return Campo(Of Gizmox.WebGUI.Forms.SplitContainer)(inicial, "SplitContainer1").Panel2.Controls.Cast(Of System.Windows.Forms.Control).Single(Function(c) c.Visible)
+    End Function
+
+    Private Shared Sub FechaTudo()
+        For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
+            f.Close()
+            f.Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Entrar_AbreInicialComCabecalhoECadaMenu()
+        InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.RGPD, "INSERT IGNORE INTO DPO (FK_Utilizador) VALUES (1)")
+        Try
+            Dim inicial = AbreInicial()
+            Dim c = Campo(Of Cabecalho)(inicial, "C")
+            Assert.Equal(UserHelper.EscolaNomeEscolaImpressao, Campo(Of Gizmox.WebGUI.Forms.Label)(c.IdentificaEscola, "lblNomeEscola").Text)
+            Assert.NotEqual("", UserHelper.EscolaNomeEscolaImpressao)
+            Assert.StartsWith(UserHelper.TipoUtilizadorProgramaNome, Campo(Of Gizmox.WebGUI.Forms.Label)(c.IdentificaEscola, "LblUtilizador").Text)
+            Assert.Equal(2026, c.Anolectivo)
+            Assert.True({"LblPessoal", "lblVencimentos", "lblGestao", "lblDiversos"}.All(Function(n) Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, n).Visible))
+
+            Clica(c.MenuProfessor, "LblPessoal")
+            Assert.IsType(Of MenuPessoal)(EmFrente(inicial))
+            Clica(c.MenuProfessor, "lblVencimentos")
+            Assert.IsType(Of MenuVencimentos)(EmFrente(inicial))
+            Clica(c.MenuProfessor, "lblGestao")
+            Assert.IsType(Of MenuGestao)(EmFrente(inicial))
+            Clica(c.MenuProfessor, "lblDiversos")
+            Assert.IsType(Of MenuDiversos)(EmFrente(inicial))
+            Dim barra = Campo(Of i9.SingleSession.UI.BarraCabecalho)(inicial, "_barraCabecalho")
+            Clica(barra, "btnRGPD")
+            Assert.IsType(Of RGPD_UI.LogsMainViewer)(EmFrente(inicial))
+
+            ' Sair: the session is closed and the sign-in form is back.
+            Clica(barra, "btnSair")
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Null(HttpContext.Current.Session("MyUserName"))
+            Assert.Contains(System.Windows.Forms.Application.OpenForms.OfType(Of frmLogin)(), Function(f) f.Visible)
+        Finally
+            FechaTudo()
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.RGPD, "DELETE FROM DPO WHERE FK_Utilizador = 1")
+        End Try
+    End Sub
+
+    ''' <summary>Inicial opened from a portal: signed in, with the portal's entry (what the portal's sign-in gives frmLogin through the settings) in the session.</summary>
+    Private Shared Function AbrePortal(entrada As Action) As Inicial
+        Assert.True(Entrar("admin"))
+        entrada()
+        Dim inicial As New Inicial
+        inicial.Show()
+        Return inicial
+    End Function
+
+    Private Shared Function NovoFuncionario(nome As String, docente As String, nif As String, email As String) As Integer
+        Return CInt(InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Numproc, Docente, NumContribuinte, Email) SELECT @n, COALESCE(MAX(Numproc), 0) + 1, @d, @nif, @e FROM Pessoal; SELECT LAST_INSERT_ID()",
+            InovarMais.Core.SQL.Parameter("n", nome), InovarMais.Core.SQL.Parameter("d", docente), InovarMais.Core.SQL.Parameter("nif", nif), InovarMais.Core.SQL.Parameter("e", email)).Rows(0)(0))
+    End Function
+
+    ''' <summary>Runs a test with a new staff member, then closes the windows and deletes the person with what the test made.</summary>
+    Private Shared Sub ComFuncionario(nome As String, docente As String, nif As String, email As String, teste As Action(Of Integer))
+        Dim pk = NovoFuncionario(nome, docente, nif, email)
+        Try
+            teste(pk)
+        Finally
+            FechaTudo()
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "DELETE m FROM PessoalAvalDesempenhoMobilizaEsc m JOIN PessoalAvaliacaoDesempenho a ON a.Pk_PessoalAvalDesempenho = m.Fk_PessoalAvalDesempenho WHERE a.IDFuncionario = @p; " &
+                "DELETE FROM PessoalAvaliacaoDesempenho WHERE IDFuncionario = @p; DELETE FROM EmailsEnviados WHERE Fk_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p", InovarMais.Core.SQL.Parameter("p", pk))
+        End Try
+    End Sub
+
+    ''' <summary>IGEFE portal: the window opens on MenuPessoalIgefe with the teacher of the searched NIF, the evaluation and its mobilised step.</summary>
+    <Fact>
+    Public Sub PortalIGEFE_AbreNaFichaDoNIF()
+        ComFuncionario("Docente do Portal", "S", "299999990", "", Sub(pk)
+            Dim sP As New InovarServices.Pessoal.PessoalServiceNew
+            sP.GravaPessoalAvaliacaoDesempenho(pk, New InovarServices.DALDTOs.DTOPessoalAvalDesempenho With {._AnoLetivo = 2020, ._Avaliacao = "Muito Bom", ._DataAvaliacao = New Date(2021, 7, 1),
+                ._MobilizaEscalao = New List(Of InovarServices.DALDTOs.DTOPessoalAvalDesempenhoMobilizaEsc) From {New InovarServices.DALDTOs.DTOPessoalAvalDesempenhoMobilizaEsc With {._EscalaoMobiliza = "3", ._DataEscalaoMobiliza = New Date(2021, 9, 1)}}})
+            Dim menu = Assert.IsType(Of MenuPessoalIgefe)(EmFrente(AbrePortal(Sub()
+                                                                                   UserHelper.PortaIGEFE = True
+                                                                                   UserHelper.PortalIGEFE_NIFPesquisa = "299999990"
+                                                                               End Sub)))
+            Assert.Equal("Docente do Portal", Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGListaProfessores").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single().Cells(1).Value)
+            Dim aval = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGAvaliacao").Rows(0)
+            Assert.Equal("Muito Bom", aval.Cells(1).Value)
+            Assert.Equal("3 (01-09-2021); ", aval.Cells(5).Value)
+                                                                   End Sub)
+    End Sub
+
+    ''' <summary>Municipal portal: the window opens on MenuPessoalMunicipio listing the school's staff, with no menu bar.</summary>
+    <Fact>
+    Public Sub PortalMunicipio_AbreNaListaDoPessoal()
+        ComFuncionario("Funcionária do Município", "N", "", "", Sub(pk)
+            Dim inicial = AbrePortal(Sub() UserHelper.PortalMunicipio = True)
+            Dim menu = Assert.IsType(Of MenuPessoalMunicipio)(EmFrente(inicial))
+            Assert.Contains(Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGListaProfessores").Rows.Cast(Of System.Windows.Forms.DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "Funcionária do Município")
+            Assert.Empty(Campo(Of Cabecalho)(inicial, "C").MenuProfessor.Controls)
+                                                                             End Sub)
+    End Sub
+
+    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent.</summary>
+    <Fact>
+    Public Sub MenuEmails_EmailComAnexoChegaAoServidorSMTP()
+        Dim srv As New SmtpStandIn.ServidorSmtp(0)
+        Dim anexo = IO.Path.Combine(IO.Path.GetTempPath(), "horario.pdf")
+        IO.File.WriteAllBytes(anexo, {37, 80, 68, 70, 45})
+        ComFuncionario("Rita Email", "N", "", "rita@escola.example", Sub(pk)
+            Assert.True(Entrar("admin"))
+            UserHelper.EmailSMTP = "127.0.0.1" : UserHelper.EmailPortaSMTP = CStr(srv.Porta) : UserHelper.EmailSSL = False
+            UserHelper.EscolaEmailEscola = "escola@escola.example" : UserHelper.UsarEmailInstitucionalComunicacoes = False
+            Dim janela As New Gizmox.WebGUI.Forms.Form
+            Dim m As New MenuEmails With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
+            janela.Controls.Add(m)
+            janela.Show()
+            m.PopulateForm()
+            Dim grelha = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGPessoal")
+            grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk).Cells("dgtEnviar").Value = True
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(m, "txtEmailNormalAssunto").Text = "Horário"
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(m, "txtEmailNormalTexto").Text = "Segue o horário."
+            Dim dlg = Campo(Of Gizmox.WebGUI.Forms.OpenFileDialog)(m, "OpenFileDialog1")
+            dlg.FileName = anexo
+            m.GetType().GetMethod("OpenFileDialog1_FileOk", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, {dlg, New System.ComponentModel.CancelEventArgs()})
+            Clica(m, "btEnviarEmailNormal")
+            Clica(System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Single(), "btSim")
+            Dim limite = Date.Now.AddSeconds(30)
+            While srv.Mensagens.Count = 0 AndAlso Date.Now < limite
+                System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
+            End While
+            Dim msg = srv.Mensagens.Single()
+            Assert.Contains("To: rita@escola.example", msg)
+            Assert.Contains("horario.pdf", msg)
+            Assert.Contains(Convert.ToBase64String({37, 80, 68, 70, 45}), msg)
+            Assert.True(New InovarServices.Pessoal.PessoalService().DaListaEmailsEnviados(pk).Single().Enviado)
+                                                                     End Sub)
+        srv.Stop()
     End Sub
 End Class
