@@ -184,7 +184,8 @@ Public Class InicioTests
         Finally
             FechaTudo()
             InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "DELETE m FROM PessoalAvalDesempenhoMobilizaEsc m JOIN PessoalAvaliacaoDesempenho a ON a.Pk_PessoalAvalDesempenho = m.Fk_PessoalAvalDesempenho WHERE a.IDFuncionario = @p; " &
-                "DELETE FROM PessoalAvaliacaoDesempenho WHERE IDFuncionario = @p; DELETE FROM EmailsEnviados WHERE Fk_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p", InovarMais.Core.SQL.Parameter("p", pk))
+                "DELETE FROM PessoalAvaliacaoDesempenho WHERE IDFuncionario = @p; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p; DELETE FROM FaltasFuncionario WHERE Id_Funcionario = @p; " &
+                "DELETE FROM ComunicacaoFalta WHERE Fk_Funcionario = @p; DELETE FROM EmailsEnviados WHERE Fk_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p", InovarMais.Core.SQL.Parameter("p", pk))
         End Try
     End Sub
 
@@ -252,5 +253,38 @@ Public Class InicioTests
             Assert.True(New InovarServices.Pessoal.PessoalService().DaListaEmailsEnviados(pk).Single().Enviado)
                                                                      End Sub)
         srv.Stop()
+    End Sub
+
+    ''' <summary>PE085 from its button: the chosen person's holiday leave form, with the days granted and carried over, those taken and the days asked for.</summary>
+    <Fact>
+    Public Sub PE085_LicencaFerias_DiasDoAnoEPedidos()
+        ComFuncionario("Vera Ferias", "N", "", "", Sub(pk)
+            Assert.True(Entrar("admin"))
+            NovoCabecalho()
+            Dim ano = UserHelper.AnoCivilAtivoNaSessao
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServico (IDFuncionario, Ano, DataInicio, Ferias_Concedidas, Ferias_Acumuladas) VALUES (@p, @a, @i, 22, 3); " &
+                "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta) VALUES (@p, 56, @f); INSERT INTO ComunicacaoFalta (Fk_Funcionario, Fk_Falta, DiaFalta) VALUES (@p, 56, @c)",
+                InovarMais.Core.SQL.Parameter("p", pk), InovarMais.Core.SQL.Parameter("a", ano), InovarMais.Core.SQL.Parameter("i", New Date(ano, 1, 1)),
+                InovarMais.Core.SQL.Parameter("f", New Date(ano, 2, 3)), InovarMais.Core.SQL.Parameter("c", New Date(ano, 12, 28)))
+            Dim pdf = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, System.Configuration.ConfigurationManager.AppSettings("PastaDownloads"))), "PE085.pdf")
+            If IO.File.Exists(pdf) Then IO.File.Delete(pdf)
+
+            Clica(New PE085, "cmdReport")
+            Dim escolha = System.Windows.Forms.Application.OpenForms.OfType(Of EscolherFuncionariosAtivos)().Last()
+            Dim lista = Campo(Of Gizmox.WebGUI.Forms.CheckedListBox)(escolha, "LstPessoal")
+            lista.SetItemChecked(lista.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CInt(r("ID")) = pk), True)
+            Campo(Of Gizmox.WebGUI.Forms.CheckBox)(escolha, "ChkFeriasPedidas").Checked = True
+            Clica(escolha, "BtImprimir")
+            Dim limite = Date.Now.AddSeconds(30)
+            While Not IO.File.Exists(pdf) AndAlso Date.Now < limite
+                System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
+            End While
+            Using Doc = UglyToad.PdfPig.PdfDocument.Open(pdf)
+                Dim texto = String.Join(" ", Doc.GetPages().Select(Function(pg) pg.Text)).Replace(" ", "")
+                For Each esperado In {"VeraFerias", "Ferias:25", "FeriasJaGozadas:1", "Dias_Ferias_A_Gozar:28-12-" & ano}
+                    Assert.Contains(esperado, texto)
+                Next
+            End Using
+        End Sub)
     End Sub
 End Class
