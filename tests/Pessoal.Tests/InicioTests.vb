@@ -196,6 +196,8 @@ Public Class InicioTests
             Dim sP As New InovarServices.Pessoal.PessoalServiceNew
             sP.GravaPessoalAvaliacaoDesempenho(pk, New InovarServices.DALDTOs.DTOPessoalAvalDesempenho With {._AnoLetivo = 2020, ._Avaliacao = "Muito Bom", ._DataAvaliacao = New Date(2021, 7, 1),
                 ._MobilizaEscalao = New List(Of InovarServices.DALDTOs.DTOPessoalAvalDesempenhoMobilizaEsc) From {New InovarServices.DALDTOs.DTOPessoalAvalDesempenhoMobilizaEsc With {._EscalaoMobiliza = "3", ._DataEscalaoMobiliza = New Date(2021, 9, 1)}}})
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServico (IDFuncionario, Ano, AnoDescricao, DataInicio, DataFim, Escola, Antiguidade) VALUES (@p, 2020, '2020/2021', '2020-09-01', '2021-08-31', 'Escola de Origem', 365)",
+                                  InovarMais.Core.SQL.Parameter("p", pk))
             Dim menu = Assert.IsType(Of MenuPessoalIgefe)(EmFrente(AbrePortal(Sub()
                                                                                    UserHelper.PortaIGEFE = True
                                                                                    UserHelper.PortalIGEFE_NIFPesquisa = "299999990"
@@ -204,6 +206,14 @@ Public Class InicioTests
             Dim aval = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGAvaliacao").Rows(0)
             Assert.Equal("Muito Bom", aval.Cells(1).Value)
             Assert.Equal("3 (01-09-2021); ", aval.Cells(5).Value)
+
+            ' A service period opens read-only in JTempoServicoIgefe.
+            Dim tempo = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGTempoServico")
+            Dim linha = tempo.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) TypeOf r.Tag Is InovarServices.DALDTOs.DTOPessoalTempoServico)
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tempo, {New System.Windows.Forms.DataGridViewCellEventArgs(0, linha.Index)})
+            Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JTempoServicoIgefe)().Single()
+            Assert.False(j.Enabled)
+            Assert.Equal("Escola de Origem", Campo(Of Gizmox.WebGUI.Forms.TextBox)(j, "TxtEscola").Text)
                                                                    End Sub)
     End Sub
 
