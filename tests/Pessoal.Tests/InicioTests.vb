@@ -297,4 +297,19 @@ Public Class InicioTests
             End Using
         End Sub)
     End Sub
+
+    ''' <summary>Time-out: after the idle time the session is closed and the sign-in form is back in front.</summary>
+    <Fact>
+    Public Sub TempoEsgotado_VoltaAoLogin()
+        Try
+            Dim inicial = AbreInicial()
+            GetType(Gizmox.WebGUI.Forms.Application).GetMethod("Idle_Tick", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {Nothing, EventArgs.Empty})
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Null(HttpContext.Current.Session("MyUserName"))
+            Assert.False(inicial.Visible)
+            Assert.Contains(System.Windows.Forms.Application.OpenForms.OfType(Of frmLogin)(), Function(f) f.Visible)
+        Finally
+            FechaTudo()
+        End Try
+    End Sub
 End Class
