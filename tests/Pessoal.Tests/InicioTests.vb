@@ -228,12 +228,26 @@ Public Class InicioTests
                                                                              End Sub)
     End Sub
 
-    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent.</summary>
+    ''' <summary>A MenuEmails send button, confirmed, up to the screen's closing message.</summary>
+    Private Shared Sub Envia(m As MenuEmails, botao As String)
+        Clica(m, botao)
+        Clica(System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Single(), "btSim")
+        Dim limite = Date.Now.AddSeconds(30)
+        While Not System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Any() AndAlso Date.Now < limite
+            System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
+        End While
+        Dim fim = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Single()
+        Assert.Equal("Email(s) enviado(s) com sucesso.", fim.ConteudoMensagem)
+        fim.Close()
+    End Sub
+
+    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent; then the reports e-mail with a report's PDF.</summary>
     <Fact>
     Public Sub MenuEmails_EmailComAnexoChegaAoServidorSMTP()
         Dim srv As New SmtpStandIn.ServidorSmtp(0)
         Dim anexo = IO.Path.Combine(IO.Path.GetTempPath(), "horario.pdf")
         IO.File.WriteAllBytes(anexo, {37, 80, 68, 70, 45})
+        Try
         ComFuncionario("Rita Email", "N", "", "rita@escola.example", Sub(pk)
             Assert.True(Entrar("admin"))
             UserHelper.EmailSMTP = "127.0.0.1" : UserHelper.EmailPortaSMTP = CStr(srv.Porta) : UserHelper.EmailSSL = False
@@ -250,19 +264,25 @@ Public Class InicioTests
             Dim dlg = Campo(Of Gizmox.WebGUI.Forms.OpenFileDialog)(m, "OpenFileDialog1")
             dlg.FileName = anexo
             m.GetType().GetMethod("OpenFileDialog1_FileOk", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, {dlg, New System.ComponentModel.CancelEventArgs()})
-            Clica(m, "btEnviarEmailNormal")
-            Clica(System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Single(), "btSim")
-            Dim limite = Date.Now.AddSeconds(30)
-            While srv.Mensagens.Count = 0 AndAlso Date.Now < limite
-                System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
-            End While
+            Envia(m, "btEnviarEmailNormal")
             Dim msg = srv.Mensagens.Single()
             Assert.Contains("To: rita@escola.example", msg)
             Assert.Contains("horario.pdf", msg)
             Assert.Contains(Convert.ToBase64String({37, 80, 68, 70, 45}), msg)
             Assert.True(New InovarServices.Pessoal.PessoalService().DaListaEmailsEnviados(pk).Single().Enviado)
+
+            ' The reports e-mail: the ticked report (PE085A, the holiday leave form) goes as the person's PDF, from the payroll address.
+            grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk).Cells("dgtEnviar").Value = True
+            Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGMapas").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "PE085A").Cells(2).Value = True
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(m, "txtAssuntoEmailMapas").Text = "Férias"
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(m, "txtEmailParaVencimentos").Text = "vencimentos@escola.example"
+            Envia(m, "btEnviarEmailMapas")
+            Assert.Contains("vencimentos@escola.example", srv.Mensagens(1))
+            Assert.Matches("PE085A_\d+\.pdf", srv.Mensagens(1))
                                                                      End Sub)
-        srv.Stop()
+        Finally
+            srv.Stop()
+        End Try
     End Sub
 
     ''' <summary>PE085 from its button: the chosen person's holiday leave form, with the days granted and carried over, those taken and the days asked for.</summary>
