@@ -332,4 +332,20 @@ Public Class InicioTests
             FechaTudo()
         End Try
     End Sub
+
+    ''' <summary>A teacher's profile: the staff menu becomes the individual record and opens at once; the menus follow the profile's access rows.</summary>
+    <Fact>
+    Public Sub PerfilDocente_FichaIndividualEMenusDoPerfil()
+        Try
+            Dim inicial = AbreInicial()
+            Dim c = Campo(Of Cabecalho)(inicial, "C")
+            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(c.IdentificaPessoal, "CmbPerfis").SelectedItem = "Docente"
+            Assert.True(UserHelper.TipoUtilizadorProgramaProfessor)
+            Assert.Equal("Ficha Individual", Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, "LblPessoal").Text)
+            Assert.IsType(Of MenuPessoalDND)(EmFrente(inicial))
+            Assert.Equal(UserHelper.LPerfis_Acesso_.Any(Function(x) x.DescMenuPai = "Vencimentos" AndAlso x.Visivel), Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, "lblVencimentos").Visible)
+        Finally
+            FechaTudo()
+        End Try
+    End Sub
 End Class
