@@ -214,6 +214,14 @@ Public Class InicioTests
             Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JTempoServicoIgefe)().Single()
             Assert.False(j.Enabled)
             Assert.Equal("Escola de Origem", Campo(Of Gizmox.WebGUI.Forms.TextBox)(j, "TxtEscola").Text)
+
+            ' The validation PDF: the teachers processed in August 2024, in the downloads folder.
+            Dim pdf = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, System.Configuration.ConfigurationManager.AppSettings("PastaDownloads"))), "Relatorio_Validacoes.pdf")
+            If IO.File.Exists(pdf) Then IO.File.Delete(pdf)
+            Clica(menu, "btValidacao")
+            Using Doc = UglyToad.PdfPig.PdfDocument.Open(pdf)
+                Assert.Contains("ProcessadosemAgostode2024", String.Join(" ", Doc.GetPages().Select(Function(pg) pg.Text)).Replace(" ", ""))
+            End Using
                                                                    End Sub)
     End Sub
 
