@@ -231,8 +231,15 @@ Public Class InicioTests
         ComFuncionario("Funcionária do Município", "N", "", "", Sub(pk)
             Dim inicial = AbrePortal(Sub() UserHelper.PortalMunicipio = True)
             Dim menu = Assert.IsType(Of MenuPessoalMunicipio)(EmFrente(inicial))
-            Assert.Contains(Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGListaProfessores").Rows.Cast(Of System.Windows.Forms.DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "Funcionária do Município")
+            Dim lista = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGListaProfessores")
+            Dim linha = lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = "Funcionária do Município")
             Assert.Empty(Campo(Of Cabecalho)(inicial, "C").MenuProfessor.Controls)
+
+            ' A click opens the person's record read-only: shown, with no save button.
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(lista, {New System.Windows.Forms.DataGridViewCellEventArgs(1, linha.Index)})
+            Dim ficha = Campo(Of TabsPessoal)(menu, "TabPPessoal1")
+            Assert.True(ficha.Visible)
+            Assert.False(Campo(Of Gizmox.WebGUI.Forms.Button)(ficha, "btnGravar").Visible)
                                                                              End Sub)
     End Sub
 
