@@ -16,6 +16,7 @@ Partial Public Class MenuRequisicaoFundos
             DT.Rows.Add(a, a)
         Next
         Gui.FillCombo(cmbAno, DT, "Valor", "ID")
+        cmbAno.SelectedItem = Nothing
         Inicio = False
         cmbAno.SelectedValue = AnoActivo
         If MesActivo <> 0 Then cmbMes.SelectedValue = MesActivo
