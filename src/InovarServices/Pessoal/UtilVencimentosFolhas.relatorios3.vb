@@ -38,6 +38,17 @@ Namespace Global.InovarServices.Pessoal
                                                                  .Valor_Abono = VencimentosService.Numero(r(2))}).ToList
         End Function
 
+        ''' <summary>The staff behind a sheet's rubric (JRelFuncFolhas): one line a person and salary activity, with the person's key in
+        ''' Classificacao_Economica, the name in Nome_Abono, the activity in Tipo_Abono and the rubric's value of the month.</summary>
+        Public Function GetValoresAbonosFolhaVencimentosComFuncionarios(IDEscola As Integer, Ano As Integer, Mes As Integer, FF As Integer, FK_Vinculo As Integer, FolhaUnica As Boolean, FK_Rubrica As Integer) As List(Of DTOVencimentoAbono)
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT v.FK_Pessoal, MAX(p.Nome), v.Actividade, SUM(x.Valor) FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
+                         "JOIN VencimentosAbonos x ON x.FK_Vencimento = v.PK_Vencimento AND x.FK_Abono = @r WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND v.FonteFinanciamento = @ff " &
+                         "AND (@u OR COALESCE(v.FK_Vinculo, 0) = @v) GROUP BY v.FK_Pessoal, v.Actividade",
+                         Chave(IDEscola, Ano, Mes, FF).Concat({SQL.Parameter("r", FK_Rubrica), SQL.Parameter("u", FolhaUnica), SQL.Parameter("v", FK_Vinculo)}).ToArray).AsEnumerable _
+                .Select(Function(r) New DTOVencimentoAbono With {.FK_Abono = FK_Rubrica, .Classificacao_Economica = CStr(r(0)), .Nome_Abono = VencimentosService.Texto(r(1)),
+                                                                 .Tipo_Abono = VencimentosService.Inteiro(r(2)), .Valor_Abono = VencimentosService.Numero(r(3))}).ToList
+        End Function
+
     End Class
 
 End Namespace

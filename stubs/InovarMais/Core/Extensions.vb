@@ -191,6 +191,13 @@ Namespace Global.InovarMais.Core.Extensions.Collections
             Return source.Select(selector).Distinct()
         End Function
 
+        ''' <summary>The distinct values, as integers, of the T items' property or field of that name, in first-seen order.</summary>
+        <Extension>
+        Public Function Distinct(Of T)(source As IEnumerable, member As String) As IEnumerable(Of Integer)
+            Dim p = GetType(T).GetProperty(member), f = GetType(T).GetField(member)
+            Return source.Cast(Of T)().Select(Function(x) CInt(If(p IsNot Nothing, p.GetValue(x, Nothing), f.GetValue(x)))).Distinct()
+        End Function
+
         ''' <summary>A new list with the same items (the items themselves are not copied).</summary>
         <Extension>
         Public Function Clone(Of T)(source As List(Of T)) As List(Of T)
