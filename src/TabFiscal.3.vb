@@ -124,7 +124,7 @@ Partial Public Class TabFiscal
         Dim DadosBancarios As DALDTOs.DTODadosFuncFiscaisBancarios = Me.DadosBancarios
 
         TxtNumeroDependentes.Text = DadosBancarios.TotalDependentes
-        Me.txtGrauIncapacidade.Text = DadosBancarios._GrauIncapacidade.Value
+        Me.txtGrauIncapacidade.Text = DadosBancarios._GrauIncapacidade.GetValueOrDefault
         TxtNumeroDependentesDeficientes.Text = DadosBancarios.DependentesDeficientes
         TxtNumeroTitulares.Text = DadosBancarios.TitularesIRS
         TxtTaxaIRS.Text = DadosBancarios.TaxaIRS

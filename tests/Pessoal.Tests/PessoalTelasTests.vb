@@ -146,4 +146,305 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Signs in the administrator (frmLogin), fills the header (Cabecalho, which gives the session its years) and opens the
+    ''' Pessoal menu (MenuPessoal) in the window with the header's years, as Inicial does.
+    ''' </summary>
+    Private Shared Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Private Shared Function AbreMenuPessoal() As MenuPessoal
+        ' The program's Sub Main gives its thread the school's culture (pt-PT dates); Apaga puts the test runner's back.
+        Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        System.Web.HttpContext.Current = Programa.CriaContexto()
+        Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
+        Dim janela As New Form With {.Size = New System.Drawing.Size(1300, 900)}
+        Dim cabecalho As New Cabecalho
+        janela.Controls.Add(cabecalho)
+        cabecalho.IdentificaPessoal.PopulateForm()
+        Dim menu As New MenuPessoal With {.Dock = DockStyle.Fill, .Anolectivo = cabecalho.Anolectivo, .AnoCivil = cabecalho.AnoCivil}
+        janela.Controls.Add(menu)
+        janela.Show()
+        menu.PopulateForm()
+        Return menu
+    End Function
+
+    ''' <summary>A record saved as btnGravar saves it (sex, category, ID document, birth date, NIF), returning its key.</summary>
+    Private Shared Function NovaFicha(Nome As String, Docente As String, NIF As String) As Integer
+        Dim servico As New PessoalService
+        Dim f As New DTOLeFuncionario
+        f.DTO_DadosFuncIdentificacao = New DTODadosFuncIdentificacao(0, servico.DaUltimoNumeroProcesso() + 1, "", "", Nome, "F", Docente, "03-04-1980",
+                                       1, 6, "8" & Guid.NewGuid().GetHashCode().ToString("D8").Substring(1, 7), "01-02-2020", "", True, 0, 0, 0, 0, 0, "Rua A", 0, "",
+                                       "912345678", "", 0, 0, "", False, "", "", "", "", "", False, False, 0, "", "")
+        f.DTO_DadosFuncFiscaisBancarios.NumContribuinte = NIF
+        f.DTO_DadosFuncFiscaisBancarios._GrauIncapacidade = 0
+        f.DTO_DadosFuncCessacaoFuncoes = New DTODadosFuncCessacaoFuncoes("", "", "", "", "", "", "", "", 0, "", True, "")
+        Return servico.GravaPessoal(f.DTO_DadosFuncIdentificacao, Nothing, Nothing, f.DTO_DadosFuncSitProfissional, Nothing, f.DTO_DadosFuncActivProfissional,
+                                    Nothing, f.DTO_DadosFuncFiscaisBancarios, Nothing, f.DTO_DadosFuncCessacaoFuncoes, Nothing, Nothing, Nothing,
+                                    f.DTO_DadosFuncSubFamiliar, f._DtoMaterialEscola, "teste", Nothing, f._DTOPessoalTempoServRecuperacao, Nothing)
+    End Function
+
+    ''' <summary>A valid Portuguese NIF (check digit by the mod-11 rule) starting with 2.</summary>
+    Private Shared Function NIFValido() As String
+        Dim corpo = "2" & Math.Abs(Guid.NewGuid().GetHashCode()).ToString("D8").Substring(0, 7)
+        Dim soma = Enumerable.Range(0, 8).Sum(Function(i) CInt(CStr(corpo(i))) * (9 - i))
+        Dim resto = soma Mod 11
+        Return corpo & If(resto < 2, 0, 11 - resto)
+    End Function
+
+    ''' <summary>Types in MenuPessoal's search box and clicks its "?" button.</summary>
+    Private Shared Sub Procura(Menu As MenuPessoal, Texto As String)
+        Menu.Controls.OfType(Of SplitContainer)().Single().Panel1.Controls.OfType(Of TextBox)().Single().Text = Texto
+        Menu_Botao(Menu, "?").PerformClick()
+    End Sub
+
+    Private Shared Function Menu_Botao(Menu As MenuPessoal, Texto As String) As Button
+        Return Menu.Controls.OfType(Of SplitContainer)().Single().Panel1.Controls.OfType(Of Button)().Single(Function(b) b.Text = Texto)
+    End Function
+
+    Private Shared Function Ficha(Menu As MenuPessoal) As TabsPessoal
+        Return Menu.Controls.OfType(Of SplitContainer)().Single().Panel2.Controls.OfType(Of TabsPessoal)().Single()
+    End Function
+
+    ''' <summary>Brings the record's tab with this title to the front and returns it.</summary>
+    Private Shared Function Separador(Menu As MenuPessoal, Titulo As String) As TabPage
+        Dim tabs = Ficha(Menu).Controls.OfType(Of TabControl)().Single()
+        tabs.SelectedTab = tabs.TabPages.Cast(Of TabPage)().Single(Function(t) t.Text = Titulo)
+        Return tabs.SelectedTab
+    End Function
+
+    Private Shared Sub Gravar(Menu As MenuPessoal)
+        Ficha(Menu).Controls.OfType(Of Button)().Single(Function(b) b.Text = "Gravar").PerformClick()
+    End Sub
+
+    ''' <summary>The professional situation btnGravar requires (SaveDadosIRS): the first category and a situation in this school.</summary>
+    Private Shared Sub PreencheSituacao(Menu As MenuPessoal)
+        Dim profissional = Separador(Menu, "Profissional")
+        Dim categoria = Controlo(Of ComboBox)(profissional, "CmbCategoriaProfissional")
+        For i = 0 To categoria.Items.Count - 1
+            categoria.SelectedIndex = i
+            If CInt(categoria.SelectedValue) > 0 Then Exit For
+        Next
+        ' A situation other than 3 (working in another school) asks for no school.
+        Dim situacao = Controlo(Of ComboBox)(profissional, "CmbSituacao")
+        For i = 0 To situacao.Items.Count - 1
+            situacao.SelectedIndex = i
+            If CInt(situacao.SelectedValue) <> 3 Then Exit For
+        Next
+    End Sub
+
+    Private Shared Function Habilitacoes(Profissional As TabPage) As DadosHabilitacoesProfissionalizacao
+        Return Controlo(Of DadosHabilitacoesProfissionalizacao)(Profissional, "DadosHabilitacoesProfissionalizacao2")
+    End Function
+
+    Private Shared Function Dialogo(Of T As System.Windows.Forms.Form)() As T
+        Return System.Windows.Forms.Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Sub Apaga(ParamArray ids As Integer())
+        For Each id In ids
+            For Each tabela In {"PessoalDescendentes", "PessoalCargos", "RegBioAccaoFormacao", "PessoalHabilitacoes", "PessoalAvaliacaoDesempenho"}
+                SQL.X(SQL.BdItem.Pessoal, "DELETE FROM " & tabela & " WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Next
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
+        Next
+        For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList()
+            m.Close()
+        Next
+        Threading.Thread.CurrentThread.CurrentCulture = Cultura
+    End Sub
+
+    ''' <summary>
+    ''' The staff search of MenuPessoal: a NIF opens its record, words of the name with one hit open it, with several hits
+    ''' JResultadosDaPesquisa lists them and the one chosen loads the record and tells the header (PessoalSeleccionadoChanged).
+    ''' </summary>
+    <Fact>
+    Public Sub MenuPessoal_ProcuraPorNIFPalavrasEVariosResultados()
+        Dim marca = "Pq" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim nif = NIFValido()
+        Dim ana = NovaFicha("Ana " & marca & " Silva", "S", "")
+        Dim rui = NovaFicha("Rui " & marca & " Costa", "N", nif)
+        Try
+            Dim menu = AbreMenuPessoal()
+            Dim escolhido = 0
+            AddHandler menu.PessoalSeleccionadoChanged, Sub(id) escolhido = id
+
+            Procura(menu, nif)
+            Assert.Equal(rui, escolhido)
+            Assert.Equal("Rui " & marca & " Costa", Controlo(Of TextBox)(Separador(menu, "Identificação"), "txtNome").Text)
+
+            Procura(menu, marca.ToLower() & " sil")
+            Assert.Equal(ana, escolhido)
+            Assert.Equal("Ana " & marca & " Silva", Controlo(Of TextBox)(Separador(menu, "Identificação"), "txtNome").Text)
+
+            Procura(menu, marca)
+            Dim resultados = Dialogo(Of JResultadosDaPesquisa)()
+            Dim grelha = resultados.Controls.OfType(Of DataGridView)().Single()
+            Assert.Equal(2, grelha.Rows.Count)
+            grelha.CurrentCell = grelha.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value).EndsWith("Costa")).Cells(1)
+            resultados.Controls.OfType(Of Button)().Single().PerformClick()
+            Assert.Equal(rui, escolhido)
+            Assert.Equal("Rui " & marca & " Costa", Controlo(Of TextBox)(Separador(menu, "Identificação"), "txtNome").Text)
+        Finally
+            Apaga(ana, rui)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The curriculum tab of a record opened from the menu: a post (JCargo) and a training action (JAccaoFormacao) added and saved
+    ''' with btnGravar, and an evaluation (JAvalDesempenho, for a user with that right) saved at once, all read back on reopening.
+    ''' </summary>
+    <Fact>
+    Public Sub TabCurriculo_CargoFormacaoEAvaliacaoGravados()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim id = NovaFicha("Teste Curriculo " & marca, "N", NIFValido())
+        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
+        Try
+            Dim menu = AbreMenuPessoal()
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PermissoesExtraUtilizador (Fk_Pessoal, Fk_Utilizador, AcessoAvaliacaoDesempenho) VALUES (-7, @u, 1)",
+                  SQL.Parameter("u", UserHelper.TipoIDUtilizadorProgramaPKUtilizador))
+            Procura(menu, CStr(processo))
+            Dim curriculo = Separador(menu, "Currículo")
+
+            Controlo(Of Button)(curriculo, "CmdAdicionarCargo").PerformClick()
+            Dim cargo = Dialogo(Of JCargo)()
+            Controlo(Of ComboBox)(cargo, "CmbAnoLectivo").SelectedValue = 2023
+            Dim combo = Controlo(Of ComboBox)(cargo, "CmbCargo")
+            combo.SelectedIndex = 0
+            Dim fkCargo = CInt(combo.SelectedValue)
+            Controlo(Of TextBox)(cargo, "TxtHoras").Text = "2"
+            Controlo(Of TextBox)(cargo, "TxtReducaoCL").Text = "1"
+            Controlo(Of Button)(cargo, "CmdGravar").PerformClick()
+
+            Controlo(Of Button)(curriculo, "CmdAdicionarAccaoFormacao").PerformClick()
+            Dim accao = Dialogo(Of JAccaoFormacao)()
+            Controlo(Of ComboBox)(accao, "CmbAnoLectivo").SelectedIndex = 1
+            Controlo(Of TextBox)(accao, "txtFormacao").Text = "Formação " & marca
+            Controlo(Of TextBox)(accao, "txtInstituicao").Text = "Centro de Formação"
+            Controlo(Of System.Windows.Forms.Control)(accao, "msktxtDataInicio").Text = "02-03-2024"
+            Controlo(Of System.Windows.Forms.Control)(accao, "msktxtDataTermo").Text = "30-03-2024"
+            Controlo(Of TextBox)(accao, "TxtHoras").Text = "25"
+            Controlo(Of TextBox)(accao, "txtHorasPorUtilizar").Text = "25"
+            Controlo(Of TextBox)(accao, "TxtCreditos").Text = "1"
+            Controlo(Of Button)(accao, "CmdGravar").PerformClick()
+
+            Controlo(Of Button)(curriculo, "CmdAdicionarAvaliacao").PerformClick()
+            Dim aval = Dialogo(Of JAvalDesempenho)()
+            aval.Controls.OfType(Of ComboBox)().ElementAt(1).SelectedIndex = 0
+            aval.Controls.OfType(Of DateTimePicker)().Single().Value = New Date(2024, 7, 15)
+            aval.Controls.OfType(Of Button)().Single().PerformClick()
+
+            PreencheSituacao(menu)
+            Gravar(menu)
+
+            Dim c = Assert.Single(New PessoalService().DaListaPessoalCargos(id))
+            Assert.Equal(fkCargo, c.FK_Cargo)
+            Assert.Equal("2023", c.Ano_Lectivo)
+            Assert.Equal("01-09-2023", c.Data_Inicio)
+            Assert.Equal(2.0, c.Num_Horas)
+            Dim a = Assert.Single(New PessoalService().DaListaPessoalAccaoFormacao(id))
+            Assert.Equal("Formação " & marca, a.Formacao)
+            Assert.Equal(25.0, a.Horas)
+            Dim av = Assert.Single(New PessoalServiceNew().GetPessoalAvaliacaoDesempenho(id))
+            Assert.Equal(New Date(2024, 7, 15), av._DataAvaliacao)
+            ' Saved, the record is read again: the grids hold what was added.
+            Assert.Equal(1, Controlo(Of DataGridView)(curriculo, "DGCargos").Rows.Count)
+            Assert.Equal(1, Controlo(Of DataGridView)(curriculo, "DGAccoesFormacao").Rows.Count)
+            Assert.Equal(1, Controlo(Of DataGridView)(curriculo, "DGAvaliacao").Rows.Count)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PermissoesExtraUtilizador WHERE Fk_Pessoal = -7")
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>The professional tab: an academic qualification added through JHabilitacaoAcademica is saved by btnGravar and shown on reopening.</summary>
+    <Fact>
+    Public Sub TabDadosProfissionais_HabilitacaoAcademicaGravada()
+        Dim id = NovaFicha("Teste Habilitacao " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
+        Try
+            Dim menu = AbreMenuPessoal()
+            Procura(menu, CStr(processo))
+            Dim profissional = Separador(menu, "Profissional")
+            Habilitacoes(profissional).Controls.OfType(Of Button)().First().PerformClick()
+            Dim j = Dialogo(Of JHabilitacaoAcademica)()
+            Controlo(Of ComboBox)(j, "CmbHabilitacao").SelectedIndex = 0
+            Controlo(Of ComboBox)(j, "CmbTipoEnsino").SelectedIndex = 0
+            Controlo(Of ComboBox)(j, "CmbInstituicao").SelectedIndex = 0
+            Controlo(Of TextBox)(j, "txtInstituicaoOutra").Text = "Universidade Teste"
+            Controlo(Of ComboBox)(j, "CmbCurso").SelectedValue = 9999
+            Controlo(Of TextBox)(j, "txtCursoOutro").Text = "Matemática"
+            Controlo(Of TextBox)(j, "TxtClassificacao").Text = "15"
+            Controlo(Of System.Windows.Forms.Control)(j, "txtDataConclusao").Text = "15-07-2005"
+            Controlo(Of Button)(j, "CmdGravar").PerformClick()
+            Assert.Equal(1, Habilitacoes(profissional).Controls.OfType(Of DataGridView)().First().Rows.Count)
+
+            PreencheSituacao(menu)
+            Gravar(menu)
+
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+            Dim h = Assert.Single(New PessoalService().DaListaHabilitacoesPessoal(id))
+            Assert.Equal("Matemática", h.Curso)
+            Assert.Equal("15-07-2005", h.DataConclusao)
+            Assert.Equal("Matemática", Habilitacoes(profissional).Controls.OfType(Of DataGridView)().First().Rows(0).Cells(1).Value)
+        Finally
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The fiscal tab of a new record (MenuPessoal → Novo): a bad NIF is refused with the code's message and nothing is saved;
+    ''' with a good one, the record and the dependant added through JDescendente are saved and read back.
+    ''' </summary>
+    <Fact>
+    Public Sub TabFiscal_NovoRecusaNIFInvalidoEGravaDescendente()
+        Dim nome = "Teste Fiscal " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim id = 0
+        Try
+            Dim menu = AbreMenuPessoal()
+            AddHandler menu.PessoalSeleccionadoChanged, Sub(i) id = i
+            Menu_Botao(menu, "Novo").PerformClick()
+            Dim identificacao = Separador(menu, "Identificação")
+            Controlo(Of TextBox)(identificacao, "txtNome").Text = nome
+            Controlo(Of ComboBox)(identificacao, "CmbSexo").SelectedValue = 1
+            Controlo(Of ComboBox)(identificacao, "cmbDocente").SelectedValue = 2
+            Controlo(Of ComboBox)(identificacao, "CmbTipoIdentificacao").SelectedValue = 1
+            Controlo(Of TextBox)(identificacao, "TxtNumeroIdentificacao").Text = "6" & Guid.NewGuid().GetHashCode().ToString("D8").Substring(1, 7)
+            Controlo(Of System.Windows.Forms.Control)(identificacao, "TxtDataNascimento").Text = "03-04-1980"
+            Dim fiscal = Separador(menu, "Fiscal")
+            Controlo(Of TextBox)(fiscal, "TxtNIF").Text = "123456780"
+
+            Gravar(menu)
+            Dim aviso = Dialogo(Of MyOKMessageBox)()
+            Assert.Contains("NIF inválido.", aviso.ConteudoMensagem)
+            aviso.Close()
+            Assert.Equal(0, id)
+            Assert.Equal(0, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM Pessoal WHERE Nome = @n", SQL.Parameter("n", nome)).Rows(0)(0)))
+
+            Controlo(Of Button)(fiscal, "CmdAdicionarDescendente").PerformClick()
+            Dim filho = Dialogo(Of JDescendente)()
+            Controlo(Of TextBox)(filho, "TxtNomeDescendente").Text = "Filho " & nome
+            Controlo(Of ComboBox)(filho, "CmbSexoDescendente").SelectedValue = 1
+            Controlo(Of System.Windows.Forms.Control)(filho, "txtDataNascDesc").Text = "05-06-2015"
+            Controlo(Of CheckBox)(filho, "chkAbonoFamilia").Checked = True
+            Controlo(Of Button)(filho, "CmdGravar").PerformClick()
+            Dim nif = NIFValido()
+            Controlo(Of TextBox)(fiscal, "TxtNIF").Text = nif
+            PreencheSituacao(menu)
+            Gravar(menu)
+
+            Assert.NotEqual(0, id)
+            Dim lido = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026)
+            Assert.Equal(nome, lido.DTO_DadosFuncIdentificacao.Nome)
+            Assert.Equal(nif, lido.DTO_DadosFuncFiscaisBancarios.NumContribuinte)
+            Dim d = Assert.Single(New PessoalService().DaListaPessoalDescendentes(id))
+            Assert.Equal("Filho " & nome, d.Nome_Descendente)
+            Assert.Equal("M", d.Sexo_Descendente)
+            Assert.True(d.Abono_Familia)
+            Assert.Equal(1, Controlo(Of DataGridView)(fiscal, "DGDescendentes").Rows.Count)
+        Finally
+            Apaga(id)
+        End Try
+    End Sub
+
 End Class
