@@ -447,4 +447,43 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The header's photo (IdentificaPessoal) follows the record chosen in the menu, as Inicial joins them; the photo the user
+    ''' uploads for it (OpenFileDialog1's chosen file) is stored no wider than 200 pixels and shown from the database.
+    ''' </summary>
+    <Fact>
+    Public Sub IdentificaPessoal_FotoDoFuncionarioEscolhido()
+        Dim nome = "Teste Foto " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim id = NovaFicha(nome, "N", NIFValido())
+        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
+        Dim ficheiro = IO.Path.Combine(IO.Path.GetTempPath(), "foto_" & id & ".jpg")
+        Using b As New System.Drawing.Bitmap(400, 500)
+            b.Save(ficheiro, System.Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Try
+            Dim menu = AbreMenuPessoal()
+            Dim cabecalho = menu.Parent.Controls.OfType(Of Cabecalho)().Single()
+            AddHandler menu.PessoalSeleccionadoChanged, AddressOf cabecalho.IdentificaPessoal.PopulateFuncionario
+            Procura(menu, CStr(processo))
+            Assert.EndsWith(processo & " - " & nome, Controlo(Of Label)(cabecalho.IdentificaPessoal, "lblNome").Text)
+
+            ' The user picks the file in the upload dialog (its choice, as the dialog keeps it) and the dialog says so.
+            Dim t = GetType(IdentificaPessoal)
+            Dim dialogo = CType(t.GetProperty("OpenFileDialog1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(cabecalho.IdentificaPessoal), OpenFileDialog)
+            dialogo.Files.GetType().GetMethod("Add", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialogo.Files, {New Gizmox.WebGUI.Common.Resources.HttpPostedFileHandle(ficheiro)})
+            dialogo.FileName = ficheiro
+            t.GetMethod("OpenFileDialog1_FileOk", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cabecalho.IdentificaPessoal, {dialogo, New System.ComponentModel.CancelEventArgs})
+
+            Dim guardada = CType(SQL.Q(SQL.BdItem.Imagens, "SELECT Foto FROM ImagemPessoal WHERE FK_Pessoal = @id", SQL.Parameter("id", id)).Rows(0)(0), Byte())
+            Using m As New IO.MemoryStream(guardada), imagem = System.Drawing.Image.FromStream(m)
+                Assert.Equal(200, imagem.Width)
+            End Using
+            Assert.Equal(200, Controlo(Of PictureBox)(cabecalho.IdentificaPessoal, "ctrlFoto").BackgroundImage.Width)
+        Finally
+            SQL.X(SQL.BdItem.Imagens, "DELETE FROM ImagemPessoal WHERE FK_Pessoal = @id", SQL.Parameter("id", id))
+            IO.File.Delete(ficheiro)
+            Apaga(id)
+        End Try
+    End Sub
+
 End Class
