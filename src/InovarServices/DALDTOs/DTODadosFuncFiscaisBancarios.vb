@@ -20,7 +20,7 @@ Namespace Global.InovarServices.DALDTOs
         Public Property DTO_SubRefDiasSemana As DTOPessoalDiasSemanaSubRef
         Public Property _BICSWIFTMultiMoeda As String = ""
         Public Property _ConjugueDeficiente As Boolean
-        Public Property _GrauIncapacidade As Integer? = 0
+        Public Property _GrauIncapacidade As Integer?
         Public Property _IBANMultiMoeda As String = ""
         Public Property _IRSAdicionalParcAbater As Double
         Public Property _IRSArt12A As Boolean
