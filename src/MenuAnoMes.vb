@@ -44,7 +44,7 @@ Public Class MenuAnoMes
     Public Sub PopulateForm()
         Dim Anos = ServicoUtilVenc.DaListaAnosParaFazerVencimento(UserHelper.IDDaEscola)
         For Each a In {AnoCivil, AnoCivil + 1}
-            If a > 0 AndAlso Not Anos.Contains(a) Then Anos.Add(a)
+            If AnoCivil > 0 AndAlso Not Anos.Contains(a) Then Anos.Add(a)
         Next
         Dim dtAnos As New DataTable
         dtAnos.Columns.Add("ID", GetType(Integer)) : dtAnos.Columns.Add("Valor", GetType(String))

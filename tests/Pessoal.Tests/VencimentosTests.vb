@@ -292,4 +292,105 @@ Public Class VencimentosTests
         Assert.False(util.CheckVencimentoJaProcessado(escola, P, 2026, 3))
     End Sub
 
+    ''' <summary>Signs in as the other screen tests do and makes a person on position 9167 (2000 EUR), 22 hours, with SS 12; March 2026 active.</summary>
+    Private Shared Function Entra(P As Integer) As Integer
+        HttpContext.Current = Programa.CriaContexto()
+        HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Variaveis.CarregaVariaveisGlobais()
+        SQL.X(SQL.BdItem.Pessoal,
+            "DELETE FROM VencimentosAbonos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
+            "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = @p);" &
+            "DELETE FROM Vencimentos WHERE FK_Pessoal = @p; DELETE FROM PessoalDescontos WHERE IDFuncionario = @p; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p;" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Ana Editor', @p - 86000, 'S', 1, 9167, 0, 2);" &
+            "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2025-09-01', 22, 22);" &
+            "DELETE FROM TabelaIndices WHERE Indice = 9167; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2026, 1, 9167, 2000);" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 12);", SQL.Parameter("p", P))
+        Dim escola = UserHelper.IDDaEscola
+        UserHelper.AnoCivilAtivoNaSessao = 2026
+        Call New UtilVencimentosService().GravaMesActivoVencimento(escola, 2026, 3)
+        UserHelper.VencimentosAnoActivo = 2026 : UserHelper.VencimentosMesActivo = 3
+        Return escola
+    End Function
+
+    ''' <summary>MenuVencimentos shown in a window, as Inicial shows it, on the tab named.</summary>
+    Private Shared Function AbreMenu(Separador As String) As MenuVencimentos
+        Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
+        Dim mv As New MenuVencimentos
+        janela.Controls.Add(mv)
+        janela.Show()
+        mv.PopulateForm()
+        Dim tc = CType(mv.Controls.Find("TabVencimentos", True).Single(), System.Windows.Forms.TabControl)
+        tc.SelectedTab = CType(tc.Controls.Find(Separador, False).Single(), System.Windows.Forms.TabPage)
+        Return mv
+    End Function
+
+    Private Shared Sub DuploClique(g As System.Windows.Forms.DataGridView, linha As System.Windows.Forms.DataGridViewRow)
+        g.CurrentCell = linha.Cells(0)
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New System.Windows.Forms.DataGridViewCellEventArgs(0, linha.Index)})
+    End Sub
+
+    ''' <summary>MenuVencimentos → Ano/Mês: the year and month chosen and saved become the school's active ones, and the menu tells the main window (AlterouAnoMesAtivo).</summary>
+    <Fact>
+    Public Sub MenuAnoMes_GravaMesActivoEAvisa()
+        Dim escola = Entra(95201)
+        Dim mv = AbreMenu("tabAnoMes")
+        Dim avisos = 0
+        AddHandler mv.AlterouAnoMesAtivo, Sub() avisos += 1
+        Dim am = mv.Controls.Find("MenuAnoMes1", True).Single()
+        Dim combos = am.Controls.OfType(Of System.Windows.Forms.ComboBox)().ToList()
+        Assert.Equal(2026, CInt(combos(0).SelectedValue))
+        Assert.Equal(3, CInt(combos(1).SelectedValue))
+        combos(0).SelectedValue = 2027 : combos(1).SelectedValue = 2
+        am.Controls.OfType(Of System.Windows.Forms.Button)().Single().PerformClick()
+        Dim util As New UtilVencimentosService
+        Assert.Equal(1, avisos)
+        Assert.Equal(2027, util.DaAnoActivoVencimento(escola))
+        Assert.Equal(2, util.DaMesActivoVencimento(escola))
+        Assert.Equal(2, UserHelper.VencimentosMesActivo)
+        Assert.True(util.VerificaAnoMesBloqueado(escola, 2026, 3))
+        util.GravaMesActivoVencimento(escola, 2026, 3)
+        mv.FindForm().Close()
+    End Sub
+
+    ''' <summary>MenuVencimentos → Validador: the month's saved salary is listed on the transfers tab, and a double-click opens it (JVencimento) with its saved figures.</summary>
+    <Fact>
+    Public Sub Validador_AbreVencimentoGravado()
+        Const P As Integer = 95202
+        Dim escola = Entra(P)
+        Dim v = New VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False)
+        Call New VencimentosService().GravaVencimento(v, escola, 2026, 3, 111, 190, "admin", "")
+        Dim mv = AbreMenu("TabValidacao")
+        Dim g = CType(mv.Controls.Find("DGFuncionarios", True).First(), System.Windows.Forms.DataGridView)
+        DuploClique(g, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOValidadorDadosFunc).PK_Pessoal = P))
+        Dim jv = System.Windows.Forms.Application.OpenForms.OfType(Of JVencimento)().Last()
+        Assert.Contains("Ana Editor", jv.Text)
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(v.Vencimentos_DadosFunc.Total_Receber), jv.Controls.Find("txtTotalReceber", True).Single().Text)
+        Assert.StartsWith("(Criado em ", jv.Controls.Find("lbGravacao", True).Single().Text)
+        jv.Close()
+        mv.FindForm().Close()
+    End Sub
+
+    ''' <summary>TabVencimento: a deduction without an editor of its own opens JDescontoSimples on a double-click; the value changed there sets the deduction and the salary's total.</summary>
+    <Fact>
+    Public Sub Editor_DescontoSimplesAlteraTotais()
+        Const P As Integer = 95203
+        Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Descontos WHERE PK_Desconto = 9591; INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, TipoDesconto, ValorDescontar, Tipo) VALUES (9591, 'SIND', 'Sindicato', '7', 5, 7);" &
+              "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, Tipo_ValorPercentagem, Valor_Percentagem) VALUES (@p, 9591, 'V', 10);", SQL.Parameter("p", P))
+        Dim tv As New TabVencimento With {.FK_Pessoal = P, .PessoalDocente = True, .HorarioRegBioFF111 = 22}
+        tv.PreencheComboAnos()
+        tv.PopulateForm(2026, 3)
+        Dim txt = Function() tv.Controls.Find("txtTotalReceber", True).Single().Text
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(1770), txt())
+        Dim g = CType(tv.Controls.Find("DGDescontos", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linha = g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOVencimentoDesconto).FK_Desconto = 9591)
+        DuploClique(g, linha)
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JDescontoSimples)().Last()
+        j.Controls.OfType(Of TextBoxComVirgula)().Single().Text = "25"
+        j.Controls.OfType(Of System.Windows.Forms.Button)().Single().PerformClick()
+        Assert.Equal(25.0, CType(linha.Tag, DTOVencimentoDesconto).Valor_Desconto)
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(1755), txt())
+    End Sub
+
 End Class
