@@ -393,4 +393,29 @@ Public Class VencimentosTests
         Assert.Equal(Utils.FormatarTexto2CasaDecimais(1755), txt())
     End Sub
 
+    ''' <summary>TabVencimento: the SS deduction opens JDescontosSS on the month's line at the deduction's rate in percent; a remuneration changed there (Enter, Actualizar, Gravar) gives the deduction and the salary's total.</summary>
+    <Fact>
+    Public Sub Editor_DescontoSSPelaRemuneracao()
+        Const P As Integer = 95204
+        Entra(P)
+        Dim tv As New TabVencimento With {.FK_Pessoal = P, .PessoalDocente = True, .HorarioRegBioFF111 = 22}
+        tv.PreencheComboAnos()
+        tv.PopulateForm(2026, 3)
+        Dim g = CType(tv.Controls.Find("DGDescontos", True).Single(), System.Windows.Forms.DataGridView)
+        DuploClique(g, g.Rows(0))
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JDescontosSS)().Last()
+        Dim c = Function(n As String) j.Controls.Find(n, True).Single()
+        Dim linhas = CType(c("DGSS"), System.Windows.Forms.DataGridView)
+        Assert.Equal("11 %", linhas.Rows(0).Cells(0).Value)
+        DuploClique(linhas, linhas.Rows(0))
+        c("txtRemuneracao").Text = "1000"
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c("txtRemuneracao"), {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        Assert.Equal("110", c("txtDesconto").Text)
+        For Each b In {"cmdActualizar", "CmdGravar"}
+            GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c(b), {EventArgs.Empty})
+        Next
+        Assert.Equal(110.0, CType(g.Rows(0).Tag, DTOVencimentoDesconto).Valor_Desconto)
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(1890), tv.Controls.Find("txtTotalReceber", True).Single().Text)
+    End Sub
+
 End Class

@@ -234,7 +234,7 @@ Namespace Global.InovarServices.Pessoal
             Return d
         End Function
 
-        ''' <summary>Social security: its rate on all pay but the meal allowance, with one remuneration line (code P, permanent pay) for the SS file.</summary>
+        ''' <summary>Social security: its rate on all pay but the meal allowance, with one remuneration line (code P, permanent pay) for the SS file, its rate in percent as JDescontosSS shows and applies it.</summary>
         Public Function CalculaDesconto_SS(IDEscola As Integer, FK_Pessoal As Integer, PKVencimento As Integer, Ano As Integer, Mes As Integer,
                                            Abonos As List(Of DTOVencimentoAbono), SFN As DTOVencSFN, RubricaPrincipal As DTOVencRubricaPrincipal,
                                            Parentalidade As DTOVencParentalidade, Cessacao As DTOVencCessacaoFuncoes, Venc As DTOVencimento,
@@ -243,7 +243,7 @@ Namespace Global.InovarServices.Pessoal
             d.DTO_DescSS = New List(Of DTOVencimentoDescontoSS) From {
                 New DTOVencimentoDescontoSS With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Tipo_Remuneracao = "P", .Sinal_Remuneracao = "+",
                                                   .Valor_Abono = d._ValorIncidenciaDesconto, .Sinal_Dias = "+", .Numero_Dias = 30, .Valor_Desconto = d.Valor_Desconto,
-                                                  .Taxa_Aplicada = Taxa(d),
+                                                  .Taxa_Aplicada = UtilService.Arredonda(Taxa(d) * 100, 3),
                                                   .Nome_Pessoa = If(Venc IsNot Nothing, Venc.Vencimentos_DadosFunc.Nome_Pessoal, "")}}
             Return d
         End Function
