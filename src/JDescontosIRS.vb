@@ -62,10 +62,10 @@ Public Class JDescontosIRS
         If IsNumeric(txtDependentes.Text) Then DTODescIRS.Dependentes = CInt(CDbl(txtDependentes.Text))
         If IsNumeric(txtTaxa.Text) Then DTODescIRS.Taxa = UtilService.Arredonda(CDbl(txtTaxa.Text) / 100, 5)
         If IsNumeric(txtValor.Text) Then DTODescIRS.Valor_Desconto = UtilService.Arredonda(CDbl(txtValor.Text), 2)
-        If Not txtValor.Text = CStr(ValorInicial) OrElse (DTODescIRS.Tributavel = TributavelInicial AndAlso DTODescIRS.Dependentes = DependentesInicial) Then
+        If Not txtValor.Text = CStr(ValorInicial) Then
         ElseIf Not txtTaxa.Text = CStr(TaxaInicial) Then
             DTODescIRS.Valor_Desconto = UtilService.Arredonda(DTODescIRS.Tributavel * DTODescIRS.Taxa, 2)
-        Else
+        ElseIf Not (DTODescIRS.Tributavel = TributavelInicial AndAlso DTODescIRS.Dependentes = DependentesInicial) Then
             Dim Titulares = InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.Pessoal, "SELECT TitularesIRS FROM Pessoal WHERE PK_Pessoal = @pk", InovarMais.Core.SQL.Parameter("pk", _PKPessoal))
             Dim Tabela = InovarServices.Pessoal.TabelasIRSService.DaTabela(If(Titulares.Rows.Count = 1 AndAlso Not IsDBNull(Titulares.Rows(0)(0)), CInt(Titulares.Rows(0)(0)), 0), DTODescIRS.Dependentes)
             Dim Novo = New InovarServices.Pessoal.TabelasIRSService().CalculaRetencao(_Ano, Tabela, DTODescIRS.Tributavel, DTODescIRS.Dependentes)

@@ -418,4 +418,25 @@ Public Class VencimentosTests
         Assert.Equal(Utils.FormatarTexto2CasaDecimais(1890), tv.Controls.Find("txtTotalReceber", True).Single().Text)
     End Sub
 
+    ''' <summary>TabVencimento: the IRS deduction opens its editor (JDescontosIRS_New from 2015); a rate typed there gives taxable pay x rate, and the salary's total follows.</summary>
+    <Fact>
+    Public Sub Editor_DescontoIRSPelaTaxa()
+        Const P As Integer = 95205
+        Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5)", SQL.Parameter("p", P))
+        Dim tv As New TabVencimento With {.FK_Pessoal = P, .PessoalDocente = True, .HorarioRegBioFF111 = 22}
+        tv.PreencheComboAnos()
+        tv.PopulateForm(2026, 3)
+        Dim g = CType(tv.Controls.Find("DGDescontos", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linha = g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOVencimentoDesconto).Tipo_Desconto = 5)
+        DuploClique(g, linha)
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JDescontosIRS_New)().Last()
+        Dim caixas = j.Controls.OfType(Of TextBoxComVirgula)().ToList()
+        Assert.Equal("2000", caixas(0).Text)
+        caixas(2).Text = "10"
+        j.Controls.OfType(Of System.Windows.Forms.Button)().Single().PerformClick()
+        Assert.Equal(200.0, CType(linha.Tag, DTOVencimentoDesconto).Valor_Desconto)
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(1580), tv.Controls.Find("txtTotalReceber", True).Single().Text)
+    End Sub
+
 End Class
