@@ -300,3 +300,8 @@ CREATE TABLE IF NOT EXISTS `PessoalPenhoraValoresManuais` (
   `MesVencimento` INT NOT NULL,
   `ValorDescontado` DECIMAL(12,2) NOT NULL DEFAULT 0
 );
+
+-- The bonus rubric (TipoAbono 16, code D110) that TabVencimento edits in JGratificacoesSuplementos.
+INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Designacao`, `CodigoInterno`, `TipoAbono`, `Retroactivo`, `Docente`) VALUES
+  (7, '01.02.01', 'Gratificações', 'D110', 16, 0, NULL)
+ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `TipoAbono` = VALUES(`TipoAbono`);

@@ -65,7 +65,7 @@ Public Class VencimentosTests
         Assert.Equal("", lido.Vencimentos_DadosFunc.Numero_Alteracao)
         Assert.Equal("Março", lido.Vencimentos_DadosFunc.Observacoes_Vencimento)
         Assert.Equal(1239.09, lido.Vencimentos_DadosFunc.Total_Receber)
-        Assert.Equal({1636.36}, lido.Vencimentos_Abonos.Select(Function(a) a.Valor_Abono))
+        Assert.Equal({1636.36}, lido.Vencimentos_Abonos.Select(Function(a) a.Valor_Abono).Where(Function(x) x <> 0))
         Assert.Equal({57.27, 160.0, 180.0}, lido.Vencimentos_Descontos.Select(Function(d) d.Valor_Desconto).OrderBy(Function(x) x))
 
         Call New VencimentosService().GravaVencimento(lido, Escola, Ano, 3, 111, 190, "admin", "127.0.0.1")
@@ -437,6 +437,32 @@ Public Class VencimentosTests
         j.Controls.OfType(Of System.Windows.Forms.Button)().Single().PerformClick()
         Assert.Equal(200.0, CType(linha.Tag, DTOVencimentoDesconto).Valor_Desconto)
         Assert.Equal(Utils.FormatarTexto2CasaDecimais(1580), tv.Controls.Find("txtTotalReceber", True).Single().Text)
+    End Sub
+
+    ''' <summary>TabVencimento: a bonus added from the rubrics offered (JListaAbonos) opens JGratificacoesSuplementos by its type; the value given there enters the salary's total, and the save keeps it.</summary>
+    <Fact>
+    Public Sub Editor_GratificacaoAcrescentadaEAlterada()
+        Const P As Integer = 95206
+        Dim escola = Entra(P)
+        Dim tv As New TabVencimento With {.FK_Pessoal = P, .PessoalDocente = True, .HorarioRegBioFF111 = 22}
+        tv.PreencheComboAnos()
+        tv.PopulateForm(2026, 3)
+        Dim clica = Sub(c As System.Windows.Forms.Control, Evento As String) GetType(System.Windows.Forms.Control).GetMethod(Evento, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+        clica(tv.Controls.Find("btNovoAbono", True).Single(), "OnClick")
+        Dim lista = System.Windows.Forms.Application.OpenForms.OfType(Of JListaAbonos)().Last()
+        Dim rubricas = CType(lista.Controls.Find("LboxAbonos", True).Single(), System.Windows.Forms.ListBox)
+        rubricas.SelectedIndex = rubricas.Items.Cast(Of DataRowView)().ToList().FindIndex(Function(r) CStr(r("Valor")).EndsWith("Gratificações"))
+        clica(rubricas, "OnDoubleClick")
+        Dim g = CType(tv.Controls.Find("DGAbonos", True).Single(), System.Windows.Forms.DataGridView)
+        DuploClique(g, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOVencimentoAbono).Codigo_Abono = "D110"))
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JGratificacoesSuplementos)().Last()
+        j.Controls.OfType(Of TextBoxComVirgula)().First().Text = "100"
+        j.Controls.OfType(Of System.Windows.Forms.Button)().Single().PerformClick()
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(1869), tv.Controls.Find("txtTotalReceber", True).Single().Text)
+        CType(tv.Controls.Find("btnGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim lido = New VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False)
+        Assert.Equal(100.0, lido.Vencimentos_Abonos.Single(Function(a) a.Codigo_Abono = "D110").Valor_Abono)
+        Assert.Equal(1869.0, lido.Vencimentos_DadosFunc.Total_Receber)
     End Sub
 
 End Class

@@ -35,7 +35,7 @@ Namespace Global.InovarServices.Pessoal
             If pk <= 0 Then pk = New UtilVencimentosService().DaPKVencimento(IDEscola, FK_Pessoal, Ano, Mes, FonteFinanc)
             If pk > 0 AndAlso HorarioParaRecalculo < 0 Then
                 Dim gravado = LeVencimentoGravado(pk)
-                If gravado IsNot Nothing Then Return gravado
+                If gravado IsNot Nothing Then Return AcrescentaRubricas(gravado)
             End If
             Dim v = CalculaVencimento(FK_Pessoal, Ano, Mes, FonteFinanc, HorarioParaRecalculo, Actividade, IDEscola)
             If pk > 0 Then
@@ -45,6 +45,23 @@ Namespace Global.InovarServices.Pessoal
                     CarregaCarimbos(v.Vencimentos_DadosFunc, h.Rows(0))
                 End If
             End If
+            Return AcrescentaRubricas(v)
+        End Function
+
+        ''' <summary>
+        ''' The other rubrics of the table (the base pay and meal allowance aside, which the salary
+        ''' computes) at 0, so that JListaAbonos offers them; the grid shows a rubric once it has a
+        ''' value, and a save keeps only those.
+        ''' </summary>
+        Private Function AcrescentaRubricas(v As DTOVencimento) As DTOVencimento
+            Dim p = SQL.Q(SQL.BdItem.Pessoal, "SELECT Docente FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", v.Vencimentos_DadosFunc.FK_Pessoal))
+            Dim docente = p.Rows.Count = 1 AndAlso EDocente(p.Rows(0)(0))
+            For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM TabelaRubrica WHERE TipoAbono NOT IN (1, 2) AND (Docente = @doc OR Docente IS NULL) ORDER BY Pk_TabelaRubrica",
+                                           SQL.Parameter("doc", docente)).Rows
+                If v.Vencimentos_Abonos.Exists(Function(a) a.FK_Abono = CInt(r("Pk_TabelaRubrica"))) Then Continue For
+                v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.FK_Abono = CInt(r("Pk_TabelaRubrica")), .Tipo_Abono = Inteiro(r("TipoAbono")), .Codigo_Abono = Texto(r("CodigoInterno")),
+                                         .Classificacao_Economica = Texto(r("ClassificacaoEconomica")), .Nome_Abono = Texto(r("Designacao")), .Abono_Retroactivo = Inteiro(r("Retroactivo")) <> 0})
+            Next
             Return v
         End Function
 
@@ -439,6 +456,7 @@ Namespace Global.InovarServices.Pessoal
                         log = "CRIAÇÃO"
                     End If
                     For Each a In Venc.Vencimentos_Abonos
+                        If a.Valor_Abono = 0 AndAlso a.Valor_AntesReducaoSalarial = 0 Then Continue For
                         a.FK_Vencimento = df.PK_Vencimento
                         a.PK_VencimentoAbonos = CInt(exec("INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor, ValorAntesReducao) VALUES (@v, @a, @valor, @antes); SELECT LAST_INSERT_ID();",
                              {SQL.Parameter("v", df.PK_Vencimento), SQL.Parameter("a", a.FK_Abono), SQL.Parameter("valor", a.Valor_Abono), SQL.Parameter("antes", a.Valor_AntesReducaoSalarial)}))
