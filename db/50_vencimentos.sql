@@ -301,7 +301,11 @@ CREATE TABLE IF NOT EXISTS `PessoalPenhoraValoresManuais` (
   `ValorDescontado` DECIMAL(12,2) NOT NULL DEFAULT 0
 );
 
--- The bonus rubric (TipoAbono 16, code D110) that TabVencimento edits in JGratificacoesSuplementos.
+-- The rubrics TabVencimento edits by type beside the base pay: bonus (TipoAbono 16, D110) and supplements
+-- (17, D130) in JGratificacoesSuplementos, sick leave (4; D190 teaching, ND260 non-teaching) in JDoenca(Novo).
 INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Designacao`, `CodigoInterno`, `TipoAbono`, `Retroactivo`, `Docente`) VALUES
-  (7, '01.02.01', 'Gratificações', 'D110', 16, 0, NULL)
-ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `TipoAbono` = VALUES(`TipoAbono`);
+  (7, '01.02.01', 'Gratificações', 'D110', 16, 0, NULL),
+  (8, '01.02.01', 'Suplementos', 'D130', 17, 0, NULL),
+  (9, '01.01.03', 'Doença', 'D190', 4, 0, 1),
+  (10, '01.01.04', 'Doença', 'ND260', 4, 0, 0)
+ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `TipoAbono` = VALUES(`TipoAbono`), `Docente` = VALUES(`Docente`);
