@@ -14,6 +14,8 @@ Public Class DiversosTests
         HttpContext.Current.Session("MyUserName") = "admin@escola.example"
         Variaveis.CarregamentoInfoAcessosPorPerfil()
         Variaveis.CarregaVariaveisGlobais()
+        ' A message left open by an earlier test is modal and would take the clicks of this one.
+        For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList() : m.Close() : Next
     End Sub
 
     Private Shared Sub Limpa()
@@ -31,7 +33,8 @@ Public Class DiversosTests
             System.Windows.Forms.Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
-        Dim msg = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
+        Dim msg = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().LastOrDefault()
+        If msg Is Nothing Then Throw New Xunit.Sdk.XunitException("No yes/no question; open: " & String.Join(", ", System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Select(Function(f) f.GetType().Name & If(f.Enabled, "", " (disabled)"))))
         msg.Controls.OfType(Of System.Windows.Forms.Control)().SelectMany(Function(c) c.Controls.OfType(Of System.Windows.Forms.Button)().Concat({TryCast(c, System.Windows.Forms.Button)})).First(Function(b) b IsNot Nothing AndAlso b.Text.Contains("Sim")).PerformClick()
     End Sub
 
