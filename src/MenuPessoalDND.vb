@@ -38,6 +38,7 @@ Public Class MenuPessoalDND
 
     Private Sub AbreFicha(IDFuncionario As Integer)
         _IDFuncionario = IDFuncionario
+        ReportingHelper.Reporting_PK_Pessoal_ListaPessoal = IDFuncionario
         TabPPessoal1.AnoCivil = AnoCivil
         TabPPessoal1.Anolectivo = Anolectivo
         TabPPessoal1.PopulateForm(IDFuncionario, True)

@@ -435,4 +435,183 @@ Public Class FaltasTests
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario IN (@o, @n); DELETE FROM Pessoal WHERE PK_Pessoal = @n", SQL.Parameter("o", origem), SQL.Parameter("n", novo))
     End Sub
 
+    ''' <summary>Signs in through the login screen as a user of the profile, linked to the staff record when one is given.</summary>
+    Private Shared Sub EntraComo(login As String, perfil As String, Optional pkPessoal As Integer = 0)
+        System.Web.HttpContext.Current = Programa.CriaContexto()
+        If System.Web.Security.Membership.GetUser(login) Is Nothing Then
+            Call New PessoalService().CreateUtilizador(login, "Segredo1!", login, New List(Of String) From {perfil}, login, "admin")
+        End If
+        If pkPessoal <> 0 Then SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Fk_TabelaUtilizadores = @u WHERE PK_Pessoal = @p",
+                                     SQL.Parameter("u", InovarServices.InovarMembership.GetPkUtilizador(login)), SQL.Parameter("p", pkPessoal))
+        Assert.True(New frmLogin().Entrar(login, "Segredo1!"))
+        UserHelper.AnoLetivoAtivoNaSessao = CInt(Left(UserHelper.AnoLectivoTexto, 4))
+    End Sub
+
+    ''' <summary>The control's click, as the user's.</summary>
+    Private Shared Sub Clica(Ecra As System.Windows.Forms.Control, Nome As String)
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(Ecra.Controls.Find(Nome, True).Single(), {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Aberto(Of T As System.Windows.Forms.Form)() As T
+        Return System.Windows.Forms.Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>The text of the message box the screen opened, which is then closed.</summary>
+    Private Shared Function Mensagem() As String
+        Dim texto = Aberto(Of MyOKMessageBox)().ConteudoMensagem
+        For Each c In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList : c.Close() : Next
+        Return texto
+    End Function
+
+    Private Shared Function TextoPdf(nome As String) As String
+        Dim f = IO.Path.Combine(IO.Path.GetFullPath(Configuration.ConfigurationManager.AppSettings("PastaDownloads")), nome)
+        Assert.True(Espera(Function() IO.File.Exists(f) AndAlso IO.File.GetLastWriteTime(f) > Date.Now.AddMinutes(-1)))
+        Using d = UglyToad.PdfPig.PdfDocument.Open(f)
+            Return String.Join(" ", d.GetPages().Select(Function(p) p.Text)).Replace(" ", "")
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Issue 9 from the start: a teacher signed in opens the own record (MenuPessoalDND) and communicates an absence
+    ''' (JComunicacaoDocente); one dated in the past or on a day already communicated is refused with the code's message,
+    ''' and the notice's e-mail lands in the pickup folder. The executive authorises it (JAutorizacaoDocente), the services
+    ''' register it (JRegistoDocente), the executive rules on it (JDespachoDocente), each from the person's absence page
+    ''' in MenuPessoal; the services' PE014 and the teacher's PE007 show it.
+    ''' </summary>
+    <Fact>
+    Public Sub Fluxo_ComunicadaAutorizadaRegistadaDespachadaNosMapas()
+        Dim pk = NovaPessoa(91020, True)
+        Dim dia = Date.Today.AddDays(1)
+        Do While dia.DayOfWeek = DayOfWeek.Saturday OrElse dia.DayOfWeek = DayOfWeek.Sunday OrElse sF.VerificaDataEFeriado(dia) : dia = dia.AddDays(1) : Loop
+        ' The school's settings: notices need the executive's authorisation and are e-mailed to the direction.
+        Dim config = SQL.Q(SQL.BdItem.Pessoal, "SELECT AutorizacaoFaltasExecutivo, EmailsParaComunicacaoFaltas FROM Config WHERE Pk_Config = 1").Rows(0)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET AutorizacaoFaltasExecutivo = 1, EmailsParaComunicacaoFaltas = 'direcao@escola.example' WHERE Pk_Config = 1")
+        Dim janela As New Form
+        ' The culture the program's Sub Main sets.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        Try
+            EntraComo("prof.faltas@escola.example", "Docente", pk)
+            Dim ficha As New MenuPessoalDND With {.Dock = DockStyle.Fill}
+            janela.Controls.Add(ficha)
+            janela.Show()
+            ficha.PopulateForm()
+            Dim propria = ficha.Controls.Find("TabRegistoDocente_SoMarcacao1", True).Single()
+            Dim grelha = Controlo(Of DataGridView)(propria, "DGListaFaltasDocente")
+            Dim pasta = IO.Path.GetFullPath(Configuration.ConfigurationManager.AppSettings("PastaEmails"))
+            Dim antes = If(IO.Directory.Exists(pasta), IO.Directory.GetFiles(pasta).Length, 0)
+
+            For Each d In {dia.AddDays(-7), dia, dia}
+                Clica(propria, "btNovaComunicacao")
+                Dim c = Aberto(Of JComunicacaoDocente)()
+                Controlo(Of DateTimePicker)(c, "dtpDataInicioFalta").Value = d
+                Controlo(Of CheckBox)(c, "chkT1").Checked = True
+                Controlo(Of CheckBox)(c, "chkT2").Checked = True
+                Controlo(Of TextBox)(c, "txtDescricaoMotivo").Text = "Consulta médica"
+                Dim linhas = grelha.Rows.Count
+                Clica(c, "CmdGravar")
+                If d < Date.Today Then
+                    Assert.Equal("A data de início da falta não pode ser inferior ao dia de hoje.", Mensagem())
+                    c.Close()
+                ElseIf linhas = 0 Then
+                    Assert.False(c.Visible)
+                Else
+                    Assert.Equal("Já existe um pedido de Marcação para o dia '" & dia & "'.", Mensagem())
+                    c.Close()
+                End If
+            Next
+            Assert.Equal(1, grelha.Rows.Count)
+            Assert.Equal("P", Pagina(pk).Single.Tipo_Autorizacao)
+            Assert.Equal(2, Pagina(pk).Single.Tempos)
+            Assert.Equal(antes + 1, IO.Directory.GetFiles(pasta).Length)
+            Dim email = IO.File.ReadAllText(IO.Directory.GetFiles(pasta).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last)
+            Assert.Contains("direcao@escola.example", email)
+            Dim corpo = email.Substring(email.IndexOf(vbCrLf & vbCrLf)).Trim
+            If email.Contains("Content-Transfer-Encoding: base64") Then corpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(corpo))
+            Assert.Contains("Pessoa 91020", corpo)
+            Assert.Contains(dia.ToString("dd-MM-yyyy"), corpo)
+
+            ' The services' side: the person's absence page in MenuPessoal; a double-click opens the step of the profile.
+            Dim passos As New List(Of Tuple(Of String, Action(Of System.Windows.Forms.Form))) From {
+                Tuple.Create(Of String, Action(Of System.Windows.Forms.Form))("Executivo",
+                    Sub(f)
+                        Assert.IsType(Of JAutorizacaoDocente)(f)
+                        Controlo(Of RadioButton)(f, "rdbAutorizo").Checked = True
+                        Clica(f, "CmdGravar")
+                    End Sub),
+                Tuple.Create(Of String, Action(Of System.Windows.Forms.Form))("Administrativo",
+                    Sub(f)
+                        Assert.IsType(Of JRegistoDocente)(f)
+                        Controlo(Of TextBox)(f, "txtCodigoFalta").Text = "65"
+                        Clica(f, "btGravar")
+                    End Sub),
+                Tuple.Create(Of String, Action(Of System.Windows.Forms.Form))("Executivo",
+                    Sub(f)
+                        Assert.IsType(Of JDespachoDocente)(f)
+                        Controlo(Of RadioButton)(f, "rdbDeferido").Checked = True
+                        Clica(f, "CmdGravar")
+                    End Sub)}
+            Dim menu As MenuPessoal = Nothing
+            For Each passo In passos
+                janela.Close()
+                EntraComo(If(passo.Item1 = "Executivo", "executivo.faltas@escola.example", "servicos.faltas@escola.example"), passo.Item1)
+                menu = New MenuPessoal With {.Dock = DockStyle.Fill}
+                janela = New Form
+                janela.Controls.Add(menu)
+                janela.Show()
+                menu.PopulateForm()
+                Dim lista = Controlo(Of DataGridView)(menu, "DGListaProfessores")
+                Dispara(menu, "DGListaProfessores_CellClick", lista, New DataGridViewCellEventArgs(1,
+                        lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal = pk).Index))
+                Dim tab = menu.Controls.Find("TabRegistoDocente1", True).Single()
+                Dim faltas = Controlo(Of DataGridView)(tab, "DGListaFaltasDocente")
+                Dim separador = DirectCast(tab.Parent.Parent, System.Windows.Forms.TabPage)
+                DirectCast(separador.Parent, System.Windows.Forms.TabControl).SelectedTab = separador
+                faltas.CurrentCell = faltas.Rows(0).Cells(1)
+                Dim abertas = System.Windows.Forms.Application.OpenForms.Count
+                Dispara(tab, "DGListaFaltasDocente_CellDoubleClick", faltas, New DataGridViewCellEventArgs(1, 0))
+                Assert.Equal(abertas + 1, System.Windows.Forms.Application.OpenForms.Count)
+                passo.Item2.Invoke(System.Windows.Forms.Application.OpenForms(abertas))
+                For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList : m.Close() : Next
+            Next
+            Dim linha = Pagina(pk).Single
+            Assert.Equal("A", linha.Tipo_Autorizacao)
+            Assert.StartsWith("F65 - ", linha.NomeFalta)
+            Assert.True(linha.Deferido)
+            Assert.Equal("Deferido", Controlo(Of DataGridView)(menu.Controls.Find("TabRegistoDocente1", True).Single(), "DGListaFaltasDocente").Rows(0).Cells(8).Value)
+
+            ' PE014 of the services' identification bar, for the day.
+            EntraComo("servicos.faltas@escola.example", "Administrativo")
+            menu.PopulateForm()
+            Clica(menu.Controls.Find("PE141", True).First(), "cmdReport")
+            Dim datas = Aberto(Of EscolherEntreDatas)()
+            Controlo(Of DateTimePicker)(datas, "dtpDataInicio").Value = dia
+            Controlo(Of DateTimePicker)(datas, "dtpDataFim").Value = dia
+            Clica(datas, "BtImprimir")
+            Dim pe014 = TextoPdf("PE014.pdf")
+            Assert.Contains("Pessoa91020", pe014)
+            Assert.Contains("Deferido", pe014)
+
+            ' PE007 of the teacher's own record: the own row comes ticked.
+            janela.Close()
+            EntraComo("prof.faltas@escola.example", "Docente")
+            ficha = New MenuPessoalDND With {.Dock = DockStyle.Fill}
+            janela = New Form
+            janela.Controls.Add(ficha)
+            janela.Show()
+            ficha.PopulateForm()
+            Clica(ficha.Controls.Find("PE071", True).Single(), "cmdReport")
+            Clica(Aberto(Of EscolherFuncionariosP005)(), "btImprimir")
+            Dim pe007 = TextoPdf("PE007.pdf")
+            Assert.Contains("Pessoa91020", pe007)
+            Assert.Contains("Injustificada", pe007)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            janela.Close()
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET AutorizacaoFaltasExecutivo = @a, EmailsParaComunicacaoFaltas = @e WHERE Pk_Config = 1",
+                  SQL.Parameter("a", config(0)), SQL.Parameter("e", config(1)))
+        End Try
+    End Sub
+
 End Class
