@@ -129,6 +129,7 @@ Public Class TabsPessoal
                 TabRegistoDocente1.PopulateForm(ident.NumProc, ident.Nome, ident.FK_FuncionarioResponsavel)
             Else
                 TabRegistoNaoDocente1.AnoCivil = AnoCivil
+                TabRegistoNaoDocente1.Anolectivo = Anolectivo
                 TabRegistoNaoDocente1.PK_Pessoal = IDFuncionario
                 TabRegistoNaoDocente1.PopulateForm(ident.NumProc, ident.Nome, ident.FK_FuncionarioResponsavel)
             End If

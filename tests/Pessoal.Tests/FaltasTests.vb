@@ -453,13 +453,9 @@ Public Class FaltasTests
             Invoke(Ecra.Controls.Find(Nome, True).Single(), {EventArgs.Empty})
     End Sub
 
-    Private Shared Function Aberto(Of T As System.Windows.Forms.Form)() As T
-        Return System.Windows.Forms.Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
     ''' <summary>The text of the message box the screen opened, which is then closed.</summary>
     Private Shared Function Mensagem() As String
-        Dim texto = Aberto(Of MyOKMessageBox)().ConteudoMensagem
+        Dim texto = DirectCast(Janela("MyOKMessageBox"), MyOKMessageBox).ConteudoMensagem
         For Each c In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList : c.Close() : Next
         Return texto
     End Function
@@ -472,43 +468,54 @@ Public Class FaltasTests
         End Using
     End Function
 
+    ''' <summary>The newest open window of the class named.</summary>
+    Private Shared Function Janela(Nome As String) As System.Windows.Forms.Form
+        Return System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Last(Function(f) f.GetType().Name = Nome)
+    End Function
+
     ''' <summary>
-    ''' Issue 9 from the start: a teacher signed in opens the own record (MenuPessoalDND) and communicates an absence
-    ''' (JComunicacaoDocente); one dated in the past or on a day already communicated is refused with the code's message,
-    ''' and the notice's e-mail lands in the pickup folder. The executive authorises it (JAutorizacaoDocente), the services
-    ''' register it (JRegistoDocente), the executive rules on it (JDespachoDocente), each from the person's absence page
-    ''' in MenuPessoal; the services' PE014 and the teacher's PE007 show it.
+    ''' Issue 9 from the start: a teacher (or non-teaching staff member) signed in opens the own record (MenuPessoalDND)
+    ''' and communicates an absence (JComunicacaoDocente / NaoDocente); one dated in the past or on a day already
+    ''' communicated is refused with the code's message, and the notice's e-mail lands in the pickup folder. The executive
+    ''' authorises it (JAutorizacao*), the services register it (JRegisto*), the executive rules on it (JDespacho*), each
+    ''' from the person's absence page in MenuPessoal; the services' PE014 and the person's own PE007 (PE020) show it.
     ''' </summary>
-    <Fact>
-    Public Sub Fluxo_ComunicadaAutorizadaRegistadaDespachadaNosMapas()
-        Dim pk = NovaPessoa(91020, True)
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub Fluxo_ComunicadaAutorizadaRegistadaDespachadaNosMapas(Docente As Boolean)
+        Dim pk = NovaPessoa(If(Docente, 91020, 91021), Docente)
+        Dim Tipo = If(Docente, "Docente", "NaoDocente")
         Dim dia = Date.Today.AddDays(1)
         Do While dia.DayOfWeek = DayOfWeek.Saturday OrElse dia.DayOfWeek = DayOfWeek.Sunday OrElse sF.VerificaDataEFeriado(dia) : dia = dia.AddDays(1) : Loop
         ' The school's settings: notices need the executive's authorisation and are e-mailed to the direction.
         Dim config = SQL.Q(SQL.BdItem.Pessoal, "SELECT AutorizacaoFaltasExecutivo, EmailsParaComunicacaoFaltas FROM Config WHERE Pk_Config = 1").Rows(0)
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET AutorizacaoFaltasExecutivo = 1, EmailsParaComunicacaoFaltas = 'direcao@escola.example' WHERE Pk_Config = 1")
-        Dim janela As New Form
+        Dim ecra As New Form
         ' The culture the program's Sub Main sets.
         Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        Dim proprio = If(Docente, "prof.faltas@escola.example", "func.faltas@escola.example")
         Try
-            EntraComo("prof.faltas@escola.example", "Docente", pk)
+            EntraComo(proprio, If(Docente, "Docente", "Não Docente"), pk)
             Dim ficha As New MenuPessoalDND With {.Dock = DockStyle.Fill}
-            janela.Controls.Add(ficha)
-            janela.Show()
+            ecra.Controls.Add(ficha)
+            ecra.Show()
             ficha.PopulateForm()
-            Dim propria = ficha.Controls.Find("TabRegistoDocente_SoMarcacao1", True).Single()
-            Dim grelha = Controlo(Of DataGridView)(propria, "DGListaFaltasDocente")
+            Dim propria = ficha.Controls.Find(If(Docente, "TabRegistoDocente_SoMarcacao1", "TabRegistoNaoDocente1"), True).Single()
+            Dim grelha = Controlo(Of DataGridView)(propria, "DGListaFaltas" & Tipo)
             Dim pasta = IO.Path.GetFullPath(Configuration.ConfigurationManager.AppSettings("PastaEmails"))
             Dim antes = If(IO.Directory.Exists(pasta), IO.Directory.GetFiles(pasta).Length, 0)
 
             For Each d In {dia.AddDays(-7), dia, dia}
                 Clica(propria, "btNovaComunicacao")
-                Dim c = Aberto(Of JComunicacaoDocente)()
+                Dim c = Janela("JComunicacao" & Tipo)
                 Controlo(Of DateTimePicker)(c, "dtpDataInicioFalta").Value = d
-                Controlo(Of CheckBox)(c, "chkT1").Checked = True
-                Controlo(Of CheckBox)(c, "chkT2").Checked = True
-                Controlo(Of TextBox)(c, "txtDescricaoMotivo").Text = "Consulta médica"
+                If Docente Then
+                    Controlo(Of CheckBox)(c, "chkT1").Checked = True
+                    Controlo(Of CheckBox)(c, "chkT2").Checked = True
+                End If
+                Controlo(Of TextBox)(c, If(Docente, "txtDescricaoMotivo", "txtObservacoes")).Text = "Consulta médica"
                 Dim linhas = grelha.Rows.Count
                 Clica(c, "CmdGravar")
                 If d < Date.Today Then
@@ -523,92 +530,92 @@ Public Class FaltasTests
             Next
             Assert.Equal(1, grelha.Rows.Count)
             Assert.Equal("P", Pagina(pk).Single.Tipo_Autorizacao)
-            Assert.Equal(2, Pagina(pk).Single.Tempos)
+            Assert.Equal(If(Docente, 2, 0), Pagina(pk).Single.Tempos)
             Assert.Equal(antes + 1, IO.Directory.GetFiles(pasta).Length)
             Dim email = IO.File.ReadAllText(IO.Directory.GetFiles(pasta).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last)
             Assert.Contains("direcao@escola.example", email)
             Dim corpo = email.Substring(email.IndexOf(vbCrLf & vbCrLf)).Trim
             If email.Contains("Content-Transfer-Encoding: base64") Then corpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(corpo))
-            Assert.Contains("Pessoa 91020", corpo)
+            Assert.Contains("Pessoa " & pk, corpo)
             Assert.Contains(dia.ToString("dd-MM-yyyy"), corpo)
 
             ' The services' side: the person's absence page in MenuPessoal; a double-click opens the step of the profile.
-            Dim passos As New List(Of Tuple(Of String, Action(Of System.Windows.Forms.Form))) From {
-                Tuple.Create(Of String, Action(Of System.Windows.Forms.Form))("Executivo",
+            Dim passos As New List(Of Tuple(Of String, String, Action(Of System.Windows.Forms.Form))) From {
+                Tuple.Create(Of String, String, Action(Of System.Windows.Forms.Form))("Executivo", "JAutorizacao",
                     Sub(f)
-                        Assert.IsType(Of JAutorizacaoDocente)(f)
                         Controlo(Of RadioButton)(f, "rdbAutorizo").Checked = True
                         Clica(f, "CmdGravar")
                     End Sub),
-                Tuple.Create(Of String, Action(Of System.Windows.Forms.Form))("Administrativo",
+                Tuple.Create(Of String, String, Action(Of System.Windows.Forms.Form))("Administrativo", "JRegisto",
                     Sub(f)
-                        Assert.IsType(Of JRegistoDocente)(f)
                         Controlo(Of TextBox)(f, "txtCodigoFalta").Text = "65"
-                        Clica(f, "btGravar")
+                        Clica(f, If(Docente, "btGravar", "CmdGravar"))
                     End Sub),
-                Tuple.Create(Of String, Action(Of System.Windows.Forms.Form))("Executivo",
+                Tuple.Create(Of String, String, Action(Of System.Windows.Forms.Form))("Executivo", "JDespacho",
                     Sub(f)
-                        Assert.IsType(Of JDespachoDocente)(f)
                         Controlo(Of RadioButton)(f, "rdbDeferido").Checked = True
                         Clica(f, "CmdGravar")
                     End Sub)}
             Dim menu As MenuPessoal = Nothing
+            Dim faltas As DataGridView = Nothing
             For Each passo In passos
-                janela.Close()
+                ecra.Close()
                 EntraComo(If(passo.Item1 = "Executivo", "executivo.faltas@escola.example", "servicos.faltas@escola.example"), passo.Item1)
                 menu = New MenuPessoal With {.Dock = DockStyle.Fill}
-                janela = New Form
-                janela.Controls.Add(menu)
-                janela.Show()
+                ecra = New Form
+                ecra.Controls.Add(menu)
+                ecra.Show()
                 menu.PopulateForm()
                 Dim lista = Controlo(Of DataGridView)(menu, "DGListaProfessores")
                 Dispara(menu, "DGListaProfessores_CellClick", lista, New DataGridViewCellEventArgs(1,
                         lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal = pk).Index))
-                Dim tab = menu.Controls.Find("TabRegistoDocente1", True).Single()
-                Dim faltas = Controlo(Of DataGridView)(tab, "DGListaFaltasDocente")
+                Dim tab = menu.Controls.Find("TabRegisto" & Tipo & "1", True).Single()
+                faltas = Controlo(Of DataGridView)(tab, "DGListaFaltas" & Tipo)
                 Dim separador = DirectCast(tab.Parent.Parent, System.Windows.Forms.TabPage)
                 DirectCast(separador.Parent, System.Windows.Forms.TabControl).SelectedTab = separador
                 faltas.CurrentCell = faltas.Rows(0).Cells(1)
                 Dim abertas = System.Windows.Forms.Application.OpenForms.Count
-                Dispara(tab, "DGListaFaltasDocente_CellDoubleClick", faltas, New DataGridViewCellEventArgs(1, 0))
+                Dispara(tab, "DGListaFaltas" & Tipo & "_CellDoubleClick", faltas, New DataGridViewCellEventArgs(1, 0))
                 Assert.Equal(abertas + 1, System.Windows.Forms.Application.OpenForms.Count)
-                passo.Item2.Invoke(System.Windows.Forms.Application.OpenForms(abertas))
+                Dim dialogo = System.Windows.Forms.Application.OpenForms(abertas)
+                Assert.Equal(passo.Item2 & Tipo, dialogo.GetType().Name)
+                passo.Item3.Invoke(dialogo)
                 For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList : m.Close() : Next
             Next
             Dim linha = Pagina(pk).Single
             Assert.Equal("A", linha.Tipo_Autorizacao)
             Assert.StartsWith("F65 - ", linha.NomeFalta)
             Assert.True(linha.Deferido)
-            Assert.Equal("Deferido", Controlo(Of DataGridView)(menu.Controls.Find("TabRegistoDocente1", True).Single(), "DGListaFaltasDocente").Rows(0).Cells(8).Value)
+            Assert.Contains(faltas.Rows(0).Cells.Cast(Of System.Windows.Forms.DataGridViewCell), Function(c) "Deferido".Equals(c.Value))
 
             ' PE014 of the services' identification bar, for the day.
             EntraComo("servicos.faltas@escola.example", "Administrativo")
             menu.PopulateForm()
             Clica(menu.Controls.Find("PE141", True).First(), "cmdReport")
-            Dim datas = Aberto(Of EscolherEntreDatas)()
+            Dim datas = Janela("EscolherEntreDatas")
             Controlo(Of DateTimePicker)(datas, "dtpDataInicio").Value = dia
             Controlo(Of DateTimePicker)(datas, "dtpDataFim").Value = dia
             Clica(datas, "BtImprimir")
             Dim pe014 = TextoPdf("PE014.pdf")
-            Assert.Contains("Pessoa91020", pe014)
+            Assert.Contains("Pessoa" & pk, pe014)
             Assert.Contains("Deferido", pe014)
 
-            ' PE007 of the teacher's own record: the own row comes ticked.
-            janela.Close()
-            EntraComo("prof.faltas@escola.example", "Docente")
+            ' The person's own map (PE007 for teachers, PE020 for the others): the own row comes ticked.
+            ecra.Close()
+            EntraComo(proprio, If(Docente, "Docente", "Não Docente"))
             ficha = New MenuPessoalDND With {.Dock = DockStyle.Fill}
-            janela = New Form
-            janela.Controls.Add(ficha)
-            janela.Show()
+            ecra = New Form
+            ecra.Controls.Add(ficha)
+            ecra.Show()
             ficha.PopulateForm()
-            Clica(ficha.Controls.Find("PE071", True).Single(), "cmdReport")
-            Clica(Aberto(Of EscolherFuncionariosP005)(), "btImprimir")
-            Dim pe007 = TextoPdf("PE007.pdf")
-            Assert.Contains("Pessoa91020", pe007)
-            Assert.Contains("Injustificada", pe007)
+            Clica(ficha.Controls.Find(If(Docente, "PE071", "PE201"), True).Single(), "cmdReport")
+            Clica(Janela("EscolherFuncionariosP005"), "btImprimir")
+            Dim mapa = TextoPdf(If(Docente, "PE007.pdf", "PE020.pdf"))
+            Assert.Contains("Pessoa" & pk, mapa)
+            Assert.Contains("Injustificada", mapa)
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = cultura
-            janela.Close()
+            ecra.Close()
             SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET AutorizacaoFaltasExecutivo = @a, EmailsParaComunicacaoFaltas = @e WHERE Pk_Config = 1",
                   SQL.Parameter("a", config(0)), SQL.Parameter("e", config(1)))
         End Try
