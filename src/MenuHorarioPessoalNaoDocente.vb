@@ -25,6 +25,8 @@ Public Class MenuHorarioPessoalNaoDocente
 
     Public Sub PopulateForm(IDFuncionario As Integer)
         _IDFuncionario = IDFuncionario
+        ' The week shown is this week: its Monday dates the timetable PE012 prints.
+        ReportingHelper.Reporting_Horario_Monday = Date.Today.AddDays(-((Date.Today.DayOfWeek + 6) Mod 7))
         Dim horas = New PessoalServiceNew().DaHorarioPessoalNaoDocente(IDFuncionario)
         DGHorario.Rows.Clear()
         For i = 0 To Dias.Length - 1

@@ -206,6 +206,7 @@ Public Class ReportsTests
         For Each Esperado In {"Rui" & Marca, "08:30-12:30", "13:30-17:00", "09:00-13:00"}
             Assert.Contains(Esperado, Texto)
         Next
+        Assert.DoesNotContain("1900", Texto)
 
         Dim SemHorario = Ficha("Eva " & Marca, "N")
         Clica(Botao(SemHorario, "PE0121", "PE012.pdf"), "BtImprimir")
