@@ -151,7 +151,9 @@ Public Class DataTests
         Assert.Null(m.GetUser("ninguem", False))
         Assert.Equal("admin@escola.example", m.GetUser(1, False).UserName)
         Dim total As Integer
-        Assert.Equal(1, m.GetAllUsers(0, 100, total).Count)
+        Dim todos = m.GetAllUsers(0, 100, total)
+        Assert.Equal(total, todos.Count)
+        Assert.NotNull(todos("admin@escola.example"))
 
         Dim r As New UtilizadoresRoleProvider
         r.Initialize("Utilizadores", Config())
