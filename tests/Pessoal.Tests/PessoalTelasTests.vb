@@ -362,6 +362,7 @@ Public Class PessoalTelasTests
     Public Sub TabDadosProfissionais_HabilitacaoAcademicaGravada()
         Dim id = NovaFicha("Teste Habilitacao " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
         Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
+        For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList() : m.Close() : Next   ' left by earlier tests
         Try
             Dim menu = AbreMenuPessoal()
             Procura(menu, CStr(processo))

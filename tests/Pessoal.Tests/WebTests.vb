@@ -283,6 +283,7 @@ Public Class WebTests
         UserHelper.TipoUtilizadorProgramaInovar = True
         UserHelper.AnoCivilAtivoNaSessao = UserHelper.AnoCivilPrograma   ' as the window's header sets it
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = 95302; INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc) VALUES (95302, 'Tiago Exportação', 9302)")
+        For Each m In Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList() : m.Close() : Next   ' left by earlier tests
         Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
         Try
             Dim menu As New MenuExportacaoDados With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
