@@ -34,7 +34,7 @@ Public Class DiversosTests
             Threading.Thread.Sleep(20)
         Loop
         Dim msg = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().LastOrDefault()
-        If msg Is Nothing Then Throw New Xunit.Sdk.XunitException("No yes/no question; open: " & String.Join(", ", System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Select(Function(f) f.GetType().Name & If(f.Enabled, "", " (disabled)"))))
+        If msg Is Nothing Then Throw New Xunit.Sdk.XunitException("No yes/no question; open: " & String.Join(", ", System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Select(Function(f) f.GetType().Name & If(f.Enabled, "", " (disabled)") & If(TypeOf f Is MyOKMessageBox, " " & CType(f, MyOKMessageBox).ConteudoMensagem, ""))))
         msg.Controls.OfType(Of System.Windows.Forms.Control)().SelectMany(Function(c) c.Controls.OfType(Of System.Windows.Forms.Button)().Concat({TryCast(c, System.Windows.Forms.Button)})).First(Function(b) b IsNot Nothing AndAlso b.Text.Contains("Sim")).PerformClick()
     End Sub
 
@@ -244,7 +244,8 @@ Public Class DiversosTests
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2026 AND Mes = 14;" &
               "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc) VALUES (@p, 'Ana Auxilio', 96001);" &
               "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalReceber, DataCriacao) VALUES (@e, @p, 2026, 14, 111, 190, 800, NOW());" &
-              "INSERT INTO FolhasVencimentos (Fk_Escola, Ano, Mes, FonteFinanciamento, DataPagamento) VALUES (@e, 2026, 14, 111, NOW())", SQL.Parameter("e", escola), SQL.Parameter("p", Pessoa))
+              "INSERT INTO FolhasVencimentos (Fk_Escola, Ano, Mes, FonteFinanciamento, DataPagamento) VALUES (@e, 2026, 14, 111, NOW());" &
+              "INSERT IGNORE INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (@e, 2026, 14, 0)", SQL.Parameter("e", escola), SQL.Parameter("p", Pessoa))
         Dim existe = Function() SQL.Q(SQL.BdItem.Pessoal, "SELECT 1 FROM Vencimentos WHERE FK_Pessoal = @p", SQL.Parameter("p", Pessoa)).Rows.Count = 1
         Try
             Dim j As New JApagarVencimentos
@@ -269,7 +270,7 @@ Public Class DiversosTests
             j.Close()
         Finally
             Limpa()
-            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2026 AND Mes = 14", SQL.Parameter("e", escola))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = 2026 AND Mes = 14; DELETE FROM VencimentosMeses WHERE Fk_Escola = @e AND Ano = 2026 AND Mes = 14", SQL.Parameter("e", escola))
         End Try
     End Sub
 
