@@ -108,7 +108,10 @@ Public Class Inicial
         Bus.Register(Of BusMessages.ShowNotification)(Me)
 
 
-        SplitContainer1.Panel1.Controls.Add(C)
+        ' The dark band PnlHeader lies behind the header's white labels and menu.
+        PnlHeader.Dock = DockStyle.Fill
+        PnlHeader.Controls.Add(C)
+        SplitContainer1.Panel1.Controls.Add(PnlHeader)
         AddHandler C.AnoLectivoChanged, AddressOf Cabecalho_AnoLectivoSeleccionadoChanged
         AddHandler C.AnoCivilChanged, AddressOf Cabecalho_AnoCivilSeleccionadoChanged
         AddHandler C.MudouPerfil, AddressOf Cabecalho_MudouPerfil

@@ -4860,6 +4860,37 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Shadows Event FormClosed As FormClosedEventHandler
 
         Private _dialogOwner As SWF.Form
+        Private _justShown, _closed As Boolean
+
+        ''' <summary>The designed size is the client area, as in WebGUI.</summary>
+        Public Shadows Property Size As Drawing.Size
+            Get
+                Return ClientSize
+            End Get
+            Set(value As Drawing.Size)
+                ClientSize = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' In the running program the form closes once the event that asks for it is handled, as WebGUI closes it when
+        ''' the request ends: the control that raised the event (a radio button in its mouse-down) goes on with a live form.
+        ''' </summary>
+        Public Shadows Sub Close()
+            If SWF.Application.MessageLoop AndAlso IsHandleCreated Then BeginInvoke(New SWF.MethodInvoker(AddressOf CloseNow)) Else CloseNow()
+        End Sub
+
+        ''' <summary>Closes the form (which disposes it); a form it shows (a message) stays until read, over this form's owner.</summary>
+        Private Sub CloseNow()
+            If IsDisposed Then Return
+            Dim shown = SWF.Application.OpenForms.OfType(Of Form)().Where(Function(f) f._dialogOwner Is Me).ToList()
+            For Each f In shown
+                f.Owner = _dialogOwner : f._dialogOwner = _dialogOwner
+            Next
+            If shown.Any() Then _dialogOwner = Nothing : Enabled = True
+            MyBase.Close()
+            shown.ForEach(Sub(f) f.RecreateHandle())
+        End Sub
 
         ''' <summary>
         ''' Shows the form as Visual WebGUI shows a dialog: the call returns at once, the form stays over its owner (the
@@ -4885,6 +4916,8 @@ Namespace Global.Gizmox.WebGUI.Forms
                 _dialogOwner.Enabled = False
                 Show(_dialogOwner)
             End If
+            _justShown = SWF.Application.MessageLoop
+            If _justShown Then BeginInvoke(New SWF.MethodInvoker(Sub() _justShown = False))
             Return SWF.DialogResult.None
         End Function
 
@@ -4896,13 +4929,21 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Sub
 
         Protected Overrides Sub OnFormClosed(e As SWF.FormClosedEventArgs)
+            _closed = True
             ReleaseOwner()
             MyBase.OnFormClosed(e)
             RaiseEvent FormClosed(Me, New FormClosedEventArgs(e.CloseReason))
         End Sub
 
-        ''' <summary>A dialog disposed without being closed frees its owner too.</summary>
+        ''' <summary>
+        ''' A dialog disposed without being closed frees its owner too. In the running program a shown form that the code
+        ''' disposes right after showing it (Using ... ShowDialog) stays until closed; one that disposes itself closes.
+        ''' </summary>
         Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Visible AndAlso Not _closed AndAlso SWF.Application.MessageLoop Then
+                If Not _justShown Then Close()
+                Return
+            End If
             If disposing Then ReleaseOwner()
             MyBase.Dispose(disposing)
         End Sub

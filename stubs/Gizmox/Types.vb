@@ -200,9 +200,10 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Get
         End Property
 
-        ''' <summary>Makes form the main form: it is shown, the forms open now are hidden and close with it.</summary>
+        ''' <summary>Makes form the main form: it fills the screen as the page fills the browser, the forms open now are hidden and close with it.</summary>
         Public Sub Transfer(form As SWF.Form) Implements Common.Interfaces.IContext.Transfer
             Dim previous = SWF.Application.OpenForms.Cast(Of SWF.Form)().Where(Function(f) f IsNot form AndAlso f.Visible).ToList()
+            form.FormBorderStyle = SWF.FormBorderStyle.None : form.StartPosition = SWF.FormStartPosition.Manual : form.Bounds = SWF.Screen.PrimaryScreen.WorkingArea
             AddHandler form.FormClosed, Sub() previous.ForEach(Sub(f) f.Close())
             form.Show()
             previous.ForEach(Sub(f) f.Hide())
