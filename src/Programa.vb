@@ -16,13 +16,17 @@ Public Module Programa
         Threading.Thread.CurrentThread.CurrentUICulture = Threading.Thread.CurrentThread.CurrentCulture
         If Environment.GetCommandLineArgs().Contains("--web") Then WebHost.Servidor.Corre(New WebAPI.CustomBootstrapper()) : Return
         HttpContext.Current = CriaContexto()
-        AddHandler System.Windows.Forms.Application.ThreadException, AddressOf MostraErro
-        System.Windows.Forms.Application.Run(New frmLogin)
+        Corre(New frmLogin)
     End Sub
 
-    ''' <summary>An error in an event is shown to the user and the program goes on, as the web session did.</summary>
-    Public Sub MostraErro(sender As Object, e As Threading.ThreadExceptionEventArgs)
-        Console.Error.WriteLine(e.Exception)
+    ''' <summary>Runs the program from its first window; an error in an event is shown to the user and the program goes on, as the web session did.</summary>
+    Public Sub Corre(janela As System.Windows.Forms.Form)
+        AddHandler System.Windows.Forms.Application.ThreadException, AddressOf MostraErro
+        System.Windows.Forms.Application.Run(janela)
+        RemoveHandler System.Windows.Forms.Application.ThreadException, AddressOf MostraErro
+    End Sub
+
+    Private Sub MostraErro(sender As Object, e As Threading.ThreadExceptionEventArgs)
         Utils.MostraMessageBox("Erro", e.Exception.Message)
     End Sub
 

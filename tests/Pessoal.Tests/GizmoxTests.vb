@@ -1,7 +1,72 @@
+Imports System.Reflection
+Imports System.Web
 Imports System.Windows.Forms
+Imports Pessoal
 
 ''' <summary>Screens of the program built on the Visual WebGUI stand-in, in real windows under Xvfb.</summary>
+<Collection("Sessao")>
 Public Class GizmoxTests
+
+    Private Shared Sub Entrar()
+        HttpContext.Current = Programa.CriaContexto()
+        Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
+    End Sub
+
+    ''' <summary>A control of a screen by its name in the screen's code.</summary>
+    Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
+        Dim p = ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Return DirectCast(If(p IsNot Nothing, p.GetValue(ecra), ecra.GetType().GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(ecra)), T)
+    End Function
+
+    ''' <summary>The user's click on the control: a press and a release of the left button, queued as the display queues them.</summary>
+    Private Shared Sub Carrega(c As Control)
+        Dim xplat = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim msg = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim poe = xplat.GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        poe.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, &H201), New IntPtr(1), New IntPtr(5 Or 5 << 16)})
+        poe.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, &H202), IntPtr.Zero, New IntPtr(5 Or 5 << 16)})
+    End Sub
+
+    ''' <summary>
+    ''' Runs the steps in the program's own message loop (Programa.Corre) over a main window, each after the events
+    ''' before it are handled; a step's failed assertion fails the test, and the forms the run opened are closed.
+    ''' </summary>
+    Private Shared Sub NoPrograma(janela As Form, ParamArray passos As Action())
+        Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim falha As Exception = Nothing
+        Dim i = 0
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     Try
+                                         passos(i)()
+                                         i += 1
+                                     Catch ex As Exception
+                                         falha = ex : i = passos.Length
+                                     End Try
+                                     If i < passos.Length Then Return
+                                     relogio.Stop()
+                                     Application.OpenForms.Cast(Of Form)().Except(antes).ToList().ForEach(Sub(f) f.Dispose())
+                                     Application.ExitThread()
+                                 End Sub
+        AddHandler janela.Shown, Sub() relogio.Start()
+        Programa.Corre(janela)
+        relogio.Dispose()
+        If falha IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(falha).Throw()
+    End Sub
+
+    ''' <summary>Inicial as the start opens it: the sign-in form's button redirects to it.</summary>
+    Private Shared Function AbreInicial() As Inicial
+        HttpContext.Current = Programa.CriaContexto()
+        Dim login As New frmLogin
+        login.Show()
+        Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtPassword").Text = "admin"
+        Campo(Of Gizmox.WebGUI.Forms.Button)(login, "BtEntrar").PerformClick()
+        Return Application.OpenForms.OfType(Of Inicial)().Last()
+    End Function
+
+    Private Shared Sub FechaTudo()
+        Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(f) f.Dispose())
+    End Sub
 
     <Fact>
     Public Sub JDescricaoSituacao_AbreSobreODonoSemBloquearEDevolveOTexto()
@@ -67,6 +132,130 @@ Public Class GizmoxTests
 
             Assert.Equal(21.0, gravados)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub JDiversos_Abonos_OTamanhoDesenhadoEAAreaDaJanelaEOGravarCabe()
+        Using janela As New JDiversos_Abonos()
+            janela.Show()
+            Assert.Equal(New Drawing.Size(326, 91), janela.ClientSize)
+            Assert.True(janela.ClientRectangle.Contains(Campo(Of Control)(janela, "CmdGravar").Bounds))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Inicial_EncheOEcraComoAPaginaDoBrowser()
+        Try
+            Dim inicial = AbreInicial()
+            Assert.Equal(Screen.PrimaryScreen.WorkingArea, inicial.Bounds)
+            Assert.True(inicial.ClientRectangle.Contains(Campo(Of Control)(inicial, "PnlFooter").Bounds))
+        Finally
+            FechaTudo()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Inicial_ABandaVerdeFicaAtrasDosNomesDoCabecalho()
+        Try
+            Dim inicial = AbreInicial()
+            Dim c = Campo(Of Cabecalho)(inicial, "C")
+            Dim banda = Campo(Of Control)(inicial, "PnlHeader")
+            Assert.Equal(Drawing.ColorTranslator.FromHtml("#579b00"), banda.BackColor)
+            Assert.Equal(banda.BackColor, Campo(Of Control)(c.IdentificaEscola, "lblNomeEscola").BackColor)
+            Assert.Equal(banda.BackColor, Campo(Of Control)(c.IdentificaPessoal, "lblNome").BackColor)
+            Assert.True(banda.Visible AndAlso banda.Height >= c.IdentificaPessoal.Height)
+        Finally
+            FechaTudo()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Noticias_AJanelaQueOCodigoDescartaAoMostrarFicaAteSeFechar()
+        Dim pasta = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Noticias")
+        IO.Directory.CreateDirectory(pasta)
+        IO.File.WriteAllText(IO.Path.Combine(pasta, "aviso.txt"), "aviso")
+        Dim barra As New i9.SingleSession.UI.BarraCabecalho With {.Dock = DockStyle.Top}
+        Dim janela As New Form With {.Size = New Drawing.Size(800, 600)}
+        janela.Controls.Add(barra)
+        Dim noticias As Form = Nothing
+        Try
+            NoPrograma(janela,
+                Sub() Carrega(Campo(Of Control)(barra, "btnNotificacoes")),
+                Sub()
+                    noticias = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text.StartsWith("Notícias"))
+                    Assert.True(noticias.Visible)
+                    Assert.False(janela.Enabled)
+                    Carrega(noticias.Controls.OfType(Of Gizmox.WebGUI.Forms.Button)().Single(Function(b) b.Text = "Fechar"))
+                End Sub,
+                Sub() Assert.True(noticias.IsDisposed AndAlso janela.Enabled))
+        Finally
+            IO.Directory.Delete(pasta, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PE01_OEscolhedorQueSeFechaNoBotaoDeOpcaoEscreveOPdfEOProgramaContinua()
+        Entrar()
+        Dim nome = "Ana " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc) VALUES (@n, 'S', 900)", InovarMais.Core.SQL.Parameter("n", nome))
+        Dim pdf = IO.Path.Combine(IO.Path.GetFullPath(Global.System.Configuration.ConfigurationManager.AppSettings("PastaDownloads")), "PE001.pdf")
+        If IO.File.Exists(pdf) Then IO.File.Delete(pdf)
+        Dim escolha As EscolherDadosP001 = Nothing
+        NoPrograma(New Form With {.Size = New Drawing.Size(800, 600)},
+            Sub()
+                Campo(Of Button)(New PE01, "cmdReport").PerformClick()
+                escolha = Application.OpenForms.OfType(Of EscolherDadosP001)().Last()
+                Carrega(Campo(Of Control)(escolha, "rbtPDF"))
+            End Sub,
+            Sub()
+                Assert.True(escolha.IsDisposed)
+                Assert.Empty(Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.TituloMensagem = "Erro"))
+                Assert.Contains(nome.Replace(" ", ""), String.Join("", UglyToad.PdfPig.PdfDocument.Open(pdf).GetPages().Select(Function(p) p.Text)).Replace(" ", ""))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub JAbonoFalhasV_UmErroNoEventoEMostradoEOProgramaContinua()
+        Entrar()
+        Dim dias As JAbonoFalhasV = Nothing
+        NoPrograma(New Form With {.Size = New Drawing.Size(800, 600)},
+            Sub()
+                dias = New JAbonoFalhasV()
+                AddHandler dias.AlterouDados, Sub(total) Assert.Fail("sem dias não há total")
+                dias.PopulateForm(22)
+                dias.ShowDialog()
+                Campo(Of Control)(dias, "txtDias").Text = ""
+                Carrega(Campo(Of Control)(dias, "CmdGravar"))
+            End Sub,
+            Sub()
+                Dim erro = Application.OpenForms.OfType(Of MyOKMessageBox)().Single(Function(m) m.TituloMensagem = "Erro")
+                Assert.True(erro.Visible)
+                Assert.True(dias.IsDisposed)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub JSelecionaMesesRecalculoIRSExames_AMensagemDaJanelaQueSeFechaFicaAteSerLida()
+        Entrar()
+        Dim janela As New Form With {.Size = New Drawing.Size(800, 600)}
+        Dim meses As JSelecionaMesesRecalculoIRSExames = Nothing
+        Dim aviso As MyOKMessageBox = Nothing
+        NoPrograma(janela,
+            Sub()
+                meses = New JSelecionaMesesRecalculoIRSExames()
+                meses.PopulateForm(New List(Of InovarServices.DALDTOsPESSOAL.DTOMesAdicionalDisponivel))
+                meses.ShowDialog()
+            End Sub,
+            Sub() GetType(JSelecionaMesesRecalculoIRSExames).GetMethod("AbreJanelaResultado", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(meses, Nothing),
+            Sub()
+                Assert.True(meses.IsDisposed)
+                aviso = Application.OpenForms.OfType(Of MyOKMessageBox)().Single(Function(m) m.ConteudoMensagem.StartsWith("Não foram encontradas diferenças"))
+                Assert.True(aviso.Visible)
+                Assert.Same(janela, aviso.Owner)
+                Assert.False(janela.Enabled)
+                aviso.Close()
+            End Sub,
+            Sub() Assert.True(janela.Enabled))
     End Sub
 
 End Class
