@@ -12,12 +12,6 @@ Public Class GizmoxTests
         Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
     End Sub
 
-    ''' <summary>A control of a screen by its name in the screen's code.</summary>
-    Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
-        Dim p = ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        Return DirectCast(If(p IsNot Nothing, p.GetValue(ecra), ecra.GetType().GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(ecra)), T)
-    End Function
-
     ''' <summary>The user's click on the control: a press and a release of the left button, queued as the display queues them.</summary>
     Private Shared Sub Carrega(c As Control)
         Dim xplat = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
@@ -29,7 +23,7 @@ Public Class GizmoxTests
 
     ''' <summary>
     ''' Runs the steps in the program's own message loop (Programa.Corre) over a main window, each after the events
-    ''' before it are handled; a step's failed assertion fails the test, and the forms the run opened are closed.
+    ''' before it are handled; a step's failed assertion, or a program that ends before the last step, fails the test.
     ''' </summary>
     Private Shared Sub NoPrograma(janela As Form, ParamArray passos As Action())
         Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
@@ -52,20 +46,7 @@ Public Class GizmoxTests
         Programa.Corre(janela)
         relogio.Dispose()
         If falha IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(falha).Throw()
-    End Sub
-
-    ''' <summary>Inicial as the start opens it: the sign-in form's button redirects to it.</summary>
-    Private Shared Function AbreInicial() As Inicial
-        HttpContext.Current = Programa.CriaContexto()
-        Dim login As New frmLogin
-        login.Show()
-        Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtPassword").Text = "admin"
-        Campo(Of Gizmox.WebGUI.Forms.Button)(login, "BtEntrar").PerformClick()
-        Return Application.OpenForms.OfType(Of Inicial)().Last()
-    End Function
-
-    Private Shared Sub FechaTudo()
-        Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(f) f.Dispose())
+        Assert.Equal(passos.Length, i)
     End Sub
 
     <Fact>
@@ -139,33 +120,33 @@ Public Class GizmoxTests
         Using janela As New JDiversos_Abonos()
             janela.Show()
             Assert.Equal(New Drawing.Size(326, 91), janela.ClientSize)
-            Assert.True(janela.ClientRectangle.Contains(Campo(Of Control)(janela, "CmdGravar").Bounds))
+            Assert.True(janela.ClientRectangle.Contains(InicioTests.Campo(Of Control)(janela, "CmdGravar").Bounds))
         End Using
     End Sub
 
     <Fact>
     Public Sub Inicial_EncheOEcraComoAPaginaDoBrowser()
         Try
-            Dim inicial = AbreInicial()
+            Dim inicial = InicioTests.AbreInicial()
             Assert.Equal(Screen.PrimaryScreen.WorkingArea, inicial.Bounds)
-            Assert.True(inicial.ClientRectangle.Contains(Campo(Of Control)(inicial, "PnlFooter").Bounds))
+            Assert.True(inicial.ClientRectangle.Contains(InicioTests.Campo(Of Control)(inicial, "PnlFooter").Bounds))
         Finally
-            FechaTudo()
+            InicioTests.FechaTudo()
         End Try
     End Sub
 
     <Fact>
     Public Sub Inicial_ABandaVerdeFicaAtrasDosNomesDoCabecalho()
         Try
-            Dim inicial = AbreInicial()
-            Dim c = Campo(Of Cabecalho)(inicial, "C")
-            Dim banda = Campo(Of Control)(inicial, "PnlHeader")
+            Dim inicial = InicioTests.AbreInicial()
+            Dim c = InicioTests.Campo(Of Cabecalho)(inicial, "C")
+            Dim banda = InicioTests.Campo(Of Control)(inicial, "PnlHeader")
             Assert.Equal(Drawing.ColorTranslator.FromHtml("#579b00"), banda.BackColor)
-            Assert.Equal(banda.BackColor, Campo(Of Control)(c.IdentificaEscola, "lblNomeEscola").BackColor)
-            Assert.Equal(banda.BackColor, Campo(Of Control)(c.IdentificaPessoal, "lblNome").BackColor)
+            Assert.Equal(banda.BackColor, InicioTests.Campo(Of Control)(c.IdentificaEscola, "lblNomeEscola").BackColor)
+            Assert.Equal(banda.BackColor, InicioTests.Campo(Of Control)(c.IdentificaPessoal, "lblNome").BackColor)
             Assert.True(banda.Visible AndAlso banda.Height >= c.IdentificaPessoal.Height)
         Finally
-            FechaTudo()
+            InicioTests.FechaTudo()
         End Try
     End Sub
 
@@ -180,7 +161,7 @@ Public Class GizmoxTests
         Dim noticias As Form = Nothing
         Try
             NoPrograma(janela,
-                Sub() Carrega(Campo(Of Control)(barra, "btnNotificacoes")),
+                Sub() Carrega(InicioTests.Campo(Of Control)(barra, "btnNotificacoes")),
                 Sub()
                     noticias = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text.StartsWith("Notícias"))
                     Assert.True(noticias.Visible)
@@ -203,9 +184,9 @@ Public Class GizmoxTests
         Dim escolha As EscolherDadosP001 = Nothing
         NoPrograma(New Form With {.Size = New Drawing.Size(800, 600)},
             Sub()
-                Campo(Of Button)(New PE01, "cmdReport").PerformClick()
+                InicioTests.Campo(Of Button)(New PE01, "cmdReport").PerformClick()
                 escolha = Application.OpenForms.OfType(Of EscolherDadosP001)().Last()
-                Carrega(Campo(Of Control)(escolha, "rbtPDF"))
+                Carrega(InicioTests.Campo(Of Control)(escolha, "rbtPDF"))
             End Sub,
             Sub()
                 Assert.True(escolha.IsDisposed)
@@ -224,8 +205,8 @@ Public Class GizmoxTests
                 AddHandler dias.AlterouDados, Sub(total) Assert.Fail("sem dias não há total")
                 dias.PopulateForm(22)
                 dias.ShowDialog()
-                Campo(Of Control)(dias, "txtDias").Text = ""
-                Carrega(Campo(Of Control)(dias, "CmdGravar"))
+                InicioTests.Campo(Of Control)(dias, "txtDias").Text = ""
+                Carrega(InicioTests.Campo(Of Control)(dias, "CmdGravar"))
             End Sub,
             Sub()
                 Dim erro = Application.OpenForms.OfType(Of MyOKMessageBox)().Single(Function(m) m.TituloMensagem = "Erro")

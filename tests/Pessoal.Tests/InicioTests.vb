@@ -24,7 +24,7 @@ Public Class InicioTests
     End Function
 
     ''' <summary>A control of a screen by its name in the screen's code.</summary>
-    Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
+    Friend Shared Function Campo(Of T)(ecra As Object, nome As String) As T
         Dim p = ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic)
         Return DirectCast(If(p IsNot Nothing, p.GetValue(ecra), ecra.GetType().GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(ecra)), T)
     End Function
@@ -106,7 +106,7 @@ Public Class InicioTests
     End Sub
 
     ''' <summary>Inicial as the start opens it: the sign-in form's button redirects to it once the password is right.</summary>
-    Private Shared Function AbreInicial() As Inicial
+    Friend Shared Function AbreInicial() As Inicial
         HttpContext.Current = Programa.CriaContexto()
         Dim login As New frmLogin
         login.Show()
@@ -120,7 +120,7 @@ Public Class InicioTests
         Return Campo(Of Gizmox.WebGUI.Forms.SplitContainer)(inicial, "SplitContainer1").Panel2.Controls.Cast(Of System.Windows.Forms.Control).Single(Function(c) c.Visible)
     End Function
 
-    Private Shared Sub FechaTudo()
+    Friend Shared Sub FechaTudo()
         For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
             f.Close()
             f.Dispose()
