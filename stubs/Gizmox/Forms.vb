@@ -4921,6 +4921,12 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return SWF.DialogResult.None
         End Function
 
+        ''' <summary>Escape closes a dialog as the close button of WebGUI's dialog frame does (there is no frame without a window manager).</summary>
+        Protected Overrides Function ProcessDialogKey(keyData As SWF.Keys) As Boolean
+            If keyData = SWF.Keys.Escape AndAlso _dialogOwner IsNot Nothing AndAlso ControlBox Then Close() : Return True
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
         Protected Overrides Sub OnFormClosing(e As SWF.FormClosingEventArgs)
             MyBase.OnFormClosing(e)
             Dim args As New FormClosingEventArgs(e.CloseReason, e.Cancel)

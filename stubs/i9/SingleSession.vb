@@ -136,9 +136,7 @@ Namespace Global.i9.SingleSession.UI
                 Dim list As New Gizmox.WebGUI.Forms.ListBox With {.Dock = DockStyle.Fill}
                 list.Items.AddRange(files.Select(Function(f) Path.GetFileName(f)).ToArray())
                 AddHandler list.DoubleClick, Sub(s, e) If list.SelectedIndex >= 0 Then Process.Start(files(list.SelectedIndex))
-                Dim fechar As New Gizmox.WebGUI.Forms.Button With {.Text = "Fechar", .Dock = DockStyle.Bottom}
-                AddHandler fechar.Click, Sub(s, e) v.Close()
-                v.Controls.AddRange({list, fechar})
+                v.Controls.Add(list)
                 v.ShowDialog()
             End Using
         End Sub

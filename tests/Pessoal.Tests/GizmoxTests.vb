@@ -12,13 +12,13 @@ Public Class GizmoxTests
         Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
     End Sub
 
-    ''' <summary>The user's click on the control: a press and a release of the left button, queued as the display queues them.</summary>
-    Private Shared Sub Carrega(c As Control)
-        Dim xplat = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+    ''' <summary>The user's input to the control, queued as the display queues it: a click (left button pressed and released) or a key.</summary>
+    Private Shared Sub Carrega(c As Control, Optional tecla As Keys = Keys.None)
         Dim msg = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
-        Dim poe = xplat.GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
-        poe.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, &H201), New IntPtr(1), New IntPtr(5 Or 5 << 16)})
-        poe.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, &H202), IntPtr.Zero, New IntPtr(5 Or 5 << 16)})
+        Dim poe = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        For Each m In If(tecla = Keys.None, {&H201, &H202}, {&H100})
+            poe.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, m), New IntPtr(If(tecla = Keys.None, If(m = &H201, 1, 0), CInt(tecla))), New IntPtr(5 Or 5 << 16)})
+        Next
     End Sub
 
     ''' <summary>
@@ -166,7 +166,7 @@ Public Class GizmoxTests
                     noticias = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text.StartsWith("Notícias"))
                     Assert.True(noticias.Visible)
                     Assert.False(janela.Enabled)
-                    Carrega(noticias.Controls.OfType(Of Gizmox.WebGUI.Forms.Button)().Single(Function(b) b.Text = "Fechar"))
+                    Carrega(noticias.Controls(0), Keys.Escape)
                 End Sub,
                 Sub() Assert.True(noticias.IsDisposed AndAlso janela.Enabled))
         Finally
