@@ -203,6 +203,10 @@ Public Class MenuFuncionariosEVVOTOR
         GetContagemFuncionarios()
     End Sub
 
+    Private Sub DGFuncionarios_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DGFuncionarios.CellValueChanged
+        If e.ColumnIndex = dgtExpImp.Index Then GetContagemFuncionarios()
+    End Sub
+
     Private Sub chkNaoAtivos_CheckedChanged(sender As Object, e As EventArgs) Handles chkNaoAtivos.CheckedChanged
         PreencheFuncionarios()
     End Sub

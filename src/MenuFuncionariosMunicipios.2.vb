@@ -354,9 +354,8 @@ Partial Public Class MenuFuncionariosMunicipios
         ' A fresh temporary file is used, so the per-school folder is not needed here.
         Dim FilePath As String = My.Computer.FileSystem.GetTempFileName
         Dim NomeEscola As String = Replace(UserHelper.EscolaNomeEscolaImpressao, " ", "_")
-        ' Hyphens in the culture's short date become underscores in the download name. Other
-        ' separators, such as slashes, are left unchanged.
-        Dim DataFIm_ As String = Replace(DataFim.ToShortDateString, "-", "_")
+        ' The end date goes into the download name as dd_MM_yyyy, whatever the culture's separators.
+        Dim DataFIm_ As String = DataFim.ToString("dd_MM_yyyy")
 
         'Folha de Calculo
         Using MS As New MemoryStream()

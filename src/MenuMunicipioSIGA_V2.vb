@@ -375,7 +375,7 @@ Public Class MenuMunicipioSIGA_V2
 
             Try
                 'Envio da falta
-                Dim ResEnvio As Tuple(Of Boolean, String) = FaltasWS.SendFault(_BaseUrlSiga, _CodigoEscolaMISI, RowF.Try("NIF", CStr("0")), PKFaltaFunc, NomeFunc, RowF.Try("ID_Falta", CInt(0)), RowF.Try("DataFaltaComoString", CStr("")), RowF.Try("Dia_Completo", CInt(0)), RowF.Try("Horas", CInt(0)), RowF.Try("Numero_Municipio", CStr("")), RowF.Try("CategoriaProfissional", CStr("")), RowF.Try("FKFaltaFuncionario", CInt(0)), RowF.Try("FaltaComAnexosJustificacao", CBool(False)), RowF.Try("DataCriacaoFaltaComoString", ""), RowF.Try("Codigo_Falta", ""))
+                Dim ResEnvio As Tuple(Of Boolean, String) = FaltasWS.SendFault(_BaseUrlSiga, _CodigoEscolaMISI, RowF.Try("NIF", CStr("0")), PKFaltaFunc, NomeFunc, RowF.Try("ID_Falta", CInt(0)), RowF.Try("DataFaltaComoString", CStr("")), RowF.Try("Dia_Completo", CInt(0)), RowF.Try("Horas", CDbl(0)), RowF.Try("Numero_Municipio", CStr("")), RowF.Try("CategoriaProfissional", CStr("")), RowF.Try("FKFaltaFuncionario", CInt(0)), RowF.Try("FaltaComAnexosJustificacao", CBool(False)), RowF.Try("DataCriacaoFaltaComoString", ""), RowF.Try("Codigo_Falta", ""))
 
                 'Resultado do envio
                 RowF("Recebido_Com_Sucesso") = ResEnvio.Item1

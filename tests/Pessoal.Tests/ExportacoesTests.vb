@@ -610,4 +610,164 @@ Public Class ExportacoesTests
         Dim numeros = SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroFuncionarioMunicipio FROM Pessoal WHERE Nome LIKE 'TesteMed %' ORDER BY Nome").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToList
         Assert.Equal({"7701", "7702"}, numeros)
     End Sub
+    ''' <summary>Ticks, in the screen's grid, the rows whose staff member's name the condition picks, and unticks the others (rows of no staff member: name "").</summary>
+    Private Shared Sub Marca(ecra As Object, grelha As String, coluna As String, Escolhe As Func(Of String, Boolean))
+        Dim c = Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, coluna).Index
+        For Each r As Gizmox.WebGUI.Forms.DataGridViewRow In Membro(Of Gizmox.WebGUI.Forms.DataGridView)(ecra, grelha).Rows
+            Dim d = TryCast(r.Tag, InovarServices.DALDTOs.DTOListaPessoal)
+            r.Cells(c).Value = Escolhe(If(d Is Nothing, "", d.Nome))
+        Next
+    End Sub
+
+    ''' <summary>MenuFuncionariosMunicipios' "Exportar Dados Iniciais" (Medidata): the ticked staff member's row of sheet Modelo_V1 carries the record's data, followed by the child's row.</summary>
+    <Fact>
+    Public Sub Medidata_DadosIniciaisDoFuncionarioEFilho()
+        Sessao("Escola Medidata Inicial")
+        SQL.X(SQL.BdItem.Pessoal, "DELETE d FROM PessoalDescendentes d JOIN Pessoal p ON p.PK_Pessoal = d.IDFuncionario WHERE p.Nome LIKE 'TesteMdi %'")
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteMdi %'")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, DataNascimento, Morada) VALUES (9981, 'TesteMdi Olga', 'N', '298765432', '1980-05-04', 'Rua A')")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescendentes (IDFuncionario, Nome_Descendente, Data_Nascimento, Abono_Familia) SELECT PK_Pessoal, 'TesteMdi Filho', '2015-02-03', 1 FROM Pessoal WHERE Nome = 'TesteMdi Olga'")
+        Dim xls = Download("Escola_Medidata_Inicial_Medidata.xls")
+        File.Delete(xls)
+        FechaTudo()
+        Using ecra As New MenuFuncionariosMunicipios
+            ecra.PopulateForm()
+            Marca(ecra, "DGFuncionarios", "dgtExpImp", Function(n) n = "TesteMdi Olga")
+            Chama(ecra, "btMedidata_Click")
+            EsperaDownload(xls)
+        End Using
+        FechaTudo()
+        Using f As New FileStream(xls, FileMode.Open, FileAccess.Read)
+            Dim folha = New NPOI.HSSF.UserModel.HSSFWorkbook(f).GetSheet("Modelo_V1")
+            Dim linhas = Enumerable.Range(0, folha.LastRowNum + 1).Select(Function(n) folha.GetRow(n)).Where(Function(r) r IsNot Nothing).
+                Select(Function(r) r.Cells.Select(Function(c) c.ToString).ToList).ToList
+            Dim i = linhas.FindIndex(Function(l) l.Contains("TesteMdi Olga"))
+            Assert.Equal({"9981", "298765432", "TesteMdi Olga", "Rua A"}, linhas(i).Take(4))
+            Assert.Contains("04-05-1980", linhas(i))
+            Assert.Contains("TesteMdi Filho", linhas(i + 1))
+            Assert.Contains("03-02-2015", linhas(i + 1))
+        End Using
+    End Sub
+
+    ''' <summary>MenuMunicipioSIGA_V2's send: an absence of 3.5 hours goes to SIGA as 3.5 hours and a half day as 3.5 hours (half of the 7-hour day), neither as a whole day.</summary>
+    <Fact>
+    Public Sub SIGA_HorasEMeioDiaEnviados()
+        Dim siga As New ServidorSIGA(ConfigurationManager.AppSettings("SIGA_UrlBase"))
+        siga.Start()
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("pt-PT")
+        Try
+            Sessao("Escola SIGA Horas")
+            UserHelper.EscolaCodigoEscolaMISI = "165000"
+            UserHelper.Escola_LoginFaltasSIGA = "escola"
+            UserHelper.Escola_PasswFaltasSIGA = "segredo"
+            For Each s In {"DELETE ff FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome = 'TesteSigaH Lia'",
+                           "DELETE FROM Pessoal WHERE Nome = 'TesteSigaH Lia'",
+                           "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte) VALUES (9211, 'TesteSigaH Lia', 'N', '256789012')",
+                           "INSERT INTO FaltasFuncionario (Id_Funcionario, Data_Falta, Horas, MeioDia) SELECT PK_Pessoal, '2026-03-11', 3.5, 0 FROM Pessoal WHERE Nome = 'TesteSigaH Lia' UNION ALL " &
+                           "SELECT PK_Pessoal, '2026-03-12', 0, 1 FROM Pessoal WHERE Nome = 'TesteSigaH Lia'"}
+                SQL.X(SQL.BdItem.Pessoal, s)
+            Next
+            Dim ids = SQL.Q(SQL.BdItem.Pessoal, "SELECT ff.PK_FaltaFuncionario FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome = 'TesteSigaH Lia' ORDER BY ff.Data_Falta").
+                Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList
+            FechaTudo()
+            Using ecra As New MenuMunicipioSIGA_V2
+                ecra.PopulateForm()
+                Membro(Of Gizmox.WebGUI.Forms.MaskedTextBox)(ecra, "txtDataFim").Text = "31-03-2026"
+                Marca(ecra, "DGFuncionarios", "dgtExpImp", Function(n) n = "TesteSigaH Lia")
+                Chama(ecra, "btProcuraFaltas_Click")
+                Marca(ecra, "DGFaltas", "dgtEnviarFalta", Function(n) True)
+                Chama(ecra, "btEnviarFaltas_Click")
+                Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+                Dim limite = Date.Now.AddSeconds(30)
+                While Not ids.All(Function(i) siga.Faltas.ContainsKey(i)) AndAlso Date.Now < limite
+                    System.Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+            End Using
+            For Each i In ids
+                Assert.Equal(0, CInt(siga.Faltas(i)("days")))
+                Assert.Equal(3.5, CDbl(siga.Faltas(i)("hours")))
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            siga.Stop()
+            FechaTudo()
+        End Try
+    End Sub
+
+    ''' <summary>MenuIGEFE: a staff member unticked in "Lista de pessoal a exportar" (JIGEFEPessoalExportar) leaves Vencimentos.txt as well as Pessoal.txt; the ticked one stays in both.</summary>
+    <Fact>
+    Public Sub IGEFE_VencimentosSoDoPessoalAExportar()
+        Dim igefe As New ServidorIGEFE(ConfigurationManager.AppSettings("IGEFEUrl"))
+        igefe.Start()
+        Try
+            EscolaDeTeste()
+            For Each s In {"DELETE FROM Pessoal WHERE Nome LIKE 'TesteIgv %'",
+                           "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte) VALUES (9311, 'TesteIgv Ana', 'S', '231111111'), (9312, 'TesteIgv Rui', 'N', '232222222')",
+                           "UPDATE LinhaFicheiroBanco l JOIN FicheiroBanco b ON b.PK_FicheiroBanco = l.FK_FicheiroBanco JOIN Pessoal p ON p.Nome = CONCAT('TesteIgv ', SUBSTRING_INDEX(l.Nome_Funcionario, ' ', 1)) " &
+                           "SET l.FK_Pessoal = p.PK_Pessoal WHERE b.FK_Escola = 9650"}
+                SQL.X(SQL.BdItem.Pessoal, s)
+            Next
+            FechaTudo()
+            Using lista As New JIGEFEPessoalExportar
+                lista.PopulateForm()
+                Marca(lista, "DGListaProfessores", "dgtExportar", Function(n) n <> "TesteIgv Rui")
+                Chama(lista, "btGravar_Click")
+            End Using
+            Using ecra As New MenuIGEFE
+                ecra.PopulateForm()
+                Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAno").SelectedValue = 2026
+                Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbMes").SelectedValue = 3
+                Membro(Of Gizmox.WebGUI.Forms.CheckBox)(ecra, "ckbExportar").Checked = True
+                Membro(Of Gizmox.WebGUI.Forms.TextBox)(ecra, "txtLoginGesEdu").Text = "gesedu"
+                Membro(Of Gizmox.WebGUI.Forms.TextBox)(ecra, "txtSenhaGesEdu").Text = "senha"
+                Chama(ecra, "BtEnviar_Click")
+                Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+                Dim limite = Date.Now.AddSeconds(30)
+                While igefe.Recebidos.Count = 0 AndAlso Date.Now < limite
+                    System.Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+            End Using
+            Using z As New ZipFile(New MemoryStream(Assert.Single(igefe.Recebidos).Corpo))
+                Dim Le = Function(n As String) New StreamReader(z.GetInputStream(z.GetEntry(n))).ReadToEnd()
+                Assert.Contains("231111111;", Le("Pessoal.txt"))
+                Assert.DoesNotContain("232222222;", Le("Pessoal.txt"))
+                Assert.Contains("231111111;Ana Sepa;111;", Le("Vencimentos.txt"))
+                Assert.DoesNotContain("Rui Sepa", Le("Vencimentos.txt"))
+            End Using
+        Finally
+            igefe.Stop()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteIgv %'")
+            FechaTudo()
+        End Try
+    End Sub
+
+    ''' <summary>MenuFuncionariosMunicipios' absences file, in the school's culture (pt-PT, dates with slashes): it is downloaded as &lt;escola&gt;_Faltas_Ate_dd_MM_yyyy.xls.</summary>
+    <Fact>
+    Public Sub Municipio_FicheiroDeFaltasComADataFimNoNome()
+        Sessao("Escola Faltas")
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("pt-PT")
+        Try
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome = 'TesteMunF Rita'")
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Numproc, Nome, Docente, NumeroFuncionarioMunicipio) VALUES (9121, 'TesteMunF Rita', 'N', '79')")
+            Dim xls = Download("Escola_Faltas_Faltas_Ate_30_11_2026.xls")
+            File.Delete(xls)
+            FechaTudo()
+            Using ecra As New MenuFuncionariosMunicipios
+                ecra.PopulateForm()
+                Marca(ecra, "DGFuncionarios", "dgtExpImp", Function(n) n = "TesteMunF Rita")
+                Membro(Of Gizmox.WebGUI.Forms.MaskedTextBox)(ecra, "txtDataInicioOutros").Text = "01-11-2026"
+                Membro(Of Gizmox.WebGUI.Forms.MaskedTextBox)(ecra, "txtDataFimOutros").Text = "30-11-2026"
+                Chama(ecra, "btListagemFaltas_Click")
+                Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
+            End Using
+            Assert.True(File.Exists(xls))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            FechaTudo()
+        End Try
+    End Sub
 End Class

@@ -57,7 +57,7 @@ Namespace Global.InovarServices.LocalServiceAgent
             If Vencimentos Then
                 Dim v = SQL.Q(SQL.BdItem.Pessoal, "SELECT l.FK_Pessoal, p.NumContribuinte, l.Nome_Funcionario, l.Fonte_Financiamento, l.Valor_Abonos, l.Valor_Descontos, l.Valor_Receber " &
                     "FROM LinhaFicheiroBanco l JOIN FicheiroBanco b ON b.PK_FicheiroBanco = l.FK_FicheiroBanco LEFT JOIN Pessoal p ON p.PK_Pessoal = l.FK_Pessoal " &
-                    "WHERE b.FK_Escola = @e AND b.Ano_Ficheiro = @a AND b.Mes_Ficheiro = @m ORDER BY l.Nome_Funcionario", SQL.Parameter("e", IdEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes))
+                    "WHERE b.FK_Escola = @e AND b.Ano_Ficheiro = @a AND b.Mes_Ficheiro = @m AND l.FK_Pessoal IN (" & pks & ") ORDER BY l.Nome_Funcionario", SQL.Parameter("e", IdEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes))
                 ficheiros.Add(Tuple.Create("Vencimentos.txt", Ficheiro("NIF;Nome;FF;Abonos;Descontos;Liquido", v.Rows.Cast(Of DataRow).Select(Function(r)
                     If Not IsDBNull(r("FK_Pessoal")) AndAlso enviados.ContainsKey(CInt(r("FK_Pessoal"))) Then enviados(CInt(r("FK_Pessoal")))._FichVencimentos = True
                     Return String.Join(";", Txt(r("NumContribuinte")), Txt(r("Nome_Funcionario")), Txt(r("Fonte_Financiamento")), CDbl(If(IsDBNull(r("Valor_Abonos")), 0, r("Valor_Abonos"))).ToString("0.00", Globalization.CultureInfo.InvariantCulture),
@@ -100,7 +100,7 @@ Namespace Global.InovarServices.LocalServiceAgent
             Return Constroi(IdEscola, CodEscola, Ano, Mes, Pessoal, Vencimentos, Assiduidade, TempoServico, DataIni, DataFim, Vinculos, Cessacao OrElse FichCessacaoFuncoes, AnoInicioCessacao).Item1
         End Function
 
-        ''' <summary>Sends the month's zip to IGEFE with the school's GesEdu sign-in: (IGEFE's report, accepted, zip, staff sent).</summary>
+        ''' <summary>Sends the month's zip to IGEFE with the school's GesEdu sign-in: (IGEFE's report, accepted, zip, staff sent: none when refused).</summary>
         Public Shared Function EnviarFicheiros_V2(IdEscola As Integer, DataExp As DateTime, VersaoSoftware As String, CodEscola As Integer, Ano As Integer, Mes As Integer, AnoEscolar As Integer,
                                                   Pessoal As Boolean, Vencimentos As Boolean, Assiduidade As Boolean, TempoServico As Boolean, DataIni As Date, DataFim As Date, Vinculos As List(Of Integer),
                                                   Cessacao As Boolean, NIFEscola As String, FichCessacaoFuncoes As Boolean, AnoInicioCessacao As Integer, VencimentosProcessados As Boolean,
@@ -108,7 +108,7 @@ Namespace Global.InovarServices.LocalServiceAgent
             Dim r = Constroi(IdEscola, CodEscola, Ano, Mes, Pessoal, Vencimentos, Assiduidade, TempoServico, DataIni, DataFim, Vinculos, Cessacao OrElse FichCessacaoFuncoes, AnoInicioCessacao)
             Dim ges = New EXP_Pessoal_IGEFE.FicheiroIGEFEService().GetDadosGesEdu()
             Dim resposta = Global.InovarServices.Pessoal.FicheiroSepaIGEFEService.EnviaIGEFE("pessoal", CStr(CodEscola), "IGEFE_" & CodEscola & "_" & Ano & Mes.ToString("00") & ".zip", r.Item1, ges.Item1, ges.Item2)
-            Return Tuple.Create(resposta.Item2, resposta.Item1, r.Item1, r.Item2)
+            Return Tuple.Create(resposta.Item2, resposta.Item1, r.Item1, If(resposta.Item1, r.Item2, Nothing))
         End Function
 
     End Class

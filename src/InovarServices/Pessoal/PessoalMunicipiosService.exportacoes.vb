@@ -130,9 +130,23 @@ Namespace Global.InovarServices.Pessoal
                 CDec(r("Dias")).ToString("0.##", Globalization.CultureInfo.InvariantCulture), CDec(r("Horas")).ToString("0.##", Globalization.CultureInfo.InvariantCulture))).ToList
         End Function
 
-        ''' <summary>The staff list for Medidata: the staff (Item1, sheet Modelo_V1) and their children (Item2).</summary>
+        ''' <summary>The staff list for Medidata: the staff (Item1, sheet Modelo_V1, the columns MenuFuncionariosMunicipios.CriaFicheiroExcelMedidata reads) and their children (Item2).</summary>
         Public Function GetListaPessoalExportacao_Medidata(Ano As Integer, LPK As List(Of Integer)) As Tuple(Of DataTable, DataTable)
-            Return Tuple.Create(GetListaPessoal(Ano, LPK), GetListaDescendesntes(LPK))
+            Dim Desconto = Function(d As String, c As String) "(SELECT pd." & c & " FROM PessoalDescontos pd JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto WHERE pd.IDFuncionario = p.PK_Pessoal AND d.Desconto = '" & d & "' LIMIT 1)"
+            Return Tuple.Create(SQL.Q(SQL.BdItem.Pessoal,
+                "SELECT p.PK_Pessoal, p.Numproc AS Processo, p.NumContribuinte AS NIF, p.Nome, p.Morada, p.Freguesia AS CodigoFreguesiaResidencia, p.Telemovel AS Telem, p.Sexo, " &
+                "(SELECT h.Habilitacao FROM PessoalHabilitacoes h WHERE h.IDFuncionario = p.PK_Pessoal ORDER BY h.DataConclusao DESC LIMIT 1) AS Habilitacao, p.Email, " &
+                "p._NumUtenteSistemaSaude AS NumeroSS, p.NumeroSS_DescontaCGA AS NumeroSSDescontaCGA, p.NumeroIdentificacao, p.Data_Val AS ValidadeIdentificacao, n.Nacionalidade, p.DataNascimento, " &
+                "(SELECT t.Vinculo FROM PessoalTempoServico t WHERE t.IDFuncionario = p.PK_Pessoal ORDER BY t.Ano DESC LIMIT 1) AS Vinculo, " &
+                Desconto("CGA", "NumBeneficiario") & " AS NCGA, " & Desconto("CGA", "Data_Limite") & " AS DataValidadeCGA, " & Desconto("SS", "NumBeneficiario") & " AS NSS, " &
+                Desconto("SS", "Data_Limite") & " AS DataValidadeSS, " & Desconto("ADSE", "NumBeneficiario") & " AS NADSE, " & Desconto("ADSE", "Data_Limite") & " AS DataValidadeADSE, " &
+                "c.Categoria AS CategoriaProfissional, (SELECT i.Valor FROM TabelaIndices i WHERE i.Ano <= @ano AND i.Docente = (p.Docente = 'S') AND i.Indice = p.Indice ORDER BY i.Ano DESC LIMIT 1) AS VencimentoBase, " &
+                "e.Descricao AS EstadoCivil, p.TitularesIRS AS NumeroTitularesIRS, IF(p.DeclaranteDeficiente = 1, 'S', 'N') AS DeclaranteDef, p.IBAN, p.HorasLectivasTotal AS Horario, " &
+                "p.Data_EntradaFuncaoPublica AS DataEntradaFuncaoPublica, p.Indice AS Nivel, p.Escalao_Subsidio AS EscalaoAbonoFamilia FROM Pessoal p " &
+                "LEFT JOIN Nacionalidades n ON n.PK_Nacionalidade = p.FK_Nacionalidade LEFT JOIN CategoriasProfissionais c ON c.PK_Categoria = p.FK_CategoriaProfissional " &
+                "LEFT JOIN EstadosCivis e ON e.PK_EstadoCivil = p.Id_EstadoCivil WHERE p.PK_Pessoal IN (" & Lista(LPK) & ") ORDER BY p.Nome", SQL.Parameter("ano", Ano)),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT d.IDFuncionario AS FK_Pessoal, d.Nome_Descendente AS NomeDescendente, d.Data_Nascimento AS DataNascimento, d.Abono_Familia AS AbonoFamilia, " &
+                      "d.Filho_Deficiente AS Deficiente FROM PessoalDescendentes d WHERE d.IDFuncionario IN (" & Lista(LPK) & ") ORDER BY d.Data_Nascimento"))
         End Function
 
         ''' <summary>MapaFerias.csv: the holidays (ImpressoesService.LetrasFerias) of the chosen staff in the year, one line per day.</summary>
@@ -155,7 +169,7 @@ Namespace Global.InovarServices.Pessoal
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT p.Numproc AS Processo, p.Nome, p.NumContribuinte AS NIF, ff.Id_Falta AS ID_Falta, f.Letra AS Codigo_Falta, f.Descr AS Descricao_Falta, " &
                 "DATE_FORMAT(ff.Data_Falta, '%d-%m-%Y') AS Data, DATE_FORMAT(ff.Data_Falta, '%Y-%m-%d') AS DataFaltaComoString, " &
-                "IF(COALESCE(ff.Horas, 0) > 0 OR COALESCE(ff.Tempo, 0) > 0 OR COALESCE(ff.MeioDia, 0) = 1, 0, 1) AS Dia_Completo, CAST(COALESCE(ff.Horas, 0) AS DOUBLE) AS Horas, " &
+                "IF(COALESCE(ff.Horas, 0) > 0 OR COALESCE(ff.Tempo, 0) > 0 OR COALESCE(ff.MeioDia, 0) = 1, 0, 1) AS Dia_Completo, CAST(IF(COALESCE(ff.MeioDia, 0) = 1, 3.5, COALESCE(ff.Horas, 0)) AS DOUBLE) AS Horas, " &
                 "p.NumeroFuncionarioMunicipio AS Numero_Municipio, IF(p.Docente = 'S', 'Docente', 'Não Docente') AS CategoriaProfissional, ff.PK_FaltaFuncionario AS FKFaltaFuncionario, " &
                 "EXISTS (SELECT 1 FROM AnexoFalta a WHERE a.Fk_FaltaFuncionario = ff.PK_FaltaFuncionario) AS FaltaComAnexosJustificacao, " &
                 "DATE_FORMAT(COALESCE(ff.DataDeferido, ff.Data_Falta), '%Y-%m-%d') AS DataCriacaoFaltaComoString " &
