@@ -149,10 +149,11 @@ INSERT IGNORE INTO `Faltas` (`Pk_Falta`, `Letra`, `Descr`, `Cor`, `Artigo`, `Dia
   (123, 'F123', 'Autodeclaração de doença', '0', 0, 1, 0, 123, 0),
   (129, 'F129', 'Endometriose / adenomiose', '0', 0, 1, 0, 129, 0);
 
-INSERT IGNORE INTO `ConvencoesMedicos` (`PK_Convencao`, `Convencao`, `NumConvencao`, `ExigeCentroSaude`) VALUES
-  (1, 'Serviço Nacional de Saúde', '01', 1),
-  (2, 'ADSE', '02', 0),
-  (3, 'Outra', '99', 0);
+INSERT INTO `ConvencoesMedicos` (`PK_Convencao`, `Convencao`, `NumConvencao`, `ExigeCentroSaude`) VALUES
+  (1, 'Serviço Nacional de Saúde', '000001', 1),
+  (2, 'ADSE', '000002', 0),
+  (3, 'Outra', '000099', 0)
+ON DUPLICATE KEY UPDATE `NumConvencao` = IF(`NumConvencao` IN ('01', '02', '99'), VALUES(`NumConvencao`), `NumConvencao`);
 
 INSERT IGNORE INTO `ClassificacaoFalta` (`PK_ClassificacaoFalta`, `Ordem`, `Sigla`, `Descricao`, `Fk_Falta`) VALUES
   (1, 1, 'JSPR', 'Justificada sem perda de remuneração', NULL),

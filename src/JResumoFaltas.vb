@@ -1,6 +1,6 @@
 Imports Gizmox.WebGUI.Forms
 
-''' <summary>A person's absences of the session's year summed by type: whole days and periods (teachers) or hours.</summary>
+''' <summary>A person's absences of the session's year summed by type: days (a half day 0.5) and periods (teachers) or hours.</summary>
 Public Class JResumoFaltas
     Inherits InovarMais.Core.Web.FormBase
 
@@ -22,7 +22,7 @@ Public Class JResumoFaltas
         DGResumo.Columns.Add("Parcial", If(Docente, "Tempos", "Horas"))
         For Each motivo In mapa.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Motivo"))).Where(Function(m) m <> "sem faltas").Distinct.OrderBy(Function(m) m)
             Dim linhas = mapa.Select("Motivo = '" & Replace(motivo, "'", "''") & "'")
-            DGResumo.Rows.Add(motivo, linhas.Sum(Function(r) CInt(r("Dias"))), linhas.Sum(Function(r) CInt(r("T_Diurnos"))))
+            DGResumo.Rows.Add(motivo, linhas.Sum(Function(r) CDec(r("Dias"))), linhas.Sum(Function(r) CInt(r("T_Diurnos"))))
         Next
     End Sub
 

@@ -107,7 +107,7 @@ Public Class PE20
                 Dim DT_Resumo As New DataTable
                 With DT_Resumo
                     .Columns.Add("Motivo", GetType(String))
-                    .Columns.Add("Dias", GetType(Integer))
+                    .Columns.Add("Dias", GetType(Decimal))
                     .Columns.Add("T_Diurnos", GetType(Integer))
                     .Columns.Add("T_Nocturnos", GetType(Integer))
                     .AcceptChanges()
@@ -122,13 +122,13 @@ Public Class PE20
                 For e = 0 To DV_Datos.Table.Select("Motivo <> 'sem faltas'").Length - 1
                     Dim dr_Datos As DataRow = DV_Datos.Table.Select("Motivo <> 'sem faltas'")(e)
                     If MotivoAnterior <> CStr(dr_Datos.Item("Motivo")) Then
-                        Dim dias As Integer = 0
+                        Dim dias As Decimal = 0
                         Dim Diurnos As Integer = 0
                         Dim Nocturnos As Integer = 0
                         ' Single quotes in the reason are doubled so the filter stays a valid
                         ' string literal even when the reason contains an apostrophe.
                         For Each dr_Dados_Old As DataRow In DT.Select("Motivo = '" & Replace(dr_Datos.Try("Motivo", ""), "'", "''") & "'")
-                            dias = dias + CInt(dr_Dados_Old.Item("Dias"))
+                            dias = dias + CDec(dr_Dados_Old.Item("Dias"))
                             Diurnos = Diurnos + CInt(dr_Dados_Old.Item("T_Diurnos"))
                             Nocturnos = Nocturnos + CInt(dr_Dados_Old.Item("T_Nocturnos"))
                         Next

@@ -162,7 +162,7 @@ Public Class TabRegistoDocente_SoMarcacao
 
                 Dim F As New JFaltasCompletaDocente() With {.idComunicacaoFalta = FFDD.idComunicacaoFalta, .idFaltaFuncionario = FFDD.idFaltaFuncionario}
                 AddHandler F.GravouDados, AddressOf ActualizaLinhaCompleta
-                F.PopulateForm(confp, _PK_Pessoal)
+                F.PopulateForm(Nothing, _PK_Pessoal)
                 F.ShowDialog()
 
             End If

@@ -209,7 +209,8 @@ Public Class TabRegistoNaoDocente
                         JFaltasCompleta.PopulateForm(confp, _PK_Pessoal)
                         JFaltasCompleta.ShowDialog()
                     End If
-                ElseIf UserHelper.TipoUtilizadorProgramaServicos OrElse confp.AcessoTotal OrElse confp.PCriar OrElse confp.PApagar OrElse confp.PEditar Then
+                ElseIf UserHelper.TipoUtilizadorProgramaServicos OrElse (Not (UserHelper.TipoUtilizadorProgramaProfessor Or UserHelper.TipoUtilizadorProgramaAuxiliarNaoDocente) AndAlso
+                    (confp.AcessoTotal OrElse confp.PCriar OrElse confp.PApagar OrElse confp.PEditar)) Then
                     If UserHelper.Escola_ComunFaltasFluxoGestorSuperv Then
 
                         If FaltaNaoDoc.idComunicacaoFalta > 0 Then
@@ -265,7 +266,7 @@ Public Class TabRegistoNaoDocente
                         JFaltasCompleta.idComunicacaoFalta = FaltaNaoDoc.idComunicacaoFalta
                         JFaltasCompleta.idFaltaFuncionario = FaltaNaoDoc.idFaltaFuncionario
                         AddHandler JFaltasCompleta.GravouDados, AddressOf ActualizaLinhaCompleta
-                        JFaltasCompleta.PopulateForm(confp, PK_Pessoal)
+                        JFaltasCompleta.PopulateForm(Nothing, PK_Pessoal)
 
                         JFaltasCompleta.ShowDialog()
                     End If

@@ -217,7 +217,6 @@ Partial Class TabTabelas
         Me.btApagarTipoDeFalta.TabIndex = 2
         Me.btApagarTipoDeFalta.Text = "X"
         Me.ToolTip1.SetToolTip(Me.btApagarTipoDeFalta, "Apagar Falta")
-        Me.btApagarTipoDeFalta.Visible = False
         '
         'btNovoTipoDeFalta
         '
@@ -232,7 +231,6 @@ Partial Class TabTabelas
         Me.btNovoTipoDeFalta.TabIndex = 1
         Me.btNovoTipoDeFalta.Text = "+"
         Me.ToolTip1.SetToolTip(Me.btNovoTipoDeFalta, " Nova Falta")
-        Me.btNovoTipoDeFalta.Visible = False
         '
         'DGListaDeFaltas
         '

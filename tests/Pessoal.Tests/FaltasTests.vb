@@ -161,18 +161,29 @@ Public Class FaltasTests
         Assert.DoesNotContain(sN.GetComunicacoesFaltasPara_(#2026-10-01#, #2026-10-31#, True, 0), Function(t) t.Item1 = pk)
     End Sub
 
-    ''' <summary>TabRegistoDocente's delete buttons: deleted notices and records leave the page and are listed by JFaltasApagadas.</summary>
+    ''' <summary>TabRegistoDocente's delete buttons: deleted notices and records leave the page and are listed by JFaltasApagadas, each value under its heading.</summary>
     <Fact>
     Public Sub Apagar_ComunicacaoERegisto_ListaApagadas()
         Dim pk = NovaPessoa(91007, True)
         Dim id = sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-21#}, 0, Nothing, False, "Motivo", 0, False, "P", "prof").Single
         Dim ff = sF.GravaFaltasNormal(0, pk, "22-10-2026", 0, sF.DaIDFaltaPelaLetra("F65"), False, 0, "", "", False, 0, "", "", 0, 1, False, "", "", "servicos", False)
         sF.ApagaComunicacaoFalta(id, "prof")
-        sF.ApagaFaltaFuncionario(pk, ff, "servicos")
+        sF.ApagaFaltaFuncionario(pk, ff, "servicos (10.0.0.7)")
         Assert.Empty(Pagina(pk))
-        Dim apagadas = sN.GetFaltasApagadas(pk, #2026-10-01#, #2026-10-31#)
-        Assert.Equal(2, apagadas.Count)
-        Assert.Contains(apagadas, Function(a) a.Abrevitura_Autorizacao.Contains("F65»"))
+        Dim j As New JFaltasApagadas
+        j.PopulateForm(pk)
+        Controlo(Of DateTimePicker)(j, "dtpDataInicioFalta").Value = #2026-10-01#
+        Controlo(Of DateTimePicker)(j, "dtpDataFimFalta").Value = #2026-10-31#
+        Clica(j, "btProcurar")
+        Dim grelha = Controlo(Of DataGridView)(j, "DGFaltas")
+        Assert.Equal(2, grelha.Rows.Count)
+        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) "22-10-2026".Equals(r.Cells(1).Value))
+        Dim porTitulo = grelha.Columns.Cast(Of System.Windows.Forms.DataGridViewColumn).Where(Function(c) c.Index < 5).ToDictionary(Function(c) c.HeaderText, Function(c) CStr(linha.Cells(c.Index).Value))
+        Assert.Equal("F65 - Injustificada", porTitulo("Falta"))
+        Assert.Equal("Falta apagada - servicos", porTitulo("Utilizador"))
+        Assert.Equal("10.0.0.7", porTitulo("IP"))
+        Assert.StartsWith(Date.Today.ToString("dd-MM-yyyy"), porTitulo("Dia Apagou"))
+        j.Close()
     End Sub
 
     ''' <summary>The limit warnings count the year's records of the kind (art. 102: 7 days; F123: twice).</summary>
@@ -619,6 +630,108 @@ Public Class FaltasTests
             SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET AutorizacaoFaltasExecutivo = @a, EmailsParaComunicacaoFaltas = @e WHERE Pk_Config = 1",
                   SQL.Parameter("a", config(0)), SQL.Parameter("e", config(1)))
         End Try
+    End Sub
+
+    ''' <summary>JRegistoNaoDocente in a mainland school: a sick-leave absence (F1) with the shipped SNS convention, whose number fills in, is saved.</summary>
+    <Fact>
+    Public Sub Registo_DoencaComConvencaoDoSNS()
+        Sessao()
+        UserHelper.EscolaEscolaContinente = True
+        Dim pk = NovaPessoa(91030, False)
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        Dim j As New JRegistoNaoDocente With {.PK_Pessoal = pk, .Ano_Lectivo = 2026}
+        j.PopulateForm(Nothing, pk, "Pessoa 91030")
+        j.Show()
+        Try
+            Controlo(Of DateTimePicker)(j, "dtpDataInicioFalta").Value = #2026-10-13#
+            Controlo(Of TextBox)(j, "txtNumeroDias").Text = "1"
+            Controlo(Of TextBox)(j, "txtCodigoFalta").Text = "1"
+            Controlo(Of ComboBox)(j, "cmbConvencao").SelectedValue = 1
+            Assert.False(Controlo(Of TextBox)(j, "txtConvencao").Enabled)
+            Controlo(Of TextBox)(j, "txtCedulaMedica").Text = "12345"
+            Controlo(Of TextBox)(j, "txtCodigoCS").Text = "1234"
+            Controlo(Of TextBox)(j, "txtDescricaoCS").Text = "Centro de Saúde"
+            Clica(j, "CmdGravar")
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.ConteudoMensagem.Contains("inválid")))
+            Dim linha = Pagina(pk).Single
+            Assert.StartsWith("F1 - ", linha.NomeFalta)
+            Assert.Equal("000001", sF.GetFaltaFuncionario(linha.PK_FaltaFuncionario).Numero_Convencao)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList : m.Close() : Next
+            j.Close()
+        End Try
+    End Sub
+
+    ''' <summary>One's own record: double-clicking one's own pending notice opens it read-only (no authorisation, no Gravar), for a teacher and a non-teaching member.</summary>
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub FichaPropria_ComunicacaoSoDeLeitura(Docente As Boolean)
+        Dim pk = NovaPessoa(If(Docente, 91031, 91032), Docente)
+        Dim Tipo = If(Docente, "Docente", "NaoDocente")
+        sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {Date.Today.AddDays(7)}, 0, Nothing, False, "Consulta", 0, False, "P", "prof")
+        EntraComo(If(Docente, "prof.faltas@escola.example", "func.faltas@escola.example"), If(Docente, "Docente", "Não Docente"), pk)
+        Dim ficha As New MenuPessoalDND With {.Dock = DockStyle.Fill}
+        Dim ecra As New Form
+        ecra.Controls.Add(ficha)
+        ecra.Show()
+        Try
+            ficha.PopulateForm()
+            Dim propria = ficha.Controls.Find(If(Docente, "TabRegistoDocente_SoMarcacao1", "TabRegistoNaoDocente1"), True).Single()
+            Dispara(propria, "DGListaFaltas" & Tipo & "_CellDoubleClick", Controlo(Of DataGridView)(propria, "DGListaFaltas" & Tipo), New DataGridViewCellEventArgs(1, 0))
+            Dim j = Janela("JFaltasCompleta" & Tipo)
+            Dim Todos As Func(Of System.Windows.Forms.Control, IEnumerable(Of System.Windows.Forms.Control)) = Function(c) c.Controls.Cast(Of System.Windows.Forms.Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
+            Assert.False(Todos(j).Single(Function(c) c.Text = "Autorizo").Enabled)
+            Assert.False(Todos(j).Single(Function(c) c.Text = "Gravar").Visible)
+            j.Close()
+        Finally
+            ecra.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Diversos » Tabelas (TabTabelas) for a full-access user: "+" and "X" show; a type is added through JInserirFalta and deleted.</summary>
+    <Fact>
+    Public Sub TabelaTiposFalta_AdicionaEApaga()
+        Sessao()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Faltas WHERE Descr = 'Tipo de teste 91040'")
+        Dim tab As New TabTabelas With {.Dock = DockStyle.Fill}
+        Dim ecra As New Form
+        ecra.Controls.Add(tab)
+        ecra.Show()
+        Try
+            tab.PopulateForm()
+            Assert.True(Controlo(Of Button)(tab, "btNovoTipoDeFalta").Visible)
+            Assert.True(Controlo(Of Button)(tab, "btApagarTipoDeFalta").Visible)
+            Clica(tab, "btNovoTipoDeFalta")
+            Dim j = Janela("JInserirFalta")
+            Controlo(Of TextBox)(j, "txtTipoFalta").Text = "Tipo de teste 91040"
+            Clica(j, "CmdGravar")
+            Dim grelha = Controlo(Of DataGridView)(tab, "DGListaDeFaltas")
+            Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) "Tipo de teste 91040".Equals(r.Cells(1).Value))
+            grelha.CurrentCell = linha.Cells(1)
+            Clica(tab, "btApagarTipoDeFalta")
+            Dispara(System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last, "btSim_Click", Nothing, EventArgs.Empty)
+            Assert.DoesNotContain(grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow), Function(r) "Tipo de teste 91040".Equals(r.Cells(1).Value))
+            Assert.Equal(0, sF.DaIDFaltaPelaLetra(CStr(linha.Cells(0).Value)))
+        Finally
+            ecra.Close()
+        End Try
+    End Sub
+
+    ''' <summary>The "R" summary (JResumoFaltas, from ImprimirMapa007020 as PE020): a half-day absence counts half a day.</summary>
+    <Fact>
+    Public Sub Resumo_MeioDiaContaMeioDia()
+        Sessao()
+        Dim pk = NovaPessoa(91041, False)
+        sF.GravaFaltasNormal(0, pk, New Date(UserHelper.AnoCivilAtivoNaSessao, 3, 3).ToString("dd-MM-yyyy"), 0, sF.DaIDFaltaPelaLetra("F65"), False, 0, "", "", True, 0, "", "", 0, 1, False, "", "", "servicos", False)
+        Dim j As New JResumoFaltas
+        j.PopulateForm(False, pk)
+        Dim linha = DirectCast(j.Controls(0), DataGridView).Rows(0)
+        Assert.Equal("F65 - Injustificada", linha.Cells(0).Value)
+        Assert.Equal(0.5D, CDec(linha.Cells(1).Value))
+        j.Close()
     End Sub
 
 End Class

@@ -23,11 +23,11 @@ Namespace Global.InovarServices.Pessoal
             Return SQL.X(SQL.BdItem.Pessoal, texto, ps)
         End Function
 
-        ''' <summary>A deleted notice or record, as JFaltasApagadas lists it.</summary>
+        ''' <summary>A deleted notice or record, as JFaltasApagadas lists it: Nome_Pessoal under "Falta", Pessoal_Docente under "Dia da Falta", Estado_Autorizacao under "Dia Apagou".</summary>
         Public Class DTOFaltaApagada
             Public Property Nome_Pessoal As String
             Public Property Pessoal_Docente As String
-            ''' <summary>"code»description" of the absence type.</summary>
+            ''' <summary>"IP»user" of the deletion (the columns "IP" and "Utilizador").</summary>
             Public Property Abrevitura_Autorizacao As String
             Public Property Estado_Autorizacao As String
             Public Property Data_Falta As String
@@ -144,13 +144,14 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>The absences of the person (0: everyone) deleted whose day falls between the dates.</summary>
         Public Function GetFaltasApagadas(PKPessoal As Integer, DataInicio As Date, DataFim As Date) As List(Of DTOFaltaApagada)
             Dim lista As New List(Of DTOFaltaApagada)
-            For Each r As DataRow In Q("SELECT a.*, p.Nome, p.Docente, f.Letra, f.Descr FROM FaltasApagadas a LEFT JOIN Pessoal p ON p.PK_Pessoal = a.Fk_Funcionario " &
+            For Each r As DataRow In Q("SELECT a.*, f.Letra, f.Descr FROM FaltasApagadas a " &
                                        "LEFT JOIN Faltas f ON f.Pk_Falta = a.Fk_Falta WHERE (@p = 0 OR a.Fk_Funcionario = @p) AND DATE(a.DataFalta) BETWEEN @i AND @f ORDER BY a.DataFalta",
                                        P("@p", PKPessoal), P("@i", DataInicio.Date), P("@f", DataFim.Date)).Rows
+                Dim log = FaltasService.Txt(r, "Log"), ip = If(log.EndsWith(")") AndAlso log.Contains(" ("), log.Substring(log.LastIndexOf(" (")), "")
                 lista.Add(New DTOFaltaApagada With {
-                    .Nome_Pessoal = FaltasService.Txt(r, "Nome"), .Pessoal_Docente = If(FaltasService.Txt(r, "Docente") = "S", "Docente", "Não Docente"),
-                    .Abrevitura_Autorizacao = FaltasService.DiaTxt(r, "DataFalta") & " " & FaltasService.Txt(r, "Letra") & "»" & FaltasService.Txt(r, "Descr"),
-                    .Estado_Autorizacao = FaltasService.Txt(r, "Log"), .Data_Falta = FaltasService.DiaTxt(r, "DataFalta")})
+                    .Nome_Pessoal = If(IsDBNull(r("Letra")), "", r("Letra") & " - " & FaltasService.Txt(r, "Descr")), .Pessoal_Docente = FaltasService.DiaTxt(r, "DataFalta"),
+                    .Abrevitura_Autorizacao = ip.Trim(" "c, "("c, ")"c) & "»" & log.Substring(0, log.Length - ip.Length),
+                    .Estado_Autorizacao = CDate(r("DataApagada")).ToString("dd-MM-yyyy HH:mm"), .Data_Falta = FaltasService.DiaTxt(r, "DataFalta")})
             Next
             Return lista
         End Function

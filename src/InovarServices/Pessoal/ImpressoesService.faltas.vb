@@ -7,7 +7,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>
         ''' The yearly absence map of one person (PE007 teachers, school year "2025/2026"; PE020
         ''' other staff, calendar year "2025"): month by month each absence record not refused with its
-        ''' reason (type), whole days and the periods (teachers) or hours; a month with none has one
+        ''' reason (type), days (a half day is 0.5) and the periods (teachers) or hours; a month with none has one
         ''' row "sem faltas".
         ''' </summary>
         Public Function ImprimirMapa007020(PKPessoal As Integer, Docente As Boolean, Ano As String) As DataTable
@@ -17,7 +17,7 @@ Namespace Global.InovarServices.Pessoal
             tabela.Columns.Add("Mes", GetType(String))
             tabela.Columns.Add("Data", GetType(String))
             tabela.Columns.Add("Motivo", GetType(String))
-            tabela.Columns.Add("Dias", GetType(Integer))
+            tabela.Columns.Add("Dias", GetType(Decimal))
             tabela.Columns.Add("T_Diurnos", GetType(Integer))
             tabela.Columns.Add("T_Nocturnos", GetType(Integer))
             Dim registos = SQL.Q(SQL.BdItem.Pessoal, "SELECT f.Data_Falta, f.Tempo, f.Horas, f.MeioDia, t.Letra, t.Descr FROM FaltasFuncionario f LEFT JOIN Faltas t ON t.Pk_Falta = f.Id_Falta " &
@@ -30,7 +30,7 @@ Namespace Global.InovarServices.Pessoal
                 If doMes.Count = 0 Then tabela.Rows.Add(nomeMes, "", "sem faltas", 0, 0, 0)
                 For Each r In doMes
                     Dim parcial = If(Docente, FaltasService.Int(r, "Tempo"), CInt(Math.Ceiling(FaltasService.Dec(r, "Horas"))))
-                    Dim diaInteiro = If(parcial = 0 AndAlso Not FaltasService.Bool(r, "MeioDia"), 1, 0)
+                    Dim diaInteiro = If(parcial <> 0, 0D, If(FaltasService.Bool(r, "MeioDia"), 0.5D, 1D))
                     tabela.Rows.Add(nomeMes, CDate(r("Data_Falta")).ToString("dd-MM-yyyy"), FaltasService.Txt(r, "Letra") & " - " & FaltasService.Txt(r, "Descr"), diaInteiro, parcial, 0)
                 Next
             Next
