@@ -84,6 +84,8 @@ Public Class JInserirFalta
             ' A new falta proposes the next code, so a value of 41 from DaUltimoCodigoFalta shows
             ' "42".
             txtCodigoFalta.Text = CStr(L.DaUltimoCodigoFalta() + 1)
+            ' A new type's description is typed here; an existing type keeps its own.
+            txtTipoFalta.ReadOnly = False
         End If
     End Sub
 

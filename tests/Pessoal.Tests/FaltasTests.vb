@@ -706,6 +706,7 @@ Public Class FaltasTests
             Assert.True(Controlo(Of Button)(tab, "btApagarTipoDeFalta").Visible)
             Clica(tab, "btNovoTipoDeFalta")
             Dim j = Janela("JInserirFalta")
+            Assert.False(Controlo(Of TextBox)(j, "txtTipoFalta").ReadOnly)
             Controlo(Of TextBox)(j, "txtTipoFalta").Text = "Tipo de teste 91040"
             Clica(j, "CmdGravar")
             Dim grelha = Controlo(Of DataGridView)(tab, "DGListaDeFaltas")
