@@ -197,8 +197,8 @@ Public Class JFicheiroCGA
 
         texto2 = ServicoExp.CriaFicheiroExportacaoCGA(Me.AnoVencimento, Me.MesVencimento, CodigoCGA, DescricaoCGA, NIFEscola, FonteFinanc,
                                                       FicheiroCGA.FicheiroCGA_Valores)
-        ' Encoding.Default on .NET Framework is the server's ANSI code page.
-        File.WriteAllText(Path & "\" & NomeFicheiro, texto2.ToString, System.Text.Encoding.Default)
+        ' Windows-1252, the server's ANSI code page on .NET Framework (no byte order mark).
+        File.WriteAllText(Path & "\" & NomeFicheiro, texto2.ToString, System.Text.Encoding.GetEncoding(1252))
 
         ' The generation is recorded only after the file has been written.
         Call ServicoCGA.GravaRegistoGerouFicheiroCGA(FicheiroCGA, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))

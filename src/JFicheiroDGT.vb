@@ -163,9 +163,9 @@ Public Class JFicheiroDGT
 
       'Gera lista de Vencimentos selecionados
       Dim tmp_fic_DGT As StringBuilder = sExportacao.CriaFicheiroBanco_FicheiroDGT(Ficheiro.Ano_Ficheiro, Ficheiro.Mes_Ficheiro, listaFF, txtCodigoDGT.Text, txtNumero.Text, DataBanco, txtBalcao.Text, txtContaEmissora.Text, Ficheiro.Lista_Vencimentos)
-      ' Encoding.Default is the server's ANSI code page on .NET Framework, so accented characters
-      ' depend on it.
-      File.WriteAllText(FullFolderName & "\" & NomeFicheiro, tmp_fic_DGT.ToString, System.Text.Encoding.Default)
+      ' Windows-1252, the ANSI code page of the server the code ran on: no byte order mark, and accented
+      ' characters in one byte each.
+      File.WriteAllText(FullFolderName & "\" & NomeFicheiro, tmp_fic_DGT.ToString, System.Text.Encoding.GetEncoding(1252))
 
       'GUARDO O NUMERO DO FICHEIRO NOS DADOS DO ANO_MES que se está a trabalhar
       sBanco.SaveNumeroFicheiroDGT(UserHelper.IDDaEscola, Ficheiro.Ano_Ficheiro, Ficheiro.Mes_Ficheiro, {txtNumero.Text}.ToList, UserHelper.LogUtilizadorIP)

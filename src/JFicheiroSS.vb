@@ -260,8 +260,8 @@ Public Class JFicheiroSS
         For Each Key As String In FicheirosSS.Keys
             ' The "##" in a key becomes a space in the file name.
             NomeFicheiro = "SS " & Replace(Key, "##", " ") & ".txt"
-            ' Encoding.Default is the system ANSI code page, not UTF-8.
-            System.IO.File.WriteAllText(pasta & "/" & NomeFicheiro, FicheirosSS(Key).ToString(), System.Text.Encoding.Default)
+            ' Windows-1252, the system ANSI code page on the code's server: not UTF-8, no byte order mark.
+            System.IO.File.WriteAllText(pasta & "/" & NomeFicheiro, FicheirosSS(Key).ToString(), System.Text.Encoding.GetEncoding(1252))
         Next
 
         Dim ZipFullFileName As String = My.Computer.FileSystem.SpecialDirectories.Temp & "/FicheiroSS.zip"
@@ -316,7 +316,7 @@ Public Class JFicheiroSS
 
         Dim FicheirosSS As System.Text.StringBuilder = ServicoExp.CriaFicheiroExportacaoSS(FicheiroSS.Ano_Ficheiro, FicheiroSS.Mes_Ficheiro, MesAno, CodigoSS, NumeroSS, DescricaoSS, NIFEscola, FonteFinanc, ListaTaxas, FicheiroSS.FicheiroSS_Valores)
 
-        System.IO.File.WriteAllText(Caminho & "/" & NomeFicheiro, FicheirosSS.ToString(), System.Text.Encoding.Default)
+        System.IO.File.WriteAllText(Caminho & "/" & NomeFicheiro, FicheirosSS.ToString(), System.Text.Encoding.GetEncoding(1252))
 
         ' In per-rate mode the caller sends a zip instead of this file.
         If Not FicheiroPorTaxas Then

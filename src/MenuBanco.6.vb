@@ -247,8 +247,8 @@ Partial Public Class MenuBanco
 
         End Select
 
-        ' Encoding.Default writes in the server's ANSI code page, not UTF-8.
-        File.WriteAllText(Caminho & "\" & NomeFicheiro, FicheiroCriado.ToString, System.Text.Encoding.Default)
+        ' Windows-1252 is the server's ANSI code page: not UTF-8, no byte order mark.
+        File.WriteAllText(Caminho & "\" & NomeFicheiro, FicheiroCriado.ToString, System.Text.Encoding.GetEncoding(1252))
 
 
         ' The generation is logged only after the file is written, and before it is sent to the
@@ -353,8 +353,8 @@ Partial Public Class MenuBanco
 
             ' The per-bank folder copy always has the same name, AEV.DAT. Only the temp copy
             ' carries the bank name, so the zip entries stay distinct.
-            File.WriteAllText(Caminho & "\" & NomeFicheiro, FicheiroCriado.ToString, System.Text.Encoding.Default)
-            File.WriteAllText(dirTMP & "\" & DescricaoBanco, FicheiroCriado.ToString, System.Text.Encoding.Default)
+            File.WriteAllText(Caminho & "\" & NomeFicheiro, FicheiroCriado.ToString, System.Text.Encoding.GetEncoding(1252))
+            File.WriteAllText(dirTMP & "\" & DescricaoBanco, FicheiroCriado.ToString, System.Text.Encoding.GetEncoding(1252))
             BancosCriados.Add(Linha.Codigo_Banco)
 
         Next
@@ -531,11 +531,12 @@ Partial Public Class MenuBanco
         End If
     End Sub
 
-    ''' <summary>The month's lines as an Excel sheet.</summary>
+    ''' <summary>The month's lines of the ticked funding sources as an Excel sheet, the amounts as numbers.</summary>
     Private Sub GeraFicheiroXLS(ByVal Caminho As String, ByVal ListaFF As List(Of Integer))
         Dim dt As New DataTable
-        For Each c In {"Processo", "Nome", "NIB", "IBAN", "BIC/SWIFT", "Banco", "FF", "Abonos", "Descontos", "Receber"} : dt.Columns.Add(c) : Next
-        For Each L In FichBanco.Lista_Vencimentos
+        For Each c In {"Processo", "Nome", "NIB", "IBAN", "BIC/SWIFT", "Banco", "FF"} : dt.Columns.Add(c) : Next
+        For Each c In {"Abonos", "Descontos", "Receber"} : dt.Columns.Add(c, GetType(Double)) : Next
+        For Each L In FichBanco.Lista_Vencimentos.Where(Function(x) ListaFF.Any(Function(f) InStr(x.Fonte_Financiamento, CStr(f)) > 0))
             dt.Rows.Add(L.Numero_Processo, L.Nome_Funcionario, L.NIB_Funcionario, L._IBANFuncionario, L._BICSWIFTFuncionario, L.Nome_Banco, L.Fonte_Financiamento, L.Valor_Abonos, L.Valor_Descontos, L.Valor_Receber)
         Next
         ServicoBanco.GravaRegistoGerouFicheiroBanco("Ficheiro Excel", FichBanco, Nothing, ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
@@ -545,7 +546,7 @@ Partial Public Class MenuBanco
     ''' <summary>The PS2 file: the fixed-width transfer file of every bank in one text file, PS2.TXT.</summary>
     Private Sub GeraFicheiroPS2(ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DescrBancoEscola As String, ByVal DataRD As String, ByVal NIBEscola As String)
         Dim Ficheiro = ServicoExportacao.CriaFicheiroBanco_FicheiroNormal(cmbAno.SelectedValue, cmbMes.SelectedValue, ListaFF, Mid(NIBEscola, 1, 4), DescrBancoEscola, DataRD, NIBEscola, FichBanco.Lista_Vencimentos)
-        File.WriteAllText(Caminho & "\PS2.TXT", Ficheiro.ToString, System.Text.Encoding.Default)
+        File.WriteAllText(Caminho & "\PS2.TXT", Ficheiro.ToString, System.Text.Encoding.GetEncoding(1252))
         ServicoBanco.GravaRegistoGerouFicheiroBanco("Ficheiro PS2", FichBanco, Nothing, ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
         SendFile(Caminho & "\PS2.TXT", "PS2.TXT", DownloadContentType.Default)
     End Sub

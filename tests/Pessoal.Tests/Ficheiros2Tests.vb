@@ -86,6 +86,23 @@ Public Class Ficheiros2Tests
         Assert.Equal(linhas.Sum(Function(l) l.Valor_Receber).ToString("0.00", System.Globalization.CultureInfo.InvariantCulture), doc.Descendants(ns + "GrpHdr").Elements(ns + "CtrlSum").Single().Value)
     End Sub
 
+    ''' <summary>Gerar as DGT and JFicheiroDGT's Gravar write DGT_01MMAAAA.txt as on the code's host: no byte order mark, CRLF lines, the header ending in the file number and branch.</summary>
+    <Fact>
+    Public Sub Banco_FicheiroDGT()
+        Dim txt = Path.Combine(Pasta(), "DGT_01052022.txt")
+        If File.Exists(txt) Then File.Delete(txt)
+        Gera(Abre(), 7)
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroDGT)().Last()
+        For Each c In {"txtCodigoDGT", "txtNumero", "txtBalcao", "txtContaEmissora"} : j.Controls.Find(c, True).Single().Text = "12" : Next
+        CType(j.Controls.Find("BtGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim texto = System.Text.Encoding.GetEncoding(1252).GetString(File.ReadAllBytes(txt))
+        Dim reg = texto.Split({vbCrLf}, StringSplitOptions.None)
+        Assert.Equal({"1", "2", "2", "9", ""}, reg.Select(Function(r) Left(r, 1)))
+        Assert.StartsWith("1078112 ", reg(0))
+        Assert.EndsWith("120012", reg(0))
+        Assert.DoesNotContain(vbLf, texto.Replace(vbCrLf, ""))
+    End Sub
+
     ''' <summary>A wrong IBAN fails the XSD: the errors are shown and no SEPA file is left.</summary>
     <Fact>
     Public Sub Banco_IBANErrado_SemFicheiro()

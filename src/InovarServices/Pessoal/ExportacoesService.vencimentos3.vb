@@ -27,21 +27,21 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>
         ''' The fixed-width transfer file (AEV.DAT) of the lines paid from the chosen funding sources: a header "1" (bank, school reference,
-        ''' transfer date AAAAMMDD, school NIB), a line "2" per worker (NIB, amount in cents, name, process no.) and a trailer "9" (count, total).
+        ''' transfer date AAAAMMDD, school NIB), a line "2" per worker (NIB, amount in cents, name, process no.) and a trailer "9" (count, total), each line ended by CRLF.
         ''' </summary>
         Public Function CriaFicheiroBanco_FicheiroNormal(Ano As Integer, Mes As Integer, ListaFF As List(Of Integer), CodigoBanco As String, Referencia As String, DataRD As String,
                                                          NIBEscola As String, Linhas As List(Of DTOLinhaFicheiroBanco)) As StringBuilder
             Dim sb As New StringBuilder
-            sb.AppendLine("1" & CodigoBanco.PadLeft(4, "0"c) & Campo(Referencia, 9) & DataRD & Digitos(NIBEscola).PadLeft(21, "0"c))
+            sb.Append("1" & CodigoBanco.PadLeft(4, "0"c) & Campo(Referencia, 9) & DataRD & Digitos(NIBEscola).PadLeft(21, "0"c) & vbCrLf)
             Dim n = 0, total As Long = 0
             For Each L In Linhas
                 Dim cent = CLng(ValorBanco(L, Ano, Mes, ListaFF) * 100)
                 If cent <= 0 Then Continue For
-                sb.AppendLine("2" & Digitos(If(L.NIB_Funcionario <> "", L.NIB_Funcionario, Mid(L._IBANFuncionario, 5))).PadLeft(21, "0"c) & cent.ToString().PadLeft(13, "0"c) &
-                              Campo(L.Nome_Funcionario, 30) & L.Numero_Processo.ToString().PadLeft(10, "0"c))
+                sb.Append("2" & Digitos(If(L.NIB_Funcionario <> "", L.NIB_Funcionario, Mid(L._IBANFuncionario, 5))).PadLeft(21, "0"c) & cent.ToString().PadLeft(13, "0"c) &
+                          Campo(L.Nome_Funcionario, 30) & L.Numero_Processo.ToString().PadLeft(10, "0"c) & vbCrLf)
                 n += 1 : total += cent
             Next
-            sb.AppendLine("9" & n.ToString().PadLeft(14, "0"c) & total.ToString().PadLeft(13, "0"c))
+            sb.Append("9" & n.ToString().PadLeft(14, "0"c) & total.ToString().PadLeft(13, "0"c) & vbCrLf)
             Return sb
         End Function
 

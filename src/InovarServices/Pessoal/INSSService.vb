@@ -96,8 +96,8 @@ Namespace Global.InovarServices.Pessoal
             Dim sb As New System.Text.StringBuilder
             Dim V = Function(d As Double) GLOBAL_.UtilService.Arredonda(d, 2).ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             For Each L In Linhas
-                sb.AppendLine(String.Join(";", L._NumeroINSS, L._NomeBeneficiario, L._NumeroDias, V(L._ValorRemuneracao), V(L._ValorSubFerias), V(L._ValorComissaoBonus),
-                                          V(L._ValorRemuneracao + L._ValorSubFerias + L._ValorComissaoBonus), L._TipoEvento, L._DataEvento))
+                sb.Append(String.Join(";", L._NumeroINSS, L._NomeBeneficiario, L._NumeroDias, V(L._ValorRemuneracao), V(L._ValorSubFerias), V(L._ValorComissaoBonus),
+                                      V(L._ValorRemuneracao + L._ValorSubFerias + L._ValorComissaoBonus), L._TipoEvento, L._DataEvento) & vbCrLf)
             Next
             Return sb
         End Function
