@@ -97,6 +97,9 @@ CREATE TABLE IF NOT EXISTS `FicheiroADSELinhas` (
   `Registo_Manual` TINYINT(1) NOT NULL DEFAULT 0,
   `AlteracaoManual` TINYINT(1) NOT NULL DEFAULT 0
 );
+-- A line's transfer (JADSE): type (0: none), the other body's NIPC and the date.
+ALTER TABLE `FicheiroADSELinhas` ADD COLUMN IF NOT EXISTS `Tipo_Transferencia` VARCHAR(2) NOT NULL DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS `NIPC_Transferencia` VARCHAR(9) NULL, ADD COLUMN IF NOT EXISTS `Data_Transferencia` VARCHAR(10) NULL;
 
 -- The CGA file of each month and its lines, built from the saved salaries' CGA deductions.
 CREATE TABLE IF NOT EXISTS `FicheiroCGA` (

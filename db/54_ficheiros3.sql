@@ -36,3 +36,5 @@ CREATE TABLE IF NOT EXISTS `FicheiroADMLinhas` (
   `Taxa_Beneficiario` DOUBLE NULL,
   `AlteracaoManual` TINYINT(1) NOT NULL DEFAULT 0
 );
+-- JADM saves the NUB padded to 13 digits.
+ALTER TABLE `FicheiroADMLinhas` MODIFY `NUB_Beneficiario` VARCHAR(13) NULL;

@@ -70,6 +70,22 @@ Public Class Ficheiros3Tests
         Assert.Equal("000321", s.DaFicheiroADM(escola, Ano, Mes)._CodigoServico)
     End Sub
 
+    ''' <summary>MenuADM's Nova Linha opens JADM on a line of the month; its Gravar saves the beneficiary typed in as a manual line.</summary>
+    <Fact>
+    Public Sub ADM_NovaLinha()
+        Dim escola = Prepara()
+        Dim ma As New MenuADM
+        ma.PopulateForm()
+        CType(ma.Controls.Find("btNovoFicheiroADM", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADM)().Last()
+        Dim txt = Sub(n As String, v As String) j.Controls.Find(n, True).Single().Text = v
+        txt("txtProcesso", "1") : txt("txtNome", "Carla ADM") : txt("txtNIF", "123456789") : txt("txtNUB", "555666777") : txt("txtDesconto111", "20") : txt("txtDesconto", "20")
+        CType(j.Controls.Find("cmbTipoMovimento", True).Single(), System.Windows.Forms.ComboBox).SelectedValue = 0
+        CType(j.Controls.Find("BtGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim l = Assert.Single(New ADMService().DaFicheiroADM(escola, Ano, Mes)._FicheiroADMValores)
+        Assert.Equal(("Carla ADM", "209604", 20.0, True), (l._NomeBeneficiario, l._AnoMesReporte, l._DescontoFinal, l._RegistoManual))
+    End Sub
+
     ''' <summary>MenuADM: a line whose NIF the XSD refuses leaves no file.</summary>
     <Fact>
     Public Sub ADM_FicheiroInvalidoNaoFica()

@@ -52,7 +52,10 @@ Public Class FicheirosTests
     ''' <summary>The next tests run with no session, as they expect.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         HttpContext.Current = Nothing
+        Threading.Thread.CurrentThread.CurrentCulture = Cultura
     End Sub
+
+    Private ReadOnly Cultura As System.Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Private Shared Function Pasta() As String
         Dim setting = ConfigurationManager.AppSettings("PastaDownloads")
@@ -61,6 +64,10 @@ Public Class FicheirosTests
 
     Private Shared Sub Clica(c As System.Windows.Forms.Control, Nome As String)
         CType(c.Controls.Find(Nome, True).Single(), System.Windows.Forms.Button).PerformClick()
+    End Sub
+
+    Private Shared Sub DuploClique(g As System.Windows.Forms.DataGridView, Linha As Integer)
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New System.Windows.Forms.DataGridViewCellEventArgs(0, Linha)})
     End Sub
 
     ''' <summary>MenuSS: the month's lines come from the saved salaries (pay and rates), and Gerar + JFicheiroSS's Gravar write the month's zipped SS file with both workers.</summary>
@@ -151,6 +158,26 @@ Public Class FicheirosTests
         Assert.Equal({"123456789", "987654321"}, doc.Root.Elements("Linha").Select(Function(l) l.Element("NUB").Value).OrderBy(Function(x) x))
     End Sub
 
+    ''' <summary>MenuADSE: a double-clicked line opens JADSE (pt-PT dates, as the program's Sub Main sets); the transfer chosen there is saved with the line and read back.</summary>
+    <Fact>
+    Public Sub ADSE_LinhaComTransferencia()
+        Dim escola = Prepara()
+        Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        Dim ma As New MenuADSE
+        ma.PopulateForm()
+        Dim grelha = CType(ma.Controls.Find("DGListaFicheirosADSE", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOLinhaFicheiroADSE).FK_Pessoal = 95201)
+        grelha.CurrentCell = linha.Cells(0)
+        DuploClique(grelha, linha.Index)
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADSE)().Last()
+        CType(j.Controls.Find("cmbTransferencia", True).Single(), System.Windows.Forms.ComboBox).SelectedValue = 2
+        j.Controls.Find("txtNIPCTransferencia", True).Single().Text = "500000000"
+        j.Controls.Find("txtDataTransferencia", True).Single().Text = "15-05-2097"
+        Clica(j, "BtGravar")
+        Dim l = New ADSEService().DaFicheiroADSE(escola, Ano, Mes, False, "admin", False).FicheiroADSE_Valores.Single(Function(x) x.FK_Pessoal = 95201)
+        Assert.Equal("2 500000000 15-05-2097", String.Join(" ", l.Tipo_Transferencia, l.NIPC_Transferencia, l.Data_Transferencia))
+    End Sub
+
     ''' <summary>MenuCGA: the month's lines from the saved salaries' CGA deductions, and Gerar + JFicheiroCGA's Gravar write the fixed-width CQF200 with the worker's quota.</summary>
     <Fact>
     Public Sub CGA_LinhasDosVencimentosEFicheiro()
@@ -175,6 +202,18 @@ Public Class FicheirosTests
         Assert.StartsWith("21234567Ana Ficheiro", reg(1))
         Assert.Equal("000000200000000000022000000000047500", reg(1).Substring(reg(1).Length - 36))
         Assert.Equal("9000001000000000022000000000000047500", reg(2))
+    End Sub
+
+    ''' <summary>MenuCGA: a double-clicked line of the month opens JCGA with the 1st of the pay month as its effective date.</summary>
+    <Fact>
+    Public Sub CGA_LinhaAbreComDataEfeito()
+        Prepara()
+        Dim mc As New MenuCGA
+        mc.PopulateForm()
+        Dim grelha = CType(mc.Controls.Find("DGFicheirosCGA", True).Single(), System.Windows.Forms.DataGridView)
+        grelha.CurrentCell = grelha.Rows(0).Cells(0)
+        DuploClique(grelha, 0)
+        Assert.Equal("01-05-2097", System.Windows.Forms.Application.OpenForms.OfType(Of JCGA)().Last().Controls.Find("txtDataEfeito", True).Single().Text)
     End Sub
 
     ''' <summary>MenuINSS: the month's lines from the saved salaries' INSS deductions, and Gerar writes NISS+MM+AAAA.txt (UTF-8) with the worker's pay.</summary>

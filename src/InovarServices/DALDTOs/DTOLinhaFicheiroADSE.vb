@@ -13,8 +13,8 @@ Namespace Global.InovarServices.DALDTOs
         Public Property NCGA_Beneficiario As Double
         Public Property NUB_Beneficiario As String = ""
         Public Property AnoMes_Reporte As String = ""
-        Public Property Tipo_Movimento As String = ""
-        Public Property Tipo_Transferencia As String = ""
+        Public Property Tipo_Movimento As Integer
+        Public Property Tipo_Transferencia As Integer
         Public Property NIPC_Transferencia As String = ""
         Public Property Data_Transferencia As String = ""
         Public Property Fonte_Financiamento As String = ""

@@ -12,8 +12,8 @@ Namespace Global.InovarServices.DALDTOsPESSOAL
         Public Property _NCGABeneficiario As String = ""
         Public Property _NUBBeneficiario As String = ""
         Public Property _AnoMesReporte As String = ""
-        Public Property _TipoMovimento As String = ""
-        Public Property _TipoTransferencia As String = ""
+        Public Property _TipoMovimento As Integer
+        Public Property _TipoTransferencia As Integer
         Public Property _NIPCTransferencia As String = ""
         Public Property _DataTransferencia As String = ""
         Public Property _FonteFinanciamento As String = ""

@@ -8,7 +8,7 @@ Namespace Global.InovarServices.Pessoal
 
         Private Shared ReadOnly Valores As String() = {"Remun111_Valor", "Remun123_Valor", "Remun242_Valor", "Remuneracao_Final", "Desconto111_Valor", "Desconto123_Valor", "Desconto242_Valor", "Desconto_Final",
             "Contrib111_Valor", "Contrib123_Valor", "Contrib242_Valor", "Contribuicao_Final", "Remun_Entidade", "Taxa_Beneficiario", "Taxa_Entidade"}
-        Private Shared ReadOnly Textos As String() = {"Nome_Beneficiario", "NIF_Beneficiario", "NUB_Beneficiario", "AnoMes_Reporte", "Tipo_Movimento", "Fonte_Financiamento"}
+        Private Shared ReadOnly Textos As String() = {"Nome_Beneficiario", "NIF_Beneficiario", "NUB_Beneficiario", "AnoMes_Reporte", "Tipo_Movimento", "Tipo_Transferencia", "NIPC_Transferencia", "Data_Transferencia", "Fonte_Financiamento"}
 
         ''' <summary>The saved file of the month; when none is saved, one line per worker with an ADSE deduction in the month's salaries (pay, deduction and employer's contribution split by funding source), saved unless the month is locked.</summary>
         Public Function DaFicheiroADSE(IDEscola As Integer, Ano As Integer, Mes As Integer, Bloqueado As Boolean, LogUtilizador As String, EscolaAngola As Boolean) As DTOFicheiroADSE

@@ -38,7 +38,7 @@ Namespace Global.InovarServices.Pessoal
                 If Not Linhas.TryGetValue(pk, L) Then
                     L = New DTOLinhaFicheiroCGA With {.FK_Pessoal = pk, .FK_Vencimento = CInt(r(1)), .FK_Desconto = CInt(r(2)), .Numero_Processo = VencimentosService.Inteiro(r(3)), .Nome_Beneficiario = VencimentosService.Texto(r(4)),
                         .Numero_CGA = Val(GLOBAL_.UtilService.RetiraLetrasDaString(VencimentosService.Texto(r(5)))), .PK_CodigoSituacaoCGA = CStr(r(6)), .Codigo_Situacao = VencimentosService.Texto(r(7)),
-                        .Designacao_Codigo = VencimentosService.Texto(r(8)), .Numero_Dias = 30, .Horario_Completo = VencimentosService.Numero(r(14)), .Horario_Parcial = VencimentosService.Numero(r(13))}
+                        .Designacao_Codigo = VencimentosService.Texto(r(8)), .Numero_Dias = 30, .Data_Efeito = New Date(Ano, UtilVencimentosService.GetMesNormalDoMesAdicional(Mes), 1).ToString("dd-MM-yyyy"), .Horario_Completo = VencimentosService.Numero(r(14)), .Horario_Parcial = VencimentosService.Numero(r(13))}
                     Linhas.Add(pk, L)
                 End If
                 Dim ff = CStr(r(9)), remun = VencimentosService.Numero(r(10)), quota = VencimentosService.Numero(r(11)), contrib = VencimentosService.Numero(r(12))
