@@ -146,7 +146,7 @@ Public Class FolhasTests
     End Sub
 
     ''' <summary>Two salaries of FF 111 (a CGA and an SS worker) are offered to FF 123 with their employer's share; moving the SS one there
-    ''' charges it to 123 and recalculates FF 111's saved sheet without it.</summary>
+    ''' joins it to the salary the worker has in 123 already and recalculates FF 111's saved sheet without it.</summary>
     <Fact>
     Public Sub MudarFF_VencimentoPassaParaOutraFonte()
         Dim e = Sessao()
@@ -154,7 +154,9 @@ Public Class FolhasTests
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FK_Escola = @e, Ano = @a, Mes = 5 WHERE FK_Escola = @x; DELETE FROM Descontos WHERE Desconto IN ('TSTCGA', 'TSTSS');" &
               "INSERT INTO Descontos (Desconto, Tipo, Taxa, TaxaEntidade) VALUES ('TSTCGA', 4, 11, 23), ('TSTSS', 12, 11, 23.75);" &
               "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 110, 230 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p1 AND v.Ano = @a AND d.Desconto = 'TSTCGA';" &
-              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 55, 118.75 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p2 AND v.Ano = @a AND d.Desconto = 'TSTSS'",
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 55, 118.75 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p2 AND v.Ano = @a AND d.Desconto = 'TSTSS';" &
+              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES (@e, @p2, @a, 5, 123, 191, 1, 20, 0, 20, NOW());" &
+              "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT LAST_INSERT_ID(), Pk_TabelaRubrica, 20 FROM TabelaRubrica WHERE CodigoInterno = 'TSTFOLHA'",
               SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("x", Escola), SQL.Parameter("p1", P1), SQL.Parameter("p2", P2))
         Dim s As New UtilVencimentosFolhas
         s.GravaFolhaVencimentos(e, AnoS, 5, 111, s.DaDadosFolhaVencimentos(e, AnoS, 5, 111, True, False, False, True, ""), "127.0.0.1")
@@ -177,11 +179,26 @@ Public Class FolhasTests
             System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
         End While
         Assert.True(mudou)
-        Assert.Equal(123.0, Valor("SELECT FonteFinanciamento FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a AND TotalAbonos = 500", e))
+        Assert.Equal(520.0, Valor("SELECT SUM(TotalAbonos) FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a AND FK_Pessoal = " & P2 & " AND FonteFinanciamento = 123", e))
+        Assert.Equal(1.0, Valor("SELECT COUNT(*) FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a AND FK_Pessoal = " & P2, e))
         Assert.Equal(1000.0, Valor("SELECT SUM(ValorIliquido) FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 5 AND FonteFinanciamento = 111", e))
-        Assert.Equal(500.0, s.DaDadosFolhaVencimentos(e, AnoS, 5, 123, True, False, False, True, "").Valor_Iliquido)
+        Assert.Equal(520.0, s.DaDadosFolhaVencimentos(e, AnoS, 5, 123, True, False, False, True, "").Valor_Iliquido)
         Assert.Single(New UtilVencimentoFolhasNew().GetVencimentosParaMudarFF(AnoS, 5, 123))
-        Assert.Equal(500.0, CDbl(Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas").Rows(0).Cells(2).Value))
+        Assert.Equal(520.0, CDbl(Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas").Rows(0).Cells(2).Value))
+    End Sub
+
+    ''' <summary>Gravar (G) of MenuFolhas saves the month's sheet with its salaries' deductions and net, and the saved sheet shows them.</summary>
+    <Fact>
+    Public Sub GravarFolha_ComDescontos()
+        Dim e = Sessao()
+        Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FK_Escola = @e, Ano = @a, Mes = 12 WHERE FK_Escola = @x", SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("x", Escola))
+        Dim m = AbreFolhas(e, 12)
+        Clica(m, "btGravar")
+        Assert.Equal(300.0, Valor("SELECT TotalDescontos FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 12", e))
+        Assert.Equal(1200.0, Valor("SELECT ValorLiquido FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 12", e))
+        Dim linha = Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas").Rows(0)
+        Assert.Equal((1500.0, 300.0, 1200.0), (CDbl(linha.Cells(2).Value), CDbl(linha.Cells(3).Value), CDbl(linha.Cells(4).Value)))
     End Sub
 
     ''' <summary>FF 123's employer's CGA sheet is worth 100.00 and 150.00 are asked: 50.00 of activity 190 leave FF 111's employer's sheet for it.

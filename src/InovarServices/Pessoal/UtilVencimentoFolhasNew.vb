@@ -29,7 +29,17 @@ Namespace Global.InovarServices.Pessoal
                 Dim ps = {SQL.Parameter("v", Vencimentos(i)), SQL.Parameter("ff", FFNova)}
                 Dim antiga = VencimentosService.Inteiro(SQL.Q(SQL.BdItem.Pessoal, "SELECT FonteFinanciamento FROM Vencimentos WHERE PK_Vencimento = @v", ps).AsEnumerable().Select(Function(r) r(0)).FirstOrDefault())
                 If Not FFs.Contains(antiga) Then FFs.Add(antiga)
-                SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FonteFinanciamento = @ff, DataAlteracao = NOW() WHERE PK_Vencimento = @v", ps)
+                ' A person with a salary of the month in FFNova already: this one's allowances, deductions and totals join it.
+                Dim alvo = SQL.Q(SQL.BdItem.Pessoal, "SELECT n.PK_Vencimento FROM Vencimentos v JOIN Vencimentos n ON n.FK_Escola = v.FK_Escola AND n.FK_Pessoal = v.FK_Pessoal AND n.Ano = v.Ano AND n.Mes = v.Mes " &
+                                 "WHERE v.PK_Vencimento = @v AND n.FonteFinanciamento = @ff", ps)
+                If alvo.Rows.Count = 0 Then
+                    SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FonteFinanciamento = @ff, DataAlteracao = NOW() WHERE PK_Vencimento = @v", ps)
+                Else
+                    SQL.X(SQL.BdItem.Pessoal, "UPDATE VencimentosAbonos SET FK_Vencimento = @n WHERE FK_Vencimento = @v; UPDATE VencimentosDescontos SET FK_Vencimento = @n WHERE FK_Vencimento = @v; " &
+                          "UPDATE Vencimentos n JOIN Vencimentos v ON v.PK_Vencimento = @v SET n.TotalAbonos = n.TotalAbonos + v.TotalAbonos, n.TotalDescontos = n.TotalDescontos + v.TotalDescontos, " &
+                          "n.TotalReceber = n.TotalReceber + v.TotalReceber, n.DataAlteracao = NOW() WHERE n.PK_Vencimento = @n; DELETE FROM Vencimentos WHERE PK_Vencimento = @v",
+                          SQL.Parameter("v", Vencimentos(i)), SQL.Parameter("n", alvo.Rows(0)(0)))
+                End If
                 Progresso.ReportProgress(i + 1, "Vencimentos", "Mudar FF")
             Next
             Dim folhas As New UtilVencimentosFolhas
