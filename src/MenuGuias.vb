@@ -82,7 +82,7 @@ Public Class MenuGuias
             dtFF.Rows.Add(ff, ff)
         Next
         Gui.FillCombo(cmbFF, dtFF, "Valor", "ID")
-        cmbFF.SelectedValue = InovarServices.GLOBAL_.FFService.GetFF_111(Ano, "")
+        cmbFF.SelectedValue = CInt(InovarServices.GLOBAL_.FFService.GetFF_111(Ano, ""))
     End Sub
 
     ''' <summary>Lists the slips of the chosen month and funding source, and passes the month to the slips' report.</summary>
@@ -113,7 +113,7 @@ Public Class MenuGuias
     Private Sub AbreGuia(Guia As DTOGuiaDescontoVencimento)
         If cmbFF.SelectedItem Is Nothing Then Exit Sub
         Dim J As New JGuias With {.AnoGuia = CInt(cmbAno.SelectedValue), .MesGuia = CInt(cmbMes.SelectedValue), .FonteFinanc = CInt(cmbFF.SelectedValue),
-                                  .LinhaGuiaVencimento = Guia, .listaGuias = ListaGuias}
+                                  .LinhaGuiaVencimento = Guia, .listaGuias = ListaGuias, .NovaGuia = (Guia.PK_GuiaDescontoVencimento = 0)}
         AddHandler J.GravouDados, AddressOf GravouGuias
         J.PopulateForm(ServicoUtilVenc.VerificaAnoMesBloqueado(UserHelper.IDDaEscola, CInt(cmbAno.SelectedValue), CInt(cmbMes.SelectedValue)))
         J.ShowDialog()

@@ -9,6 +9,14 @@ Imports UglyToad.PdfPig
 ''' <summary>The deduction slips button PE36 of the payroll bar, from its button through the chooser to the file in the downloads folder.</summary>
 <Collection("Sessao")>
 Public Class GuiasTests
+    Implements IDisposable
+
+    Private ReadOnly Cultura As System.Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    ''' <summary>The test runner's culture back.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = Cultura
+    End Sub
 
     Private Shared Function Campo(Of T)(ecra As Object, nome As String) As T
         Return DirectCast(ecra.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(ecra), T)
@@ -52,6 +60,52 @@ Public Class GuiasTests
             Assert.Contains("Rita" & marca, texto)
             Assert.Contains("12.34", texto.Replace(",", "."))
         End Using
+    End Sub
+
+    ''' <summary>Vencimentos » Guias as the signed-in administrator sees it on June 2033, with the culture the program's Sub Main sets (pt-PT dates).</summary>
+    Private Shared Function AbreGuias() As MenuGuias
+        HttpContext.Current = Programa.CriaContexto()
+        Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
+        Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        Call New InovarServices.Pessoal.UtilVencimentosService().GravaMesActivoVencimento(UserHelper.IDDaEscola, 2033, 6)
+        UserHelper.VencimentosAnoActivo = 2033 : UserHelper.VencimentosMesActivo = 6
+        Dim m As New MenuGuias
+        m.PopulateForm()
+        Return m
+    End Function
+
+    ''' <summary>Nova Guia opens JGuias with the deduction and the date to choose; its Gravar saves the month's slip.</summary>
+    <Fact>
+    Public Sub NovaGuia_Gravada()
+        Clica(AbreGuias(), "btNovaGuia")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JGuias)().Last()
+        Dim desconto = Campo(Of System.Windows.Forms.ComboBox)(j, "cmbDescontos"), data = Campo(Of System.Windows.Forms.Control)(j, "msktxtDataGuia")
+        Assert.True(desconto.Enabled AndAlso data.Enabled)
+        desconto.SelectedValue = 4
+        data.Text = New Date(j.AnoGuia, j.MesGuia, 15).ToString("dd-MM-yyyy")
+        For Each c In {"txt111D", "txtValorFF111", "txtValor"} : Campo(Of System.Windows.Forms.Control)(j, c).Text = "12,5" : Next
+        Dim numero = CInt(Campo(Of System.Windows.Forms.Control)(j, "txtNumeroGuia").Text)
+        Clica(j, "BtGravar")
+        Assert.Equal(12.5, CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT Valor FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = @a AND Mes = @m AND FonteFinanciamento = @ff AND NumeroGuia = @n AND FK_Desconto = 4",
+            SQL.Parameter("e", UserHelper.IDDaEscola), SQL.Parameter("a", j.AnoGuia), SQL.Parameter("m", j.MesGuia), SQL.Parameter("ff", j.FonteFinanc), SQL.Parameter("n", numero)).Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Procurar Guia finds a slip by its number (Enter) and shows its year; Corrigir and Gravar keep that year.</summary>
+    <Fact>
+    Public Sub ProcurarGuia_CorrigeComOAno()
+        Dim m = AbreGuias()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM GuiasDescontoVencimento WHERE NumeroGuia = 9427; INSERT INTO GuiasDescontoVencimento (Fk_Escola, Ano, Mes, FonteFinanciamento, FK_Desconto, NumeroGuia, Descricao, DataGuia, Valor, Utilizador) " &
+              "VALUES (1, 2031, 3, 111, 4, 9427, 'CGA', '2031-03-10', 5, 'admin')")
+        Clica(m, "btProcurarGuias")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JProcurarGuias)().Last()
+        Dim procurar = Campo(Of System.Windows.Forms.Control)(j, "txtProcurar")
+        procurar.Text = "9427"
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(procurar, {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        Dim linha = Campo(Of System.Windows.Forms.DataGridView)(j, "DGDescricaoGuias").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single()
+        Assert.Equal("2031", CStr(linha.Cells(Campo(Of System.Windows.Forms.DataGridViewColumn)(j, "dgtAno").Index).Value))
+        linha.Cells(Campo(Of System.Windows.Forms.DataGridViewColumn)(j, "dgtCorrigir").Index).Value = True
+        Clica(j, "BtGravar")
+        Assert.Equal(2031, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT Ano FROM GuiasDescontoVencimento WHERE NumeroGuia = 9427").Rows(0)(0)))
     End Sub
 
 End Class

@@ -18,7 +18,7 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Valor_Guia As Double
         Public Property _FKPessoalDesconto As Integer
         Public Property _TipoRendimentoIRS As String = ""
-        Public Property _GuiaExportadaIGEFENoMes As Boolean
+        Public Property _GuiaExportadaIGEFENoMes As Integer
         Public Property _EmailEntidadeGuia As String = ""
         Public Property _FF111Valor As Double
         Public Property _FF111ValorD As Double

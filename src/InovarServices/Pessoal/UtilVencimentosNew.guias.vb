@@ -4,9 +4,13 @@ Namespace Global.InovarServices.Pessoal
 
     Partial Public Class UtilVencimentosNew
 
-        ''' <summary>Every deduction slip with a number (any school, year and funding source).</summary>
+        ''' <summary>Every deduction slip with a number (any school, year and funding source), its year in _GuiaExportadaIGEFENoMes, where JProcurarGuias shows and corrects it.</summary>
         Public Function FindGuiaPorNumero(Numero As Integer) As List(Of DALDTOs.DTOGuiaDescontoVencimento)
-            Return UtilVencimentosFolhas.Guias("g.NumeroGuia = @numero", SQL.Parameter("numero", Numero))
+            Dim L = UtilVencimentosFolhas.Guias("g.NumeroGuia = @numero", SQL.Parameter("numero", Numero))
+            For Each g In L
+                g._GuiaExportadaIGEFENoMes = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT Ano FROM GuiasDescontoVencimento WHERE PK_GuiaDescontoVencimento = @pk", SQL.Parameter("pk", g.PK_GuiaDescontoVencimento)).Rows(0)(0))
+            Next
+            Return L
         End Function
 
         ''' <summary>Moves a slip to another year and slip date.</summary>
