@@ -300,23 +300,22 @@ Partial Public Class MenuBanco
         Tabela.Columns.Add("Valor", GetType(String))
         ' ID 0 is the "<Todas>" entry, which is selected once the combo is filled.
         Tabela.Rows.Add(0, "<Todas>")
-        ' Positive keys are listed as they are; a non-positive key contributes only the part of
-        ' its value before the first "/", e.g. "123/4" adds ID 123 shown as "123".
+        ' Positive keys are listed as they are; a non-positive key contributes each source of
+        ' its value, e.g. "111/123" adds IDs 111 and 123.
         For Each Ff As Integer In DictFF.Keys
             If Ff > 0 Then
                 Tabela.Rows.Add(Ff, DictFF(Ff))
             Else
-                Dim temp() As String = Split(DictFF(Ff), "/")
-                If temp.Length > 1 Then
-                    ' A prefix is added only when no positive key already has it and no earlier
-                    ' non-positive key added it, so every ID appears once. Values with no "/" are
-                    ' skipped, and a non-numeric prefix makes CInt throw.
-                    If Not DictFF.ContainsKey(CInt(temp(0))) Then
-                        If Tabela.Select("ID = " & CInt(temp(0)) & "").Length = 0 Then
-                            Tabela.Rows.Add(CInt(temp(0)), temp(0))
+                For Each temp As String In Split(DictFF(Ff), "/")
+                    ' A source is added only when no positive key already has it and no earlier
+                    ' non-positive key added it, so every ID appears once. A non-numeric source
+                    ' makes CInt throw.
+                    If Not DictFF.ContainsKey(CInt(temp)) Then
+                        If Tabela.Select("ID = " & CInt(temp) & "").Length = 0 Then
+                            Tabela.Rows.Add(CInt(temp), temp)
                         End If
                     End If
-                End If
+                Next
             End If
         Next
         Tabela.AcceptChanges()
