@@ -309,3 +309,30 @@ INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Desi
   (9, '01.01.03', 'Doença', 'D190', 4, 0, 1),
   (10, '01.01.04', 'Doença', 'ND260', 4, 0, 0)
 ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `TipoAbono` = VALUES(`TipoAbono`), `Docente` = VALUES(`Docente`);
+
+-- The rubrics the subsidy and termination editors look up by fixed code (TabVencimento.7): holiday (TipoAbono 3)
+-- and Christmas (34) subsidies and their earlier-years rubrics, termination pay (8); and one rubric each for
+-- overtime (5, JHorasExtraordinarias) and the generic allowance (31, JAbonosGenericos). No screen fills TabelaRubrica.
+INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Designacao`, `CodigoInterno`, `TipoAbono`, `Retroactivo`, `Docente`) VALUES
+  (11, '01.01.14', 'Subsídio de Férias', 'D930', 3, 0, 1), (12, '01.01.14', 'Subsídio de Férias (Anos Anteriores)', 'D630', 3, 1, 1),
+  (13, '01.01.14', 'Subsídio de Natal', 'D950', 34, 0, 1), (14, '01.01.14', 'Subsídio de Natal (Anos Anteriores)', 'D180', 34, 1, 1),
+  (15, '01.01.14', 'Subsídio de Férias', 'ND1050', 3, 0, 0), (16, '01.01.14', 'Subsídio de Férias (Anos Anteriores)', 'ND730', 3, 1, 0),
+  (17, '01.01.14', 'Subsídio de Natal', 'ND1070', 34, 0, 0), (18, '01.01.14', 'Subsídio de Natal (Anos Anteriores)', 'ND220', 34, 1, 0),
+  (19, '01.01.14', 'Férias não gozadas (cessação)', 'D230', 8, 0, 1), (20, '01.01.14', 'Férias não gozadas (Anos Anteriores)', 'D240', 8, 1, 1),
+  (21, '01.01.14', 'Compensação por caducidade', 'D730', 8, 0, 1), (22, '01.01.14', 'Compensação por caducidade (Anos Anteriores)', 'D840', 8, 1, 1),
+  (23, '01.01.14', 'Indemnização por rescisão', 'D460', 8, 0, 1),
+  (24, '01.01.14', 'Férias não gozadas (cessação)', 'ND340', 8, 0, 0), (25, '01.01.14', 'Férias não gozadas (Anos Anteriores)', 'ND350', 8, 1, 0),
+  (26, '01.01.14', 'Compensação por caducidade', 'ND800', 8, 0, 0), (27, '01.01.14', 'Compensação por caducidade (Anos Anteriores)', 'ND1000', 8, 1, 0),
+  (28, '01.01.14', 'Indemnização por rescisão', 'ND660', 8, 0, 0),
+  (29, '01.02.02', 'Horas Extraordinárias', 'D300', 5, 0, NULL), (30, '01.02.14', 'Abono Genérico', 'D900', 31, 0, NULL)
+ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `TipoAbono` = VALUES(`TipoAbono`), `Retroactivo` = VALUES(`Retroactivo`), `Docente` = VALUES(`Docente`);
+
+-- The monthly pay of each pay position from 2025 (TabelaIndices, read by the salary computation; no screen fills
+-- it): the teaching career's indices (Escaloes) and the contracted teachers' 126 and 151 at 11 EUR an index
+-- point, the non-teaching levels 1 to 20. The school corrects them to the year's legal tables.
+INSERT IGNORE INTO `TabelaIndices` (`Ano`, `Docente`, `Indice`, `Valor`) VALUES
+  (2025, 1, 126, 1386), (2025, 1, 151, 1661), (2025, 1, 167, 1837), (2025, 1, 188, 2068), (2025, 1, 205, 2255), (2025, 1, 218, 2398),
+  (2025, 1, 235, 2585), (2025, 1, 245, 2695), (2025, 1, 272, 2992), (2025, 1, 299, 3289), (2025, 1, 340, 3740), (2025, 1, 370, 4070),
+  (2025, 0, 1, 870), (2025, 0, 2, 905), (2025, 0, 3, 940), (2025, 0, 4, 975), (2025, 0, 5, 1010), (2025, 0, 6, 1045), (2025, 0, 7, 1080),
+  (2025, 0, 8, 1130), (2025, 0, 9, 1180), (2025, 0, 10, 1230), (2025, 0, 11, 1300), (2025, 0, 12, 1370), (2025, 0, 13, 1440),
+  (2025, 0, 14, 1510), (2025, 0, 15, 1600), (2025, 0, 16, 1700), (2025, 0, 17, 1800), (2025, 0, 18, 1950), (2025, 0, 19, 2100), (2025, 0, 20, 2250);

@@ -1,7 +1,7 @@
 Imports InovarServices.DALDTOs
 Imports InovarServices.GLOBAL_
 
-''' <summary>Edits the IRS withheld from a salary. A changed value is kept as typed; otherwise a changed rate gives taxable pay x rate, and changed taxable pay or dependents give the withholding of the year's IRS table.</summary>
+''' <summary>Edits the IRS withheld from a salary. A changed value is kept as typed, its rate on the taxable pay beside it; otherwise a changed rate gives taxable pay x rate, and changed taxable pay or dependents give the withholding of the year's IRS table.</summary>
 Public Class JDescontosIRS
     Inherits InovarMais.Core.Web.FormBase
 
@@ -63,6 +63,7 @@ Public Class JDescontosIRS
         If IsNumeric(txtTaxa.Text) Then DTODescIRS.Taxa = UtilService.Arredonda(CDbl(txtTaxa.Text) / 100, 5)
         If IsNumeric(txtValor.Text) Then DTODescIRS.Valor_Desconto = UtilService.Arredonda(CDbl(txtValor.Text), 2)
         If Not txtValor.Text = CStr(ValorInicial) Then
+            DTODescIRS.Taxa = If(DTODescIRS.Tributavel = 0, 0, UtilService.Arredonda(DTODescIRS.Valor_Desconto / DTODescIRS.Tributavel, 5))
         ElseIf Not txtTaxa.Text = CStr(TaxaInicial) Then
             DTODescIRS.Valor_Desconto = UtilService.Arredonda(DTODescIRS.Tributavel * DTODescIRS.Taxa, 2)
         ElseIf Not (DTODescIRS.Tributavel = TributavelInicial AndAlso DTODescIRS.Dependentes = DependentesInicial) Then

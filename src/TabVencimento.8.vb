@@ -82,6 +82,8 @@ Partial Public Class TabVencimento
                     DTOTEMP = ServicoVencimento.CalculaDesconto_ADSE(VencDadosFunc.PK_Vencimento, cmbAno.SelectedValue, cmbMes.SelectedValue, UserHelper.IDDaEscola, FK_Pessoal, VencAbonos, VencGeral, DTO.Tipo_Desconto, False)
 
                     DTO.Valor_Desconto = DTOTEMP.Valor_Desconto
+                    DTO._ValorIncidenciaDesconto = DTOTEMP._ValorIncidenciaDesconto
+                    DTO._ValorDescontoDaEntidade = DTOTEMP._ValorDescontoDaEntidade
                     DTO.DTO_DescADSE = DTOTEMP.DTO_DescADSE
 
                     R.Cells(1).Value = DTOTEMP.Valor_Desconto
@@ -91,6 +93,8 @@ Partial Public Class TabVencimento
                     DTOTEMP = ServicoVencimento.CalculaDesconto_CGA(UserHelper.IDDaEscola, FK_Pessoal, cmbAno.SelectedValue, cmbMes.SelectedValue, VencDadosFunc.PK_Vencimento, VencAbonos, VencGeral, UserHelper.EscolaMultiMoeda)
 
                     DTO.Valor_Desconto = DTOTEMP.Valor_Desconto
+                    DTO._ValorIncidenciaDesconto = DTOTEMP._ValorIncidenciaDesconto
+                    DTO._ValorDescontoDaEntidade = DTOTEMP._ValorDescontoDaEntidade
                     DTO.DTO_DescCGA = DTOTEMP.DTO_DescCGA
                     R.Cells(1).Value = DTOTEMP.Valor_Desconto
                     R.Tag = DTO
@@ -111,6 +115,7 @@ Partial Public Class TabVencimento
                     DTO.Valor_Desconto = DTOTEMP.Valor_Desconto
                     DTO.TaxaIRS_Retroactivo = DTOTEMP.TaxaIRS_Retroactivo
                     DTO.TaxaIRS_Vencimento = DTOTEMP.TaxaIRS_Vencimento
+                    DTO._ValorIncidenciaDesconto = DTOTEMP._ValorIncidenciaDesconto
                     DTO.DTO_DescIRS = DTOTEMP.DTO_DescIRS
 
                     R.Cells(1).Value = DTOTEMP.Valor_Desconto
@@ -134,6 +139,8 @@ Partial Public Class TabVencimento
                     DTOTEMP = ServicoVencimento.CalculaDesconto_SS(UserHelper.IDDaEscola, FK_Pessoal, VencDadosFunc.PK_Vencimento, cmbAno.SelectedValue, cmbMes.SelectedValue, VencAbonos, VencSFN, VencRubricaPrincipal, VencParentalidade, VencCessFuncoes, VencGeral, VencDadosFunc.Vencimento_Horario, HorarioCompleto, txtVencimento.Text, Me.PessoalDocente)
 
                     DTO.Valor_Desconto = DTOTEMP.Valor_Desconto
+                    DTO._ValorIncidenciaDesconto = DTOTEMP._ValorIncidenciaDesconto
+                    DTO._ValorDescontoDaEntidade = DTOTEMP._ValorDescontoDaEntidade
                     DTO.DTO_DescSS = DTOTEMP.DTO_DescSS
 
                     R.Cells(1).Value = DTOTEMP.Valor_Desconto

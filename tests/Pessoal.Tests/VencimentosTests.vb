@@ -466,4 +466,138 @@ Public Class VencimentosTests
         Assert.Equal(1869.0, lido.Vencimentos_DadosFunc.Total_Receber)
     End Sub
 
+    ''' <summary>TabVencimento of the person, opened on March 2026 as TabAbonos opens it.</summary>
+    Private Shared Function AbreVencimento(P As Integer) As TabVencimento
+        Dim tv As New TabVencimento With {.FK_Pessoal = P, .PessoalDocente = True, .HorarioRegBioFF111 = 22}
+        tv.PreencheComboAnos()
+        tv.PopulateForm(2026, 3)
+        Return tv
+    End Function
+
+    Private Shared Sub Clica(c As System.Windows.Forms.Control, Optional Evento As String = "OnClick")
+        GetType(System.Windows.Forms.Control).GetMethod(Evento, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>"+" of the allowances: the rubric of that key picked in JListaAbonos; then its line is double-clicked and its editor returned.</summary>
+    Private Shared Function AcrescentaEAbre(Of T As System.Windows.Forms.Form)(tv As TabVencimento, Rubrica As Integer) As T
+        Clica(tv.Controls.Find("btNovoAbono", True).Single())
+        Dim lista = System.Windows.Forms.Application.OpenForms.OfType(Of JListaAbonos)().Last()
+        Dim rubricas = CType(lista.Controls.Find("LboxAbonos", True).Single(), System.Windows.Forms.ListBox)
+        rubricas.ClearSelected()
+        rubricas.SelectedIndex = rubricas.Items.Cast(Of DataRowView)().ToList().FindIndex(Function(r) CInt(r("ID")) = Rubrica)
+        Clica(rubricas, "OnDoubleClick")
+        Return AbreLinha(Of T)(tv, Rubrica)
+    End Function
+
+    Private Shared Function AbreLinha(Of T As System.Windows.Forms.Form)(tv As TabVencimento, Rubrica As Integer) As T
+        Dim g = CType(tv.Controls.Find("DGAbonos", True).Single(), System.Windows.Forms.DataGridView)
+        DuploClique(g, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CType(r.Tag, DTOVencimentoAbono).FK_Abono = Rubrica))
+        Return System.Windows.Forms.Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function Campo(c As System.Windows.Forms.Control, Nome As String) As System.Windows.Forms.Control
+        Return c.Controls.Find(Nome, True).Single()
+    End Function
+
+    ''' <summary>A saved salary reopened: the base, meal, bonus and IRS editors open on its figures, and a Gravar without changes keeps them.</summary>
+    <Fact>
+    Public Sub Editores_AbremNoVencimentoGravado()
+        Const P As Integer = 95207
+        Dim escola = Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5)", SQL.Parameter("p", P))
+        Dim v = New VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False)
+        v.Vencimentos_Abonos.Single(Function(a) a.Codigo_Abono = "D110").Valor_Abono = 150
+        v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.FK_Abono = 5, .Tipo_Abono = VencimentoDTO.TipoAbono.Subsidio_Refeicao, .Valor_Abono = 120})
+        Call New VencimentosService().RecalculaDescontos(v)
+        Dim irs = v.Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 5)
+        irs.DTO_DescIRS = New DTOVencimentoDescontoIRS With {.Tributavel = 2150, .Taxa = 0.1, .Valor_Desconto = 215}
+        irs.Valor_Desconto = 215
+        VencimentosService.ActualizaTotais(v)
+        Call New VencimentosService().GravaVencimento(v, escola, 2026, 3, 111, 190, "admin", "")
+        Dim tv = AbreVencimento(P)
+        Dim total = Function() tv.Controls.Find("txtTotalReceber", True).Single().Text
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(2270 - 215 - 236.5), total())
+        Dim jb = AbreLinha(Of JVencimentoBase)(tv, 1)
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(2000), Campo(jb, "txtValorProcessar").Text)
+        Clica(Campo(jb, "CmdGravar"))
+        Dim jr = AbreLinha(Of JSubsidioRefeicao)(tv, 5)
+        Assert.Equal("120", Campo(jr, "txtValorTotalDias").Text)
+        Clica(Campo(jr, "CmdGravar"))
+        Dim jg = AbreLinha(Of JGratificacoesSuplementos)(tv, 7)
+        Assert.Equal("150", jg.Controls.OfType(Of TextBoxComVirgula)().First().Text)
+        Clica(jg.Controls.OfType(Of System.Windows.Forms.Button)().Single())
+        Dim g = CType(tv.Controls.Find("DGDescontos", True).Single(), System.Windows.Forms.DataGridView)
+        DuploClique(g, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOVencimentoDesconto).Tipo_Desconto = 5))
+        Dim ji = System.Windows.Forms.Application.OpenForms.OfType(Of JDescontosIRS_New)().Last()
+        Assert.Equal({"2150", "0", "10", "215"}, ji.Controls.OfType(Of TextBoxComVirgula)().Select(Function(c) c.Text))
+        Clica(ji.Controls.OfType(Of System.Windows.Forms.Button)().Single())
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(2270 - 215 - 236.5), total())
+    End Sub
+
+    ''' <summary>A rubric the holiday/Christmas subsidy editor creates: the Christmas subsidy typed there enters the salary's total with its value (D950, shipped in db/).</summary>
+    <Fact>
+    Public Sub Editor_SubsidioNatalCriaLinhaComValor()
+        EditorDaRubrica(Of JSubsidioFerias_Natal_Apos2022)(95208, 11, "txtTotal_N2013", 900, "D950", 2900 - 319)
+    End Sub
+
+    ''' <summary>The termination editor (JIndemnizacaoPorCessacaoFuncoes) on the shipped rubrics: a termination payment typed there gives its line (D460) and enters the total.</summary>
+    <Fact>
+    Public Sub Editor_CessacaoPelasRubricasDaBase()
+        EditorDaRubrica(Of JIndemnizacaoPorCessacaoFuncoes)(95209, 19, "txtRescisaoTotal", 500, "D460", 2500 - 275)
+    End Sub
+
+    ''' <summary>The rubric added with "+" opened in its editor: the value typed in the box named and saved gives the line of that code and the salary's net pay (SS 11 %).</summary>
+    Private Shared Sub EditorDaRubrica(Of T As System.Windows.Forms.Form)(P As Integer, Rubrica As Integer, Caixa As String, Valor As Double, Codigo As String, Receber As Double)
+        Entra(P)
+        Dim tv = AbreVencimento(P)
+        Dim j = AcrescentaEAbre(Of T)(tv, Rubrica)
+        Campo(j, Caixa).Text = CStr(Valor)
+        Clica(Campo(j, "CmdGravar"))
+        Dim g = CType(tv.Controls.Find("DGAbonos", True).Single(), System.Windows.Forms.DataGridView)
+        Assert.Equal(Valor, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOVencimentoAbono)).Single(Function(a) a.Codigo_Abono = Codigo).Valor_Abono)
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(Receber), tv.Controls.Find("txtTotalReceber", True).Single().Text)
+    End Sub
+
+    ''' <summary>Recomputed deductions keep their incidence and employer share with the value (base 1000 in JVencimentoBase), and the IRS line saved has the rate and taxable pay of its editor.</summary>
+    <Fact>
+    Public Sub Descontos_GravamIncidenciaEntidadeETaxa()
+        Const P As Integer = 95210
+        Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5)", SQL.Parameter("p", P))
+        Dim tv = AbreVencimento(P)
+        Dim jb = AbreLinha(Of JVencimentoBase)(tv, 1)
+        Campo(jb, "txtValorProcessar").Text = "1000"
+        Clica(Campo(jb, "CmdGravar"))
+        Dim g = CType(tv.Controls.Find("DGDescontos", True).Single(), System.Windows.Forms.DataGridView)
+        DuploClique(g, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOVencimentoDesconto).Tipo_Desconto = 5))
+        Dim ji = System.Windows.Forms.Application.OpenForms.OfType(Of JDescontosIRS_New)().Last()
+        ji.Controls.OfType(Of TextBoxComVirgula)().ToList()(2).Text = "18"
+        Clica(ji.Controls.OfType(Of System.Windows.Forms.Button)().Single())
+        CType(tv.Controls.Find("btnGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT d.FK_Desconto, d.Valor, d.Incidencia, d.ValorEntidade, d.Taxa FROM VencimentosDescontos d JOIN Vencimentos v ON v.PK_Vencimento = d.FK_Vencimento WHERE v.FK_Pessoal = @p ORDER BY d.FK_Desconto", SQL.Parameter("p", P))
+        Assert.Equal("5:180:1000:0:0.18,12:110:1000:237.5:0", String.Join(",", linhas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(":", r.ItemArray.Select(Function(x) CDbl(x).ToString(System.Globalization.CultureInfo.InvariantCulture))))))
+    End Sub
+
+    ''' <summary>Overtime (JHorasExtraordinarias) on the year's coefficients of Tabelas Gerais: 4 first hours by day at 1.25 the hourly pay enter the total.</summary>
+    <Fact>
+    Public Sub Editor_HorasExtraPeloCoeficiente()
+        Const P As Integer = 95211
+        Dim escola = Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO TabelaDadosGeraisVencimentos (Fk_Escola, Ano, CoefD_1Diurno) VALUES (@e, 2026, 1.25) ON DUPLICATE KEY UPDATE CoefD_1Diurno = 1.25", SQL.Parameter("e", escola))
+        Dim tv = AbreVencimento(P)
+        Dim j = AcrescentaEAbre(Of JHorasExtraordinarias)(tv, 29)
+        Assert.Equal("1.25", Campo(j, "txtCoeficiente1Hora_Diurno").Text.Replace(",", "."))
+        Campo(j, "txtNumHoras_1Hora_Diurno").Text = "4"
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Campo(j, "txtNumHoras_1Hora_Diurno"), {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        Clica(Campo(j, "CmdGravar"))
+        Dim horas = Math.Round(2000 * 12 / (52 * 22.0), 2) * 1.25 * 4
+        Assert.Equal(Utils.FormatarTexto2CasaDecimais(2000 + horas - Math.Round((2000 + horas) * 0.11, 2)), tv.Controls.Find("txtTotalReceber", True).Single().Text)
+    End Sub
+
+    ''' <summary>The generic allowance added with "+" opens JAbonosGenericos on a double-click; its value enters the total.</summary>
+    <Fact>
+    Public Sub Editor_AbonoGenericoAbre()
+        EditorDaRubrica(Of JAbonosGenericos)(95212, 30, "txtValor", 50, "D900", 2050 - 225.5)
+    End Sub
+
 End Class

@@ -20,10 +20,10 @@ Namespace Global.InovarServices.DALDTOs
         End Sub
 
         Public Sub New(PK_VencimentoAbonos As Integer, FK_Vencimento As Integer, FK_Abono As Integer, Classificacao_Economica As String, Nome_Abono As String, Codigo_Abono As String,
-                       Tipo_Abono As Integer, Abono_Retroactivo As Boolean, Valor_Abono As Double, Valor_AntesReducaoSalarial As Double, ValorMultiMoeda As Double)
+                       Tipo_Abono As Integer, Abono_Retroactivo As Boolean, Mes_Retroactivo As Integer, Valor_Abono As Double, ValorMultiMoeda As Double)
             Me.PK_VencimentoAbonos = PK_VencimentoAbonos : Me.FK_Vencimento = FK_Vencimento : Me.FK_Abono = FK_Abono : Me.Classificacao_Economica = Classificacao_Economica
             Me.Nome_Abono = Nome_Abono : Me.Codigo_Abono = Codigo_Abono : Me.Tipo_Abono = Tipo_Abono : Me.Abono_Retroactivo = Abono_Retroactivo
-            Me.Valor_Abono = Valor_Abono : Me.Valor_AntesReducaoSalarial = Valor_AntesReducaoSalarial : _ValorMultiMoeda = ValorMultiMoeda
+            Me.Mes_Retroactivo = Mes_Retroactivo : Me.Valor_Abono = Valor_Abono : _ValorMultiMoeda = ValorMultiMoeda
         End Sub
 
     End Class

@@ -17,6 +17,7 @@ Namespace Global.InovarServices.Pessoal
         Public Const TipoDescontoCGA As Integer = 4
         Public Const TipoDescontoIRS As Integer = 5
         Public Const TipoDescontoSS As Integer = 12
+        Public Const TipoDescontoIRSSuplementar As Integer = 555
 
 #Region "Salary"
 
@@ -35,7 +36,7 @@ Namespace Global.InovarServices.Pessoal
             If pk <= 0 Then pk = New UtilVencimentosService().DaPKVencimento(IDEscola, FK_Pessoal, Ano, Mes, FonteFinanc)
             If pk > 0 AndAlso HorarioParaRecalculo < 0 Then
                 Dim gravado = LeVencimentoGravado(pk)
-                If gravado IsNot Nothing Then Return AcrescentaRubricas(gravado)
+                If gravado IsNot Nothing Then Return AcrescentaRubricas(gravado, IDEscola)
             End If
             Dim v = CalculaVencimento(FK_Pessoal, Ano, Mes, FonteFinanc, HorarioParaRecalculo, Actividade, IDEscola)
             If pk > 0 Then
@@ -45,17 +46,29 @@ Namespace Global.InovarServices.Pessoal
                     CarregaCarimbos(v.Vencimentos_DadosFunc, h.Rows(0))
                 End If
             End If
-            Return AcrescentaRubricas(v)
+            Return AcrescentaRubricas(v, IDEscola)
         End Function
 
         ''' <summary>
         ''' The other rubrics of the table (the base pay and meal allowance aside, which the salary
         ''' computes) at 0, so that JListaAbonos offers them; the grid shows a rubric once it has a
-        ''' value, and a save keeps only those.
+        ''' value, and a save keeps only those. Beside them, what the overtime and generic allowance
+        ''' editors read: the year's overtime coefficients (TabGerais) and the generic allowance
+        ''' (entry "46", as TabVencimento asks for it).
         ''' </summary>
-        Private Function AcrescentaRubricas(v As DTOVencimento) As DTOVencimento
+        Private Function AcrescentaRubricas(v As DTOVencimento, IDEscola As Integer) As DTOVencimento
             Dim p = SQL.Q(SQL.BdItem.Pessoal, "SELECT Docente FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", v.Vencimentos_DadosFunc.FK_Pessoal))
             Dim docente = p.Rows.Count = 1 AndAlso EDocente(p.Rows(0)(0))
+            Dim g = New TabelasGeraisService().DaValoresTabelaGeralVencimentos(IDEscola, v.Vencimentos_DadosFunc.Ano_Vencimento)
+            With v.Vencimento_HorasExtra
+                If .Coef1_D = 0 Then .Coef1_D = If(docente, g.CoefD_1Diurno, g.CoefND_1Diurno) : .Coef1_DR = .Coef1_D
+                If .Coef2_D = 0 Then .Coef2_D = If(docente, g.CoefD_2Diurno, g.CoefND_2Diurno) : .Coef2_DR = .Coef2_D
+                If .Coef1_N = 0 Then .Coef1_N = If(docente, g.CoefD_1Nocturno, g.CoefND_1Nocturno) : .Coef1_NR = .Coef1_N
+                If .Coef2_N = 0 Then .Coef2_N = If(docente, g.CoefD_2Nocturno, g.CoefND_2Nocturno) : .Coef2_NR = .Coef2_N
+            End With
+            If Not v._VencimentoAbonosGenericos.ContainsKey("46") Then
+                v._VencimentoAbonosGenericos("46") = New DTOVencAbonoGenerico With {._ValorFixo = Soma(v, VencimentoDTO.TipoAbono.Generico, False), ._ValorFixoR = Soma(v, VencimentoDTO.TipoAbono.Generico, True)}
+            End If
             For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM TabelaRubrica WHERE TipoAbono NOT IN (1, 2) AND (Docente = @doc OR Docente IS NULL) ORDER BY Pk_TabelaRubrica",
                                            SQL.Parameter("doc", docente)).Rows
                 If v.Vencimentos_Abonos.Exists(Function(a) a.FK_Abono = CInt(r("Pk_TabelaRubrica"))) Then Continue For
@@ -167,6 +180,8 @@ Namespace Global.InovarServices.Pessoal
                         n = CalculaDesconto_CGA(0, df.FK_Pessoal, ano, mes, df.PK_Vencimento, v.Vencimentos_Abonos, v, False)
                     Case TipoDescontoIRS
                         Continue For
+                    Case TipoDescontoIRSSuplementar
+                        n = CalculaDesconto_IRSSuplementar(df.PK_Vencimento, 0, df.FK_Pessoal, ano, mes, v, v.Vencimentos_Descontos, "", Nothing, False, True)
                     Case TipoDescontoSS
                         n = CalculaDesconto_SS(0, df.FK_Pessoal, df.PK_Vencimento, ano, mes, v.Vencimentos_Abonos, v.Vencimento_SFN, v.Vencimento_RubricaPrincipal, v.Vencimento_Parentalidade, v.Vencimento_CessacaoFunc, v, df.Vencimento_Horario, df.Horario_Completo, df.Vencimento_Horario, False)
                     Case Else
@@ -177,7 +192,7 @@ Namespace Global.InovarServices.Pessoal
                 d.Valor_Desconto = n.Valor_Desconto
                 d._ValorIncidenciaDesconto = n._ValorIncidenciaDesconto
                 d._ValorDescontoDaEntidade = n._ValorDescontoDaEntidade
-                d.DTO_DescADSE = n.DTO_DescADSE : d.DTO_DescCGA = n.DTO_DescCGA : d.DTO_DescSS = n.DTO_DescSS
+                d.DTO_DescADSE = n.DTO_DescADSE : d.DTO_DescCGA = n.DTO_DescCGA : d.DTO_DescSS = n.DTO_DescSS : d.DTO_DescIRSSuplementar = n.DTO_DescIRSSuplementar
             Next
             For Each d In v.Vencimentos_Descontos.Where(Function(x) x.Tipo_Desconto = TipoDescontoIRS)
                 Dim n = CalculaDesconto_IRS(df.PK_Vencimento, 0, df.FK_Pessoal, ano, mes, df.Vencimentos_Base, df.Vencimento_Horario, v.Vencimentos_Abonos, v.Vencimento_RubricaPrincipal, v.Vencimento_SFN, v.Vencimento_CessacaoFunc, Nothing, v.Vencimento_SubRefeicao, 0, v)
@@ -236,19 +251,13 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>ADSE: its rate (Descontos.Taxa) on base pay and subsidies.</summary>
         Public Function CalculaDesconto_ADSE(PKVencimento As Integer, Ano As Integer, Mes As Integer, IDEscola As Integer, FK_Pessoal As Integer,
                                              Abonos As List(Of DTOVencimentoAbono), Venc As DTOVencimento, TipoDesconto As Integer, Facultativa As Boolean) As DTOVencimentoDesconto
-            Dim d = PorTaxa(TipoDesconto, 0, IncidenciaBase(Abonos))
-            d.DTO_DescADSE = New List(Of DTOVencimentoDescontoADSE) From {New DTOVencimentoDescontoADSE With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Incidencia = d._ValorIncidenciaDesconto,
-                                                                 .Valor_Desconto = d.Valor_Desconto, .Taxa = Taxa(d)}}
-            Return d
+            Return ComDetalhe(PorTaxa(TipoDesconto, 0, IncidenciaBase(Abonos)), Ano, Mes, "")
         End Function
 
         ''' <summary>CGA: its rate on base pay and subsidies.</summary>
         Public Function CalculaDesconto_CGA(IDEscola As Integer, FK_Pessoal As Integer, Ano As Integer, Mes As Integer, PKVencimento As Integer,
                                             Abonos As List(Of DTOVencimentoAbono), Venc As DTOVencimento, EscolaMultiMoeda As Boolean) As DTOVencimentoDesconto
-            Dim d = PorTaxa(TipoDescontoCGA, 0, IncidenciaBase(Abonos))
-            d.DTO_DescCGA = New List(Of DTOVencimentoDescontoCGA) From {New DTOVencimentoDescontoCGA With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Incidencia = d._ValorIncidenciaDesconto,
-                                                               .Valor_Desconto = d.Valor_Desconto, .Taxa = Taxa(d)}}
-            Return d
+            Return ComDetalhe(PorTaxa(TipoDescontoCGA, 0, IncidenciaBase(Abonos)), Ano, Mes, "")
         End Function
 
         ''' <summary>Social security: its rate on all pay but the meal allowance, with one remuneration line (code P, permanent pay) for the SS file, its rate in percent as JDescontosSS shows and applies it.</summary>
@@ -256,12 +265,30 @@ Namespace Global.InovarServices.Pessoal
                                            Abonos As List(Of DTOVencimentoAbono), SFN As DTOVencSFN, RubricaPrincipal As DTOVencRubricaPrincipal,
                                            Parentalidade As DTOVencParentalidade, Cessacao As DTOVencCessacaoFuncoes, Venc As DTOVencimento,
                                            VencimentoHorario As Double, HorarioCompleto As Double, Vencimento As Object, Docente As Boolean) As DTOVencimentoDesconto
-            Dim d = PorTaxa(TipoDescontoSS, 0, IncidenciaTotal(Abonos))
-            d.DTO_DescSS = New List(Of DTOVencimentoDescontoSS) From {
-                New DTOVencimentoDescontoSS With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Tipo_Remuneracao = "P", .Sinal_Remuneracao = "+",
-                                                  .Valor_Abono = d._ValorIncidenciaDesconto, .Sinal_Dias = "+", .Numero_Dias = 30, .Valor_Desconto = d.Valor_Desconto,
-                                                  .Taxa_Aplicada = UtilService.Arredonda(Taxa(d) * 100, 3),
-                                                  .Nome_Pessoa = If(Venc IsNot Nothing, Venc.Vencimentos_DadosFunc.Nome_Pessoal, "")}}
+            Return ComDetalhe(PorTaxa(TipoDescontoSS, 0, IncidenciaTotal(Abonos)), Ano, Mes, If(Venc IsNot Nothing, Venc.Vencimentos_DadosFunc.Nome_Pessoal, ""))
+        End Function
+
+        ''' <summary>
+        ''' The detail a deduction's editor shows, from its value and the pay it falls on: the
+        ''' month's line of ADSE, CGA and social security (code P, permanent pay, its rate in
+        ''' percent), and the supplementary IRS's value.
+        ''' </summary>
+        Private Shared Function ComDetalhe(d As DTOVencimentoDesconto, Ano As Integer, Mes As Integer, Nome As String) As DTOVencimentoDesconto
+            Select Case d.Tipo_Desconto
+                Case TipoDescontoADSE, TipoDescontoADSE2
+                    d.DTO_DescADSE = New List(Of DTOVencimentoDescontoADSE) From {New DTOVencimentoDescontoADSE With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Incidencia = d._ValorIncidenciaDesconto,
+                                                                         .Valor_Desconto = d.Valor_Desconto, .Taxa = Taxa(d)}}
+                Case TipoDescontoCGA
+                    d.DTO_DescCGA = New List(Of DTOVencimentoDescontoCGA) From {New DTOVencimentoDescontoCGA With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Incidencia = d._ValorIncidenciaDesconto,
+                                                                       .Valor_Desconto = d.Valor_Desconto, .Taxa = Taxa(d)}}
+                Case TipoDescontoSS
+                    d.DTO_DescSS = New List(Of DTOVencimentoDescontoSS) From {
+                        New DTOVencimentoDescontoSS With {.AnoMes_Referencia = AnoMes(Ano, Mes), .Tipo_Remuneracao = "P", .Sinal_Remuneracao = "+",
+                                                          .Valor_Abono = d._ValorIncidenciaDesconto, .Sinal_Dias = "+", .Numero_Dias = 30, .Valor_Desconto = d.Valor_Desconto,
+                                                          .Taxa_Aplicada = UtilService.Arredonda(Taxa(d) * 100, 3), .Nome_Pessoa = Nome}}
+                Case TipoDescontoIRSSuplementar
+                    d.DTO_DescIRSSuplementar.Valor_Desconto = d.Valor_Desconto
+            End Select
             Return d
         End Function
 
@@ -291,7 +318,7 @@ Namespace Global.InovarServices.Pessoal
         Public Function CalculaDesconto_IRSSuplementar(PKVencimento As Integer, IDEscola As Integer, FK_Pessoal As Integer, Ano As Integer, Mes As Integer,
                                                        Venc As DTOVencimento, Descontos As List(Of DTOVencimentoDesconto), LogUtilizadorIP As String,
                                                        Detalhes As List(Of DTOVencimentoDescIRSRetroSuplDetail), EscolaMultiMoeda As Boolean, Recalculo As Boolean) As DTOVencimentoDesconto
-            Dim d = If(DaDescontoPorTipo(555), New DTOVencimentoDesconto With {.Tipo_Desconto = 555})
+            Dim d = If(DaDescontoPorTipo(TipoDescontoIRSSuplementar), New DTOVencimentoDesconto With {.Tipo_Desconto = TipoDescontoIRSSuplementar})
             Dim taxa = New UtilVencimentosService().DaValorDoDescontoFuncionario(FK_Pessoal, d.FK_Desconto, Ano, Mes)
             d._ValorIncidenciaDesconto = UtilService.Arredonda(IncidenciaTotal(Venc.Vencimentos_Abonos), 2)
             d.Valor_Desconto = UtilService.Arredonda(d._ValorIncidenciaDesconto * taxa / 100, 2)
@@ -463,6 +490,8 @@ Namespace Global.InovarServices.Pessoal
                     Next
                     For Each d In Venc.Vencimentos_Descontos
                         d.FK_Vencimento = df.PK_Vencimento
+                        ' The IRS line keeps the taxable pay and rate its editor or computation gave the value with.
+                        If d.Tipo_Desconto = TipoDescontoIRS AndAlso d.DTO_DescIRS.Tributavel <> 0 Then d._ValorIncidenciaDesconto = d.DTO_DescIRS.Tributavel : d.TaxaIRS_Vencimento = d.DTO_DescIRS.Taxa
                         d.PK_VencimentoDescontos = CInt(exec("INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, FK_PessoalDesconto, Valor, Incidencia, Taxa, ValorEntidade, Observacoes) " &
                              "VALUES (@v, @d, @pd, @valor, @inc, @taxa, @ent, @obs); SELECT LAST_INSERT_ID();",
                              {SQL.Parameter("v", df.PK_Vencimento), SQL.Parameter("d", d.FK_Desconto), SQL.Parameter("pd", d._FKPessoalDesconto), SQL.Parameter("valor", d.Valor_Desconto),
@@ -505,7 +534,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>A saved salary as the screen shows it; Nothing when there is none.</summary>
         Public Function LeVencimentoGravado(PKVencimento As Integer) As DTOVencimento
-            Dim h = SQL.Q(SQL.BdItem.Pessoal, "SELECT v.*, p.Nome FROM Vencimentos v LEFT JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.PK_Vencimento = @pk", SQL.Parameter("pk", PKVencimento))
+            Dim h = SQL.Q(SQL.BdItem.Pessoal, "SELECT v.*, p.Nome, p.TotalDependentes FROM Vencimentos v LEFT JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.PK_Vencimento = @pk", SQL.Parameter("pk", PKVencimento))
             If h.Rows.Count = 0 Then Return Nothing
             Dim r = h.Rows(0)
             Dim v As New DTOVencimento
@@ -535,10 +564,32 @@ Namespace Global.InovarServices.Pessoal
                 n._FKPessoalDesconto = Inteiro(d("FK_PessoalDesconto")) : n.Valor_Desconto = Numero(d("Valor"))
                 n._ValorIncidenciaDesconto = Numero(d("Incidencia")) : n.TaxaIRS_Vencimento = Numero(d("Taxa"))
                 n._ValorDescontoDaEntidade = Numero(d("ValorEntidade")) : n._ObservacoesVencDesconto = Texto(d("Observacoes"))
-                v.Vencimentos_Descontos.Add(n)
+                v.Vencimentos_Descontos.Add(ComDetalhe(n, df.Ano_Vencimento, df.Mes_Vencimento, df.Nome_Pessoal))
+                If n.Tipo_Desconto = TipoDescontoIRS Then n.DTO_DescIRS = New DTOVencimentoDescontoIRS With {.Tributavel = n._ValorIncidenciaDesconto, .Taxa = n.TaxaIRS_Vencimento,
+                    .Valor_Desconto = n.Valor_Desconto, .Dependentes = Inteiro(r("TotalDependentes"))}
             Next
+            ' What the editors open on, from the saved lines: the base pay to process, the meal days at
+            ' the year's value per day, the bonus, supplement and overtime as fixed values.
             v.Vencimento_RubricaPrincipal.Vencimento_Base = df.Vencimento_Horario
+            v.Vencimento_RubricaPrincipal.Valor_Processar = Soma(v, 1, False)
+            Dim valorDia = New UtilVencimentosService().DaValorSubsidoRefeicao(Inteiro(r("FK_Escola")), df.Ano_Vencimento, df.Mes_Vencimento, 0, False)
+            With v.Vencimento_SubRefeicao
+                .ValorTotal_Dias = Soma(v, VencimentoDTO.TipoAbono.Subsidio_Refeicao, False)
+                .ValorDias_MenosFaltas = .ValorTotal_Dias
+                .Dias_Uteis = If(valorDia > 0, Math.Round(.ValorTotal_Dias / valorDia), 0)
+            End With
+            For Each g In {v.Vencimento_Gratificacao, v.Vencimento_Suplemento}
+                Dim tipo = If(g Is v.Vencimento_Gratificacao, VencimentoDTO.TipoAbono.Gratificacoes, VencimentoDTO.TipoAbono.Suplementos)
+                g.Valor_Fixo = Soma(v, tipo, False) : g.Valor_FixoR = Soma(v, tipo, True) : g.Valor_Abono = g.Valor_Fixo
+            Next
+            v.Vencimento_HorasExtra.Valor_Fixo = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, False)
+            v.Vencimento_HorasExtra.Valor_FixoR = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, True)
             Return v
+        End Function
+
+        ''' <summary>The salary's allowances of a type, of the month or of earlier years.</summary>
+        Private Shared Function Soma(v As DTOVencimento, Tipo As Integer, Retroactivo As Boolean) As Double
+            Return UtilService.Arredonda(v.Vencimentos_Abonos.Where(Function(a) a.Tipo_Abono = Tipo AndAlso a.Abono_Retroactivo = Retroactivo).Sum(Function(a) a.Valor_Abono), 2)
         End Function
 
         Private Shared Sub CarregaCarimbos(df As DTOVencimentosDadosFunc, r As DataRow)
