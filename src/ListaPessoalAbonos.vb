@@ -309,8 +309,11 @@ Public Class ListaPessoalAbonos
             Exit Sub
         End If
         Dim Auto As JVencimentoAutomatico = New JVencimentoAutomatico
-        ' The list is refilled after automatic processing so the colours reflect the new state.
+        ' The list is refilled after automatic processing so the colours reflect the new state, and the
+        ' salary open beside it is shown again as the processing left it.
         AddHandler Auto.Processou, AddressOf FillDGListaPessoal
+        Dim Aberto As Integer = If(DGListaPessoal.CurrentRow Is Nothing, 0, CType(DGListaPessoal.CurrentRow.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal)
+        If Aberto <> 0 Then AddHandler Auto.Processou, Sub() RaiseEvent PessoalSelecionadoChanged(Aberto)
         Auto.PopulateForm()
         Auto.ShowDialog()
     End Sub

@@ -187,8 +187,9 @@ Public Class Utils
         Return Nome & " (" & IP & ")"
     End Function
 
-    ''' <summary>Who changed salary data, as the salary history records it.</summary>
+    ''' <summary>Who changed salary data, as the salary history records it; given the session's LogUtilizadorIP, which already names both, that as it is.</summary>
     Public Shared Function ConstroiNomeUtilizadorMexeuVencimentos(ByVal IP As String) As String
+        If IP = UserHelper.LogUtilizadorIP AndAlso IP <> "" Then Return IP
         Return ConstroiNomeUtilizadorParaLOGS(IP)
     End Function
 
