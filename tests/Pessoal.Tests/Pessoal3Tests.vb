@@ -65,7 +65,7 @@ Public Class Pessoal3Tests
             Dim pk = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Vencimento FROM Vencimentos WHERE FK_Pessoal = 99933", SQL.EmptyParam).Rows(0)(0))
             SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) VALUES (@v, 1, 1500)", SQL.Parameter("v", pk))
             Dim tabelas = New ImpressoesService().ImprimirMapa030(1, 2019, 5, 99933, 0, False, "Maio")
-            Assert.Equal(1500.0, tabelas.Single().Rows.Cast(Of DataRow)().Sum(Function(r) CDbl(r("Abono"))))
+            Assert.Equal(1500.0, tabelas.Single().Rows.Cast(Of DataRow)().Sum(Function(r) CDbl(r("ValorAbono"))))
             Assert.Empty(New ImpressoesService().ImprimirMapa030(1, 2019, 6, 99933, 0, False, "Junho"))
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE a FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento WHERE v.FK_Pessoal = 99933; DELETE FROM Vencimentos WHERE FK_Pessoal = 99933; DELETE FROM Pessoal WHERE PK_Pessoal = 99933")

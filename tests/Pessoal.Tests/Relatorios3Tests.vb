@@ -211,7 +211,7 @@ Public Class Relatorios3Tests
         Espera(pdf)
         Dim texto = TextoPdf(pdf)
         Assert.Contains("Joana" & marca, texto)
-        Assert.Contains("1357", texto)
+        Assert.Contains("Base" & marca & "1357", texto.Replace(" ", ""))
     End Sub
 
     ''' <summary>PE025 from the sheet bar: cover with the rubric, the deductions and the net in words, the staff summary and the per-staff pages.</summary>

@@ -1,4 +1,4 @@
-Imports InovarMais.Core
+﻿Imports InovarMais.Core
 Imports InovarServices.DALDTOs
 
 Namespace Global.InovarServices.Pessoal
@@ -7,7 +7,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>
         ''' The payslip (PE30) data of a person's saved salaries in a month: one table per salary
-        ''' (funding source FF, all when 0), one row per allowance or deduction, the header fields
+        ''' (funding source FF, all when 0), one row per allowance (TipoAbono/ValorAbono) or deduction (TipoDesconto/ValorDesconto), as PE30 reads them, the header fields
         ''' repeated on each row.
         ''' </summary>
         Public Function ImprimirMapa030(IDEscola As Integer, Ano As Integer, Mes As Integer, PKPessoal As Integer, FF As Integer, MultiMoeda As Boolean, MesTexto As String) As List(Of DataTable)
@@ -19,17 +19,17 @@ Namespace Global.InovarServices.Pessoal
                 Dim v = New VencimentosService().LeVencimentoGravado(CInt(r("PK_Vencimento")))
                 Dim df = v.Vencimentos_DadosFunc
                 Dim dt As New DataTable("PE030")
-                For Each c In {"PKPessoal", "PKVencimento", "Processo", "Nome", "NIF", "NIB", "NISS", "Categoria", "Indice", "VencimentoBase", "Horario", "Vencimento", "TotalReceber", "SituacaoFiscal", "TxIRS", "Observacoes", "MesTexto", "FF", "Codigo", "Descricao", "Abono", "Desconto"}
-                    dt.Columns.Add(c, If(c = "Abono" OrElse c = "Desconto", GetType(Double), GetType(Object)))
+                For Each c In {"PKPessoal", "PKVencimento", "Processo", "Nome", "NIF", "NIB", "NISS", "Categoria", "Indice", "VencimentoBase", "Horario", "Vencimento", "TotalReceber", "SituacaoFiscal", "TxIRS", "Observacoes", "MesTexto", "FF", "Codigo", "TipoAbono", "ValorAbono", "TipoDesconto", "ValorDesconto"}
+                    dt.Columns.Add(c, If(c = "ValorAbono" OrElse c = "ValorDesconto", GetType(Double), GetType(Object)))
                 Next
                 Dim t = Function(c As String) VencimentosService.Texto(r(c))
                 Dim cab As Object() = {df.FK_Pessoal, df.PK_Vencimento, t("Numproc"), t("Nome"), t("NumContribuinte"), If(t("IBAN") = "", t("NIB"), t("IBAN")), t("NumeroSS_DescontaCGA"), t("Categoria"),
                                        df.Indice_Vencimento, df.Vencimentos_Base, df.Horario_Semanal, df.Vencimento_Horario, df.Total_Receber, t("TipoRendimento_IRS"), t("TaxaIRS"), df.Observacoes_Vencimento, MesTexto, df.Fonte_Financiamento}
                 For Each a In v.Vencimentos_Abonos
-                    dt.Rows.Add(cab.Concat({a.Codigo_Abono, a.Nome_Abono, a.Valor_Abono, 0.0}).ToArray())
+                    dt.Rows.Add(cab.Concat({a.Codigo_Abono, a.Nome_Abono, a.Valor_Abono, "", 0.0}).ToArray())
                 Next
                 For Each d In v.Vencimentos_Descontos
-                    dt.Rows.Add(cab.Concat({CObj(d.FK_Desconto), d.Nome_Desconto, 0.0, d.Valor_Desconto}).ToArray())
+                    dt.Rows.Add(cab.Concat({CObj(d.FK_Desconto), "", 0.0, d.Nome_Desconto, d.Valor_Desconto}).ToArray())
                 Next
                 l.Add(dt)
             Next
