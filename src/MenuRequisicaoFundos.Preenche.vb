@@ -68,6 +68,8 @@ Partial Public Class MenuRequisicaoFundos
     Private Sub PreencheRequisicaoFundos(Ano As Integer, Mes As Integer, FF As Integer, Numero As Integer)
         Requisicao = ServicoReqFundos.GetRequisicaoFundos(UserHelper.IDDaEscola, Ano, Mes, FF, Numero, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)))
         txtNumeroRequisicao.Text = Requisicao.Numero_Requisicao
+        ReportingHelper.Reporting_ReqFundos_Ano = Ano : ReportingHelper.Reporting_ReqFundos_Mes = Mes : ReportingHelper.Reporting_ReqFundos_FF = FF
+        ReportingHelper.Reporting_ReqFundos_Numero = Requisicao.Numero_Requisicao : ReportingHelper.Reporting_ReqFundos_PK = Requisicao.PK_RequisicaoFundos
         txtObservacoes.Text = ServicoReqFundos.GetObservacoesRequisicao(UserHelper.IDDaEscola, Ano, Mes, FF)
         Dim Log = (New InovarServices.Pessoal.UtilVencimentosNew).GetRequisicaoFundosLOG(Ano, Mes, FF).FirstOrDefault
         lbLog.Text = If(Log Is Nothing, "", Log.Tipo_Log & " " & Log.Data_Log & " " & Log.Nome_Utilizador)

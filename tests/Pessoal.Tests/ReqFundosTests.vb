@@ -65,6 +65,18 @@ Public Class ReqFundosTests
         Assert.Equal(1, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM RequisicaoFundos WHERE FK_Escola = @e AND Ano_Requisicao = @a", SQL.Parameter("e", e), SQL.Parameter("a", Ano)).Rows(0)(0)))
     End Sub
 
+    ''' <summary>PE074 of the report bar prints the request the tab shows: the tab hands on its year, month, FF and number.</summary>
+    <Fact>
+    Public Sub PE074_ImprimeARequisicaoMostrada()
+        Prepara()
+        Abre()
+        Dim f = IO.Path.Combine(IO.Path.GetFullPath(System.Configuration.ConfigurationManager.AppSettings("PastaDownloads")), New RequisicaoFundosService().DaNomeFicheiroRFundos(UserHelper.EscolaCodigoEscolaMISI, 1))
+        If IO.File.Exists(f) Then IO.File.Delete(f)
+        Dim pe As New PE074
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pe.Controls.Find("cmdReport", True).Single(), {EventArgs.Empty})
+        Assert.True(IO.File.Exists(f))
+    End Sub
+
     ''' <summary>The previous month's next balance is this month's previous balance: a line asked 600.00 against 500.00 of sheets leaves 100.00 for the next month.</summary>
     <Fact>
     Public Sub Requisicao_SaldoPassaAoMesSeguinte()
