@@ -108,9 +108,8 @@ Public Class ReportingHelper
 
     Public Shared Property Reporting_Folha_Vencimentos() As DALDTOs.DTOFolhaVencimentos
         Get
-            ' Returns Nothing when no payroll sheet has been kept, so callers must check for
-            ' Nothing before using the result.
-            If SessionGet("current_Session_Reporting_Folha_Vencimentos") Is Nothing Then Return Nothing
+            ' When no payroll sheet has been kept, an empty sheet (key 0), which the reports answer.
+            If SessionGet("current_Session_Reporting_Folha_Vencimentos") Is Nothing Then Return New DALDTOs.DTOFolhaVencimentos
 
             Dim ret As DALDTOs.DTOFolhaVencimentos = CType(SessionGet("current_Session_Reporting_Folha_Vencimentos"), DALDTOs.DTOFolhaVencimentos)
             Return (ret)

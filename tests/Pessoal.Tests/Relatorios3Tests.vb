@@ -214,6 +214,14 @@ Public Class Relatorios3Tests
         Assert.Contains("Base" & marca & "1357", texto.Replace(" ", ""))
     End Sub
 
+    ''' <summary>PE025 before any sheet was shown answers as for a sheet not saved.</summary>
+    <Fact>
+    Public Sub PE25_SemFolhaEscolhida_Avisa()
+        Entrar()
+        Clica(New PE25, "cmdReport")
+        Assert.Equal("As Folhas ainda não foram gravadas.", Mensagem())
+    End Sub
+
     ''' <summary>PE025 from the sheet bar: cover with the rubric, the deductions and the net in words, the staff summary and the per-staff pages.</summary>
     <Fact>
     Public Sub PE25_FolhaVencimentos_RostoSinteseEPaginas()
