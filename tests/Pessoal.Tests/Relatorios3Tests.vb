@@ -413,6 +413,23 @@ Public Class Relatorios3Tests
         Assert.Contains(LinhasXls(primavera), Function(l) l.Contains("|" & marca & "|"))
     End Sub
 
+    ''' <summary>PE029/PE292 and PE031/PE031a count income and contributions as the IRS-A tab and PE031c do: the income IRS fell on (not the meal allowance), SS/CGA and ADSE.</summary>
+    <Fact>
+    Public Sub IRS_RelacaoEDeclaracao_MesmaRegraDoSeparadorIRS()
+        Entrar()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE FK_Escola = 1 AND Ano = 2039")
+        Dim pk = Funcionario("Ana " & Guid.NewGuid().ToString("N").Substring(0, 6), "S")
+        Vencimento(pk, 2039, 1, Rubrica("x"), 1000, 5, 150)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET TotalAbonos = 1126 WHERE FK_Pessoal = @p; INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT PK_Vencimento, 5, 126 FROM Vencimentos WHERE FK_Pessoal = @p; " &
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, Incidencia) SELECT PK_Vencimento, d.PK, d.V, 1000 FROM Vencimentos, (SELECT 4 AS PK, 110 AS V UNION SELECT 3, 35) d WHERE FK_Pessoal = @p", SQL.Parameter("p", pk))
+        Dim separador = New InovarServices.Pessoal.IRSService().DaLinhasIRS(1, 2039, 0).Single()
+        Assert.Equal({1000.0, 145.0}, {separador.Rendimentos_Ano, separador.Contribuicao_Final + separador.Contribuicao_ADSE})
+        Dim relacao = New InovarServices.Pessoal.ImpressoesService().ImprimirMapaRelacaoAnualIRS(1, 2039).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal({1000.0, 150.0, 145.0}, {CDbl(relacao("Tributavel")), CDbl(relacao("IRS")), CDbl(relacao("SS"))})
+        Dim declaracao = New InovarServices.Pessoal.ImpressoesService().ImprimirMapa031(1, 2039, New List(Of Integer) From {pk}).Values.Single().Single().Rows(0)
+        Assert.Equal({1000.0, 145.0}, {CDbl(declaracao("TTributavelH")), CDbl(declaracao("TContribuicoesH"))})
+    End Sub
+
     ''' <summary>PE031 from the allowances tab: the chosen person's statement heads the year's totals (taxable income, withholding) over its months.</summary>
     <Fact>
     Public Sub PE31_DeclaracaoIRS_TotaisDoAno()

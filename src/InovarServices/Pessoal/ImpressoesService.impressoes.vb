@@ -287,25 +287,25 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>
-        ''' PE029/PE029a, the yearly IRS relation: per staff member paid in the year, the taxable income (allowances) with the IRS,
-        ''' social security (SS or CGA) and union deductions; what was paid for previous years (retroactive items) in a row of its
+        ''' PE029/PE029a, the yearly IRS relation: per staff member paid in the year, the taxable income with the IRS, the
+        ''' contributions and union deductions, by the IRS tab's rule (IRSService); what was paid for previous years (retroactive items) in a row of its
         ''' own marked AnosAnteriores; by name.
         ''' </summary>
         Public Function ImprimirMapaRelacaoAnualIRS(IDEscola As Integer, Ano As Integer) As DataTable
-            Dim Desconto = Function(Filtro As String) "(SELECT IFNULL(SUM(x.Valor), 0) FROM VencimentosDescontos x JOIN Vencimentos w ON w.PK_Vencimento = x.FK_Vencimento JOIN Descontos d ON d.PK_Desconto = x.FK_Desconto " &
-                                                      "WHERE w.FK_Pessoal = p.PK_Pessoal AND w.FK_Escola = @e AND w.Ano = @a AND " & Filtro & ")"
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, IFNULL(p.NumContribuinte, '') AS NIF, p.Nome, IFNULL(r.Retroactivo, 0) = 1 AS AnosAnteriores, SUM(a.Valor) AS Tributavel, " &
-                         "IF(IFNULL(r.Retroactivo, 0) = 1, 0, " & Desconto("d.Desconto = 'IRS'") & ") AS IRS, IF(IFNULL(r.Retroactivo, 0) = 1, 0, " & Desconto("d.Desconto IN ('SS', 'CGA')") & ") AS SS, " &
-                         "IF(IFNULL(r.Retroactivo, 0) = 1, 0, " & Desconto("d.Desconto LIKE 'Sindicato%'") & ") AS Sindicato, 0.0 AS TaxaSuplementar_Tributavel, 0.0 AS TaxaSuplementar_IRS " &
-                         "FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
-                         "LEFT JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE v.FK_Escola = @e AND v.Ano = @a " &
-                         "GROUP BY p.PK_Pessoal, p.NumContribuinte, p.Nome, AnosAnteriores ORDER BY p.Nome, AnosAnteriores", SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano))
+            Dim Sindicato = "(SELECT IFNULL(SUM(x.Valor), 0) FROM VencimentosDescontos x JOIN Descontos d ON d.PK_Desconto = x.FK_Desconto WHERE x.FK_Vencimento = v.PK_Vencimento AND d.Desconto LIKE 'Sindicato%')"
+            Dim Retroativos = "(SELECT IFNULL(SUM(a.Valor), 0) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento AND r.Retroactivo = 1)"
+            Dim Pessoa = "SELECT p.PK_Pessoal AS FKPessoal, IFNULL(p.NumContribuinte, '') AS NIF, p.Nome, "
+            Dim DoAno = " FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a GROUP BY p.PK_Pessoal, p.NumContribuinte, p.Nome"
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT * FROM (" & Pessoa & "FALSE AS AnosAnteriores, SUM(" & IRSService.SqlRendimento("v") & " - " & Retroativos & ") AS Tributavel, SUM(" & IRSService.SqlDescontos("v", "5") & ") AS IRS, " &
+                         "SUM(" & IRSService.SqlDescontos("v", "4, 12, 3, 33") & ") AS SS, SUM(" & Sindicato & ") AS Sindicato, 0.0 AS TaxaSuplementar_Tributavel, 0.0 AS TaxaSuplementar_IRS" & DoAno &
+                         " UNION ALL " & Pessoa & "TRUE, SUM(" & Retroativos & "), 0, 0, 0, 0.0, 0.0" & DoAno & " HAVING SUM(" & Retroativos & ") <> 0) x ORDER BY Nome, AnosAnteriores",
+                         SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano))
         End Function
 
         ''' <summary>
         ''' PE031, the yearly declaration of income and IRS withheld: for each chosen staff member paid in the year, keyed
-        ''' "key#name#NIF#address", a table of the months paid with income (allowances), IRS, social security (SS or CGA) and
-        ''' union deductions.
+        ''' "key#name#NIF#address", a table of the months paid with income, IRS, contributions and union deductions, by the IRS
+        ''' tab's rule (IRSService: the income IRS fell on; contributions are SS, CGA and ADSE).
         ''' </summary>
         Public Function ImprimirMapa031(IDEscola As Integer, Ano As Integer, ListaPKPessoal As List(Of Integer)) As Dictionary(Of String, List(Of DataTable))
             Return ImprimirMapa031_Novo(IDEscola, Ano, ListaPKPessoal, False, False, False)
@@ -321,8 +321,8 @@ Namespace Global.InovarServices.Pessoal
             Dim Desconto = Function(Filtro As String) "(SELECT IFNULL(SUM(x.Valor), 0) FROM VencimentosDescontos x JOIN Descontos d ON d.PK_Desconto = x.FK_Desconto WHERE x.FK_Vencimento = v.PK_Vencimento AND " & Filtro & ")"
             Dim Linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT x.*, SUM(x.Rendimento) OVER w AS TTributavelH, SUM(x.IRS) OVER w AS TIRSH, SUM(x.SS) OVER w AS TContribuicoesH, SUM(x.Sindicato) OVER w AS TSindicatosH, " &
                                "0.0 AS TAnosAnterioresH, 0.0 AS TIRSExtraH, 'A' AS Categoria, 'A' AS CategoriaH, FALSE AS TemPensoes FROM (SELECT p.PK_Pessoal, IFNULL(p.Nome, '') AS Nome, IFNULL(p.NumContribuinte, '') AS NIF, IFNULL(p.Morada, '') AS Morada, " &
-                               If(ImpressaoGlobal, "'" & Ano & "'", "v.Mes") & " AS Mes, SUM(IFNULL(v.TotalAbonos, 0)) AS Rendimento, SUM(" & Desconto("d.Desconto = 'IRS'") & ") AS IRS, " &
-                               "SUM(" & Desconto("d.Desconto IN ('SS', 'CGA')") & ") AS SS, SUM(" & Desconto("d.Desconto LIKE 'Sindicato%'") & ") AS Sindicato " &
+                               If(ImpressaoGlobal, "'" & Ano & "'", "v.Mes") & " AS Mes, SUM(" & IRSService.SqlRendimento("v") & ") AS Rendimento, SUM(" & Desconto("d.Desconto = 'IRS'") & ") AS IRS, " &
+                               "SUM(" & IRSService.SqlDescontos("v", "4, 12, 3, 33") & ") AS SS, SUM(" & Desconto("d.Desconto LIKE 'Sindicato%'") & ") AS Sindicato " &
                                "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a AND p.PK_Pessoal IN (" & pks & ") " &
                                "GROUP BY p.PK_Pessoal, p.Nome, p.NumContribuinte, p.Morada, " & If(ImpressaoGlobal, "5", "v.Mes") & ") x WINDOW w AS (PARTITION BY x.PK_Pessoal) ORDER BY x.Nome, x.Mes",
                                SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano))
