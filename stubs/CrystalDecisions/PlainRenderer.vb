@@ -38,9 +38,14 @@ Friend Module PlainRenderer
         Return t.Columns.Cast(Of DataColumn).Where(Function(c) c.DataType IsNot GetType(Byte())).ToList()
     End Function
 
+    ''' <summary>A value as text; a text the report formats as HTML (paragraphs, breaks) shows as its text, a paragraph a line.</summary>
     Private Function Texto(v As Object) As String
-        Return If(v Is Nothing OrElse IsDBNull(v), "", Convert.ToString(v))
+        Dim t = If(v Is Nothing OrElse IsDBNull(v), "", Convert.ToString(v))
+        If Not Html.IsMatch(t) Then Return t
+        Return Net.WebUtility.HtmlDecode(Html.Replace(Text.RegularExpressions.Regex.Replace(t, "</p>|<br\s*/?>", vbLf, Text.RegularExpressions.RegexOptions.IgnoreCase), "")).Trim()
     End Function
+
+    Private ReadOnly Html As New Text.RegularExpressions.Regex("</?[a-z][a-z0-9]*(\s[^<>]*)?/?>", Text.RegularExpressions.RegexOptions.IgnoreCase)
 
     Private Function Pdf(seccoes As List(Of Seccao)) As Byte()
         If GlobalFontSettings.FontResolver Is Nothing Then GlobalFontSettings.FontResolver = New Fontes
@@ -54,35 +59,51 @@ Friend Module PlainRenderer
                          G = XGraphics.FromPdfPage(P)
                          Y = 36 : Largura = P.Width.Point - 72
                      End Sub
-        ' A row of cells, each cut to its column; a single text (title, formula) wraps over as many lines as it needs.
-        Dim Linha As Action(Of IList(Of String), XFont, Double)
-        Linha = Sub(textos, fonte, altura)
-                    If G Is Nothing OrElse Y + altura > 806 Then Pagina()
-                    Dim w = Largura / System.Math.Max(1, textos.Count)
-                    For i = 0 To textos.Count - 1
-                        Dim t = textos(i).Replace(vbCr, "").Replace(vbLf, " ")
-                        Dim Resto = ""
-                        Do While t.Length > 1 AndAlso G.MeasureString(t, fonte).Width > w - 2
-                            Dim Corte = System.Math.Max(1, System.Math.Min(t.Length - 1, CInt(t.Length * (w - 2) / G.MeasureString(t, fonte).Width)))
-                            If textos.Count = 1 AndAlso t.LastIndexOf(" "c, Corte) > 0 Then Corte = t.LastIndexOf(" "c, Corte)
-                            Resto = t.Substring(Corte) & Resto
-                            t = t.Substring(0, Corte)
-                        Loop
-                        G.DrawString(t, fonte, XBrushes.Black, New XRect(36 + i * w, Y, w, altura), XStringFormats.TopLeft)
-                        If textos.Count = 1 AndAlso Resto.Trim() <> "" Then Y += altura : Linha({Resto.Trim()}, fonte, altura) : Return
-                    Next
-                    Y += altura
-                End Sub
+        ' The lines a text takes in a width: its own line breaks, then breaks at a space where one is near, else inside a word.
+        Dim Quebra = Function(texto As String, fonte As XFont, w As Double)
+                         Dim Linhas As New List(Of String)
+                         For Each t In texto.Replace(vbCr, "").Split(ChrW(10))
+                             Do While t.Length > 1 AndAlso G.MeasureString(t, fonte).Width > w
+                                 Dim Corte = t.Length - 1
+                                 Do While Corte > 1 AndAlso G.MeasureString(t.Substring(0, Corte), fonte).Width > w
+                                     Corte -= 1
+                                 Loop
+                                 If t.LastIndexOf(" "c, Corte) > Corte \ 2 Then Corte = t.LastIndexOf(" "c, Corte)
+                                 Linhas.Add(t.Substring(0, Corte)) : t = t.Substring(Corte).TrimStart()
+                             Loop
+                             Linhas.Add(t)
+                         Next
+                         Return Linhas
+                     End Function
+        ' A row of cells, each wrapped within its column (a single text, such as a title or a formula, spans the width).
+        Dim Linha = Sub(textos As IList(Of String), fonte As XFont, altura As Double)
+                        If G Is Nothing Then Pagina()
+                        Dim w = Largura / System.Math.Max(1, textos.Count)
+                        Dim Celulas = textos.Select(Function(t) Quebra(t, fonte, w - 2)).ToList()
+                        Dim Alto = altura * System.Math.Max(1, Celulas.Select(Function(c) c.Count).DefaultIfEmpty(1).Max())
+                        If Y + Alto > 806 Then Pagina()
+                        For i = 0 To Celulas.Count - 1
+                            For k = 0 To Celulas(i).Count - 1
+                                G.DrawString(Celulas(i)(k), fonte, XBrushes.Black, New XRect(36 + i * w, Y + k * altura, w, altura), XStringFormats.TopLeft)
+                            Next
+                        Next
+                        Y += Alto
+                    End Sub
         For Each sec In seccoes
             Linha({sec.Titulo}, Grande, 20)
             For Each c In sec.Campos
                 Linha({c.Key & ": " & c.Value}, Normal, 11)
             Next
+            ' A table wider than the page is drawn in blocks of the columns that fit (at least 48 points each), one under the other.
             For Each t In sec.Tabelas
-                Dim Cols = Colunas(t)
-                Linha(Cols.Select(Function(c) c.ColumnName).ToList(), Negrito, 11)
-                For Each r As DataRow In t.Rows
-                    Linha(Cols.Select(Function(c) Texto(r(c))).ToList(), Normal, 11)
+                Dim Todas = Colunas(t), PorBloco = System.Math.Max(1, CInt(System.Math.Floor(Largura / 48)))
+                For b = 0 To Todas.Count - 1 Step PorBloco
+                    Dim Cols = Todas.Skip(b).Take(PorBloco).ToList()
+                    Linha(Cols.Select(Function(c) c.ColumnName).ToList(), Negrito, 11)
+                    For Each r As DataRow In t.Rows
+                        Linha(Cols.Select(Function(c) Texto(r(c))).ToList(), Normal, 11)
+                    Next
+                    Y += 4
                 Next
             Next
             Y += 8

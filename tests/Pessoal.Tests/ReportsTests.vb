@@ -207,6 +207,7 @@ Public Class ReportsTests
             Assert.Contains(Esperado, Texto)
         Next
         Assert.DoesNotContain("1900", Texto)
+        Assert.DoesNotContain("<p", Texto)
 
         Dim SemHorario = Ficha("Eva " & Marca, "N")
         Clica(Botao(SemHorario, "PE0121", "PE012.pdf"), "BtImprimir")
