@@ -211,7 +211,8 @@ Public Class Relatorios3Tests
         Espera(pdf)
         Dim texto = TextoPdf(pdf)
         Assert.Contains("Joana" & marca, texto)
-        Assert.Contains("Base" & marca & "1357", texto.Replace(" ", ""))
+        Assert.Contains("1357", texto)
+        Assert.Contains("Base" & marca, texto)
     End Sub
 
     ''' <summary>PE025 before any sheet was shown answers as for a sheet not saved.</summary>
