@@ -14,7 +14,7 @@ Public Class MenuPessoal
 
     Public Event PessoalSeleccionadoChanged(IDFuncionario As Integer)
 
-    Friend WithEvents SplitContainer1 As New SplitContainer With {.Dock = DockStyle.Fill, .SplitterDistance = 300}
+    Friend WithEvents SplitContainer1 As New SplitContainer With {.Dock = DockStyle.Fill, .Size = New System.Drawing.Size(1000, 600), .FixedPanel = FixedPanel.Panel1, .SplitterDistance = 300}
     Friend WithEvents Label1 As New Label With {.Text = "Procurar", .AutoSize = True, .Location = New System.Drawing.Point(3, 6)}
     Friend WithEvents TxtNumeroProcesso As New TextBox With {.Location = New System.Drawing.Point(60, 3), .Width = 150}
     Friend WithEvents btnPesquisa As New Button With {.Text = "?", .Location = New System.Drawing.Point(214, 2), .Width = 26}
