@@ -13,16 +13,20 @@ Namespace Global.InovarServices.Pessoal
                 Rows.Cast(Of DataRow)().Select(Function(r) New DTOCargosDocente(CInt(r("FK_Cargo")), CStr(r("CodCargo")), CStr(r("Descricao")), CStr(r("Descricao")), CBool(r("Manual")), False)).ToList()
         End Function
 
-        ''' <summary>Who held the post in the school year, with its hours and reduction, ordered by name (JMigrarCargos' grid).</summary>
+        ''' <summary>Who held the post in the school year, with its hours and reduction, ordered by name (JMigrarCargos' grid, which shows each one's process number and name from Ano_Civil and Ano_Lectivo).</summary>
         Public Function GetListaPessoalCargosDoAno(AnoLetivo As String, PKCargo As Integer) As List(Of DTOPessoalCargos)
             Dim l = PessoalService.LeListaOnde(Of DTOPessoalCargos)("PessoalCargos", "PK_PessoalCargo", "PK_PessoalCargo",
                         "Ano_Lectivo = @a AND FK_Cargo = @c", New Object() {"a", If(AnoLetivo, ""), "c", PKCargo})
-            Dim nomes = SQL.Q(SQL.BdItem.Pessoal, "SELECT c.PK_PessoalCargo, c.IDFuncionario, COALESCE(p.Nome, '') AS Nome FROM PessoalCargos c JOIN Pessoal p ON p.PK_Pessoal = c.IDFuncionario " &
+            Dim nomes = SQL.Q(SQL.BdItem.Pessoal, "SELECT c.PK_PessoalCargo, c.IDFuncionario, COALESCE(p.Nome, '') AS Nome, COALESCE(p.Numproc, 0) AS Numproc FROM PessoalCargos c JOIN Pessoal p ON p.PK_Pessoal = c.IDFuncionario " &
                               "WHERE c.Ano_Lectivo = @a AND c.FK_Cargo = @c", SQL.Parameter("a", If(AnoLetivo, "")), SQL.Parameter("c", PKCargo)).Rows.Cast(Of DataRow)().
-                              ToDictionary(Function(r) CInt(r("PK_PessoalCargo")), Function(r) Tuple.Create(CInt(r("IDFuncionario")), CStr(r("Nome"))))
+                              ToDictionary(Function(r) CInt(r("PK_PessoalCargo")), Function(r) Tuple.Create(CInt(r("IDFuncionario")), CStr(r("Nome")), CInt(r("Numproc"))))
             Dim comPessoa = l.Where(Function(x) nomes.ContainsKey(x.PK_PessoalCargo)).ToList()
-            comPessoa.ForEach(Sub(x) x.FK_Pessoal = nomes(x.PK_PessoalCargo).Item1)
-            Return comPessoa.OrderBy(Function(x) nomes(x.PK_PessoalCargo).Item2).ToList()
+            comPessoa.ForEach(Sub(x)
+                                  x.FK_Pessoal = nomes(x.PK_PessoalCargo).Item1
+                                  x.Ano_Civil = nomes(x.PK_PessoalCargo).Item3
+                                  x.Ano_Lectivo = nomes(x.PK_PessoalCargo).Item2
+                              End Sub)
+            Return comPessoa.OrderBy(Function(x) x.Ano_Lectivo).ToList()
         End Function
 
         ''' <summary>Of the given staff, those who already hold the post in the school year.</summary>
