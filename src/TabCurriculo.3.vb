@@ -307,7 +307,7 @@ Partial Public Class TabCurriculo
 
     Private Sub DGAccoesFormacao_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGAccoesFormacao.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub
-        Dim j As New JAccaoFormacao With {.Docente = PessoalDocente, .fkPessoal = FKPessoal, .Accao = CType(DGAccoesFormacao.Rows(e.RowIndex).Tag, DTOPessoalAccaoFormacao)}
+        Dim j As New JAccaoFormacao With {.Docente = PessoalDocente, .fkPessoal = FKPessoal, .Accao = CType(DGAccoesFormacao.Rows(e.RowIndex).Tag, DTOPessoalAccaoFormacao), ._EditadoAntesGuardado = True}
         AddHandler j.AccaoFormacaoAdicionada, AddressOf RefreshAccoesFormacao
         j.PopulateForm(_EscalaoAtualIGEFE)
         j.ShowDialog()
