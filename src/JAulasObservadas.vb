@@ -108,7 +108,7 @@ Public Class JAulasObservadas
         If _Aval IsNot Nothing Then
             chkDispensado.Checked = _Aval._DispensadoObservacao
             txtObservacoes.Text = _Aval._OutrasObservacoes
-            cmbIndice.SelectedValue = _Aval._EscalaoObservacao
+            cmbIndice.SelectedValue = CStr(_Aval._EscalaoObservacao)
             dtpData.Value = _Aval._DataObservacao
             cmbMobiliza.SelectedValue = CStr(_Aval._MobilizaEscalaoObservacao)
             txtDataDispensado.Text = _Aval._DataDispensado
