@@ -301,6 +301,7 @@ Partial Public Class JTempoServico
     Private Sub btNovaFalta_Click(sender As Object, e As EventArgs) Handles btNovaFalta.Click
         'Aqui vai criar uma nova falta
         PK_PessoalTempoServFaltas = 0
+        LinhaFaltaEditada = Nothing
 
         ' Starting from 0 means any non-zero days to discount triggers the recalculation when the
         ' absence is saved.
@@ -370,7 +371,8 @@ Partial Public Class JTempoServico
         ' period in CmdGravar_Click. Otherwise each one is written at once and the grid is
         ' reloaded from storage.
         If _PK_PessoalTempoServico = 0 Then
-            'Aqui vai adicionar na DG
+            'Aqui vai adicionar na DG (a linha editada dá lugar à nova)
+            If LinhaFaltaEditada IsNot Nothing Then DGFaltas.Rows.Remove(LinhaFaltaEditada)
             DGFaltas.Rows.Add(NomeFalta, Dia, Tempo, DiaDescontar, TempoDescontar)
             DGFaltas.LastRow.Tag = Formacao
         Else
@@ -421,14 +423,14 @@ Partial Public Class JTempoServico
                     TxtProgressao.Text = CInt(txtDecorrido.Text) - DiaDescontar
                 End If
 
-                ' Both professionalization fields must be visible, and each is only overwritten
-                ' while enabled.
+                ' Both professionalization fields must be visible, and only the one the calculation
+                ' gives the competition days to is overwritten.
                 If TxtAntesProfissionalizacao.Visible = True And TxtDepoisProfissionalizacao.Visible = True Then
                     If DescontoFalta.Conc_30Mais = True Or DescontoFalta.Conc_Total = True Then
-                        If TxtAntesProfissionalizacao.Enabled = True Then
+                        If Not ConcursoDepoisProf Then
                             TxtAntesProfissionalizacao.Text = CInt(txtDecorrido.Text) - DiaDescontar
                         End If
-                        If TxtDepoisProfissionalizacao.Enabled = True Then
+                        If ConcursoDepoisProf Then
                             TxtDepoisProfissionalizacao.Text = CInt(txtDecorrido.Text) - DiaDescontar
                         End If
                     End If

@@ -6,6 +6,9 @@ Imports InovarServices.Pessoal
 
 Partial Public Class JTempoServico
 
+    ''' <summary>The grid's line opened for editing (Nothing: a new absence).</summary>
+    Private LinhaFaltaEditada As DataGridViewRow
+
     Private Sub CmbAnoLectivo_SelectedValueChanged(sender As Object, e As EventArgs) Handles CmbAnoLectivo.SelectedValueChanged
 
         If CmbAnoLectivo.SelectedItem Is Nothing Or Not PodePreencherAvaliacao Then
@@ -93,6 +96,7 @@ Partial Public Class JTempoServico
 
 
         Me.PK_PessoalTempoServFaltas = TemposFalta.PK_PessoalTempoServFaltas
+        LinhaFaltaEditada = DGFaltas.Rows(e.RowIndex)
 
         cmbTipoFalta.SelectedValue = TemposFalta.FK_Falta
 
@@ -154,6 +158,7 @@ Partial Public Class JTempoServico
 
         ' The row is removed from the grid only after the service delete returns.
         DGFaltas.Rows.Remove(CurRow)
+        txtDescontar.Text = DGFaltas.Rows.Cast(Of DataGridViewRow)().Sum(Function(l) CType(l.Tag, DTOPessoalTempoServFaltas).Descontar_Dias)
 
         DGFaltas.Update()
 
@@ -336,6 +341,17 @@ Partial Public Class JTempoServico
                 DiasDescontoProgressaoNovo += Falta.Descontar_Progressao
                 FaltasListaDesconto.Add(New DTOPessoalTempoServFaltas(0, _PK_PessoalTempoServico, Falta.PK_Falta, Falta.Descricao_Falta, Falta.Dias_Faltas, Falta.TemposHoras_Faltas, Falta.Descontar_Antiguidade, 0))
             End If
+        Next
+
+        ' The lines typed by hand, of kinds the absence register doesn't give, stay and discount as their kind says.
+        For Each Falta In DGFaltas.Rows.Cast(Of DataGridViewRow)().Select(Function(l) CType(l.Tag, DTOPessoalTempoServFaltas)).Where(Function(f) Not FaltasListaDesconto.Exists(Function(c) c.FK_Falta = f.FK_Falta)).ToList()
+            FaltasListaDesconto.Add(Falta)
+            Dim Desconto As DTOFaltaDescontoTempoServ = ServicoFaltas.VerificaTipoDescontoFalta(Falta.FK_Falta)
+            If Desconto Is Nothing Then Continue For
+            If Desconto.Antig_30Mais Or Desconto.Antig_Total Then DiasDescontoAntiguidade += Falta.Descontar_Dias
+            If Desconto.Prog_30Mais Or Desconto.Prog_Total Then DiasDescontoProgressao += Falta.Descontar_Dias : DiasDescontoProgressaoNovo += Falta.Descontar_Dias
+            If Desconto.Conc_30Mais Or Desconto.Conc_Total Then DiasDescontoConcurso += Falta.Descontar_Dias
+            If Desconto.Apos_Total Then DiasDescontoAposentacao += Falta.Descontar_Dias
         Next
 
 
