@@ -33,8 +33,11 @@ Partial Public Class TabDadosPessoais : Inherits UserControlWithAnoLectivo : Imp
         ' Rebinds every combo before any value is selected, so selections made below land on fresh
         ' lists. Identificacao must already be assigned, because the responsible-staff lists are
         ' loaded for its PK_Pessoal.
+        Inicio = True
         Me.CarregaComboBoxes()
         _IdFuncionario = IDFuncionario
+        ' The category is chosen for a new record; a saved one switches it by double-clicking its label.
+        Me.cmbDocente.Enabled = IDFuncionario = 0
 
         With Me.Identificacao
             Me.txtNome.Text = .Nome
@@ -154,8 +157,7 @@ Partial Public Class TabDadosPessoais : Inherits UserControlWithAnoLectivo : Imp
 
         End With
 
-        ' Inicio is cleared only after every field has been filled. Nothing in this method sets it
-        ' to True.
+        ' Inicio is cleared only after every field has been filled.
         Inicio = False
 
         If IDFuncionario = 0 Then

@@ -238,7 +238,8 @@ Partial Public Class TabDadosPessoais
 
     Private Sub cmbDocente_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDocente.SelectedValueChanged
         If cmbDocente.SelectedItem Is Nothing Or Inicio Then Exit Sub
-
+        ' A new record's category chosen: the record's tabs of that kind.
+        If _IdFuncionario = 0 Then RaiseEvent MudouComboBoxDocente(CInt(cmbDocente.SelectedValue) = 1)
     End Sub
 
 #Region "VALIDAÇÃO DE CAMPOS"
