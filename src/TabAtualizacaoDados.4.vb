@@ -227,6 +227,8 @@ Partial Public Class TabAtualizacaoDados
         Me.OpenFileDialog1.ShowDialog()
     End Sub
 
+    Public Event PedidoTratado()
+
     Private Sub DGSubmissoes_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGSubmissoes.CellClick
 
         ' Header clicks give a negative row index, and only the image column opens the submission.
@@ -245,11 +247,13 @@ Partial Public Class TabAtualizacaoDados
                     Me._Docente,
                     dtoAtualizacaoDados._Observacoes,
                     dtoAtualizacaoDados._DataSubmissao,
-                    True,
+                    _AlteracaoPeloProprio OrElse dtoAtualizacaoDados._DadosForamAtualizados OrElse Trim(dtoAtualizacaoDados._MotivoRecusouPedido) <> "",
                     Trim(dtoAtualizacaoDados._MotivoRecusouPedido) <> "",
                     dtoAtualizacaoDados._MotivoRecusouPedido
             )
 
+            ' Accepted or refused, the record is read again (the host's PedidoTratado).
+            AddHandler JConsulta.ctrAtualizacaoDados1.GravouDados, Sub(Aceite) RaiseEvent PedidoTratado()
             JConsulta.ShowDialog()
 
             Exit Sub

@@ -197,10 +197,20 @@ Public Class TabsPessoal
         btnGravar.BackColor = System.Drawing.Color.Red
     End Sub
 
-    ''' <summary>The category switched: the record is read again in its new category.</summary>
+    ''' <summary>The category switched: the record is read again in its new category (a new record's professional tab takes the one chosen).</summary>
     Private Sub TabDadosPessoais1_MudouComboBoxDocente(Docente As Boolean) Handles TabDadosPessoais1.MudouComboBoxDocente
+        If _IDFuncionario = 0 Then
+            _Docente = Docente
+            TabDadosProfissionais.PopulateForm(0, Docente, _Ficha._DtoMaterialEscola, Nothing)
+            Exit Sub
+        End If
         PopulateForm(_IDFuncionario, False)
         RaiseEvent ListaPessoalMudou()
+    End Sub
+
+    ''' <summary>A data-update request was accepted or refused: the record shows what it now holds.</summary>
+    Private Sub TabAtualizacaoDados1_PedidoTratado() Handles TabAtualizacaoDados1.PedidoTratado
+        PopulateForm(_IDFuncionario, False)
     End Sub
 
     Private Sub TabDadosPessoais1_CopiouFichaDocenteNDocente() Handles TabDadosPessoais1.CopiouFichaDocenteNDocente
