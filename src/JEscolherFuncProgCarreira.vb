@@ -20,7 +20,7 @@ Public Class JEscolherFuncProgCarreira
 
     ''' <summary>Lists the staff with a pay position whose keys are not in Atuais.</summary>
     Public Sub PopulateForm(Atuais As List(Of Integer))
-        For Each f In New ProgressaoCarreiraService().GetFuncionariosParaProgressao(UserHelper.IDDaEscola, UserHelper.AnoCivilPrograma).Where(Function(x) Not Atuais.Contains(x._FKPessoal))
+        For Each f In New ProgressaoCarreiraService().GetFuncionariosParaProgressao(0, UserHelper.AnoCivilPrograma).Where(Function(x) Not Atuais.Contains(x._FKPessoal))
             DGFuncionarios.Rows(DGFuncionarios.Rows.Add(False, f._NumProcesso, f._Nome)).Tag = f._FKPessoal
         Next
     End Sub
