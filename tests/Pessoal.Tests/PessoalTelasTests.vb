@@ -487,4 +487,163 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A new record (MenuPessoal → Novo): its Docente field can be chosen, and choosing Docente gives the professional tab the
+    ''' teachers' categories (a non-teaching choice, the others').
+    ''' </summary>
+    <Fact>
+    Public Sub Novo_DocenteEscolhidoDaOProfissionalDesseTipo()
+        Try
+            Dim menu = AbreMenuPessoal()
+            Menu_Botao(menu, "Novo").PerformClick()
+            Dim docente = Controlo(Of ComboBox)(Separador(menu, "Identificação"), "cmbDocente")
+            Assert.True(docente.Enabled)
+            Dim categorias = Function() Controlo(Of ComboBox)(Separador(menu, "Profissional"), "CmbCategoriaProfissional").Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Descricao"))).ToList()
+            docente.SelectedValue = 1
+            Assert.Contains("Professor Contratado", categorias())
+            Assert.DoesNotContain("Assistente Técnico", categorias())
+            docente.SelectedValue = 2
+            Assert.Contains("Assistente Técnico", categorias())
+        Finally
+            Apaga()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A new service period (JTempoServico, as TabTempoServico opens it) calculated and then left to be typed: an absence edited
+    ''' before the period is saved replaces its line and puts the competition days in one box, a deleted line leaves the total,
+    ''' Recalcular keeps the line typed by hand, and the period is saved with those figures.
+    ''' </summary>
+    <Fact>
+    Public Sub JTempoServico_FaltaEditadaApagadaERecalculadaAntesDeGravar()
+        AbreMenuPessoal()
+        Dim id = NovaFicha("Teste Periodo " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Faltas_Desconta_TempoServico WHERE Fk_Falta IN (8, 1); INSERT INTO Faltas_Desconta_TempoServico (Fk_Falta, Antig30Mais, AntigTotal, Prog30Mais, ProgTotal, Conc30Mais, ConcTotal, AposentTotal) VALUES (8, 1, 0, 1, 0, 1, 0, 0), (1, 0, 1, 0, 1, 0, 1, 1)")
+        Try
+            Dim j As New JTempoServico With {.NovoRegisto = True, ._FK_Funcionario = id, .Docente = True}
+            j.PopulateForm(False)
+            j.Show()
+            Controlo(Of ComboBox)(j, "CmbAnoLectivo").SelectedValue = 2024
+            Controlo(Of TextBox)(j, "TxtEscola").Text = "Escola Teste"
+            Controlo(Of System.Windows.Forms.Control)(j, "txtDataInicio").Text = "01-09-2024"
+            Controlo(Of System.Windows.Forms.Control)(j, "txtDataTermo").Text = "31-08-2025"
+            Controlo(Of TextBox)(j, "txtHorarioCompleto").Text = "22"
+            Controlo(Of TextBox)(j, "txtHorario111").Text = "22"
+            Dim calculo = Controlo(Of CheckBox)(j, "ckbNestaEscola")
+            calculo.Checked = False : calculo.Checked = True : calculo.Checked = False
+            Assert.Equal("365", Controlo(Of TextBox)(j, "txtDecorrido").Text)
+            Dim faltas = Controlo(Of DataGridView)(j, "DGFaltas")
+            Dim Falta = Sub(Tipo As Integer, Dias As String, Descontar As String)
+                            Controlo(Of ComboBox)(j, "cmbTipoFalta").SelectedValue = Tipo
+                            Controlo(Of TextBox)(j, "txtDiasFalta").Text = Dias
+                            Controlo(Of TextBox)(j, "txtDiasDescontar").Text = Descontar
+                            Controlo(Of Button)(j, "btGravarFalta").PerformClick()
+                        End Sub
+            Controlo(Of Button)(j, "btNovaFalta").PerformClick()
+            Falta(8, "40", "10")
+            faltas.CurrentCell = faltas.Rows(0).Cells(0)
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(faltas, {New System.Windows.Forms.DataGridViewCellEventArgs(0, 0)})
+            Falta(8, "50", "20")
+            Assert.Equal({"50|20"}, faltas.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(3).Value).ToArray())
+            Assert.Equal("20", Controlo(Of TextBox)(j, "txtDescontar").Text)
+            Assert.Equal("345", Controlo(Of TextBox)(j, "TxtAntesProfissionalizacao").Text)
+            Assert.Equal("0", Controlo(Of TextBox)(j, "TxtDepoisProfissionalizacao").Text)
+
+            Controlo(Of Button)(j, "btNovaFalta").PerformClick()
+            Falta(1, "5", "5")
+            Assert.Equal("25", Controlo(Of TextBox)(j, "txtDescontar").Text)
+            faltas.CurrentCell = faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "5").Cells(0)
+            Controlo(Of Button)(j, "btApagarFalta").PerformClick()
+            Dialogo(Of MyYesOrNoMessageBox)().AcceptButton.PerformClick()
+            Assert.Equal("20", Controlo(Of TextBox)(j, "txtDescontar").Text)
+
+            calculo.Checked = True
+            Controlo(Of Button)(j, "cmdRecalcular").PerformClick()
+            Dialogo(Of MyYesOrNoMessageBox)().AcceptButton.PerformClick()
+            Assert.Equal({"50|20"}, faltas.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(3).Value).ToArray())
+            Assert.Equal("20", Controlo(Of TextBox)(j, "txtDescontar").Text)
+            Assert.Equal("345", Controlo(Of TextBox)(j, "TxtAntiguidade").Text)
+            Controlo(Of Button)(j, "CmdGravar").PerformClick()
+
+            Dim lido = Assert.Single(New PessoalService().DaListaPessoalTempoServico(id, True))
+            Assert.Equal(20, lido.Tempo_Descontar)
+            Assert.Equal(345, lido.Antiguidade)
+            Assert.Equal(345, lido.ConcursoAntes + lido.ConcursoDepois)
+            Assert.Equal({"50|20"}, lido.Lista_Faltas.Select(Function(f) f.Dias_Falta & "|" & f.Descontar_Dias).ToArray())
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Faltas_Desconta_TempoServico WHERE Fk_Falta IN (8, 1); DELETE FROM PessoalTempoServicoFaltas WHERE IDFuncionario = @id; " &
+                  "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A staff member's data-update request opened from the record's "Atualização de Dados" tab by the services: it offers its
+    ''' fields to accept; accepted, the record shows the new address and the request is handled.
+    ''' </summary>
+    <Fact>
+    Public Sub AtualizacaoDados_PedidoAceiteNaFicha()
+        Dim id = NovaFicha("Teste Pedido " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
+        Dim nada = New Date(1900, 1, 1)
+        Dim s As New AtualizacaoDadosService
+        s.SavePedidoAtualizacaoDados(0, id, New List(Of AtualizacaoDadosService.DtoAtualizaDadosDetail) From {
+            New AtualizacaoDadosService.DtoAtualizaDadosDetail(0, "Morada", "Pessoal", "MORADA", AtualizacaoDadosService.TipodeCampoBD.String_, id,
+                                                               "Rua A", False, 0, 0, nada, "Rua Nova", False, 0, 0, nada, False)}, "", Nothing, Nothing, "teste", "", False, Nothing)
+        Try
+            Dim menu = AbreMenuPessoal()
+            Procura(menu, CStr(processo))
+            Dim pedidos = Controlo(Of DataGridView)(Separador(menu, "Atualização de Dados"), "DGSubmissoes")
+            Dim ver = pedidos.Columns("dgtImagemVerPedido").Index
+            pedidos.CurrentCell = pedidos.Rows(0).Cells(ver)
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pedidos, {New System.Windows.Forms.DataGridViewCellEventArgs(ver, 0)})
+            Dim consulta = Dialogo(Of JConsultaAtualizacaoDados)()
+            Dim campos = Controlo(Of DataGridView)(consulta, "DGCamposAtualizar")
+            Assert.Equal("Morada", Assert.Single(campos.Rows.Cast(Of DataGridViewRow)()).Cells(0).Value)
+            Controlo(Of Button)(consulta, "btAceitarPedido").PerformClick()
+
+            Assert.True(s.GetPedidoAtualizacaoDados(0, id, nada).Single()._DadosForamAtualizados)
+            Assert.Equal("Rua Nova", Controlo(Of TextBox)(Separador(menu, "Identificação"), "TxtMorada").Text)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE d FROM PedidosAtualizacaoDadosDetalhe d JOIN PedidosAtualizacaoDados p ON p.PK_PedidoAtualizacaoDados = d.FK_PedidoAtualizacaoDados WHERE p.FK_Pessoal = @id",
+                  SQL.Parameter("id", id))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PedidosAtualizacaoDados WHERE FK_Pessoal = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The career progression tab (TabProgCarreira): a person added with Novo (JEscolherFuncProgCarreira) and saved with the new
+    ''' level's date is listed again with that date, and saved a second time without complaint; the others are not listed.
+    ''' </summary>
+    <Fact>
+    Public Sub ProgressaoCarreira_GravadaEMostradaDeNovo()
+        Dim id = NovaFicha("Teste Progride " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        Dim outro = NovaFicha("Teste Fica " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Indice = 167 WHERE PK_Pessoal IN (@a, @b)", SQL.Parameter("a", id), SQL.Parameter("b", outro))
+        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
+        Try
+            Dim menu = AbreMenuPessoal()
+            Procura(menu, CStr(processo))
+            Dim tab = Separador(menu, "Progressão na Carreira")
+            Controlo(Of Button)(tab, "btNovo").PerformClick()
+            Dim escolha = Dialogo(Of JEscolherFuncProgCarreira)()
+            Dim lista = escolha.Controls.OfType(Of DataGridView)().Single()
+            lista.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Tag) = id).Cells(0).Value = True
+            escolha.Controls.OfType(Of Button)().Single().PerformClick()
+            Dim grelha = Controlo(Of DataGridView)(tab, "DGProgressao")
+            Dim linha = Function() grelha.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CInt(r.Cells(1).Value) = processo).ToList()
+            Assert.Single(linha()).Cells("dgtDataEscalaoAtual").Value = "01-09-2026"
+            For vez = 1 To 2
+                Controlo(Of Button)(tab, "btnGravar").PerformClick()
+                Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+                Assert.Equal("01-09-2026", Assert.Single(linha()).Cells("dgtDataEscalaoAtual").Value)
+            Next
+            Assert.DoesNotContain(grelha.Rows.Cast(Of DataGridViewRow)(), Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOPessoalProgressaoCarreira)._FKPessoal = outro)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ProgressaoCarreira WHERE FK_Pessoal IN (@a, @b)", SQL.Parameter("a", id), SQL.Parameter("b", outro))
+            Apaga(id, outro)
+        End Try
+    End Sub
+
 End Class
