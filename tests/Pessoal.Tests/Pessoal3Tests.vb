@@ -49,7 +49,7 @@ Public Class Pessoal3Tests
             Assert.Equal(100.0, dez._Valoralteracao)
             s.UpdateVencimentoDezembro2019(dez, "", "")
             Assert.DoesNotContain(s.SimulateVencimentoDezembro2019(12, 2019, 1, Nothing), Function(x) x._Processo = 932)
-            s.DeletePessoalProgressao(novos.Single()._PKRegisto, "")
+            s.DeletePessoalProgressao(s.GetFuncionariosParaProgressao(1, 2019).Single(Function(x) x._FKPessoal = 99932)._PKRegisto, "")
             Assert.Equal(0, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM ProgressaoCarreira WHERE FK_Pessoal = 99932", SQL.EmptyParam).Rows(0)(0)))
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE FK_Pessoal = 99932; DELETE FROM TabelaIndices WHERE Indice = 999; DELETE FROM ProgressaoCarreira WHERE FK_Pessoal = 99932; DELETE FROM Pessoal WHERE PK_Pessoal = 99932")
