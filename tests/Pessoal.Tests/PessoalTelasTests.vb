@@ -489,23 +489,50 @@ Public Class PessoalTelasTests
 
     ''' <summary>
     ''' A new record (MenuPessoal → Novo): its Docente field can be chosen, and choosing Docente gives the professional tab the
-    ''' teachers' categories (a non-teaching choice, the others').
+    ''' teachers' categories (a non-teaching choice, the others'); the new teacher is saved with a pay position dated on that tab.
     ''' </summary>
     <Fact>
     Public Sub Novo_DocenteEscolhidoDaOProfissionalDesseTipo()
+        Dim id = 0
         Try
             Dim menu = AbreMenuPessoal()
+            AddHandler menu.PessoalSeleccionadoChanged, Sub(i) id = i
             Menu_Botao(menu, "Novo").PerformClick()
-            Dim docente = Controlo(Of ComboBox)(Separador(menu, "Identificação"), "cmbDocente")
+            Dim identificacao = Separador(menu, "Identificação")
+            Dim docente = Controlo(Of ComboBox)(identificacao, "cmbDocente")
             Assert.True(docente.Enabled)
             Dim categorias = Function() Controlo(Of ComboBox)(Separador(menu, "Profissional"), "CmbCategoriaProfissional").Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("Descricao"))).ToList()
+            docente.SelectedValue = 2
+            Assert.Contains("Assistente Técnico", categorias())
             docente.SelectedValue = 1
             Assert.Contains("Professor Contratado", categorias())
             Assert.DoesNotContain("Assistente Técnico", categorias())
-            docente.SelectedValue = 2
-            Assert.Contains("Assistente Técnico", categorias())
+
+            ' The new teacher gets a dated pay position of the teaching career (a permanent post, Professor do Quadro) and is saved.
+            Controlo(Of TextBox)(identificacao, "txtNome").Text = "Teste Professora " & Guid.NewGuid().ToString("N").Substring(0, 8)
+            Controlo(Of ComboBox)(identificacao, "CmbSexo").SelectedValue = 2
+            Controlo(Of ComboBox)(identificacao, "CmbTipoIdentificacao").SelectedValue = 1
+            Controlo(Of TextBox)(identificacao, "TxtNumeroIdentificacao").Text = "5" & Guid.NewGuid().GetHashCode().ToString("D8").Substring(1, 7)
+            Controlo(Of System.Windows.Forms.Control)(identificacao, "TxtDataNascimento").Text = "03-04-1980"
+            Controlo(Of TextBox)(Separador(menu, "Fiscal"), "TxtNIF").Text = NIFValido()
+            PreencheSituacao(menu)
+            Dim profissional = Separador(menu, "Profissional")
+            Controlo(Of ComboBox)(profissional, "cmbVinculo").SelectedValue = 1
+            Controlo(Of ComboBox)(profissional, "CmbCategoriaProfissional").SelectedValue = 1
+            Dim posicoes = Controlo(Of DataGridView)(profissional, "DGTabelaRemuneratoria")
+            posicoes.CurrentCell = posicoes.Rows(0).Cells(5)
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(posicoes, {New System.Windows.Forms.DataGridViewCellEventArgs(5, 0)})
+            Dim data = Dialogo(Of JInsereData)()
+            Controlo(Of System.Windows.Forms.Control)(data, "txtData").Text = "01-09-2020"
+            Controlo(Of Button)(data, "cmdOK").PerformClick()
+            Gravar(menu)
+
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+            Assert.Equal("S", New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.Docente)
+            Assert.Equal("01-09-2020", Assert.Single(New PessoalService().DaListaEscaloesPessoalExistente(id, 1).Where(Function(e) e.DataAlteracao <> "")).DataAlteracao)
         Finally
-            Apaga()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalEscaloes WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
         End Try
     End Sub
 
