@@ -51,6 +51,7 @@ Public Class MenuPessoal
         ' Teachers and non-teaching staff (multi-currency schools) have the absence maps, which the identification bar hides from them.
         BarraImpressoesFaltas1.Populate()
         BarraImpressoesFaltas1.Visible = UserHelper.TipoUtilizadorProgramaProfessor OrElse UserHelper.TipoUtilizadorProgramaAuxiliarNaoDocente
+        AjustaBarra()
         TabPPessoal1.Visible = False
         FillDGListaPessoal()
         Inicio = False
@@ -153,6 +154,13 @@ Public Class MenuPessoal
 
     Private Sub TabPPessoal1_ListaPessoalMudou() Handles TabPPessoal1.ListaPessoalMudou
         FillDGListaPessoal()
+    End Sub
+
+    ''' <summary>The report bar takes the rows its buttons need in the record's width, so that every button shows (the WebGUI page grows with it).</summary>
+    Private Sub AjustaBarra() Handles BarraImpressoesIdentificacao1.Resize
+        Dim Painel = BarraImpressoesIdentificacao1.FlowLayoutPanel1
+        Painel.Height = Painel.GetPreferredSize(New System.Drawing.Size(Painel.Width, 0)).Height
+        BarraImpressoesIdentificacao1.Height = Painel.Bottom
     End Sub
 
 End Class
