@@ -57,8 +57,7 @@ Public Class FrmDocumentos
             Return
         Else
 
-            ' This runs on every keystroke, so typing each of the first one or two characters
-            ' shows the warning.
+            ' This runs once the text is entered (Enter or leaving the box), so a short text warns once.
             If Len(searchBy) < 3 Then
                 MessageBox.Show("Mínimo de 3 caracteres para fazer uma pesquisa.", "Validação de campo", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -148,7 +148,7 @@ Public Class TabsPessoal
         TabPHorarioND.Visible = IDFuncionario <> 0 AndAlso Not _Docente
         TabPHoraioD.Visible = False
         MenuHorarioPessoalNaoDocente1.SetReadOnly(Not PeloProprio)
-        For Each t In {TabPProgCarreira, TabValidacao, TabPTransferenciaPessoal, TabPTransferenciaDocenteIGEFE, TabPHoraioD}
+        For Each t In {TabPProgCarreira, TabValidacao, TabPTransferenciaPessoal, TabPTransferenciaDocenteIGEFE}
             t.Visible = Not PeloProprio
         Next
         If Not PeloProprio Then

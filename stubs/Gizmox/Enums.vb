@@ -206,7 +206,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         TopDown = 1
         RightToLeft = 2
         BottomUp = 3
-        RightToLeftTopTobottom = 2
+        RightToLeftTopTobottom = 1 ' one under the other, as the screens that use it are designed
     End Enum
 
     Public Enum FormBorderStyle

@@ -34,12 +34,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -211,12 +211,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -430,12 +430,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -649,12 +649,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -868,12 +868,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -1083,12 +1083,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -1271,12 +1271,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -1459,12 +1459,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -1647,12 +1647,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -1831,12 +1831,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -2019,12 +2019,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -2196,12 +2196,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -2386,12 +2386,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -2587,12 +2587,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -2744,6 +2744,14 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        ''' <summary>Every page added, in order: where a hidden page goes back when shown.</summary>
+        Friend ReadOnly Pages As New List(Of SWF.TabPage)
+
+        Protected Overrides Sub OnControlAdded(e As SWF.ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If TypeOf e.Control Is SWF.TabPage AndAlso Not Pages.Contains(e.Control) Then Pages.Add(CType(e.Control, SWF.TabPage))
+        End Sub
+
         ''' <summary>The selected page.</summary>
         Public Property SelectedItem As SWF.TabPage
             Get
@@ -2779,12 +2787,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -2973,14 +2981,27 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Private _visible As Boolean = True
+        Private _tabs As TabControl
+        ''' <summary>A hidden page comes off its tab strip and comes back in its place when shown, as in WebGUI.</summary>
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return _visible
             End Get
             Set(value As Boolean)
-                Visible = value
+                If value = _visible Then Return
+                _visible = value
+                If Not value Then _tabs = TryCast(Parent, TabControl)
+                If _tabs Is Nothing Then Return
+                If value Then _tabs.TabPages.Insert(_tabs.Pages.TakeWhile(Function(p) p IsNot Me).Count(Function(p) _tabs.TabPages.Contains(p)), Me) Else _tabs.TabPages.Remove(Me)
             End Set
         End Property
+        Public Shadows Sub Show()
+            Visible = True
+        End Sub
+        Public Shadows Sub Hide()
+            Visible = False
+        End Sub
         Private Property Control_Text As String Implements Control.Text
             Get
                 Return Text
@@ -3151,11 +3172,38 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Protected Overrides Sub OnKeyDown(e As SWF.KeyEventArgs)
             MyBase.OnKeyDown(e)
-            If e.KeyCode = SWF.Keys.Enter Then RaiseEvent EnterKeyDown(Me, New KeyEventArgs(e.KeyData))
+            If e.KeyCode = SWF.Keys.Enter Then RaiseTypedTextChanged() : RaiseEvent EnterKeyDown(Me, New KeyEventArgs(e.KeyData))
+        End Sub
+
+        Private _userInput As Integer, _typedTextChanged As Boolean
+
+        Protected Overrides Sub WndProc(ByRef m As SWF.Message)
+            _userInput += 1
+            Try
+                MyBase.WndProc(m)
+            Finally
+                _userInput -= 1
+            End Try
+        End Sub
+
+        ''' <summary>Text the user types raises TextChanged once it is entered (Enter or leaving the box), when WebGUI sent it to the server; text set in code, at once.</summary>
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            _typedTextChanged = _userInput > 0
+            If Not _typedTextChanged Then MyBase.OnTextChanged(e)
+        End Sub
+
+        Private Sub RaiseTypedTextChanged()
+            If _typedTextChanged Then _typedTextChanged = False : MyBase.OnTextChanged(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            RaiseTypedTextChanged()
+            MyBase.OnLeave(e)
         End Sub
 
         Protected Overrides Sub OnKeyPress(e As SWF.KeyPressEventArgs)
             MyBase.OnKeyPress(e)
+            If e.KeyChar = ControlChars.Cr Then Return ' Enter raises EnterKeyDown alone, as in WebGUI
             Dim args As New KeyPressEventArgs(e.KeyChar) With {.Handled = e.Handled}
             RaiseEvent KeyPress(Me, args)
             e.KeyChar = args.KeyChar
@@ -3165,7 +3213,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Protected Overrides Sub OnValidating(e As System.ComponentModel.CancelEventArgs)
             If Validator IsNot Nothing AndAlso Text <> "" AndAlso Not Validator.IsValid(Text) Then
                 e.Cancel = True
-                If IsHandleCreated AndAlso Visible Then
+                If IsHandleCreated AndAlso MyBase.Visible Then
                     If _tip Is Nothing Then _tip = New SWF.ToolTip()
                     _tip.Show(Validator.Message, Me, 0, Height, 3000)
                 End If
@@ -3195,12 +3243,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -3428,12 +3476,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -3616,12 +3664,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -3794,12 +3842,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -3971,12 +4019,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -4170,12 +4218,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -4377,12 +4425,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -4544,6 +4592,19 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Function
     End Class
 
+    Public Class DataGridViewColumnCollection
+        Inherits SWF.DataGridViewColumnCollection
+
+        Public Sub New(grid As SWF.DataGridView)
+            MyBase.New(grid)
+        End Sub
+
+        ''' <summary>A text column of the stand-in's type, as WebGUI's grid adds by name.</summary>
+        Public Overrides Function Add(columnName As String, headerText As String) As Integer
+            Return Add(New DataGridViewTextBoxColumn With {.Name = columnName, .HeaderText = headerText})
+        End Function
+    End Class
+
     Public Class DataGridView
         Inherits SWF.DataGridView
         Implements Control
@@ -4571,6 +4632,10 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Protected Overrides Function CreateRowsInstance() As SWF.DataGridViewRowCollection
             Return New DataGridViewRowCollection(Me)
+        End Function
+
+        Protected Overrides Function CreateColumnsInstance() As SWF.DataGridViewColumnCollection
+            Return New DataGridViewColumnCollection(Me)
         End Function
 
         ''' <summary>The current row as the stand-in's row type.</summary>
@@ -4630,9 +4695,19 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent CellContentClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
 
+        Private _validada As SWF.DataGridViewCell, _valorValidado As Object
+
+        ''' <summary>
+        ''' Comes with the edited value in the cell, as in WinForms and WebGUI (Mono raises it first and writes the value after,
+        ''' over what the handler left in the cell: that value is put back).
+        ''' </summary>
         Protected Overrides Sub OnCellValidated(e As SWF.DataGridViewCellEventArgs)
+            Dim celula = If(MyBase.CurrentCell IsNot Nothing AndAlso MyBase.CurrentCell.IsInEditMode, MyBase.CurrentCell, Nothing)
+            Dim editado = celula?.ParseFormattedValue(celula.EditedFormattedValue, celula.InheritedStyle, Nothing, Nothing)
+            If celula IsNot Nothing Then celula.Value = editado
             MyBase.OnCellValidated(e)
             RaiseEvent CellValidated(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+            If celula IsNot Nothing AndAlso Not Equals(celula.Value, editado) Then _validada = celula : _valorValidado = celula.Value
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As SWF.DataGridViewCellEventArgs)
@@ -4641,6 +4716,9 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Sub
 
         Protected Overrides Sub OnCellValueChanged(e As SWF.DataGridViewCellEventArgs)
+            Dim validada = _validada
+            _validada = Nothing
+            If validada IsNot Nothing AndAlso validada.ColumnIndex = e.ColumnIndex AndAlso validada.RowIndex = e.RowIndex Then validada.Value = _valorValidado : Return
             MyBase.OnCellValueChanged(e)
             RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
@@ -4684,12 +4762,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                 Enabled = value
             End Set
         End Property
-        Private Property Control_Visible As Boolean Implements Control.Visible
+        Public Shadows Property Visible As Boolean Implements Control.Visible
             Get
-                Return Visible
+                Return Visibility.Own(Me)
             End Get
             Set(value As Boolean)
-                Visible = value
+                MyBase.Visible = value
             End Set
         End Property
         Private Property Control_Text As String Implements Control.Text
@@ -5141,6 +5219,13 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Sub Update()
             If DataGridView IsNot Nothing AndAlso Index >= 0 Then DataGridView.InvalidateRow(Index)
         End Sub
+
+        ''' <summary>A copy with its own style (Mono's copy shares the template's, so colouring one row coloured them all).</summary>
+        Public Overrides Function Clone() As Object
+            Dim row = CType(MyBase.Clone(), DataGridViewRow)
+            row.DefaultCellStyle = New SWF.DataGridViewCellStyle(DefaultCellStyle)
+            Return row
+        End Function
     End Class
 
     Public Class ContextMenu

@@ -316,7 +316,11 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Function ShowDialog() As SWF.DialogResult
             Dim ui = Threading.SynchronizationContext.Current
             If ui Is Nothing Then ui = New SWF.WindowsFormsSynchronizationContext()
-            ui.Post(Sub(state) Choose(), Nothing)
+            Dim sessao = System.Web.HttpContext.Current
+            ui.Post(Sub(state)
+                        System.Web.HttpContext.Current = sessao ' the handler runs in the session it was started from
+                        Choose()
+                    End Sub, Nothing)
             Return SWF.DialogResult.None
         End Function
 
@@ -340,5 +344,14 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent Closed(Me, EventArgs.Empty)
         End Sub
     End Class
+
+    ''' <summary>A control's Visible as WebGUI reads it: its own setting, whether or not its parent shows (Mono keeps it in is_visible).</summary>
+    Friend Module Visibility
+        Private ReadOnly _flag As Reflection.FieldInfo = GetType(SWF.Control).GetField("is_visible", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+        Public Function Own(control As SWF.Control) As Boolean
+            Return CBool(_flag.GetValue(control))
+        End Function
+    End Module
 
 End Namespace

@@ -10,7 +10,7 @@ Public Class FaltasTests
     Private ReadOnly sN As New FaltasServiceNew
 
     ''' <summary>A person of its own for each test, with no absences.</summary>
-    Private Shared Function NovaPessoa(pk As Integer, docente As Boolean) As Integer
+    Friend Shared Function NovaPessoa(pk As Integer, docente As Boolean) As Integer
         For Each t In {"FaltasApagadas", "ComunicacaoFalta"}
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM " & t & " WHERE Fk_Funcionario = @p", SQL.Parameter("@p", pk))
         Next

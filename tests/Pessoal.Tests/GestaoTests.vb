@@ -441,6 +441,7 @@ Public Class GestaoTests
         Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
         Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
         UserHelper.AnoCivilAtivoNaSessao = UserHelper.AnoCivilPrograma   ' as the window's header sets it
+        UserHelper.EscolaEscolaContinente = False   ' a mainland school has no Documentos tab
         Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
         Try
             Dim menu As New MenuGestao

@@ -6,7 +6,7 @@ Imports InovarServices.Pessoal
 ''' <summary>The staff record's screens under Xvfb, as TabsPessoal joins them, against the MariaDB of db/.</summary>
 Public Class PessoalTelasTests
 
-    Private Shared Function Controlo(Of T)(Ecra As System.Windows.Forms.Control, Nome As String) As T
+    Friend Shared Function Controlo(Of T)(Ecra As System.Windows.Forms.Control, Nome As String) As T
         Return DirectCast(CObj(Ecra.Controls.Find(Nome, True).Single()), T)
     End Function
 
@@ -152,7 +152,7 @@ Public Class PessoalTelasTests
     ''' </summary>
     Private Shared Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
-    Private Shared Function AbreMenuPessoal() As MenuPessoal
+    Friend Shared Function AbreMenuPessoal() As MenuPessoal
         ' The program's Sub Main gives its thread the school's culture (pt-PT dates); Apaga puts the test runner's back.
         Cultura = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("pt-PT")
@@ -170,7 +170,7 @@ Public Class PessoalTelasTests
     End Function
 
     ''' <summary>A record saved as btnGravar saves it (sex, category, ID document, birth date, NIF), returning its key.</summary>
-    Private Shared Function NovaFicha(Nome As String, Docente As String, NIF As String) As Integer
+    Friend Shared Function NovaFicha(Nome As String, Docente As String, NIF As String) As Integer
         Dim servico As New PessoalService
         Dim f As New DTOLeFuncionario
         f.DTO_DadosFuncIdentificacao = New DTODadosFuncIdentificacao(0, servico.DaUltimoNumeroProcesso() + 1, "", "", Nome, "F", Docente, "03-04-1980",
@@ -193,32 +193,32 @@ Public Class PessoalTelasTests
     End Function
 
     ''' <summary>Types in MenuPessoal's search box and clicks its "?" button.</summary>
-    Private Shared Sub Procura(Menu As MenuPessoal, Texto As String)
+    Friend Shared Sub Procura(Menu As MenuPessoal, Texto As String)
         Menu.Controls.OfType(Of SplitContainer)().Single().Panel1.Controls.OfType(Of TextBox)().Single().Text = Texto
         Menu_Botao(Menu, "?").PerformClick()
     End Sub
 
-    Private Shared Function Menu_Botao(Menu As MenuPessoal, Texto As String) As Button
+    Friend Shared Function Menu_Botao(Menu As MenuPessoal, Texto As String) As Button
         Return Menu.Controls.OfType(Of SplitContainer)().Single().Panel1.Controls.OfType(Of Button)().Single(Function(b) b.Text = Texto)
     End Function
 
-    Private Shared Function Ficha(Menu As MenuPessoal) As TabsPessoal
+    Friend Shared Function Ficha(Menu As MenuPessoal) As TabsPessoal
         Return Menu.Controls.OfType(Of SplitContainer)().Single().Panel2.Controls.OfType(Of TabsPessoal)().Single()
     End Function
 
     ''' <summary>Brings the record's tab with this title to the front and returns it.</summary>
-    Private Shared Function Separador(Menu As MenuPessoal, Titulo As String) As TabPage
+    Friend Shared Function Separador(Menu As MenuPessoal, Titulo As String) As TabPage
         Dim tabs = Ficha(Menu).Controls.OfType(Of TabControl)().Single()
         tabs.SelectedTab = tabs.TabPages.Cast(Of TabPage)().Single(Function(t) t.Text = Titulo)
         Return tabs.SelectedTab
     End Function
 
-    Private Shared Sub Gravar(Menu As MenuPessoal)
+    Friend Shared Sub Gravar(Menu As MenuPessoal)
         Ficha(Menu).Controls.OfType(Of Button)().Single(Function(b) b.Text = "Gravar").PerformClick()
     End Sub
 
     ''' <summary>The professional situation btnGravar requires (SaveDadosIRS): the first category and a situation in this school.</summary>
-    Private Shared Sub PreencheSituacao(Menu As MenuPessoal)
+    Friend Shared Sub PreencheSituacao(Menu As MenuPessoal)
         Dim profissional = Separador(Menu, "Profissional")
         Dim categoria = Controlo(Of ComboBox)(profissional, "CmbCategoriaProfissional")
         For i = 0 To categoria.Items.Count - 1
@@ -241,7 +241,7 @@ Public Class PessoalTelasTests
         Return System.Windows.Forms.Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    Private Shared Sub Apaga(ParamArray ids As Integer())
+    Friend Shared Sub Apaga(ParamArray ids As Integer())
         For Each id In ids
             For Each tabela In {"PessoalDescendentes", "PessoalCargos", "RegBioAccaoFormacao", "PessoalHabilitacoes", "PessoalAvaliacaoDesempenho"}
                 SQL.X(SQL.BdItem.Pessoal, "DELETE FROM " & tabela & " WHERE IDFuncionario = @id", SQL.Parameter("id", id))

@@ -293,7 +293,7 @@ Public Class VencimentosTests
     End Sub
 
     ''' <summary>Signs in as the other screen tests do and makes a person on position 9167 (2000 EUR), 22 hours, with SS 12; March 2026 active.</summary>
-    Private Shared Function Entra(P As Integer) As Integer
+    Friend Shared Function Entra(P As Integer) As Integer
         HttpContext.Current = Programa.CriaContexto()
         HttpContext.Current.Session("MyUserName") = "admin@escola.example"
         Variaveis.CarregamentoInfoAcessosPorPerfil()
@@ -314,7 +314,7 @@ Public Class VencimentosTests
     End Function
 
     ''' <summary>MenuVencimentos shown in a window, as Inicial shows it, on the tab named.</summary>
-    Private Shared Function AbreMenu(Separador As String) As MenuVencimentos
+    Friend Shared Function AbreMenu(Separador As String) As MenuVencimentos
         Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
         Dim mv As New MenuVencimentos
         janela.Controls.Add(mv)

@@ -1,0 +1,254 @@
+Imports Gizmox.WebGUI.Forms
+Imports InovarMais.Core
+Imports System.Reflection
+Imports SWF = System.Windows.Forms
+
+''' <summary>
+''' What the program's screens rely on the Visual WebGUI stand-in for, each through a screen named where it failed, in real
+''' windows under Xvfb against the MariaDB of db/.
+''' </summary>
+Public Class GizmoxTelasTests
+
+    Private Shared Sub Sessao()
+        System.Web.HttpContext.Current = Programa.CriaContexto()
+        System.Web.HttpContext.Current.Session("MyUserName") = "admin@escola.example"
+        Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        Pessoal.Vars.Variaveis.CarregaVariaveisGlobais()
+    End Sub
+
+    ''' <summary>A message as the window system hands it to the control (WM_KEYDOWN &amp;H100, WM_CHAR &amp;H102).</summary>
+    Private Shared Sub Mensagem(Caixa As SWF.Control, Codigo As Integer, Valor As Integer)
+        GetType(SWF.Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(Caixa, {SWF.Message.Create(Caixa.Handle, Codigo, New IntPtr(Valor), IntPtr.Zero)})
+    End Sub
+
+    Private Shared Sub Escreve(Caixa As SWF.Control, Texto As String)
+        For Each c In Texto
+            Mensagem(Caixa, &H102, AscW(c))
+        Next
+    End Sub
+
+    Private Shared Sub Enter(Caixa As SWF.Control)
+        Mensagem(Caixa, &H100, SWF.Keys.Enter)
+        Mensagem(Caixa, &H102, 13)
+    End Sub
+
+    Private Shared Function Separadores(Ficha As SWF.Control) As List(Of String)
+        Return Ficha.Controls.OfType(Of SWF.TabControl)().Single().TabPages.Cast(Of SWF.TabPage)().Select(Function(t) t.Text).ToList()
+    End Function
+
+    ''' <summary>Item 3: a new record (MenuPessoal → Novo) has no Faltas/Abonos tabs; opening a record puts them back in their places.</summary>
+    <Fact>
+    Public Sub TabsPessoal_SeparadoresEscondidosSaemEVoltam()
+        Dim id = PessoalTelasTests.NovaFicha("Teste Separadores " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "")
+        Try
+            Dim menu = PessoalTelasTests.AbreMenuPessoal()
+            PessoalTelasTests.Menu_Botao(menu, "Novo").PerformClick()
+            Dim ficha = PessoalTelasTests.Ficha(menu)
+            Assert.DoesNotContain("Faltas", Separadores(ficha))
+            Assert.DoesNotContain("Abonos", Separadores(ficha))
+            Assert.DoesNotContain("Horário", Separadores(ficha))
+
+            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Assert.Equal({"Identificação", "Profissional", "Fiscal", "Currículo", "Registo Biográfico", "Faltas", "Abonos"}, Separadores(ficha).Take(7))
+            menu.FindForm().Close()
+        Finally
+            PessoalTelasTests.Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>Item 4: a teacher's ten pay positions stay when the record is saved from another tab than Profissional.</summary>
+    <Fact>
+    Public Sub TabsPessoal_GravarNoCurriculoMantemPosicoesRemuneratorias()
+        Dim id = PessoalTelasTests.NovaFicha("Teste Posicoes " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Vinculo = 1, FK_CategoriaProfissional = 1 WHERE PK_Pessoal = @id;" &
+              "INSERT INTO PessoalEscaloes (IDFuncionario, FK_Escalao, Escalao, Indice, DataAlteracao) SELECT @id, Pk_Escalao, Escalao, Indice, " &
+              "IF(Escalao = '1', '2020-09-01', NULL) FROM Escaloes WHERE FK_CategoriaProfissional = -10", SQL.Parameter("id", id))
+        Try
+            Dim menu = PessoalTelasTests.AbreMenuPessoal()
+            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            PessoalTelasTests.PreencheSituacao(menu)
+            PessoalTelasTests.Separador(menu, "Currículo")
+            PessoalTelasTests.Gravar(menu)
+            Assert.Empty(SWF.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+            Assert.Equal(10, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM PessoalEscaloes WHERE IDFuncionario = @id", SQL.Parameter("id", id)).Rows(0)(0)))
+            menu.FindForm().Close()
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalEscaloes WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            PessoalTelasTests.Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>Item 5: Diversos » Fotos: the photo picked in the upload dialog is saved in the user's session (the save logs the user).</summary>
+    <Fact>
+    Public Sub MenuFotos_FotoEscolhidaGravadaNaSessao()
+        Sessao()
+        Dim pk = FaltasTests.NovaPessoa(97501, False)
+        Dim foto = IO.Path.Combine(IO.Path.GetTempPath(), "foto_97501.png")
+        Using b As New Drawing.Bitmap(300, 150)
+            b.Save(foto, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim janela As New Form With {.Size = New Drawing.Size(900, 600)}
+        ' The user picks the file in the system's dialog the upload opens.
+        Dim escolhe As New SWF.Timer With {.Interval = 100}
+        AddHandler escolhe.Tick, Sub()
+                                     Dim dialogo = SWF.Application.OpenForms.Cast(Of SWF.Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
+                                     If dialogo Is Nothing Then Return
+                                     escolhe.Stop()
+                                     Dim escolha = dialogo.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialogo)
+                                     Dim campo = Function(n As String) GetType(SWF.FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(escolha)
+                                     CType(campo("fileNameComboBox"), SWF.ComboBox).Text = foto
+                                     CType(campo("openSaveButton"), SWF.Button).PerformClick()
+                                 End Sub
+        Try
+            Dim fotos As New MenuFotos With {.Dock = DockStyle.Fill}
+            janela.Controls.Add(fotos)
+            janela.Show()
+            fotos.PopulateForm()
+            Dim grelha = fotos.Controls.OfType(Of DataGridView)().Single()
+            grelha.CurrentCell = grelha.Rows.Cast(Of SWF.DataGridViewRow)().Single(Function(r) CInt(CType(r.DataBoundItem, DataRowView)("PK_Pessoal")) = pk).Cells(1)
+            escolhe.Start()
+            fotos.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Nova foto").PerformClick()
+            Dim fim = Date.Now.AddSeconds(20)
+            Do While SQL.Q(SQL.BdItem.Imagens, "SELECT 1 FROM ImagemPessoal WHERE FK_Pessoal = @p", SQL.Parameter("p", pk)).Rows.Count = 0 AndAlso Date.Now < fim
+                SWF.Application.DoEvents() : Threading.Thread.Sleep(20)
+            Loop
+            Assert.NotNull(fotos.Controls.OfType(Of PictureBox)().Single().Image)
+        Finally
+            escolhe.Dispose()
+            janela.Close()
+            SQL.X(SQL.BdItem.Imagens, "DELETE FROM ImagemPessoal WHERE FK_Pessoal = @p", SQL.Parameter("p", pk))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", pk))
+        End Try
+    End Sub
+
+    ''' <summary>Item 6: a record's Profissional tab lays its panels one under the other (category and pay positions under the qualifications).</summary>
+    <Fact>
+    Public Sub TabDadosProfissionais_PaineisUmSobOutro()
+        Dim menu = PessoalTelasTests.AbreMenuPessoal()
+        Try
+            PessoalTelasTests.Menu_Botao(menu, "Novo").PerformClick()
+            Dim profissional = PessoalTelasTests.Separador(menu, "Profissional")
+            Dim habilitacoes = profissional.Controls.Find("DadosHabilitacoesProfissionalizacao2", True).Single()
+            Dim posicao = profissional.Controls.Find("DadosIrsPosicaoRemuneratoria1", True).Single()
+            Assert.Equal(habilitacoes.Left, posicao.Left)
+            Assert.True(posicao.Top >= habilitacoes.Bottom)
+            Assert.All(profissional.Controls.Find("FlowLayoutPanel1", True).Single().Controls.Cast(Of SWF.Control)(), Sub(c) Assert.True(c.Left >= 0))
+        Finally
+            menu.FindForm().Close()
+        End Try
+    End Sub
+
+    ''' <summary>Item 7: the absence page's "Venc." dialog lists the records in the columns it adds by name, only the tick editable.</summary>
+    <Fact>
+    Public Sub JMarcarFaltasDescVencimento_ColunasPorNome()
+        Dim j As New JMarcarFaltasDescVencimento With {.Docente = False, .listaFaltasND = New List(Of FaltaNaoDocente) From {
+            New FaltaNaoDocente With {.idFaltaFuncionario = 7, .DataFalta = "05-10-2026", .TipoFalta = "F1", .NumeroHoras = 3}}}
+        j.PopulateForm()
+        j.ShowDialog()
+        Dim grelha = j.Controls.OfType(Of DataGridView)().Single()
+        Assert.All(grelha.Columns.Cast(Of SWF.DataGridViewColumn)(), Sub(c) Assert.IsAssignableFrom(Of DataGridViewColumn)(c))
+        Assert.Equal({False, True, True, True}, grelha.Columns.Cast(Of SWF.DataGridViewColumn)().Select(Function(c) c.ReadOnly))
+        Assert.Equal("F1", grelha.Rows(0).Cells("Falta").Value)
+        j.Close()
+    End Sub
+
+    ''' <summary>Item 8: Vencimentos » Abonos colours each person's row: green for a salary processed in the active month, red for none.</summary>
+    <Fact>
+    Public Sub ListaPessoalAbonos_CadaLinhaComASuaCor()
+        Const P As Integer = 95203
+        Dim escola = VencimentosTests.Entra(P)
+        Dim v = New InovarServices.Pessoal.VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False)
+        Call New InovarServices.Pessoal.VencimentosService().GravaVencimento(v, escola, 2026, 3, 111, 190, "admin", "")
+        Dim mv = VencimentosTests.AbreMenu("tabAbonos")
+        Try
+            Dim linhas = CType(mv.Controls.Find("DGListaPessoal", True).First(), SWF.DataGridView).Rows.Cast(Of SWF.DataGridViewRow)().ToList()
+            Dim cor = Function(r As SWF.DataGridViewRow) r.DefaultCellStyle.ForeColor
+            Assert.Equal(Drawing.Color.FromArgb(120, 173, 95), cor(linhas.Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = P)))
+            Assert.Contains(linhas, Function(r) cor(r) = Drawing.Color.Red)
+        Finally
+            mv.FindForm().Close()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE FK_Pessoal = @p", SQL.Parameter("p", P))
+        End Try
+    End Sub
+
+    ''' <summary>Item 9: Diversos » React hours: the weekly hours typed in a row fill its months (4 weeks each) and are saved as typed.</summary>
+    <Fact>
+    Public Sub MenuHorasReact_HorasEscritasPreenchemOsMeses()
+        Sessao()
+        Dim pk = FaltasTests.NovaPessoa(97901, True)
+        Dim ano = CInt(Left(UserHelper.AnoLectivoTexto, 4))
+        Dim servico As New InovarServices.Pessoal.PessoalReactService
+        servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer) From {pk}, "teste")
+        Dim janela As New Form With {.Size = New Drawing.Size(1400, 700)}
+        Try
+            Dim horas As New MenuHorasReact With {.Dock = DockStyle.Fill}
+            janela.Controls.Add(horas)
+            janela.Show()
+            horas.PopulateForm(1)
+            Dim grelha = CType(horas.Controls.Find("DGPessoal", True).Single(), SWF.DataGridView)
+            Dim linha = grelha.Rows.Cast(Of SWF.DataGridViewRow)().Single(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOPessoalReact)._FKPessoal = pk)
+            grelha.CurrentCell = linha.Cells("dgtHorasReact")
+            grelha.BeginEdit(True)
+            grelha.EditingControl.Text = "5"
+            grelha.EndEdit()
+            Assert.Equal(20.0, CDbl(linha.Cells("dgtAgosto").Value))
+
+            horas.Controls.Find("btnGravar", True).OfType(Of SWF.Button)().Single().PerformClick()
+            Dim gravado = servico.GetPessoalReact(ano, 1, True).Single(Function(d) d._FKPessoal = pk)
+            Assert.Equal(5.0, gravado._TotalHoras)
+            Assert.Equal(20.0, gravado._Agosto)
+        Finally
+            janela.Close()
+            servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer), "teste")
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", pk))
+        End Try
+    End Sub
+
+    ''' <summary>Item 10: a new CGA line: the process number and Enter fill in the person's name and CGA number.</summary>
+    <Fact>
+    Public Sub JCGA_EnterNoProcessoPreencheNomeENumeroCGA()
+        Sessao()
+        Dim pk = FaltasTests.NovaPessoa(97101, False)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (@p, 2, '5551234')", SQL.Parameter("p", pk))
+        Dim j As New JCGA With {.AnoVencimento = 2026, .MesVencimento = 3, .linhaFicheiro = New InovarServices.DALDTOs.DTOLinhaFicheiroCGA With {.Registo_Manual = True, .Numero_Dias = 30}}
+        Try
+            j.PopulateForm()
+            j.ShowDialog()
+            Dim processo = j.Controls.Find("txtProcesso", True).Single()
+            processo.Text = "97101"
+            Enter(processo)
+            Assert.Equal("Pessoa 97101", j.Controls.Find("txtNome", True).Single().Text)
+            Assert.Equal("5551234", j.Controls.Find("txtNCGA", True).Single().Text)
+        Finally
+            j.Close()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalDescontos WHERE IDFuncionario = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", pk))
+        End Try
+    End Sub
+
+    ''' <summary>Issue 31, item 6: the documents search (FrmDocumentos) runs once the typed text is entered, not at each key.</summary>
+    <Fact>
+    Public Sub FrmDocumentos_PesquisaQuandoOTextoEntra()
+        Sessao()
+        Dim janela As New Form With {.Size = New Drawing.Size(1000, 600)}
+        Try
+            Dim consulta As New FrmDocumentos With {.Dock = DockStyle.Fill}
+            janela.Controls.Add(consulta)
+            janela.Show()
+            Dim lista = CType(consulta.Controls.Find("Documentos", True).Single(), ListaDocumentos)
+            Dim pesquisa = consulta.Controls.Find("txtSearch", True).Single()
+            pesquisa.Text = "regulamen"   ' text set in code searches at once
+            Assert.True(lista.Visible)
+            lista.Visible = False
+            CType(pesquisa, TextBox).SelectionStart = 9
+            Escreve(pesquisa, "to")
+            Assert.Equal("regulamento", pesquisa.Text)
+            Assert.False(lista.Visible)
+            Enter(pesquisa)
+            Assert.True(lista.Visible)
+        Finally
+            janela.Close()
+        End Try
+    End Sub
+
+End Class
