@@ -4695,19 +4695,12 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent CellContentClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
 
-        Private _validada As SWF.DataGridViewCell, _valorValidado As Object
-
-        ''' <summary>
-        ''' Comes with the edited value in the cell, as in WinForms and WebGUI (Mono raises it first and writes the value after,
-        ''' over what the handler left in the cell: that value is put back).
-        ''' </summary>
+        ''' <summary>Comes with the edited value already in the cell, as in WebGUI (Mono raises it before it writes the value).</summary>
         Protected Overrides Sub OnCellValidated(e As SWF.DataGridViewCellEventArgs)
-            Dim celula = If(MyBase.CurrentCell IsNot Nothing AndAlso MyBase.CurrentCell.IsInEditMode, MyBase.CurrentCell, Nothing)
-            Dim editado = celula?.ParseFormattedValue(celula.EditedFormattedValue, celula.InheritedStyle, Nothing, Nothing)
-            If celula IsNot Nothing Then celula.Value = editado
+            Dim cell = MyBase.CurrentCell
+            If cell IsNot Nothing AndAlso cell.IsInEditMode Then cell.Value = cell.ParseFormattedValue(cell.EditedFormattedValue, cell.InheritedStyle, Nothing, Nothing)
             MyBase.OnCellValidated(e)
             RaiseEvent CellValidated(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
-            If celula IsNot Nothing AndAlso Not Equals(celula.Value, editado) Then _validada = celula : _valorValidado = celula.Value
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As SWF.DataGridViewCellEventArgs)
@@ -4716,9 +4709,6 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Sub
 
         Protected Overrides Sub OnCellValueChanged(e As SWF.DataGridViewCellEventArgs)
-            Dim validada = _validada
-            _validada = Nothing
-            If validada IsNot Nothing AndAlso validada.ColumnIndex = e.ColumnIndex AndAlso validada.RowIndex = e.RowIndex Then validada.Value = _valorValidado : Return
             MyBase.OnCellValueChanged(e)
             RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
