@@ -4713,6 +4713,12 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
 
+        ''' <summary>A click in a check box cell is the cell's value at once, with its CellValueChanged, as in WebGUI (WinForms waits until the cell is left).</summary>
+        Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
+            MyBase.OnCurrentCellDirtyStateChanged(e)
+            If IsCurrentCellDirty AndAlso TypeOf MyBase.CurrentCell Is SWF.DataGridViewCheckBoxCell Then CommitEdit(SWF.DataGridViewDataErrorContexts.Commit)
+        End Sub
+
         Protected Overrides Sub OnCellBeginEdit(e As SWF.DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
             Dim args As New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex) With {.Cancel = e.Cancel}
