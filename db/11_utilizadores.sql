@@ -13,6 +13,8 @@ CREATE TABLE IF NOT EXISTS `Utilizador` (
   `DataCriacao` DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP,
   `UltimoLogin` DATETIME NULL
 );
+-- The sign-in before the last one: the header's "Último acesso".
+ALTER TABLE `Utilizador` ADD COLUMN IF NOT EXISTS `LoginAnterior` DATETIME NULL;
 
 CREATE TABLE IF NOT EXISTS `Aplicacao` (
   `PK_Aplicacao` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,

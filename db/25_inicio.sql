@@ -41,6 +41,20 @@ CREATE TABLE IF NOT EXISTS `MfaUtilizador` (
   PRIMARY KEY (`FK_Utilizador`, `FK_Aplicacao`)
 );
 
+-- Teachers and non-teaching staff use their own record (Pessoal): the other menus' screens come with no right.
+INSERT IGNORE INTO AcessosPerfil (FK_PerfilDaAplicacao, DescMenuPai, DescSubMenu)
+  SELECT p.PK_PerfilDaAplicacao, e.Menu, e.Ecra FROM PerfilDaAplicacao p JOIN (
+  SELECT 'Vencimentos' AS Menu, 'Abonos' AS Ecra
+  UNION ALL SELECT 'Vencimentos', 'ADM' UNION ALL SELECT 'Vencimentos', 'ADSE' UNION ALL SELECT 'Vencimentos', 'Ano/Mês' UNION ALL SELECT 'Vencimentos', 'Banco'
+  UNION ALL SELECT 'Vencimentos', 'Caixa Geral de Aposentações' UNION ALL SELECT 'Vencimentos', 'Folhas de Vencimento' UNION ALL SELECT 'Vencimentos', 'Guias' UNION ALL SELECT 'Vencimentos', 'IGEFE'
+  UNION ALL SELECT 'Vencimentos', 'IRS Anual' UNION ALL SELECT 'Vencimentos', 'IRS Anual Final' UNION ALL SELECT 'Vencimentos', 'MISI' UNION ALL SELECT 'Vencimentos', 'Requisição de Fundos'
+  UNION ALL SELECT 'Vencimentos', 'Segurança Social' UNION ALL SELECT 'Vencimentos', 'Validador' UNION ALL SELECT 'Gestão', 'Balanço Social' UNION ALL SELECT 'Gestão', 'DGAEP'
+  UNION ALL SELECT 'Gestão', 'Documentos' UNION ALL SELECT 'Gestão', 'Filtros' UNION ALL SELECT 'Gestão', 'RemunSuplementos' UNION ALL SELECT 'Diversos', 'Configurações'
+  UNION ALL SELECT 'Diversos', 'Emails' UNION ALL SELECT 'Diversos', 'Escola' UNION ALL SELECT 'Diversos', 'Exportação Dados' UNION ALL SELECT 'Diversos', 'Exportação Dados » Dados PD / PND'
+  UNION ALL SELECT 'Diversos', 'Exportação Dados » IGEFE-SEPA' UNION ALL SELECT 'Diversos', 'Exportação Dados » Municipio' UNION ALL SELECT 'Diversos', 'Exportação Dados » React' UNION ALL SELECT 'Diversos', 'Exportação Dados » Requisição Fundos'
+  UNION ALL SELECT 'Diversos', 'Exportação Dados » SIOE' UNION ALL SELECT 'Diversos', 'Fotos' UNION ALL SELECT 'Diversos', 'Tabelas' UNION ALL SELECT 'Diversos', 'Utilizadores'
+  ) e WHERE p.FK_Aplicacao = 1 AND p.Nome IN ('Docente', 'Não Docente');
+
 USE Pessoal;
 
 -- The date from which an evaluation lets the teacher move to a step (MenuPessoalIgefe, PE016).

@@ -83,13 +83,13 @@ Partial Public Class MenuPessoalIgefe
     End Sub
     Private Sub FillDadosDocente(IDFuncionario As Integer)
         Cursor = Cursors.WaitCursor
+        _PkPessoalSelecionado = IDFuncionario
         CheckRGPD()
         ' The three grids stay hidden while they are refilled and are shown again once all four
         ' sections are loaded.
         DGAccoesFormacao.Visible = False
         DGAvaliacao.Visible = False
         DGAulas.Visible = False
-        _PkPessoalSelecionado = IDFuncionario
         FillDGTempoServico(IDFuncionario)
         FillDGAvaliacoes(IDFuncionario)
         FillAulasObservadas(IDFuncionario)

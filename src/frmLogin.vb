@@ -44,7 +44,7 @@ Public Class frmLogin
 
     ''' <summary>
     ''' Signs the user in when the provider accepts the password: the session gets the user, the
-    ''' caller's address and the portal entries the settings turn on; the access rows and the global
+    ''' caller's address, the maker's-staff flag and the portal entries the settings turn on; the access rows and the global
     ''' values are loaded in the order Variaveis needs.
     ''' </summary>
     Public Function Entrar(utilizador As String, password As String) As Boolean
@@ -52,7 +52,13 @@ Public Class frmLogin
         Dim ip = UserHelper.GetCallerIp(Context)
         HttpContext.Current.Session("MyUserName") = utilizador
         UserHelper.TipoUtilizadorProgramaInovar = False
-        UserHelper.TipoUtilizadorProgramaInovar_Base = False
+        ' The maker's support staff: users in the INOVAR profile (Inicial gives full access to those of its domain).
+        UserHelper.TipoUtilizadorProgramaInovar_Base = Roles.IsUserInRole(utilizador, "INOVAR")
+        If UserHelper.TipoUtilizadorProgramaInovar_Base Then
+            ' Variaveis looks no such user up in the school's staff: the sign-in names them.
+            UserHelper.TipoIDUtilizadorProgramaPKUtilizador = InovarServices.InovarMembership.GetPkUtilizador(utilizador)
+            UserHelper.TipoUtilizadorProgramaNome = utilizador
+        End If
         UserHelper.IDDaEscola = 1
         UserHelper.IDControloDeAcesso = 0
         UserHelper.PortaIGEFE = ConfigurationManager.AppSettings("PortalIGEFE") = "true"

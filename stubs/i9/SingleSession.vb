@@ -1,32 +1,23 @@
 ' Stand-in for the shared single-session library (i9.SingleSession): the header bar, the one-user-per-session check, the news and manuals viewers.
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Runtime.CompilerServices
 Imports System.Windows.Forms
 Imports InovarMais.Core.Shared
 
 Namespace Global.i9.SingleSession
 
     Public Class SingleSessionManager
-        Private Shared ReadOnly _users As New ConditionalWeakTable(Of Object, Object)
-
         ''' <summary>
-        ''' The first call for a session records its user. A later call with another user runs the
-        ''' redirect (the log-out) and returns True; the same user returns False.
+        ''' The first call in a session records its user in the session (a log-out, which empties it, forgets
+        ''' the user). A later call with another user runs the redirect (the log-out) and returns True; the
+        ''' same user returns False.
         ''' </summary>
         Public Shared Function CheckIfDiferentUserAndRedirect(context As Object, session As Object, ip As String, pkUtilizador As Integer, redirect As Action) As Boolean
-            If session Is Nothing Then Return False
-            SyncLock _users
-                Dim known As Object = Nothing
-                If _users.TryGetValue(session, known) Then
-                    If CInt(known) = pkUtilizador Then Return False
-                    _users.Remove(session)
-                    _users.Add(session, pkUtilizador)
-                Else
-                    _users.Add(session, pkUtilizador)
-                    Return False
-                End If
-            End SyncLock
+            Dim sessao = System.Web.HttpContext.Current?.Session
+            If session Is Nothing OrElse sessao Is Nothing Then Return False
+            Dim known = sessao("i9.SingleSession.Utilizador")
+            sessao("i9.SingleSession.Utilizador") = pkUtilizador
+            If known Is Nothing OrElse CInt(known) = pkUtilizador Then Return False
             If redirect IsNot Nothing Then redirect()
             Return True
         End Function

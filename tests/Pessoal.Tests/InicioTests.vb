@@ -162,6 +162,43 @@ Public Class InicioTests
         End Try
     End Sub
 
+    ''' <summary>The header's "Último acesso" is the sign-in before this one.</summary>
+    <Fact>
+    Public Sub Cabecalho_UltimoAcessoEOEntrarAnterior()
+        Assert.True(Entrar("admin"))
+        InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Utilizadores, "UPDATE Utilizador SET UltimoLogin = '2026-01-02 03:04:00' WHERE PK_Utilizador = 1")
+        Try
+            Dim c = Campo(Of Cabecalho)(AbreInicial(), "C")
+            Assert.EndsWith("Último acesso 02-01-2026 03:04", Campo(Of Gizmox.WebGUI.Forms.Label)(c.IdentificaEscola, "LblUtilizador").Text)
+        Finally
+            FechaTudo()
+        End Try
+    End Sub
+
+    ''' <summary>A user of the maker's support staff (INOVAR profile, the maker's domain) signs in as such: Inicial opens in the INOVAR profile with its access.</summary>
+    <Fact>
+    Public Sub Entrar_SuporteDoFabricanteNoPerfilINOVAR()
+        Const suporte = "suporte@empresa.example"
+        HttpContext.Current = Programa.CriaContexto()
+        InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Utilizadores, "INSERT IGNORE INTO PerfilDaAplicacao (Nome, FK_Aplicacao) VALUES ('INOVAR', 1)")
+        If System.Web.Security.Membership.GetUser(suporte) IsNot Nothing Then System.Web.Security.Membership.DeleteUser(suporte)
+        Try
+            Call New InovarServices.Pessoal.PessoalService().CreateUtilizador(suporte, "suporte", "Suporte", New List(Of String) From {"INOVAR"}, suporte, "admin")
+            Dim login As New frmLogin
+            login.Show()
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtUtilizador").Text = suporte
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtPassword").Text = "suporte"
+            Clica(login, "BtEntrar")
+            Dim c = Campo(Of Cabecalho)(System.Windows.Forms.Application.OpenForms.OfType(Of Inicial)().Last(), "C")
+            Assert.Equal("INOVAR", Campo(Of Gizmox.WebGUI.Forms.ComboBox)(c.IdentificaPessoal, "CmbPerfis").SelectedItem)
+            Assert.True(UserHelper.TipoUtilizadorProgramaInovar_Base AndAlso UserHelper.TipoUtilizadorProgramaInovar)
+        Finally
+            FechaTudo()
+            System.Web.Security.Membership.DeleteUser(suporte)
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Utilizadores, "DELETE a, p FROM PerfilDaAplicacao p LEFT JOIN AcessosPerfil a ON a.FK_PerfilDaAplicacao = p.PK_PerfilDaAplicacao WHERE p.Nome = 'INOVAR'")
+        End Try
+    End Sub
+
     ''' <summary>Inicial opened from a portal: signed in, with the portal's entry (what the portal's sign-in gives frmLogin through the settings) in the session.</summary>
     Private Shared Function AbrePortal(entrada As Action) As Inicial
         Assert.True(Entrar("admin"))
@@ -203,6 +240,8 @@ Public Class InicioTests
                                                                                    UserHelper.PortalIGEFE_NIFPesquisa = "299999990"
                                                                                End Sub)))
             Assert.Equal("Docente do Portal", Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGListaProfessores").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single().Cells(1).Value)
+            ' The RGPD log of the portal's entry names the person shown.
+            Assert.Equal(CStr(pk), InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.RGPD, "SELECT PKsTitulares FROM RGPD_Log WHERE Vista = 'Portal IGEFE' ORDER BY PK_RGPD_Log DESC LIMIT 1").Rows(0)(0))
             Dim aval = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGAvaliacao").Rows(0)
             Assert.Equal("Muito Bom", aval.Cells(1).Value)
             Assert.Equal("3 (01-09-2021); ", aval.Cells(5).Value)
@@ -358,7 +397,8 @@ Public Class InicioTests
             Assert.True(UserHelper.TipoUtilizadorProgramaProfessor)
             Assert.Equal("Ficha Individual", Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, "LblPessoal").Text)
             Assert.IsType(Of MenuPessoalDND)(EmFrente(inicial))
-            Assert.Equal(UserHelper.LPerfis_Acesso_.Any(Function(x) x.DescMenuPai = "Vencimentos" AndAlso x.Visivel), Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, "lblVencimentos").Visible)
+            ' The shipped profile's access rows give a teacher their own record only.
+            Assert.False({"lblVencimentos", "lblGestao", "lblDiversos"}.Any(Function(n) Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, n).Visible))
         Finally
             FechaTudo()
         End Try

@@ -67,11 +67,11 @@ Namespace Global.InovarDal
             End Using
         End Function
 
-        ''' <summary>True for an active, unlocked user whose password matches; the sign-in time is kept.</summary>
+        ''' <summary>True for an active, unlocked user whose password matches; the sign-in time is kept, and the one before it.</summary>
         Public Overrides Function ValidateUser(username As String, password As String) As Boolean
             Dim dt = SQL.Q(_connectionString, "SELECT PK_Utilizador, PasswordSalt, PasswordHash FROM Utilizador WHERE Login = @login AND Ativo = 1 AND Bloqueado = 0", SQL.Parameter("login", username))
             If dt.Rows.Count = 0 OrElse Hash(CStr(dt.Rows(0)("PasswordSalt")), If(password, "")) <> CStr(dt.Rows(0)("PasswordHash")) Then Return False
-            SQL.X(_connectionString, "UPDATE Utilizador SET UltimoLogin = NOW() WHERE PK_Utilizador = @pk", SQL.Parameter("pk", dt.Rows(0)("PK_Utilizador")))
+            SQL.X(_connectionString, "UPDATE Utilizador SET LoginAnterior = UltimoLogin, UltimoLogin = NOW() WHERE PK_Utilizador = @pk", SQL.Parameter("pk", dt.Rows(0)("PK_Utilizador")))
             Return True
         End Function
 
