@@ -755,7 +755,7 @@ Partial Public Class MenuEmails
                                                          _NIFEscola, _FaxEscola, _NomeResponsavel_PE011, _TipoResponsavel_PE011, _TextoDeclaracao_PE011, _EscolaLocalidadeImpressaoEscola)
             Case "PE030", "PE030D", "PE030A", "PE030F", "PE030DF", "PE030AF"
                 Return New PE30().GeraMapa(_IDEscola, p.PK_Pessoal, ano, mes, DaNomeMes(mes), _EscolaNomeEscolaImpressao, _MoradaEscola, _CodPostalEscola, _TelefoneEscola, _FaxEscola,
-                                           _EmailEscola, _NIFEscola, _Logotipos, False, codigo.Contains("A"), _EscolaMultiMoeda, codigo.Contains("D"), codigo.EndsWith("F"),
+                                           _EmailEscola, _NIFEscola, _Logotipos, True, codigo.Contains("A"), _EscolaMultiMoeda, codigo.Contains("D"), codigo.EndsWith("F"),
                                            _CodEscolaMISI, _Angola, p.Docente = "S", _LogotipoEscola)
             Case "PE031"
                 Return New PE31().GeraMapa(_IDEscola, ano, p.PK_Pessoal, _EscolaNomeEscolaImpressao, _MoradaEscola, _CodPostalEscola, _TelefoneEscola, _FaxEscola, _EmailEscola,

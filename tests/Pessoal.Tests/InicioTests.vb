@@ -222,7 +222,8 @@ Public Class InicioTests
             FechaTudo()
             InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "DELETE m FROM PessoalAvalDesempenhoMobilizaEsc m JOIN PessoalAvaliacaoDesempenho a ON a.Pk_PessoalAvalDesempenho = m.Fk_PessoalAvalDesempenho WHERE a.IDFuncionario = @p; " &
                 "DELETE FROM PessoalAvaliacaoDesempenho WHERE IDFuncionario = @p; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p; DELETE FROM FaltasFuncionario WHERE Id_Funcionario = @p; " &
-                "DELETE FROM ComunicacaoFalta WHERE Fk_Funcionario = @p; DELETE FROM EmailsEnviados WHERE Fk_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p", InovarMais.Core.SQL.Parameter("p", pk))
+                "DELETE FROM ComunicacaoFalta WHERE Fk_Funcionario = @p; DELETE FROM EmailsEnviados WHERE Fk_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p; " &
+                "DELETE a FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento WHERE v.FK_Pessoal = @p; DELETE FROM Vencimentos WHERE FK_Pessoal = @p", InovarMais.Core.SQL.Parameter("p", pk))
         End Try
     End Sub
 
@@ -295,7 +296,7 @@ Public Class InicioTests
         fim.Close()
     End Sub
 
-    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent; then the reports e-mail with a report's PDF.</summary>
+    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent; then the reports e-mail with the person's PDF of each ticked report.</summary>
     <Fact>
     Public Sub MenuEmails_EmailComAnexoChegaAoServidorSMTP()
         Dim srv As New SmtpStandIn.ServidorSmtp(0)
@@ -310,6 +311,9 @@ Public Class InicioTests
             Dim m As New MenuEmails With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
             janela.Controls.Add(m)
             janela.Show()
+            ' A salary of January 2026, a payroll month of the school, for the payslip.
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT IGNORE INTO VencimentosMeses (Fk_Escola, Ano, Mes) VALUES (1, 2026, 1); INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, VencimentoBase, TotalAbonos, TotalReceber, DataCriacao) " &
+                "VALUES (1, @p, 2026, 1, 111, 190, 1, 900, 900, 900, NOW()); INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) VALUES (LAST_INSERT_ID(), 1, 900)", InovarMais.Core.SQL.Parameter("p", pk))
             m.PopulateForm()
             Dim grelha = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGPessoal")
             grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk).Cells("dgtEnviar").Value = True
@@ -325,7 +329,10 @@ Public Class InicioTests
             Assert.Contains(Convert.ToBase64String({37, 80, 68, 70, 45}), msg)
             Assert.True(New InovarServices.Pessoal.PessoalService().DaListaEmailsEnviados(pk).Single().Enviado)
 
-            ' The reports e-mail: the ticked report (PE085A, the holiday leave form) goes as the person's PDF, from the payroll address.
+            ' The reports e-mail: the ticked reports (PE085A, the holiday leave form, and PE030, the month's payslip) go as the person's PDFs, from the payroll address.
+            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(m, "cmbAno").SelectedValue = 2026
+            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(m, "cmbMes").SelectedValue = 1
+            Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGMapas").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "PE030").Cells(2).Value = True
             grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk).Cells("dgtEnviar").Value = True
             Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGMapas").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "PE085A").Cells(2).Value = True
             Campo(Of Gizmox.WebGUI.Forms.TextBox)(m, "txtAssuntoEmailMapas").Text = "Férias"
@@ -333,6 +340,7 @@ Public Class InicioTests
             Envia(m, "btEnviarEmailMapas")
             Assert.Contains("vencimentos@escola.example", srv.Mensagens(1))
             Assert.Matches("PE085A_\d+\.pdf", srv.Mensagens(1))
+            Assert.Matches("PE030_\d+\.pdf", srv.Mensagens(1))
                                                                      End Sub)
         Finally
             srv.Stop()
