@@ -99,6 +99,24 @@ Public Class DiversosTests
         End Try
     End Sub
 
+    ''' <summary>btCodigo00CGA → JColocarCodigoCGA00: the month's salaries without code 00, each under its process number.</summary>
+    <Fact>
+    Public Sub CodigoCGA00_ListaProcessos()
+        Sessao()
+        Limpa()
+        Dim escola = UserHelper.IDDaEscola
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc) VALUES (@p, 'Ana Auxilio', 96101);" &
+              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, TotalReceber, DataCriacao) VALUES (@e, @p, 2031, 3, 111, 190, 1, 800, NOW())", SQL.Parameter("e", escola), SQL.Parameter("p", Pessoa))
+        Dim j As New JColocarCodigoCGA00
+        Try
+            j.PopulateForm(2031, 3, New AuxiliosService().GetVencimentosParaCodigosCGA00(escola, 2031, 3))
+            Assert.Equal(96101, CInt(Grelha(j, "DGAbonos").Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow).Single().Cells(0).Value))
+        Finally
+            j.Dispose()
+            Limpa()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' btVencJan2013 → JRecalculaVencNovasTabelasIRS: after the year's IRS table changes, the January salary shows its saved and new IRS;
     ''' ticked and saved, it holds the new IRS and totals and is no longer offered for that fix.

@@ -26,7 +26,7 @@ Namespace Global.InovarServices.Pessoal
         End Sub
 
         Private Function VencimentosSemCodigoCGA(IDEscola As Integer, Ano As Integer, Mes As Integer, Codigo As String) As List(Of DTOVencimentosDadosFunc)
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT v.PK_Vencimento, v.FK_Pessoal, p.Nome, v.FK_Vinculo, v.Indice, v.VencimentoBase, v.FonteFinanciamento, v.Actividade, v.TotalAbonos, v.TotalDescontos, v.TotalReceber, v.Observacoes FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND COALESCE(v.CodigoSituacaoCGA, '') <> @c ORDER BY p.Nome",
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT v.PK_Vencimento, v.FK_Pessoal, p.Nome, p.Numproc, v.Indice, v.VencimentoBase, v.FonteFinanciamento, v.Actividade, v.TotalAbonos, v.TotalDescontos, v.TotalReceber, v.Observacoes FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND COALESCE(v.CodigoSituacaoCGA, '') <> @c ORDER BY p.Nome",
                            SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("c", Codigo))
             Dim L As New List(Of DTOVencimentosDadosFunc)
             For Each r As DataRow In dt.Rows
