@@ -96,6 +96,9 @@ CREATE TABLE IF NOT EXISTS `GestaoDocumental_Categorias` (
   `Designacao` VARCHAR(255) NOT NULL,
   `Fk_SuperCategoria` INT NULL
 );
+-- The categories a school starts with (no screen makes one); a document is added in one of them.
+INSERT INTO GestaoDocumental_Categorias (Designacao) SELECT d FROM (SELECT 'Legislação' AS d UNION ALL SELECT 'Circulares'
+  UNION ALL SELECT 'Regulamentos' UNION ALL SELECT 'Outros') c WHERE NOT EXISTS (SELECT 1 FROM GestaoDocumental_Categorias);
 CREATE TABLE IF NOT EXISTS `GestaoDocumental_Documentos` (
   `Pk_Documento` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Numero` INT NOT NULL DEFAULT 0,
