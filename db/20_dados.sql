@@ -2,7 +2,8 @@
 -- and one administrator. Staff, salaries and absences are made through the screens.
 USE Pessoal;
 INSERT IGNORE INTO Escola (PK_Escola, NomeEscola, NomeEscolaImpressao, LocalidadeImpressao) VALUES (1, 'Escola', 'Escola', '');
-INSERT IGNORE INTO Config (Pk_Config) VALUES (1);
+-- The school's SMTP server is the local stand-in start.sh serves (setting SmtpPorta of src/App.config).
+INSERT IGNORE INTO Config (Pk_Config, Smtp, PortaSMTP, AutenticacaoMail) VALUES (1, '127.0.0.1', '2525', 0);
 INSERT IGNORE INTO VencimentosAnosCivis (AnoCivil, AnoActivo, AnoLectivo, AnoLectivoActivo) VALUES
   (2025, 0, '2025/2026', 0), (2026, 1, '2026/2027', 1);
 -- Regional directorates: 6 and 7 are the islands the program tells apart (Variaveis.CarregaDadosEscola).

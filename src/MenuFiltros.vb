@@ -1,4 +1,4 @@
-''' <summary>Gestão » Filtros: the staff filter page (G_Filtros.aspx, class Filtros) shown inside the menu.</summary>
+''' <summary>Gestão » Filtros: the staff filter page (WebComponent/Filtros.aspx, class Filtros), served by the program's web parts, shown inside the menu.</summary>
 Public Class MenuFiltros
     Inherits InovarMais.Core.Web.UserControlBase
     Implements InovarServices.IConfigureAccess
@@ -22,7 +22,7 @@ Public Class MenuFiltros
     End Sub
 
     Public Sub PopulateForm()
-        PaginaFiltros.Path = "G_Filtros.aspx"
+        PaginaFiltros.Path = "/WebComponent/Filtros.aspx"
     End Sub
 
 End Class

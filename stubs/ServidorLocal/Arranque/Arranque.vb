@@ -1,4 +1,4 @@
-' Starts the local stand-ins of the outside services (SIOE, IGEFE, SIGA, SIGE access control, lesson summaries) on the addresses the program's settings name, for a run of the program (start.sh).
+' Starts the local stand-ins of the outside services (SIOE, IGEFE, SIGA, SIGE access control, lesson summaries, the school's SMTP server) on the addresses the program's settings name, for a run of the program (start.sh).
 Imports System.Configuration
 
 Module Arranque
@@ -15,7 +15,8 @@ Module Arranque
         For Each s In servidores
             s.Start()
         Next
-        Console.WriteLine("SIOE " & cfg("SIOEPublicServiceUrl").Value & ", IGEFE " & cfg("IGEFEUrl").Value & ", SIGA " & cfg("SIGA_UrlBase").Value & ", SIGE " & cfg("SIGEUrl").Value & ", sumários " & cfg("SumariosUrl").Value)
+        Dim smtp As New SmtpStandIn.ServidorSmtp(CInt(cfg("SmtpPorta").Value), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "recebidos", "smtp"))
+        Console.WriteLine("SIOE " & cfg("SIOEPublicServiceUrl").Value & ", IGEFE " & cfg("IGEFEUrl").Value & ", SIGA " & cfg("SIGA_UrlBase").Value & ", SIGE " & cfg("SIGEUrl").Value & ", sumários " & cfg("SumariosUrl").Value & ", SMTP 127.0.0.1:" & smtp.Porta)
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 
