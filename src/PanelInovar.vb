@@ -16,6 +16,8 @@ Public Class PanelInovar
     ''' <summary>Adds the strip to the host when visible is True; otherwise it stays out.</summary>
     Public Sub Init(host As System.Windows.Forms.Control, visivel As Boolean)
         Visible = visivel
+        ' A tab control holds tab pages only: the strip goes under it, in its parent.
+        If TypeOf host Is System.Windows.Forms.TabControl Then host = host.Parent
         If Not visivel OrElse host.Controls.Contains(Me) Then Exit Sub
         Dim v = My.Application.Info.Version
         Dim servidor = New MySqlConnector.MySqlConnectionStringBuilder(InovarMais.Core.SQL.GetConnectionString(InovarMais.Core.SQL.BdItem.Pessoal)).Server

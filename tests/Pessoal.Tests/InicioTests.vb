@@ -189,9 +189,15 @@ Public Class InicioTests
             Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtUtilizador").Text = suporte
             Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtPassword").Text = "suporte"
             Clica(login, "BtEntrar")
-            Dim c = Campo(Of Cabecalho)(System.Windows.Forms.Application.OpenForms.OfType(Of Inicial)().Last(), "C")
+            Dim inicial = System.Windows.Forms.Application.OpenForms.OfType(Of Inicial)().Last()
+            Dim c = Campo(Of Cabecalho)(inicial, "C")
             Assert.Equal("INOVAR", Campo(Of Gizmox.WebGUI.Forms.ComboBox)(c.IdentificaPessoal, "CmbPerfis").SelectedItem)
             Assert.True(UserHelper.TipoUtilizadorProgramaInovar_Base AndAlso UserHelper.TipoUtilizadorProgramaInovar)
+            ' The menus open with the support strip of the maker's staff.
+            Clica(c.MenuProfessor, "lblGestao")
+            Assert.True(EmFrente(inicial).Controls.OfType(Of PanelInovar)().Single().Visible)
+            Clica(c.MenuProfessor, "lblDiversos")
+            Assert.IsType(Of MenuDiversos)(EmFrente(inicial))
         Finally
             FechaTudo()
             System.Web.Security.Membership.DeleteUser(suporte)
