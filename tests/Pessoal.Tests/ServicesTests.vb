@@ -94,6 +94,8 @@ Public Class ServicesTests
         Dim vm As New AcessoMenusViewModel
         Dim perfis = vm.CarregaDcPerfis()
         Assert.Contains("Supervisor", perfis.Values)
+        ' The screens' stored rows (those db/ ships included) are put back afterwards.
+        SQL.X(SQL.BdItem.Utilizadores, "DROP TABLE IF EXISTS AcessosPerfilAntes; CREATE TABLE AcessosPerfilAntes AS SELECT * FROM AcessosPerfil")
         Dim antigo As New configuracaodeAcesso(0, "Ecra antigo (teste)", 0, "Teste", "", True, True, True, False, "")
         vm.ReuneListadeAcessos(perfis, New List(Of configuracaodeAcesso) From {antigo}, Nothing)
 
@@ -110,7 +112,7 @@ Public Class ServicesTests
             Assert.Equal(perfis.Count, guardados.Count)
             Assert.True(guardados.TrueForAll(Function(a) a.DescSubMenu = "Ecra novo (teste)" AndAlso a.Pk_AcessosPerfil > 0))
         Finally
-            SQL.X(SQL.BdItem.Utilizadores, "DELETE FROM AcessosPerfil WHERE DescMenuPai = 'Teste'")
+            SQL.X(SQL.BdItem.Utilizadores, "DELETE FROM AcessosPerfil WHERE DescMenuPai = 'Teste'; INSERT IGNORE INTO AcessosPerfil SELECT * FROM AcessosPerfilAntes; DROP TABLE AcessosPerfilAntes")
             File.Delete(InovarServices.Pessoal.ModelPressistencePessoal.Ficheiro)
         End Try
     End Sub
