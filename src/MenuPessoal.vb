@@ -14,7 +14,7 @@ Public Class MenuPessoal
 
     Public Event PessoalSeleccionadoChanged(IDFuncionario As Integer)
 
-    Friend WithEvents SplitContainer1 As New SplitContainer With {.Dock = DockStyle.Fill, .SplitterDistance = 300}
+    Friend WithEvents SplitContainer1 As New SplitContainer With {.Dock = DockStyle.Fill, .Size = New System.Drawing.Size(1000, 600), .FixedPanel = FixedPanel.Panel1, .SplitterDistance = 300}
     Friend WithEvents Label1 As New Label With {.Text = "Procurar", .AutoSize = True, .Location = New System.Drawing.Point(3, 6)}
     Friend WithEvents TxtNumeroProcesso As New TextBox With {.Location = New System.Drawing.Point(60, 3), .Width = 150}
     Friend WithEvents btnPesquisa As New Button With {.Text = "?", .Location = New System.Drawing.Point(214, 2), .Width = 26}
@@ -51,6 +51,7 @@ Public Class MenuPessoal
         ' Teachers and non-teaching staff (multi-currency schools) have the absence maps, which the identification bar hides from them.
         BarraImpressoesFaltas1.Populate()
         BarraImpressoesFaltas1.Visible = UserHelper.TipoUtilizadorProgramaProfessor OrElse UserHelper.TipoUtilizadorProgramaAuxiliarNaoDocente
+        AjustaBarra()
         TabPPessoal1.Visible = False
         FillDGListaPessoal()
         Inicio = False
@@ -153,6 +154,13 @@ Public Class MenuPessoal
 
     Private Sub TabPPessoal1_ListaPessoalMudou() Handles TabPPessoal1.ListaPessoalMudou
         FillDGListaPessoal()
+    End Sub
+
+    ''' <summary>The report bar takes the rows its buttons need in the record's width, so that every button shows (the WebGUI page grows with it).</summary>
+    Private Sub AjustaBarra() Handles BarraImpressoesIdentificacao1.Resize
+        Dim Painel = BarraImpressoesIdentificacao1.FlowLayoutPanel1
+        Painel.Height = Painel.GetPreferredSize(New System.Drawing.Size(Painel.Width, 0)).Height
+        BarraImpressoesIdentificacao1.Height = Painel.Bottom
     End Sub
 
 End Class
