@@ -162,6 +162,49 @@ Public Class InicioTests
         End Try
     End Sub
 
+    ''' <summary>The header's "Último acesso" is the sign-in before this one.</summary>
+    <Fact>
+    Public Sub Cabecalho_UltimoAcessoEOEntrarAnterior()
+        Assert.True(Entrar("admin"))
+        InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Utilizadores, "UPDATE Utilizador SET UltimoLogin = '2026-01-02 03:04:00' WHERE PK_Utilizador = 1")
+        Try
+            Dim c = Campo(Of Cabecalho)(AbreInicial(), "C")
+            Assert.EndsWith("Último acesso 02-01-2026 03:04", Campo(Of Gizmox.WebGUI.Forms.Label)(c.IdentificaEscola, "LblUtilizador").Text)
+        Finally
+            FechaTudo()
+        End Try
+    End Sub
+
+    ''' <summary>A user of the maker's support staff (INOVAR profile, the maker's domain) signs in as such: Inicial opens in the INOVAR profile with its access.</summary>
+    <Fact>
+    Public Sub Entrar_SuporteDoFabricanteNoPerfilINOVAR()
+        Const suporte = "suporte@empresa.example"
+        HttpContext.Current = Programa.CriaContexto()
+        InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Utilizadores, "INSERT IGNORE INTO PerfilDaAplicacao (Nome, FK_Aplicacao) VALUES ('INOVAR', 1)")
+        If System.Web.Security.Membership.GetUser(suporte) IsNot Nothing Then System.Web.Security.Membership.DeleteUser(suporte)
+        Try
+            Call New InovarServices.Pessoal.PessoalService().CreateUtilizador(suporte, "suporte", "Suporte", New List(Of String) From {"INOVAR"}, suporte, "admin")
+            Dim login As New frmLogin
+            login.Show()
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtUtilizador").Text = suporte
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(login, "TxtPassword").Text = "suporte"
+            Clica(login, "BtEntrar")
+            Dim inicial = System.Windows.Forms.Application.OpenForms.OfType(Of Inicial)().Last()
+            Dim c = Campo(Of Cabecalho)(inicial, "C")
+            Assert.Equal("INOVAR", Campo(Of Gizmox.WebGUI.Forms.ComboBox)(c.IdentificaPessoal, "CmbPerfis").SelectedItem)
+            Assert.True(UserHelper.TipoUtilizadorProgramaInovar_Base AndAlso UserHelper.TipoUtilizadorProgramaInovar)
+            ' The menus open with the support strip of the maker's staff.
+            Clica(c.MenuProfessor, "lblGestao")
+            Assert.True(EmFrente(inicial).Controls.OfType(Of PanelInovar)().Single().Visible)
+            Clica(c.MenuProfessor, "lblDiversos")
+            Assert.IsType(Of MenuDiversos)(EmFrente(inicial))
+        Finally
+            FechaTudo()
+            System.Web.Security.Membership.DeleteUser(suporte)
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Utilizadores, "DELETE a, p FROM PerfilDaAplicacao p LEFT JOIN AcessosPerfil a ON a.FK_PerfilDaAplicacao = p.PK_PerfilDaAplicacao WHERE p.Nome = 'INOVAR'")
+        End Try
+    End Sub
+
     ''' <summary>Inicial opened from a portal: signed in, with the portal's entry (what the portal's sign-in gives frmLogin through the settings) in the session.</summary>
     Private Shared Function AbrePortal(entrada As Action) As Inicial
         Assert.True(Entrar("admin"))
@@ -185,7 +228,8 @@ Public Class InicioTests
             FechaTudo()
             InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "DELETE m FROM PessoalAvalDesempenhoMobilizaEsc m JOIN PessoalAvaliacaoDesempenho a ON a.Pk_PessoalAvalDesempenho = m.Fk_PessoalAvalDesempenho WHERE a.IDFuncionario = @p; " &
                 "DELETE FROM PessoalAvaliacaoDesempenho WHERE IDFuncionario = @p; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p; DELETE FROM FaltasFuncionario WHERE Id_Funcionario = @p; " &
-                "DELETE FROM ComunicacaoFalta WHERE Fk_Funcionario = @p; DELETE FROM EmailsEnviados WHERE Fk_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p", InovarMais.Core.SQL.Parameter("p", pk))
+                "DELETE FROM ComunicacaoFalta WHERE Fk_Funcionario = @p; DELETE FROM EmailsEnviados WHERE Fk_Pessoal = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p; " &
+                "DELETE a FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento WHERE v.FK_Pessoal = @p; DELETE FROM Vencimentos WHERE FK_Pessoal = @p", InovarMais.Core.SQL.Parameter("p", pk))
         End Try
     End Sub
 
@@ -203,6 +247,8 @@ Public Class InicioTests
                                                                                    UserHelper.PortalIGEFE_NIFPesquisa = "299999990"
                                                                                End Sub)))
             Assert.Equal("Docente do Portal", Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGListaProfessores").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single().Cells(1).Value)
+            ' The RGPD log of the portal's entry names the person shown.
+            Assert.Equal(CStr(pk), InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.RGPD, "SELECT PKsTitulares FROM RGPD_Log WHERE Vista = 'Portal IGEFE' ORDER BY PK_RGPD_Log DESC LIMIT 1").Rows(0)(0))
             Dim aval = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGAvaliacao").Rows(0)
             Assert.Equal("Muito Bom", aval.Cells(1).Value)
             Assert.Equal("3 (01-09-2021); ", aval.Cells(5).Value)
@@ -256,7 +302,7 @@ Public Class InicioTests
         fim.Close()
     End Sub
 
-    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent; then the reports e-mail with a report's PDF.</summary>
+    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent; then the reports e-mail with the person's PDF of each ticked report.</summary>
     <Fact>
     Public Sub MenuEmails_EmailComAnexoChegaAoServidorSMTP()
         Dim srv As New SmtpStandIn.ServidorSmtp(0)
@@ -271,6 +317,9 @@ Public Class InicioTests
             Dim m As New MenuEmails With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
             janela.Controls.Add(m)
             janela.Show()
+            ' A salary of January 2026, a payroll month of the school, for the payslip.
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT IGNORE INTO VencimentosMeses (Fk_Escola, Ano, Mes) VALUES (1, 2026, 1); INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, VencimentoBase, TotalAbonos, TotalReceber, DataCriacao) " &
+                "VALUES (1, @p, 2026, 1, 111, 190, 1, 900, 900, 900, NOW()); INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) VALUES (LAST_INSERT_ID(), 1, 900)", InovarMais.Core.SQL.Parameter("p", pk))
             m.PopulateForm()
             Dim grelha = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGPessoal")
             grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk).Cells("dgtEnviar").Value = True
@@ -286,7 +335,10 @@ Public Class InicioTests
             Assert.Contains(Convert.ToBase64String({37, 80, 68, 70, 45}), msg)
             Assert.True(New InovarServices.Pessoal.PessoalService().DaListaEmailsEnviados(pk).Single().Enviado)
 
-            ' The reports e-mail: the ticked report (PE085A, the holiday leave form) goes as the person's PDF, from the payroll address.
+            ' The reports e-mail: the ticked reports (PE085A, the holiday leave form, and PE030, the month's payslip) go as the person's PDFs, from the payroll address.
+            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(m, "cmbAno").SelectedValue = 2026
+            Campo(Of Gizmox.WebGUI.Forms.ComboBox)(m, "cmbMes").SelectedValue = 1
+            Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGMapas").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "PE030").Cells(2).Value = True
             grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk).Cells("dgtEnviar").Value = True
             Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGMapas").Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "PE085A").Cells(2).Value = True
             Campo(Of Gizmox.WebGUI.Forms.TextBox)(m, "txtAssuntoEmailMapas").Text = "Férias"
@@ -294,6 +346,7 @@ Public Class InicioTests
             Envia(m, "btEnviarEmailMapas")
             Assert.Contains("vencimentos@escola.example", srv.Mensagens(1))
             Assert.Matches("PE085A_\d+\.pdf", srv.Mensagens(1))
+            Assert.Matches("PE030_\d+\.pdf", srv.Mensagens(1))
                                                                      End Sub)
         Finally
             srv.Stop()
@@ -358,7 +411,8 @@ Public Class InicioTests
             Assert.True(UserHelper.TipoUtilizadorProgramaProfessor)
             Assert.Equal("Ficha Individual", Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, "LblPessoal").Text)
             Assert.IsType(Of MenuPessoalDND)(EmFrente(inicial))
-            Assert.Equal(UserHelper.LPerfis_Acesso_.Any(Function(x) x.DescMenuPai = "Vencimentos" AndAlso x.Visivel), Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, "lblVencimentos").Visible)
+            ' The shipped profile's access rows give a teacher their own record only.
+            Assert.False({"lblVencimentos", "lblGestao", "lblDiversos"}.Any(Function(n) Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, n).Visible))
         Finally
             FechaTudo()
         End Try
