@@ -148,9 +148,11 @@ Public Class TabsPessoal
         TabPHorarioND.Visible = IDFuncionario <> 0 AndAlso Not _Docente
         TabPHoraioD.Visible = False
         MenuHorarioPessoalNaoDocente1.SetReadOnly(Not PeloProprio)
-        For Each t In {TabPProgCarreira, TabValidacao, TabPTransferenciaPessoal, TabPTransferenciaDocenteIGEFE}
+        For Each t In {TabPProgCarreira, TabValidacao, TabPTransferenciaPessoal}
             t.Visible = Not PeloProprio
         Next
+        ' The teachers' IGEFE transfer page has nothing in the program to show (the municipal portal hides it too).
+        TabPTransferenciaDocenteIGEFE.Visible = False
         If Not PeloProprio Then
             TabProgCarreira1.PopulateForm()
             MenuValidacaoPessoal1.PopulateForm()
