@@ -39,12 +39,12 @@ Public Class GizmoxTests
                                      End Try
                                      If i < passos.Length Then Return
                                      relogio.Stop()
-                                     Application.OpenForms.Cast(Of Form)().Except(antes).ToList().ForEach(Sub(f) f.Dispose())
                                      Application.ExitThread()
                                  End Sub
         AddHandler janela.Shown, Sub() relogio.Start()
         Programa.Corre(janela)
         relogio.Dispose()
+        Application.OpenForms.Cast(Of Form)().Except(antes).ToList().ForEach(Sub(f) f.Dispose())
         If falha IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(falha).Throw()
         Assert.Equal(passos.Length, i)
     End Sub
