@@ -157,6 +157,7 @@ Public Class GizmoxTelasTests
     <Fact>
     Public Sub ListaPessoalAbonos_CadaLinhaComASuaCor()
         Const P As Integer = 95203
+        VencimentosTests.Entra(95299) ' another staff member, with no salary: red
         Dim escola = VencimentosTests.Entra(P)
         Dim v = New InovarServices.Pessoal.VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False)
         Call New InovarServices.Pessoal.VencimentosService().GravaVencimento(v, escola, 2026, 3, 111, 190, "admin", "")
