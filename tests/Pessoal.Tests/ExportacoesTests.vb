@@ -121,9 +121,10 @@ Public Class ExportacoesTests
         Next
     End Sub
 
-    ''' <summary>The SEPA screen of the test school on March 2026.</summary>
+    ''' <summary>The SEPA screen of the test school on March 2026, with the school's NIF that the file's initiating party needs (school 1's may be empty).</summary>
     Private Shared Function EcraSEPA() As MenuIGEFESEPA
         EscolaDeTeste()
+        UserHelper.EscolaNIFEscola = "600000001"
         FechaTudo()
         Dim ecra As New MenuIGEFESEPA
         ecra.PopulateForm()
