@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
-# Builds everything and runs the tests: MariaDB started and loaded from db/, then the build,
-# then the tests under Xvfb so that forms can be created.
+# Builds everything and runs the tests: MariaDB started and loaded from db/ (the tests' own databases, *_testes,
+# too), then the build, then the tests under Xvfb so that forms can be created; they never touch the program's databases.
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
