@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Namespace Global.TaskBarEx
 
     ''' <summary>
-    ''' Shows a bar and the job's last message while RunTask's job runs on a worker thread; when the job ends the window
+    ''' Shows a bar and the job's last message while RunTask's job runs (on the screen's thread); when the job ends the window
     ''' closes and the Terminou callback runs on the screen's thread.
     ''' </summary>
     Public Class FrmProgressBar
@@ -41,7 +41,8 @@ Namespace Global.TaskBarEx
         End Sub
 
         ''' <summary>
-        ''' Shows the window and runs the job, keeping the screen alive until it ends, then closes and runs Terminou; a job
+        ''' Shows the window and runs the job on the screen's thread (Mono's WinForms controls and text drawing are not
+        ''' thread-safe, and jobs build screens and reports), then closes and runs Terminou; a job
         ''' that fails throws its exception here, to the caller's Catch, and Terminou runs after the caller's handler, as
         ''' the callers expect.
         ''' </summary>
@@ -53,22 +54,16 @@ Namespace Global.TaskBarEx
             Dim sessao = System.Web.HttpContext.Current
             Dim erro As Exception = Nothing
             Show(Form.ActiveForm)
-            Dim tarefa = Threading.Tasks.Task.Run(
-                Sub()
-                    Try
-                        System.Web.HttpContext.Current = sessao
-                        job()
-                    Catch ex As Exception
-                        erro = ex
-                    Finally
-                        SyncLock Running
-                            Running.Remove(_taskName)
-                        End SyncLock
-                    End Try
-                End Sub)
-            While Not tarefa.Wait(10)
-                Application.DoEvents()
-            End While
+            Application.DoEvents()
+            Try
+                job()
+            Catch ex As Exception
+                erro = ex
+            Finally
+                SyncLock Running
+                    Running.Remove(_taskName)
+                End SyncLock
+            End Try
             ' The program's session (UserHelper) goes with the job and the screen's thread, which Mono does not carry.
             System.Web.HttpContext.Current = sessao
             If erro Is Nothing Then

@@ -27,7 +27,7 @@ Namespace Global.InovarMais.Core.Web
             Downloads.Save(bytes, fileName)
         End Sub
 
-        ''' <summary>Runs work away from the screen, then done on the screen's thread; see AsyncTasks.</summary>
+        ''' <summary>Runs work after the current event, then done, on the screen's thread; see AsyncTasks.</summary>
         Public Sub StartAsyncTask(work As Action, done As Action, intervalMs As Integer, title As String, Optional arg As Object = Nothing)
             _tasks.Start(work, done)
         End Sub
@@ -71,7 +71,7 @@ Namespace Global.InovarMais.Core.Web
             Downloads.Save(bytes, fileName)
         End Sub
 
-        ''' <summary>Runs work away from the screen, then done on the screen's thread; see AsyncTasks.</summary>
+        ''' <summary>Runs work after the current event, then done, on the screen's thread; see AsyncTasks.</summary>
         Public Sub StartAsyncTask(work As Action, done As Action, intervalMs As Integer, title As String, Optional arg As Object = Nothing)
             _tasks.Start(work, done)
         End Sub
@@ -116,8 +116,9 @@ Namespace Global.InovarMais.Core.Web
     End Module
 
     ''' <summary>
-    ''' A screen's background task: work runs on a worker thread; once it returns or calls SetAsyncTaskAsFinished, done runs once
-    ''' on the screen's thread (the browser's polling interval is not needed on the desktop).
+    ''' A screen's background task: work runs on the screen's thread once the handler that started it has returned (Mono's
+    ''' WinForms controls and text drawing are not thread-safe, and the work builds screens and reports); once it returns or
+    ''' calls SetAsyncTaskAsFinished, done runs once on the screen's thread (the browser's polling interval is not needed).
     ''' </summary>
     Friend Class AsyncTasks
         Private _ui As Threading.SynchronizationContext
@@ -128,26 +129,31 @@ Namespace Global.InovarMais.Core.Web
             _ui = If(Threading.SynchronizationContext.Current, New System.Windows.Forms.WindowsFormsSynchronizationContext())
             _sessao = System.Web.HttpContext.Current
             _done = done
-            Threading.Tasks.Task.Run(
-                Sub()
-                    Try
-                        System.Web.HttpContext.Current = _sessao
-                        work()
-                    Catch ex As Exception
-                        Trace.TraceError(ex.ToString())
-                    Finally
-                        Finish()
-                    End Try
-                End Sub)
+            _ui.Post(Sub(state) NaSessao(Sub()
+                                             Try
+                                                 work()
+                                             Catch ex As Exception
+                                                 Trace.TraceError(ex.ToString())
+                                             Finally
+                                                 Finish()
+                                             End Try
+                                         End Sub), Nothing)
         End Sub
 
         Public Sub Finish()
             Dim done = Threading.Interlocked.Exchange(_done, Nothing)
-            ' The program's session (UserHelper) goes with the work and the screen's thread, which Mono does not carry.
-            If done IsNot Nothing Then _ui.Post(Sub(state)
-                                                    System.Web.HttpContext.Current = _sessao
-                                                    done()
-                                                End Sub, Nothing)
+            If done IsNot Nothing Then _ui.Post(Sub(state) NaSessao(done), Nothing)
+        End Sub
+
+        ''' <summary>Runs a step in the session that started the task (the program's session, UserHelper, which Mono does not carry with the screen's thread), then gives the thread back the one it had.</summary>
+        Private Sub NaSessao(passo As Action)
+            Dim antes = System.Web.HttpContext.Current
+            System.Web.HttpContext.Current = _sessao
+            Try
+                passo()
+            Finally
+                System.Web.HttpContext.Current = antes
+            End Try
         End Sub
     End Class
 
