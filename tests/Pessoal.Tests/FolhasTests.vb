@@ -222,6 +222,7 @@ Public Class FolhasTests
         para.Rows(1).Cells(ativ).Value = 190 : para.Rows(1).Cells(val).Value = "50"
         Clica(j, "btGravar")
         Assert.Equal(300.0, Valor("SELECT SUM(ValorIliquido) FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND FonteFinanciamento = 111", e))
+        System.Windows.Forms.Application.OpenForms.OfType(Of Global.Pessoal.MyOKMessageBox)().Last().Close() ' the refusal read
         de.Rows(1).Cells(val).Value = "50"
         Clica(j, "btGravar")
         Sim()
