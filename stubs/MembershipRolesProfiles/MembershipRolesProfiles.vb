@@ -24,9 +24,9 @@ Namespace Global.MembershipRolesProfiles
             End If
         End Sub
 
-        ''' <summary>Renames the user's login in the sign-in database (Utilizadores.Utilizador), on the server of the given connection.</summary>
+        ''' <summary>Renames the user's login in the sign-in database (its table Utilizador), the one the "Utilizadores" connection of the settings names.</summary>
         Public Sub ChangeLogin(oldLogin As String, newLogin As String)
-            Using cn As New MySqlConnection(_connectionString), cmd As New MySqlCommand("UPDATE Utilizadores.Utilizador SET Login = @novo WHERE Login = @antigo", cn)
+            Using cn As New MySqlConnection(System.Configuration.ConfigurationManager.ConnectionStrings("Utilizadores").ConnectionString), cmd As New MySqlCommand("UPDATE Utilizador SET Login = @novo WHERE Login = @antigo", cn)
                 cmd.Parameters.AddWithValue("@novo", newLogin)
                 cmd.Parameters.AddWithValue("@antigo", oldLogin)
                 cn.Open()
