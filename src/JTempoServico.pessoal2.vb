@@ -159,6 +159,8 @@ Partial Public Class JTempoServico
         ' The row is removed from the grid only after the service delete returns.
         DGFaltas.Rows.Remove(CurRow)
         txtDescontar.Text = DGFaltas.Rows.Cast(Of DataGridViewRow)().Sum(Function(l) CType(l.Tag, DTOPessoalTempoServFaltas).Descontar_Dias)
+        ' With the automatic calculation on, the counters follow the delete as Recalcular gives them.
+        If ckbNestaEscola.Checked Then CalculaTempoServico()
 
         DGFaltas.Update()
 

@@ -538,7 +538,7 @@ Public Class PessoalTelasTests
 
     ''' <summary>
     ''' A new service period (JTempoServico, as TabTempoServico opens it) calculated and then left to be typed: an absence edited
-    ''' before the period is saved replaces its line and puts the competition days in one box, a deleted line leaves the total,
+    ''' before the period is saved replaces its line and puts the competition days in one box, a deleted line leaves the totals,
     ''' Recalcular keeps the line typed by hand, and the period is saved with those figures.
     ''' </summary>
     <Fact>
@@ -579,12 +579,14 @@ Public Class PessoalTelasTests
             Controlo(Of Button)(j, "btNovaFalta").PerformClick()
             Falta(1, "5", "5")
             Assert.Equal("25", Controlo(Of TextBox)(j, "txtDescontar").Text)
+            calculo.Checked = True
             faltas.CurrentCell = faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "5").Cells(0)
             Controlo(Of Button)(j, "btApagarFalta").PerformClick()
             Dialogo(Of MyYesOrNoMessageBox)().AcceptButton.PerformClick()
             Assert.Equal("20", Controlo(Of TextBox)(j, "txtDescontar").Text)
+            Assert.Equal("345", Controlo(Of TextBox)(j, "TxtAntiguidade").Text)
+            Assert.Equal("345", Controlo(Of TextBox)(j, "TxtAntesProfissionalizacao").Text)
 
-            calculo.Checked = True
             Controlo(Of Button)(j, "cmdRecalcular").PerformClick()
             Dialogo(Of MyYesOrNoMessageBox)().AcceptButton.PerformClick()
             Assert.Equal({"50|20"}, faltas.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(3).Value).ToArray())
