@@ -449,6 +449,8 @@ Partial Public Class JTempoServico
             End If
 
         End If
+        ' With the automatic calculation on, the counters count every line, as Recalcular gives them.
+        If ckbNestaEscola.Checked Then CalculaTempoServico()
 
         SplitContainer1.Panel2Collapsed = True
     End Sub

@@ -538,8 +538,9 @@ Public Class PessoalTelasTests
 
     ''' <summary>
     ''' A new service period (JTempoServico, as TabTempoServico opens it) calculated and then left to be typed: an absence edited
-    ''' before the period is saved replaces its line and puts the competition days in one box, a deleted line leaves the totals,
-    ''' Recalcular keeps the line typed by hand, and the period is saved with those figures.
+    ''' before the period is saved replaces its line and puts the competition days in one box; with the automatic calculation on, an
+    ''' added or deleted line gives the totals of the lines there, Recalcular keeps the line typed by hand, and the period is saved
+    ''' with those figures.
     ''' </summary>
     <Fact>
     Public Sub JTempoServico_FaltaEditadaApagadaERecalculadaAntesDeGravar()
@@ -576,10 +577,11 @@ Public Class PessoalTelasTests
             Assert.Equal("345", Controlo(Of TextBox)(j, "TxtAntesProfissionalizacao").Text)
             Assert.Equal("0", Controlo(Of TextBox)(j, "TxtDepoisProfissionalizacao").Text)
 
+            calculo.Checked = True
             Controlo(Of Button)(j, "btNovaFalta").PerformClick()
             Falta(1, "5", "5")
             Assert.Equal("25", Controlo(Of TextBox)(j, "txtDescontar").Text)
-            calculo.Checked = True
+            Assert.Equal("340", Controlo(Of TextBox)(j, "TxtAntiguidade").Text)
             faltas.CurrentCell = faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "5").Cells(0)
             Controlo(Of Button)(j, "btApagarFalta").PerformClick()
             Dialogo(Of MyYesOrNoMessageBox)().AcceptButton.PerformClick()
