@@ -4692,6 +4692,8 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Protected Overrides Sub OnCellContentClick(e As SWF.DataGridViewCellEventArgs)
             MyBase.OnCellContentClick(e)
+            ' Mono's check box cell toggles its edited value here without marking the cell dirty.
+            If TypeOf MyBase.CurrentCell Is SWF.DataGridViewCheckBoxCell AndAlso MyBase.CurrentCell.IsInEditMode Then CommitEdit(SWF.DataGridViewDataErrorContexts.Commit)
             RaiseEvent CellContentClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
 
