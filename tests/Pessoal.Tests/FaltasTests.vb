@@ -422,7 +422,7 @@ Public Class FaltasTests
     Public Sub Transferencia_PessoaNovaNaEscolaFicaComProcessoProprio()
         Sessao()
         Dim origem = NovaPessoa(91104, True)
-        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumContribuinte = '291104005', Fk_TabelaUtilizadores = 7 WHERE PK_Pessoal = @o;" &
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumContribuinte = '291104005', Fk_TabelaUtilizadores = 990007 WHERE PK_Pessoal = @o;" &
               "DELETE FROM Pessoal WHERE NumContribuinte = '291104005' AND PK_Pessoal <> @o; DELETE FROM TransferenciasPessoal WHERE FK_Pessoal = @o;" &
               "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @o; INSERT INTO PessoalTempoServico (IDFuncionario, Ano, AnoDescricao, Antiguidade) VALUES (@o, 2025, '2025/2026', 365)",
               SQL.Parameter("o", origem))
