@@ -27,7 +27,7 @@ Namespace Global.InovarMais.Core.Web
             Downloads.Save(bytes, fileName)
         End Sub
 
-        ''' <summary>Runs work after the current event, then done, on the screen's thread; see AsyncTasks.</summary>
+        ''' <summary>Runs work, then done once the current event has ended, on the screen's thread; see AsyncTasks.</summary>
         Public Sub StartAsyncTask(work As Action, done As Action, intervalMs As Integer, title As String, Optional arg As Object = Nothing)
             _tasks.Start(work, done)
         End Sub
@@ -71,7 +71,7 @@ Namespace Global.InovarMais.Core.Web
             Downloads.Save(bytes, fileName)
         End Sub
 
-        ''' <summary>Runs work after the current event, then done, on the screen's thread; see AsyncTasks.</summary>
+        ''' <summary>Runs work, then done once the current event has ended, on the screen's thread; see AsyncTasks.</summary>
         Public Sub StartAsyncTask(work As Action, done As Action, intervalMs As Integer, title As String, Optional arg As Object = Nothing)
             _tasks.Start(work, done)
         End Sub
@@ -116,8 +116,8 @@ Namespace Global.InovarMais.Core.Web
     End Module
 
     ''' <summary>
-    ''' A screen's background task: work runs on the screen's thread once the handler that started it has returned (Mono's
-    ''' WinForms controls and text drawing are not thread-safe, and the work builds screens and reports); once it returns or
+    ''' A screen's background task: work runs at once on the screen's thread (Mono's WinForms controls and text drawing are
+    ''' not thread-safe, and the work builds screens and reports); once it returns or
     ''' calls SetAsyncTaskAsFinished, done runs once on the screen's thread (the browser's polling interval is not needed).
     ''' </summary>
     Friend Class AsyncTasks
@@ -129,15 +129,13 @@ Namespace Global.InovarMais.Core.Web
             _ui = If(Threading.SynchronizationContext.Current, New System.Windows.Forms.WindowsFormsSynchronizationContext())
             _sessao = System.Web.HttpContext.Current
             _done = done
-            _ui.Post(Sub(state) NaSessao(Sub()
-                                             Try
-                                                 work()
-                                             Catch ex As Exception
-                                                 Trace.TraceError(ex.ToString())
-                                             Finally
-                                                 Finish()
-                                             End Try
-                                         End Sub), Nothing)
+            Try
+                work()
+            Catch ex As Exception
+                Trace.TraceError(ex.ToString())
+            Finally
+                Finish()
+            End Try
         End Sub
 
         Public Sub Finish()
