@@ -3821,6 +3821,11 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property CustomStyle As String = ""
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        ''' <summary>Mono draws no text in a button whose inner box is lower than a line (MenuSIOE's 21 px bar buttons); a browser's button shows it, so the text may take the whole height.</summary>
+        Public Sub New()
+            Padding = New SWF.Padding(0, -4, 0, -4)
+        End Sub
+
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function

@@ -251,4 +251,16 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>MenuSIOE's bar buttons, 21 px high, show their text (blue on white), as a browser's button does.</summary>
+    <Fact>
+    Public Sub MenuSIOE_BotoesDaBarraMostramOTexto()
+        Using ecra As New MenuSIOE
+            Dim botao = ecra.Controls.Find("btnSaidaTrabalhadores", True).Single()
+            Using imagem As New Drawing.Bitmap(botao.Width, botao.Height)
+                botao.DrawToBitmap(imagem, New Drawing.Rectangle(0, 0, botao.Width, botao.Height))
+                Assert.Contains(Enumerable.Range(0, botao.Width * botao.Height), Function(i) imagem.GetPixel(i Mod botao.Width, i \ botao.Width).B - imagem.GetPixel(i Mod botao.Width, i \ botao.Width).R > 60)
+            End Using
+        End Using
+    End Sub
+
 End Class
