@@ -4697,7 +4697,8 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Protected Overrides Sub OnCellContentClick(e As SWF.DataGridViewCellEventArgs)
             MyBase.OnCellContentClick(e)
-            ' Mono's check box cell toggles its edited value here without marking the cell dirty.
+            ' A click in a check box cell is the cell's value at once, with its CellValueChanged, as in WebGUI: Mono's check box
+            ' cell toggles its edited value here without marking the cell dirty, and commits only when the cell is left.
             If TypeOf MyBase.CurrentCell Is SWF.DataGridViewCheckBoxCell AndAlso MyBase.CurrentCell.IsInEditMode Then CommitEdit(SWF.DataGridViewDataErrorContexts.Commit)
             RaiseEvent CellContentClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
@@ -4718,12 +4719,6 @@ Namespace Global.Gizmox.WebGUI.Forms
         Protected Overrides Sub OnCellValueChanged(e As SWF.DataGridViewCellEventArgs)
             MyBase.OnCellValueChanged(e)
             RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
-        End Sub
-
-        ''' <summary>A click in a check box cell is the cell's value at once, with its CellValueChanged, as in WebGUI (WinForms waits until the cell is left).</summary>
-        Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
-            MyBase.OnCurrentCellDirtyStateChanged(e)
-            If IsCurrentCellDirty AndAlso TypeOf MyBase.CurrentCell Is SWF.DataGridViewCheckBoxCell Then CommitEdit(SWF.DataGridViewDataErrorContexts.Commit)
         End Sub
 
         Protected Overrides Sub OnCellBeginEdit(e As SWF.DataGridViewCellCancelEventArgs)

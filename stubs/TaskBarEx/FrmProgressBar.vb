@@ -64,12 +64,11 @@ Namespace Global.TaskBarEx
                     Running.Remove(_taskName)
                 End SyncLock
             End Try
-            ' The program's session (UserHelper) goes with the job and the screen's thread, which Mono does not carry.
-            System.Web.HttpContext.Current = sessao
             If erro Is Nothing Then
                 Ended()
                 Return
             End If
+            ' Terminou runs after the caller's handler, in this session (the screen's thread does not keep it between events under Mono).
             ui.Post(Sub(state)
                         System.Web.HttpContext.Current = sessao
                         Ended()
