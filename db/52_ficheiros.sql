@@ -143,6 +143,18 @@ CREATE TABLE IF NOT EXISTS `FicheiroCGALinhas` (
   `_AlteracaoManual` TINYINT(1) NOT NULL DEFAULT 0
 );
 
+-- The CGA situation codes a line (and a salary, Vencimentos.CodigoSituacaoCGA) carries: the codes the program names;
+-- the designations say what the program does with each, the school completes them.
+CREATE TABLE IF NOT EXISTS `CodigosSituacaoCGA` (
+  `PK_CodigoSituacaoCGA` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Codigo_Situacao` VARCHAR(2) NOT NULL UNIQUE,
+  `Designacao_Codigo` VARCHAR(255) NOT NULL DEFAULT ''
+);
+INSERT IGNORE INTO `CodigosSituacaoCGA` (PK_CodigoSituacaoCGA, Codigo_Situacao, Designacao_Codigo) VALUES
+  (1, '00', 'fora dos totais, sem quota nem contribuição'), (2, '04', 'sem quota nem contribuição'), (3, '09', 'sem quota nem contribuição'),
+  (4, '25', ''), (5, '58', 'sem quota nem contribuição'), (6, '59', 'sem quota nem contribuição'), (7, '61', 'sem quota'),
+  (8, '81', 'remuneração nos totais da quota, sem quota nem contribuição');
+
 -- The INSS file of each month (multi-currency schools) and its lines; the event types a line carries.
 CREATE TABLE IF NOT EXISTS `FicheiroINSS` (
   `PK_FicheiroINSS` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,

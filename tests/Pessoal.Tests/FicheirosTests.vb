@@ -216,6 +216,41 @@ Public Class FicheirosTests
         Assert.Equal("01-05-2097", System.Windows.Forms.Application.OpenForms.OfType(Of JCGA)().Last().Controls.Find("txtDataEfeito", True).Single().Text)
     End Sub
 
+    ''' <summary>MenuCGA "+": a line added by hand (process + Enter, a situation code of the list, date, movement, pay) is saved with its code.</summary>
+    <Fact>
+    Public Sub CGA_LinhaManualGravaComCodigo()
+        Dim escola = Prepara()
+        Dim mc As New MenuCGA
+        mc.PopulateForm()
+        Clica(mc, "btNovoFicheiroCGA")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JCGA)().Last()
+        Dim c = Function(n As String) j.Controls.Find(n, True).Single()
+        c("txtProcesso").Text = "9201" : GizmoxTelasTests.Enter(c("txtProcesso"))
+        Dim codigo = CType(c("cmbCodigo"), System.Windows.Forms.ComboBox), movimento = CType(c("cmbMovimento"), System.Windows.Forms.ComboBox)
+        codigo.SelectedIndex = codigo.FindString("61") : movimento.SelectedIndex = 0
+        c("txtDataEfeito").Text = "01-05-2097"
+        c("txtRemuneracao111").Text = "1000" : GizmoxTelasTests.Enter(c("txtRemuneracao111"))
+        Clica(j, "BtGravar")
+        Dim l = New UtilVencimentosCGAService().DaFicheiroCGA(escola, Ano, Mes, False, "admin", False).FicheiroCGA_Valores.Single(Function(x) x.Registo_Manual)
+        Assert.Equal("61 1234567 1000 0", String.Join(" ", l.Codigo_Situacao, l.Numero_CGA, l.Remuneracao_Final, l.Quota_Final))
+    End Sub
+
+    ''' <summary>A salary given the CGA code 25 (Diversos » Auxílios) makes a line of that code, which JCGA saves again as it stands.</summary>
+    <Fact>
+    Public Sub CGA_LinhaTemCodigoDoVencimento()
+        Dim escola = Prepara()
+        Dim aux As New AuxiliosService
+        aux.CreateCodigosCGA25(aux.GetVencimentosParaCodigosCGA25(escola, Ano, Mes), Ano, Mes, "admin")
+        Dim mc As New MenuCGA
+        mc.PopulateForm()
+        Dim grelha = CType(mc.Controls.Find("DGFicheirosCGA", True).Single(), System.Windows.Forms.DataGridView)
+        grelha.CurrentCell = grelha.Rows(0).Cells(0)
+        DuploClique(grelha, 0)
+        Clica(System.Windows.Forms.Application.OpenForms.OfType(Of JCGA)().Last(), "BtGravar")
+        Dim l = New UtilVencimentosCGAService().DaFicheiroCGA(escola, Ano, Mes, False, "admin", False).FicheiroCGA_Valores.Single()
+        Assert.Equal("25 True", l.Codigo_Situacao & " " & l._AlteracaoManual)
+    End Sub
+
     ''' <summary>MenuINSS: the month's lines from the saved salaries' INSS deductions, and Gerar writes NISS+MM+AAAA.txt (UTF-8) with the worker's pay.</summary>
     <Fact>
     Public Sub INSS_LinhasDosVencimentosEFicheiro()

@@ -28,7 +28,7 @@ Public Class GizmoxTelasTests
         Next
     End Sub
 
-    Private Shared Sub Enter(Caixa As SWF.Control)
+    Friend Shared Sub Enter(Caixa As SWF.Control)
         Mensagem(Caixa, &H100, SWF.Keys.Enter)
         Mensagem(Caixa, &H102, 13)
     End Sub

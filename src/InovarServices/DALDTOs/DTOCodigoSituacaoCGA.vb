@@ -1,6 +1,6 @@
 Namespace Global.InovarServices.DALDTOs
 
-    ''' <summary>A CGA situation code as the staff's CGA deductions hold it.</summary>
+    ''' <summary>A CGA situation code (table CodigosSituacaoCGA).</summary>
     Public Class DTOCodigoSituacaoCGA
         Public Property PK_CodigoSituacaoCGA As Integer
         Public Property Codigo_Situacao As String = ""

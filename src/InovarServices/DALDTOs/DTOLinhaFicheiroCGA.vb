@@ -7,7 +7,7 @@ Namespace Global.InovarServices.DALDTOs
         Public Property FK_Pessoal As Integer
         Public Property FK_Vencimento As Integer
         Public Property FK_Desconto As Integer
-        Public Property FK_CodigoSituacao As String = ""
+        Public Property FK_CodigoSituacao As Integer
         Public Property PK_CodigoSituacaoCGA As String = ""
         Public Property Numero_Processo As Integer
         Public Property Nome_Beneficiario As String = ""
@@ -17,7 +17,7 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Codigo_Situacao As String = ""
         Public Property Descricao_Codigo As String = ""
         Public Property Designacao_Codigo As String = ""
-        Public Property Codigo_Movimento As String = "0"
+        Public Property Codigo_Movimento As Integer
         Public Property Data_Efeito As String = ""
         Public Property Numero_Dias As Integer
         Public Property Horario_Completo As Double

@@ -14,9 +14,6 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Valor_Percentagem As Double
         Public Property Data_Limite As String = ""
         Public Property Tipo_ValorPercentagem As String = ""
-        Public Property Codigo_Situacao As String = ""
-        Public Property Designacao_Codigo As String = ""
-        Public Property PK_CodigoSituacaoCGA As Integer
         Public Property _ObservacoesDesconto As String = ""
         Public Property _RecebeMultiMoeda As Boolean
         Public Property _ValorMultiMoeda As Double

@@ -29,16 +29,18 @@ Namespace Global.InovarServices.Pessoal
             Dim Linhas As New Dictionary(Of Integer, DTOLinhaFicheiroCGA)
             For Each r As DataRow In SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT v.FK_Pessoal, v.PK_Vencimento, vd.FK_Desconto, p.Numproc, p.Nome, COALESCE(pd.NumBeneficiario, (SELECT x.NumBeneficiario FROM PessoalDescontos x WHERE x.IDFuncionario = v.FK_Pessoal AND x.FK_Desconto = vd.FK_Desconto LIMIT 1)), " &
-                "COALESCE(pd.PK_CodigoSituacaoCGA, 0), COALESCE(pd.Codigo_Situacao, ''), COALESCE(pd.Designacao_Codigo, ''), v.FonteFinanciamento, vd.Incidencia, vd.Valor, vd.ValorEntidade, v.HorarioSemanal, v.HorarioCompleto " &
+                "COALESCE(c.PK_CodigoSituacaoCGA, 0), COALESCE(c.Codigo_Situacao, ''), COALESCE(c.Designacao_Codigo, ''), v.FonteFinanciamento, vd.Incidencia, vd.Valor, vd.ValorEntidade, v.HorarioSemanal, v.HorarioCompleto " &
                 "FROM Vencimentos v JOIN VencimentosDescontos vd ON vd.FK_Vencimento = v.PK_Vencimento JOIN Descontos d ON d.PK_Desconto = vd.FK_Desconto JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
-                "LEFT JOIN PessoalDescontos pd ON pd.Pk_PessoalDescontos = vd.FK_PessoalDesconto WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND d.Tipo = 4 ORDER BY p.Nome, v.FonteFinanciamento",
+                "LEFT JOIN PessoalDescontos pd ON pd.Pk_PessoalDescontos = vd.FK_PessoalDesconto LEFT JOIN CodigosSituacaoCGA c ON c.Codigo_Situacao = v.CodigoSituacaoCGA WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND d.Tipo = 4 ORDER BY p.Nome, v.FonteFinanciamento",
                 SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes)).Rows
                 Dim pk = CInt(r(0))
                 Dim L As DTOLinhaFicheiroCGA = Nothing
                 If Not Linhas.TryGetValue(pk, L) Then
+                    ' A line holds one timetable: the part-time hours when the week is short of the full one, else the full hours (JCGA refuses both).
+                    Dim hs = VencimentosService.Numero(r(13)), hc = VencimentosService.Numero(r(14)), parcial = hs > 0 AndAlso hs < hc
                     L = New DTOLinhaFicheiroCGA With {.FK_Pessoal = pk, .FK_Vencimento = CInt(r(1)), .FK_Desconto = CInt(r(2)), .Numero_Processo = VencimentosService.Inteiro(r(3)), .Nome_Beneficiario = VencimentosService.Texto(r(4)),
-                        .Numero_CGA = Val(GLOBAL_.UtilService.RetiraLetrasDaString(VencimentosService.Texto(r(5)))), .PK_CodigoSituacaoCGA = CStr(r(6)), .Codigo_Situacao = VencimentosService.Texto(r(7)),
-                        .Designacao_Codigo = VencimentosService.Texto(r(8)), .Numero_Dias = 30, .Data_Efeito = New Date(Ano, UtilVencimentosService.GetMesNormalDoMesAdicional(Mes), 1).ToString("dd-MM-yyyy"), .Horario_Completo = VencimentosService.Numero(r(14)), .Horario_Parcial = VencimentosService.Numero(r(13))}
+                        .Numero_CGA = Val(GLOBAL_.UtilService.RetiraLetrasDaString(VencimentosService.Texto(r(5)))), .FK_CodigoSituacao = CInt(r(6)), .PK_CodigoSituacaoCGA = CStr(r(6)), .Codigo_Situacao = VencimentosService.Texto(r(7)),
+                        .Designacao_Codigo = VencimentosService.Texto(r(8)), .Numero_Dias = 30, .Data_Efeito = New Date(Ano, UtilVencimentosService.GetMesNormalDoMesAdicional(Mes), 1).ToString("dd-MM-yyyy"), .Horario_Completo = If(parcial, 0, hc), .Horario_Parcial = If(parcial, hs, 0)}
                     Linhas.Add(pk, L)
                 End If
                 Dim ff = CStr(r(9)), remun = VencimentosService.Numero(r(10)), quota = VencimentosService.Numero(r(11)), contrib = VencimentosService.Numero(r(12))
@@ -130,9 +132,9 @@ Namespace Global.InovarServices.Pessoal
                 "WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND v.FonteFinanciamento = @ff AND d.Tipo = 4", SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("ff", FF)).Rows(0)(0))
         End Function
 
-        ''' <summary>The CGA situation codes the staff's CGA deductions use.</summary>
+        ''' <summary>The CGA situation codes (table CodigosSituacaoCGA).</summary>
         Public Function DaListaCodigosSituacaoCGA_Usados() As List(Of DTOCodigoSituacaoCGA)
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT PK_CodigoSituacaoCGA, Codigo_Situacao, Designacao_Codigo FROM PessoalDescontos WHERE PK_CodigoSituacaoCGA IS NOT NULL ORDER BY Codigo_Situacao", SQL.EmptyParam).Rows.Cast(Of DataRow)() _
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_CodigoSituacaoCGA, Codigo_Situacao, Designacao_Codigo FROM CodigosSituacaoCGA ORDER BY Codigo_Situacao", SQL.EmptyParam).Rows.Cast(Of DataRow)() _
                 .Select(Function(r) New DTOCodigoSituacaoCGA With {.PK_CodigoSituacaoCGA = CInt(r(0)), .Codigo_Situacao = VencimentosService.Texto(r(1)), .Designacao_Codigo = VencimentosService.Texto(r(2))}).ToList()
         End Function
 
