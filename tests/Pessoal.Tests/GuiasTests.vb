@@ -74,10 +74,11 @@ Public Class GuiasTests
         Return m
     End Function
 
-    ''' <summary>Nova Guia opens JGuias with the deduction and the date to choose; its Gravar saves the month's slip.</summary>
+    ''' <summary>Nova Guia opens JGuias with the deduction and the date to choose; its Gravar saves the month's slip, which opens again with its amount by funding source.</summary>
     <Fact>
     Public Sub NovaGuia_Gravada()
-        Clica(AbreGuias(), "btNovaGuia")
+        Dim m = AbreGuias()
+        Clica(m, "btNovaGuia")
         Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JGuias)().Last()
         Dim desconto = Campo(Of System.Windows.Forms.ComboBox)(j, "cmbDescontos"), data = Campo(Of System.Windows.Forms.Control)(j, "msktxtDataGuia")
         Assert.True(desconto.Enabled AndAlso data.Enabled)
@@ -88,6 +89,11 @@ Public Class GuiasTests
         Clica(j, "BtGravar")
         Assert.Equal(12.5, CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT Valor FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = @a AND Mes = @m AND FonteFinanciamento = @ff AND NumeroGuia = @n AND FK_Desconto = 4",
             SQL.Parameter("e", UserHelper.IDDaEscola), SQL.Parameter("a", j.AnoGuia), SQL.Parameter("m", j.MesGuia), SQL.Parameter("ff", j.FonteFinanc), SQL.Parameter("n", numero)).Rows(0)(0)))
+        Dim grelha = Campo(Of System.Windows.Forms.DataGridView)(m, "DGGuias")
+        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(l) CType(l.Tag, InovarServices.DALDTOs.DTOGuiaDescontoVencimento).Numero_Guia = numero)
+        grelha.CurrentCell = linha.Cells(0)
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grelha, {New System.Windows.Forms.DataGridViewCellEventArgs(0, linha.Index)})
+        Assert.Equal("12,5", Campo(Of System.Windows.Forms.Control)(System.Windows.Forms.Application.OpenForms.OfType(Of JGuias)().Last(), "txt111D").Text)
     End Sub
 
     ''' <summary>Procurar Guia finds a slip by its number (Enter) and shows its year; Corrigir and Gravar keep that year.</summary>

@@ -213,7 +213,7 @@ Public Class VencimentosTests
         Assert.Equal(378.0, doAno.Contribuicao_Final)
     End Sub
 
-    ''' <summary>JGuiasAutomaticas: one slip per deduction of the month's saved salaries, worth their sum, numbered on; a taken number is refused (JGuias).</summary>
+    ''' <summary>JGuiasAutomaticas: one slip per deduction of the month's saved salaries, worth their sum (the teachers' part under its source), numbered on; a taken number is refused (JGuias).</summary>
     <Fact>
     Public Sub Guias_AutomaticasPorDesconto()
         Prepara()
@@ -225,6 +225,7 @@ Public Class VencimentosTests
         Dim guias = folhas.DaGuiasDescontosVencimentos(Escola, Ano, 3, 111)
         Assert.Equal("7:3:57.27,8:5:160,9:12:180", String.Join(",", guias.Select(Function(g) g.Numero_Guia & ":" & g.FK_Desconto & ":" & g.Valor_Guia.ToString(System.Globalization.CultureInfo.InvariantCulture))))
         Assert.Equal("23-03-2091", guias(0).Data_Guia)
+        Assert.Equal((57.27, 0.0), (guias(0)._FF111ValorD, guias(0)._FF111ValorND))
         Assert.Equal(10, folhas.DaUltimoNumeroGuia(Escola, Ano, 111))
         Assert.True(folhas.VerificaNumeroGuiaJaExiste(0, Escola, Ano, 111, 8))
         Assert.False(folhas.VerificaNumeroGuiaJaExiste(guias(1).PK_GuiaDescontoVencimento, Escola, Ano, 111, 8))
