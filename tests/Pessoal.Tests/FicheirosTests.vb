@@ -178,6 +178,25 @@ Public Class FicheirosTests
         Assert.Equal("2 500000000 15-05-2097", String.Join(" ", l.Tipo_Transferencia, l.NIPC_Transferencia, l.Data_Transferencia))
     End Sub
 
+    ''' <summary>MenuADSE's "+" opens JADSE on a new line: the process typed in and Enter bring a beneficiary with no NISS or CGA number, and Gravar saves the line.</summary>
+    <Fact>
+    Public Sub ADSE_NovaLinha()
+        Dim escola = Prepara()
+        Dim ma As New MenuADSE
+        ma.PopulateForm()
+        Clica(ma, "btNovoFicheiroADSE")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADSE)().Last()
+        Dim processo = j.Controls.Find("txtProcesso", True).Single()
+        Dim protegido = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyPress", protegido).Invoke(processo, {New System.Windows.Forms.KeyPressEventArgs("2"c)})
+        processo.Text = "9202"
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", protegido).Invoke(processo, {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        j.Controls.Find("txtMesReporte", True).Single().Text = "04"
+        Clica(j, "BtGravar")
+        Dim l = New ADSEService().DaFicheiroADSE(escola, Ano, Mes, False, "admin", False).FicheiroADSE_Valores.Single(Function(x) x.AnoMes_Reporte = Ano & "04")
+        Assert.Equal(("Bruno Ficheiro", "987654321"), (l.Nome_Beneficiario, l.NUB_Beneficiario))
+    End Sub
+
     ''' <summary>MenuCGA: the month's lines from the saved salaries' CGA deductions, and Gerar + JFicheiroCGA's Gravar write the fixed-width CQF200 with the worker's quota.</summary>
     <Fact>
     Public Sub CGA_LinhasDosVencimentosEFicheiro()

@@ -9,8 +9,8 @@ Namespace Global.InovarServices.DALDTOs
         Public Property Numero_Processo As Integer
         Public Property Nome_Beneficiario As String = ""
         Public Property NIF_Beneficiario As String = ""
-        Public Property NISS_Beneficiario As Double
-        Public Property NCGA_Beneficiario As Double
+        Public Property NISS_Beneficiario As String = ""
+        Public Property NCGA_Beneficiario As String = ""
         Public Property NUB_Beneficiario As String = ""
         Public Property AnoMes_Reporte As String = ""
         Public Property Tipo_Movimento As Integer
