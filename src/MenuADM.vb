@@ -103,9 +103,10 @@ Public Class MenuADM
         If Not Inicio Then PreencheADM()
     End Sub
 
-    ''' <summary>Saves the file's header with the service code given, so its lines have a file to belong to.</summary>
+    ''' <summary>Saves the file's header with the service code given and the school's NIF as it is now, so its lines have a file to belong to.</summary>
     Private Sub GravaCabecalho()
         FichADM._CodigoServico = Trim(txtCodigoServico.Text)
+        FichADM._NIPCEscola = UserHelper.EscolaNIFEscola
         sADM.GravaRegistoFicheiroADM(UserHelper.IDDaEscola, FichADM, UserHelper.LogUtilizadorIP)
     End Sub
 

@@ -24,6 +24,7 @@ Public Class Ficheiros3Tests
         SQL.X(SQL.BdItem.Pessoal,
             "DELETE FROM FicheiroADMLinhas WHERE FK_FicheiroADM IN (SELECT PK_FicheiroADM FROM FicheiroADM WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroADM WHERE Fk_Escola = @e AND Ano = @ano;" &
             "UPDATE Escola SET Nc = '600000001' WHERE PK_Escola = @e AND COALESCE(Nc, '') = '';", SQL.Parameter("e", escola), SQL.Parameter("ano", Ano))
+        Variaveis.CarregaVariaveisGlobais()
         Call New UtilVencimentosService().GravaMesActivoVencimento(escola, Ano, Mes)
         UserHelper.VencimentosAnoActivo = Ano : UserHelper.VencimentosMesActivo = Mes
         Return escola
@@ -42,6 +43,16 @@ Public Class Ficheiros3Tests
         Return New DTOLinhaFicheiroADM With {._FKPessoal = 1, ._NumeroProcesso = 1, ._NomeBeneficiario = Nome, ._NUBBeneficiario = NUB, ._NIFBeneficiario = NIF, ._AnoMesReporte = Ano & "04",
                                              ._TipoMovimento = Mov, ._FonteFinanciamento = "111", ._Remun111Valor = 1000, ._RemuneracaoFinal = 1000, ._Desconto111Valor = Desconto, ._DescontoFinal = Desconto}
     End Function
+
+    ''' <summary>MenuADM's Nova Linha: a beneficiary typed into JADM and saved.</summary>
+    Private Shared Sub NovaLinha(ma As MenuADM)
+        CType(ma.Controls.Find("btNovoFicheiroADM", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADM)().Last()
+        Dim txt = Sub(n As String, v As String) j.Controls.Find(n, True).Single().Text = v
+        txt("txtProcesso", "1") : txt("txtNome", "Carla ADM") : txt("txtNIF", "123456789") : txt("txtNUB", "555666777") : txt("txtDesconto111", "20") : txt("txtDesconto", "20")
+        CType(j.Controls.Find("cmbTipoMovimento", True).Single(), System.Windows.Forms.ComboBox).SelectedValue = 0
+        CType(j.Controls.Find("BtGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
+    End Sub
 
     ''' <summary>MenuADM: the month's saved lines are listed, and Gerar + JFicheiroADM (all funding sources) write FD_AAAAMM_cod_NN.xml, valid against the shipped XSD,
     ''' with the movement-9 line subtracted from the total.</summary>
@@ -76,14 +87,31 @@ Public Class Ficheiros3Tests
         Dim escola = Prepara()
         Dim ma As New MenuADM
         ma.PopulateForm()
-        CType(ma.Controls.Find("btNovoFicheiroADM", True).Single(), System.Windows.Forms.Button).PerformClick()
-        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADM)().Last()
-        Dim txt = Sub(n As String, v As String) j.Controls.Find(n, True).Single().Text = v
-        txt("txtProcesso", "1") : txt("txtNome", "Carla ADM") : txt("txtNIF", "123456789") : txt("txtNUB", "555666777") : txt("txtDesconto111", "20") : txt("txtDesconto", "20")
-        CType(j.Controls.Find("cmbTipoMovimento", True).Single(), System.Windows.Forms.ComboBox).SelectedValue = 0
-        CType(j.Controls.Find("BtGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
+        NovaLinha(ma)
         Dim l = Assert.Single(New ADMService().DaFicheiroADM(escola, Ano, Mes)._FicheiroADMValores)
         Assert.Equal(("Carla ADM", "209604", 20.0, True), (l._NomeBeneficiario, l._AnoMesReporte, l._DescontoFinal, l._RegistoManual))
+    End Sub
+
+    ''' <summary>MenuADM: a line typed in before the school had a NIF; once the school's NIF is saved, Gerar heads the file with it.</summary>
+    <Fact>
+    Public Sub ADM_FicheiroComNIFDaEscolaGravadoDepois()
+        Dim escola = Prepara()
+        Dim nif = UserHelper.EscolaNIFEscola
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Escola SET Nc = NULL WHERE PK_Escola = @e", SQL.Parameter("e", escola))
+        Variaveis.CarregaVariaveisGlobais()
+        Dim ma As New MenuADM
+        ma.PopulateForm()
+        NovaLinha(ma)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Escola SET Nc = @n WHERE PK_Escola = @e", SQL.Parameter("n", nif), SQL.Parameter("e", escola))
+        Variaveis.CarregaVariaveisGlobais()
+        Dim xml = Path.Combine(Pasta(), "FD_209604_000321_01.xml")
+        If File.Exists(xml) Then File.Delete(xml)
+        ma.Controls.Find("txtCodigoServico", True).Single().Text = "000321"
+        CType(ma.Controls.Find("btGerarFicheiro", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim jf = System.Windows.Forms.Application.OpenForms.OfType(Of JFicheiroADM)().Last()
+        CType(jf.Controls.Find("rbtFFTodas", True).Single(), System.Windows.Forms.RadioButton).Checked = True
+        jf.Close()
+        Assert.Equal(nif, XDocument.Load(xml).Root.Element("Cabecalho").Element("NIPC").Value)
     End Sub
 
     ''' <summary>MenuADM: a line whose NIF the XSD refuses leaves no file.</summary>
