@@ -100,6 +100,9 @@ CREATE TABLE IF NOT EXISTS `FicheiroADSELinhas` (
 -- A line's transfer (JADSE): type (0: none), the other body's NIPC and the date.
 ALTER TABLE `FicheiroADSELinhas` ADD COLUMN IF NOT EXISTS `Tipo_Transferencia` VARCHAR(2) NOT NULL DEFAULT '0',
   ADD COLUMN IF NOT EXISTS `NIPC_Transferencia` VARCHAR(9) NULL, ADD COLUMN IF NOT EXISTS `Data_Transferencia` VARCHAR(10) NULL;
+-- The employer's pay of each funding source (JADSE), as the line's Remun_Entidade is of the whole.
+ALTER TABLE `FicheiroADSELinhas` ADD COLUMN IF NOT EXISTS `Remun111_Entidade` DECIMAL(18,2) NULL,
+  ADD COLUMN IF NOT EXISTS `Remun123_Entidade` DECIMAL(18,2) NULL, ADD COLUMN IF NOT EXISTS `Remun242_Entidade` DECIMAL(18,2) NULL;
 
 -- The CGA file of each month and its lines, built from the saved salaries' CGA deductions.
 CREATE TABLE IF NOT EXISTS `FicheiroCGA` (

@@ -158,7 +158,7 @@ Public Class FicheirosTests
         Assert.Equal({"123456789", "987654321"}, doc.Root.Elements("Linha").Select(Function(l) l.Element("NUB").Value).OrderBy(Function(x) x))
     End Sub
 
-    ''' <summary>MenuADSE: a double-clicked line opens JADSE (pt-PT dates, as the program's Sub Main sets); the transfer chosen there is saved with the line and read back.</summary>
+    ''' <summary>MenuADSE: a double-clicked line opens JADSE (pt-PT dates, as the program's Sub Main sets) with the employer's pay by funding source; the transfer chosen there is saved with the line and read back.</summary>
     <Fact>
     Public Sub ADSE_LinhaComTransferencia()
         Dim escola = Prepara()
@@ -170,6 +170,7 @@ Public Class FicheirosTests
         grelha.CurrentCell = linha.Cells(0)
         DuploClique(grelha, linha.Index)
         Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADSE)().Last()
+        Assert.Equal("2000", j.Controls.Find("txtRemuneracao111Entidade", True).Single().Text)
         CType(j.Controls.Find("cmbTransferencia", True).Single(), System.Windows.Forms.ComboBox).SelectedValue = 2
         j.Controls.Find("txtNIPCTransferencia", True).Single().Text = "500000000"
         j.Controls.Find("txtDataTransferencia", True).Single().Text = "15-05-2097"

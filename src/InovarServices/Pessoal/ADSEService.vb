@@ -7,7 +7,7 @@ Namespace Global.InovarServices.Pessoal
     Public Class ADSEService
 
         Private Shared ReadOnly Valores As String() = {"Remun111_Valor", "Remun123_Valor", "Remun242_Valor", "Remuneracao_Final", "Desconto111_Valor", "Desconto123_Valor", "Desconto242_Valor", "Desconto_Final",
-            "Contrib111_Valor", "Contrib123_Valor", "Contrib242_Valor", "Contribuicao_Final", "Remun_Entidade", "Taxa_Beneficiario", "Taxa_Entidade"}
+            "Contrib111_Valor", "Contrib123_Valor", "Contrib242_Valor", "Contribuicao_Final", "Remun111_Entidade", "Remun123_Entidade", "Remun242_Entidade", "Remun_Entidade", "Taxa_Beneficiario", "Taxa_Entidade"}
         Private Shared ReadOnly Textos As String() = {"Nome_Beneficiario", "NIF_Beneficiario", "NUB_Beneficiario", "AnoMes_Reporte", "Tipo_Movimento", "Tipo_Transferencia", "NIPC_Transferencia", "Data_Transferencia", "Fonte_Financiamento"}
 
         ''' <summary>The saved file of the month; when none is saved, one line per worker with an ADSE deduction in the month's salaries (pay, deduction and employer's contribution split by funding source), saved unless the month is locked.</summary>
@@ -50,11 +50,11 @@ Namespace Global.InovarServices.Pessoal
                 End If
                 Dim ff = CStr(r(6)), remun = VencimentosService.Numero(r(7)), desc = VencimentosService.Numero(r(8)), contrib = VencimentosService.Numero(r(9))
                 If ff = UtilVencimentosService.GetFF242(Ano) Then
-                    L.Remun242_Valor += remun : L.Desconto242_Valor += desc : L.Contrib242_Valor += contrib
+                    L.Remun242_Valor += remun : L.Desconto242_Valor += desc : L.Contrib242_Valor += contrib : L.Remun242_Entidade += If(contrib = 0, 0, remun)
                 ElseIf ff = GLOBAL_.FFService.GetFF_123(Ano, Mes, "") Then
-                    L.Remun123_Valor += remun : L.Desconto123_Valor += desc : L.Contrib123_Valor += contrib
+                    L.Remun123_Valor += remun : L.Desconto123_Valor += desc : L.Contrib123_Valor += contrib : L.Remun123_Entidade += If(contrib = 0, 0, remun)
                 Else
-                    L.Remun111_Valor += remun : L.Desconto111_Valor += desc : L.Contrib111_Valor += contrib
+                    L.Remun111_Valor += remun : L.Desconto111_Valor += desc : L.Contrib111_Valor += contrib : L.Remun111_Entidade += If(contrib = 0, 0, remun)
                 End If
                 L.Fonte_Financiamento = If(L.Fonte_Financiamento = "", ff, L.Fonte_Financiamento & "/" & ff)
                 L.Remuneracao_Final = GLOBAL_.UtilService.Arredonda(L.Remun111_Valor + L.Remun123_Valor + L.Remun242_Valor, 2)
