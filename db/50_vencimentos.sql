@@ -125,10 +125,10 @@ INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Desi
   (6, '01.02.05', 'Subsídio de Refeição', 'ND50', 2, 0, 0)
 ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `Retroactivo` = VALUES(`Retroactivo`), `Docente` = VALUES(`Docente`);
 INSERT INTO `Descontos` (`PK_Desconto`, `Desconto`, `Descricao`, `TipoDesconto`, `ValorDescontar`, `Tipo`, `Taxa`, `TaxaEntidade`) VALUES
-  (3, 'ADSE', 'ADSE - Direção-Geral de Proteção Social', '3', 0, 3, 3.5, 2.5),
-  (4, 'CGA', 'Caixa Geral de Aposentações', '4', 0, 4, 11, 23.75),
+  (1, 'ADSE', 'ADSE - Direção-Geral de Proteção Social', '3', 0, 3, 3.5, 2.5),
+  (2, 'CGA', 'Caixa Geral de Aposentações', '4', 0, 4, 11, 23.75),
   (5, 'IRS', 'IRS Retido na Fonte', '5', 0, 5, 0, 0),
-  (12, 'SS', 'Segurança Social', '12', 0, 12, 11, 23.75)
+  (21, 'SS', 'Segurança Social', '12', 0, 12, 11, 23.75)
 ON DUPLICATE KEY UPDATE `Tipo` = VALUES(`Tipo`), `Taxa` = VALUES(`Taxa`), `TaxaEntidade` = VALUES(`TaxaEntidade`);
 
 -- The school's general payroll values of each year (TabGerais, DTOTabelaDadosGeraisVenc).

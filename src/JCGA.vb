@@ -496,7 +496,7 @@ Public Class JCGA
 
     Dim Lista As List(Of DALDTOs.DTOPessoalDescontos) = ServicoPessoal.DaListaPessoalDescontos(dtoFuncionario.PK_Pessoal, False)
     For Each L As DALDTOs.DTOPessoalDescontos In Lista
-      If L.FK_Desconto = 4 Then
+      If L.FK_Desconto = 2 Then
         txtNCGA.Text = L.NumBeneficiario
         Exit For
       End If

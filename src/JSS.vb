@@ -227,9 +227,9 @@ Public Class JSS
         'TAXA SEGURANCA SOCIAL FUNCIONARIO E NISS
         Dim ListaDescontos As List(Of DALDTOs.DTOPessoalDescontos) = ServicoPessoal.DaListaPessoalDescontos(DadosPessoal.PK_Pessoal, False)
         For Each Dto In ListaDescontos
-            ' Only the first discount with FK_Desconto 12 (the shipped SS deduction) supplies NISS and the employee rate. If
+            ' Only the first discount with FK_Desconto 21 supplies NISS and the employee rate. If
             ' there is none, both stay blank and saving is refused.
-            If Dto.FK_Desconto = 12 Then
+            If Dto.FK_Desconto = 21 Then
                 txtNISS.Text = Dto.NumBeneficiario
                 txtTaxaFunc.Text = Dto.Valor_Percentagem
                 Exit For

@@ -349,13 +349,13 @@ Partial Class TabFiscal
             row.Tag = desconto
         End If
 
-        ' Only the first row with FK_Desconto 12 (SS) counts, because both branches leave the loop. The
+        ' Only the first row with FK_Desconto 21 counts, because both branches leave the loop. The
         ' check applies only while txtSS is blank or "0". If that row's Data_Limite is a date on
         ' or before today, nothing changes. Otherwise txtSS becomes "23,75" and chkSS is ticked. A
         ' non-zero SS value is never overwritten here.
         For Each linha As Gizmox.WebGUI.Forms.DataGridViewRow In DGDescontos.Rows
             Dim LinhaTag As InovarServices.DALDTOs.DTOPessoalDescontos = DirectCast(linha.Tag, InovarServices.DALDTOs.DTOPessoalDescontos)
-            If LinhaTag.FK_Desconto = 12 And (Trim(txtSS.Text) = "" Or txtSS.Text = "0") Then
+            If LinhaTag.FK_Desconto = 21 And (Trim(txtSS.Text) = "" Or txtSS.Text = "0") Then
                 If LinhaTag.Data_Limite <> "" AndAlso IsDate(LinhaTag.Data_Limite) Then
                     Dim DataLimite As DateTime = InovarServices.GLOBAL_.UtilService.CDateMinha(LinhaTag.Data_Limite)
                     If DataLimite.Date <= DateTime.Now.Date Then

@@ -223,10 +223,10 @@ Public Class DiversosTests
         Limpa()
         Dim escola = UserHelper.IDDaEscola
         Dim vs As New VencimentosService
-        Dim pk = VencimentoComIRS(escola, 5, 2023, 4)
+        Dim pk = VencimentoComIRS(escola, 5, 2023, 2)
         Dim cga = Function() vs.LeVencimentoGravado(pk).Vencimentos_Descontos.Single(Function(d) d.Tipo_Desconto = 4).Valor_Desconto
         Assert.Equal(180.0, cga())
-        SQL.X(SQL.BdItem.Pessoal, "UPDATE VencimentosDescontos SET Valor = 170 WHERE FK_Vencimento = @v AND FK_Desconto = 4", SQL.Parameter("v", pk))
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE VencimentosDescontos SET Valor = 170 WHERE FK_Vencimento = @v AND FK_Desconto = 2", SQL.Parameter("v", pk))
         Try
             Dim s As New AuxiliosServiceNew
             Dim lista = s.Recalcula_CGA(escola, 2023, 5, New InovarMais.Core.Shared.ProgressReporter, False, New List(Of Integer), "", "Aux.CGA_052023_V2", "")

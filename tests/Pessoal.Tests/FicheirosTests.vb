@@ -32,7 +32,7 @@ Public Class FicheirosTests
             "(95201, 'Ana Ficheiro', 9201, 'S', 1, 9267, 0, 2, '1980-02-03'), (95202, 'Bruno Ficheiro', 9202, 'S', 1, 9268, 0, 2, '1975-06-07');" &
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (95201, '2096-09-01', 22, 22), (95202, '2096-09-01', 22, 22);" &
             "DELETE FROM TabelaIndices WHERE Ano = @ano; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 9267, 2000), (@ano, 1, 9268, 1500);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95201, 12, '11111111111'), (95202, 12, @niss), (95201, 3, '123456789'), (95202, 3, '987654321'), (95201, 4, '1234567');" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95201, 21, '11111111111'), (95202, 21, @niss), (95201, 1, '123456789'), (95202, 1, '987654321'), (95201, 2, '1234567');" &
             "DELETE FROM Descontos WHERE PK_Desconto = 9580; INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, TipoDesconto, ValorDescontar, Tipo, Taxa, TaxaEntidade) VALUES (9580, 'INSS', 'INSS', '80', 0, 80, 3, 4);" &
             "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario, Tipo_ValorPercentagem, Valor_Percentagem) VALUES (95201, 9580, '555000111', 'P', 3);" &
             "DELETE FROM FicheiroINSSLinhas WHERE FK_FicheiroINSS IN (SELECT PK_FicheiroINSS FROM FicheiroINSS WHERE Fk_Escola = @e AND Ano = @ano); DELETE FROM FicheiroINSS WHERE Fk_Escola = @e AND Ano = @ano;" &
@@ -179,7 +179,7 @@ Public Class FicheirosTests
         Assert.Equal("2 500000000 15-05-2097", String.Join(" ", l.Tipo_Transferencia, l.NIPC_Transferencia, l.Data_Transferencia))
     End Sub
 
-    ''' <summary>MenuADSE's "+" opens JADSE on a new line: the process typed in and Enter bring a beneficiary with no NISS or CGA number, and Gravar saves the line.</summary>
+    ''' <summary>MenuADSE's "+" opens JADSE on a new line: the process typed in and Enter bring a beneficiary with no CGA number, and Gravar saves the line.</summary>
     <Fact>
     Public Sub ADSE_NovaLinha()
         Dim escola = Prepara()
@@ -196,6 +196,19 @@ Public Class FicheirosTests
         Clica(j, "BtGravar")
         Dim l = New ADSEService().DaFicheiroADSE(escola, Ano, Mes, False, "admin", False).FicheiroADSE_Valores.Single(Function(x) x.AnoMes_Reporte = Ano & "04")
         Assert.Equal(("Bruno Ficheiro", "987654321"), (l.Nome_Beneficiario, l.NUB_Beneficiario))
+    End Sub
+
+    ''' <summary>JADSE's process + Enter brings the beneficiary's CGA number and NISS from the record's shipped CGA and SS deductions.</summary>
+    <Fact>
+    Public Sub ADSE_NovaLinhaComNumerosCGAeNISS()
+        Prepara()
+        Dim ma As New MenuADSE
+        ma.PopulateForm()
+        Clica(ma, "btNovoFicheiroADSE")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADSE)().Last()
+        Dim c = Function(n As String) j.Controls.Find(n, True).Single()
+        c("txtProcesso").Text = "9201" : GizmoxTelasTests.Enter(c("txtProcesso"))
+        Assert.Equal(("1234567", "11111111111"), (c("txtNCGA").Text, c("txtNISS").Text))
     End Sub
 
     ''' <summary>MenuCGA: the month's lines from the saved salaries' CGA deductions, and Gerar + JFicheiroCGA's Gravar write the fixed-width CQF200 with the worker's quota.</summary>

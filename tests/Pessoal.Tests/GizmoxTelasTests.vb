@@ -211,7 +211,7 @@ Public Class GizmoxTelasTests
     Public Sub JCGA_EnterNoProcessoPreencheNomeENumeroCGA()
         Sessao()
         Dim pk = FaltasTests.NovaPessoa(97101, False)
-        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (@p, 4, '5551234')", SQL.Parameter("p", pk))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (@p, 2, '5551234')", SQL.Parameter("p", pk))
         Dim j As New JCGA With {.AnoVencimento = 2026, .MesVencimento = 3, .linhaFicheiro = New InovarServices.DALDTOs.DTOLinhaFicheiroCGA With {.Registo_Manual = True, .Numero_Dias = 30}}
         Try
             j.PopulateForm()

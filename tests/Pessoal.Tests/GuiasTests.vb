@@ -82,12 +82,12 @@ Public Class GuiasTests
         Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JGuias)().Last()
         Dim desconto = Campo(Of System.Windows.Forms.ComboBox)(j, "cmbDescontos"), data = Campo(Of System.Windows.Forms.Control)(j, "msktxtDataGuia")
         Assert.True(desconto.Enabled AndAlso data.Enabled)
-        desconto.SelectedValue = 4
+        desconto.SelectedValue = 2
         data.Text = New Date(j.AnoGuia, j.MesGuia, 15).ToString("dd-MM-yyyy")
         For Each c In {"txt111D", "txtValorFF111", "txtValor"} : Campo(Of System.Windows.Forms.Control)(j, c).Text = "12,5" : Next
         Dim numero = CInt(Campo(Of System.Windows.Forms.Control)(j, "txtNumeroGuia").Text)
         Clica(j, "BtGravar")
-        Assert.Equal(12.5, CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT Valor FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = @a AND Mes = @m AND FonteFinanciamento = @ff AND NumeroGuia = @n AND FK_Desconto = 4",
+        Assert.Equal(12.5, CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT Valor FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = @a AND Mes = @m AND FonteFinanciamento = @ff AND NumeroGuia = @n AND FK_Desconto = 2",
             SQL.Parameter("e", UserHelper.IDDaEscola), SQL.Parameter("a", j.AnoGuia), SQL.Parameter("m", j.MesGuia), SQL.Parameter("ff", j.FonteFinanc), SQL.Parameter("n", numero)).Rows(0)(0)))
         Dim grelha = Campo(Of System.Windows.Forms.DataGridView)(m, "DGGuias")
         Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(l) CType(l.Tag, InovarServices.DALDTOs.DTOGuiaDescontoVencimento).Numero_Guia = numero)

@@ -422,7 +422,7 @@ Public Class Relatorios3Tests
         Dim pk = Funcionario("Ana " & Guid.NewGuid().ToString("N").Substring(0, 6), "S")
         Vencimento(pk, 2039, 1, Rubrica("x"), 1000, 5, 150)
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET TotalAbonos = 1126 WHERE FK_Pessoal = @p; INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT PK_Vencimento, 5, 126 FROM Vencimentos WHERE FK_Pessoal = @p; " &
-              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, Incidencia) SELECT PK_Vencimento, d.PK, d.V, 1000 FROM Vencimentos, (SELECT 4 AS PK, 110 AS V UNION SELECT 3, 35) d WHERE FK_Pessoal = @p", SQL.Parameter("p", pk))
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, Incidencia) SELECT PK_Vencimento, d.PK, d.V, 1000 FROM Vencimentos, (SELECT 2 AS PK, 110 AS V UNION SELECT 1, 35) d WHERE FK_Pessoal = @p", SQL.Parameter("p", pk))
         Dim separador = New InovarServices.Pessoal.IRSService().DaLinhasIRS(1, 2039, 0).Single()
         Assert.Equal({1000.0, 145.0}, {separador.Rendimentos_Ano, separador.Contribuicao_Final + separador.Contribuicao_ADSE})
         Dim relacao = New InovarServices.Pessoal.ImpressoesService().ImprimirMapaRelacaoAnualIRS(1, 2039).Rows.Cast(Of DataRow)().Single()

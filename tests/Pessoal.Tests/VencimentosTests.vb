@@ -23,7 +23,7 @@ Public Class VencimentosTests
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2090-09-01', 22, 20);" &
             "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 167, 1800);" &
             "INSERT INTO TabelaIRS (Ano, Tabela, Limite, Taxa, ParcelaAbater, ParcelaDependente) VALUES (@ano, 1, 900, 0, 0, 0), (@ano, 1, 2000, 22, 200, 20), (@ano, 1, 999999, 35, 450, 20);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 3), (@p, 5), (@p, 12);",
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 1), (@p, 5), (@p, 21);",
             SQL.Parameter("p", Pessoa), SQL.Parameter("ano", Ano), SQL.Parameter("ind", Indice), SQL.Parameter("e", Escola))
     End Sub
 
@@ -160,7 +160,7 @@ Public Class VencimentosTests
     <Fact>
     Public Sub Desconto_CGA_SoSobreBaseESubsidios()
         Prepara()
-        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalDescontos WHERE IDFuncionario = @p; INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 4)", SQL.Parameter("p", Pessoa))
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalDescontos WHERE IDFuncionario = @p; INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 2)", SQL.Parameter("p", Pessoa))
         Dim v = Calcula(6, 22.0)
         v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.Tipo_Abono = VencimentoDTO.TipoAbono.Gratificacoes, .Valor_Abono = 100})
         v.Vencimentos_Abonos.Add(New DTOVencimentoAbono With {.Tipo_Abono = VencimentoDTO.TipoAbono.ColaboradorTerceiros, .Valor_Abono = 900})
@@ -223,7 +223,7 @@ Public Class VencimentosTests
         Assert.Equal(1, folhas.DaUltimoNumeroGuia(Escola, Ano, 111))
         folhas.CriaGuiasDescontoVencimentosAutomaticas(Escola, Ano, 3, New List(Of Integer) From {111}, #2091-03-23#, 7, "")
         Dim guias = folhas.DaGuiasDescontosVencimentos(Escola, Ano, 3, 111)
-        Assert.Equal("7:3:57.27,8:5:160,9:12:180", String.Join(",", guias.Select(Function(g) g.Numero_Guia & ":" & g.FK_Desconto & ":" & g.Valor_Guia.ToString(System.Globalization.CultureInfo.InvariantCulture))))
+        Assert.Equal("7:1:57.27,8:5:160,9:21:180", String.Join(",", guias.Select(Function(g) g.Numero_Guia & ":" & g.FK_Desconto & ":" & g.Valor_Guia.ToString(System.Globalization.CultureInfo.InvariantCulture))))
         Assert.Equal("23-03-2091", guias(0).Data_Guia)
         Assert.Equal((57.27, 0.0), (guias(0)._FF111ValorD, guias(0)._FF111ValorND))
         Assert.Equal(10, folhas.DaUltimoNumeroGuia(Escola, Ano, 111))
@@ -274,7 +274,7 @@ Public Class VencimentosTests
             "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Rui Teste', 9101, 'S', 1, 9167, 0, 2);" &
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2025-09-01', 22, 22);" &
             "DELETE FROM TabelaIndices WHERE Indice = 9167; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2026, 1, 9167, 2000);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 12);", SQL.Parameter("p", P))
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 21);", SQL.Parameter("p", P))
         Dim util As New UtilVencimentosService
         util.GravaMesActivoVencimento(escola, 2026, 3)
         UserHelper.VencimentosAnoActivo = 2026 : UserHelper.VencimentosMesActivo = 3
@@ -306,7 +306,7 @@ Public Class VencimentosTests
             "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, Vinculo, Indice, TotalDependentes, TitularesIRS) VALUES (@p, 'Ana Editor', @p - 86000, 'S', 1, 9167, 0, 2);" &
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2025-09-01', 22, 22);" &
             "DELETE FROM TabelaIndices WHERE Indice = 9167; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2026, 1, 9167, 2000);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 12);", SQL.Parameter("p", P))
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 21);", SQL.Parameter("p", P))
         Dim escola = UserHelper.IDDaEscola
         UserHelper.AnoCivilAtivoNaSessao = 2026
         Call New UtilVencimentosService().GravaMesActivoVencimento(escola, 2026, 3)
@@ -576,7 +576,7 @@ Public Class VencimentosTests
         Clica(ji.Controls.OfType(Of System.Windows.Forms.Button)().Single())
         CType(tv.Controls.Find("btnGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
         Dim linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT d.FK_Desconto, d.Valor, d.Incidencia, d.ValorEntidade, d.Taxa FROM VencimentosDescontos d JOIN Vencimentos v ON v.PK_Vencimento = d.FK_Vencimento WHERE v.FK_Pessoal = @p ORDER BY d.FK_Desconto", SQL.Parameter("p", P))
-        Assert.Equal("5:180:1000:0:0.18,12:110:1000:237.5:0", String.Join(",", linhas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(":", r.ItemArray.Select(Function(x) CDbl(x).ToString(System.Globalization.CultureInfo.InvariantCulture))))))
+        Assert.Equal("5:180:1000:0:0.18,21:110:1000:237.5:0", String.Join(",", linhas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(":", r.ItemArray.Select(Function(x) CDbl(x).ToString(System.Globalization.CultureInfo.InvariantCulture))))))
     End Sub
 
     ''' <summary>Overtime (JHorasExtraordinarias) on the year's coefficients of Tabelas Gerais: 4 first hours by day at 1.25 the hourly pay enter the total.</summary>

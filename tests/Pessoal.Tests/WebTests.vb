@@ -202,7 +202,7 @@ Public Class WebTests
             "(95301, 'Rita Primavera', 9301, 'S', 1, 9367, 0, 2, '1980-02-03', '123456789', 'PT50003501230000000000026');" &
             "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (95301, '2091-09-01', 22, 22);" &
             "INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (@ano, 1, 9367, 2000);" &
-            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95301, 12, '11111111111');" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95301, 21, '11111111111');" &
             "UPDATE Config SET ChavePrimavera = 'chave-do-teste' WHERE Pk_Config = 1", SQL.Parameter("ano", Ano))
         Try
             Dim vs As New InovarServices.Pessoal.VencimentosService()
