@@ -3459,6 +3459,17 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
 
+        ''' <summary>Scroll bars when the controls pass the edges. Mono's ScrollControlIntoView, on a click or a layout, asks it
+        ''' before scrolling the active control into view; it reads False there, as a browser leaves the page where it is.</summary>
+        Public Overrides Property AutoScroll As Boolean
+            Get
+                Return MyBase.AutoScroll AndAlso New System.Diagnostics.StackFrame(1).GetMethod().Name <> "ScrollControlIntoView"
+            End Get
+            Set(value As Boolean)
+                MyBase.AutoScroll = value
+            End Set
+        End Property
+
         ''' <summary>Gives the control again the look its CustomTemplate names.</summary>
         Public Sub ForceApply() Implements Control.ForceApply
             InovarMais.Core.Web.Style.Estilos.Aplica(Me)

@@ -252,6 +252,24 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 27: a click on Vencimentos » Guias' grid leaves the scrolling tab where it is (the Ano/Mês/FF bar in view), as
+    ''' the browser does; the tab's scroll bar still scrolls it.</summary>
+    <Fact>
+    Public Sub MenuGuias_CliqueNaGrelhaNaoRolaOSeparador()
+        Sessao()
+        Dim mv = VencimentosTests.AbreMenu("tabGuias")
+        Try
+            Dim guias = CType(mv.Controls.Find("MenuGuias1", True).Single(), SWF.ScrollableControl)
+            Assert.True(guias.VerticalScroll.Visible)
+            guias.Controls.OfType(Of SWF.DataGridView)().Single().Select()
+            Assert.Equal(0, guias.VerticalScroll.Value)
+            guias.AutoScrollPosition = New Drawing.Point(0, 20)
+            Assert.Equal(20, guias.VerticalScroll.Value)
+        Finally
+            mv.FindForm().Close()
+        End Try
+    End Sub
+
     ''' <summary>MenuSIOE's bar buttons, 21 px high, show their text (blue on white), as a browser's button does.</summary>
     <Fact>
     Public Sub MenuSIOE_BotoesDaBarraMostramOTexto()
