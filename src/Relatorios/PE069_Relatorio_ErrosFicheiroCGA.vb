@@ -4,6 +4,6 @@ Public Class PE069_Relatorio_ErrosFicheiroCGA
     Inherits ReportDocument
 
     Public Sub New()
-        MyBase.New(Nothing, 0, "")
+        MyBase.New(Nothing, 1, "")
     End Sub
 End Class

@@ -267,4 +267,21 @@ Public Class FicheirosTests
         Assert.Equal({"555000111;Ana Ficheiro;30;2000.00;0.00;0.00;2000.00;0;"}, File.ReadAllLines(txt, System.Text.Encoding.UTF8))
     End Sub
 
+    ''' <summary>MenuCGA's Gerar with a line without a CGA number gives the code's error report (PE069) with that worker, and opens no file dialog.</summary>
+    <Fact>
+    Public Sub CGA_SemNumero_RelatorioDeErros()
+        Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET NumBeneficiario = '' WHERE IDFuncionario = 95201 AND FK_Desconto = 4")
+        Dim pdf = Path.Combine(Pasta(), "ErrosFicheiroCGA.pdf")
+        If File.Exists(pdf) Then File.Delete(pdf)
+        Dim mc As New MenuCGA
+        mc.PopulateForm()
+        Clica(mc, "btGerarFicheiro")
+        Using d = UglyToad.PdfPig.PdfDocument.Open(pdf)
+            Dim texto = String.Join(" ", d.GetPages().Select(Function(p) p.Text)).Replace(" ", "")
+            Assert.Contains("BeneficiáriossemNúmerodaCGA", texto)
+            Assert.Contains("AnaFicheiro", texto)
+        End Using
+    End Sub
+
 End Class
