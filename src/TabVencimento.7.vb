@@ -225,6 +225,7 @@ Partial Public Class TabVencimento
         Dim Linha As DataGridViewRow = Me.DGDescontos.CurrentRow
         Dim DTODesconto = DirectCast(Linha.Tag, DTOVencimentoDesconto)
         DTODesconto.DTO_DescCGA = DTO
+        DTODesconto._ValorIncidenciaDesconto = DTO.Sum(Function(x) x.Incidencia)
         DTODesconto.Valor_Desconto = TotalDesconto
         Linha.Cells(1).Value = TotalDesconto
         Linha.Tag = DTODesconto
