@@ -158,6 +158,7 @@ Partial Class TabFiscal
         Me.lblNIFMT = New Gizmox.WebGUI.Forms.Label()
         Me.txtIban_MT = New Gizmox.WebGUI.Forms.TextBox()
         Me.lblIBAN_MT = New Gizmox.WebGUI.Forms.Label()
+        Me.Label36 = New System.Windows.Forms.Label() : Me.Label38 = New System.Windows.Forms.Label()
         Me.txtSwift_MT = New Gizmox.WebGUI.Forms.TextBox()
         Dim lbl_txtSwift_MT As New Gizmox.WebGUI.Forms.Label With {.Text = "SWIFT", .AutoSize = True, .Location = New System.Drawing.Point(8, 73)}
         Me.chkRecebeMT = New Gizmox.WebGUI.Forms.CheckBox()

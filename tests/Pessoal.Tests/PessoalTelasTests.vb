@@ -677,4 +677,21 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>At a multi-currency school (Config.MultiMoeda = 1) a record opened from MenuPessoal loads with its tabs.</summary>
+    <Fact>
+    Public Sub MultiMoeda_FichaAbre()
+        Dim nome = "Teste Moeda " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim id = NovaFicha(nome, "S", NIFValido())
+        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET MultiMoeda = 1")
+        Try
+            Dim menu = AbreMenuPessoal()
+            Procura(menu, CStr(processo))
+            Assert.Equal(nome, Controlo(Of TextBox)(Separador(menu, "Identificação"), "txtNome").Text)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET MultiMoeda = NULL")
+            Apaga(id)
+        End Try
+    End Sub
+
 End Class
