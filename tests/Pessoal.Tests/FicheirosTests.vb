@@ -304,7 +304,7 @@ Public Class FicheirosTests
     <Fact>
     Public Sub CGA_SemNumero_RelatorioDeErros()
         Prepara()
-        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET NumBeneficiario = '' WHERE IDFuncionario = 95201 AND FK_Desconto = 4")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET NumBeneficiario = '' WHERE IDFuncionario = 95201 AND FK_Desconto = 2")
         Dim pdf = Path.Combine(Pasta(), "ErrosFicheiroCGA.pdf")
         If File.Exists(pdf) Then File.Delete(pdf)
         Dim mc As New MenuCGA

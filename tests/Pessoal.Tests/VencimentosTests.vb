@@ -610,16 +610,16 @@ Public Class VencimentosTests
         Clica(Campo(tv, "btNovoDesconto"))
         Dim lista = CType(Campo(System.Windows.Forms.Application.OpenForms.OfType(Of JListaDescontos)().Last(), "LboxDescontos"), System.Windows.Forms.ListBox)
         lista.ClearSelected()
-        lista.SelectedIndex = lista.Items.Cast(Of DataRowView)().ToList().FindIndex(Function(r) CInt(r("ID")) = 4)
+        lista.SelectedIndex = lista.Items.Cast(Of DataRowView)().ToList().FindIndex(Function(r) CInt(r("ID")) = 2)
         Clica(lista, "OnDoubleClick")
         Dim g = CType(Campo(tv, "DGDescontos"), System.Windows.Forms.DataGridView)
-        DuploClique(g, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOVencimentoDesconto).FK_Desconto = 4))
+        DuploClique(g, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOVencimentoDesconto).FK_Desconto = 2))
         Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JDescontosCGA)().Last()
         Dim caixas = j.Controls.OfType(Of TextBoxComVirgula)().ToList()
         caixas(0).Text = "2000" : caixas(1).Text = "11" : caixas(2).Text = "220"
         Clica(j.Controls.OfType(Of System.Windows.Forms.Button)().Single())
         CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
-        Dim cga = SQL.Q(SQL.BdItem.Pessoal, "SELECT d.Valor, d.Incidencia FROM VencimentosDescontos d JOIN Vencimentos v ON v.PK_Vencimento = d.FK_Vencimento WHERE v.FK_Pessoal = @p AND d.FK_Desconto = 4", SQL.Parameter("p", P)).Rows(0)
+        Dim cga = SQL.Q(SQL.BdItem.Pessoal, "SELECT d.Valor, d.Incidencia FROM VencimentosDescontos d JOIN Vencimentos v ON v.PK_Vencimento = d.FK_Vencimento WHERE v.FK_Pessoal = @p AND d.FK_Desconto = 2", SQL.Parameter("p", P)).Rows(0)
         Assert.Equal({220.0, 2000.0}, {CDbl(cga("Valor")), CDbl(cga("Incidencia"))})
     End Sub
 
