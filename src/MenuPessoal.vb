@@ -147,8 +147,11 @@ Public Class MenuPessoal
         If i >= 0 Then SeleccionaLinha(i)
     End Sub
 
+    ''' <summary>The list, filled again, keeps the saved person's row as the current one (refilling makes its first row current).</summary>
     Private Sub TabPPessoal1_GravouFicha(IDFuncionario As Integer) Handles TabPPessoal1.GravouFicha
         FillDGListaPessoal()
+        Dim i = _ListaP.FindIndex(Function(p) p.PK_Pessoal = IDFuncionario)
+        If i >= 0 Then DGListaProfessores.CurrentCell = DGListaProfessores.Rows(i).Cells(1)
         RaiseEvent PessoalSeleccionadoChanged(IDFuncionario)
     End Sub
 

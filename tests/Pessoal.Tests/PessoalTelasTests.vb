@@ -694,4 +694,35 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 27: after Gravar the staff list, filled again, has as its current row the person whose record is shown: a new
+    ''' record saved while another person's row was current (the list kept that row's place).</summary>
+    <Fact>
+    Public Sub MenuPessoal_GravarPoeNaListaAPessoaDaFicha()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim outra = NovaFicha("AAA Lista " & marca, "S", "")
+        Dim id = 0
+        Try
+            Dim menu = AbreMenuPessoal()
+            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(outra, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            AddHandler menu.PessoalSeleccionadoChanged, Sub(i) id = i
+            Menu_Botao(menu, "Novo").PerformClick()
+            Dim identificacao = Separador(menu, "Identificação")
+            Controlo(Of TextBox)(identificacao, "txtNome").Text = "ZZZ Lista " & marca
+            Controlo(Of ComboBox)(identificacao, "CmbSexo").SelectedValue = 1
+            Controlo(Of ComboBox)(identificacao, "cmbDocente").SelectedValue = 2
+            Controlo(Of ComboBox)(identificacao, "CmbTipoIdentificacao").SelectedValue = 1
+            Controlo(Of TextBox)(identificacao, "TxtNumeroIdentificacao").Text = "6" & Guid.NewGuid().GetHashCode().ToString("D8").Substring(1, 7)
+            Controlo(Of System.Windows.Forms.Control)(identificacao, "TxtDataNascimento").Text = "03-04-1980"
+            Controlo(Of TextBox)(Separador(menu, "Fiscal"), "TxtNIF").Text = NIFValido()
+            PreencheSituacao(menu)
+            Gravar(menu)
+            Dim grelha = Controlo(Of System.Windows.Forms.DataGridView)(menu, "DGListaProfessores")
+            Assert.Equal(id, CType(grelha.CurrentRow.Tag, DTOListaPessoal).PK_Pessoal)
+            Assert.Equal({grelha.CurrentRow.Index}, grelha.SelectedRows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) r.Index))
+            menu.FindForm().Close()
+        Finally
+            Apaga(id, outra)
+        End Try
+    End Sub
+
 End Class
