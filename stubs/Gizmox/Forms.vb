@@ -190,6 +190,12 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        ''' <summary>Shows its whole text as the browser does (TextFit).</summary>
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            TextFit.Widen(Me)
+        End Sub
+
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
@@ -2174,6 +2180,12 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
+
+        ''' <summary>Shows its whole text as the browser does (TextFit).</summary>
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            TextFit.Widen(Me)
+        End Sub
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
@@ -5045,6 +5057,8 @@ Namespace Global.Gizmox.WebGUI.Forms
             If _dialogOwner Is Nothing Then Return
             _dialogOwner.Enabled = True
             _dialogOwner.Activate()
+            ' Without a window manager the activation leaves the keyboard with the closed form; it goes back to the owner's control.
+            _dialogOwner.ActiveControl?.Focus()
             _dialogOwner = Nothing
         End Sub
 

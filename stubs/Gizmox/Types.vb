@@ -355,4 +355,15 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Function
     End Module
 
+    ''' <summary>
+    ''' A radio button's or check box's text as the browser shows it: whole, in the page's font (Tahoma). Mono draws a wider font
+    ''' and wraps what no longer fits onto a line the box hides, so the box widens to its text as Mono's own auto size measures it
+    ''' (the text, 4 px around it and the 15 px glyph).
+    ''' </summary>
+    Friend Module TextFit
+        Public Sub Widen(box As SWF.ButtonBase)
+            If box.Text.Length > 0 Then box.Width = Math.Max(box.Width, SWF.TextRenderer.MeasureText(box.Text, box.Font).Width + 19 + box.Padding.Horizontal)
+        End Sub
+    End Module
+
 End Namespace

@@ -282,4 +282,56 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
+    ''' <summary>Issue 27: Vencimentos » ADSE » Gerar: JFicheiroADSE's funding-source options show their whole text (the 123 option its
+    ''' number, the all-sources one its 242) in the wider font Mono draws, as the browser shows them.</summary>
+    <Fact>
+    Public Sub JFicheiroADSE_OpcoesMostramOTextoInteiro()
+        Sessao()
+        Using j As New JFicheiroADSE With {.AnoVencimento = 2026, .MesVencimento = 11, .NomeMesVencimento = "Novembro"}
+            j.PopulateForm()
+            For Each nome In {"rbtFF123", "rbtFFTodas"}
+                Dim opcao = j.Controls.Find(nome, True).Single()
+                ' The text's pixels (blue on the light green) at the option's width, then with all the room it could want.
+                Dim texto = Function() As Integer
+                                Using imagem As New Drawing.Bitmap(opcao.Width, opcao.Height)
+                                    opcao.DrawToBitmap(imagem, New Drawing.Rectangle(0, 0, opcao.Width, opcao.Height))
+                                    Return Enumerable.Range(0, opcao.Width * opcao.Height).Count(Function(i) CInt(imagem.GetPixel(i Mod opcao.Width, i \ opcao.Width).B) - imagem.GetPixel(i Mod opcao.Width, i \ opcao.Width).R > 60)
+                                End Using
+                            End Function
+                Dim mostrado = texto()
+                opcao.Width = 600
+                Assert.Equal(texto(), mostrado)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>Issue 27: Vencimentos » Guias » Nova Guia: once the message of a refused Gravar is read, Escape closes JGuias (the
+    ''' keyboard is back on the dialog, as in the browser).</summary>
+    <Fact>
+    Public Sub JGuias_EscapeDepoisDeUmaMensagemFechaODialogo()
+        Sessao()
+        Call New InovarServices.Pessoal.UtilVencimentosService().GravaMesActivoVencimento(UserHelper.IDDaEscola, 2026, 11)
+        UserHelper.VencimentosAnoActivo = 2026 : UserHelper.VencimentosMesActivo = 11
+        Dim janela As New Form With {.Size = New Drawing.Size(1000, 600)}
+        Try
+            Dim guias As New MenuGuias With {.Dock = DockStyle.Fill}
+            janela.Controls.Add(guias)
+            janela.Show()
+            guias.PopulateForm()
+            Dim clica = Sub(c As SWF.Control) GetType(SWF.Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+            clica(guias.Controls.OfType(Of SWF.Button)().Single(Function(b) b.Text = "Nova Guia"))
+            Dim j = SWF.Application.OpenForms.OfType(Of JGuias)().Last()
+            clica(j.Controls.Find("BtGravar", True).Single())
+            Dim aviso = SWF.Application.OpenForms.OfType(Of MyOKMessageBox)().Last()
+            Assert.Equal("Descrição inválida", aviso.ConteudoMensagem)
+            clica(aviso.Controls.OfType(Of SWF.Button)().Single(Function(b) b.Text = "OK"))
+            ' The key goes to the control that holds the keyboard, as the display hands it on.
+            Dim foco = SWF.Control.FromHandle(CType(GetType(SWF.Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
+            foco?.PreProcessMessage(SWF.Message.Create(foco.Handle, &H100, New IntPtr(SWF.Keys.Escape), IntPtr.Zero))
+            Assert.True(j.IsDisposed)
+        Finally
+            janela.Close()
+        End Try
+    End Sub
+
 End Class
