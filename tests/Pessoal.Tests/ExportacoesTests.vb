@@ -204,7 +204,7 @@ Public Class ExportacoesTests
             For Each s In {"DELETE e FROM LogFaltasEnviadasSIGA e JOIN FaltasFuncionario ff ON ff.PK_FaltaFuncionario = e.FKFaltaFuncionario JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome LIKE 'TesteSiga %'",
                            "DELETE ff FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome LIKE 'TesteSiga %'",
                            "DELETE FROM Pessoal WHERE Nome LIKE 'TesteSiga %'", "DELETE FROM LogMunicipioExpFaltas WHERE Ano = 2026",
-                           "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, NumeroFuncionarioMunicipio) VALUES (9201, 'TesteSiga Eva', 'N', '245678901', '501')",
+                           "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, NumeroFuncionarioMunicipio) VALUES (9241, 'TesteSiga Eva', 'N', '245678901', '501')",
                            "INSERT INTO FaltasFuncionario (Id_Funcionario, Data_Falta, Horas) SELECT PK_Pessoal, '2026-03-10', 0 FROM Pessoal WHERE Nome = 'TesteSiga Eva'"}
                 SQL.X(SQL.BdItem.Pessoal, s)
             Next
