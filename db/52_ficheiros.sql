@@ -124,7 +124,6 @@ CREATE TABLE IF NOT EXISTS `FicheiroCGALinhas` (
   `FK_Vencimento` INT NULL,
   `FK_Desconto` INT NULL,
   `FK_CodigoSituacao` VARCHAR(20) NULL,
-  `PK_CodigoSituacaoCGA` VARCHAR(20) NULL,
   `Numero_Processo` INT NULL,
   `Nome_Beneficiario` VARCHAR(255) NULL,
   `Numero_CGA` DOUBLE NULL,

@@ -8,7 +8,6 @@ Namespace Global.InovarServices.DALDTOs
         Public Property FK_Vencimento As Integer
         Public Property FK_Desconto As Integer
         Public Property FK_CodigoSituacao As Integer
-        Public Property PK_CodigoSituacaoCGA As String = ""
         Public Property Numero_Processo As Integer
         Public Property Nome_Beneficiario As String = ""
         Public Property Numero_CGA As Double

@@ -6,7 +6,7 @@ Namespace Global.InovarServices.Pessoal
     ''' <summary>The month's CGA file (MenuCGA, JCGA, JFicheiroCGA): built from the saved salaries' CGA deductions (type 4), saved, edited line by line.</summary>
     Partial Public Class UtilVencimentosCGAService
 
-        Private Shared ReadOnly Colunas As String() = {"FK_Pessoal", "FK_Vencimento", "FK_Desconto", "FK_CodigoSituacao", "PK_CodigoSituacaoCGA", "Numero_Processo", "Nome_Beneficiario", "Numero_CGA",
+        Private Shared ReadOnly Colunas As String() = {"FK_Pessoal", "FK_Vencimento", "FK_Desconto", "FK_CodigoSituacao", "Numero_Processo", "Nome_Beneficiario", "Numero_CGA",
             "NumBeneficiario", "Categoria_Profissional", "Codigo_Situacao", "Descricao_Codigo", "Designacao_Codigo", "Codigo_Movimento", "Data_Efeito", "Numero_Dias", "Horario_Completo", "Horario_Parcial",
             "Fonte_Financiamento", "Remuneracao_111", "Remuneracao_242", "_Remuneracao123", "Remuneracao_Final", "Quota_111", "Quota_242", "_Quota123", "Quota_Final", "Contribuicao_111",
             "Contribuicao_242", "_Contribuicao123", "Contribuicao_Final", "Registo_Manual", "_AlteracaoManual"}
@@ -39,7 +39,7 @@ Namespace Global.InovarServices.Pessoal
                     ' A line holds one timetable: the part-time hours when the week is short of the full one, else the full hours (JCGA refuses both).
                     Dim hs = VencimentosService.Numero(r(13)), hc = VencimentosService.Numero(r(14)), parcial = hs > 0 AndAlso hs < hc
                     L = New DTOLinhaFicheiroCGA With {.FK_Pessoal = pk, .FK_Vencimento = CInt(r(1)), .FK_Desconto = CInt(r(2)), .Numero_Processo = VencimentosService.Inteiro(r(3)), .Nome_Beneficiario = VencimentosService.Texto(r(4)),
-                        .Numero_CGA = Val(GLOBAL_.UtilService.RetiraLetrasDaString(VencimentosService.Texto(r(5)))), .FK_CodigoSituacao = CInt(r(6)), .PK_CodigoSituacaoCGA = CStr(r(6)), .Codigo_Situacao = VencimentosService.Texto(r(7)),
+                        .Numero_CGA = Val(GLOBAL_.UtilService.RetiraLetrasDaString(VencimentosService.Texto(r(5)))), .FK_CodigoSituacao = CInt(r(6)), .Codigo_Situacao = VencimentosService.Texto(r(7)),
                         .Designacao_Codigo = VencimentosService.Texto(r(8)), .Numero_Dias = 30, .Data_Efeito = New Date(Ano, UtilVencimentosService.GetMesNormalDoMesAdicional(Mes), 1).ToString("dd-MM-yyyy"), .Horario_Completo = If(parcial, 0, hc), .Horario_Parcial = If(parcial, hs, 0)}
                     Linhas.Add(pk, L)
                 End If
