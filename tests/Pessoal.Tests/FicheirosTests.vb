@@ -66,6 +66,16 @@ Public Class FicheirosTests
         CType(c.Controls.Find(Nome, True).Single(), System.Windows.Forms.Button).PerformClick()
     End Sub
 
+    ''' <summary>A tab's "+" opens its line dialog on a new line; the process typed in and Enter bring the beneficiary.</summary>
+    Private Shared Function NovaLinha(Of J As System.Windows.Forms.Form)(Menu As System.Windows.Forms.Control, Botao As String, Processo As String) As J
+        Clica(Menu, Botao)
+        Dim dialogo = System.Windows.Forms.Application.OpenForms.OfType(Of J)().Last()
+        Dim caixa = dialogo.Controls.Find("txtProcesso", True).Single()
+        ' The keys as typed (the dialogs clear the beneficiary on a key press), the process in the box, then Enter.
+        GizmoxTelasTests.Escreve(caixa, Processo) : caixa.Text = Processo : GizmoxTelasTests.Enter(caixa)
+        Return dialogo
+    End Function
+
     Private Shared Sub DuploClique(g As System.Windows.Forms.DataGridView, Linha As Integer)
         GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New System.Windows.Forms.DataGridViewCellEventArgs(0, Linha)})
     End Sub
@@ -185,13 +195,7 @@ Public Class FicheirosTests
         Dim escola = Prepara()
         Dim ma As New MenuADSE
         ma.PopulateForm()
-        Clica(ma, "btNovoFicheiroADSE")
-        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADSE)().Last()
-        Dim processo = j.Controls.Find("txtProcesso", True).Single()
-        Dim protegido = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        GetType(System.Windows.Forms.Control).GetMethod("OnKeyPress", protegido).Invoke(processo, {New System.Windows.Forms.KeyPressEventArgs("2"c)})
-        processo.Text = "9202"
-        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", protegido).Invoke(processo, {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        Dim j = NovaLinha(Of JADSE)(ma, "btNovoFicheiroADSE", "9202")
         j.Controls.Find("txtMesReporte", True).Single().Text = "04"
         Clica(j, "BtGravar")
         Dim l = New ADSEService().DaFicheiroADSE(escola, Ano, Mes, False, "admin", False).FicheiroADSE_Valores.Single(Function(x) x.AnoMes_Reporte = Ano & "04")
@@ -204,10 +208,8 @@ Public Class FicheirosTests
         Prepara()
         Dim ma As New MenuADSE
         ma.PopulateForm()
-        Clica(ma, "btNovoFicheiroADSE")
-        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JADSE)().Last()
+        Dim j = NovaLinha(Of JADSE)(ma, "btNovoFicheiroADSE", "9201")
         Dim c = Function(n As String) j.Controls.Find(n, True).Single()
-        c("txtProcesso").Text = "9201" : GizmoxTelasTests.Enter(c("txtProcesso"))
         Assert.Equal(("1234567", "11111111111"), (c("txtNCGA").Text, c("txtNISS").Text))
     End Sub
 
@@ -255,10 +257,8 @@ Public Class FicheirosTests
         Dim escola = Prepara()
         Dim mc As New MenuCGA
         mc.PopulateForm()
-        Clica(mc, "btNovoFicheiroCGA")
-        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JCGA)().Last()
+        Dim j = NovaLinha(Of JCGA)(mc, "btNovoFicheiroCGA", "9201")
         Dim c = Function(n As String) j.Controls.Find(n, True).Single()
-        c("txtProcesso").Text = "9201" : GizmoxTelasTests.Enter(c("txtProcesso"))
         Dim codigo = CType(c("cmbCodigo"), System.Windows.Forms.ComboBox), movimento = CType(c("cmbMovimento"), System.Windows.Forms.ComboBox)
         codigo.SelectedIndex = codigo.FindString("61") : movimento.SelectedIndex = 0
         c("txtDataEfeito").Text = "01-05-2097"

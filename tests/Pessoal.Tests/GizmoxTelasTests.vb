@@ -22,7 +22,7 @@ Public Class GizmoxTelasTests
             Invoke(Caixa, {SWF.Message.Create(Caixa.Handle, Codigo, New IntPtr(Valor), IntPtr.Zero)})
     End Sub
 
-    Private Shared Sub Escreve(Caixa As SWF.Control, Texto As String)
+    Friend Shared Sub Escreve(Caixa As SWF.Control, Texto As String)
         For Each c In Texto
             Mensagem(Caixa, &H102, AscW(c))
         Next

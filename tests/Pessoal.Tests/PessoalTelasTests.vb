@@ -217,6 +217,17 @@ Public Class PessoalTelasTests
         Ficha(Menu).Controls.OfType(Of Button)().Single(Function(b) b.Text = "Gravar").PerformClick()
     End Sub
 
+    ''' <summary>A new non-teaching record's identification, as Novo's Identificação tab takes it: name, sex, identity document and birth date.</summary>
+    Friend Shared Sub PreencheIdentificacao(Menu As MenuPessoal, Nome As String)
+        Dim identificacao = Separador(Menu, "Identificação")
+        Controlo(Of TextBox)(identificacao, "txtNome").Text = Nome
+        Controlo(Of ComboBox)(identificacao, "CmbSexo").SelectedValue = 1
+        Controlo(Of ComboBox)(identificacao, "cmbDocente").SelectedValue = 2
+        Controlo(Of ComboBox)(identificacao, "CmbTipoIdentificacao").SelectedValue = 1
+        Controlo(Of TextBox)(identificacao, "TxtNumeroIdentificacao").Text = "6" & Guid.NewGuid().GetHashCode().ToString("D8").Substring(1, 7)
+        Controlo(Of System.Windows.Forms.Control)(identificacao, "TxtDataNascimento").Text = "03-04-1980"
+    End Sub
+
     ''' <summary>The professional situation btnGravar requires (SaveDadosIRS): the first category and a situation in this school.</summary>
     Friend Shared Sub PreencheSituacao(Menu As MenuPessoal)
         Dim profissional = Separador(Menu, "Profissional")
@@ -405,13 +416,7 @@ Public Class PessoalTelasTests
             Dim menu = AbreMenuPessoal()
             AddHandler menu.PessoalSeleccionadoChanged, Sub(i) id = i
             Menu_Botao(menu, "Novo").PerformClick()
-            Dim identificacao = Separador(menu, "Identificação")
-            Controlo(Of TextBox)(identificacao, "txtNome").Text = nome
-            Controlo(Of ComboBox)(identificacao, "CmbSexo").SelectedValue = 1
-            Controlo(Of ComboBox)(identificacao, "cmbDocente").SelectedValue = 2
-            Controlo(Of ComboBox)(identificacao, "CmbTipoIdentificacao").SelectedValue = 1
-            Controlo(Of TextBox)(identificacao, "TxtNumeroIdentificacao").Text = "6" & Guid.NewGuid().GetHashCode().ToString("D8").Substring(1, 7)
-            Controlo(Of System.Windows.Forms.Control)(identificacao, "TxtDataNascimento").Text = "03-04-1980"
+            PreencheIdentificacao(menu, nome)
             Dim fiscal = Separador(menu, "Fiscal")
             Controlo(Of TextBox)(fiscal, "TxtNIF").Text = "123456780"
 
@@ -706,13 +711,7 @@ Public Class PessoalTelasTests
             Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(outra, 2026).DTO_DadosFuncIdentificacao.NumProc))
             AddHandler menu.PessoalSeleccionadoChanged, Sub(i) id = i
             Menu_Botao(menu, "Novo").PerformClick()
-            Dim identificacao = Separador(menu, "Identificação")
-            Controlo(Of TextBox)(identificacao, "txtNome").Text = "ZZZ Lista " & marca
-            Controlo(Of ComboBox)(identificacao, "CmbSexo").SelectedValue = 1
-            Controlo(Of ComboBox)(identificacao, "cmbDocente").SelectedValue = 2
-            Controlo(Of ComboBox)(identificacao, "CmbTipoIdentificacao").SelectedValue = 1
-            Controlo(Of TextBox)(identificacao, "TxtNumeroIdentificacao").Text = "6" & Guid.NewGuid().GetHashCode().ToString("D8").Substring(1, 7)
-            Controlo(Of System.Windows.Forms.Control)(identificacao, "TxtDataNascimento").Text = "03-04-1980"
+            PreencheIdentificacao(menu, "ZZZ Lista " & marca)
             Controlo(Of TextBox)(Separador(menu, "Fiscal"), "TxtNIF").Text = NIFValido()
             PreencheSituacao(menu)
             Gravar(menu)
