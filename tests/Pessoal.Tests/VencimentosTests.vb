@@ -623,4 +623,30 @@ Public Class VencimentosTests
         Assert.Equal({220.0, 2000.0}, {CDbl(cga("Valor")), CDbl(cga("Incidencia"))})
     End Sub
 
+    ''' <summary>A saved salary's holiday and Christmas subsidies (D930, D950) and termination pay (D230): their editors open on the saved values, and their Gravar, then the salary's, keeps them.</summary>
+    <Fact>
+    Public Sub Editores_SubsidiosECessacaoAbremNoVencimentoGravado()
+        Const P As Integer = 95214
+        Dim escola = Entra(P)
+        Dim v = New VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False)
+        For Each a In {("D930", 918.5), ("D950", 905.92), ("D230", 584.5)}
+            v.Vencimentos_Abonos.Single(Function(x) x.Codigo_Abono = a.Item1).Valor_Abono = a.Item2
+        Next
+        Call New VencimentosService().RecalculaDescontos(v)
+        Call New VencimentosService().GravaVencimento(v, escola, 2026, 3, 111, 190, "admin", "")
+        Dim tv = AbreVencimento(P)
+        Dim total = tv.Controls.Find("txtTotalReceber", True).Single().Text
+        Dim js = AbreLinha(Of JSubsidioFerias_Natal_Apos2022)(tv, 13)
+        Assert.Equal({Utils.FormatarTexto2CasaDecimais(918.5), Utils.FormatarTexto2CasaDecimais(905.92)}, {Campo(js, "txtTotal_F").Text, Campo(js, "txtTotal_N2013").Text})
+        Clica(Campo(js, "CmdGravar"))
+        Dim jc = AbreLinha(Of JIndemnizacaoPorCessacaoFuncoes)(tv, 19)
+        Assert.Equal(CStr(584.5), Campo(jc, "txtTotalFerias").Text)
+        Clica(Campo(jc, "CmdGravar"))
+        Assert.Equal(total, tv.Controls.Find("txtTotalReceber", True).Single().Text)
+        CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
+        Dim linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT t.CodigoInterno, a.Valor FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento JOIN TabelaRubrica t ON t.Pk_TabelaRubrica = a.FK_Abono " &
+                               "WHERE v.FK_Pessoal = @p AND t.TipoAbono IN (3, 8, 34) ORDER BY t.CodigoInterno", SQL.Parameter("p", P))
+        Assert.Equal("D230:584.5,D930:918.5,D950:905.92", String.Join(",", linhas.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & ":" & CDbl(r(1)).ToString(System.Globalization.CultureInfo.InvariantCulture))))
+    End Sub
+
 End Class

@@ -584,6 +584,18 @@ Namespace Global.InovarServices.Pessoal
             Next
             v.Vencimento_HorasExtra.Valor_Fixo = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, False)
             v.Vencimento_HorasExtra.Valor_FixoR = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, True)
+            ' The holiday (type 3) and Christmas (34) subsidies of the month and of earlier years, and
+            ' the termination lines by the codes the termination editor gives them (TabVencimento.7).
+            With v.Vencimento_SFN
+                .Total_F = Soma(v, VencimentoDTO.TipoAbono.ColaboradorTerceiros, False) : .Total_RAntF = Soma(v, VencimentoDTO.TipoAbono.ColaboradorTerceiros, True)
+                .Total_N = Soma(v, VencimentoDTO.TipoAbono.Apoio_Exterior, False) : .Total_RAntN = Soma(v, VencimentoDTO.TipoAbono.Apoio_Exterior, True)
+            End With
+            Dim codigos = Function(c As String()) UtilService.Arredonda(v.Vencimentos_Abonos.Where(Function(a) c.Contains(a.Codigo_Abono)).Sum(Function(a) a.Valor_Abono), 2)
+            With v.Vencimento_CessacaoFunc
+                .Total_Ferias = codigos({"D230", "ND340"}) : .Valor_RetroativoFeriasR = codigos({"D240", "ND350"})
+                .Total_Contrato = codigos({"D730", "ND800"}) : .Valor_RetroactivoR = codigos({"D840", "ND1000"})
+                .Rescisao_Total = codigos({"D460", "ND660"})
+            End With
             Return v
         End Function
 
