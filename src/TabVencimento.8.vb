@@ -129,6 +129,7 @@ Partial Public Class TabVencimento
                     DTOTEMP = ServicoVencimento.CalculaDesconto_IRSSuplementar(VencDadosFunc.PK_Vencimento, UserHelper.IDDaEscola, FK_Pessoal, cmbAno.SelectedValue, cmbMes.SelectedValue, VencGeral, VencGeral.Vencimentos_Descontos, UserHelper.LogUtilizadorIP, ListaIRSSuplementar, UserHelper.EscolaMultiMoeda, False)
 
                     DTO.Valor_Desconto = DTOTEMP.Valor_Desconto
+                    DTO._ValorIncidenciaDesconto = DTOTEMP._ValorIncidenciaDesconto
                     DTO.DTO_DescIRSSuplementar = DTOTEMP.DTO_DescIRSSuplementar
 
                     R.Cells(1).Value = DTOTEMP.Valor_Desconto

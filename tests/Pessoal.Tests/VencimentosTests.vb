@@ -649,4 +649,20 @@ Public Class VencimentosTests
         Assert.Equal("D230:584.5,D930:918.5,D950:905.92", String.Join(",", linhas.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & ":" & CDbl(r(1)).ToString(System.Globalization.CultureInfo.InvariantCulture))))
     End Sub
 
+    ''' <summary>The supplementary IRS (type 555, 2 % of the person's record) recomputed after a Christmas subsidy is given: its line is saved with the salary's new taxable pay as incidence.</summary>
+    <Fact>
+    Public Sub Desconto_IRSSuplementarGravaIncidenciaRecalculada()
+        Const P As Integer = 95215
+        Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Descontos WHERE PK_Desconto = 9592; INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, TipoDesconto, ValorDescontar, Tipo) VALUES (9592, 'IRSS', 'IRS Suplementar', '555', 0, 555);" &
+              "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, Tipo_ValorPercentagem, Valor_Percentagem) VALUES (@p, 9592, 'P', 2);", SQL.Parameter("p", P))
+        Dim tv = AbreVencimento(P)
+        Dim j = AcrescentaEAbre(Of JSubsidioFerias_Natal_Apos2022)(tv, 11)
+        Campo(j, "txtTotal_N2013").Text = "900"
+        Clica(Campo(j, "CmdGravar"))
+        CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
+        Dim linha = SQL.Q(SQL.BdItem.Pessoal, "SELECT d.Valor, d.Incidencia FROM VencimentosDescontos d JOIN Vencimentos v ON v.PK_Vencimento = d.FK_Vencimento WHERE v.FK_Pessoal = @p AND d.FK_Desconto = 9592", SQL.Parameter("p", P)).Rows(0)
+        Assert.Equal({58.0, 2900.0}, {CDbl(linha("Valor")), CDbl(linha("Incidencia"))})
+    End Sub
+
 End Class
