@@ -45,7 +45,8 @@ Public Class JGuiasAutomaticas
         ' The proposed slip date is always the 23rd of that month.
         msktxtDataGuia.Text = "23-" + MesGuiaStr + "-" & AnoGuia
 
-        txtNumeroGuia.Text = ServicoFolha.DaUltimoNumeroGuia(UserHelper.IDDaEscola, AnoGuia, InovarServices.GLOBAL_.FFService.GetFF_111(AnoGuia, ""))
+        ' The field holds the last number used (DaUltimoNumeroGuia gives the next one); the slips are numbered from the one after it.
+        txtNumeroGuia.Text = ServicoFolha.DaUltimoNumeroGuia(UserHelper.IDDaEscola, AnoGuia, InovarServices.GLOBAL_.FFService.GetFF_111(AnoGuia, "")) - 1
 
         dirtyWarning.SetWarningsToEnableTo(True)
         Me.Cursor = Cursors.Default 'termino do loader

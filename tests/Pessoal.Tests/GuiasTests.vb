@@ -96,6 +96,22 @@ Public Class GuiasTests
         Assert.Equal("12,5", Campo(Of System.Windows.Forms.Control)(System.Windows.Forms.Application.OpenForms.OfType(Of JGuias)().Last(), "txt111D").Text)
     End Sub
 
+    ''' <summary>Guias Automáticas on a year without slips proposes 0 as the last number and numbers the month's three deductions' slips 1, 2, 3.</summary>
+    <Fact>
+    Public Sub GuiasAutomaticas_NumerosSeguidos()
+        Dim m = AbreGuias()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = 2033;" &
+              "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Escola = @e AND Ano = 2033 AND Mes = 6); DELETE FROM Vencimentos WHERE FK_Escola = @e AND Ano = 2033 AND Mes = 6;" &
+              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES (@e, 9433, 2033, 6, 111, 190, 1000, 30, 970, NOW());" &
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor) SELECT LAST_INSERT_ID(), PK_Desconto, 10 FROM Descontos WHERE PK_Desconto IN (1, 2, 5)", SQL.Parameter("e", UserHelper.IDDaEscola))
+        Clica(m, "btGuiasAutomaticas")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JGuiasAutomaticas)().Last()
+        Assert.Equal("0", Campo(Of System.Windows.Forms.Control)(j, "txtNumeroGuia").Text)
+        Clica(j, "BtGravar")
+        Dim numeros = SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroGuia FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = 2033 ORDER BY FK_Desconto", SQL.Parameter("e", UserHelper.IDDaEscola))
+        Assert.Equal({1, 2, 3}, numeros.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
     ''' <summary>Procurar Guia finds a slip by its number (Enter) and shows its year; Corrigir and Gravar keep that year.</summary>
     <Fact>
     Public Sub ProcurarGuia_CorrigeComOAno()
