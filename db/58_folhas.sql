@@ -36,3 +36,11 @@ CREATE TABLE IF NOT EXISTS `FolhasVencDescrRubricasExtra` (
   `FK_FolhaVencDescrRubricas` INT NOT NULL, `FK_Abono` INT NULL, `FK_Vencimento` INT NOT NULL,
   `Valor` DECIMAL(18,2) NOT NULL DEFAULT 0, `Utilizador` VARCHAR(255) NULL, `DataAlteracao` DATETIME NULL
 );
+
+-- The rubrics of the employer's sheets (EntidadePatronal_CGA, _SS, _ADSE), which saving the month's sheets makes from the employer's share
+-- of the salaries' CGA, social security and ADSE deductions; found by their internal code.
+INSERT INTO `TabelaRubrica` (`ClassificacaoEconomica`, `Designacao`, `CodigoInterno`)
+SELECT n.c, n.d, n.i FROM (SELECT '01.03.05' AS c, 'Contribuições para a CGA (entidade patronal)' AS d, 'EPCGA' AS i
+  UNION ALL SELECT '01.03.05', 'Contribuições para a Segurança Social (entidade patronal)', 'EPSS'
+  UNION ALL SELECT '01.03.01', 'Encargos com a saúde - ADSE (entidade patronal)', 'EPADSE') n
+WHERE NOT EXISTS (SELECT 1 FROM `TabelaRubrica` t WHERE t.`CodigoInterno` = n.i);

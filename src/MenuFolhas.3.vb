@@ -307,6 +307,7 @@ Partial Public Class MenuFolhas
                 'Se for CGA, ADSE ou SS, não há TotalDesconto,  Funcionários. NÃO Começam a descontar neste ano. VLiquido = Valor da Folha
                 If fol.EntidadePatronal_ADSE Or fol.EntidadePatronal_CGA Or fol.EntidadePatronal_SS Then
                     VLiquido = fol.Valor_Folha
+                    TotalDescontos = 0.0
                 End If
 
                 If FolhaVenc_Atual_Descricao IsNot Nothing Then

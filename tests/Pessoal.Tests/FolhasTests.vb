@@ -145,19 +145,26 @@ Public Class FolhasTests
         Assert.Equal((3, True), (CInt(r.Rows.Cast(Of DataRow).Single()(0)), CBool(r.Rows(0)(1))))
     End Sub
 
+    ''' <summary>Prepara's two salaries in the signed-in school's month: Ana's with a CGA deduction (employer's share 230.00), Rui's with a social security one (118.75).</summary>
+    Private Shared Sub ComDescontosEntidade(e As Integer, Mes As Integer)
+        Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FK_Escola = @e, Ano = @a, Mes = @m WHERE FK_Escola = @x; DELETE FROM Descontos WHERE Desconto IN ('TSTCGA', 'TSTSS');" &
+              "INSERT INTO Descontos (Desconto, Tipo, Taxa, TaxaEntidade) VALUES ('TSTCGA', 4, 11, 23), ('TSTSS', 12, 11, 23.75);" &
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 110, 230 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p1 AND v.Ano = @a AND d.Desconto = 'TSTCGA';" &
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 55, 118.75 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p2 AND v.Ano = @a AND d.Desconto = 'TSTSS'",
+              SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("m", Mes), SQL.Parameter("x", Escola), SQL.Parameter("p1", P1), SQL.Parameter("p2", P2))
+    End Sub
+
     ''' <summary>Two salaries of FF 111 (a CGA and an SS worker) are offered to FF 123 with their employer's share; moving the SS one there
-    ''' joins it to the salary the worker has in 123 already and recalculates FF 111's saved sheet without it.</summary>
+    ''' joins it to the salary the worker has in 123 already and recalculates FF 111's saved sheets without it (its sheet 1000.00, the CGA employer's 230.00, no SS employer's; 123's
+    ''' sheets take the salary's 520.00 and its employer's 118.75).</summary>
     <Fact>
     Public Sub MudarFF_VencimentoPassaParaOutraFonte()
         Dim e = Sessao()
-        Dim rubrica = Prepara()
-        SQL.X(SQL.BdItem.Pessoal, "UPDATE Vencimentos SET FK_Escola = @e, Ano = @a, Mes = 5 WHERE FK_Escola = @x; DELETE FROM Descontos WHERE Desconto IN ('TSTCGA', 'TSTSS');" &
-              "INSERT INTO Descontos (Desconto, Tipo, Taxa, TaxaEntidade) VALUES ('TSTCGA', 4, 11, 23), ('TSTSS', 12, 11, 23.75);" &
-              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 110, 230 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p1 AND v.Ano = @a AND d.Desconto = 'TSTCGA';" &
-              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor, ValorEntidade) SELECT v.PK_Vencimento, d.PK_Desconto, 55, 118.75 FROM Vencimentos v, Descontos d WHERE v.FK_Pessoal = @p2 AND v.Ano = @a AND d.Desconto = 'TSTSS';" &
-              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES (@e, @p2, @a, 5, 123, 191, 1, 20, 0, 20, NOW());" &
+        ComDescontosEntidade(e, 5)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES (@e, @p2, @a, 5, 123, 191, 1, 20, 0, 20, NOW());" &
               "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT LAST_INSERT_ID(), Pk_TabelaRubrica, 20 FROM TabelaRubrica WHERE CodigoInterno = 'TSTFOLHA'",
-              SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("x", Escola), SQL.Parameter("p1", P1), SQL.Parameter("p2", P2))
+              SQL.Parameter("e", e), SQL.Parameter("a", AnoS), SQL.Parameter("p2", P2))
         Dim s As New UtilVencimentosFolhas
         s.GravaFolhaVencimentos(e, AnoS, 5, 111, s.DaDadosFolhaVencimentos(e, AnoS, 5, 111, True, False, False, True, ""), "127.0.0.1")
 
@@ -181,8 +188,8 @@ Public Class FolhasTests
         Assert.True(mudou)
         Assert.Equal(520.0, Valor("SELECT SUM(TotalAbonos) FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a AND FK_Pessoal = " & P2 & " AND FonteFinanciamento = 123", e))
         Assert.Equal(1.0, Valor("SELECT COUNT(*) FROM Vencimentos WHERE FK_Escola = @e AND Ano = @a AND FK_Pessoal = " & P2, e))
-        Assert.Equal(1000.0, Valor("SELECT SUM(ValorIliquido) FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 5 AND FonteFinanciamento = 111", e))
-        Assert.Equal(520.0, s.DaDadosFolhaVencimentos(e, AnoS, 5, 123, True, False, False, True, "").Valor_Iliquido)
+        Assert.Equal(1230.0, Valor("SELECT SUM(ValorIliquido) FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 5 AND FonteFinanciamento = 111", e))
+        Assert.Equal(638.75, s.DaDadosFolhaVencimentos(e, AnoS, 5, 123, True, False, False, True, "").Valor_Iliquido)
         Assert.Single(New UtilVencimentoFolhasNew().GetVencimentosParaMudarFF(AnoS, 5, 123))
         Assert.Equal(520.0, CDbl(Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas").Rows(0).Cells(2).Value))
     End Sub
@@ -199,6 +206,26 @@ Public Class FolhasTests
         Assert.Equal(1200.0, Valor("SELECT ValorLiquido FROM FolhasVencimentos WHERE Fk_Escola = @e AND Ano = @a AND Mes = 12", e))
         Dim linha = Campo(Of System.Windows.Forms.DataGridView)(m, "DGDescricaoFolhas").Rows(0)
         Assert.Equal((1500.0, 300.0, 1200.0), (CDbl(linha.Cells(2).Value), CDbl(linha.Cells(3).Value), CDbl(linha.Cells(4).Value)))
+    End Sub
+
+    ''' <summary>Gravar of MenuFolhas makes FF 111's employer's CGA and SS sheets from the salaries' employer's share: the SS tab's employer total reads it, and the
+    ''' SS and CGA "Folha de vencimentos e Guia" show it beside the file's lines (equal for CGA); Gravar there puts the SS difference into the sheet.</summary>
+    <Fact>
+    Public Sub GravarFolha_FolhasEntidadePatronal()
+        Dim e = Sessao()
+        ComDescontosEntidade(e, 1)
+        Clica(AbreFolhas(e, 1), "btGravar")
+        Dim s As New UtilVencimentosFolhas
+        Assert.Equal(118.75, s.GetTotalFolhaVencimentosSS(e, AnoS, 1, 111, True))
+        For Each cga In {True, False}
+            Dim j As New Global.Pessoal.JFolhaVencimentosGuia
+            j.Populate(AnoS, 1, cga, {New InovarServices.DALDTOs.DTOLinhaFicheiroCGA With {.Contribuicao_Final = 230}}.ToList(), {New InovarServices.DALDTOs.DTOLinhaFicheiroSS With {.Remuneracao_Final = 600, .Taxa_Entidade = 23.75}}.ToList())
+            Dim linha = Campo(Of System.Windows.Forms.DataGridView)(j, "DG").Rows(0)
+            Dim celula = Function(c As String) CDbl(linha.Cells(Campo(Of System.Windows.Forms.DataGridViewColumn)(j, c).Index).Value)
+            Assert.Equal(If(cga, (230.0, 0.0), (118.75, 23.75)), (celula("dgtValorAtual111"), celula("dgtDiferenca")))
+            Clica(j, "btGravar")
+        Next
+        Assert.Equal(142.5, s.GetTotalFolhaVencimentosSS(e, AnoS, 1, 111, True))
     End Sub
 
     ''' <summary>FF 123's employer's CGA sheet is worth 100.00 and 150.00 are asked: 50.00 of activity 190 leave FF 111's employer's sheet for it.
