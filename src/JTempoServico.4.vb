@@ -274,12 +274,13 @@ Partial Public Class JTempoServico
         ' With no staff member key nothing is stored. The event below still hands the built DTO to
         ' the caller.
         If _FK_Funcionario <> 0 Then
-            ' The previously calculated values are deleted under the old period key before the
-            ' period is saved. Afterwards they are written again under the key the save returns,
-            ' which differs from the old one for a new period.
+            ' The period's absence lines are deleted under the old period key before the period is
+            ' saved; the grid's lines, which the calculation left there, are then written anew under
+            ' the key the save returns.
             If CalculouTempoServico Then
                 'Como já calculou o tempo de serviço, vamos apagar os tempos calculados, para os guardar de seguida
                 ServicoTempoServico.ApagaFaltasTempoServico(_PK_PessoalTempoServico)
+                ListaFaltas.ForEach(Sub(f) f.PK_PessoalTempoServFaltas = 0)
             End If
 
             Dim PK_Tempo As Integer = ServicoPessoal.GravaPessoalTempoServico(_FK_Funcionario, ServicoFuncionario, LogUtilizadorIP)

@@ -566,16 +566,10 @@ Public Class PessoalTelasTests
             calculo.Checked = False : calculo.Checked = True : calculo.Checked = False
             Assert.Equal("365", Controlo(Of TextBox)(j, "txtDecorrido").Text)
             Dim faltas = Controlo(Of DataGridView)(j, "DGFaltas")
-            Dim Falta = Sub(Tipo As Integer, Dias As String, Descontar As String)
-                            Controlo(Of ComboBox)(j, "cmbTipoFalta").SelectedValue = Tipo
-                            Controlo(Of TextBox)(j, "txtDiasFalta").Text = Dias
-                            Controlo(Of TextBox)(j, "txtDiasDescontar").Text = Descontar
-                            Controlo(Of Button)(j, "btGravarFalta").PerformClick()
-                        End Sub
+            Dim Falta = Sub(Tipo As Integer, Dias As String, Descontar As String) FaltaTempoServico(j, Tipo, Dias, Descontar)
             Controlo(Of Button)(j, "btNovaFalta").PerformClick()
             Falta(8, "40", "10")
-            faltas.CurrentCell = faltas.Rows(0).Cells(0)
-            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(faltas, {New System.Windows.Forms.DataGridViewCellEventArgs(0, 0)})
+            AbreFalta(faltas, 0)
             Falta(8, "50", "20")
             Assert.Equal({"50|20"}, faltas.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(3).Value).ToArray())
             Assert.Equal("20", Controlo(Of TextBox)(j, "txtDescontar").Text)
@@ -609,6 +603,74 @@ Public Class PessoalTelasTests
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Faltas_Desconta_TempoServico WHERE Fk_Falta IN (8, 1); DELETE FROM PessoalTempoServicoFaltas WHERE IDFuncionario = @id; " &
                   "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>An absence line of a service period (JTempoServico) typed in its panel and saved with its button.</summary>
+    Private Shared Sub FaltaTempoServico(j As JTempoServico, Tipo As Integer, Dias As String, Descontar As String)
+        Controlo(Of ComboBox)(j, "cmbTipoFalta").SelectedValue = Tipo
+        Controlo(Of TextBox)(j, "txtDiasFalta").Text = Dias
+        Controlo(Of TextBox)(j, "txtDiasDescontar").Text = Descontar
+        Controlo(Of Button)(j, "btGravarFalta").PerformClick()
+    End Sub
+
+    ''' <summary>Double-clicks a line of a grid (DataGridView's own double-click, as a click on the screen raises it).</summary>
+    Private Shared Sub AbreFalta(Grelha As DataGridView, Linha As Integer)
+        Grelha.CurrentCell = Grelha.Rows(Linha).Cells(0)
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Grelha, {New System.Windows.Forms.DataGridViewCellEventArgs(0, Linha)})
+    End Sub
+
+    ''' <summary>
+    ''' A saved service period reopened as TabTempoServico opens it, with the automatic calculation on, keeps its absence lines: a
+    ''' line added and saved with Gravar, then a line edited, one deleted and Recalcular, saved again; the absence of the register
+    ''' (FaltasFuncionario) is saved once, and each reopening shows the lines saved.
+    ''' </summary>
+    <Fact>
+    Public Sub JTempoServico_PeriodoGravadoGuardaAsFaltas()
+        AbreMenuPessoal()
+        Dim id = NovaFicha("Teste Periodo " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Faltas_Desconta_TempoServico WHERE Fk_Falta IN (8, 1); INSERT INTO Faltas_Desconta_TempoServico (Fk_Falta, Antig30Mais, AntigTotal, Prog30Mais, ProgTotal, Conc30Mais, ConcTotal, AposentTotal) VALUES (8, 1, 0, 1, 0, 1, 0, 0), (1, 0, 1, 0, 1, 0, 1, 1); " &
+              "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Tempo, MeioDia) VALUES (@id, 1, '2024-10-07', 0, 0), (@id, 1, '2024-10-08', 0, 0)", SQL.Parameter("id", id))
+        Dim periodo As New DTOPessoalTempoServico With {.Ano = 2024, .AnoDescricao = "2024/25", .Escola = "Escola Teste", .DataInicio = "01-09-2024", .DataFim = "31-08-2025",
+                                                        .Esta_Escola = True, .Horario_Completo = 22, .Horario_FF111 = 22, .Tempo_Decorrido = 365, .Tempo_Descontar = 5, .Antiguidade = 360}
+        periodo.Lista_Faltas.Add(New DTOPessoalTempoServFaltas(0, 0, 8, "Doença", 35, 0, 5, 0))
+        Call New PessoalService().GravaPessoalTempoServico(id, periodo, "teste")
+        Dim Abre = Function()
+                       Dim j As New JTempoServico With {.NovoRegisto = False, ._FK_Funcionario = id, .Docente = True,
+                                                        .Tempo = New PessoalService().DaListaPessoalTempoServico(id, True).Single()}
+                       j.PopulateForm(False)
+                       j.Show()
+                       Return j
+                   End Function
+        Dim Linhas = Function(j As JTempoServico) Controlo(Of DataGridView)(j, "DGFaltas").Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(3).Value).OrderBy(Function(l) l).ToArray()
+        Try
+            Dim j = Abre()
+            Controlo(Of Button)(j, "btNovaFalta").PerformClick()
+            FaltaTempoServico(j, 8, "40", "10")
+            Assert.Equal({"2|2", "35|5", "40|10"}, Linhas(j))
+            Controlo(Of Button)(j, "CmdGravar").PerformClick()
+            Dim lido = New PessoalService().DaListaPessoalTempoServico(id, True).Single()
+            Assert.Equal(17, lido.Tempo_Descontar)
+            Assert.Equal(348, lido.Antiguidade)
+            j = Abre()
+            Assert.Equal({"2|2", "35|5", "40|10"}, Linhas(j))
+
+            Dim faltas = Controlo(Of DataGridView)(j, "DGFaltas")
+            AbreFalta(faltas, faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "40").Index)
+            FaltaTempoServico(j, 8, "45", "15")
+            faltas.CurrentCell = faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "35").Cells(0)
+            Controlo(Of Button)(j, "btApagarFalta").PerformClick()
+            Dialogo(Of MyYesOrNoMessageBox)().AcceptButton.PerformClick()
+            Controlo(Of Button)(j, "cmdRecalcular").PerformClick()
+            Dialogo(Of MyYesOrNoMessageBox)().AcceptButton.PerformClick()
+            Assert.Equal({"2|2", "45|15"}, Linhas(j))
+            Controlo(Of Button)(j, "CmdGravar").PerformClick()
+            Assert.Equal(17, New PessoalService().DaListaPessoalTempoServico(id, True).Single().Tempo_Descontar)
+            Assert.Equal({"2|2", "45|15"}, Linhas(Abre()))
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Faltas_Desconta_TempoServico WHERE Fk_Falta IN (8, 1); DELETE FROM PessoalTempoServicoFaltas WHERE IDFuncionario = @id; " &
+                  "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @id; DELETE FROM FaltasFuncionario WHERE Id_Funcionario = @id", SQL.Parameter("id", id))
             Apaga(id)
         End Try
     End Sub

@@ -127,12 +127,12 @@ Namespace Global.InovarServices.Pessoal
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServicoFaltas WHERE FK_PessoalTempoServico = @ts", SQL.Parameter("ts", PK_PessoalTempoServico))
         End Sub
 
-        ''' <summary>Saves the calculated absences under the period, as the dialog's grid lists them (the seniority discount as the days to discount).</summary>
+        ''' <summary>Saves the calculated absences under the period, as the dialog's grid lists them (the seniority discount as the days to discount); a kind the period already holds (saved with the grid's lines) is not written again.</summary>
         Public Sub GravaPessoalTempoServ_CalculouTempoServ(FK_Funcionario As Integer, Docente As Boolean, PK_PessoalTempoServico As Integer, AnoLectivo As Integer, AnoInicio As Integer,
                                                            Lista As List(Of DTOListaFaltasDescontaTempoServico), LogUtilizadorIP As String)
             For Each f In If(Lista, New List(Of DTOListaFaltasDescontaTempoServico))
                 SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServicoFaltas (IDFuncionario, FK_PessoalTempoServico, FK_Falta, Nome_Falta, Dias_Falta, Tempos_Falta, Descontar_Dias, Descontar_Tempos) " &
-                      "VALUES (@f, @ts, @falta, @nome, @dias, @tempos, @desc, 0)", SQL.Parameter("f", FK_Funcionario), SQL.Parameter("ts", PK_PessoalTempoServico),
+                      "SELECT @f, @ts, @falta, @nome, @dias, @tempos, @desc, 0 FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM PessoalTempoServicoFaltas WHERE FK_PessoalTempoServico = @ts AND FK_Falta = @falta)", SQL.Parameter("f", FK_Funcionario), SQL.Parameter("ts", PK_PessoalTempoServico),
                       SQL.Parameter("falta", f.PK_Falta), SQL.Parameter("nome", f.Descricao_Falta), SQL.Parameter("dias", f.Dias_Faltas), SQL.Parameter("tempos", f.TemposHoras_Faltas),
                       SQL.Parameter("desc", f.Descontar_Antiguidade))
             Next
