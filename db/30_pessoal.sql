@@ -420,8 +420,7 @@ ALTER TABLE `Escaloes`
   ADD COLUMN IF NOT EXISTS `FK_CategoriaProfissional` INT NULL,
   ADD COLUMN IF NOT EXISTS `Escalao` VARCHAR(50) NULL,
   ADD COLUMN IF NOT EXISTS `Indice` INT NULL,
-  ADD COLUMN IF NOT EXISTS `Anos` INT NULL,
-  ADD COLUMN IF NOT EXISTS `Vencimento` DECIMAL(18,2) NULL;
+  ADD COLUMN IF NOT EXISTS `Anos` INT NULL;
 INSERT IGNORE INTO `Escaloes` (`Pk_Escalao`, `FK_CategoriaProfissional`, `Escalao`, `Indice`, `Anos`) VALUES
   (1, -10, '1', 167, 4), (2, -10, '2', 188, 4), (3, -10, '3', 205, 4), (4, -10, '4', 218, 4), (5, -10, '5', 235, 2),
   (6, -10, '6', 245, 4), (7, -10, '7', 272, 4), (8, -10, '8', 299, 4), (9, -10, '9', 340, 4), (10, -10, '10', 370, 0);

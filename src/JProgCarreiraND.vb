@@ -26,8 +26,8 @@ Public Class JProgCarreiraND
         ' PopulateForm must run first, because _dto is read here.
         Dim dto As DTOPessoalProgressaoCarreira = New InovarServices.Pessoal.ProgressaoCarreiraService().GenerateValores_Docente_NaoDocente(_Docente, Indice, vencimento, UserHelper.AnoCivilPrograma, _dto._FKPessoal, _AnoRB)
 
-        ' This is the value saved at CmdGravar. It changes only here and, for teachers, in
-        ' PopulateForm.
+        ' CmdGravar saves the new index's pay, this value where the pay table has none. It
+        ' changes only here and, for teachers, in PopulateForm.
         _NovoVencimentoBase = dto._NovoVencimentoBase
         Me.txtValorJan2018.Text = Utils.FormatarTexto2CasaDecimais(dto._ValorJaneiro2018)
         Me.txtValorSet2018.Text = Utils.FormatarTexto2CasaDecimais(dto._ValorSetembro2018)
@@ -132,7 +132,8 @@ Public Class JProgCarreiraND
         _dto._VencimentoBaseAtual = vencimento
         _dto._NovoIndice = novoIndice
         _dto._NovaDataEscalao = novaDataEscalao
-        _dto._NovoVencimentoBase = _NovoVencimentoBase
+        ' The new base pay is the new index's, also when the index was typed without Enter (CalculaValores).
+        _dto._NovoVencimentoBase = New InovarServices.Pessoal.ProgressaoCarreiraService().GenerateValores_Docente_NaoDocente(_Docente, novoIndice, _NovoVencimentoBase, UserHelper.AnoCivilPrograma, _dto._FKPessoal, _AnoRB)._NovoVencimentoBase
         _dto._ValorJaneiro2018 = ValorJan2018
         _dto._ValorSetembro2018 = ValorSet2018
         _dto._ValorMaio2019 = ValorMai19

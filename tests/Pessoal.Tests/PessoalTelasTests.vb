@@ -494,7 +494,8 @@ Public Class PessoalTelasTests
 
     ''' <summary>
     ''' A new record (MenuPessoal → Novo): its Docente field can be chosen, and choosing Docente gives the professional tab the
-    ''' teachers' categories (a non-teaching choice, the others'); the new teacher is saved with a pay position dated on that tab.
+    ''' teachers' categories (a non-teaching choice, the others'); the new teacher is saved with a pay position dated on that tab,
+    ''' its pay the year's table's (TabelaIndices) as shown there.
     ''' </summary>
     <Fact>
     Public Sub Novo_DocenteEscolhidoDaOProfissionalDesseTipo()
@@ -530,11 +531,14 @@ Public Class PessoalTelasTests
             Dim data = Dialogo(Of JInsereData)()
             Controlo(Of System.Windows.Forms.Control)(data, "txtData").Text = "01-09-2020"
             Controlo(Of Button)(data, "cmdOK").PerformClick()
+            Assert.Equal("167|1837", posicoes.Rows(0).Cells(3).Value & "|" & posicoes.Rows(0).Cells(4).Value)
             Gravar(menu)
 
             Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
             Assert.Equal("S", New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.Docente)
-            Assert.Equal("01-09-2020", Assert.Single(New PessoalService().DaListaEscaloesPessoalExistente(id, 1).Where(Function(e) e.DataAlteracao <> "")).DataAlteracao)
+            Dim posicao = Assert.Single(New PessoalService().DaListaEscaloesPessoalExistente(id, 1).Where(Function(e) e.DataAlteracao <> ""))
+            Assert.Equal("01-09-2020", posicao.DataAlteracao)
+            Assert.Equal(1837.0, posicao.Vencimento)
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalEscaloes WHERE IDFuncionario = @id", SQL.Parameter("id", id))
             Apaga(id)
@@ -569,7 +573,7 @@ Public Class PessoalTelasTests
             Dim Falta = Sub(Tipo As Integer, Dias As String, Descontar As String) FaltaTempoServico(j, Tipo, Dias, Descontar)
             Controlo(Of Button)(j, "btNovaFalta").PerformClick()
             Falta(8, "40", "10")
-            AbreFalta(faltas, 0)
+            DuploClique(faltas, 0)
             Falta(8, "50", "20")
             Assert.Equal({"50|20"}, faltas.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(3).Value).ToArray())
             Assert.Equal("20", Controlo(Of TextBox)(j, "txtDescontar").Text)
@@ -616,7 +620,7 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>Double-clicks a line of a grid (DataGridView's own double-click, as a click on the screen raises it).</summary>
-    Private Shared Sub AbreFalta(Grelha As DataGridView, Linha As Integer)
+    Private Shared Sub DuploClique(Grelha As DataGridView, Linha As Integer)
         Grelha.CurrentCell = Grelha.Rows(Linha).Cells(0)
         GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Grelha, {New System.Windows.Forms.DataGridViewCellEventArgs(0, Linha)})
     End Sub
@@ -657,7 +661,7 @@ Public Class PessoalTelasTests
             Assert.Equal({"2|2", "35|5", "40|10"}, Linhas(j))
 
             Dim faltas = Controlo(Of DataGridView)(j, "DGFaltas")
-            AbreFalta(faltas, faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "40").Index)
+            DuploClique(faltas, faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "40").Index)
             FaltaTempoServico(j, 8, "45", "15")
             faltas.CurrentCell = faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "35").Cells(0)
             Controlo(Of Button)(j, "btApagarFalta").PerformClick()
@@ -711,14 +715,16 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>
-    ''' The career progression tab (TabProgCarreira): a person added with Novo (JEscolherFuncProgCarreira) and saved with the new
-    ''' level's date is listed again with that date, and saved a second time without complaint; the others are not listed.
+    ''' The career progression tab (TabProgCarreira): a person added with Novo (JEscolherFuncProgCarreira) shows the date of the
+    ''' record's current step; given a new index in the row's dialog (JProgCarreiraND) and saved with the new level's date, they are
+    ''' saved with the new position's pay, listed again with that date and saved a second time without complaint; the others are not listed.
     ''' </summary>
     <Fact>
     Public Sub ProgressaoCarreira_GravadaEMostradaDeNovo()
         Dim id = NovaFicha("Teste Progride " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
         Dim outro = NovaFicha("Teste Fica " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
-        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Indice = 167 WHERE PK_Pessoal IN (@a, @b)", SQL.Parameter("a", id), SQL.Parameter("b", outro))
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Indice = 205 WHERE PK_Pessoal IN (@a, @b); INSERT INTO PessoalEscaloes (IDFuncionario, FK_Escalao, Escalao, Indice, DataAlteracao) VALUES (@a, 3, '3', 205, '2018-09-01')",
+              SQL.Parameter("a", id), SQL.Parameter("b", outro))
         Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
         Try
             Dim menu = AbreMenuPessoal()
@@ -731,6 +737,12 @@ Public Class PessoalTelasTests
             escolha.Controls.OfType(Of Button)().Single().PerformClick()
             Dim grelha = Controlo(Of DataGridView)(tab, "DGProgressao")
             Dim linha = Function() grelha.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CInt(r.Cells(1).Value) = processo).ToList()
+            Assert.Equal("01-09-2018", Assert.Single(linha()).Cells("dgtDataEscalaoAnterior").Value)
+            DuploClique(grelha, linha()(0).Index)
+            Dim jp = Dialogo(Of JProgCarreiraND)()
+            Assert.Equal("01-09-2018", Controlo(Of System.Windows.Forms.Control)(jp, "txtDataEscalaoAtual").Text)
+            Controlo(Of TextBox)(jp, "txtIndice").Text = "218"
+            Controlo(Of Button)(jp, "CmdGravar").PerformClick()
             Assert.Single(linha()).Cells("dgtDataEscalaoAtual").Value = "01-09-2026"
             For vez = 1 To 2
                 Controlo(Of Button)(tab, "btnGravar").PerformClick()
@@ -738,8 +750,10 @@ Public Class PessoalTelasTests
                 Assert.Equal("01-09-2026", Assert.Single(linha()).Cells("dgtDataEscalaoAtual").Value)
             Next
             Assert.DoesNotContain(grelha.Rows.Cast(Of DataGridViewRow)(), Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOPessoalProgressaoCarreira)._FKPessoal = outro)
+            Dim gravado = SQL.Q(SQL.BdItem.Pessoal, "SELECT NovoIndice, NovoVencimentoBase FROM ProgressaoCarreira WHERE FK_Pessoal = @a", SQL.Parameter("a", id)).Rows(0)
+            Assert.Equal("218|2398", CInt(gravado(0)) & "|" & CDbl(gravado(1)))
         Finally
-            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ProgressaoCarreira WHERE FK_Pessoal IN (@a, @b)", SQL.Parameter("a", id), SQL.Parameter("b", outro))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ProgressaoCarreira WHERE FK_Pessoal IN (@a, @b); DELETE FROM PessoalEscaloes WHERE IDFuncionario = @a", SQL.Parameter("a", id), SQL.Parameter("b", outro))
             Apaga(id, outro)
         End Try
     End Sub

@@ -94,12 +94,14 @@ Namespace Global.InovarServices.Pessoal
                   SQL.Parameter("utilizador", PKUtilizador), SQL.Parameter("id", IDFuncionario))
         End Sub
 
-        ''' <summary>The pay table of a professional category (-10: the teaching career): each step with its index, pay and length in years.</summary>
+        ''' <summary>The pay table of a professional category (-10: the teaching career): each step with its index, length in years and the pay of its index in the year's table (TabelaIndices), as the payroll reads it.</summary>
         Public Function DaTabelaEscaloes(IDCategoria As Integer) As List(Of DTOEscaloesPessoal)
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_Escalao, Escalao, COALESCE(Anos, 0), COALESCE(Indice, 0), COALESCE(Vencimento, 0) FROM Escaloes " &
+            Dim docente = IDCategoria = -10 OrElse SQL.Q(SQL.BdItem.Pessoal, "SELECT 1 FROM CategoriasProfissionais WHERE PK_Categoria = @categoria AND Docente", SQL.Parameter("categoria", IDCategoria)).Rows.Count > 0
+            Dim vs As New VencimentosService
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT Pk_Escalao, Escalao, COALESCE(Anos, 0), COALESCE(Indice, 0) FROM Escaloes " &
                          "WHERE FK_CategoriaProfissional = @categoria ORDER BY Indice", SQL.Parameter("categoria", IDCategoria)).Rows.Cast(Of DataRow).
                 Select(Function(r) New DTOEscaloesPessoal With {.FK_Escalao = CInt(r(0)), .Escalao = Texto(r(1)), .Anos = CInt(r(2)), .Indice = CInt(r(3)),
-                                                                .Vencimento = CDbl(r(4))}).ToList()
+                                                                .Vencimento = vs.DaVencimentoBaseIndice(Now.Year, docente, CInt(r(3)))}).ToList()
         End Function
 
 #End Region

@@ -17,11 +17,9 @@ Namespace Global.InovarServices.Pessoal
             Return PessoalService.LeLista(Of DTOPessoalAvalDesempAulasObs)("PessoalAulasObservadas", "Pk_PessoalAulasObservada", "_PKPessoalAulaOBS", IDFuncionario, "_DataObservacao")
         End Function
 
-        ''' <summary>The base pay of the teaching career's step with this index; 0 when the career has no such step.</summary>
+        ''' <summary>A teacher's base pay for this index in the year's table (TabelaIndices), as the payroll reads it; 0 when the table has none.</summary>
         Public Function GetVencimentoDoIndice_D(Indice As Integer) As Double
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(Vencimento, 0) FROM Escaloes WHERE FK_CategoriaProfissional = -10 AND Indice = @indice LIMIT 1",
-                           SQL.Parameter("indice", Indice))
-            Return If(dt.Rows.Count = 0, 0, CDbl(dt.Rows(0)(0)))
+            Return New VencimentosService().DaVencimentoBaseIndice(Now.Year, True, Indice)
         End Function
 
         ''' <summary>Deletes a trainee teacher from their supervisor's record.</summary>

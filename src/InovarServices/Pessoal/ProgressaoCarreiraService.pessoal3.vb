@@ -21,12 +21,13 @@ Namespace Global.InovarServices.Pessoal
             Return GetFuncionariosParaProgressao(0, Ano).Where(Function(x) Pks.ContainsKey(x._FKPessoal)).Select(Function(x) GenerateValores_Docente_NaoDocente(x._Docente, x._IndiceAtual, x._VencimentoBaseAtual, Ano, x._FKPessoal, Ano, x)).ToList()
         End Function
 
-        ''' <summary>Pay values of a pay position: the new base pay (the one given, else the table's) and the table's pay at each unfreezing date.</summary>
-        Public Function GenerateValores_Docente_NaoDocente(Docente As Boolean, Indice As Integer, Vencimento As Double, Ano As Integer, FK_Pessoal As Integer, AnoRB As Integer, Optional d As DTOPessoalProgressaoCarreira = Nothing) As DTOPessoalProgressaoCarreira
+        ''' <summary>Pay values of a pay position: the new base pay (the table's pay of the position in the year; the one given where the table has none) and the table's pay at each unfreezing date.</summary>
+        Public Function GenerateValores_Docente_NaoDocente(Docente As Boolean, Indice As Integer, Vencimento As Double, Ano As Integer, FK_Pessoal As Integer, AnoRB As String, Optional d As DTOPessoalProgressaoCarreira = Nothing) As DTOPessoalProgressaoCarreira
             Dim vs As New VencimentosService
             If d Is Nothing Then d = New DTOPessoalProgressaoCarreira With {._FKPessoal = FK_Pessoal, ._Docente = Docente}
             d._NovoIndice = Indice
-            d._NovoVencimentoBase = If(Vencimento > 0, Vencimento, vs.DaVencimentoBaseIndice(Ano, Docente, Indice))
+            d._NovoVencimentoBase = vs.DaVencimentoBaseIndice(Ano, Docente, Indice)
+            If d._NovoVencimentoBase = 0 Then d._NovoVencimentoBase = Vencimento
             d._ValorJaneiro2018 = vs.DaVencimentoBaseIndice(2018, Docente, Indice)
             d._ValorSetembro2018 = d._ValorJaneiro2018
             d._ValorMaio2019 = vs.DaVencimentoBaseIndice(2019, Docente, Indice)

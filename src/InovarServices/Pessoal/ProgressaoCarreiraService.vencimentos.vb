@@ -8,18 +8,19 @@ Namespace Global.InovarServices.Pessoal
     Partial Public Class ProgressaoCarreiraService
 
         ''' <summary>
-        ''' The staff with their pay position and its pay in the year, and the pay position's value in January 2018 (the 2018 unfreezing);
+        ''' The staff with their pay position, its date in the record (PessoalEscaloes) and its pay in the year, and the pay position's value in January 2018 (the 2018 unfreezing);
         ''' with a school (IDEscola other than 0) only those of its progression list (ProgressaoCarreira), with what was saved for them.
         ''' </summary>
         Public Function GetFuncionariosParaProgressao(IDEscola As Integer, Ano As Integer) As List(Of DTOPessoalProgressaoCarreira)
             Dim vs As New VencimentosService
-            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal, p.Numproc, p.Nome, p.Docente, p.Indice, pc.FK_Pessoal AS PK, pc.AtivoParaVencimento, pc.NovoIndice, pc.NovoVencimentoBase, pc.NovaDataEscalao " &
+            Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal, p.Numproc, p.Nome, p.Docente, p.Indice, pc.FK_Pessoal AS PK, pc.AtivoParaVencimento, pc.NovoIndice, pc.NovoVencimentoBase, pc.NovaDataEscalao, " &
+                         "(SELECT DATE_FORMAT(MAX(e.DataAlteracao), '%d-%m-%Y') FROM PessoalEscaloes e WHERE e.IDFuncionario = p.PK_Pessoal AND e.Indice = p.Indice) AS DataEscalao " &
                          "FROM Pessoal p LEFT JOIN ProgressaoCarreira pc ON pc.FK_Pessoal = p.PK_Pessoal WHERE p.Indice IS NOT NULL AND (@e = 0 OR pc.IDEscola = @e) ORDER BY p.Numproc", SQL.Parameter("e", IDEscola)).Rows.Cast(Of DataRow)() _
                 .Select(Function(r)
                             Dim docente = VencimentosService.EDocente(r("Docente"))
                             Dim indice = VencimentosService.Inteiro(r("Indice"))
                             Dim d = New DTOPessoalProgressaoCarreira With {._PKRegisto = VencimentosService.Inteiro(r("PK")), ._FKPessoal = CInt(r("PK_Pessoal")), ._NumProcesso = VencimentosService.Inteiro(r("Numproc")),
-                                ._Nome = VencimentosService.Texto(r("Nome")), ._Docente = docente, ._IndiceAtual = indice, ._AtivoParaVencimento = IsDBNull(r("PK")) OrElse CBool(r("AtivoParaVencimento")),
+                                ._Nome = VencimentosService.Texto(r("Nome")), ._Docente = docente, ._IndiceAtual = indice, ._DataEscalaoAtual = VencimentosService.Texto(r("DataEscalao")), ._AtivoParaVencimento = IsDBNull(r("PK")) OrElse CBool(r("AtivoParaVencimento")),
                                 ._VencimentoBaseAtual = vs.DaVencimentoBaseIndice(Ano, docente, indice), ._ValorJaneiro2018 = vs.DaVencimentoBaseIndice(2018, docente, indice)}
                             If IsDBNull(r("PK")) Then Return d
                             d._NovaDataEscalao = If(IsDBNull(r("NovaDataEscalao")), "", CDate(r("NovaDataEscalao")).ToString("dd-MM-yyyy"))
