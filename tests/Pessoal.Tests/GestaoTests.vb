@@ -404,7 +404,7 @@ Public Class GestaoTests
 
     ''' <summary>
     ''' Gestão » SIOE, map 3.1 as the user sees it: the month's salaries of the staff made are summed
-    ''' per category (staff, base pay, hours) and the totals show under the grid.
+    ''' per category (staff, base pay, hours; the base-pay rubric is no regular supplement) and the totals show under the grid.
     ''' </summary>
     <Fact>
     Public Sub SIOE_Quadro31SomaOsVencimentosDoMes()
@@ -415,6 +415,9 @@ Public Class GestaoTests
               "INSERT INTO Pessoal (Nome, Numproc, Sexo, Docente, FK_CategoriaProfissional) VALUES ('Eva Teste', -951, 'F', 'N', 9951), ('Luís Teste', -952, 'M', 'N', 9951)")
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, VencimentoBase, HorarioSemanal, DataCriacao) " &
               "SELECT 1, PK_Pessoal, 2031, 3, 111, 1, 1000.5, 35, NOW() FROM Pessoal WHERE Numproc IN (-951, -952)")
+        ' Each salary holds its base pay as a salary saved holds it: the base-pay rubric (ND10).
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT v.PK_Vencimento, r.Pk_TabelaRubrica, v.VencimentoBase " &
+              "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal, TabelaRubrica r WHERE p.Numproc IN (-951, -952) AND r.CodigoInterno = 'ND10'")
         Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
         Try
             Dim ecra As New TabQuadro31
@@ -425,11 +428,13 @@ Public Class GestaoTests
             Dim q = grelha.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOMapaDGAEPQuadro31)).Single(Function(x) x.Nome_Categoria = "Categoria SIOE Teste")
             Assert.Equal(2, q.Numero_Func)
             Assert.Equal(2001.0, q.Total_RemunBase)
+            Assert.Equal(0.0, q.Total_SuplRemunRegul)
             Assert.Equal(303.34, q.Total_HorasRemun, 2)
             Assert.Equal("2", ecra.Controls.Find("txtTotalFunc", True)(0).Text)
         Finally
             janela.Close()
-            SQL.X(SQL.BdItem.Pessoal, "DELETE v FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE p.Numproc IN (-951, -952); DELETE FROM Pessoal WHERE Numproc IN (-951, -952); DELETE FROM CategoriasProfissionais WHERE PK_Categoria = 9951")
+            SQL.X(SQL.BdItem.Pessoal, "DELETE a FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE p.Numproc IN (-951, -952); " &
+                  "DELETE v FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE p.Numproc IN (-951, -952); DELETE FROM Pessoal WHERE Numproc IN (-951, -952); DELETE FROM CategoriasProfissionais WHERE PK_Categoria = 9951")
         End Try
     End Sub
 

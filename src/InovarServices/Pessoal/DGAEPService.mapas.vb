@@ -32,8 +32,9 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>
         ''' The month's salaries per category: base pay; family allowance, meal allowance and overtime
-        ''' by the name of the pay item; the other items of base-pay type as regular supplements and
-        ''' the rest as other supplements; paid hours as weekly hours over the month (52/12 weeks).
+        ''' by the name of the pay item; the other items of base-pay type (not the base-pay rubrics
+        ''' D10/D20/ND10/ND20, which the base pay holds) as regular supplements and the rest as other
+        ''' supplements; paid hours as weekly hours over the month (52/12 weeks).
         ''' </summary>
         Private Function MapaRemuneracoes(idEscola As Integer, ano As Integer, mes As Integer, docente As String) As List(Of DALDTOsPESSOAL.DTOMapaDGAEPQuadro31)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
@@ -42,7 +43,7 @@ Namespace Global.InovarServices.Pessoal
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%amil%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS SFN, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%efei%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Refeicao, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%xtraordin%' OR r.Designacao LIKE '%uplementar%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS TrabSupl, " &
-                "IFNULL(SUM((SELECT SUM(IF(r.Designacao NOT LIKE '%amil%' AND r.Designacao NOT LIKE '%efei%' AND r.Designacao NOT LIKE '%xtraordin%' AND r.Designacao NOT LIKE '%uplementar%' AND r.TipoAbono = 1, a.Valor, 0)) " &
+                "IFNULL(SUM((SELECT SUM(IF(r.Designacao NOT LIKE '%amil%' AND r.Designacao NOT LIKE '%efei%' AND r.Designacao NOT LIKE '%xtraordin%' AND r.Designacao NOT LIKE '%uplementar%' AND r.TipoAbono = 1 AND IFNULL(r.CodigoInterno, '') NOT IN ('D10', 'D20', 'ND10', 'ND20'), a.Valor, 0)) " &
                 "FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Regular, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao NOT LIKE '%amil%' AND r.Designacao NOT LIKE '%efei%' AND r.Designacao NOT LIKE '%xtraordin%' AND r.Designacao NOT LIKE '%uplementar%' AND IFNULL(r.TipoAbono, 0) <> 1, a.Valor, 0)) " &
                 "FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Outros " &
