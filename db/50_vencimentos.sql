@@ -336,3 +336,37 @@ INSERT IGNORE INTO `TabelaIndices` (`Ano`, `Docente`, `Indice`, `Valor`) VALUES
   (2025, 0, 1, 870), (2025, 0, 2, 905), (2025, 0, 3, 940), (2025, 0, 4, 975), (2025, 0, 5, 1010), (2025, 0, 6, 1045), (2025, 0, 7, 1080),
   (2025, 0, 8, 1130), (2025, 0, 9, 1180), (2025, 0, 10, 1230), (2025, 0, 11, 1300), (2025, 0, 12, 1370), (2025, 0, 13, 1440),
   (2025, 0, 14, 1510), (2025, 0, 15, 1600), (2025, 0, 16, 1700), (2025, 0, 17, 1800), (2025, 0, 18, 1950), (2025, 0, 19, 2100), (2025, 0, 20, 2250);
+
+-- The IRS withholding tables 1, 2 and 3 of 2026 (TabelaIRS, read by the salary's IRS line; no screen fills them), in
+-- their plainest form: brackets of monthly taxable pay with a rate, a fixed amount to deduct and an amount per
+-- dependent. Plain example values the school corrects to the year's published tables.
+INSERT INTO `TabelaIRS` (`Ano`, `Tabela`, `Limite`, `Taxa`, `ParcelaAbater`, `ParcelaDependente`)
+SELECT * FROM (SELECT 2026 AS Ano, 1 AS Tabela, 870 AS Limite, 0 AS Taxa, 0 AS ParcelaAbater, 0 AS ParcelaDependente UNION ALL
+  SELECT 2026, 1, 1000, 13, 113.10, 21.43 UNION ALL SELECT 2026, 1, 1500, 16.5, 148.10, 21.43 UNION ALL SELECT 2026, 1, 2000, 22, 230.60, 21.43 UNION ALL
+  SELECT 2026, 1, 3000, 28.5, 360.60, 21.43 UNION ALL SELECT 2026, 1, 5000, 35, 555.60, 21.43 UNION ALL SELECT 2026, 1, 999999999, 45, 1055.60, 21.43 UNION ALL
+  SELECT 2026, 2, 870, 0, 0, 0 UNION ALL
+  SELECT 2026, 2, 1000, 13, 113.10, 34.29 UNION ALL SELECT 2026, 2, 1500, 16.5, 148.10, 34.29 UNION ALL SELECT 2026, 2, 2000, 22, 230.60, 34.29 UNION ALL
+  SELECT 2026, 2, 3000, 28.5, 360.60, 34.29 UNION ALL SELECT 2026, 2, 5000, 35, 555.60, 34.29 UNION ALL SELECT 2026, 2, 999999999, 45, 1055.60, 34.29 UNION ALL
+  SELECT 2026, 3, 1000, 0, 0, 0 UNION ALL
+  SELECT 2026, 3, 1500, 11, 110, 42.86 UNION ALL SELECT 2026, 3, 2000, 16, 185, 42.86 UNION ALL SELECT 2026, 3, 3000, 22, 305, 42.86 UNION ALL
+  SELECT 2026, 3, 5000, 30, 545, 42.86 UNION ALL SELECT 2026, 3, 999999999, 40, 1045, 42.86) t
+WHERE NOT EXISTS (SELECT 1 FROM `TabelaIRS` WHERE `Ano` = 2026 AND `Tabela` IN (1, 2, 3));
+
+-- One rubric of each other allowance type TabVencimento has an editor for (DGAbonos_CellDoubleClick), for teaching and
+-- non-teaching staff alike; the employment-insertion contract (35, ND560) and cleaning staff (36, ND160) editors go by
+-- those codes. JListaAbonos offers them on the salary screen.
+INSERT INTO `TabelaRubrica` (`Pk_TabelaRubrica`, `ClassificacaoEconomica`, `Designacao`, `CodigoInterno`, `TipoAbono`, `Retroactivo`, `Docente`) VALUES
+  (31, '01.02.05', 'Abono para Falhas', 'D310', 6, 0, NULL), (32, '01.02.09', 'Trabalho Noturno', 'D320', 7, 0, NULL),
+  (33, '01.02.12', 'Prémio de Desempenho', 'D330', 9, 0, NULL), (34, '01.02.13', 'Abono Eventual', 'D340', 10, 0, NULL),
+  (35, '01.02.14', 'Outros Abonos', 'D350', 11, 0, NULL), (36, '01.03.03', 'Subsídio Familiar a Crianças e Jovens', 'D360', 12, 0, NULL),
+  (37, '01.03.10', 'Bolsas de Estudo', 'D370', 13, 0, NULL), (38, '01.03.04', 'Outras Prestações Familiares', 'D380', 14, 0, NULL),
+  (39, '01.03.07', 'Outras Pensões', 'D390', 15, 0, NULL), (40, '01.01.15', 'Licença Parental', 'D400', 18, 0, NULL),
+  (41, '01.03.06', 'Acidentes em Serviço', 'D410', 19, 0, NULL), (42, '01.03.10', 'Subsídio de Desemprego', 'D420', 20, 0, NULL),
+  (43, '01.02.04', 'Ajudas de Custo', 'D430', 21, 0, NULL), (44, '01.02.04', 'Ajudas de Custo (Exames)', 'D440', 22, 0, NULL),
+  (45, '01.02.08', 'Subsídio de Residência', 'D470', 23, 0, NULL), (46, '01.02.10', 'Subsídio de Turno', 'D480', 24, 0, NULL),
+  (47, '01.01.12', 'Isenção de Horário', 'D490', 25, 0, NULL), (48, '01.01.11', 'Despesas de Representação', 'D500', 26, 0, NULL),
+  (49, '01.01.02', 'Órgãos Sociais', 'D510', 27, 0, NULL), (50, '01.02.07', 'Colaboração Técnica', 'D520', 28, 0, NULL),
+  (51, '01.02.12', 'Abono de Apoio Excecional', 'D530', 29, 0, NULL), (52, '01.01.12', 'Acréscimo Remuneratório', 'D540', 30, 0, NULL),
+  (53, '01.02.14', 'Bolsas de Estágio', 'D550', 32, 0, NULL), (54, '01.01.12', 'Acréscimo Remuneratório (Professor Orientador)', 'D560', 33, 0, NULL),
+  (55, '01.01.06', 'Contrato Emprego-Inserção', 'ND560', 35, 0, 0), (56, '01.01.06', 'Pessoal de Limpeza', 'ND160', 36, 0, 0)
+ON DUPLICATE KEY UPDATE `Designacao` = VALUES(`Designacao`), `CodigoInterno` = VALUES(`CodigoInterno`), `TipoAbono` = VALUES(`TipoAbono`), `Retroactivo` = VALUES(`Retroactivo`), `Docente` = VALUES(`Docente`);

@@ -137,6 +137,8 @@ Public Class InicioTests
             Assert.NotEqual("", UserHelper.EscolaNomeEscolaImpressao)
             Assert.StartsWith(UserHelper.TipoUtilizadorProgramaNome, Campo(Of Gizmox.WebGUI.Forms.Label)(c.IdentificaEscola, "LblUtilizador").Text)
             Assert.Equal(2026, c.Anolectivo)
+            ' db/ ships the year's IRS tables: no "Existem atualizações das tabelas de IRS" message.
+            Assert.DoesNotContain(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)(), Function(m) m.TituloMensagem = "Tabelas de IRS")
             Assert.True({"LblPessoal", "lblVencimentos", "lblGestao", "lblDiversos"}.All(Function(n) Campo(Of Gizmox.WebGUI.Forms.Label)(c.MenuProfessor, n).Visible))
 
             Clica(c.MenuProfessor, "LblPessoal")

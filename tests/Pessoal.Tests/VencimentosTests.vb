@@ -121,7 +121,7 @@ Public Class VencimentosTests
         Assert.Equal(200.0, irs.CalculaRetencao(Ano, 1, 2000, 2).Valor_Desconto)
         Assert.Equal(0.0, irs.CalculaRetencao(Ano, 1, 910, 1).Valor_Desconto)
         Assert.Equal(0.35, irs.CalculaRetencao(Ano, 1, 2000.01, 0).Taxa)
-        Assert.Equal(0.0, irs.CalculaRetencao(Ano, 2, 2000, 0).Valor_Desconto)
+        Assert.Equal(0.0, irs.CalculaRetencao(Ano, 4, 2000, 0).Valor_Desconto)
         Assert.Equal(3, TabelasIRSService.DaTabela(1, 2))
         Assert.Equal(2, TabelasIRSService.DaTabela(2, 1))
         Assert.Equal(1, TabelasIRSService.DaTabela(0, 0))
@@ -559,17 +559,27 @@ Public Class VencimentosTests
         Assert.Equal(Utils.FormatarTexto2CasaDecimais(Receber), tv.Controls.Find("txtTotalReceber", True).Single().Text)
     End Sub
 
-    ''' <summary>Recomputed deductions keep their incidence and employer share with the value (base 1000 in JVencimentoBase), and the IRS line saved has the rate and taxable pay of its editor.</summary>
+    ''' <summary>The night-work rubric db/ ships, added with "+", opens JTrabalhoNoct; its value enters the total.</summary>
+    <Fact>
+    Public Sub Editor_TrabalhoNoturnoDaRubricaDaBaseDeDados()
+        EditorDaRubrica(Of JTrabalhoNoct)(95232, 32, "txtTotalHorario", 40, "D320", 2040 - 224.4)
+    End Sub
+
+    ''' <summary>
+    ''' The IRS line computed on opening withholds by the 2026 table 1 that db/ ships (2000 x 22 % - 230.60). Recomputed deductions keep
+    ''' their incidence and employer share with the value (base 1000 in JVencimentoBase), and the IRS line saved has the rate and taxable pay of its editor.
+    ''' </summary>
     <Fact>
     Public Sub Descontos_GravamIncidenciaEntidadeETaxa()
         Const P As Integer = 95210
         Entra(P)
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5)", SQL.Parameter("p", P))
         Dim tv = AbreVencimento(P)
+        Dim g = CType(tv.Controls.Find("DGDescontos", True).Single(), System.Windows.Forms.DataGridView)
+        Assert.Equal(209.4, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOVencimentoDesconto)).Single(Function(d) d.Tipo_Desconto = 5).Valor_Desconto)
         Dim jb = AbreLinha(Of JVencimentoBase)(tv, 1)
         Campo(jb, "txtValorProcessar").Text = "1000"
         Clica(Campo(jb, "CmdGravar"))
-        Dim g = CType(tv.Controls.Find("DGDescontos", True).Single(), System.Windows.Forms.DataGridView)
         DuploClique(g, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOVencimentoDesconto).Tipo_Desconto = 5))
         Dim ji = System.Windows.Forms.Application.OpenForms.OfType(Of JDescontosIRS_New)().Last()
         ji.Controls.OfType(Of TextBoxComVirgula)().ToList()(2).Text = "18"
