@@ -277,16 +277,17 @@ Partial Public Class JADM
         txtNIF.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(ServicoPessoal.GetNIFPessoal(DFI.PK_Pessoal), 9, "0")
 
         Dim t As System.Collections.Generic.List(Of InovarServices.DALDTOs.DTOPessoalDescontos) = ServicoPessoal.DaListaPessoalDescontos(DFI.PK_Pessoal, False)
+        Dim IDADM As Integer = ServicoUtilVenc.DaIDDescontoADM()
         For Each PD As InovarServices.DALDTOs.DTOPessoalDescontos In t
-            ' Discount 1 supplies the NUB and the rate, discount 2 the NCGA and discount 21 the
-            ' NISS. Letters are stripped and the numbers left-padded with zeros. If discount 1 is
-            ' absent, TaxaADM keeps its previous value.
+            ' The ADM deduction (abbreviation ADM, as PE101 relates it) supplies the NUB and the rate,
+            ' discount 2 the NCGA and discount 21 the NISS. Letters are stripped and the numbers
+            ' left-padded with zeros. Without an ADM deduction, TaxaADM keeps its previous value.
             Select Case PD.FK_Desconto
-                Case 1
+                Case IDADM
                     Me.txtNUB.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(InovarServices.GLOBAL_.UtilService.RetiraLetrasDaString(PD.NumBeneficiario), 9, "0")
-                    ' The percentage becomes a fraction rounded to 5 places, e.g. 3.5 becomes
-                    ' 0.035.
-                    TaxaADM = InovarServices.GLOBAL_.UtilService.Arredonda(PD.Valor_Percentagem / 100, 5)
+                    ' The percentage (the record's, else the deduction's rate, as the salary takes it)
+                    ' becomes a fraction rounded to 5 places, e.g. 3.5 becomes 0.035.
+                    TaxaADM = InovarServices.GLOBAL_.UtilService.Arredonda(ServicoUtilVenc.DaValorDoDescontoFuncionario(DFI.PK_Pessoal, PD.FK_Desconto, AnoVencimento, MesVencimento) / 100, 5)
                 Case 2
                     If Trim(PD.NumBeneficiario) <> "" Then
                         Me.txtNCGA.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(InovarServices.GLOBAL_.UtilService.RetiraLetrasDaString(PD.NumBeneficiario), 7, "0")
@@ -462,7 +463,7 @@ Partial Public Class JADM
             ServicoPessoal.ActualizaNIFFuncionario(_linhaFicheiro._FKPessoal, CInt(txtNIF.Text), UserHelper.LogUtilizadorIP)
         End If
         If _linhaFicheiro._NUBBeneficiario <> NUB Then
-            ServicoPessoal.ActualizaNumeroSS_CGA_ADSE(_linhaFicheiro._FKPessoal, 3, NUB, UserHelper.LogUtilizadorIP) ' TipoNumero = 3 --> ADSE 
+            ServicoUtilVenc.ActualizaNumeroDescontoFuncionario(_linhaFicheiro._FKPessoal, ServicoUtilVenc.DaIDDescontoADM(), NUB) ' the number of the ADM deduction the lookup took it from
         End If
 
         _linhaFicheiro._NumeroProcesso = CInt(Me.txtProcesso.Text)

@@ -393,8 +393,8 @@ Partial Public Class JADSE
                 Select Case Item.FK_Desconto
                     Case 1, IDADSEF
                         txtNUB.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(InovarServices.GLOBAL_.UtilService.RetiraLetrasDaString(Item.NumBeneficiario), 9, "0")
-                        ' The percentage is stored as a fraction. Example: 3.5 becomes 0.035.
-                        TaxaADSE = InovarServices.GLOBAL_.UtilService.Arredonda(Item.Valor_Percentagem / 100, 5)
+                        ' The percentage (the record's, else the deduction's rate, as the salary takes it) is stored as a fraction. Example: 3.5 becomes 0.035.
+                        TaxaADSE = InovarServices.GLOBAL_.UtilService.Arredonda(ServicoUtilVenc.DaValorDoDescontoFuncionario(DadosFuncionario.PK_Pessoal, Item.FK_Desconto, AnoVencimento, MesVencimento) / 100, 5)
                     Case 2
                         If Trim(Item.NumBeneficiario) = "" Then Continue For
                         txtNCGA.Text = InovarServices.GLOBAL_.UtilService.ColocaValoresParaPreencheString_Esquerda(InovarServices.GLOBAL_.UtilService.RetiraLetrasDaString(Item.NumBeneficiario), 7, "0")

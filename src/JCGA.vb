@@ -158,9 +158,9 @@ Public Class JCGA
     txtQuota.Text = FormatarTexto2CasaDecimais(linhaFicheiro.Quota_Final)
     txtContribuicao.Text = FormatarTexto2CasaDecimais(linhaFicheiro.Contribuicao_Final)
 
-    ' Process and situation code can only be chosen for a new line.
+    ' Process can only be chosen for a new line, situation code for a new line or one without a code (a line built from a salary that has none).
     txtProcesso.Enabled = (linhaFicheiro.PK_FicheiroCGAValor = 0)
-    cmbCodigo.Enabled = (linhaFicheiro.PK_FicheiroCGAValor = 0)
+    cmbCodigo.Enabled = (linhaFicheiro.PK_FicheiroCGAValor = 0 OrElse linhaFicheiro.FK_CodigoSituacao = 0)
 
     If linhaFicheiro.PK_FicheiroCGAValor <> 0 Then VerificaExistemDiferencas()
 

@@ -92,6 +92,26 @@ Public Class Ficheiros3Tests
         Assert.Equal(("Carla ADM", "209604", 20.0, True), (l._NomeBeneficiario, l._AnoMesReporte, l._DescontoFinal, l._RegistoManual))
     End Sub
 
+    ''' <summary>JADM's process + Enter takes the number and rate of the person's ADM deduction (its rate when the record gives none), not the ADSE ones; Gravar saves the amounts it computed and gives the number to the ADM deduction alone.</summary>
+    <Fact>
+    Public Sub ADM_NovaLinhaComNumeroETaxaDoADM()
+        Dim escola = Prepara()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalDescontos WHERE IDFuncionario = 95402; DELETE FROM Pessoal WHERE PK_Pessoal = 95402; DELETE FROM Descontos WHERE PK_Desconto = 9591;" &
+            "INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, Tipo, Taxa) VALUES (9591, 'ADM', 'Assistência na Doença aos Militares', 3, 3.5);" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, NumContribuinte) VALUES (95402, 'Diana ADM', 9402, 'N', '234567899');" &
+            "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95402, 1, '111111111'), (95402, 9591, '222222222')")
+        Dim ma As New MenuADM
+        ma.PopulateForm()
+        Dim j = FicheirosTests.NovaLinha(Of JADM)(ma, "btNovoFicheiroADM", "9402")
+        Dim r = j.Controls.Find("txtRemuneracao111", True).Single()
+        r.Text = "1000" : GizmoxTelasTests.Enter(r)
+        CType(j.Controls.Find("BtGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
+        Dim l = Assert.Single(New ADMService().DaFicheiroADM(escola, Ano, Mes)._FicheiroADMValores)
+        Assert.Equal(("0000222222222", 1000.0, 35.0), (l._NUBBeneficiario, l._RemuneracaoFinal, l._DescontoFinal))
+        ' The number saved goes to the ADM deduction; the ADSE one keeps its own.
+        Assert.Equal("111111111 0000222222222", String.Join(" ", SQL.Q(SQL.BdItem.Pessoal, "SELECT NumBeneficiario FROM PessoalDescontos WHERE IDFuncionario = 95402 ORDER BY FK_Desconto", SQL.EmptyParam).Rows.Cast(Of DataRow)().Select(Function(x) x(0))))
+    End Sub
+
     ''' <summary>MenuADM: a line typed in before the school had a NIF; once the school's NIF is saved, Gerar heads the file with it.</summary>
     <Fact>
     Public Sub ADM_FicheiroComNIFDaEscolaGravadoDepois()

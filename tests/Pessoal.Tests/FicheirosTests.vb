@@ -67,7 +67,7 @@ Public Class FicheirosTests
     End Sub
 
     ''' <summary>A tab's "+" opens its line dialog on a new line; the process typed in and Enter bring the beneficiary.</summary>
-    Private Shared Function NovaLinha(Of J As System.Windows.Forms.Form)(Menu As System.Windows.Forms.Control, Botao As String, Processo As String) As J
+    Friend Shared Function NovaLinha(Of J As System.Windows.Forms.Form)(Menu As System.Windows.Forms.Control, Botao As String, Processo As String) As J
         Clica(Menu, Botao)
         Dim dialogo = System.Windows.Forms.Application.OpenForms.OfType(Of J)().Last()
         Dim caixa = dialogo.Controls.Find("txtProcesso", True).Single()
@@ -235,36 +235,46 @@ Public Class FicheirosTests
         Dim reg = File.ReadAllLines(cqf, System.Text.Encoding.Default)
         Assert.Equal("1209705004321600000001Escola Teste", reg(0).TrimEnd())
         Assert.StartsWith("21234567Ana Ficheiro", reg(1))
+        Assert.Equal("  ", reg(1).Substring(68, 2)) ' the salary gave the line no situation code, and the file claims none
         Assert.Equal("000000200000000000022000000000047500", reg(1).Substring(reg(1).Length - 36))
         Assert.Equal("9000001000000000022000000000000047500", reg(2))
     End Sub
 
-    ''' <summary>MenuCGA: a double-clicked line of the month opens JCGA with the 1st of the pay month as its effective date.</summary>
-    <Fact>
-    Public Sub CGA_LinhaAbreComDataEfeito()
-        Prepara()
+    ''' <summary>MenuCGA of the month with its first line double-clicked: the JCGA it opens.</summary>
+    Private Shared Function AbreLinhaCGA() As JCGA
         Dim mc As New MenuCGA
         mc.PopulateForm()
         Dim grelha = CType(mc.Controls.Find("DGFicheirosCGA", True).Single(), System.Windows.Forms.DataGridView)
         grelha.CurrentCell = grelha.Rows(0).Cells(0)
         DuploClique(grelha, 0)
-        Assert.Equal("01-05-2097", System.Windows.Forms.Application.OpenForms.OfType(Of JCGA)().Last().Controls.Find("txtDataEfeito", True).Single().Text)
-    End Sub
+        Return System.Windows.Forms.Application.OpenForms.OfType(Of JCGA)().Last()
+    End Function
 
-    ''' <summary>MenuCGA "+": a line added by hand (process + Enter, a situation code of the list, date, movement, pay) is saved with its code.</summary>
-    <Fact>
-    Public Sub CGA_LinhaManualGravaComCodigo()
-        Dim escola = Prepara()
+    ''' <summary>MenuCGA "+": a line added by hand for process 9201 (process + Enter, a situation code of the list, date, movement, pay + Enter) and saved; the line as saved.</summary>
+    Private Shared Function LinhaManualCGA(Escola As Integer, Situacao As String, Remuneracao As String) As DTOLinhaFicheiroCGA
         Dim mc As New MenuCGA
         mc.PopulateForm()
         Dim j = NovaLinha(Of JCGA)(mc, "btNovoFicheiroCGA", "9201")
         Dim c = Function(n As String) j.Controls.Find(n, True).Single()
         Dim codigo = CType(c("cmbCodigo"), System.Windows.Forms.ComboBox), movimento = CType(c("cmbMovimento"), System.Windows.Forms.ComboBox)
-        codigo.SelectedIndex = codigo.FindString("61") : movimento.SelectedIndex = 0
+        codigo.SelectedIndex = codigo.FindString(Situacao) : movimento.SelectedIndex = 0
         c("txtDataEfeito").Text = "01-05-2097"
-        c("txtRemuneracao111").Text = "1000" : GizmoxTelasTests.Enter(c("txtRemuneracao111"))
+        c("txtRemuneracao111").Text = Remuneracao : GizmoxTelasTests.Enter(c("txtRemuneracao111"))
         Clica(j, "BtGravar")
-        Dim l = New UtilVencimentosCGAService().DaFicheiroCGA(escola, Ano, Mes, False, "admin", False).FicheiroCGA_Valores.Single(Function(x) x.Registo_Manual)
+        Return New UtilVencimentosCGAService().DaFicheiroCGA(Escola, Ano, Mes, False, "admin", False).FicheiroCGA_Valores.Single(Function(x) x.Registo_Manual)
+    End Function
+
+    ''' <summary>MenuCGA: a double-clicked line of the month opens JCGA with the 1st of the pay month as its effective date.</summary>
+    <Fact>
+    Public Sub CGA_LinhaAbreComDataEfeito()
+        Prepara()
+        Assert.Equal("01-05-2097", AbreLinhaCGA().Controls.Find("txtDataEfeito", True).Single().Text)
+    End Sub
+
+    ''' <summary>MenuCGA "+": a line added by hand is saved with its code (61: no quota).</summary>
+    <Fact>
+    Public Sub CGA_LinhaManualGravaComCodigo()
+        Dim l = LinhaManualCGA(Prepara(), "61", "1000")
         Assert.Equal("61 1234567 1000 0", String.Join(" ", l.Codigo_Situacao, l.Numero_CGA, l.Remuneracao_Final, l.Quota_Final))
     End Sub
 
@@ -274,14 +284,33 @@ Public Class FicheirosTests
         Dim escola = Prepara()
         Dim aux As New AuxiliosService
         aux.CreateCodigosCGA25(aux.GetVencimentosParaCodigosCGA25(escola, Ano, Mes), Ano, Mes, "admin")
-        Dim mc As New MenuCGA
-        mc.PopulateForm()
-        Dim grelha = CType(mc.Controls.Find("DGFicheirosCGA", True).Single(), System.Windows.Forms.DataGridView)
-        grelha.CurrentCell = grelha.Rows(0).Cells(0)
-        DuploClique(grelha, 0)
-        Clica(System.Windows.Forms.Application.OpenForms.OfType(Of JCGA)().Last(), "BtGravar")
+        Clica(AbreLinhaCGA(), "BtGravar")
         Dim l = New UtilVencimentosCGAService().DaFicheiroCGA(escola, Ano, Mes, False, "admin", False).FicheiroCGA_Valores.Single()
         Assert.Equal("25 True", l.Codigo_Situacao & " " & l._AlteracaoManual)
+    End Sub
+
+    ''' <summary>A line built from a salary without a CGA code opens with the code list enabled, and JCGA saves it with the code chosen.</summary>
+    <Fact>
+    Public Sub CGA_LinhaDoVencimentoSemCodigoGravaComCodigo()
+        Dim escola = Prepara()
+        Dim j = AbreLinhaCGA()
+        Dim codigo = CType(j.Controls.Find("cmbCodigo", True).Single(), System.Windows.Forms.ComboBox)
+        Assert.True(codigo.Enabled)
+        codigo.SelectedIndex = codigo.FindString("25")
+        Clica(j, "BtGravar")
+        Assert.Equal("25", New UtilVencimentosCGAService().DaFicheiroCGA(escola, Ano, Mes, False, "admin", False).FicheiroCGA_Valores.Single().Codigo_Situacao)
+    End Sub
+
+    ''' <summary>JCGA's quota and JADSE's discount on a pay typed in take the deduction's rate (Descontos.Taxa, as the salary does) when the person's deduction has no percentage.</summary>
+    <Fact>
+    Public Sub Linhas_TaxaDoDescontoQuandoORegistoNaoTem()
+        Assert.Equal(202.07, LinhaManualCGA(Prepara(), "25", "1837").Quota_Final)
+        Dim ma As New MenuADSE
+        ma.PopulateForm()
+        Dim j = NovaLinha(Of JADSE)(ma, "btNovoFicheiroADSE", "9202")
+        Dim r = j.Controls.Find("txtRemuneracao111", True).Single()
+        r.Text = "1000" : GizmoxTelasTests.Enter(r)
+        Assert.Equal(35.0, CDbl(j.Controls.Find("txtDesconto", True).Single().Text))
     End Sub
 
     ''' <summary>MenuINSS: the month's lines from the saved salaries' INSS deductions, and Gerar writes NISS+MM+AAAA.txt (UTF-8) with the worker's pay.</summary>

@@ -28,7 +28,7 @@ Namespace Global.InovarServices.Pessoal
                 End If
                 Dim efeito = If(IsDate(L.Data_Efeito), CDate(L.Data_Efeito).ToString("yyyyMMdd"), "")
                 sb.Append("2").Append(Fixo(CStr(CLng(L.Numero_CGA)), 7, "0"c, True)).Append(Fixo(GLOBAL_.UtilService.TiraAcentos(L.Nome_Beneficiario), 60, " "c, False)) _
-                  .Append(Fixo(L.Codigo_Situacao, 2, "0"c, True)).Append(Fixo(L.Codigo_Movimento, 2, "0"c, True)).Append(Fixo(efeito, 8, " "c, False)).Append(Fixo(CStr(L.Numero_Dias), 2, "0"c, True)) _
+                  .Append(Fixo(L.Codigo_Situacao, 2, " "c, True)).Append(Fixo(L.Codigo_Movimento, 2, "0"c, True)).Append(Fixo(efeito, 8, " "c, False)).Append(Fixo(CStr(L.Numero_Dias), 2, "0"c, True)) _
                   .Append(Fixo(CStr(C(r)), 12, "0"c, True)).Append(Fixo(CStr(C(q)), 12, "0"c, True)).Append(Fixo(CStr(C(ct)), 12, "0"c, True)).Append(vbCrLf)
                 n += 1 : tq += C(q) : tc += C(ct)
             Next

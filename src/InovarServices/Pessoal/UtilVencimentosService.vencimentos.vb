@@ -91,12 +91,23 @@ Namespace Global.InovarServices.Pessoal
                 .Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
         End Function
 
-        ''' <summary>The value or percentage the person's record gives for a deduction still in force in the month; 0 when it gives none.</summary>
+        ''' <summary>The value or percentage the person's record gives for a deduction still in force in the month, else the deduction's own rate (Descontos.Taxa, as the salary takes it); 0 when the record has no such deduction.</summary>
         Public Function DaValorDoDescontoFuncionario(FK_Pessoal As Integer, FK_Desconto As Integer, Ano As Integer, Mes As Integer) As Double
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT Valor_Percentagem FROM PessoalDescontos WHERE IDFuncionario = @pessoa AND FK_Desconto = @desc AND (Data_Limite IS NULL OR Data_Limite >= @inicio) ORDER BY Pk_PessoalDescontos LIMIT 1",
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(NULLIF(pd.Valor_Percentagem, 0), d.Taxa) FROM PessoalDescontos pd LEFT JOIN Descontos d ON d.PK_Desconto = pd.FK_Desconto WHERE pd.IDFuncionario = @pessoa AND pd.FK_Desconto = @desc AND (pd.Data_Limite IS NULL OR pd.Data_Limite >= @inicio) ORDER BY pd.Pk_PessoalDescontos LIMIT 1",
                            SQL.Parameter("pessoa", FK_Pessoal), SQL.Parameter("desc", FK_Desconto), SQL.Parameter("inicio", New Date(Ano, GetMesNormalDoMesAdicional(Mes), 1)))
             Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
         End Function
+
+        ''' <summary>The key of the ADM deduction (Descontos.Desconto ADM, as PE101 relates it); 0 when the table has none.</summary>
+        Public Function DaIDDescontoADM() As Integer
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Desconto FROM Descontos WHERE Desconto = @d ORDER BY PK_Desconto LIMIT 1", SQL.Parameter("d", "ADM"))
+            Return If(dt.Rows.Count = 0, 0, CInt(dt.Rows(0)(0)))
+        End Function
+
+        ''' <summary>Gives the person's deduction (FK_Desconto) its beneficiary number; none when the person has no such deduction.</summary>
+        Public Sub ActualizaNumeroDescontoFuncionario(FK_Pessoal As Integer, FK_Desconto As Integer, Numero As String)
+            SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalDescontos SET NumBeneficiario = @n WHERE IDFuncionario = @p AND FK_Desconto = @d", SQL.Parameter("n", Numero), SQL.Parameter("p", FK_Pessoal), SQL.Parameter("d", FK_Desconto))
+        End Sub
 
         ''' <summary>Every deduction of the Descontos table as a deduction line of value 0.</summary>
         Public Function DaListaTodosDescontos(EscolaMultiMoeda As Boolean) As List(Of DTOVencimentoDesconto)
