@@ -4976,8 +4976,16 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' the request ends: the control that raised the event (a radio button in its mouse-down) goes on with a live form.
         ''' </summary>
         Public Shadows Sub Close()
-            If SWF.Application.MessageLoop AndAlso IsHandleCreated Then BeginInvoke(New SWF.MethodInvoker(AddressOf CloseNow)) Else CloseNow()
+            If EmLaco() AndAlso IsHandleCreated Then BeginInvoke(New SWF.MethodInvoker(AddressOf CloseNow)) Else CloseNow()
         End Sub
+
+        ''' <summary>Whether the program's message loop runs: Mono's Application.MessageLoop turns False when any modal loop
+        ''' (a file dialog) ends, but the thread keeps the program's application context until Application.Run ends.</summary>
+        Private Shared Function EmLaco() As Boolean
+            Dim t = GetType(SWF.Application).GetNestedType("MWFThread", Reflection.BindingFlags.NonPublic)
+            Dim atual = t.GetProperty("Current", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(Nothing)
+            Return t.GetProperty("Context", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(atual) IsNot Nothing
+        End Function
 
         ''' <summary>Closes the form (which disposes it); a form it shows (a message) stays until read, over this form's owner.</summary>
         Private Sub CloseNow()
@@ -5015,7 +5023,7 @@ Namespace Global.Gizmox.WebGUI.Forms
                 _dialogOwner.Enabled = False
                 Show(_dialogOwner)
             End If
-            _justShown = SWF.Application.MessageLoop
+            _justShown = EmLaco()
             If _justShown Then BeginInvoke(New SWF.MethodInvoker(Sub() _justShown = False))
             Return SWF.DialogResult.None
         End Function
@@ -5045,7 +5053,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' disposes right after showing it (Using ... ShowDialog) stays until closed; one that disposes itself closes.
         ''' </summary>
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing AndAlso Visible AndAlso Not _closed AndAlso SWF.Application.MessageLoop Then
+            If disposing AndAlso Visible AndAlso Not _closed AndAlso EmLaco() Then
                 If Not _justShown Then Close()
                 Return
             End If

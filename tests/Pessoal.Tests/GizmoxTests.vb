@@ -150,6 +150,8 @@ Public Class GizmoxTests
         End Try
     End Sub
 
+    ''' <summary>The news, which the code disposes as it shows them, stay until closed, also after an upload (the system's file
+    ''' dialog, a modal loop, which ends Mono's Application.MessageLoop; issue 35).</summary>
     <Fact>
     Public Sub Noticias_AJanelaQueOCodigoDescartaAoMostrarFicaAteSeFechar()
         Dim pasta = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Noticias")
@@ -161,6 +163,8 @@ Public Class GizmoxTests
         Dim noticias As Form = Nothing
         Try
             NoPrograma(janela,
+                Sub() Call New Gizmox.WebGUI.Forms.OpenFileDialog().ShowDialog(),
+                Sub() CType(Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "DialogForm").CancelButton, Button).PerformClick(),
                 Sub() Carrega(InicioTests.Campo(Of Control)(barra, "btnNotificacoes")),
                 Sub()
                     noticias = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text.StartsWith("Notícias"))
