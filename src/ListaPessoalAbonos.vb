@@ -310,10 +310,14 @@ Public Class ListaPessoalAbonos
         End If
         Dim Auto As JVencimentoAutomatico = New JVencimentoAutomatico
         ' The list is refilled after automatic processing so the colours reflect the new state, and the
-        ' salary open beside it is shown again as the processing left it.
+        ' salary open beside it is shown again as the processing left it, its row current (refilling makes the first row current).
         AddHandler Auto.Processou, AddressOf FillDGListaPessoal
         Dim Aberto As Integer = If(DGListaPessoal.CurrentRow Is Nothing, 0, CType(DGListaPessoal.CurrentRow.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal)
-        If Aberto <> 0 Then AddHandler Auto.Processou, Sub() RaiseEvent PessoalSelecionadoChanged(Aberto)
+        If Aberto <> 0 Then AddHandler Auto.Processou, Sub()
+                                                           Dim Linha = DGListaPessoal.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = Aberto)
+                                                           If Linha IsNot Nothing Then DGListaPessoal.CurrentCell = Linha.Cells(1)
+                                                           RaiseEvent PessoalSelecionadoChanged(Aberto)
+                                                       End Sub
         Auto.PopulateForm()
         Auto.ShowDialog()
     End Sub

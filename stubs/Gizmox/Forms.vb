@@ -4974,9 +4974,21 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>
         ''' In the running program the form closes once the event that asks for it is handled, as WebGUI closes it when
         ''' the request ends: the control that raised the event (a radio button in its mouse-down) goes on with a live form.
+        ''' For the program the form is closed at once: its owner takes input again (unless a message over the form stays),
+        ''' and the closing runs in the event's session once the program's loop is idle (not in a DoEvents of the event).
         ''' </summary>
         Public Shadows Sub Close()
-            If EmLaco() AndAlso IsHandleCreated Then BeginInvoke(New SWF.MethodInvoker(AddressOf CloseNow)) Else CloseNow()
+            If Not EmLaco() OrElse Not IsHandleCreated Then CloseNow() : Return
+            If Enabled AndAlso _dialogOwner IsNot Nothing Then _dialogOwner.Enabled = True
+            Dim sessao = System.Web.HttpContext.Current
+            Dim fecha As EventHandler = Nothing
+            fecha = Sub()
+                        RemoveHandler SWF.Application.Idle, fecha
+                        If IsDisposed Then Return
+                        System.Web.HttpContext.Current = sessao
+                        CloseNow()
+                    End Sub
+            AddHandler SWF.Application.Idle, fecha
         End Sub
 
         ''' <summary>Whether the program's message loop runs: Mono's Application.MessageLoop turns False when any modal loop
@@ -4994,6 +5006,7 @@ Namespace Global.Gizmox.WebGUI.Forms
             For Each f In shown
                 f.Owner = _dialogOwner : f._dialogOwner = _dialogOwner
             Next
+            If shown.Any() AndAlso _dialogOwner IsNot Nothing Then _dialogOwner.Enabled = False
             If shown.Any() Then _dialogOwner = Nothing : Enabled = True
             MyBase.Close()
             shown.ForEach(Sub(f) f.RecreateHandle())

@@ -178,6 +178,8 @@ Public Class GizmoxTests
         End Try
     End Sub
 
+    ''' <summary>The choosers that close themselves in an option's CheckedChanged (PE001's, and PE033's while its progress window
+    ''' handles events) end the click without an error.</summary>
     <Fact>
     Public Sub PE01_OEscolhedorQueSeFechaNoBotaoDeOpcaoEscreveOPdfEOProgramaContinua()
         Entrar()
@@ -185,17 +187,81 @@ Public Class GizmoxTests
         InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc) VALUES (@n, 'S', 900)", InovarMais.Core.SQL.Parameter("n", nome))
         Dim pdf = IO.Path.Combine(IO.Path.GetFullPath(Global.System.Configuration.ConfigurationManager.AppSettings("PastaDownloads")), "PE001.pdf")
         If IO.File.Exists(pdf) Then IO.File.Delete(pdf)
-        Dim escolha As EscolherDadosP001 = Nothing
+        ReportingHelper.Reporting_Bancos_AnoSeleccionado = 2033 : ReportingHelper.Reporting_Bancos_MesSeleccionado = 2
+        Dim escolha As Form = Nothing
+        Dim escolhe As Action(Of Control, String) = Sub(relatorio, opcao)
+                                                        InicioTests.Campo(Of Button)(relatorio, "cmdReport").PerformClick()
+                                                        escolha = Application.OpenForms.Cast(Of Form)().Last()
+                                                        Carrega(InicioTests.Campo(Of Control)(escolha, opcao))
+                                                    End Sub
+        Dim semErro As Action = Sub()
+                                    Assert.True(escolha.IsDisposed)
+                                    Assert.Empty(Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.TituloMensagem = "Erro"))
+                                End Sub
         NoPrograma(New Form With {.Size = New Drawing.Size(800, 600)},
+            Sub() escolhe(New PE01, "rbtPDF"),
             Sub()
-                InicioTests.Campo(Of Button)(New PE01, "cmdReport").PerformClick()
-                escolha = Application.OpenForms.OfType(Of EscolherDadosP001)().Last()
-                Carrega(InicioTests.Campo(Of Control)(escolha, "rbtPDF"))
+                semErro()
+                Assert.Contains(nome.Replace(" ", ""), String.Join("", UglyToad.PdfPig.PdfDocument.Open(pdf).GetPages().Select(Function(p) p.Text)).Replace(" ", ""))
+            End Sub,
+            Sub() escolhe(New PE33, "rbtTodas"), ' closes itself while the report's progress window handles events (issue 35)
+            semErro)
+    End Sub
+
+    ''' <summary>Issue 35: the "?" list of the staff report bar prints the report chosen (PE006) through its button, which the list
+    ''' clicks once it has closed itself.</summary>
+    <Fact>
+    Public Sub ListaRelatorios_ImprimeOEscolhido()
+        Entrar()
+        Dim nome = "Rui " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        ReportingHelper.Reporting_PK_Pessoal_ListaPessoal = CInt(InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc) VALUES (@n, 'N', 901); SELECT LAST_INSERT_ID()", InovarMais.Core.SQL.Parameter("n", nome)).Rows(0)(0))
+        Dim pdf = IO.Path.Combine(IO.Path.GetFullPath(Global.System.Configuration.ConfigurationManager.AppSettings("PastaDownloads")), "PE006.pdf")
+        If IO.File.Exists(pdf) Then IO.File.Delete(pdf)
+        Dim barra As New BarraImpressoesIdentificacao With {.Dock = DockStyle.Top}
+        Dim janela As New Form With {.Size = New Drawing.Size(1200, 600)}
+        janela.Controls.Add(barra)
+        NoPrograma(janela,
+            Sub() Carrega(InicioTests.Campo(Of Control)(barra, "btListagemReports")),
+            Sub()
+                Dim lista = Application.OpenForms.OfType(Of ListaRelatorios)().Single()
+                Dim grelha = InicioTests.Campo(Of DataGridView)(lista, "DGRelatorios")
+                grelha.CurrentCell = grelha.Rows.Cast(Of DataGridViewRow)().Single(Function(r) "PE006".Equals(r.Cells(0).Value)).Cells(0)
+                Carrega(InicioTests.Campo(Of Control)(lista, "BtImprimir"))
+            End Sub,
+            Sub() Assert.Contains(nome.Replace(" ", ""), String.Join("", UglyToad.PdfPig.PdfDocument.Open(pdf).GetPages().Select(Function(p) p.Text)).Replace(" ", "")))
+    End Sub
+
+    ''' <summary>Issue 35: Vencimentos » Abonos » Processamento automático, closed after a run: its closing handler refills the salary
+    ''' list in the user's session and the person open stays current.</summary>
+    <Fact>
+    Public Sub JVencimentoAutomatico_FechadoDepoisDeCorrerRepoeALista()
+        Const P As Integer = 95211
+        VencimentosTests.Entra(P)
+        Dim mv As New MenuVencimentos
+        Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
+        janela.Controls.Add(mv)
+        Dim lista As DataGridView = Nothing, auto As JVencimentoAutomatico = Nothing
+        Dim linha = Function(g As DataGridView) g.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = P)
+        NoPrograma(janela,
+            Sub()
+                mv.PopulateForm()
+                Dim separadores = CType(mv.Controls.Find("TabVencimentos", True).Single(), TabControl)
+                separadores.SelectedTab = CType(separadores.Controls.Find("tabAbonos", False).Single(), TabPage)
+                lista = CType(mv.Controls.Find("DGListaPessoal", True).First(), DataGridView)
+                lista.CurrentCell = linha(lista).Cells(1)
+                Carrega(mv.Controls.Find("btnVencAutomaticos", True).First())
             End Sub,
             Sub()
-                Assert.True(escolha.IsDisposed)
+                auto = Application.OpenForms.OfType(Of JVencimentoAutomatico)().Single()
+                linha(InicioTests.Campo(Of DataGridView)(auto, "DGListaProfessores")).Cells(3).Value = True
+                InicioTests.Campo(Of Button)(auto, "btProcessar").PerformClick()
+                InicioTests.Campo(Of Button)(Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Single(), "btSim").PerformClick()
+            End Sub,
+            Sub() Carrega(auto.Controls(0), Keys.Escape),
+            Sub()
+                Assert.True(auto.IsDisposed)
                 Assert.Empty(Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.TituloMensagem = "Erro"))
-                Assert.Contains(nome.Replace(" ", ""), String.Join("", UglyToad.PdfPig.PdfDocument.Open(pdf).GetPages().Select(Function(p) p.Text)).Replace(" ", ""))
+                Assert.Equal(P, CType(lista.CurrentRow.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal)
             End Sub)
     End Sub
 
