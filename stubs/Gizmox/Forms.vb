@@ -5024,6 +5024,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Function
 
         Public Shadows Function ShowDialog(owner As SWF.IWin32Window) As SWF.DialogResult
+            If Visible AndAlso _dialogOwner IsNot Nothing Then Return SWF.DialogResult.None ' shown already: it keeps its owner
             _dialogOwner = TryCast(owner, SWF.Form)
             If _dialogOwner Is Me OrElse (_dialogOwner IsNot Nothing AndAlso Not _dialogOwner.Visible) Then _dialogOwner = Nothing
             If _dialogOwner Is Nothing Then
@@ -5033,8 +5034,8 @@ Namespace Global.Gizmox.WebGUI.Forms
                     StartPosition = SWF.FormStartPosition.Manual
                     Location = New Drawing.Point(_dialogOwner.Left + (_dialogOwner.Width - Width) \ 2, _dialogOwner.Top + (_dialogOwner.Height - Height) \ 2)
                 End If
-                _dialogOwner.Enabled = False
                 Show(_dialogOwner)
+                _dialogOwner.Enabled = False
             End If
             _justShown = EmLaco()
             If _justShown Then BeginInvoke(New SWF.MethodInvoker(Sub() _justShown = False))

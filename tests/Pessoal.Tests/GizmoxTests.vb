@@ -265,6 +265,25 @@ Public Class GizmoxTests
             End Sub)
     End Sub
 
+    ''' <summary>Issue 35: the header's Dashboard shows the dashboard that Inicial shows twice; Minimizar closes it and the main window
+    ''' takes input again.</summary>
+    <Fact>
+    Public Sub Dashboard_MinimizarDevolveAJanela()
+        Entrar()
+        Call New Inicial.FirstLogOn().SaveDate(Date.Today) ' shown today already: it opens only from the header
+        Dim inicial As New Inicial
+        Dim dash As Form = Nothing
+        NoPrograma(inicial,
+            Sub() Application.OpenForms.OfType(Of MyOKMessageBox)().ToList().ForEach(Sub(m) m.Close()),
+            Sub() Carrega(InicioTests.Campo(Of Control)(InicioTests.Campo(Of Control)(inicial, "_barraCabecalho"), "btnDashboard")),
+            Sub()
+                dash = Application.OpenForms.OfType(Of PessoalDashboard.JShowDash)().Single()
+                Assert.Same(inicial, dash.Owner)
+                Carrega(dash.Controls.Find("btnMinimizar", False).Single())
+            End Sub,
+            Sub() Assert.True(dash.IsDisposed AndAlso inicial.Enabled))
+    End Sub
+
     <Fact>
     Public Sub JAbonoFalhasV_UmErroNoEventoEMostradoEOProgramaContinua()
         Entrar()
