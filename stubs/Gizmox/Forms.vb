@@ -5032,7 +5032,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             Else
                 If StartPosition = SWF.FormStartPosition.CenterParent Then
                     StartPosition = SWF.FormStartPosition.Manual
-                    Location = New Drawing.Point(_dialogOwner.Left + (_dialogOwner.Width - Width) \ 2, _dialogOwner.Top + (_dialogOwner.Height - Height) \ 2)
+                    Dim ecra = SWF.Screen.FromControl(_dialogOwner).WorkingArea ' centred on the owner, within the screen
+                    Location = New Drawing.Point(Math.Max(ecra.Left, Math.Min(_dialogOwner.Left + (_dialogOwner.Width - Width) \ 2, ecra.Right - Width)),
+                                                 Math.Max(ecra.Top, Math.Min(_dialogOwner.Top + (_dialogOwner.Height - Height) \ 2, ecra.Bottom - Height)))
                 End If
                 Show(_dialogOwner)
                 _dialogOwner.Enabled = False

@@ -334,4 +334,18 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 35: "Autorizar todas as faltas" (640×420), centred on the small JAutorizacaoNaoDocente near the screen's corner,
+    ''' stays whole on the screen with its "Autorizo" choice.</summary>
+    <Fact>
+    Public Sub JAutorizarFaltasGenerico_CentradoNumDialogoPequenoFicaNoEcra()
+        Using autorizacao As New JAutorizacaoNaoDocente With {.StartPosition = SWF.FormStartPosition.Manual, .Location = New Drawing.Point(22, 22)}
+            autorizacao.Show()
+            Dim todas As New JAutorizarFaltasGenerico
+            todas.PopulateForm(1, "Pessoa", False, Nothing, New List(Of FaltaNaoDocente), 0)
+            todas.ShowDialog(autorizacao)
+            Assert.True(SWF.Screen.FromControl(todas).WorkingArea.Contains(todas.Bounds))
+            todas.Close()
+        End Using
+    End Sub
+
 End Class
