@@ -4974,10 +4974,30 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>
         ''' In the running program the form closes once the event that asks for it is handled, as WebGUI closes it when
         ''' the request ends: the control that raised the event (a radio button in its mouse-down) goes on with a live form.
+        ''' For the program the form is closed at once: its owner takes input again (unless a message over the form stays),
+        ''' and the closing runs in the event's session once the program's loop is idle (not in a DoEvents of the event).
         ''' </summary>
         Public Shadows Sub Close()
-            If SWF.Application.MessageLoop AndAlso IsHandleCreated Then BeginInvoke(New SWF.MethodInvoker(AddressOf CloseNow)) Else CloseNow()
+            If Not EmLaco() OrElse Not IsHandleCreated Then CloseNow() : Return
+            If Enabled AndAlso _dialogOwner IsNot Nothing Then _dialogOwner.Enabled = True
+            Dim sessao = System.Web.HttpContext.Current
+            Dim fecha As EventHandler = Nothing
+            fecha = Sub()
+                        RemoveHandler SWF.Application.Idle, fecha
+                        If IsDisposed Then Return
+                        System.Web.HttpContext.Current = sessao
+                        CloseNow()
+                    End Sub
+            AddHandler SWF.Application.Idle, fecha
         End Sub
+
+        ''' <summary>Whether the program's message loop runs: Mono's Application.MessageLoop turns False when any modal loop
+        ''' (a file dialog) ends, but the thread keeps the program's application context until Application.Run ends.</summary>
+        Private Shared Function EmLaco() As Boolean
+            Dim t = GetType(SWF.Application).GetNestedType("MWFThread", Reflection.BindingFlags.NonPublic)
+            Dim atual = t.GetProperty("Current", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(Nothing)
+            Return t.GetProperty("Context", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(atual) IsNot Nothing
+        End Function
 
         ''' <summary>Closes the form (which disposes it); a form it shows (a message) stays until read, over this form's owner.</summary>
         Private Sub CloseNow()
@@ -4986,6 +5006,7 @@ Namespace Global.Gizmox.WebGUI.Forms
             For Each f In shown
                 f.Owner = _dialogOwner : f._dialogOwner = _dialogOwner
             Next
+            If shown.Any() AndAlso _dialogOwner IsNot Nothing Then _dialogOwner.Enabled = False
             If shown.Any() Then _dialogOwner = Nothing : Enabled = True
             MyBase.Close()
             shown.ForEach(Sub(f) f.RecreateHandle())
@@ -5003,6 +5024,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Function
 
         Public Shadows Function ShowDialog(owner As SWF.IWin32Window) As SWF.DialogResult
+            If Visible AndAlso _dialogOwner IsNot Nothing Then Return SWF.DialogResult.None ' shown already: it keeps its owner
             _dialogOwner = TryCast(owner, SWF.Form)
             If _dialogOwner Is Me OrElse (_dialogOwner IsNot Nothing AndAlso Not _dialogOwner.Visible) Then _dialogOwner = Nothing
             If _dialogOwner Is Nothing Then
@@ -5010,12 +5032,14 @@ Namespace Global.Gizmox.WebGUI.Forms
             Else
                 If StartPosition = SWF.FormStartPosition.CenterParent Then
                     StartPosition = SWF.FormStartPosition.Manual
-                    Location = New Drawing.Point(_dialogOwner.Left + (_dialogOwner.Width - Width) \ 2, _dialogOwner.Top + (_dialogOwner.Height - Height) \ 2)
+                    Dim ecra = SWF.Screen.FromControl(_dialogOwner).WorkingArea ' centred on the owner, within the screen
+                    Location = New Drawing.Point(Math.Max(ecra.Left, Math.Min(_dialogOwner.Left + (_dialogOwner.Width - Width) \ 2, ecra.Right - Width)),
+                                                 Math.Max(ecra.Top, Math.Min(_dialogOwner.Top + (_dialogOwner.Height - Height) \ 2, ecra.Bottom - Height)))
                 End If
-                _dialogOwner.Enabled = False
                 Show(_dialogOwner)
+                _dialogOwner.Enabled = False
             End If
-            _justShown = SWF.Application.MessageLoop
+            _justShown = EmLaco()
             If _justShown Then BeginInvoke(New SWF.MethodInvoker(Sub() _justShown = False))
             Return SWF.DialogResult.None
         End Function
@@ -5045,7 +5069,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' disposes right after showing it (Using ... ShowDialog) stays until closed; one that disposes itself closes.
         ''' </summary>
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing AndAlso Visible AndAlso Not _closed AndAlso SWF.Application.MessageLoop Then
+            If disposing AndAlso Visible AndAlso Not _closed AndAlso EmLaco() Then
                 If Not _justShown Then Close()
                 Return
             End If
