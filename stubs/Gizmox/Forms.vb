@@ -3849,6 +3849,17 @@ Namespace Global.Gizmox.WebGUI.Forms
             Padding = New SWF.Padding(0, -4, 0, -4)
         End Sub
 
+        ''' <summary>Shows its whole text as the browser does (TextFit), also when its parent takes its designed size.</summary>
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            TextFit.Widen(Me)
+        End Sub
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If Parent IsNot Nothing Then AddHandler Parent.Resize, Sub() TextFit.Widen(Me)
+        End Sub
+
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function

@@ -356,13 +356,22 @@ Namespace Global.Gizmox.WebGUI.Forms
     End Module
 
     ''' <summary>
-    ''' A radio button's or check box's text as the browser shows it: whole, in the page's font (Tahoma). Mono draws a wider font
-    ''' and wraps what no longer fits onto a line the box hides, so the box widens to its text as Mono's own auto size measures it
-    ''' (the text, 4 px around it and the 15 px glyph).
+    ''' A button's, radio button's or check box's text as the browser shows it: whole, in the page's font (Tahoma). Mono draws a wider
+    ''' font and wraps what no longer fits onto a line the box hides, so the box widens to its text as Mono draws it (a radio button's
+    ''' or check box's text as Mono's own auto size measures it, with 4 px around it and the 15 px glyph; a button's text and 2 px). A
+    ''' button widens where that takes no room from its neighbours: as the whole of a parent too narrow for it (a report bar's 40 px
+    ''' PE001 user control), which widens with it and which a flow panel then places as before.
     ''' </summary>
     Friend Module TextFit
         Public Sub Widen(box As SWF.ButtonBase)
-            If box.Text.Length > 0 Then box.Width = Math.Max(box.Width, SWF.TextRenderer.MeasureText(box.Text, box.Font).Width + 19 + box.Padding.Horizontal)
+            If box.Text.Length = 0 Then Return
+            Dim room = SWF.TextRenderer.MeasureText(box.Text, box.Font).Width + If(TypeOf box Is SWF.Button, 2, 19) + box.Padding.Horizontal
+            If Not TypeOf box Is SWF.Button Then
+                box.Width = Math.Max(box.Width, room)
+            ElseIf box.Parent IsNot Nothing AndAlso box.Left <= 0 AndAlso box.Parent.Width < room AndAlso box.Right >= box.Parent.Width Then
+                box.Width = room
+                box.Parent.MinimumSize = New Size(room, box.Parent.MinimumSize.Height)
+            End If
         End Sub
     End Module
 

@@ -334,4 +334,36 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 35, item 4: Pessoal, a person chosen: each report button of the bar (PE001, PE002, ...) shows its whole code in
+    ''' Mono's wider font, and the bar's buttons stand side by side in its rows without covering one another.</summary>
+    <Fact>
+    Public Sub BarraImpressoesIdentificacao_BotoesMostramOCodigoInteiro()
+        Dim id = PessoalTelasTests.NovaFicha("Teste Barra " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "")
+        Try
+            Dim menu = PessoalTelasTests.AbreMenuPessoal()
+            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim barra = menu.Controls.OfType(Of SplitContainer)().Single().Panel2.Controls.OfType(Of BarraImpressoesIdentificacao)().Single().Controls.OfType(Of FlowLayoutPanel)().Single()
+            Dim relatorios = barra.Controls.Cast(Of SWF.Control)().Where(Function(r) r.Visible).ToList()
+            Assert.All(relatorios, Sub(r) Assert.DoesNotContain(relatorios, Function(o) o IsNot r AndAlso o.Bounds.IntersectsWith(r.Bounds)))
+            ' The code's pixels (those unlike the button's background) at the button's width, then with all the room it could want.
+            Dim codigo = Function(botao As SWF.Control) As Integer
+                             Using imagem As New Drawing.Bitmap(botao.Width, botao.Height)
+                                 botao.DrawToBitmap(imagem, New Drawing.Rectangle(0, 0, botao.Width, botao.Height))
+                                 Dim fundo = imagem.GetPixel(3, 3)
+                                 Return Enumerable.Range(3, botao.Width - 6).Sum(Function(x) Enumerable.Range(3, botao.Height - 6).Count(
+                                     Function(y) Math.Abs(CInt(imagem.GetPixel(x, y).G) - fundo.G) + Math.Abs(CInt(imagem.GetPixel(x, y).R) - fundo.R) > 100))
+                             End Using
+                         End Function
+            For Each botao In relatorios.Select(Function(r) r.Controls.OfType(Of SWF.Button)().Single())
+                Dim mostrado = codigo(botao)
+                botao.Dock = SWF.DockStyle.None
+                botao.Width = 600
+                Assert.Equal(codigo(botao), mostrado)
+            Next
+            menu.FindForm().Close()
+        Finally
+            PessoalTelasTests.Apaga(id)
+        End Try
+    End Sub
+
 End Class
