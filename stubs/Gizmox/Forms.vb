@@ -808,6 +808,12 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        ''' <summary>Shows its radio buttons and check boxes whole (TextFit).</summary>
+        Protected Overrides Sub OnLayout(e As SWF.LayoutEventArgs)
+            TextFit.Fit(Me)
+            MyBase.OnLayout(e)
+        End Sub
+
         Private _borderStyle As BorderStyle
         Private _borderColor As BorderColor
         Private _borderWidth As BorderWidth

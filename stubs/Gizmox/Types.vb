@@ -373,6 +373,27 @@ Namespace Global.Gizmox.WebGUI.Forms
                 box.Parent.MinimumSize = New Size(room, box.Parent.MinimumSize.Height)
             End If
         End Sub
+
+        ''' <summary>
+        ''' The radio buttons and check boxes of a flow panel, whole within it as the browser shows them: one higher than the panel (the
+        ''' 24 px options of the absence dialogs' 18 px panels) takes the panel's inner height from its top, with no margin above or
+        ''' below it, and a row that does not wrap takes what it runs past the panel from the spaces left before its options.
+        ''' </summary>
+        Public Sub Fit(panel As SWF.FlowLayoutPanel)
+            If panel.AutoSize Then Return
+            Dim boxes = panel.Controls.OfType(Of SWF.ButtonBase)().Where(Function(b) Not TypeOf b Is SWF.Button).ToList()
+            For Each box In boxes.Where(Function(b) b.Height + b.Margin.Vertical > panel.ClientSize.Height AndAlso panel.ClientSize.Height >= SWF.TextRenderer.MeasureText(b.Text, b.Font).Height)
+                box.Margin = New SWF.Padding(box.Margin.Left, 0, box.Margin.Right, 0)
+                box.Anchor = SWF.AnchorStyles.Top Or SWF.AnchorStyles.Left
+                box.Height = panel.ClientSize.Height
+            Next
+            Dim spaced = boxes.Where(Function(b) b.Margin.Left > 3).ToList()
+            Dim over = panel.Controls.Cast(Of SWF.Control)().Where(AddressOf Visibility.Own).Sum(Function(c) c.Width + c.Margin.Horizontal) - panel.ClientSize.Width
+            If panel.WrapContents OrElse panel.FlowDirection <> SWF.FlowDirection.LeftToRight OrElse over <= 0 OrElse spaced.Count = 0 Then Return
+            For Each box In spaced
+                box.Margin = New SWF.Padding(Math.Max(3, box.Margin.Left - (over + spaced.Count - 1) \ spaced.Count), box.Margin.Top, box.Margin.Right, box.Margin.Bottom)
+            Next
+        End Sub
     End Module
 
 End Namespace

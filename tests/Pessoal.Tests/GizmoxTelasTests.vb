@@ -366,4 +366,19 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 35, item 8: AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente) and DESPACHAR FALTA (JDespachoDocente): the 24 px options
+    ''' in their 18 px panels show whole within them, not cut to half their height (nor Rectificar at the panel's end).</summary>
+    <Fact>
+    Public Sub JAutorizacaoEDespacho_OpcoesInteirasNoPainel()
+        Sessao()
+        For Each dialogo As SWF.Form In {New JAutorizacaoDocente, New JDespachoDocente}
+            Using dialogo
+                dialogo.Show()
+                For Each opcao In {"rdbAutorizo", "rdbNaoAutorizo", "rdbDeferido", "rdbIndeferido", "rdbRectificar"}.SelectMany(Function(n) dialogo.Controls.Find(n, True))
+                    Assert.True(opcao.Parent.ClientRectangle.Contains(opcao.Bounds), opcao.Name & " " & opcao.Bounds.ToString())
+                Next
+            End Using
+        Next
+    End Sub
+
 End Class
