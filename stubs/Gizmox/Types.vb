@@ -360,7 +360,8 @@ Namespace Global.Gizmox.WebGUI.Forms
     ''' font and wraps what no longer fits onto a line the box hides, so the box widens to its text as Mono draws it (a radio button's
     ''' or check box's text as Mono's own auto size measures it, with 4 px around it and the 15 px glyph; a button's text and 2 px). A
     ''' button widens where that takes no room from its neighbours: as the whole of a parent too narrow for it (a report bar's 40 px
-    ''' PE001 user control), which widens with it and which a flow panel then places as before.
+    ''' PE001 user control), which widens with it and which a flow panel then places as before, or, one line high, about its centre
+    ''' where it then covers no other control of its parent (REGISTAR FALTA's "Justificação da falta").
     ''' </summary>
     Friend Module TextFit
         Public Sub Widen(box As SWF.ButtonBase)
@@ -371,6 +372,9 @@ Namespace Global.Gizmox.WebGUI.Forms
             ElseIf box.Parent IsNot Nothing AndAlso box.Left <= 0 AndAlso box.Parent.Width < room AndAlso box.Right >= box.Parent.Width Then
                 box.Width = room
                 box.Parent.MinimumSize = New Size(room, box.Parent.MinimumSize.Height)
+            ElseIf box.Parent IsNot Nothing AndAlso box.Width < room AndAlso box.Height < 2 * box.Font.Height AndAlso box.Dock = SWF.DockStyle.None AndAlso box.Text.Trim() <> "" Then
+                Dim wider As New Rectangle(box.Left - (room - box.Width) \ 2, box.Top, room, box.Height)
+                If box.Parent.ClientRectangle.Contains(wider) AndAlso Not box.Parent.Controls.Cast(Of SWF.Control)().Any(Function(c) c IsNot box AndAlso c.Bounds.IntersectsWith(wider)) Then box.Bounds = wider
             End If
         End Sub
 

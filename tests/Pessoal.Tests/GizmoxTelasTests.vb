@@ -334,6 +334,22 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>The button's text pixels (those unlike its background) at its width are those it has with all the room it could want.</summary>
+    Private Shared Sub TextoInteiro(Botao As SWF.Control)
+        Dim texto = Function() As Integer
+                        Using imagem As New Drawing.Bitmap(Botao.Width, Botao.Height)
+                            Botao.DrawToBitmap(imagem, New Drawing.Rectangle(0, 0, Botao.Width, Botao.Height))
+                            Dim fundo = imagem.GetPixel(3, 3)
+                            Return Enumerable.Range(3, Botao.Width - 6).Sum(Function(x) Enumerable.Range(3, Botao.Height - 6).Count(
+                                Function(y) Math.Abs(CInt(imagem.GetPixel(x, y).G) - fundo.G) + Math.Abs(CInt(imagem.GetPixel(x, y).R) - fundo.R) > 100))
+                        End Using
+                    End Function
+        Dim mostrado = texto()
+        Botao.Dock = SWF.DockStyle.None
+        Botao.Width = 600
+        Assert.Equal(texto(), mostrado)
+    End Sub
+
     ''' <summary>Issue 35, item 4: Pessoal, a person chosen: each report button of the bar (PE001, PE002, ...) shows its whole code in
     ''' Mono's wider font, and the bar's buttons stand side by side in its rows without covering one another.</summary>
     <Fact>
@@ -345,25 +361,26 @@ Public Class GizmoxTelasTests
             Dim barra = menu.Controls.OfType(Of SplitContainer)().Single().Panel2.Controls.OfType(Of BarraImpressoesIdentificacao)().Single().Controls.OfType(Of FlowLayoutPanel)().Single()
             Dim relatorios = barra.Controls.Cast(Of SWF.Control)().Where(Function(r) r.Visible).ToList()
             Assert.All(relatorios, Sub(r) Assert.DoesNotContain(relatorios, Function(o) o IsNot r AndAlso o.Bounds.IntersectsWith(r.Bounds)))
-            ' The code's pixels (those unlike the button's background) at the button's width, then with all the room it could want.
-            Dim codigo = Function(botao As SWF.Control) As Integer
-                             Using imagem As New Drawing.Bitmap(botao.Width, botao.Height)
-                                 botao.DrawToBitmap(imagem, New Drawing.Rectangle(0, 0, botao.Width, botao.Height))
-                                 Dim fundo = imagem.GetPixel(3, 3)
-                                 Return Enumerable.Range(3, botao.Width - 6).Sum(Function(x) Enumerable.Range(3, botao.Height - 6).Count(
-                                     Function(y) Math.Abs(CInt(imagem.GetPixel(x, y).G) - fundo.G) + Math.Abs(CInt(imagem.GetPixel(x, y).R) - fundo.R) > 100))
-                             End Using
-                         End Function
             For Each botao In relatorios.Select(Function(r) r.Controls.OfType(Of SWF.Button)().Single())
-                Dim mostrado = codigo(botao)
-                botao.Dock = SWF.DockStyle.None
-                botao.Width = 600
-                Assert.Equal(codigo(botao), mostrado)
+                TextoInteiro(botao)
             Next
             menu.FindForm().Close()
         Finally
             PessoalTelasTests.Apaga(id)
         End Try
+    End Sub
+
+    ''' <summary>Issue 35, item 4: REGISTAR FALTA (JRegistoDocente): "Justificação da falta" shows its whole text, widened about its
+    ''' centre between its neighbours, which it does not cover.</summary>
+    <Fact>
+    Public Sub JRegistoDocente_BotaoMostraOTextoInteiro()
+        Sessao()
+        Using j As New JRegistoDocente
+            j.Show()
+            Dim botao = j.Controls.Find("btJustificacao", True).Single()
+            Assert.DoesNotContain(botao.Parent.Controls.Cast(Of SWF.Control)(), Function(c) c IsNot botao AndAlso c.Bounds.IntersectsWith(botao.Bounds))
+            TextoInteiro(botao)
+        End Using
     End Sub
 
     ''' <summary>Issue 35, item 8: AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente) and DESPACHAR FALTA (JDespachoDocente): the 24 px options
