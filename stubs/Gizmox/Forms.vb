@@ -808,6 +808,12 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        ''' <summary>Shows its radio buttons and check boxes whole (TextFit).</summary>
+        Protected Overrides Sub OnLayout(e As SWF.LayoutEventArgs)
+            TextFit.Fit(Me)
+            MyBase.OnLayout(e)
+        End Sub
+
         Private _borderStyle As BorderStyle
         Private _borderColor As BorderColor
         Private _borderWidth As BorderWidth
@@ -3847,6 +3853,17 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>Mono draws no text in a button whose inner box is lower than a line (MenuSIOE's 21 px bar buttons); a browser's button shows it, so the text may take the whole height.</summary>
         Public Sub New()
             Padding = New SWF.Padding(0, -4, 0, -4)
+        End Sub
+
+        ''' <summary>Shows its whole text as the browser does (TextFit), also when its parent takes its designed size.</summary>
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            TextFit.Widen(Me)
+        End Sub
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If Parent IsNot Nothing Then AddHandler Parent.Resize, Sub() TextFit.Widen(Me)
         End Sub
 
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
