@@ -578,9 +578,8 @@ Namespace Global.InovarServices.Pessoal
                 .ValorDias_MenosFaltas = .ValorTotal_Dias
                 .Dias_Uteis = If(valorDia > 0, Math.Round(.ValorTotal_Dias / valorDia), 0)
             End With
-            For Each g In {v.Vencimento_Gratificacao, v.Vencimento_Suplemento}
-                Dim tipo = If(g Is v.Vencimento_Gratificacao, VencimentoDTO.TipoAbono.Gratificacoes, VencimentoDTO.TipoAbono.Suplementos)
-                g.Valor_Fixo = Soma(v, tipo, False) : g.Valor_FixoR = Soma(v, tipo, True) : g.Valor_Abono = g.Valor_Fixo
+            For Each g In {(v.Vencimento_Gratificacao, 16), (v.Vencimento_Suplemento, 17), (v._VencimentoApoioExtraord, 29), (v._VencimentoAcrescRemun, 30), (v._VencAcrescRemunProfOrient, 33)}
+                g.Item1.Valor_Fixo = Soma(v, g.Item2, False) : g.Item1.Valor_FixoR = Soma(v, g.Item2, True) : g.Item1.Valor_Abono = g.Item1.Valor_Fixo
             Next
             v.Vencimento_HorasExtra.Valor_Fixo = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, False)
             v.Vencimento_HorasExtra.Valor_FixoR = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, True)
@@ -596,6 +595,21 @@ Namespace Global.InovarServices.Pessoal
                 .Total_Contrato = codigos({"D730", "ND800"}) : .Valor_RetroactivoR = codigos({"D840", "ND1000"})
                 .Rescisao_Total = codigos({"D460", "ND660"})
             End With
+            ' The other editors of TabVencimento.5 on their type's lines, the month's in the value their Gravar gives
+            ' the line and the earlier years' apart (types 10 and 11 share one editor; the family allowance's
+            ' breakdown is not saved, so its total stands as the additional amount).
+            For Each s In {(v.Vencimento_PremioDesemp, {9}), (v.Vencimento_OutrosAbonos, {10, 11}), (v.Vencimento_BolsaEstudo, {13}), (v.Vencimento_PrestFamiliares, {14}),
+                           (v.Vencimento_OutrasPensoes, {15}), (v._VencimentoSubDesemprego, {20}), (v._VencimentoAjudasCusto, {21}), (v._VencimentoAjudasCustoExames, {22}),
+                           (v._VencimentoSubResidencia, {23}), (v._VencimentoSubTurno, {24}), (v._VencimentoSubIsencaoHor, {25}), (v._VencimentoSubRepresentacao, {26}),
+                           (v._VencimentoOrgaoSocial, {27}), (v._VencimentoColaboracaoTecnica, {28}), (v._VencimentoBolsaEstagio, {32}), (v.Vencimento_RubricaPrincipal.Contrato_EmpregoInsercao, {35})}
+                s.Item1.Valor_Fixo = s.Item2.Sum(Function(t) Soma(v, t, False)) : s.Item1.Valor_FixoR = s.Item2.Sum(Function(t) Soma(v, t, True))
+            Next
+            v.Vencimento_AbonoFalhas.ValorTotal_Dias = Soma(v, 6, False) : v.Vencimento_AbonoFalhas.Valor_RetroactivoR = Soma(v, 6, True)
+            v.Vencimento_TrabalhoNoct.ValorTotal_Horario = Soma(v, 7, False) : v.Vencimento_TrabalhoNoct.Valor_RetroactivoR = Soma(v, 7, True)
+            v.Vencimento_SubFamiliar.Montante_Adicional = Soma(v, 12, False) : v.Vencimento_SubFamiliar.Retroactivo_AnosAnteriores = Soma(v, 12, True)
+            v.Vencimento_Parentalidade.Total_ValorIliquido = Soma(v, 18, False) : v.Vencimento_Parentalidade.Retroactivo_AnosAnteriores = Soma(v, 18, True)
+            v.Vencimento_Acidentes._ValorFixo = Soma(v, 19, False) : v.Vencimento_Acidentes._ValorFixoR = Soma(v, 19, True)
+            v.Vencimento_RubricaPrincipal.Pessoal_Limpeza.Valor_Total = Soma(v, 36, False) : v.Vencimento_RubricaPrincipal.Pessoal_Limpeza.Retroactivo_AnosAnteriores = Soma(v, 36, True)
             Return v
         End Function
 
