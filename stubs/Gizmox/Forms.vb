@@ -4959,7 +4959,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Shadows Event FormClosed As FormClosedEventHandler
 
         Private _dialogOwner As SWF.Form
-        Private _justShown, _closed As Boolean
+        Private _justShown, _closed, _hideOnClose As Boolean
 
         ''' <summary>The designed size is the client area, as in WebGUI.</summary>
         Public Shadows Property Size As Drawing.Size
@@ -4999,7 +4999,8 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return t.GetProperty("Context", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(atual) IsNot Nothing
         End Function
 
-        ''' <summary>Closes the form (which disposes it); a form it shows (a message) stays until read, over this form's owner.</summary>
+        ''' <summary>Closes the form (a dialog the code has not disposed is hidden and can be shown again, as in WebGUI; any
+        ''' other is disposed); a form it shows (a message) stays until read, over this form's owner.</summary>
         Private Sub CloseNow()
             If IsDisposed Then Return
             Dim shown = SWF.Application.OpenForms.OfType(Of Form)().Where(Function(f) f._dialogOwner Is Me).ToList()
@@ -5009,6 +5010,7 @@ Namespace Global.Gizmox.WebGUI.Forms
             If shown.Any() AndAlso _dialogOwner IsNot Nothing Then _dialogOwner.Enabled = False
             If shown.Any() Then _dialogOwner = Nothing : Enabled = True
             MyBase.Close()
+            If _closed AndAlso Not IsDisposed Then DestroyHandle()
             shown.ForEach(Sub(f) f.RecreateHandle())
         End Sub
 
@@ -5025,6 +5027,7 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Public Shadows Function ShowDialog(owner As SWF.IWin32Window) As SWF.DialogResult
             If Visible AndAlso _dialogOwner IsNot Nothing Then Return SWF.DialogResult.None ' shown already: it keeps its owner
+            _closed = False : _hideOnClose = True
             _dialogOwner = TryCast(owner, SWF.Form)
             If _dialogOwner Is Me OrElse (_dialogOwner IsNot Nothing AndAlso Not _dialogOwner.Visible) Then _dialogOwner = Nothing
             If _dialogOwner Is Nothing Then
@@ -5067,12 +5070,15 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>
         ''' A dialog disposed without being closed frees its owner too. In the running program a shown form that the code
         ''' disposes right after showing it (Using ... ShowDialog) stays until closed; one that disposes itself closes.
+        ''' A dialog the code closes without disposing it is hidden (Mono disposes a closed form that was not modal).
         ''' </summary>
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing AndAlso Visible AndAlso Not _closed AndAlso EmLaco() Then
+                _hideOnClose = False
                 If Not _justShown Then Close()
                 Return
             End If
+            If disposing AndAlso _closed AndAlso _hideOnClose Then _hideOnClose = False : Hide() : Return ' closed, not disposed
             If disposing Then ReleaseOwner()
             MyBase.Dispose(disposing)
         End Sub

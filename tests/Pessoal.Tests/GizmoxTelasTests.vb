@@ -328,7 +328,7 @@ Public Class GizmoxTelasTests
             ' The key goes to the control that holds the keyboard, as the display hands it on.
             Dim foco = SWF.Control.FromHandle(CType(GetType(SWF.Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
             foco?.PreProcessMessage(SWF.Message.Create(foco.Handle, &H100, New IntPtr(SWF.Keys.Escape), IntPtr.Zero))
-            Assert.True(j.IsDisposed)
+            Assert.False(j.Visible)
         Finally
             janela.Close()
         End Try

@@ -259,29 +259,41 @@ Public Class GizmoxTests
             End Sub,
             Sub() Carrega(auto.Controls(0), Keys.Escape),
             Sub()
-                Assert.True(auto.IsDisposed)
+                Assert.False(auto.Visible)
                 Assert.Empty(Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.TituloMensagem = "Erro"))
                 Assert.Equal(P, CType(lista.CurrentRow.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal)
             End Sub)
     End Sub
 
-    ''' <summary>Issue 35: the header's Dashboard shows the dashboard that Inicial shows twice; Minimizar closes it and the main window
-    ''' takes input again.</summary>
+    ''' <summary>Issue 35: the header's Dashboard shows the dashboard that Inicial shows twice; Minimizar (or Escape) closes it, the main
+    ''' window takes input again, and the Dashboard opens again on the same form.</summary>
     <Fact>
     Public Sub Dashboard_MinimizarDevolveAJanela()
         Entrar()
         Call New Inicial.FirstLogOn().SaveDate(Date.Today) ' shown today already: it opens only from the header
         Dim inicial As New Inicial
         Dim dash As Form = Nothing
+        Dim abre As Action = Sub() Carrega(InicioTests.Campo(Of Control)(InicioTests.Campo(Of Control)(inicial, "_barraCabecalho"), "btnDashboard"))
+        Dim fechado As Action = Sub() Assert.True(Not dash.Visible AndAlso inicial.Enabled AndAlso Not Application.OpenForms.OfType(Of PessoalDashboard.JShowDash)().Any())
+        Dim aberto As Action = Sub()
+                                   Assert.Empty(Application.OpenForms.OfType(Of MyOKMessageBox)())
+                                   Assert.Same(dash, Application.OpenForms.OfType(Of PessoalDashboard.JShowDash)().Single())
+                                   Assert.True(dash.Visible AndAlso Not inicial.Enabled)
+                               End Sub
         NoPrograma(inicial,
             Sub() Application.OpenForms.OfType(Of MyOKMessageBox)().ToList().ForEach(Sub(m) m.Close()),
-            Sub() Carrega(InicioTests.Campo(Of Control)(InicioTests.Campo(Of Control)(inicial, "_barraCabecalho"), "btnDashboard")),
+            abre,
             Sub()
                 dash = Application.OpenForms.OfType(Of PessoalDashboard.JShowDash)().Single()
                 Assert.Same(inicial, dash.Owner)
                 Carrega(dash.Controls.Find("btnMinimizar", False).Single())
             End Sub,
-            Sub() Assert.True(dash.IsDisposed AndAlso inicial.Enabled))
+            fechado, abre,
+            Sub()
+                aberto()
+                Carrega(dash.Controls(0), Keys.Escape)
+            End Sub,
+            fechado, abre, aberto)
     End Sub
 
     <Fact>
