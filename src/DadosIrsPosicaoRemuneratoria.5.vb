@@ -399,11 +399,11 @@ End Sub
   End Function
 
   ''' <summary>
-  ''' Without a step table the base pay comes from the index: a teacher's from the teaching career's step of that index
-  ''' (looked up again when Recalcula), a non-teaching staff member's as typed.
+  ''' Without a step table the base pay comes from the index, beside which it shows: a teacher's from the teaching career's
+  ''' step of that index (looked up again when Recalcula), a non-teaching staff member's as typed.
   ''' </summary>
   Private Sub VerificaSeTemVencimentoBasePeloIndice(Recalcula As Boolean)
-    txtVencimentoIndice.Visible = True
+    txtVencimentoIndice.Visible = Not DGTabelaRemuneratoria.Visible
     txtVencimentoIndice.Enabled = Not _ValorDocente
     If Recalcula AndAlso _ValorDocente AndAlso IsNumeric(txtIndice.Text) Then
       txtVencimentoIndice.Text = New PessoalServiceNew().GetVencimentoDoIndice_D(CInt(txtIndice.Text))

@@ -546,6 +546,41 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>
+    ''' A new non-teaching record (Novo): its pay position is an index typed in the Profissional tab beside its value, which shows
+    ''' with the index once a bond without a step table is chosen (not before, alone over the empty step grid, where the index
+    ''' typed was kept as the value and the index saved 0); saved, it opens again with that index and the payroll takes the
+    ''' index's pay in the year's table (TabelaIndices: level 5 of the non-teaching levels).
+    ''' </summary>
+    <Fact>
+    Public Sub Novo_NaoDocenteGravaOIndiceQueOVencimentoLe()
+        Dim id = 0
+        Try
+            Dim menu = AbreMenuPessoal()
+            AddHandler menu.PessoalSeleccionadoChanged, Sub(i) id = i
+            Menu_Botao(menu, "Novo").PerformClick()
+            PreencheIdentificacao(menu, "Teste Indice " & Guid.NewGuid().ToString("N").Substring(0, 8))
+            PreencheSituacao(menu)
+            Dim profissional = Separador(menu, "Profissional")
+            Dim indice = Controlo(Of TextBox)(profissional, "txtIndice")
+            Dim valor = Controlo(Of TextBox)(profissional, "txtVencimentoIndice")
+            Assert.False(valor.Visible)
+            Controlo(Of ComboBox)(profissional, "cmbVinculo").SelectedValue = 4
+            Assert.True(indice.Visible AndAlso valor.Visible)
+            indice.Text = "5"
+            Controlo(Of System.Windows.Forms.Control)(profissional, "txtDataInicioContrato").Text = "01-09-2026"
+            Controlo(Of System.Windows.Forms.Control)(profissional, "txtDataTermoContrato").Text = "31-08-2027"
+            Gravar(menu)
+
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+            Assert.Equal("5", Controlo(Of TextBox)(Separador(menu, "Profissional"), "txtIndice").Text)
+            Dim v = New VencimentosService().CalculaVencimento(id, 2026, 11, InovarServices.GLOBAL_.FFService.GetFF_111(2026, ""), -1)
+            Assert.Equal(1010.0, v.Vencimentos_DadosFunc.Vencimentos_Base)
+        Finally
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A new service period (JTempoServico, as TabTempoServico opens it) calculated and then left to be typed: an absence edited
     ''' before the period is saved replaces its line and puts the competition days in one box; with the automatic calculation on, an
     ''' added or deleted line gives the totals of the lines there, Recalcular keeps the line typed by hand, and the period is saved
