@@ -98,11 +98,11 @@ Public Class Ficheiros3Tests
         Dim escola = Prepara()
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalDescontos WHERE IDFuncionario = 95402; DELETE FROM Pessoal WHERE PK_Pessoal = 95402; DELETE FROM Descontos WHERE PK_Desconto = 9591;" &
             "INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, Tipo, Taxa) VALUES (9591, 'ADM', 'Assistência na Doença aos Militares', 3, 3.5);" &
-            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, NumContribuinte) VALUES (95402, 'Diana ADM', 9402, 'N', '234567899');" &
+            "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc, Docente, NumContribuinte) VALUES (95402, 'Diana ADM', 9412, 'N', '234567899');" &
             "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, NumBeneficiario) VALUES (95402, 1, '111111111'), (95402, 9591, '222222222')")
         Dim ma As New MenuADM
         ma.PopulateForm()
-        Dim j = FicheirosTests.NovaLinha(Of JADM)(ma, "btNovoFicheiroADM", "9402")
+        Dim j = FicheirosTests.NovaLinha(Of JADM)(ma, "btNovoFicheiroADM", "9412")
         Dim r = j.Controls.Find("txtRemuneracao111", True).Single()
         r.Text = "1000" : GizmoxTelasTests.Enter(r)
         CType(j.Controls.Find("BtGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
