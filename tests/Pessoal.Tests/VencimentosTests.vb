@@ -676,8 +676,8 @@ Public Class VencimentosTests
     End Sub
 
     ''' <summary>
-    ''' A saved salary of a non-teaching person with a line of each rubric db/ ships for the other allowance editors (keys 31-56; D350 shares
-    ''' D340's editor and stays out): each editor opens on its line's value, and its Gravar, then the salary's, keeps them all.
+    ''' A saved salary of a non-teaching person with a line of each rubric db/ ships for the other allowance editors (sick leave ND260, key 10, and keys
+    ''' 31-56; D350 shares D340's editor and stays out): each editor opens on its line's value, and its Gravar, then the salary's, keeps them all.
     ''' </summary>
     <Fact>
     Public Sub Editores_AbonosAbremNoVencimentoGravado()
@@ -685,7 +685,7 @@ Public Class VencimentosTests
         Dim escola = Entra(P)
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Docente = 'N' WHERE PK_Pessoal = @p; INSERT INTO TabelaIndices (Ano, Docente, Indice, Valor) VALUES (2026, 0, 9167, 2000)", SQL.Parameter("p", P))
         Dim v = New VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False)
-        Dim rubricas = Enumerable.Range(31, 26).Where(Function(k) k <> 35).ToList()
+        Dim rubricas = {10}.Concat(Enumerable.Range(31, 26).Where(Function(k) k <> 35)).ToList()
         For Each a In v.Vencimentos_Abonos.Where(Function(x) rubricas.Contains(x.FK_Abono))
             a.Valor_Abono = a.FK_Abono
         Next
@@ -695,13 +695,13 @@ Public Class VencimentosTests
         Dim total = tv.Controls.Find("txtTotalReceber", True).Single().Text
         For Each k In rubricas
             Dim j = AbreLinha(Of System.Windows.Forms.Form)(tv, k)
-            Dim caixa = If({51, 52, 54}.Contains(k), j.Controls.OfType(Of TextBoxComVirgula)().First(), Campo(j, If(k = 31, "txtValorTotalDias", If(k = 32, "txtTotalHorario", If(k = 36, "txtMontanteAdicional", If(k = 40, "txtTotalValorLiquido", If(k = 56, "txtTotal", "txtValor")))))))
+            Dim caixa = If(k = 10, j.Controls.OfType(Of TextBoxComVirgula)().ElementAt(1), If({51, 52, 54}.Contains(k), j.Controls.OfType(Of TextBoxComVirgula)().First(), Campo(j, If(k = 31, "txtValorTotalDias", If(k = 32, "txtTotalHorario", If(k = 36, "txtMontanteAdicional", If(k = 40, "txtTotalValorLiquido", If(k = 56, "txtTotal", "txtValor"))))))))
             Assert.Equal(k & ":" & k, k & ":" & Utils.CDoublePontosParaVirgula(caixa.Text))
             Clica(If(j.Controls.Find("CmdGravar", True).FirstOrDefault(), j.Controls.OfType(Of System.Windows.Forms.Button)().Single()))
         Next
         Assert.Equal(total, tv.Controls.Find("txtTotalReceber", True).Single().Text)
         CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
-        Dim linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT a.FK_Abono, a.Valor FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento WHERE v.FK_Pessoal = @p AND a.FK_Abono > 30 ORDER BY a.FK_Abono", SQL.Parameter("p", P))
+        Dim linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT a.FK_Abono, a.Valor FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento WHERE v.FK_Pessoal = @p AND (a.FK_Abono > 30 OR a.FK_Abono = 10) ORDER BY a.FK_Abono", SQL.Parameter("p", P))
         Assert.Equal(String.Join(",", rubricas.Select(Function(k) k & ":" & k)), String.Join(",", linhas.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & ":" & CDbl(r(1)))))
     End Sub
 

@@ -597,7 +597,7 @@ Namespace Global.InovarServices.Pessoal
             End With
             ' The other editors of TabVencimento.5 on their type's lines, the month's in the value their Gravar gives
             ' the line and the earlier years' apart (types 10 and 11 share one editor; the family allowance's
-            ' breakdown is not saved, so its total stands as the additional amount).
+            ' and sick leave's breakdowns are not saved, so their totals stand as the additional amount and the pay recovered).
             For Each s In {(v.Vencimento_PremioDesemp, {9}), (v.Vencimento_OutrosAbonos, {10, 11}), (v.Vencimento_BolsaEstudo, {13}), (v.Vencimento_PrestFamiliares, {14}),
                            (v.Vencimento_OutrasPensoes, {15}), (v._VencimentoSubDesemprego, {20}), (v._VencimentoAjudasCusto, {21}), (v._VencimentoAjudasCustoExames, {22}),
                            (v._VencimentoSubResidencia, {23}), (v._VencimentoSubTurno, {24}), (v._VencimentoSubIsencaoHor, {25}), (v._VencimentoSubRepresentacao, {26}),
@@ -606,6 +606,7 @@ Namespace Global.InovarServices.Pessoal
             Next
             v.Vencimento_AbonoFalhas.ValorTotal_Dias = Soma(v, 6, False) : v.Vencimento_AbonoFalhas.Valor_RetroactivoR = Soma(v, 6, True)
             v.Vencimento_TrabalhoNoct.ValorTotal_Horario = Soma(v, 7, False) : v.Vencimento_TrabalhoNoct.Valor_RetroactivoR = Soma(v, 7, True)
+            v.Vencimento_Doenca.RecupVenc_Total = Soma(v, 4, False) : v.Vencimento_Doenca.Total_DoencaR = Soma(v, 4, True)
             v.Vencimento_SubFamiliar.Montante_Adicional = Soma(v, 12, False) : v.Vencimento_SubFamiliar.Retroactivo_AnosAnteriores = Soma(v, 12, True)
             v.Vencimento_Parentalidade.Total_ValorIliquido = Soma(v, 18, False) : v.Vencimento_Parentalidade.Retroactivo_AnosAnteriores = Soma(v, 18, True)
             v.Vencimento_Acidentes._ValorFixo = Soma(v, 19, False) : v.Vencimento_Acidentes._ValorFixoR = Soma(v, 19, True)
