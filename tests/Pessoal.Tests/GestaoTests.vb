@@ -418,6 +418,9 @@ Public Class GestaoTests
         ' Each salary holds its base pay as a salary saved holds it: the base-pay rubric (ND10).
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT v.PK_Vencimento, r.Pk_TabelaRubrica, v.VencimentoBase " &
               "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal, TabelaRubrica r WHERE p.Numproc IN (-951, -952) AND r.CodigoInterno = 'ND10'")
+        ' and Eva a holiday subsidy (ND1050, type 3), which the map shows under "Sub. Férias Natal", not as another supplement.
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT v.PK_Vencimento, r.Pk_TabelaRubrica, 500 " &
+              "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal, TabelaRubrica r WHERE p.Numproc = -951 AND r.CodigoInterno = 'ND1050'")
         Dim janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1200, 700)}
         Try
             Dim ecra As New TabQuadro31
@@ -428,7 +431,7 @@ Public Class GestaoTests
             Dim q = grelha.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOMapaDGAEPQuadro31)).Single(Function(x) x.Nome_Categoria = "Categoria SIOE Teste")
             Assert.Equal(2, q.Numero_Func)
             Assert.Equal(2001.0, q.Total_RemunBase)
-            Assert.Equal(0.0, q.Total_SuplRemunRegul)
+            Assert.Equal({0.0, 500.0, 0.0}, {q.Total_SuplRemunRegul, q.Total_SFN, q.Total_OutrosSupl})
             Assert.Equal(303.34, q.Total_HorasRemun, 2)
             Assert.Equal("2", ecra.Controls.Find("txtTotalFunc", True)(0).Text)
         Finally

@@ -1,6 +1,6 @@
 Namespace Global.InovarServices.DALDTOsPESSOAL
 
-    ''' <summary>SIOE map 3: the month's pay of the staff of a category: base pay, family allowance, meal allowance, regular supplements, overtime, other supplements and hours.</summary>
+    ''' <summary>SIOE map 3: the month's pay of the staff of a category: base pay, holiday and Christmas subsidies, meal allowance, regular supplements, overtime, other supplements and hours.</summary>
     Public Class DTOMapaDGAEPQuadro31
         Public Property Nome_Categoria As String = ""
         Public Property Numero_Func As Integer

@@ -31,8 +31,8 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>
-        ''' The month's salaries per category: base pay; family allowance, meal allowance and overtime
-        ''' by the name of the pay item; the other items of base-pay type (not the base-pay rubrics
+        ''' The month's salaries per category: base pay; the holiday and Christmas subsidies (types 3 and 34);
+        ''' meal allowance and overtime by the name of the pay item; the other items of base-pay type (not the base-pay rubrics
         ''' D10/D20/ND10/ND20, which the base pay holds) as regular supplements and the rest as other
         ''' supplements; paid hours as weekly hours over the month (52/12 weeks).
         ''' </summary>
@@ -40,12 +40,12 @@ Namespace Global.InovarServices.Pessoal
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT p.PK_Pessoal, IFNULL(p.Numproc, 0) AS Numproc, IFNULL(p.Nome, '') AS Nome, IFNULL(c.Categoria, IF(p.Docente = 'S', 'Docente', 'Não Docente')) AS Categoria, " &
                 "SUM(IFNULL(v.VencimentoBase, 0)) AS Base, SUM(IFNULL(v.HorarioSemanal, 0)) AS Horas, " &
-                "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%amil%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS SFN, " &
+                "IFNULL(SUM((SELECT SUM(IF(r.TipoAbono IN (3, 34), a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS SFN, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%efei%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Refeicao, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%xtraordin%' OR r.Designacao LIKE '%uplementar%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS TrabSupl, " &
-                "IFNULL(SUM((SELECT SUM(IF(r.Designacao NOT LIKE '%amil%' AND r.Designacao NOT LIKE '%efei%' AND r.Designacao NOT LIKE '%xtraordin%' AND r.Designacao NOT LIKE '%uplementar%' AND r.TipoAbono = 1 AND IFNULL(r.CodigoInterno, '') NOT IN ('D10', 'D20', 'ND10', 'ND20'), a.Valor, 0)) " &
+                "IFNULL(SUM((SELECT SUM(IF(IFNULL(r.TipoAbono, 0) NOT IN (3, 34) AND r.Designacao NOT LIKE '%efei%' AND r.Designacao NOT LIKE '%xtraordin%' AND r.Designacao NOT LIKE '%uplementar%' AND r.TipoAbono = 1 AND IFNULL(r.CodigoInterno, '') NOT IN ('D10', 'D20', 'ND10', 'ND20'), a.Valor, 0)) " &
                 "FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Regular, " &
-                "IFNULL(SUM((SELECT SUM(IF(r.Designacao NOT LIKE '%amil%' AND r.Designacao NOT LIKE '%efei%' AND r.Designacao NOT LIKE '%xtraordin%' AND r.Designacao NOT LIKE '%uplementar%' AND IFNULL(r.TipoAbono, 0) <> 1, a.Valor, 0)) " &
+                "IFNULL(SUM((SELECT SUM(IF(IFNULL(r.TipoAbono, 0) NOT IN (3, 34) AND r.Designacao NOT LIKE '%efei%' AND r.Designacao NOT LIKE '%xtraordin%' AND r.Designacao NOT LIKE '%uplementar%' AND IFNULL(r.TipoAbono, 0) <> 1, a.Valor, 0)) " &
                 "FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Outros " &
                 "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal LEFT JOIN CategoriasProfissionais c ON c.PK_Categoria = p.FK_CategoriaProfissional " &
                 "WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND (@d = '' OR IF(p.Docente = 'S', 'S', 'N') = @d) GROUP BY p.PK_Pessoal, p.Numproc, p.Nome, c.Categoria, p.Docente",
