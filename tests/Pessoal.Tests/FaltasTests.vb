@@ -695,7 +695,7 @@ Public Class FaltasTests
     <Fact>
     Public Sub TabelaTiposFalta_AdicionaEApaga()
         Sessao()
-        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Faltas WHERE Descr = 'Tipo de teste 91040'")
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Faltas WHERE Descr = 'Tipo de teste 91040' OR Letra = 'F91040'")
         Dim tab As New TabTabelas With {.Dock = DockStyle.Fill}
         Dim ecra As New Form
         ecra.Controls.Add(tab)
@@ -707,8 +707,12 @@ Public Class FaltasTests
             Clica(tab, "btNovoTipoDeFalta")
             Dim j = Janela("JInserirFalta")
             Assert.False(Controlo(Of TextBox)(j, "txtTipoFalta").ReadOnly)
+            ' The code is typed, as the proposed next one depends on the types other tests left (and F142-F144 are not listed).
+            Controlo(Of TextBox)(j, "txtCodigoFalta").Text = "91040"
             Controlo(Of TextBox)(j, "txtTipoFalta").Text = "Tipo de teste 91040"
+            Dim avisos = System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList
             Clica(j, "CmdGravar")
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Except(avisos).Select(Function(m) m.ConteudoMensagem))
             Dim grelha = Controlo(Of DataGridView)(tab, "DGListaDeFaltas")
             Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) "Tipo de teste 91040".Equals(r.Cells(1).Value))
             grelha.CurrentCell = linha.Cells(1)
