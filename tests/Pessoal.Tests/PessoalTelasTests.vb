@@ -157,6 +157,8 @@ Public Class PessoalTelasTests
         Cultura = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("pt-PT")
         System.Web.HttpContext.Current = Programa.CriaContexto()
+        ' Messages left open by earlier tests are closed, so that a test's check of the messages it raised sees only its own.
+        For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList() : m.Close() : Next
         Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
         Dim janela As New Form With {.Size = New System.Drawing.Size(1300, 900)}
         Dim cabecalho As New Cabecalho
@@ -373,7 +375,6 @@ Public Class PessoalTelasTests
     Public Sub TabDadosProfissionais_HabilitacaoAcademicaGravada()
         Dim id = NovaFicha("Teste Habilitacao " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
         Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
-        For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList() : m.Close() : Next   ' left by earlier tests
         Try
             Dim menu = AbreMenuPessoal()
             Procura(menu, CStr(processo))
