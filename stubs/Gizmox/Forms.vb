@@ -5029,6 +5029,8 @@ Namespace Global.Gizmox.WebGUI.Forms
             MyBase.Close()
             If _closed AndAlso Not IsDisposed Then DestroyHandle()
             shown.ForEach(Sub(f) f.RecreateHandle())
+            ' The keyboard goes to the form shown (the owner that Mono activates takes no input).
+            If shown.Any() Then shown.Last().Activate() : shown.Last().ActiveControl?.Focus()
         End Sub
 
         ''' <summary>

@@ -209,7 +209,7 @@ Public Class GizmoxTests
     End Sub
 
     ''' <summary>Issue 35: the "?" list of the staff report bar prints the report chosen (PE006) through its button, which the list
-    ''' clicks once it has closed itself.</summary>
+    ''' clicks once it has closed itself; a report's chooser so opened (PE001's) takes the keyboard, and Escape closes it.</summary>
     <Fact>
     Public Sub ListaRelatorios_ImprimeOEscolhido()
         Entrar()
@@ -220,15 +220,27 @@ Public Class GizmoxTests
         Dim barra As New BarraImpressoesIdentificacao With {.Dock = DockStyle.Top}
         Dim janela As New Form With {.Size = New Drawing.Size(1200, 600)}
         janela.Controls.Add(barra)
+        Dim escolhe = Sub(relatorio As String)
+                          Dim lista = Application.OpenForms.OfType(Of ListaRelatorios)().Single()
+                          Dim grelha = InicioTests.Campo(Of DataGridView)(lista, "DGRelatorios")
+                          grelha.CurrentCell = grelha.Rows.Cast(Of DataGridViewRow)().Single(Function(r) relatorio.Equals(r.Cells(0).Value)).Cells(0)
+                          Carrega(InicioTests.Campo(Of Control)(lista, "BtImprimir"))
+                      End Sub
+        Dim escolha As Form = Nothing
         NoPrograma(janela,
             Sub() Carrega(InicioTests.Campo(Of Control)(barra, "btListagemReports")),
+            Sub() escolhe("PE006"),
+            Sub() Assert.Contains(nome.Replace(" ", ""), String.Join("", UglyToad.PdfPig.PdfDocument.Open(pdf).GetPages().Select(Function(p) p.Text)).Replace(" ", "")),
+            Sub() Carrega(InicioTests.Campo(Of Control)(barra, "btListagemReports")),
+            Sub() escolhe("PE001"),
             Sub()
-                Dim lista = Application.OpenForms.OfType(Of ListaRelatorios)().Single()
-                Dim grelha = InicioTests.Campo(Of DataGridView)(lista, "DGRelatorios")
-                grelha.CurrentCell = grelha.Rows.Cast(Of DataGridViewRow)().Single(Function(r) "PE006".Equals(r.Cells(0).Value)).Cells(0)
-                Carrega(InicioTests.Campo(Of Control)(lista, "BtImprimir"))
+                ' PE001's chooser, opened by the list as it closes, takes the keyboard: Escape closes it.
+                escolha = Application.OpenForms.OfType(Of EscolherDadosP001)().Single()
+                Dim foco = Control.FromHandle(CType(GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
+                Assert.Same(escolha, foco?.FindForm())
+                Carrega(foco, Keys.Escape)
             End Sub,
-            Sub() Assert.Contains(nome.Replace(" ", ""), String.Join("", UglyToad.PdfPig.PdfDocument.Open(pdf).GetPages().Select(Function(p) p.Text)).Replace(" ", "")))
+            Sub() Assert.True(Not escolha.Visible AndAlso janela.Enabled))
     End Sub
 
     ''' <summary>Issue 35: Vencimentos » Abonos » Processamento automático, closed after a run: its closing handler refills the salary
