@@ -35,7 +35,8 @@ Public Class ListaRelatorios
             MostraMessageBox("Impressões", "Não indicou o relatório")
             Exit Sub
         End If
-        Dim Escolhido = _Mostrados(DGRelatorios.CurrentRow.Index)
+        ' The row's code picks the report: a list sorted by a column no longer follows _Mostrados's order.
+        Dim Escolhido = _Mostrados.First(Function(r) r.NomeReduzido.Equals(DGRelatorios.CurrentRow.Cells(0).Value))
         Close()
         Escolhido.Botao.Print()
     End Sub

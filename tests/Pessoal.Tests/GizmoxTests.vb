@@ -209,7 +209,7 @@ Public Class GizmoxTests
     End Sub
 
     ''' <summary>Issue 35: the "?" list of the staff report bar prints the report chosen (PE006) through its button, which the list
-    ''' clicks once it has closed itself; a report's chooser so opened (PE001's) takes the keyboard, and Escape closes it.</summary>
+    ''' clicks once it has closed itself, also when the list is sorted; a report's chooser so opened (PE001's) takes the keyboard, and Escape closes it.</summary>
     <Fact>
     Public Sub ListaRelatorios_ImprimeOEscolhido()
         Entrar()
@@ -223,6 +223,7 @@ Public Class GizmoxTests
         Dim escolhe = Sub(relatorio As String)
                           Dim lista = Application.OpenForms.OfType(Of ListaRelatorios)().Single()
                           Dim grelha = InicioTests.Campo(Of DataGridView)(lista, "DGRelatorios")
+                          grelha.Sort(grelha.Columns(0), System.ComponentModel.ListSortDirection.Descending) ' as a click on the header sorts it
                           grelha.CurrentCell = grelha.Rows.Cast(Of DataGridViewRow)().Single(Function(r) relatorio.Equals(r.Cells(0).Value)).Cells(0)
                           Carrega(InicioTests.Campo(Of Control)(lista, "BtImprimir"))
                       End Sub
