@@ -1810,6 +1810,19 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.SplitContainer
         Implements Control
         Public Property AllowDrag As Boolean
+
+        ''' <summary>Panel2, shown under Panel1, takes from Panel1 the height its controls run past its bottom, so that they show whole
+        ''' (JTempoServico's absence row, designed to end at 51 px in a panel of 43 px inside its borders, under the absences grid).</summary>
+        Public Shadows Property Panel2Collapsed As Boolean
+            Get
+                Return MyBase.Panel2Collapsed
+            End Get
+            Set(value As Boolean)
+                MyBase.Panel2Collapsed = value
+                Dim falta = Panel2.Controls.Cast(Of SWF.Control)().Where(AddressOf Visibility.Own).Select(Function(c) c.Bottom).DefaultIfEmpty(0).Max() - Panel2.ClientSize.Height
+                If Not value AndAlso Orientation = SWF.Orientation.Horizontal AndAlso falta > 0 Then SplitterDistance = Math.Max(Panel1MinSize, SplitterDistance - falta)
+            End Set
+        End Property
         Public Property BorderColor As BorderColor
         Public Property BorderWidth As BorderWidth
 
@@ -5065,6 +5078,20 @@ Namespace Global.Gizmox.WebGUI.Forms
             If _justShown Then BeginInvoke(New SWF.MethodInvoker(Sub() _justShown = False))
             Return SWF.DialogResult.None
         End Function
+
+        Private Shared ReadOnly _lugares As New Dictionary(Of Type, Drawing.Point)
+
+        ''' <summary>A form that Mono places (WindowsDefaultLocation: 22 px further on for each new window) opens, each time, where the
+        ''' first of its kind opened, within the screen, as WebGUI opens a dialog (the Dashboard after Minimizar, a service period).</summary>
+        Protected Overrides Sub CreateHandle()
+            Dim lugar As Drawing.Point, ecra = SWF.Screen.PrimaryScreen.WorkingArea
+            If StartPosition = SWF.FormStartPosition.WindowsDefaultLocation AndAlso _lugares.TryGetValue(Me.GetType(), lugar) Then
+                StartPosition = SWF.FormStartPosition.Manual
+                Location = New Drawing.Point(Math.Max(ecra.Left, Math.Min(lugar.X, ecra.Right - Width)), Math.Max(ecra.Top, Math.Min(lugar.Y, ecra.Bottom - Height)))
+            End If
+            MyBase.CreateHandle()
+            If StartPosition = SWF.FormStartPosition.WindowsDefaultLocation Then _lugares(Me.GetType()) = Location
+        End Sub
 
         ''' <summary>Escape closes a dialog as the close button of WebGUI's dialog frame does (there is no frame without a window manager).</summary>
         Protected Overrides Function ProcessDialogKey(keyData As SWF.Keys) As Boolean

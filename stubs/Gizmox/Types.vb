@@ -379,14 +379,15 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Sub
 
         ''' <summary>
-        ''' The radio buttons and check boxes of a flow panel, whole within it as the browser shows them: one higher than the panel (the
-        ''' 24 px options of the absence dialogs' 18 px panels) takes the panel's inner height from its top, with no margin above or
-        ''' below it, and a row that does not wrap takes what it runs past the panel from the spaces left before its options.
+        ''' The radio buttons, check boxes and labels of a flow panel, whole within it as the browser shows them: one higher than the
+        ''' panel (the 24 px options of the absence dialogs' 18 px panels, JAutorizacaoNaoDocente's 23 px "Observações:") takes the
+        ''' panel's inner height from its top, with no margin above or below it, and a row that does not wrap takes what it runs past
+        ''' the panel from the spaces left before its options.
         ''' </summary>
         Public Sub Fit(panel As SWF.FlowLayoutPanel)
             If panel.AutoSize Then Return
             Dim boxes = panel.Controls.OfType(Of SWF.ButtonBase)().Where(Function(b) Not TypeOf b Is SWF.Button).ToList()
-            For Each box In boxes.Where(Function(b) b.Height + b.Margin.Vertical > panel.ClientSize.Height AndAlso panel.ClientSize.Height >= SWF.TextRenderer.MeasureText(b.Text, b.Font).Height)
+            For Each box In boxes.Cast(Of SWF.Control)().Concat(panel.Controls.OfType(Of SWF.Label)()).Where(Function(b) b.Height + b.Margin.Vertical > panel.ClientSize.Height AndAlso panel.ClientSize.Height >= SWF.TextRenderer.MeasureText(b.Text, b.Font).Height)
                 box.Margin = New SWF.Padding(box.Margin.Left, 0, box.Margin.Right, 0)
                 box.Anchor = SWF.AnchorStyles.Top Or SWF.AnchorStyles.Left
                 box.Height = panel.ClientSize.Height

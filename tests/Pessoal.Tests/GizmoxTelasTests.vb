@@ -397,19 +397,51 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
-    ''' <summary>Issue 35, item 8: AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente) and DESPACHAR FALTA (JDespachoDocente): the 24 px options
-    ''' in their 18 px panels show whole within them, not cut to half their height (nor Rectificar at the panel's end).</summary>
+    ''' <summary>Issue 35, item 8: AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente, JAutorizacaoNaoDocente) and DESPACHAR FALTA
+    ''' (JDespachoDocente): the 24 px options in their 18 px panels show whole within them, not cut to half their height (nor
+    ''' Rectificar at the panel's end), and so does the non-teaching dialog's 23 px "Observações:" label.</summary>
     <Fact>
     Public Sub JAutorizacaoEDespacho_OpcoesInteirasNoPainel()
         Sessao()
-        For Each dialogo As SWF.Form In {New JAutorizacaoDocente, New JDespachoDocente}
+        For Each dialogo As SWF.Form In {New JAutorizacaoDocente, New JDespachoDocente, New JAutorizacaoNaoDocente}
             Using dialogo
                 dialogo.Show()
-                For Each opcao In {"rdbAutorizo", "rdbNaoAutorizo", "rdbDeferido", "rdbIndeferido", "rdbRectificar"}.SelectMany(Function(n) dialogo.Controls.Find(n, True))
+                For Each opcao In {"rdbAutorizo", "rdbNaoAutorizo", "rdbDeferido", "rdbIndeferido", "rdbRectificar", "Label1"}.SelectMany(Function(n) dialogo.Controls.Find(n, True))
                     Assert.True(opcao.Parent.ClientRectangle.Contains(opcao.Bounds), opcao.Name & " " & opcao.Bounds.ToString())
                 Next
             End Using
         Next
+    End Sub
+
+    ''' <summary>Registo Biográfico » a service period (JTempoServico) » "+": the absence edit panel under the grid shows its whole
+    ''' "Dias / Tempos / A Descontar" row, within the box, which stays where it was.</summary>
+    <Fact>
+    Public Sub JTempoServico_LinhaDaFaltaInteiraNoPainel()
+        Sessao()
+        Using j As New JTempoServico With {.NovoRegisto = True, ._FK_Funcionario = 1, .Docente = True}
+            j.PopulateForm(False)
+            j.Show()
+            Dim caixa = j.Controls.Find("SplitContainer1", True).Single(), antes = caixa.Bounds
+            CType(j.Controls.Find("btNovaFalta", True).Single(), SWF.Button).PerformClick()
+            Dim linha = j.Controls.Find("FlowLayoutPanel11", True).Single()
+            Assert.True(linha.Parent.ClientRectangle.Contains(linha.Bounds), linha.Bounds.ToString())
+            Assert.Equal(antes, caixa.Bounds)
+        End Using
+    End Sub
+
+    ''' <summary>A service period opened a second time (JTempoServico) opens where the first opened, as WebGUI opens a dialog, not
+    ''' 22 px further on as Mono places each new window.</summary>
+    <Fact>
+    Public Sub JTempoServico_ReabertoNoMesmoLugar()
+        Sessao()
+        Dim lugares = Enumerable.Range(0, 2).Select(Function(i)
+                                                        Using j As New JTempoServico With {.NovoRegisto = True, ._FK_Funcionario = 1, .Docente = True}
+                                                            j.PopulateForm(False)
+                                                            j.Show()
+                                                            Return j.Location
+                                                        End Using
+                                                    End Function).ToList()
+        Assert.Equal(lugares(0), lugares(1))
     End Sub
 
 End Class
