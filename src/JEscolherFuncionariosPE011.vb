@@ -46,9 +46,7 @@ Partial Public Class JEscolherFuncionariosPE011
 
         dt.Rows.Add(UserHelper.EscolaNomeTipoOrgaoExecutivo, UserHelper.EscolaNomeTipoOrgaoExecutivo & " (" & UserHelper.EscolaNomePresidente & ")")
         dt.Rows.Add(UserHelper.EscolaNomeTipoOrgaoAdministrativo, UserHelper.EscolaNomeTipoOrgaoAdministrativo & " (" & UserHelper.EscolaNomeDoAdministrativo & ")")
-        ' This ID is passed unchanged to the caller as TipoOrgaoGestao, so its spelling is what
-        ' the caller receives.
-        dt.Rows.Add("Tesoureio", "Tesoureiro (" & UserHelper.EscolaNomeDoTesoureiro & ")")
+        dt.Rows.Add("Tesoureiro", "Tesoureiro (" & UserHelper.EscolaNomeDoTesoureiro & ")")
 
         Call Gui.FillCombo(CmbResponsavel, dt, "Value", "ID")
         ' No signatory starts selected, so printing is refused until the user picks one.

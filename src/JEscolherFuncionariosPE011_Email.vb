@@ -20,7 +20,7 @@ Public Class JEscolherFuncionariosPE011_Email
         ' this format.
         DT.Rows.Add(UserHelper.EscolaNomeTipoOrgaoExecutivo, UserHelper.EscolaNomeTipoOrgaoExecutivo & " (" & UserHelper.EscolaNomePresidente & ")")
         DT.Rows.Add(UserHelper.EscolaNomeTipoOrgaoAdministrativo, UserHelper.EscolaNomeTipoOrgaoAdministrativo & " (" & UserHelper.EscolaNomeDoAdministrativo & ")")
-        DT.Rows.Add("Tesoureio", "Tesoureiro (" & UserHelper.EscolaNomeDoTesoureiro & ")")
+        DT.Rows.Add("Tesoureiro", "Tesoureiro (" & UserHelper.EscolaNomeDoTesoureiro & ")")
 
         Gui.FillCombo(CmbResponsavel, DT, "Value", "ID")
         ' Starts with nothing selected, so the user must pick a responsible before printing.

@@ -304,6 +304,24 @@ Public Class ReportsTests
         Assert.Equal("Não existem dados", Mensagem())
     End Sub
 
+    ''' <summary>PE011 signed by the treasurer: the treasurer's name, as the school's settings give it, and the post, each in its own field.</summary>
+    <Fact>
+    Public Sub PE011_Declaracao_AssinadaPeloTesoureiro()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Lia " & Marca, "S")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Escola SET Tesoureiro = @t", SQL.Parameter("t", "Rui " & Marca))
+
+        Dim Dlg = Botao(pk, "PE0111", "PE011.pdf")
+        Dim Responsavel = Campo(Of WinForms.ComboBox)(Dlg, "CmbResponsavel")
+        Responsavel.SelectedIndex = Responsavel.FindStringExact("Tesoureiro (Rui " & Marca & ")")
+        Campo(Of WinForms.TextBox)(Dlg, "txtDeclaracao").Text = "Declara-se " & Marca
+        Clica(Dlg, "btImprimir")
+
+        Dim Texto = Pdf("PE011.pdf")
+        Assert.Contains("NomeResponsavel:Rui" & Marca, Texto)
+        Assert.Contains("TipoResponsavel:Tesoureiro", Texto)
+    End Sub
+
     ''' <summary>PE016: the performance evaluations of the teacher picked (ticked in the chooser), school year, grade and mark.</summary>
     <Fact>
     Public Sub PE016_AvaliacaoDesempenho_DoDocenteEscolhido()
