@@ -147,9 +147,10 @@ Public Class MenuPessoal
         If i >= 0 Then SeleccionaLinha(i)
     End Sub
 
-    ''' <summary>The list, filled again, keeps the saved person's row as the current one (refilling makes its first row current).</summary>
+    ''' <summary>The list, filled again, keeps the saved person's row as the current one (refilling makes its first row current), and the report bar prints for that person.</summary>
     Private Sub TabPPessoal1_GravouFicha(IDFuncionario As Integer) Handles TabPPessoal1.GravouFicha
         FillDGListaPessoal()
+        ReportingHelper.Reporting_PK_Pessoal_ListaPessoal = IDFuncionario
         Dim i = _ListaP.FindIndex(Function(p) p.PK_Pessoal = IDFuncionario)
         If i >= 0 Then DGListaProfessores.CurrentCell = DGListaProfessores.Rows(i).Cells(1)
         RaiseEvent PessoalSeleccionadoChanged(IDFuncionario)

@@ -304,6 +304,29 @@ Public Class ReportsTests
         Assert.Equal("Não existem dados", Mensagem())
     End Sub
 
+    ''' <summary>A new record saved (the list holding others) is the one the bar then prints, as the list and the header show it: PE005 gives its biographical record.</summary>
+    <Fact>
+    Public Sub NovaFichaGravada_ABarraImprimeEssaFicha()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim Outra = Ficha("Outra " & Marca, "S")
+        Dim id = 0
+        Try
+            Dim Menu = PessoalTelasTests.AbreMenuPessoal()
+            AddHandler Menu.PessoalSeleccionadoChanged, Sub(i) id = i
+            PessoalTelasTests.Menu_Botao(Menu, "Novo").PerformClick()
+            PessoalTelasTests.PreencheIdentificacao(Menu, "Nova " & Marca)
+            PessoalTelasTests.PreencheSituacao(Menu)
+            PessoalTelasTests.Gravar(Menu)
+            Assert.NotEqual(0, id)
+            _Mensagens = WinForms.Application.OpenForms.OfType(Of MyOKMessageBox)().Count()
+            If File.Exists(Transferido("PE005.pdf")) Then File.Delete(Transferido("PE005.pdf"))
+            Clica(Campo(Of Object)(Campo(Of Object)(Menu, "BarraImpressoesIdentificacao1"), "PE051"), "cmdReport")
+            Assert.Contains("Nova" & Marca, Pdf("PE005.pdf"))
+        Finally
+            PessoalTelasTests.Apaga(id, Outra)
+        End Try
+    End Sub
+
     ''' <summary>PE011 signed by the treasurer: the treasurer's name, as the school's settings give it, and the post, each in its own field.</summary>
     <Fact>
     Public Sub PE011_Declaracao_AssinadaPeloTesoureiro()
