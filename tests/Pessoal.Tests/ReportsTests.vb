@@ -304,6 +304,47 @@ Public Class ReportsTests
         Assert.Equal("Não existem dados", Mensagem())
     End Sub
 
+    ''' <summary>A new record saved (the list holding others) is the one the bar then prints, as the list and the header show it: PE005 gives its biographical record.</summary>
+    <Fact>
+    Public Sub NovaFichaGravada_ABarraImprimeEssaFicha()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim Outra = Ficha("Outra " & Marca, "S")
+        Dim id = 0
+        Try
+            Dim Menu = PessoalTelasTests.AbreMenuPessoal()
+            AddHandler Menu.PessoalSeleccionadoChanged, Sub(i) id = i
+            PessoalTelasTests.Menu_Botao(Menu, "Novo").PerformClick()
+            PessoalTelasTests.PreencheIdentificacao(Menu, "Nova " & Marca)
+            PessoalTelasTests.PreencheSituacao(Menu)
+            PessoalTelasTests.Gravar(Menu)
+            Assert.NotEqual(0, id)
+            _Mensagens = WinForms.Application.OpenForms.OfType(Of MyOKMessageBox)().Count()
+            If File.Exists(Transferido("PE005.pdf")) Then File.Delete(Transferido("PE005.pdf"))
+            Clica(Campo(Of Object)(Campo(Of Object)(Menu, "BarraImpressoesIdentificacao1"), "PE051"), "cmdReport")
+            Assert.Contains("Nova" & Marca, Pdf("PE005.pdf"))
+        Finally
+            PessoalTelasTests.Apaga(id, Outra)
+        End Try
+    End Sub
+
+    ''' <summary>PE011 signed by the treasurer: the treasurer's name, as the school's settings give it, and the post, each in its own field.</summary>
+    <Fact>
+    Public Sub PE011_Declaracao_AssinadaPeloTesoureiro()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Lia " & Marca, "S")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Escola SET Tesoureiro = @t", SQL.Parameter("t", "Rui " & Marca))
+
+        Dim Dlg = Botao(pk, "PE0111", "PE011.pdf")
+        Dim Responsavel = Campo(Of WinForms.ComboBox)(Dlg, "CmbResponsavel")
+        Responsavel.SelectedIndex = Responsavel.FindStringExact("Tesoureiro (Rui " & Marca & ")")
+        Campo(Of WinForms.TextBox)(Dlg, "txtDeclaracao").Text = "Declara-se " & Marca
+        Clica(Dlg, "btImprimir")
+
+        Dim Texto = Pdf("PE011.pdf")
+        Assert.Contains("NomeResponsavel:Rui" & Marca, Texto)
+        Assert.Contains("TipoResponsavel:Tesoureiro", Texto)
+    End Sub
+
     ''' <summary>PE016: the performance evaluations of the teacher picked (ticked in the chooser), school year, grade and mark.</summary>
     <Fact>
     Public Sub PE016_AvaliacaoDesempenho_DoDocenteEscolhido()
