@@ -444,4 +444,17 @@ Public Class GizmoxTelasTests
         Assert.Equal(lugares(0), lugares(1))
     End Sub
 
+    ''' <summary>Diversos » Tabelas: the styled "+" button shows its picture (Resources\Icons\add.png beside the program), a green
+    ''' cross, not the blank square of a missing file.</summary>
+    <Fact>
+    Public Sub TabTabelas_BotaoAdicionarMostraOIcone()
+        Sessao()
+        Using ecra As New Form, tab As New TabTabelas
+            ecra.Controls.Add(tab)
+            ecra.Show()
+            Dim imagem = DirectCast(tab.Controls.Find("btNovoTipoDeFalta", True).Single().BackgroundImage, Drawing.Bitmap)
+            Assert.Contains(Enumerable.Range(0, imagem.Width * imagem.Height), Function(i) imagem.GetPixel(i Mod imagem.Width, i \ imagem.Width).G - imagem.GetPixel(i Mod imagem.Width, i \ imagem.Width).R > 60)
+        End Using
+    End Sub
+
 End Class
