@@ -609,7 +609,7 @@ Public Class PessoalTelasTests
             Dim Falta = Sub(Tipo As Integer, Dias As String, Descontar As String) FaltaTempoServico(j, Tipo, Dias, Descontar)
             Controlo(Of Button)(j, "btNovaFalta").PerformClick()
             Falta(8, "40", "10")
-            DuploClique(faltas, 0)
+            VencimentosTests.DuploClique(faltas, faltas.Rows(0))
             Falta(8, "50", "20")
             Assert.Equal({"50|20"}, faltas.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(3).Value).ToArray())
             Assert.Equal("20", Controlo(Of TextBox)(j, "txtDescontar").Text)
@@ -655,12 +655,6 @@ Public Class PessoalTelasTests
         Controlo(Of Button)(j, "btGravarFalta").PerformClick()
     End Sub
 
-    ''' <summary>Double-clicks a line of a grid (DataGridView's own double-click, as a click on the screen raises it).</summary>
-    Private Shared Sub DuploClique(Grelha As DataGridView, Linha As Integer)
-        Grelha.CurrentCell = Grelha.Rows(Linha).Cells(0)
-        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Grelha, {New System.Windows.Forms.DataGridViewCellEventArgs(0, Linha)})
-    End Sub
-
     ''' <summary>
     ''' A saved service period reopened as TabTempoServico opens it, with the automatic calculation on, keeps its absence lines: a
     ''' line added and saved with Gravar, then a line edited, one deleted and Recalcular, saved again; the absence of the register
@@ -697,7 +691,7 @@ Public Class PessoalTelasTests
             Assert.Equal({"2|2", "35|5", "40|10"}, Linhas(j))
 
             Dim faltas = Controlo(Of DataGridView)(j, "DGFaltas")
-            DuploClique(faltas, faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "40").Index)
+            VencimentosTests.DuploClique(faltas, faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "40"))
             FaltaTempoServico(j, 8, "45", "15")
             faltas.CurrentCell = faltas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "35").Cells(0)
             Controlo(Of Button)(j, "btApagarFalta").PerformClick()
@@ -774,7 +768,7 @@ Public Class PessoalTelasTests
             Dim grelha = Controlo(Of DataGridView)(tab, "DGProgressao")
             Dim linha = Function() grelha.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CInt(r.Cells(1).Value) = processo).ToList()
             Assert.Equal("01-09-2018", Assert.Single(linha()).Cells("dgtDataEscalaoAnterior").Value)
-            DuploClique(grelha, linha()(0).Index)
+            VencimentosTests.DuploClique(grelha, linha()(0))
             Dim jp = Dialogo(Of JProgCarreiraND)()
             Assert.Equal("01-09-2018", Controlo(Of System.Windows.Forms.Control)(jp, "txtDataEscalaoAtual").Text)
             Controlo(Of TextBox)(jp, "txtIndice").Text = "218"

@@ -326,7 +326,7 @@ Public Class VencimentosTests
         Return mv
     End Function
 
-    Private Shared Sub DuploClique(g As System.Windows.Forms.DataGridView, linha As System.Windows.Forms.DataGridViewRow)
+    Friend Shared Sub DuploClique(g As System.Windows.Forms.DataGridView, linha As System.Windows.Forms.DataGridViewRow)
         g.CurrentCell = linha.Cells(0)
         GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New System.Windows.Forms.DataGridViewCellEventArgs(0, linha.Index)})
     End Sub
