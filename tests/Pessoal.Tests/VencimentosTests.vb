@@ -705,4 +705,57 @@ Public Class VencimentosTests
         Assert.Equal(String.Join(",", rubricas.Select(Function(k) k & ":" & k)), String.Join(",", linhas.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & ":" & CDbl(r(1)))))
     End Sub
 
+    ''' <summary>Vencimentos » Abonos: the list's search finds a person by NIF and by ID document (it found no one).</summary>
+    <Fact>
+    Public Sub ListaAbonos_ProcuraPorNIFEDocumento()
+        Const P As Integer = 95234
+        Entra(95299) ' another staff member, current before each search
+        Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumContribuinte = '295234001', NumeroIdentificacao = '95234777' WHERE PK_Pessoal = @p", SQL.Parameter("p", P))
+        Dim mv = AbreMenu("tabAbonos")
+        Dim lpa = Campo(mv, "ListaPessoalAbonos1")
+        Dim lista = CType(Campo(lpa, "DGListaPessoal"), System.Windows.Forms.DataGridView)
+        For Each procura In {"295234001", "95234777"}
+            lista.CurrentCell = lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal <> P).Cells(1)
+            Campo(lpa, "TxtNumeroProcesso").Text = procura
+            Clica(Campo(lpa, "btnPesquisa"))
+            Assert.Equal(procura & ":" & P, procura & ":" & CType(lista.CurrentRow.Tag, DTOListaPessoal).PK_Pessoal)
+        Next
+        mv.FindForm().Close()
+    End Sub
+
+    ''' <summary>Vencimentos » Abonos: a person who left on 30-06-2026 is listed under Inactivo only, and Processamento automático does not offer them.</summary>
+    <Fact>
+    Public Sub ListaAbonos_InactivoSeparaQuemSaiu()
+        Const P As Integer = 95235
+        Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Data_CessacaoFuncao = '2026-06-30' WHERE PK_Pessoal = @p", SQL.Parameter("p", P))
+        Dim mv = AbreMenu("tabAbonos")
+        Dim lpa = Campo(mv, "ListaPessoalAbonos1")
+        Dim pessoas = Function(c As System.Windows.Forms.Control, g As String) CType(Campo(c, g), System.Windows.Forms.DataGridView).Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal).ToList()
+        Assert.DoesNotContain(P, pessoas(lpa, "DGListaPessoal"))
+        Clica(Campo(lpa, "btnVencAutomaticos"))
+        Dim auto = System.Windows.Forms.Application.OpenForms.OfType(Of JVencimentoAutomatico)().Last()
+        Assert.NotEmpty(pessoas(auto, "DGListaProfessores"))
+        Assert.DoesNotContain(P, pessoas(auto, "DGListaProfessores"))
+        auto.Close()
+        Clica(Campo(lpa, "chkInativo"))
+        Assert.Contains(P, pessoas(lpa, "DGListaPessoal"))
+        mv.FindForm().Close()
+    End Sub
+
+    ''' <summary>The cash-handling editor (JAbonoFalhas): 15 days at the year's 4 EUR a day give 60, whatever Tabelas Gerais' IRS-exempt percentage (it capped them at it).</summary>
+    <Fact>
+    Public Sub Editor_AbonoFalhasDiasVezesValorDoDia()
+        Const P As Integer = 95236
+        Dim escola = Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO TabelaDadosGeraisVencimentos (Fk_Escola, Ano, Valor_AbonoFalhas, AbonoFalhas_ValorIsencaoIRS) VALUES (@e, 2026, 4, 5) " &
+              "ON DUPLICATE KEY UPDATE Valor_AbonoFalhas = 4, AbonoFalhas_ValorIsencaoIRS = 5", SQL.Parameter("e", escola))
+        Dim j = AcrescentaEAbre(Of JAbonoFalhas)(AbreVencimento(P), 31)
+        Campo(j, "txtDiasAbono").Text = "15"
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Campo(j, "txtDiasAbono"), {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        Assert.Equal("60", Campo(j, "txtValorTotalDias").Text)
+        j.Close()
+    End Sub
+
 End Class

@@ -6,27 +6,29 @@ Namespace Global.InovarServices.Pessoal
     Partial Public Class PessoalService
 
         ''' <summary>
-        ''' The staff list of the payroll month: all, teaching (Tipo 1) or non-teaching (Tipo 2),
-        ''' by process number; Campo_Extra is "S" for those with a saved salary of the month
-        ''' (ListaVencimentosProcessados).
+        ''' The staff list of the payroll month: all, teaching (Tipo 1) or non-teaching (Tipo 2), active or inactive as the staff list has them
+        ''' (DaListaPessoal), by process number, with the NIF and the ID document (Campo_Extra) that the list's search reads; the list marks
+        ''' those with a saved salary of the month itself (ListaVencimentosProcessados).
         ''' </summary>
         Public Function DaListaPessoal_Vencimentos(Ativos As Boolean, Tipo As Integer, ListaVencimentosProcessados As List(Of Integer), Ano As Integer, Mes As Integer) As List(Of DTOListaPessoal)
-            Return ListaPessoal("", Nothing, Tipo, ListaVencimentosProcessados)
+            Return ListaPessoal("", Nothing, Tipo, Ativos)
         End Function
 
         ''' <summary>The same list restricted to the staff whose process manager is the user (Pessoal.Fk_PessoalGestor).</summary>
         Public Function DaListaPessoalParaAdministrativo_Vencimentos(Ativos As Boolean, PKPessoalUtilizador As Integer, Tipo As Integer, UsaGestaoProcessosVencimentos As Boolean) As List(Of DTOListaPessoal)
-            Return ListaPessoal(" WHERE Fk_PessoalGestor = @gestor", PKPessoalUtilizador, Tipo, New List(Of Integer))
+            Return ListaPessoal(" WHERE Fk_PessoalGestor = @gestor", PKPessoalUtilizador, Tipo, Ativos)
         End Function
 
-        Private Shared Function ListaPessoal(Filtro As String, Gestor As Object, Tipo As Integer, Processados As List(Of Integer)) As List(Of DTOListaPessoal)
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, Numproc, Nome, Docente FROM Pessoal" & Filtro & " ORDER BY Numproc, Nome", SQL.Parameter("gestor", Gestor))
+        Private Shared Function ListaPessoal(Filtro As String, Gestor As Object, Tipo As Integer, Ativos As Boolean?) As List(Of DTOListaPessoal)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal, Numproc, Nome, Docente, NumContribuinte, NumeroIdentificacao, (Data_CessacaoFuncao IS NULL OR Data_CessacaoFuncao >= CURDATE()) AS Ativo FROM Pessoal" &
+                           Filtro & " ORDER BY Numproc, Nome", SQL.Parameter("gestor", Gestor))
             Dim lista As New List(Of DTOListaPessoal)
             For Each r As DataRow In dt.Rows
                 Dim docente = VencimentosService.EDocente(r("Docente"))
-                If (Tipo = 1 AndAlso Not docente) OrElse (Tipo = 2 AndAlso docente) Then Continue For
+                If (Tipo = 1 AndAlso Not docente) OrElse (Tipo = 2 AndAlso docente) OrElse (Ativos.HasValue AndAlso CBool(r("Ativo")) <> Ativos.Value) Then Continue For
                 lista.Add(New DTOListaPessoal With {.PK_Pessoal = CInt(r("PK_Pessoal")), .NumProcesso = VencimentosService.Inteiro(r("Numproc")), .Nome = VencimentosService.Texto(r("Nome")),
-                                                    .Docente = If(docente, "S", "N"), .Campo_Extra = If(Processados.Contains(CInt(r("PK_Pessoal"))), "S", "N"), ._FuncionarioAtivo = True})
+                                                    .Docente = If(docente, "S", "N"), .NIF_Funcionario = VencimentosService.Texto(r("NumContribuinte")),
+                                                    .Campo_Extra = VencimentosService.Texto(r("NumeroIdentificacao")), ._FuncionarioAtivo = CBool(r("Ativo"))})
             Next
             Return lista
         End Function
@@ -41,7 +43,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>The one person as a staff-list line (empty when there is none).</summary>
         Public Function DaListaPessoalSoUmFuncionario(FK_Pessoal As Integer) As List(Of DTOListaPessoal)
-            Return ListaPessoal(" WHERE PK_Pessoal = @gestor", FK_Pessoal, 0, New List(Of Integer))
+            Return ListaPessoal(" WHERE PK_Pessoal = @gestor", FK_Pessoal, 0, Nothing)
         End Function
 
         ''' <summary>The person with a process number (PK_Pessoal 0 when there is none), with name.</summary>

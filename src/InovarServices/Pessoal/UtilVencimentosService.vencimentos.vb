@@ -273,10 +273,12 @@ Namespace Global.InovarServices.Pessoal
             Return ValorAno(IDEscola, Ano, "Valor_AbonoFalhas")
         End Function
 
-        ''' <summary>The most a month's cash-handling allowance may come to in the year: its IRS-exempt value (TabGerais).</summary>
+        ''' <summary>
+        ''' The most a month's cash-handling allowance may come to in the year, in euros: the year holds no such amount (Tabelas Gerais'
+        ''' "Abono Falhas (Isento Tributação)" is a percentage), so none caps the days times the day value.
+        ''' </summary>
         Public Function GetMaxValorParaAbonoFalhas(Ano As Integer) As Double
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT AbonoFalhas_ValorIsencaoIRS FROM TabelaDadosGeraisVencimentos WHERE Ano <= @ano AND AbonoFalhas_ValorIsencaoIRS IS NOT NULL ORDER BY Ano DESC LIMIT 1", SQL.Parameter("ano", Ano))
-            Return If(dt.Rows.Count = 0, 0, VencimentosService.Numero(dt.Rows(0)(0)))
+            Return Double.MaxValue
         End Function
 
         ''' <summary>The school's meal allowance per day in the year; a multi-currency school gets the same day value for its other currency.</summary>
