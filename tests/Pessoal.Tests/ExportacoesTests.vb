@@ -771,4 +771,24 @@ Public Class ExportacoesTests
             FechaTudo()
         End Try
     End Sub
+
+    ''' <summary>The "Ajuda ?" links (Exportações » Município's Medidata, ELO and LORRIRIA, the termination editor's, the retroactive-pay aid's) each send their guide, shipped in MISI_Util, into the downloads folder.</summary>
+    <Fact>
+    Public Sub Guias_CadaLigacaoEnviaOSeuGuia()
+        Sessao("Escola Guias")
+        FechaTudo()
+        Dim municipio As New MenuFuncionariosMunicipios
+        For Each guia In {Tuple.Create(Of Object, String, String)(municipio, "linkLMedidata", "Medidata.pdf"), Tuple.Create(Of Object, String, String)(municipio, "linkLElo", "Elo.pdf"),
+                          Tuple.Create(Of Object, String, String)(municipio, "linkLAIRC", "LORRIRIA.pdf"),
+                          Tuple.Create(Of Object, String, String)(New JIndemnizacaoPorCessacaoFuncoes, "linkL", "Alterações código do trabalho.pdf"),
+                          Tuple.Create(Of Object, String, String)(New JAuxilioRetroativosTaxaReducao, "linkL", "Vencimentos_Outubro_2014.pdf")}
+            File.Delete(Download(guia.Item3))
+            Dim ligacao = Membro(Of System.Windows.Forms.LinkLabel)(guia.Item1, guia.Item2)
+            GetType(System.Windows.Forms.LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).
+                Invoke(ligacao, {New System.Windows.Forms.LinkLabelLinkClickedEventArgs(ligacao.Links(0))})
+            Assert.Empty(Abertos(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+            Assert.StartsWith("%PDF", File.ReadAllText(Download(guia.Item3)))
+        Next
+        FechaTudo()
+    End Sub
 End Class

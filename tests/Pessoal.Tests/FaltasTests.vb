@@ -739,4 +739,40 @@ Public Class FaltasTests
         j.Close()
     End Sub
 
+    ''' <summary>A record the executive sent back ("Rectificar"), corrected by the services in JRegistoDocente (F51 to F52), waits for a new ruling: the page shows "--" and PE007 counts the day.</summary>
+    <Fact>
+    Public Sub Registo_RectificadoAguardaNovoDespacho()
+        Dim pk = NovaPessoa(91042, True)
+        Dim id = sF.GravaFaltasNormal(0, pk, "10-11-2026", 2, sF.DaIDFaltaPelaLetra("F51"), False, 0, "", "", False, 0, "", "", 0, 1, False, "", "", "servicos", False)
+        sF.SaveDespachoFalta(id, False, False, True, "Tipo errado", "direcao")
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        Dim ecra As New Form
+        Try
+            EntraComo("servicos.faltas@escola.example", "Administrativo")
+            Dim menu As New MenuPessoal With {.Dock = DockStyle.Fill}
+            ecra.Controls.Add(menu)
+            ecra.Show()
+            menu.PopulateForm()
+            Dim lista = Controlo(Of DataGridView)(menu, "DGListaProfessores")
+            Dim Abre = Sub() Dispara(menu, "DGListaProfessores_CellClick", lista, New DataGridViewCellEventArgs(1,
+                           lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal = pk).Index))
+            Abre()
+            Dim tab = menu.Controls.Find("TabRegistoDocente1", True).Single()
+            Dim faltas = Controlo(Of DataGridView)(tab, "DGListaFaltasDocente")
+            faltas.CurrentCell = faltas.Rows(0).Cells(1)
+            Dispara(tab, "DGListaFaltasDocente_CellDoubleClick", faltas, New DataGridViewCellEventArgs(1, 0))
+            Dim j = Janela("JRegistoDocente")
+            Controlo(Of TextBox)(j, "txtCodigoFalta").Text = "52"
+            Clica(j, "btGravar")
+            Assert.False(j.Visible)
+            Abre()
+            Assert.Equal("--", faltas.Rows(0).Cells("dgtDataDespacho").Value)
+            Assert.Single(New ImpressoesService().ImprimirMapa007020(pk, True, "2026/2027").Select("Motivo LIKE 'F52 - %'"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            ecra.Close()
+        End Try
+    End Sub
+
 End Class

@@ -381,7 +381,9 @@ Namespace Global.InovarServices.Pessoal
                 idFaltaFuncionario = CInt(Um("SELECT MAX(PK_FaltaFuncionario) FROM FaltasFuncionario WHERE Id_Funcionario = @p", P("@p", PKPessoal)))
                 Regista(idComunicacaoFalta, idFaltaFuncionario, "Falta registada", LogUtilizadorIP)
             Else
-                X("UPDATE FaltasFuncionario SET Id_Funcionario = @p, Id_Falta = @f, Data_Falta = @d, Tempo = @t, FaltaSegDia = @s, MeioDia = @m, Horas = @h, DataDeferido = @dd, Motivo = @mot, " &
+                ' A record sent back for rectification, once corrected, waits for a new ruling.
+                X("UPDATE FaltasFuncionario SET Id_Funcionario = @p, Id_Falta = @f, Data_Falta = @d, Tempo = @t, FaltaSegDia = @s, MeioDia = @m, Horas = @h, " &
+                  "DataDeferido = IF(RectificarRegistoFalta = 1, NULL, @dd), Deferido = IF(RectificarRegistoFalta = 1, NULL, Deferido), Motivo = @mot, " &
                   "Fk_ComunicacaoFalta = @c, Grupo = @g, FaltaComponenteLetiva = @l, RectificarRegistoFalta = 0, Log = @log WHERE PK_FaltaFuncionario = @id", ps)
                 Regista(idComunicacaoFalta, idFaltaFuncionario, "Falta alterada", LogUtilizadorIP)
             End If
