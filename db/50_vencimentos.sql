@@ -74,6 +74,10 @@ CREATE TABLE IF NOT EXISTS `Vencimentos` (
   UNIQUE KEY (`FK_Escola`, `FK_Pessoal`, `Ano`, `Mes`, `FonteFinanciamento`)
 );
 
+-- The taxable total of a salary's termination compensation (the termination editor's "Total Tributável"), which its IRS
+-- counts the compensation at; none on the salaries saved before it was kept.
+ALTER TABLE `Vencimentos` ADD COLUMN IF NOT EXISTS `RescisaoTotalIRS` DECIMAL(18,2) NULL;
+
 CREATE TABLE IF NOT EXISTS `VencimentosAbonos` (
   `PK_VencimentoAbonos` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `FK_Vencimento` INT NOT NULL,

@@ -404,7 +404,7 @@ Public Class GestaoTests
 
     ''' <summary>
     ''' Gestão » SIOE, map 3.1 as the user sees it: the month's salaries of the staff made are summed
-    ''' per category (staff, base pay, hours; the base-pay rubric is no regular supplement) and the totals show under the grid.
+    ''' per category (staff, the base-pay lines paid, hours; the base-pay rubric is no regular supplement) and the totals show under the grid.
     ''' </summary>
     <Fact>
     Public Sub SIOE_Quadro31SomaOsVencimentosDoMes()
@@ -415,8 +415,8 @@ Public Class GestaoTests
               "INSERT INTO Pessoal (Nome, Numproc, Sexo, Docente, FK_CategoriaProfissional) VALUES ('Eva Teste', -951, 'F', 'N', 9951), ('Luís Teste', -952, 'M', 'N', 9951)")
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, VencimentoBase, HorarioSemanal, DataCriacao) " &
               "SELECT 1, PK_Pessoal, 2031, 3, 111, 1, 1000.5, 35, NOW() FROM Pessoal WHERE Numproc IN (-951, -952)")
-        ' Each salary holds its base pay as a salary saved holds it: the base-pay rubric (ND10).
-        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT v.PK_Vencimento, r.Pk_TabelaRubrica, v.VencimentoBase " &
+        ' Each salary holds its base pay as a salary saved holds it: the base-pay rubric (ND10), paid at half the header's base (15 days).
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT v.PK_Vencimento, r.Pk_TabelaRubrica, v.VencimentoBase / 2 " &
               "FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal, TabelaRubrica r WHERE p.Numproc IN (-951, -952) AND r.CodigoInterno = 'ND10'")
         ' and Eva a holiday subsidy (ND1050, type 3), which the map shows under "Sub. Férias Natal", not as another supplement.
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT v.PK_Vencimento, r.Pk_TabelaRubrica, 500 " &
@@ -430,7 +430,7 @@ Public Class GestaoTests
             Dim grelha = ecra.Controls.Find("DGPessoal", True).OfType(Of Gizmox.WebGUI.Forms.DataGridView)().Single()
             Dim q = grelha.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOMapaDGAEPQuadro31)).Single(Function(x) x.Nome_Categoria = "Categoria SIOE Teste")
             Assert.Equal(2, q.Numero_Func)
-            Assert.Equal(2001.0, q.Total_RemunBase)
+            Assert.Equal(1000.5, q.Total_RemunBase)
             Assert.Equal({0.0, 500.0, 0.0}, {q.Total_SuplRemunRegul, q.Total_SFN, q.Total_OutrosSupl})
             Assert.Equal(303.34, q.Total_HorasRemun, 2)
             Assert.Equal("2", ecra.Controls.Find("txtTotalFunc", True)(0).Text)

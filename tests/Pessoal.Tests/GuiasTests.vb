@@ -96,20 +96,37 @@ Public Class GuiasTests
         Assert.Equal("12,5", Campo(Of System.Windows.Forms.Control)(System.Windows.Forms.Application.OpenForms.OfType(Of JGuias)().Last(), "txt111D").Text)
     End Sub
 
-    ''' <summary>Guias Automáticas on a year without slips proposes 0 as the last number and numbers the month's three deductions' slips 1, 2, 3.</summary>
+    ''' <summary>
+    ''' Guias Automáticas on a year without slips proposes 0 as the last number and numbers the month's slips of every funding source on (FF 111's three
+    ''' deductions 1, 2, 3, FF 242's 4); the year's numbers then run on across the sources: a second run proposes 4, and Nova Guia on FF 123 proposes 5 and refuses 4.
+    ''' </summary>
     <Fact>
     Public Sub GuiasAutomaticas_NumerosSeguidos()
         Dim m = AbreGuias()
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = 2033;" &
               "DELETE FROM VencimentosDescontos WHERE FK_Vencimento IN (SELECT PK_Vencimento FROM Vencimentos WHERE FK_Escola = @e AND Ano = 2033 AND Mes = 6); DELETE FROM Vencimentos WHERE FK_Escola = @e AND Ano = 2033 AND Mes = 6;" &
               "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES (@e, 9433, 2033, 6, 111, 190, 1000, 30, 970, NOW());" &
-              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor) SELECT LAST_INSERT_ID(), PK_Desconto, 10 FROM Descontos WHERE PK_Desconto IN (1, 2, 5)", SQL.Parameter("e", UserHelper.IDDaEscola))
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor) SELECT LAST_INSERT_ID(), PK_Desconto, 10 FROM Descontos WHERE PK_Desconto IN (1, 2, 5);" &
+              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES (@e, 9433, 2033, 6, 242, 190, 500, 10, 490, NOW());" &
+              "INSERT INTO VencimentosDescontos (FK_Vencimento, FK_Desconto, Valor) VALUES (LAST_INSERT_ID(), 21, 10)", SQL.Parameter("e", UserHelper.IDDaEscola))
+        Dim numero = Function(ecra As Object) Campo(Of System.Windows.Forms.Control)(ecra, "txtNumeroGuia")
         Clica(m, "btGuiasAutomaticas")
-        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JGuiasAutomaticas)().Last()
-        Assert.Equal("0", Campo(Of System.Windows.Forms.Control)(j, "txtNumeroGuia").Text)
+        Assert.Equal("0", numero(System.Windows.Forms.Application.OpenForms.OfType(Of JGuiasAutomaticas)().Last()).Text)
+        Clica(System.Windows.Forms.Application.OpenForms.OfType(Of JGuiasAutomaticas)().Last(), "BtGravar")
+        Dim numeros = SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroGuia FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = 2033 ORDER BY FonteFinanciamento, FK_Desconto", SQL.Parameter("e", UserHelper.IDDaEscola))
+        Assert.Equal({1, 2, 3, 4}, numeros.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+        Clica(m, "btGuiasAutomaticas")
+        Assert.Equal("4", numero(System.Windows.Forms.Application.OpenForms.OfType(Of JGuiasAutomaticas)().Last()).Text)
+        Campo(Of System.Windows.Forms.ComboBox)(m, "cmbFF").SelectedValue = 123
+        Clica(m, "btNovaGuia")
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JGuias)().Last()
+        Assert.Equal("5", numero(j).Text)
+        Campo(Of System.Windows.Forms.ComboBox)(j, "cmbDescontos").SelectedValue = 2
+        Campo(Of System.Windows.Forms.Control)(j, "msktxtDataGuia").Text = "15-06-2033"
+        For Each c In {"txt123D", "txtValorFF123", "txtValor"} : Campo(Of System.Windows.Forms.Control)(j, c).Text = "12,5" : Next
+        numero(j).Text = "4"
         Clica(j, "BtGravar")
-        Dim numeros = SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroGuia FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = 2033 ORDER BY FK_Desconto", SQL.Parameter("e", UserHelper.IDDaEscola))
-        Assert.Equal({1, 2, 3}, numeros.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+        Assert.Equal(0, CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM GuiasDescontoVencimento WHERE Fk_Escola = @e AND Ano = 2033 AND FonteFinanciamento = 123", SQL.Parameter("e", UserHelper.IDDaEscola)).Rows(0)(0)))
     End Sub
 
     ''' <summary>Procurar Guia finds a slip by its number (Enter) and shows its year; Corrigir and Gravar keep that year.</summary>

@@ -547,6 +547,22 @@ Public Class VencimentosTests
         EditorDaRubrica(Of JIndemnizacaoPorCessacaoFuncoes)(95209, 19, "txtRescisaoTotal", 500, "D460", 2500 - 275)
     End Sub
 
+    ''' <summary>The termination editor's taxable total ("Total Tributável") of a compensation of 1000: the IRS line falls on the base and 400 of it, and the saved salary's editor opens on 400 again.</summary>
+    <Fact>
+    Public Sub Editor_CessacaoTotalTributavelParaIRS()
+        Const P As Integer = 95234
+        Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5)", SQL.Parameter("p", P))
+        Dim tv = AbreVencimento(P)
+        Dim j = AcrescentaEAbre(Of JIndemnizacaoPorCessacaoFuncoes)(tv, 19)
+        Campo(j, "txtRescisaoTotal").Text = "1000"
+        Campo(j, "txtRescisaoTotalIRS").Text = "400"
+        Clica(Campo(j, "CmdGravar"))
+        CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
+        Assert.Equal(2400.0, CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT d.Incidencia FROM VencimentosDescontos d JOIN Vencimentos v ON v.PK_Vencimento = d.FK_Vencimento WHERE v.FK_Pessoal = @p AND d.FK_Desconto = 5", SQL.Parameter("p", P)).Rows(0)(0)))
+        Assert.Equal("400", Campo(AbreLinha(Of JIndemnizacaoPorCessacaoFuncoes)(AbreVencimento(P), 23), "txtRescisaoTotalIRS").Text)
+    End Sub
+
     ''' <summary>The rubric added with "+" opened in its editor: the value typed in the box named and saved gives the line of that code and the salary's net pay (SS 11 %).</summary>
     Private Shared Sub EditorDaRubrica(Of T As System.Windows.Forms.Form)(P As Integer, Rubrica As Integer, Caixa As String, Valor As Double, Codigo As String, Receber As Double)
         Entra(P)

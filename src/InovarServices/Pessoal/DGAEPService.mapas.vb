@@ -39,7 +39,8 @@ Namespace Global.InovarServices.Pessoal
         Private Function MapaRemuneracoes(idEscola As Integer, ano As Integer, mes As Integer, docente As String) As List(Of DALDTOsPESSOAL.DTOMapaDGAEPQuadro31)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT p.PK_Pessoal, IFNULL(p.Numproc, 0) AS Numproc, IFNULL(p.Nome, '') AS Nome, IFNULL(c.Categoria, IF(p.Docente = 'S', 'Docente', 'Não Docente')) AS Categoria, " &
-                "SUM(IFNULL(v.VencimentoBase, 0)) AS Base, SUM(IFNULL(v.HorarioSemanal, 0)) AS Horas, " &
+                "IFNULL(SUM((SELECT SUM(IF(r.TipoAbono = 1 AND r.CodigoInterno IN ('D10', 'D20', 'ND10', 'ND20'), a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Base, " &
+                "SUM(IFNULL(v.HorarioSemanal, 0)) AS Horas, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.TipoAbono IN (3, 34), a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS SFN, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%efei%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Refeicao, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%xtraordin%' OR r.Designacao LIKE '%uplementar%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS TrabSupl, " &

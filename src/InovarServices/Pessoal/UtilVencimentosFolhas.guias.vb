@@ -7,16 +7,16 @@ Namespace Global.InovarServices.Pessoal
     ''' <summary>The deduction slips (guias) of the payroll months (GuiasDescontoVencimento of the Pessoal database).</summary>
     Partial Public Class UtilVencimentosFolhas
 
-        ''' <summary>True when another slip of the school's year and funding source has the number.</summary>
+        ''' <summary>True when another slip of the school's year has the number (the numbers run across the funding sources, as the automatic slips take them).</summary>
         Public Function VerificaNumeroGuiaJaExiste(PKGuia As Integer, IDEscola As Integer, Ano As Integer, FonteFinanc As Integer, Numero As Integer) As Boolean
-            Return CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM GuiasDescontoVencimento WHERE Fk_Escola = @escola AND Ano = @ano AND FonteFinanciamento = @ff AND NumeroGuia = @numero AND PK_GuiaDescontoVencimento <> @pk",
-                                SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("ff", FonteFinanc), SQL.Parameter("numero", Numero), SQL.Parameter("pk", PKGuia)).Rows(0)(0)) > 0
+            Return CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM GuiasDescontoVencimento WHERE Fk_Escola = @escola AND Ano = @ano AND NumeroGuia = @numero AND PK_GuiaDescontoVencimento <> @pk",
+                                SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("numero", Numero), SQL.Parameter("pk", PKGuia)).Rows(0)(0)) > 0
         End Function
 
-        ''' <summary>The number the next slip of the school's year and funding source takes (the highest so far plus one; 1 for the first).</summary>
+        ''' <summary>The number the next slip of the school's year takes, whatever its funding source (the highest so far plus one; 1 for the first).</summary>
         Public Function DaUltimoNumeroGuia(IDEscola As Integer, Ano As Integer, FonteFinanc As Integer) As Integer
-            Return CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(MAX(NumeroGuia), 0) + 1 FROM GuiasDescontoVencimento WHERE Fk_Escola = @escola AND Ano = @ano AND FonteFinanciamento = @ff",
-                                SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("ff", FonteFinanc)).Rows(0)(0))
+            Return CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(MAX(NumeroGuia), 0) + 1 FROM GuiasDescontoVencimento WHERE Fk_Escola = @escola AND Ano = @ano",
+                                SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano)).Rows(0)(0))
         End Function
 
         ''' <summary>Saves a slip of the month and funding source (a new one gets its key).</summary>

@@ -292,14 +292,16 @@ Namespace Global.InovarServices.Pessoal
             Return d
         End Function
 
-        ''' <summary>IRS withheld: the IRS table of the year for the person's situation, on all pay but the meal allowance; none when the person is exempt.</summary>
+        ''' <summary>IRS withheld: the IRS table of the year for the person's situation, on all pay but the meal allowance (the termination compensation at the taxable total its editor gives, when one is given); none when the person is exempt.</summary>
         Public Function CalculaDesconto_IRS(PKVencimento As Integer, IDEscola As Integer, FK_Pessoal As Integer, Ano As Integer, Mes As Integer,
                                             VencimentoBase As Double, VencimentoHorario As Double, Abonos As List(Of DTOVencimentoAbono),
                                             RubricaPrincipal As DTOVencRubricaPrincipal, SFN As DTOVencSFN, Cessacao As DTOVencCessacaoFuncoes,
                                             RetroDetalhes As List(Of DTOVencimentoDescontoIRSRetroDetail), SubRefeicao As DTOVencSubsidioRefeicao,
                                             OutrosRendimentos As Double, Venc As DTOVencimento) As DTOVencimentoDesconto
             Dim d = If(DaDescontoPorTipo(TipoDescontoIRS), New DTOVencimentoDesconto With {.Tipo_Desconto = TipoDescontoIRS})
-            Dim tributavel = UtilService.Arredonda(IncidenciaTotal(Abonos) + OutrosRendimentos, 2)
+            Dim rescisao = Abonos.Where(Function(a) a.Codigo_Abono = "D460" OrElse a.Codigo_Abono = "ND660").Sum(Function(a) a.Valor_Abono)
+            If rescisao <> 0 AndAlso Cessacao IsNot Nothing AndAlso Cessacao.Rescisao_TotalIRS <> 0 Then rescisao -= Cessacao.Rescisao_TotalIRS Else rescisao = 0
+            Dim tributavel = UtilService.Arredonda(IncidenciaTotal(Abonos) - rescisao + OutrosRendimentos, 2)
             Dim p = SQL.Q(SQL.BdItem.Pessoal, "SELECT TotalDependentes, TitularesIRS, Isento_IRS FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
             Dim dependentes = If(p.Rows.Count = 1, Inteiro(p.Rows(0)("TotalDependentes")), 0)
             Dim titulares = If(p.Rows.Count = 1, Inteiro(p.Rows(0)("TitularesIRS")), 0)
@@ -449,7 +451,8 @@ Namespace Global.InovarServices.Pessoal
                           SQL.Parameter("base", df.Vencimentos_Base), SQL.Parameter("hs", df.Horario_Semanal), SQL.Parameter("hc", df.Horario_Completo),
                           SQL.Parameter("vh", df.Vencimento_Horario), SQL.Parameter("ta", df.Total_Abonos), SQL.Parameter("td", df.Total_Descontos),
                           SQL.Parameter("tr", df.Total_Receber), SQL.Parameter("taxa", df.Taxa_ReducaoSalarial), SQL.Parameter("obs", df.Observacoes_Vencimento),
-                          SQL.Parameter("semrecalc", df._GravouSemRecalDescontos), SQL.Parameter("agora", agora), SQL.Parameter("pk", df.PK_Vencimento)}
+                          SQL.Parameter("semrecalc", df._GravouSemRecalDescontos), SQL.Parameter("agora", agora), SQL.Parameter("pk", df.PK_Vencimento),
+                          SQL.Parameter("rescisaoirs", Venc.Vencimento_CessacaoFunc.Rescisao_TotalIRS)}
             Dim cs = SQL.GetConnectionString(SQL.BdItem.Pessoal)
             Using cn As New MySqlConnector.MySqlConnection(cs)
                 cn.Open()
@@ -472,14 +475,14 @@ Namespace Global.InovarServices.Pessoal
                         End Using
                         exec("UPDATE Vencimentos SET Actividade = @activ, FonteFinanciamento = @ff, FK_Vinculo = @vinculo, Indice = @indice, VencimentoBase = @base, HorarioSemanal = @hs, " &
                              "HorarioCompleto = @hc, VencimentoHorario = @vh, TotalAbonos = @ta, TotalDescontos = @td, TotalReceber = @tr, TaxaReducaoSalarial = @taxa, " &
-                             "Observacoes = @obs, GravouSemRecalcularDescontos = @semrecalc, DataAlteracao = @agora, NumeroAlteracao = NumeroAlteracao + 1 WHERE PK_Vencimento = @pk", campos)
+                             "Observacoes = @obs, GravouSemRecalcularDescontos = @semrecalc, RescisaoTotalIRS = @rescisaoirs, DataAlteracao = @agora, NumeroAlteracao = NumeroAlteracao + 1 WHERE PK_Vencimento = @pk", campos)
                         exec("DELETE FROM VencimentosAbonos WHERE FK_Vencimento = @pk", campos)
                         exec("DELETE FROM VencimentosDescontos WHERE FK_Vencimento = @pk", campos)
                         log = "ALTERAÇÃO"
                     Else
                         df.PK_Vencimento = CInt(exec("INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, Indice, VencimentoBase, HorarioSemanal, " &
-                             "HorarioCompleto, VencimentoHorario, TotalAbonos, TotalDescontos, TotalReceber, TaxaReducaoSalarial, Observacoes, GravouSemRecalcularDescontos, DataCriacao) " &
-                             "VALUES (@escola, @pessoa, @ano, @mes, @ff, @activ, @vinculo, @indice, @base, @hs, @hc, @vh, @ta, @td, @tr, @taxa, @obs, @semrecalc, @agora); SELECT LAST_INSERT_ID();", campos))
+                             "HorarioCompleto, VencimentoHorario, TotalAbonos, TotalDescontos, TotalReceber, TaxaReducaoSalarial, Observacoes, GravouSemRecalcularDescontos, RescisaoTotalIRS, DataCriacao) " &
+                             "VALUES (@escola, @pessoa, @ano, @mes, @ff, @activ, @vinculo, @indice, @base, @hs, @hc, @vh, @ta, @td, @tr, @taxa, @obs, @semrecalc, @rescisaoirs, @agora); SELECT LAST_INSERT_ID();", campos))
                         log = "CRIAÇÃO"
                     End If
                     For Each a In Venc.Vencimentos_Abonos
@@ -584,7 +587,7 @@ Namespace Global.InovarServices.Pessoal
             v.Vencimento_HorasExtra.Valor_Fixo = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, False)
             v.Vencimento_HorasExtra.Valor_FixoR = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, True)
             ' The holiday (type 3) and Christmas (34) subsidies of the month and of earlier years, and
-            ' the termination lines by the codes the termination editor gives them (TabVencimento.7).
+            ' the termination lines by the codes the termination editor gives them (TabVencimento.7), with the compensation's taxable total saved beside them.
             With v.Vencimento_SFN
                 .Total_F = Soma(v, VencimentoDTO.TipoAbono.ColaboradorTerceiros, False) : .Total_RAntF = Soma(v, VencimentoDTO.TipoAbono.ColaboradorTerceiros, True)
                 .Total_N = Soma(v, VencimentoDTO.TipoAbono.Apoio_Exterior, False) : .Total_RAntN = Soma(v, VencimentoDTO.TipoAbono.Apoio_Exterior, True)
@@ -593,7 +596,7 @@ Namespace Global.InovarServices.Pessoal
             With v.Vencimento_CessacaoFunc
                 .Total_Ferias = codigos({"D230", "ND340"}) : .Valor_RetroativoFeriasR = codigos({"D240", "ND350"})
                 .Total_Contrato = codigos({"D730", "ND800"}) : .Valor_RetroactivoR = codigos({"D840", "ND1000"})
-                .Rescisao_Total = codigos({"D460", "ND660"})
+                .Rescisao_Total = codigos({"D460", "ND660"}) : .Rescisao_TotalIRS = Numero(r("RescisaoTotalIRS"))
             End With
             ' The other editors of TabVencimento.5 on their type's lines, the month's in the value their Gravar gives
             ' the line and the earlier years' apart (types 10 and 11 share one editor; the family allowance's
