@@ -358,23 +358,32 @@ Namespace Global.Gizmox.WebGUI.Forms
     ''' <summary>
     ''' A button's, radio button's or check box's text as the browser shows it: whole, in the page's font (Tahoma). Mono draws a wider
     ''' font and wraps what no longer fits onto a line the box hides, so the box widens to its text as Mono draws it (a radio button's
-    ''' or check box's text as Mono's own auto size measures it, with 4 px around it and the 15 px glyph; a button's text and 2 px). A
-    ''' button widens where that takes no room from its neighbours: as the whole of a parent too narrow for it (a report bar's 40 px
-    ''' PE001 user control), which widens with it and which a flow panel then places as before, or, one line high, about its centre
-    ''' where it then covers no other control of its parent (REGISTAR FALTA's "Justificação da falta").
+    ''' or check box's text as Mono's own auto size measures it, with 4 px around it and the 15 px glyph; a button's text and 2 px); one
+    ''' with its check on the right keeps the check in place and widens to the left, not past its parent's edge (EDITAR PERFIL's boxes),
+    ''' its text then ending in an ellipsis where it is still too long. A button widens where that takes no room from its neighbours:
+    ''' as the whole of a parent too narrow for it (a report bar's 40 px PE001 user control), which widens with it and which a flow
+    ''' panel then places as before, or, one line high, about its centre
+    ''' where it then covers no other shown control of its parent (REGISTAR FALTA's "Justificação da falta", Auxílios' "Municípios").
     ''' </summary>
     Friend Module TextFit
         Public Sub Widen(box As SWF.ButtonBase)
             If box.Text.Length = 0 Then Return
             Dim room = SWF.TextRenderer.MeasureText(box.Text, box.Font).Width + If(TypeOf box Is SWF.Button, 2, 19) + box.Padding.Horizontal
             If Not TypeOf box Is SWF.Button Then
-                box.Width = Math.Max(box.Width, room)
+                Dim wide = Math.Max(box.Width, room), checkAlign As ContentAlignment = CObj(box).CheckAlign
+                If (checkAlign And (ContentAlignment.TopRight Or ContentAlignment.MiddleRight Or ContentAlignment.BottomRight)) = 0 Then
+                    box.Width = wide
+                Else
+                    Dim left = Math.Min(box.Left, Math.Max(0, box.Right - wide))
+                    box.SetBounds(left, box.Top, box.Right - left, box.Height)
+                    box.AutoEllipsis = box.Width < wide
+                End If
             ElseIf box.Parent IsNot Nothing AndAlso box.Left <= 0 AndAlso box.Parent.Width < room AndAlso box.Right >= box.Parent.Width Then
                 box.Width = room
                 box.Parent.MinimumSize = New Size(room, box.Parent.MinimumSize.Height)
             ElseIf box.Parent IsNot Nothing AndAlso box.Width < room AndAlso box.Height < 2 * box.Font.Height AndAlso box.Dock = SWF.DockStyle.None AndAlso box.Text.Trim() <> "" Then
                 Dim wider As New Rectangle(box.Left - (room - box.Width) \ 2, box.Top, room, box.Height)
-                If box.Parent.ClientRectangle.Contains(wider) AndAlso Not box.Parent.Controls.Cast(Of SWF.Control)().Any(Function(c) c IsNot box AndAlso c.Bounds.IntersectsWith(wider)) Then box.Bounds = wider
+                If box.Parent.ClientRectangle.Contains(wider) AndAlso Not box.Parent.Controls.Cast(Of SWF.Control)().Any(Function(c) c IsNot box AndAlso Visibility.Own(c) AndAlso c.Bounds.IntersectsWith(wider)) Then box.Bounds = wider
             End If
         End Sub
 
@@ -382,7 +391,7 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' The radio buttons, check boxes and labels of a flow panel, whole within it as the browser shows them: one higher than the
         ''' panel (the 24 px options of the absence dialogs' 18 px panels, JAutorizacaoNaoDocente's 23 px "Observações:") takes the
         ''' panel's inner height from its top, with no margin above or below it, and a row that does not wrap takes what it runs past
-        ''' the panel from the spaces left before its options.
+        ''' the panel from the spaces left before its controls (Diversos » Escola's "Sexo" options).
         ''' </summary>
         Public Sub Fit(panel As SWF.FlowLayoutPanel)
             If panel.AutoSize Then Return
@@ -392,7 +401,7 @@ Namespace Global.Gizmox.WebGUI.Forms
                 box.Anchor = SWF.AnchorStyles.Top Or SWF.AnchorStyles.Left
                 box.Height = panel.ClientSize.Height
             Next
-            Dim spaced = boxes.Where(Function(b) b.Margin.Left > 3).ToList()
+            Dim spaced = panel.Controls.Cast(Of SWF.Control)().Where(Function(c) Visibility.Own(c) AndAlso c.Margin.Left > 3).ToList()
             Dim over = panel.Controls.Cast(Of SWF.Control)().Where(AddressOf Visibility.Own).Sum(Function(c) c.Width + c.Margin.Horizontal) - panel.ClientSize.Width
             If panel.WrapContents OrElse panel.FlowDirection <> SWF.FlowDirection.LeftToRight OrElse over <= 0 OrElse spaced.Count = 0 Then Return
             For Each box In spaced

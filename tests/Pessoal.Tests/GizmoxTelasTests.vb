@@ -397,6 +397,27 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
+    ''' <summary>Issue 41, item 3: widened check boxes and radio buttons stay inside their parent: EDITAR PERFIL's boxes with the check on
+    ''' the right (a new user, as Diversos » Utilizadores » "+" opens it), the Ligação dialog's "Selecionar todos os registos" and Diversos »
+    ''' Escola's "Sexo" options in their rows; Diversos » Auxílios' "Criar ficheiros de dados para os Municípios", between hidden buttons,
+    ''' reads whole.</summary>
+    <Fact>
+    Public Sub ControlosAlargadosFicamNoPai()
+        Sessao()
+        Using perfil As New JEditarPerfil With {.PK_Utilizador = 0}, ligacao As New JLigacaoDocenteProfessor, janela As New Form With {.Size = New Drawing.Size(1400, 800)}
+            perfil.PopulateForm()
+            perfil.Show()
+            ligacao.Show()
+            Dim auxilios As New MenuAuxilios With {.Dock = DockStyle.Fill}
+            janela.Controls.AddRange({New DadosEscola, auxilios})
+            janela.Show()
+            For Each caixa In {"chkIgnoraGestProc", "chkAvaliacaoDesempenho", "chkTodos", "rbtOrgaoGestaoFeminino", "rbtServicoAdministrativoFeminino"}.Select(Function(n) {perfil, ligacao, janela}.SelectMany(Function(f) f.Controls.Find(n, True)).Single())
+                Assert.True(caixa.Visible AndAlso caixa.Parent.ClientRectangle.Contains(caixa.Bounds), caixa.Name & " " & caixa.Bounds.ToString())
+            Next
+            TextoInteiro(auxilios.Controls.Find("btMunicipios", True).Single())
+        End Using
+    End Sub
+
     ''' <summary>Issue 35, item 8: AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente, JAutorizacaoNaoDocente) and DESPACHAR FALTA
     ''' (JDespachoDocente): the 24 px options in their 18 px panels show whole within them, not cut to half their height (nor
     ''' Rectificar at the panel's end), and so does the non-teaching dialog's 23 px "Observações:" label.</summary>
