@@ -5382,6 +5382,30 @@ Namespace Global.Gizmox.WebGUI.Forms
         Inherits SWF.DataGridViewComboBoxCell
         Implements DataGridViewCell
 
+        ''' <summary>Shows the text of the choice whose value the cell holds, as WebGUI does (Mono showed the value itself).</summary>
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As SWF.DataGridViewCellStyle, valueTypeConverter As System.ComponentModel.TypeConverter, formattedValueTypeConverter As System.ComponentModel.TypeConverter, context As SWF.DataGridViewDataErrorContexts) As Object
+            Dim choice = Choices().FirstOrDefault(Function(c) Convert.ToString(Member(c, ValueMember)) = Convert.ToString(value))
+            Return MyBase.GetFormattedValue(If(choice Is Nothing, value, Member(choice, DisplayMember)), rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        ''' <summary>The chosen text gives the cell the value of its choice (Mono kept the text: FSE03 saved "6421 » Remunerações…" for 6421).</summary>
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As SWF.DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+            Dim choice = Choices().FirstOrDefault(Function(c) Convert.ToString(Member(c, DisplayMember)) = Convert.ToString(formattedValue))
+            Return If(choice Is Nothing, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter), Member(choice, ValueMember))
+        End Function
+
+        ''' <summary>The rows of the data source, else the items.</summary>
+        Private Function Choices() As IEnumerable(Of Object)
+            Dim source = If(TypeOf DataSource Is System.ComponentModel.IListSource, CType(DataSource, System.ComponentModel.IListSource).GetList(), TryCast(DataSource, IList))
+            Return If(source, CType(Items, IList)).Cast(Of Object)()
+        End Function
+
+        ''' <summary>A choice's member that DisplayMember or ValueMember names, or the choice itself where none is named.</summary>
+        Private Shared Function Member(choice As Object, name As String) As Object
+            Dim p = If(String.IsNullOrEmpty(name), Nothing, System.ComponentModel.TypeDescriptor.GetProperties(choice).Find(name, True))
+            Return If(p Is Nothing, choice, p.GetValue(choice))
+        End Function
+
         Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
             Get
                 Return Value

@@ -328,7 +328,7 @@ Public Class ExportacoesTests
         Assert.DoesNotContain(linhas, Function(l) l.Contains("TesteSioe Luis"))
     End Sub
 
-    ''' <summary>MenuFSE03 on an axis: the month's line of the assigned staff member comes from the month's pay, the entity's SS rate and the month's React hours; once saved it goes into the Excel of the chosen months.</summary>
+    ''' <summary>MenuFSE03 on an axis: the month's line of the assigned staff member comes from the month's pay, the entity's SS rate and the month's React hours; once saved it goes into the Excel of the chosen months, with the account chosen in the grid as its code (issue 41, item 4).</summary>
     <Fact>
     Public Sub React_FSE03DoMesGravadoEExportado()
         EscolaDeTeste()
@@ -337,6 +337,7 @@ Public Class ExportacoesTests
         For Each s In {"DELETE f FROM PessoalReactFSE03 f JOIN ReactEixo e ON e.PK_ReactEixo = f.FK_ReactEixo WHERE e.FK_Escola = 9650",
                        "DELETE r FROM PessoalReact r JOIN ReactEixo e ON e.PK_ReactEixo = r.FK_ReactEixo WHERE e.FK_Escola = 9650",
                        "DELETE FROM ReactEixo WHERE FK_Escola = 9650", "DELETE FROM Pessoal WHERE Nome LIKE 'TesteReact %'",
+                       "INSERT IGNORE INTO ReactContasContab VALUES ('6421', 'Remunerações pessoal docente', 'Vencimento')",
                        "INSERT INTO ReactEixo (FK_Escola, Descricao) VALUES (9650, 'Eixo Teste')",
                        "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, DescontoEntidade_SS) VALUES (9501, 'TesteReact Ana', 'S', '256789012', 23.75)",
                        "INSERT INTO PessoalReact (AnoLetivo, FK_ReactEixo, FK_Pessoal, TotalHoras, Marco) SELECT 2025, e.PK_ReactEixo, p.PK_Pessoal, 100, 20 FROM ReactEixo e, Pessoal p WHERE e.FK_Escola = 9650 AND p.Nome = 'TesteReact Ana'",
@@ -347,7 +348,9 @@ Public Class ExportacoesTests
         Dim eixo = CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_ReactEixo FROM ReactEixo WHERE FK_Escola = 9650").Rows(0)(0))
         Dim xls = Download("165000_Eixo_Teste_2025_2026.xls")
         File.Delete(xls)
-        Using ecra As New MenuFSE03
+        Using janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1400, 700)}, ecra As New MenuFSE03 With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
+            janela.Controls.Add(ecra)
+            janela.Show()
             ecra.PopulateForm(eixo, "Eixo Teste")
             Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAnoMes").SelectedValue = "2026##3"
             Dim grelha = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(ecra, "DGPessoal")
@@ -355,7 +358,13 @@ Public Class ExportacoesTests
             ' ((1200 + 23,75 % of it) x 14) / (35 h x 48) = 12,38 an hour, 20 hours in March.
             Assert.Equal(12.38, CDbl(linha.Cells(Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtPOCH").Index).Value))
             Assert.Equal(247.6, CDbl(linha.Cells(Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtTotalImputado").Index).Value))
+            ' The account chosen in the grid's combo, then another cell.
+            grelha.CurrentCell = linha.Cells(Membro(Of Gizmox.WebGUI.Forms.DataGridViewColumn)(ecra, "dgtCmbConta").Index)
+            grelha.BeginEdit(True)
+            CType(grelha.EditingControl, System.Windows.Forms.ComboBox).SelectedValue = "6421"
+            grelha.CurrentCell = linha.Cells(0)
             Chama(ecra, "btnGravar_Click")
+            Assert.Equal("6421", SQL.Q(SQL.BdItem.Pessoal, "SELECT ContaContabGeral FROM PessoalReactFSE03 WHERE FK_ReactEixo = @e", SQL.Parameter("e", eixo)).Rows(0)(0))
             Chama(ecra, "btExportar_Click")
             Dim j = Assert.Single(Abertos(Of JExportaExcelFSE03)())
             Dim meses = Membro(Of Gizmox.WebGUI.Forms.DataGridView)(j, "DGMeses")
@@ -368,6 +377,7 @@ Public Class ExportacoesTests
         Dim l = folha.GetRow(1).Cells.Select(Function(c) c.ToString).ToList
         Assert.Equal({"Março/2026", "165000", CStr(SQL.Q(SQL.BdItem.Pessoal, "SELECT NomeEscola FROM Escola WHERE PK_Escola = 1").Rows(0)(0)), "256789012", "TesteReact Ana"}, l.Take(5))
         Assert.Contains("247.6", l)
+        Assert.Contains("6421", l)
     End Sub
 
     ''' <summary>JControloAcessosSIGE (municipal portal): the staff member's accesses of the period, as the school's access control (the stand-in the setting names) received them from the readers, fill the grid; one outside the period does not.</summary>
