@@ -4056,6 +4056,22 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
+        ''' <summary>Selects the item whose key is the value, which is first turned into the keys' type, as WebGUI matches it (a Decimal
+        ''' for Integer keys, an Integer for text keys; Mono compares the value as given and selects nothing).</summary>
+        Public Shadows Property SelectedValue As Object
+            Get
+                Return MyBase.SelectedValue
+            End Get
+            Set(value As Object)
+                Dim chave = If(DataManager Is Nothing OrElse value Is Nothing, Nothing, DataManager.GetItemProperties().Find(ValueMember, True))
+                Try
+                    If chave IsNot Nothing AndAlso TypeOf value Is IConvertible Then value = Convert.ChangeType(value, chave.PropertyType, Globalization.CultureInfo.InvariantCulture)
+                Catch ex As SystemException ' not a value of the keys' type: nothing is selected
+                End Try
+                MyBase.SelectedValue = value
+            End Set
+        End Property
+
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
@@ -5039,7 +5055,11 @@ Namespace Global.Gizmox.WebGUI.Forms
             Next
             If shown.Any() AndAlso _dialogOwner IsNot Nothing Then _dialogOwner.Enabled = False
             If shown.Any() Then _dialogOwner = Nothing : Enabled = True
+            ' A form the code disabled (a read-only dialog) closes too, as WebGUI's frame closes it (Mono ignores its close).
+            Dim ativo = Enabled
+            Enabled = True
             MyBase.Close()
+            If Not IsDisposed Then Enabled = ativo
             If _closed AndAlso Not IsDisposed Then DestroyHandle()
             shown.ForEach(Sub(f) f.RecreateHandle())
             ' The keyboard goes to the form shown (the owner that Mono activates takes no input).
@@ -5098,6 +5118,24 @@ Namespace Global.Gizmox.WebGUI.Forms
             If keyData = SWF.Keys.Escape AndAlso _dialogOwner IsNot Nothing AndAlso ControlBox Then Close() : Return True
             Return MyBase.ProcessDialogKey(keyData)
         End Function
+
+        Shared Sub New()
+            SWF.Application.AddMessageFilter(New EscapeFechaSoLeitura())
+        End Sub
+
+        ''' <summary>A dialog the code disabled (read-only) takes no keyboard, which stays on the disabled window below it: there Escape
+        ''' closes the dialog that no other covers, as the close button of WebGUI's dialog frame still does.</summary>
+        Private Class EscapeFechaSoLeitura
+            Implements SWF.IMessageFilter
+
+            Public Function PreFilterMessage(ByRef m As SWF.Message) As Boolean Implements SWF.IMessageFilter.PreFilterMessage
+                If m.Msg <> &H100 OrElse m.WParam.ToInt32() <> SWF.Keys.Escape OrElse If(SWF.Control.FromHandle(m.HWnd)?.TopLevelControl?.Enabled, True) Then Return False
+                Dim abertos = SWF.Application.OpenForms.OfType(Of Form)().ToList()
+                Dim dialogo = abertos.FirstOrDefault(Function(f) f.Visible AndAlso Not f.Enabled AndAlso f._dialogOwner IsNot Nothing AndAlso f.ControlBox AndAlso Not abertos.Any(Function(o) o._dialogOwner Is f))
+                dialogo?.Close()
+                Return dialogo IsNot Nothing
+            End Function
+        End Class
 
         Protected Overrides Sub OnFormClosing(e As SWF.FormClosingEventArgs)
             MyBase.OnFormClosing(e)

@@ -664,6 +664,33 @@ Public Class FaltasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 41: JRegistoNaoDocente registers a notice of 3 hours with its 3 hours (the Horas box, keyed by Integers, was
+    ''' given the notice's Decimal and opened empty), and the record reopened for rectification shows them and is saved again.</summary>
+    <Fact>
+    Public Sub Registo_ComunicacaoDeHorasERetificacao()
+        Sessao()
+        Dim pk = NovaPessoa(91043, False)
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("pt-PT")
+        sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-14#}, 0, Nothing, False, "Consulta", 3D, False, "A", "servicos")
+        Try
+            For i = 1 To 2 ' the notice registered, then its record rectified, with the ids the absence page hands on
+                Dim linha = New FaltasNaoDocenteLoader().LoadFrom(pk, 2026).Single()
+                Dim j As New JRegistoNaoDocente With {.PK_Pessoal = pk, .Ano_Lectivo = 2026, .idComunicacaoFalta = linha.idComunicacaoFalta, .idFaltaFuncionario = linha.idFaltaFuncionario}
+                j.PopulateForm(Nothing, pk, "Pessoa 91043")
+                j.Show()
+                Assert.Equal("3", Controlo(Of ComboBox)(j, "cmbHoras").Text)
+                Controlo(Of TextBox)(j, "txtCodigoFalta").Text = "65"
+                Clica(j, "CmdGravar")
+                Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.ConteudoMensagem.Contains("inválid")))
+                Assert.Equal(3D, Pagina(pk).Single.Horas)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            For Each f In System.Windows.Forms.Application.OpenForms.OfType(Of System.Windows.Forms.Form)().Where(Function(x) TypeOf x Is MyOKMessageBox OrElse TypeOf x Is JRegistoNaoDocente).ToList : f.Close() : Next
+        End Try
+    End Sub
+
     ''' <summary>One's own record: double-clicking one's own pending notice opens it read-only (no authorisation, no Gravar), for a teacher and a non-teaching member.</summary>
     <Theory>
     <InlineData(True)>

@@ -309,6 +309,35 @@ Public Class GizmoxTests
             fechado, abre, aberto)
     End Sub
 
+    ''' <summary>Issue 41: IGEFE portal, a service period double-clicked opens read-only in JTempoServicoIgefe, which disables itself and
+    ''' so leaves the keyboard on the disabled main window: Escape there closes it, and the main window takes input again.</summary>
+    <Fact>
+    Public Sub PortalIGEFE_TempoServicoSoDeLeituraFechaComEscape()
+        Entrar()
+        Call New Inicial.FirstLogOn().SaveDate(Date.Today)
+        Dim p = InovarMais.Core.SQL.Parameter("p", CInt(InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO Pessoal (Nome, Docente, Numproc, NumContribuinte) VALUES ('Docente IGEFE', 'S', 902, '299999991'); SELECT LAST_INSERT_ID()").Rows(0)(0)))
+        InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServico (IDFuncionario, Ano, AnoDescricao, DataInicio, DataFim, Escola, Antiguidade) VALUES (@p, 2020, '2020/2021', '2020-09-01', '2021-08-31', 'Escola', 365)", p)
+        UserHelper.PortaIGEFE = True : UserHelper.PortalIGEFE_NIFPesquisa = "299999991"
+        Dim inicial As New Inicial, tempo As Form = Nothing
+        Try
+            NoPrograma(inicial,
+                Sub()
+                    Dim grelha = CType(inicial.Controls.Find("DGTempoServico", True).Single(), DataGridView)
+                    grelha.Focus()
+                    VencimentosTests.DuploClique(grelha, grelha.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Tag IsNot Nothing))
+                End Sub,
+                Sub()
+                    tempo = Application.OpenForms.OfType(Of JTempoServicoIgefe)().Single()
+                    Dim foco = Control.FromHandle(CType(GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
+                    Assert.True(Not tempo.Enabled AndAlso foco.FindForm() Is inicial)
+                    Carrega(foco, Keys.Escape)
+                End Sub,
+                Sub() Assert.True(Not tempo.Visible AndAlso inicial.Enabled))
+        Finally
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p; DELETE FROM Pessoal WHERE PK_Pessoal = @p", p)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub JAbonoFalhasV_UmErroNoEventoEMostradoEOProgramaContinua()
         Entrar()

@@ -240,7 +240,7 @@ Public Class InicioTests
     Public Sub PortalIGEFE_AbreNaFichaDoNIF()
         ComFuncionario("Docente do Portal", "S", "299999990", "", Sub(pk)
             Dim sP As New InovarServices.Pessoal.PessoalServiceNew
-            sP.GravaPessoalAvaliacaoDesempenho(pk, New InovarServices.DALDTOs.DTOPessoalAvalDesempenho With {._AnoLetivo = 2020, ._Avaliacao = "Muito Bom", ._DataAvaliacao = New Date(2021, 7, 1),
+            sP.GravaPessoalAvaliacaoDesempenho(pk, New InovarServices.DALDTOs.DTOPessoalAvalDesempenho With {._AnoLetivo = 2020, ._CodAvaliacao = 2, ._Avaliacao = "Muito Bom", ._DataAvaliacao = New Date(2021, 7, 1),
                 ._MobilizaEscalao = New List(Of InovarServices.DALDTOs.DTOPessoalAvalDesempenhoMobilizaEsc) From {New InovarServices.DALDTOs.DTOPessoalAvalDesempenhoMobilizaEsc With {._EscalaoMobiliza = "3", ._DataEscalaoMobiliza = New Date(2021, 9, 1)}}})
             InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServico (IDFuncionario, Ano, AnoDescricao, DataInicio, DataFim, Escola, Antiguidade) VALUES (@p, 2020, '2020/2021', '2020-09-01', '2021-08-31', 'Escola de Origem', 365)",
                                   InovarMais.Core.SQL.Parameter("p", pk))
@@ -262,6 +262,14 @@ Public Class InicioTests
             Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JTempoServicoIgefe)().Single()
             Assert.False(j.Enabled)
             Assert.Equal("Escola de Origem", Campo(Of Gizmox.WebGUI.Forms.TextBox)(j, "TxtEscola").Text)
+
+            ' The evaluation opens with its year and grade, whose lists are keyed by text (issue 41).
+            Dim avaliacoes = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGAvaliacao")
+            avaliacoes.CurrentCell = avaliacoes.Rows(0).Cells(1)
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(avaliacoes, {New System.Windows.Forms.DataGridViewCellEventArgs(1, 0)})
+            Dim a = System.Windows.Forms.Application.OpenForms.OfType(Of JAvalDesempenhoIgefe)().Single()
+            Assert.Equal({"2020/21", "Muito Bom"}, {Campo(Of Gizmox.WebGUI.Forms.ComboBox)(a, "CmbAnoLectivo").Text, Campo(Of Gizmox.WebGUI.Forms.ComboBox)(a, "cmbAvaliacao").Text})
+            a.Close()
 
             ' The validation PDF: the teachers processed in August 2024, in the downloads folder.
             Dim pdf = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, System.Configuration.ConfigurationManager.AppSettings("PastaDownloads"))), "Relatorio_Validacoes.pdf")
