@@ -134,6 +134,8 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
                 txtDataReposicionamento.Visible = False
                 cmbEscReposDefin.Visible = False
 
+                ' Hidden, the group box is emptied: the save reads it for every kind, and it held the last teacher's group.
+                CmbCodigoGrupo.SelectedItem = Nothing
                 CmbCodigoGrupo.Visible = False
                 lblCodigoGrupo.Visible = False
                 btGrupoMusicaDanca.Visible = False

@@ -710,6 +710,40 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>
+    ''' A teacher's new service period for the whole school year 2025/26 (JTempoServico), its end date chosen in the date dialog and a
+    ''' bond chosen: it keeps the whole 22 holiday days (it got 15, prorated to the calendar year), and is saved with them and with the
+    ''' bond's key and name, which it reads back (the key went into the name's column).
+    ''' </summary>
+    <Fact>
+    Public Sub JTempoServico_AnoEscolarInteiroGravaAsFeriasEOVinculo()
+        AbreMenuPessoal()
+        Dim id = NovaFicha("Teste Ferias " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        Try
+            Dim j As New JTempoServico With {.NovoRegisto = True, ._FK_Funcionario = id, .Docente = True}
+            j.PopulateForm(False)
+            j.Show()
+            Controlo(Of ComboBox)(j, "CmbAnoLectivo").SelectedValue = 2025
+            Controlo(Of System.Windows.Forms.Control)(j, "txtDataInicio").Text = "01-09-2025"
+            Controlo(Of TextBox)(j, "txtHorarioCompleto").Text = "22"
+            Controlo(Of TextBox)(j, "txtHorario111").Text = "22"
+            Controlo(Of ComboBox)(j, "cmbVinculo").SelectedValue = 3
+            Controlo(Of CheckBox)(j, "ckbNestaEscola").Checked = True
+            GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Controlo(Of System.Windows.Forms.Control)(j, "txtDataTermo"), {EventArgs.Empty})
+            Dim data = Dialogo(Of JInsereDataGeral)()
+            Assert.Equal("31-08-2026", Controlo(Of TextBox)(data, "txtData").Text)
+            Controlo(Of Button)(data, "btOK").PerformClick()
+            Assert.Equal("22", Controlo(Of TextBox)(j, "txtFeriasConcedidas").Text)
+            Controlo(Of Button)(j, "CmdGravar").PerformClick()
+            Dim lido = Assert.Single(New PessoalService().DaListaPessoalTempoServico(id, True))
+            Assert.Equal(22.0, lido.Ferias_Concedidas)
+            Assert.Equal("3|Contratado", lido.FK_Vinculo & "|" & lido.Vinculo)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServicoFaltas WHERE IDFuncionario = @id; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A staff member's data-update request opened from the record's "Atualização de Dados" tab by the services: it offers its
     ''' fields to accept; accepted, the record shows the new address and the request is handled.
     ''' </summary>
@@ -806,11 +840,13 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>Issue 27: after Gravar the staff list, filled again, has as its current row the person whose record is shown: a new
-    ''' record saved while another person's row was current (the list kept that row's place).</summary>
+    ''' record saved while another person's row was current (the list kept that row's place). Issue 42: that new non-teaching record,
+    ''' made after a teacher's, is saved without the teacher's group (the hidden group box kept it).</summary>
     <Fact>
     Public Sub MenuPessoal_GravarPoeNaListaAPessoaDaFicha()
         Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim outra = NovaFicha("AAA Lista " & marca, "S", "")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET FK_CodigoGrupo = 5 WHERE PK_Pessoal = @id", SQL.Parameter("id", outra))
         Dim id = 0
         Try
             Dim menu = AbreMenuPessoal()
@@ -824,6 +860,7 @@ Public Class PessoalTelasTests
             Dim grelha = Controlo(Of System.Windows.Forms.DataGridView)(menu, "DGListaProfessores")
             Assert.Equal(id, CType(grelha.CurrentRow.Tag, DTOListaPessoal).PK_Pessoal)
             Assert.Equal({grelha.CurrentRow.Index}, grelha.SelectedRows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) r.Index))
+            Assert.Equal(0, New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncSitProfissional.FK_CodigoGrupo)
             menu.FindForm().Close()
         Finally
             Apaga(id, outra)

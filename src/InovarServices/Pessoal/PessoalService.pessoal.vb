@@ -229,7 +229,7 @@ Namespace Global.InovarServices.Pessoal
 
 #Region "Rows and DTOs"
 
-        ''' <summary>DTO properties whose column has the data layer's name.</summary>
+        ''' <summary>DTO properties whose column has the data layer's name, where the table has no column of the property's own name (PessoalTempoServico keeps FK_Vinculo and Vinculo apart).</summary>
         Private Shared ReadOnly NomesColunas As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
             {"NumProc", "Numproc"}, {"FK_EstadoCivil", "Id_EstadoCivil"}, {"DataEmissaoIdentificacao", "Data_Emi"},
             {"DataValidadeIdentificacao", "Data_Val"}, {"FK_CodigoPostal", "Id_CodPostal"}, {"FK_Distrito", "Distrito"},
@@ -238,9 +238,9 @@ Namespace Global.InovarServices.Pessoal
 
         Private Shared ReadOnly TiposColunas As New Dictionary(Of String, Dictionary(Of String, Type))(StringComparer.OrdinalIgnoreCase)
 
-        Private Shared Function Coluna(Propriedade As String) As String
+        Private Shared Function Coluna(Propriedade As String, Tem As Func(Of String, Boolean)) As String
             Dim c As String = Nothing
-            Return If(NomesColunas.TryGetValue(Propriedade, c), c, Propriedade)
+            Return If(Not Tem(Propriedade) AndAlso NomesColunas.TryGetValue(Propriedade, c), c, Propriedade)
         End Function
 
         Private Shared Function Propriedades(t As Type) As IEnumerable(Of PropertyInfo)
@@ -275,7 +275,7 @@ Namespace Global.InovarServices.Pessoal
             Dim cols = Colunas(Tabela)
             Dim nomes As New List(Of String), pars As New List(Of MySqlConnector.MySqlParameter)
             For Each kv In valores
-                Dim c = Coluna(kv.Key)
+                Dim c = Coluna(kv.Key, AddressOf cols.ContainsKey)
                 If Not cols.ContainsKey(c) OrElse String.Equals(c, ColunaChave, StringComparison.OrdinalIgnoreCase) OrElse nomes.Contains(c) Then Continue For
                 Dim v As Object = kv.Value
                 If cols(c) Is GetType(Date) AndAlso Not TypeOf v Is Date Then
@@ -350,7 +350,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>Fills the DTO's properties from the row's columns of the same name; dates become dd-MM-yyyy text.</summary>
         Private Shared Sub Le(r As DataRow, dto As Object)
             For Each p In Propriedades(dto.GetType())
-                Dim c = Coluna(p.Name)
+                Dim c = Coluna(p.Name, AddressOf r.Table.Columns.Contains)
                 If Not r.Table.Columns.Contains(c) OrElse IsDBNull(r(c)) Then Continue For
                 Dim v As Object = r(c)
                 If TypeOf v Is Date AndAlso p.PropertyType Is GetType(String) Then

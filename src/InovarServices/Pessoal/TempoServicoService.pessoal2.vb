@@ -79,11 +79,13 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>
         ''' The holiday days granted: 22 working days and one more for each ten years of the seniority given (in days); a period
-        ''' that ends (DataFim) before the year is over gets them in proportion to its months, rounded up.
+        ''' that ends (DataFim) before the holiday year that ends in Ano is over (31 Aug for a teacher, 31 Dec for others) gets them in
+        ''' proportion to the year's months it reaches, rounded up.
         ''' </summary>
         Public Function GetTotalFeriasConcedidas(PK_PessoalTempoServico As Integer, FK_Funcionario As Integer, Docente As Boolean, Ano As Integer, AnoDescricao As String, Antiguidade As Integer, DataFim As Date) As Integer
             Dim total = 22 + (Antiguidade \ 365) \ 10
-            If DataFim.Year > 1900 AndAlso DataFim < New Date(Ano, 12, 31) AndAlso DataFim.Year = Ano Then total = CInt(Math.Ceiling(total * DataFim.Month / 12.0))
+            Dim fim = If(Docente, New Date(Ano, 8, 31), New Date(Ano, 12, 31)), inicio = fim.AddDays(1).AddYears(-1)
+            If DataFim.Year > 1900 AndAlso DataFim < fim AndAlso DataFim >= inicio Then total = CInt(Math.Ceiling(total * ((DataFim.Year - inicio.Year) * 12 + DataFim.Month - inicio.Month + 1) / 12.0))
             Return total
         End Function
 
