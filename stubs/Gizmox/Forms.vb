@@ -5388,9 +5388,21 @@ Namespace Global.Gizmox.WebGUI.Forms
             Return MyBase.GetFormattedValue(If(choice Is Nothing, value, Member(choice, DisplayMember)), rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
         End Function
 
-        ''' <summary>The chosen text gives the cell the value of its choice (Mono kept the text: FSE03 saved "6421 » Remunerações…" for 6421).</summary>
+        ''' <summary>The list opens on the cell's choice, bound on its own (Mono's opened on the column's last pick; the first in a dialog, binding the dialog,
+        ''' ended its edit at once, the cell taking "System.Data.DataRowView").</summary>
+        Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, cellStyle As SWF.DataGridViewCellStyle)
+            Dim combo = CType(DataGridView.EditingControl, SWF.ComboBox)
+            combo.BindingContext = New SWF.BindingContext()
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, cellStyle)
+            combo.SelectedIndex = -1
+            combo.SelectedIndex = combo.Items.Cast(Of Object)().ToList().FindIndex(Function(c) Convert.ToString(Member(c, ValueMember)) = Convert.ToString(GetValue(rowIndex)))
+        End Sub
+
+        ''' <summary>The choice picked, else the chosen text, gives the cell the value of its choice (Mono kept the text: FSE03 saved "6421 » Remunerações…" for 6421;
+        ''' of two teachers of one name the Ligação dialog saved the first).</summary>
         Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As SWF.DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
-            Dim choice = Choices().FirstOrDefault(Function(c) Convert.ToString(Member(c, DisplayMember)) = Convert.ToString(formattedValue))
+            Dim combo = If(DataGridView IsNot Nothing AndAlso DataGridView.CurrentCell Is Me, TryCast(DataGridView.EditingControl, SWF.ComboBox), Nothing)
+            Dim choice = If(combo?.SelectedItem, Choices().FirstOrDefault(Function(c) Convert.ToString(Member(c, DisplayMember)) = Convert.ToString(formattedValue)))
             Return If(choice Is Nothing, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter), Member(choice, ValueMember))
         End Function
 

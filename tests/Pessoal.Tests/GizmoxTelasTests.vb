@@ -418,6 +418,38 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
+    ''' <summary>The Ligação dialog's grid combo opens on the cell's teacher (the first edit no longer ends at once, the cell taking "System.Data.DataRowView"),
+    ''' and of two teachers of one name the one picked is saved.</summary>
+    <Fact>
+    Public Sub JLigacaoDocenteProfessor_EscolhaNaGrelhaGravaODocenteEscolhido()
+        Sessao()
+        SQL.X(SQL.BdItem.Ident, "DELETE l FROM LigacaoUtilizadorProfessor l JOIN Professor p ON p.Pk_Professor = l.Fk_Professor WHERE p.Nome = 'TesteLig Prof'; DELETE FROM Professor WHERE Nome = 'TesteLig Prof';" &
+              "INSERT INTO Professor (Nome) VALUES ('TesteLig Prof'), ('TesteLig Prof'); INSERT INTO LigacaoUtilizadorProfessor (Fk_Utilizador, Fk_Professor) SELECT 98000 + Pk_Professor, Pk_Professor FROM Professor WHERE Nome = 'TesteLig Prof'")
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteLig %'; INSERT INTO Pessoal (Nome, Numproc, Docente) VALUES ('TesteLig Ana', 9801, 'S'), ('TesteLig Rui', 9802, 'S')")
+        Using ligacao As New JLigacaoDocenteProfessor
+            ligacao.PopulateForm()
+            ligacao.Show()
+            Dim grelha = CType(ligacao.Controls.Find("DGListaProfessores", True).Single(), SWF.DataGridView), coluna = grelha.Columns("dgtcmbNomeProfessor").Index
+            Dim linha = Function(nome As String) grelha.Rows.Cast(Of SWF.DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = nome)
+            For Each nome In {"TesteLig Ana", "TesteLig Rui"}
+                grelha.CurrentCell = linha(nome).Cells(coluna)
+                grelha.BeginEdit(True)
+                Dim lista = CType(grelha.EditingControl, SWF.ComboBox)
+                Assert.Equal("<Associar docente>", lista.Text)
+                lista.SelectedIndex = lista.FindStringExact("TesteLig Prof") + If(nome = "TesteLig Rui", 1, 0)
+                grelha.CurrentCell = linha(nome).Cells(0)
+            Next
+            grelha.CurrentCell = linha("TesteLig Rui").Cells(coluna)
+            grelha.BeginEdit(True)
+            Assert.Equal(CType(grelha.EditingControl, SWF.ComboBox).FindStringExact("TesteLig Prof") + 1, CType(grelha.EditingControl, SWF.ComboBox).SelectedIndex)
+            grelha.CurrentCell = linha("TesteLig Rui").Cells(0)
+            ligacao.Controls.Find("btGravar", True).OfType(Of SWF.Button)().Single().PerformClick()
+            SWF.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last().AcceptButton.PerformClick()
+        End Using
+        Dim utilizadores = SQL.Q(SQL.BdItem.Ident, "SELECT 98000 + Pk_Professor FROM Professor WHERE Nome = 'TesteLig Prof' ORDER BY Pk_Professor").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray()
+        Assert.Equal(utilizadores, SQL.Q(SQL.BdItem.Pessoal, "SELECT Fk_TabelaUtilizadores FROM Pessoal WHERE Nome LIKE 'TesteLig %' ORDER BY Nome").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
     ''' <summary>Issue 35, item 8: AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente, JAutorizacaoNaoDocente) and DESPACHAR FALTA
     ''' (JDespachoDocente): the 24 px options in their 18 px panels show whole within them, not cut to half their height (nor
     ''' Rectificar at the panel's end), and so does the non-teaching dialog's 23 px "Observações:" label.</summary>
