@@ -190,9 +190,14 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderStyle As BorderStyle Implements Control.BorderStyle
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-        ''' <summary>Shows its whole text as the browser does (TextFit).</summary>
+        ''' <summary>Shows its whole text as the browser does (TextFit), also once its neighbours are placed.</summary>
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
+            TextFit.Widen(Me)
+        End Sub
+
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
             TextFit.Widen(Me)
         End Sub
 
@@ -2200,9 +2205,14 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property BorderWidth As BorderWidth
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-        ''' <summary>Shows its whole text as the browser does (TextFit).</summary>
+        ''' <summary>Shows its whole text as the browser does (TextFit), also once its neighbours are placed.</summary>
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
+            TextFit.Widen(Me)
+        End Sub
+
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
             TextFit.Widen(Me)
         End Sub
 

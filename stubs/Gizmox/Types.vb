@@ -360,9 +360,11 @@ Namespace Global.Gizmox.WebGUI.Forms
     ''' font and wraps what no longer fits onto a line the box hides, so the box widens to its text as Mono draws it (a radio button's
     ''' or check box's text as Mono's own auto size measures it, with 4 px around it and the 15 px glyph; a button's text and 2 px); one
     ''' with its check on the right keeps the check in place and widens to the left, not past its parent's edge (EDITAR PERFIL's boxes),
-    ''' its text then ending in an ellipsis where it is still too long. A button widens where that takes no room from its neighbours:
-    ''' as the whole of a parent too narrow for it (a report bar's 40 px PE001 user control), which widens with it and which a flow
-    ''' panel then places as before, or, one line high, about its centre
+    ''' one placed by hand (not in a flow or table panel) widens to the right no further than the nearest shown neighbour on its line
+    ''' that its letters would reach past its check (Diversos » Escola's Tesoureiro "Masculino" hid "Feminino"'s circle), again when
+    ''' shown, its neighbours then placed; its text then ending in an ellipsis where it is still too long. A button widens where that
+    ''' takes no room from its neighbours: as the whole of a parent too narrow for it (a report bar's 40 px PE001 user control), which
+    ''' widens with it and which a flow panel then places as before, or, one line high, about its centre
     ''' where it then covers no other shown control of its parent (REGISTAR FALTA's "Justificação da falta", Auxílios' "Municípios").
     ''' </summary>
     Friend Module TextFit
@@ -372,12 +374,14 @@ Namespace Global.Gizmox.WebGUI.Forms
             If Not TypeOf box Is SWF.Button Then
                 Dim wide = Math.Max(box.Width, room), checkAlign As ContentAlignment = CObj(box).CheckAlign
                 If (checkAlign And (ContentAlignment.TopRight Or ContentAlignment.MiddleRight Or ContentAlignment.BottomRight)) = 0 Then
-                    box.Width = wide
+                    Dim placed = box.Parent IsNot Nothing AndAlso box.Dock = SWF.DockStyle.None AndAlso Not TypeOf box.Parent Is SWF.FlowLayoutPanel AndAlso Not TypeOf box.Parent Is SWF.TableLayoutPanel
+                    Dim ink = room - SWF.TextRenderer.MeasureText(box.Text, box.Font).Width + SWF.TextRenderer.MeasureText(box.Text, box.Font, Size.Empty, SWF.TextFormatFlags.NoPadding).Width
+                    box.Width = If(Not placed, wide, box.Parent.Controls.Cast(Of SWF.Control)().Where(Function(c) Visibility.Own(c) AndAlso c.Left - box.Left >= 19 AndAlso c.Left - box.Left < ink AndAlso box.Bounds.Contains(box.Left, c.Top + c.Height \ 2)).Select(Function(c) c.Left - box.Left).Concat({wide}).Min())
                 Else
                     Dim left = Math.Min(box.Left, Math.Max(0, box.Right - wide))
                     box.SetBounds(left, box.Top, box.Right - left, box.Height)
-                    box.AutoEllipsis = box.Width < wide
                 End If
+                box.AutoEllipsis = box.Width < wide
             ElseIf box.Parent IsNot Nothing AndAlso box.Left <= 0 AndAlso box.Parent.Width < room AndAlso box.Right >= box.Parent.Width Then
                 box.Width = room
                 box.Parent.MinimumSize = New Size(room, box.Parent.MinimumSize.Height)

@@ -399,8 +399,8 @@ Public Class GizmoxTelasTests
 
     ''' <summary>Issue 41, item 3: widened check boxes and radio buttons stay inside their parent: EDITAR PERFIL's boxes with the check on
     ''' the right (a new user, as Diversos » Utilizadores » "+" opens it), the Ligação dialog's "Selecionar todos os registos" and Diversos »
-    ''' Escola's "Sexo" options in their rows; Diversos » Auxílios' "Criar ficheiros de dados para os Municípios", between hidden buttons,
-    ''' reads whole.</summary>
+    ''' Escola's "Sexo" options in their rows, none over a shown neighbour (the Tesoureiro's "Masculino" hid "Feminino"); Diversos »
+    ''' Auxílios' "Criar ficheiros de dados para os Municípios", between hidden buttons, reads whole.</summary>
     <Fact>
     Public Sub ControlosAlargadosFicamNoPai()
         Sessao()
@@ -411,8 +411,9 @@ Public Class GizmoxTelasTests
             Dim auxilios As New MenuAuxilios With {.Dock = DockStyle.Fill}
             janela.Controls.AddRange({New DadosEscola, auxilios})
             janela.Show()
-            For Each caixa In {"chkIgnoraGestProc", "chkAvaliacaoDesempenho", "chkTodos", "rbtOrgaoGestaoFeminino", "rbtServicoAdministrativoFeminino"}.Select(Function(n) {perfil, ligacao, janela}.SelectMany(Function(f) f.Controls.Find(n, True)).Single())
+            For Each caixa In {"chkIgnoraGestProc", "chkAvaliacaoDesempenho", "chkTodos", "rbtOrgaoGestaoFeminino", "rbtServicoAdministrativoFeminino", "rbtSexoTesoureiroM"}.Select(Function(n) {perfil, ligacao, janela}.SelectMany(Function(f) f.Controls.Find(n, True)).Single())
                 Assert.True(caixa.Visible AndAlso caixa.Parent.ClientRectangle.Contains(caixa.Bounds), caixa.Name & " " & caixa.Bounds.ToString())
+                Assert.DoesNotContain(caixa.Parent.Controls.Cast(Of SWF.Control)(), Function(c) c IsNot caixa AndAlso c.Visible AndAlso c.Bounds.IntersectsWith(caixa.Bounds))
             Next
             TextoInteiro(auxilios.Controls.Find("btMunicipios", True).Single())
         End Using
