@@ -500,6 +500,17 @@ Public Class VencimentosTests
         Return c.Controls.Find(Nome, True).Single()
     End Function
 
+    ''' <summary>TabVencimento's Vínculo box names the person's bond (Me_Acesso 1, mainland school) on the computed salary and, after Gravar, on the saved one reopened.</summary>
+    <Fact>
+    Public Sub TabVencimento_VinculoMostraONomeDoVinculo()
+        Const P As Integer = 95237
+        Entra(P)
+        Dim tv = AbreVencimento(P)
+        Assert.Equal("Quadro de Agrupamento / Escola", Campo(tv, "txtVinculo").Text)
+        CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
+        Assert.Equal("Quadro de Agrupamento / Escola", Campo(AbreVencimento(P), "txtVinculo").Text)
+    End Sub
+
     ''' <summary>A saved salary reopened: the base, meal, bonus and IRS editors open on its figures, and a Gravar without changes keeps them.</summary>
     <Fact>
     Public Sub Editores_AbremNoVencimentoGravado()

@@ -88,6 +88,7 @@ Namespace Global.InovarServices.Pessoal
             df.FK_Pessoal = FK_Pessoal
             df.Nome_Pessoal = Texto(p.Rows(0)("Nome"))
             df.FK_Vinculo = Inteiro(p.Rows(0)("Vinculo"))
+            df.Nome_Vinculo = DaNomeVinculo(df.FK_Vinculo, IDEscola)
             df.Indice_Vencimento = Inteiro(p.Rows(0)("Indice"))
             df.Ano_Vencimento = Ano
             df.Mes_Vencimento = Mes
@@ -547,6 +548,7 @@ Namespace Global.InovarServices.Pessoal
             df.Ano_Vencimento = CInt(r("Ano")) : df.Mes_Vencimento = CInt(r("Mes"))
             df.Fonte_Financiamento = CInt(r("FonteFinanciamento")) : df.Actividade_Vencimentos = CInt(r("Actividade"))
             df.FK_Vinculo = Inteiro(r("FK_Vinculo")) : df.Indice_Vencimento = Inteiro(r("Indice"))
+            df.Nome_Vinculo = DaNomeVinculo(df.FK_Vinculo, Inteiro(r("FK_Escola")))
             df.Vencimentos_Base = Numero(r("VencimentoBase")) : df.Horario_Semanal = Numero(r("HorarioSemanal"))
             df.Horario_Completo = Numero(r("HorarioCompleto")) : df.Vencimento_Horario = Numero(r("VencimentoHorario"))
             df.Total_Abonos = Numero(r("TotalAbonos")) : df.Total_Descontos = Numero(r("TotalDescontos")) : df.Total_Receber = Numero(r("TotalReceber"))
@@ -639,6 +641,13 @@ Namespace Global.InovarServices.Pessoal
             If dt.Rows.Count = 0 Then Return {0.0, 0.0, 0.0, 0.0}
             Dim r = dt.Rows(0)
             Return {Numero(r(0)), Numero(r(1)), Numero(r(2)), Numero(r(3))}
+        End Function
+
+        ''' <summary>The bond's name (Me_Acesso) as the school's region names it: a school of the Azores (DRE 6) or Madeira (7) by the islands' name, any other as the mainland.</summary>
+        Friend Function DaNomeVinculo(FK_Vinculo As Integer, IDEscola As Integer) As String
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT IF(COALESCE((SELECT Fk_Dre FROM Escola WHERE PK_Escola = @e), 0) IN (6, 7), COALESCE(VinculoIlhas, VinculoContinente), VinculoContinente) FROM Me_Acesso WHERE Pk_Me_Acesso = @v",
+                           SQL.Parameter("v", FK_Vinculo), SQL.Parameter("e", IDEscola))
+            Return If(dt.Rows.Count = 0, "", Texto(dt.Rows(0)(0)))
         End Function
 
         ''' <summary>The allowance rubric of a type for teaching or non-teaching staff.</summary>
