@@ -427,6 +427,7 @@ Public Class GizmoxTelasTests
         SQL.X(SQL.BdItem.Ident, "DELETE l FROM LigacaoUtilizadorProfessor l JOIN Professor p ON p.Pk_Professor = l.Fk_Professor WHERE p.Nome = 'TesteLig Prof'; DELETE FROM Professor WHERE Nome = 'TesteLig Prof';" &
               "INSERT INTO Professor (Nome) VALUES ('TesteLig Prof'), ('TesteLig Prof'); INSERT INTO LigacaoUtilizadorProfessor (Fk_Utilizador, Fk_Professor) SELECT 98000 + Pk_Professor, Pk_Professor FROM Professor WHERE Nome = 'TesteLig Prof'")
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteLig %'; INSERT INTO Pessoal (Nome, Numproc, Docente) VALUES ('TesteLig Ana', 9801, 'S'), ('TesteLig Rui', 9802, 'S')")
+        Dim escolhidos As New List(Of Integer) ' the users of the two same-named teachers picked (their order in the list is not set)
         Using ligacao As New JLigacaoDocenteProfessor
             ligacao.PopulateForm()
             ligacao.Show()
@@ -438,6 +439,7 @@ Public Class GizmoxTelasTests
                 Dim lista = CType(grelha.EditingControl, SWF.ComboBox)
                 Assert.Equal("<Associar docente>", lista.Text)
                 lista.SelectedIndex = lista.FindStringExact("TesteLig Prof") + If(nome = "TesteLig Rui", 1, 0)
+                escolhidos.Add(CInt(CStr(lista.SelectedValue).Split("#"c)(1)))
                 grelha.CurrentCell = linha(nome).Cells(0)
             Next
             grelha.CurrentCell = linha("TesteLig Rui").Cells(coluna)
@@ -447,8 +449,7 @@ Public Class GizmoxTelasTests
             ligacao.Controls.Find("btGravar", True).OfType(Of SWF.Button)().Single().PerformClick()
             SWF.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last().AcceptButton.PerformClick()
         End Using
-        Dim utilizadores = SQL.Q(SQL.BdItem.Ident, "SELECT 98000 + Pk_Professor FROM Professor WHERE Nome = 'TesteLig Prof' ORDER BY Pk_Professor").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray()
-        Assert.Equal(utilizadores, SQL.Q(SQL.BdItem.Pessoal, "SELECT Fk_TabelaUtilizadores FROM Pessoal WHERE Nome LIKE 'TesteLig %' ORDER BY Nome").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray())
+        Assert.Equal(escolhidos, SQL.Q(SQL.BdItem.Pessoal, "SELECT Fk_TabelaUtilizadores FROM Pessoal WHERE Nome LIKE 'TesteLig %' ORDER BY Nome").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray())
     End Sub
 
     ''' <summary>Issue 35, item 8: AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente, JAutorizacaoNaoDocente) and DESPACHAR FALTA
