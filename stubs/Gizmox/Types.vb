@@ -370,12 +370,13 @@ Namespace Global.Gizmox.WebGUI.Forms
     Friend Module TextFit
         Public Sub Widen(box As SWF.ButtonBase)
             If box.Text.Length = 0 Then Return
-            Dim room = SWF.TextRenderer.MeasureText(box.Text, box.Font).Width + If(TypeOf box Is SWF.Button, 2, 19) + box.Padding.Horizontal
+            Dim measured = SWF.TextRenderer.MeasureText(box.Text, box.Font).Width
+            Dim room = measured + If(TypeOf box Is SWF.Button, 2, 19) + box.Padding.Horizontal
             If Not TypeOf box Is SWF.Button Then
                 Dim wide = Math.Max(box.Width, room), checkAlign As ContentAlignment = CObj(box).CheckAlign
                 If (checkAlign And (ContentAlignment.TopRight Or ContentAlignment.MiddleRight Or ContentAlignment.BottomRight)) = 0 Then
                     Dim placed = box.Parent IsNot Nothing AndAlso box.Dock = SWF.DockStyle.None AndAlso Not TypeOf box.Parent Is SWF.FlowLayoutPanel AndAlso Not TypeOf box.Parent Is SWF.TableLayoutPanel
-                    Dim ink = room - SWF.TextRenderer.MeasureText(box.Text, box.Font).Width + SWF.TextRenderer.MeasureText(box.Text, box.Font, Size.Empty, SWF.TextFormatFlags.NoPadding).Width
+                    Dim ink = room - measured + SWF.TextRenderer.MeasureText(box.Text, box.Font, Size.Empty, SWF.TextFormatFlags.NoPadding).Width
                     box.Width = If(Not placed, wide, box.Parent.Controls.Cast(Of SWF.Control)().Where(Function(c) Visibility.Own(c) AndAlso c.Left - box.Left >= 19 AndAlso c.Left - box.Left < ink AndAlso box.Bounds.Contains(box.Left, c.Top + c.Height \ 2)).Select(Function(c) c.Left - box.Left).Concat({wide}).Min())
                 Else
                     Dim left = Math.Min(box.Left, Math.Max(0, box.Right - wide))
