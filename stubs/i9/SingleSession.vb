@@ -111,8 +111,8 @@ Namespace Global.i9.SingleSession.UI
     End Class
 
     ''' <summary>
-    ''' The documents shipped beside the program in a folder (Noticias, Manuais) opened in a list;
-    ''' the publisher's online feeds are not part of this installation.
+    ''' The documents shipped beside the program in a folder (Noticias, Manuais) opened in a list; a double-click sends the
+    ''' file to the user as the program's other files go (the downloads folder); the publisher's online feeds are not part of this installation.
     ''' </summary>
     Friend Class DocumentViewer
         Inherits Gizmox.WebGUI.Forms.Form
@@ -126,7 +126,7 @@ Namespace Global.i9.SingleSession.UI
                 v.Text = title
                 Dim list As New Gizmox.WebGUI.Forms.ListBox With {.Dock = DockStyle.Fill}
                 list.Items.AddRange(files.Select(Function(f) Path.GetFileName(f)).ToArray())
-                AddHandler list.DoubleClick, Sub(s, e) If list.SelectedIndex >= 0 Then Process.Start(files(list.SelectedIndex))
+                AddHandler list.DoubleClick, Sub(s, e) If list.SelectedIndex >= 0 Then InovarMais.Core.Web.Downloads.Save(File.ReadAllBytes(files(list.SelectedIndex)), Path.GetFileName(files(list.SelectedIndex)))
                 v.Controls.Add(list)
                 v.ShowDialog()
             End Using

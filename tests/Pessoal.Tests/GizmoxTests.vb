@@ -12,12 +12,12 @@ Public Class GizmoxTests
         Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
     End Sub
 
-    ''' <summary>The user's input to the control, queued as the display queues it: a click (left button pressed and released) or a key.</summary>
-    Private Shared Sub Carrega(c As Control, Optional tecla As Keys = Keys.None)
+    ''' <summary>The user's input to the control, queued as the display queues it: a click (left button pressed and released), a double click or a key.</summary>
+    Private Shared Sub Carrega(c As Control, Optional tecla As Keys = Keys.None, Optional duplo As Boolean = False)
         Dim msg = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
         Dim poe = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
-        For Each m In If(tecla = Keys.None, {&H201, &H202}, {&H100})
-            poe.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, m), New IntPtr(If(tecla = Keys.None, If(m = &H201, 1, 0), CInt(tecla))), New IntPtr(5 Or 5 << 16)})
+        For Each m In If(tecla <> Keys.None, {&H100}, If(duplo, {&H201, &H202, &H203, &H202}, {&H201, &H202}))
+            poe.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, m), New IntPtr(If(tecla = Keys.None, If(m = &H201 OrElse m = &H203, 1, 0), CInt(tecla))), New IntPtr(5 Or 5 << 16)})
         Next
     End Sub
 
@@ -175,6 +175,45 @@ Public Class GizmoxTests
                 Sub() Assert.True(noticias.IsDisposed AndAlso janela.Enabled))
         Finally
             IO.Directory.Delete(pasta, True)
+        End Try
+    End Sub
+
+    ''' <summary>Issue 46: a news file (Inicial shows the news on entering) and a manual (the header's Ajuda) double-clicked in their lists
+    ''' land in the downloads folder as they are, with no error box ("Access denied": there is no program here to open them).</summary>
+    <Fact>
+    Public Sub NoticiasEAjuda_OFicheiroDuploClicadoVaiParaOsDownloads()
+        Entrar()
+        Call New Inicial.FirstLogOn().SaveDate(Date.Today)
+        Dim base = AppDomain.CurrentDomain.BaseDirectory
+        Dim noticia = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(base, "Noticias")).FullName, "Notícia férias.txt")
+        IO.File.WriteAllText(noticia, "Férias de 2026: até 31 de março.")
+        Dim manual = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(base, "Manuais")).FullName, "Manual.pdf")
+        IO.File.Copy(IO.Path.Combine(base, "MISI_Util", "Medidata.pdf"), manual, True)
+        Dim downloads = IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, Global.System.Configuration.ConfigurationManager.AppSettings("PastaDownloads")))
+        For Each f In {noticia, manual}
+            IO.File.Delete(IO.Path.Combine(downloads, IO.Path.GetFileName(f)))
+        Next
+        Dim inicial As New Inicial
+        Dim abre = Sub(titulo As String)
+                       Carrega(Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text.StartsWith(titulo)).Controls(0), duplo:=True)
+                   End Sub
+        Dim recebido = Sub(f As String)
+                           Assert.Empty(Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.TituloMensagem = "Erro"))
+                           Assert.Equal(IO.File.ReadAllBytes(f), IO.File.ReadAllBytes(IO.Path.Combine(downloads, IO.Path.GetFileName(f))))
+                       End Sub
+        Try
+            NoPrograma(inicial,
+                Sub() abre("Notícias"),
+                Sub()
+                    recebido(noticia)
+                    Carrega(Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text.StartsWith("Notícias")).Controls(0), Keys.Escape)
+                End Sub,
+                Sub() Carrega(InicioTests.Campo(Of Control)(InicioTests.Campo(Of Control)(inicial, "_barraCabecalho"), "btnAjuda")),
+                Sub() abre("Manuais"),
+                Sub() recebido(manual))
+        Finally
+            IO.Directory.Delete(IO.Path.GetDirectoryName(noticia), True)
+            IO.Directory.Delete(IO.Path.GetDirectoryName(manual), True)
         End Try
     End Sub
 

@@ -140,7 +140,7 @@ Public Class WebTests
         End Try
     End Sub
 
-    ''' <summary>Form1's page WebComponent/Filtros.aspx: the staff identification grid, text cells unwrapped, dates short.</summary>
+    ''' <summary>Form1's page WebComponent/Filtros.aspx: the staff identification grid, text cells unwrapped, dates short and day first, in the program's culture (issue 46).</summary>
     <Fact>
     Public Sub Filtros_MostraGrelhaDoPessoal()
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome = 'Teste Web Filtros'")
@@ -150,7 +150,7 @@ Public Class WebTests
             Assert.Equal(200, r.Item1)
             Assert.Contains("<th scope=""col"">Nome</th>", r.Item2)
             Assert.Contains("<td><nobr>Teste Web Filtros</nobr></td>", r.Item2)
-            Assert.Contains("<td>" & #5/20/2031#.ToString("d") & "</td>", r.Item2)
+            Assert.Contains("<td>20/05/2031</td>", r.Item2)
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome = 'Teste Web Filtros'")
         End Try
