@@ -5,7 +5,7 @@ Imports InovarServices.Pessoal
 ''' <summary>
 ''' An accumulated service record between two dates (TabTempoServico's "Registo entre datas"): the period as chosen, with the
 ''' school, its days for seniority, retirement and progression and a note; Gravar saves it in the staff member's service time
-''' (year -1, the accumulated records' year) and raises GravouDados.
+''' (year -1, "Acumulado", the accumulated records' year, with the bond's name) and raises GravouDados.
 ''' </summary>
 Public Class JTempoAcumulado
     Inherits InovarMais.Core.Web.FormBase
@@ -62,7 +62,12 @@ Public Class JTempoAcumulado
             Utils.MostraMessageBox("Validação de Campos", erros)
             Exit Sub
         End If
+        ' Saved as JTempoServico saves its "Acumulado" year: the year's text and the bond's abbreviation and name (by the school's region).
+        Dim vinculo As New InovarDal.DALPESSOAL.Me_Acesso(_Tempo.FK_Vinculo)
         _Tempo.Ano = -1
+        _Tempo.AnoDescricao = "Acumulado"
+        _Tempo.Abreviatura_Vinculo = vinculo.Abreviatura
+        _Tempo.Vinculo = If(UserHelper.EscolaEscolaContinente, vinculo.VinculoContinente, vinculo.VinculoIlhas)
         _Tempo.Escola = Trim(txtEscola.Text)
         _Tempo.Antiguidade = CInt(Val(txtAntiguidade.Text))
         _Tempo.Aposentacao = CInt(Val(txtAposentacao.Text))

@@ -106,43 +106,41 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>
-    ''' An accumulated service record between dates (TabTempoServico → JTempoAcumulado): the days start as the whole period; changed
-    ''' and saved, the record holds it as an accumulated one (year -1) and GravouDados is raised.
+    ''' An accumulated service record between dates, made in a teacher's Registo Biográfico with "Registo entre datas"
+    ''' (EscolherEntreDatas, JTempoAcumulado): the days start as the whole period; changed and saved, the record holds it as an
+    ''' accumulated one (year -1, "Acumulado") with the record's bond and its name, which the list shows (issue 47: both were blank).
     ''' </summary>
     <Fact>
     Public Sub JTempoAcumulado_GravaRegistoEntreDatas()
-        System.Web.HttpContext.Current = Programa.CriaContexto()
-        System.Web.HttpContext.Current.Session("MyUserName") = "admin@escola.example"
-        Dim servico As New PessoalService
-        Dim ident As New DTODadosFuncIdentificacao With {.Nome = "Teste Acumulado " & Guid.NewGuid().ToString("N").Substring(0, 8), .Docente = "S",
-                                                          .NumProc = servico.DaUltimoNumeroProcesso() + 1}
-        Dim id = servico.GravaPessoal(ident, Nothing, Nothing, New DTODadosFuncSitProfissional, Nothing, New DTODadosFuncActivProfissional, Nothing,
-                                      New DTODadosFuncFiscaisBancarios, Nothing, New DTODadosFuncCessacaoFuncoes, Nothing, Nothing, Nothing,
-                                      New DTOPessoalSubsidioFamiliar, New DTOPessoalMaterialEscola, "teste", Nothing, New DTOPessoalTempoServRecuperacao, Nothing)
+        Dim id = NovaFicha("Teste Acumulado " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Vinculo = 3 WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
         Try
-            Dim tsac As New DTOPessoalTempoServico(0, -1, "", "", "01-09-2000", "31-08-2001", 0, 0, 0, 0, 0, "", 0, 0, True, 1, "", "", "", 0, "", "", 0.0, 0.0, 0.0, 0, 0, "",
-                                                   New List(Of DTOPessoalTempoServFaltas), 0, 0, 0, 0.0, False, False, False, False, "", 0)
-            Dim ecra As New JTempoAcumulado With {.Text = "TEMPO DE SERVIÇO ACUMULADO"}
-            Dim gravou = False
-            AddHandler ecra.GravouDados, Sub() gravou = True
-            ecra.PopulateForm(id, tsac)
-            ecra.Show()
+            Dim menu = AbreMenuPessoal()
+            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim tempo = Separador(menu, "Registo Biográfico").Controls.OfType(Of TabTempoServico)().Single()
+            InicioTests.Campo(Of MenuItem)(tempo, "mnItemEntreDatas").PerformClick()
+            Dim datas = Dialogo(Of EscolherEntreDatas)()
+            Controlo(Of DateTimePicker)(datas, "dtpDataInicio").Value = New Date(2000, 9, 1)
+            Controlo(Of DateTimePicker)(datas, "dtpDataFim").Value = New Date(2001, 8, 31)
+            Controlo(Of Button)(datas, "BtImprimir").PerformClick()
+            Dim ecra = Dialogo(Of JTempoAcumulado)()
             Assert.Equal("365", Controlo(Of TextBox)(ecra, "txtAntiguidade").Text)
             Assert.Equal("365", Controlo(Of TextBox)(ecra, "txtProgressao").Text)
             Controlo(Of TextBox)(ecra, "txtEscola").Text = "Escola Antiga"
             Controlo(Of TextBox)(ecra, "txtProgressao").Text = "300"
             Controlo(Of Button)(ecra, "btGravar").PerformClick()
 
-            Assert.True(gravou)
-            Dim lido = Assert.Single(servico.DaListaPessoalTempoServico(id, True))
-            Assert.Equal(-1, lido.Ano)
-            Assert.Equal("Escola Antiga", lido.Escola)
-            Assert.Equal("01-09-2000", lido.DataInicio)
-            Assert.Equal(365, lido.Antiguidade)
-            Assert.Equal(300, lido.Progressao)
+            Dim lido = Assert.Single(New PessoalService().DaListaPessoalTempoServico(id, True))
+            Assert.Equal("-1|Acumulado|3|CTR|Contratado", lido.Ano & "|" & lido.AnoDescricao & "|" & lido.FK_Vinculo & "|" & lido.Abreviatura_Vinculo & "|" & lido.Vinculo)
+            Assert.Equal("Escola Antiga|01-09-2000|365|300", lido.Escola & "|" & lido.DataInicio & "|" & lido.Antiguidade & "|" & lido.Progressao)
+            Dim lista = Controlo(Of DataGridView)(tempo, "DGTempoServico")
+            Assert.Equal("Acumulado", Assert.Single(lista.Rows.Cast(Of DataGridViewRow)()).Cells(0).Value)
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(lista, {New System.Windows.Forms.DataGridViewCellEventArgs(0, 0)})
+            Assert.Equal("CTR", Controlo(Of DataGridView)(tempo, "DGVinculos").Rows(0).Cells(1).Value)
+            menu.FindForm().Close()
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalTempoServico WHERE IDFuncionario = @id", SQL.Parameter("id", id))
-            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
+            Apaga(id)
         End Try
     End Sub
 
@@ -864,6 +862,24 @@ Public Class PessoalTelasTests
             menu.FindForm().Close()
         Finally
             Apaga(id, outra)
+        End Try
+    End Sub
+
+    ''' <summary>Issue 47 item 1: a record linked to its user (Fk_TabelaUtilizadores, which sign-in opens) keeps the link when Gravar saves it (it became 0).</summary>
+    <Fact>
+    Public Sub MenuPessoal_GravarMantemOUtilizadorLigado()
+        Dim id = NovaFicha("Teste Ligado " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Fk_TabelaUtilizadores = 990047 WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
+        Try
+            Dim menu = AbreMenuPessoal()
+            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            PreencheSituacao(menu)
+            Gravar(menu)
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+            Assert.Equal(990047, New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.FK_TabelaUtilizadores)
+            menu.FindForm().Close()
+        Finally
+            Apaga(id)
         End Try
     End Sub
 

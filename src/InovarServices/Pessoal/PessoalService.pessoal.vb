@@ -148,6 +148,8 @@ Namespace Global.InovarServices.Pessoal
             For Each k In {"PK_Pessoal", "_FKPessoal", "_PKPessoalMaterialEscola", "PK_PessoalDiasSemanaSubRef", "PK_PessoalTempoServRecuperacao", "PK_PessoalSubsidioFamiliar"}
                 valores.Remove(k)
             Next
+            ' A saved record keeps its user: the link has its own writers (AssociaUtilizador, the Ligação screen), and the record's tabs hand 0.
+            If Identificacao.PK_Pessoal <> 0 Then valores.Remove("FK_TabelaUtilizadores")
             valores("UltimaAlteracao") = LogUtilizadorIP
             Dim id = Grava("Pessoal", "PK_Pessoal", Identificacao.PK_Pessoal, valores)
             Identificacao.PK_Pessoal = id
