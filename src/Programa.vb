@@ -27,7 +27,22 @@ Public Module Programa
     End Sub
 
     Private Sub MostraErro(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        For Each janela As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+            SoltaRato(janela)
+        Next
         Utils.MostraMessageBox("Erro", e.Exception.Message)
+    End Sub
+
+    ''' <summary>Ends the click that the error broke off: Mono leaves its control holding the mouse and counting the click, so the
+    ''' message's OK, and the next click on the control, went back to it as another double click.</summary>
+    Private Sub SoltaRato(controlo As System.Windows.Forms.Control)
+        If controlo.Capture Then
+            controlo.Capture = False
+            GetType(System.Windows.Forms.Control).GetField("mouse_clicks", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(controlo, 1)
+        End If
+        For Each filho As System.Windows.Forms.Control In controlo.Controls
+            SoltaRato(filho)
+        Next
     End Sub
 
     ''' <summary>

@@ -217,6 +217,36 @@ Public Class GizmoxTests
         End Try
     End Sub
 
+    ''' <summary>Issue 46: an error in a double-click (a news file gone from the folder once the list showed it, the pointer on the list
+    ''' as the user's is) is shown once and the list lets the mouse go, so the box's OK is the box's, and a later click on the list is a
+    ''' click (Mono left the mouse with the list counting a double click: each OK, and each click, raised the error again).</summary>
+    <Fact>
+    Public Sub Noticias_UmErroNoDuploCliqueDeixaORatoParaOAviso()
+        Entrar()
+        Call New Inicial.FirstLogOn().SaveDate(Date.Today)
+        Dim noticia = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Noticias")).FullName, "Notícia.txt")
+        IO.File.WriteAllText(noticia, "Férias")
+        Dim lista As Control = Nothing
+        Try
+            NoPrograma(New Inicial,
+                Sub()
+                    lista = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text.StartsWith("Notícias")).Controls(0)
+                    IO.File.Delete(noticia)
+                    Cursor.Position = lista.PointToScreen(New Drawing.Point(5, 5))
+                    Carrega(lista, duplo:=True)
+                End Sub,
+                Sub()
+                    Dim erro = Application.OpenForms.OfType(Of MyOKMessageBox)().Single(Function(m) m.TituloMensagem = "Erro")
+                    Assert.False(lista.Capture)
+                    erro.AcceptButton.PerformClick()
+                End Sub,
+                Sub() Carrega(lista),
+                Sub() Assert.Empty(Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.TituloMensagem = "Erro")))
+        Finally
+            IO.Directory.Delete(IO.Path.GetDirectoryName(noticia), True)
+        End Try
+    End Sub
+
     ''' <summary>The choosers that close themselves in an option's CheckedChanged (PE001's, and PE033's while its progress window
     ''' handles events) end the click without an error.</summary>
     <Fact>
