@@ -99,18 +99,25 @@ Public Class DiversosTests
         End Try
     End Sub
 
-    ''' <summary>btCodigo00CGA → JColocarCodigoCGA00: the month's salaries without code 00, each under its process number.</summary>
+    ''' <summary>
+    ''' btCodigo00CGA → JColocarCodigoCGA00: the month's salaries without code 00, each under its process number, with the previous
+    ''' month's base pay and reduction rate and the month's base pay, the base-pay lines paid (the month's typed in the base editor: header 0).
+    ''' </summary>
     <Fact>
     Public Sub CodigoCGA00_ListaProcessos()
         Sessao()
         Limpa()
         Dim escola = UserHelper.IDDaEscola
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Pessoal (PK_Pessoal, Nome, Numproc) VALUES (@p, 'Ana Auxilio', 96101);" &
-              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, TotalReceber, DataCriacao) VALUES (@e, @p, 2031, 3, 111, 190, 1, 800, NOW())", SQL.Parameter("e", escola), SQL.Parameter("p", Pessoa))
+              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, FK_Vinculo, VencimentoBase, TaxaReducaoSalarial, TotalReceber, DataCriacao) " &
+              "VALUES (@e, @p, 2031, 3, 111, 190, 1, 0, 0, 800, NOW()), (@e, @p, 2031, 2, 111, 190, 1, 900, 0.035, 800, NOW());" &
+              "INSERT INTO VencimentosAbonos (FK_Vencimento, FK_Abono, Valor) SELECT v.PK_Vencimento, r.Pk_TabelaRubrica, IF(v.Mes = 3, 1010, 900) " &
+              "FROM Vencimentos v, TabelaRubrica r WHERE v.FK_Pessoal = @p AND r.CodigoInterno = 'ND10'", SQL.Parameter("e", escola), SQL.Parameter("p", Pessoa))
         Dim j As New JColocarCodigoCGA00
         Try
             j.PopulateForm(2031, 3, New AuxiliosService().GetVencimentosParaCodigosCGA00(escola, 2031, 3))
-            Assert.Equal(96101, CInt(Grelha(j, "DGAbonos").Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow).Single().Cells(0).Value))
+            Dim linha = Grelha(j, "DGAbonos").Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow).Single()
+            Assert.Equal({96101, 900, 0.035, 1010}, {0, 2, 3, 4}.Select(Function(c) CDbl(linha.Cells(c).Value)))
         Finally
             j.Dispose()
             Limpa()

@@ -404,7 +404,8 @@ Public Class GestaoTests
 
     ''' <summary>
     ''' Gestão » SIOE, map 3.1 as the user sees it: the month's salaries of the staff made are summed
-    ''' per category (staff, the base-pay lines paid, hours; the base-pay rubric is no regular supplement) and the totals show under the grid.
+    ''' per category (staff, the base-pay lines paid, hours; the base-pay rubric is no regular supplement) and the totals show under the grid;
+    ''' Gestão » Min. Finanças shows each one's base-pay lines paid as pay.
     ''' </summary>
     <Fact>
     Public Sub SIOE_Quadro31SomaOsVencimentosDoMes()
@@ -434,6 +435,12 @@ Public Class GestaoTests
             Assert.Equal({0.0, 500.0, 0.0}, {q.Total_SuplRemunRegul, q.Total_SFN, q.Total_OutrosSupl})
             Assert.Equal(303.34, q.Total_HorasRemun, 2)
             Assert.Equal("2", ecra.Controls.Find("txtTotalFunc", True)(0).Text)
+            ' Gestão » Min. Finanças shows each one's pay by the same rule.
+            Dim financas As New MenuRemunSuplementos
+            janela.Controls.Add(financas)
+            financas.PopulateForm(2031, 3)
+            Dim remuneracoes = financas.Controls.Find("DGRemuneracoes", True).OfType(Of Gizmox.WebGUI.Forms.DataGridView)().Single().Rows.Cast(Of Windows.Forms.DataGridViewRow)()
+            Assert.Equal({500.25, 500.25}, remuneracoes.Where(Function(r) CInt(r.Cells(0).Value) < -950).Select(Function(r) CDbl(r.Cells(2).Value)))
         Finally
             janela.Close()
             SQL.X(SQL.BdItem.Pessoal, "DELETE a FROM VencimentosAbonos a JOIN Vencimentos v ON v.PK_Vencimento = a.FK_Vencimento JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE p.Numproc IN (-951, -952); " &

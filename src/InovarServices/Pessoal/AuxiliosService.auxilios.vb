@@ -26,14 +26,20 @@ Namespace Global.InovarServices.Pessoal
         End Sub
 
         Private Function VencimentosSemCodigoCGA(IDEscola As Integer, Ano As Integer, Mes As Integer, Codigo As String) As List(Of DTOVencimentosDadosFunc)
-            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT v.PK_Vencimento, v.FK_Pessoal, p.Nome, p.Numproc, v.Indice, v.VencimentoBase, v.FonteFinanciamento, v.Actividade, v.TotalAbonos, v.TotalDescontos, v.TotalReceber, v.Observacoes FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND COALESCE(v.CodigoSituacaoCGA, '') <> @c ORDER BY p.Nome",
-                           SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("c", Codigo))
+            ' Beside each salary, the one of the month before (December before January; an additional month's is its month's) from the same funding source.
+            Dim normal = UtilVencimentosService.GetMesNormalDoMesAdicional(Mes)
+            Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT v.PK_Vencimento, v.FK_Pessoal, p.Nome, p.Numproc, v.Indice, " & DGAEPService.SQLBasePaga("v") & ", v.FonteFinanciamento, v.Actividade, v.TotalAbonos, v.TotalDescontos, v.TotalReceber, v.Observacoes, " &
+                           DGAEPService.SQLBasePaga("w") & ", w.TaxaReducaoSalarial, v.TaxaReducaoSalarial FROM Vencimentos v JOIN Pessoal p ON p.PK_Pessoal = v.FK_Pessoal " &
+                           "LEFT JOIN Vencimentos w ON w.FK_Escola = v.FK_Escola AND w.FK_Pessoal = v.FK_Pessoal AND w.FonteFinanciamento = v.FonteFinanciamento AND w.Ano = @aa AND w.Mes = @ma " &
+                           "WHERE v.FK_Escola = @e AND v.Ano = @a AND v.Mes = @m AND COALESCE(v.CodigoSituacaoCGA, '') <> @c ORDER BY p.Nome",
+                           SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano), SQL.Parameter("m", Mes), SQL.Parameter("c", Codigo), SQL.Parameter("aa", If(normal = 1, Ano - 1, Ano)), SQL.Parameter("ma", If(normal = 1, 12, normal - 1)))
             Dim L As New List(Of DTOVencimentosDadosFunc)
             For Each r As DataRow In dt.Rows
                 L.Add(New DTOVencimentosDadosFunc With {.PK_Vencimento = CInt(r(0)), .FK_Pessoal = CInt(r(1)), .Nome_Pessoal = If(TryCast(r(2), String), ""), .FK_Vinculo = If(IsDBNull(r(3)), 0, CInt(r(3))),
                       .Indice_Vencimento = If(IsDBNull(r(4)), 0, CInt(r(4))), .Vencimentos_Base = If(IsDBNull(r(5)), 0, CDbl(r(5))), .Fonte_Financiamento = CInt(r(6)), .Actividade_Vencimentos = CInt(r(7)),
                       .Ano_Vencimento = Ano, .Mes_Vencimento = Mes, .Total_Abonos = If(IsDBNull(r(8)), 0, CDbl(r(8))), .Total_Descontos = If(IsDBNull(r(9)), 0, CDbl(r(9))), .Total_Receber = If(IsDBNull(r(10)), 0, CDbl(r(10))),
-                      .Observacoes_Vencimento = If(TryCast(r(11), String), "")})
+                      .Observacoes_Vencimento = If(TryCast(r(11), String), ""), .Taxa_ReducaoSalarial = VencimentosService.Numero(r(14)),
+                      .Horario_Semanal = VencimentosService.Numero(r(12)), .Horario_Completo = VencimentosService.Numero(r(13))})   ' the previous month's base pay and rate, as JColocarCodigoCGA00 shows them
             Next
             Return L
         End Function

@@ -10,12 +10,13 @@ Namespace Global.InovarServices.Pessoal
     Partial Public Class DGAEPService
 
         ''' <summary>
-        ''' Each staff member paid in the month (Vencimentos), the base pay summed over the funding
-        ''' sources, with career (teaching or general), category, last pay position and level.
+        ''' Each staff member paid in the month (Vencimentos), the base pay (the base-pay lines paid, as in
+        ''' SIOE map 3.1) summed over the funding sources, with career (teaching or general), category,
+        ''' last pay position and level.
         ''' </summary>
         Public Function GetFinancasRemuneracao(idEscola As Integer, ano As Integer, mes As Integer) As List(Of DALDTOsPESSOAL.DTOFinancasRemuneracao)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
-                "SELECT p.PK_Pessoal, IFNULL(p.Numproc, 0) AS Numproc, IFNULL(p.Nome, '') AS Nome, IFNULL(p.NumContribuinte, '') AS Nif, SUM(IFNULL(v.VencimentoBase, 0)) AS Remuneracao, " &
+                "SELECT p.PK_Pessoal, IFNULL(p.Numproc, 0) AS Numproc, IFNULL(p.Nome, '') AS Nome, IFNULL(p.NumContribuinte, '') AS Nif, IFNULL(SUM(" & SQLBasePaga("v") & "), 0) AS Remuneracao, " &
                 "IF(p.Docente = 'S', 'Docente', 'Não Docente') AS Carreira, IFNULL(c.Categoria, '') AS Categoria, " &
                 "IFNULL((SELECT e.Escalao FROM PessoalEscaloes e WHERE e.IDFuncionario = p.PK_Pessoal ORDER BY e.DataAlteracao DESC LIMIT 1), '') AS Posicao, " &
                 "IFNULL((SELECT CAST(e.Indice AS CHAR) FROM PessoalEscaloes e WHERE e.IDFuncionario = p.PK_Pessoal ORDER BY e.DataAlteracao DESC LIMIT 1), '') AS Nivel " &

@@ -30,6 +30,11 @@ Namespace Global.InovarServices.Pessoal
             Return MapaRemuneracoes(idEscola, ano, mes, "N")
         End Function
 
+        ''' <summary>The SQL of the base pay of the salary aliased Vencimento: its base-pay lines paid (rubrics D10/D20/ND10/ND20 of type 1); NULL without any.</summary>
+        Friend Shared Function SQLBasePaga(Vencimento As String) As String
+            Return "(SELECT SUM(IF(r.TipoAbono = 1 AND r.CodigoInterno IN ('D10', 'D20', 'ND10', 'ND20'), a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = " & Vencimento & ".PK_Vencimento)"
+        End Function
+
         ''' <summary>
         ''' The month's salaries per category: base pay; the holiday and Christmas subsidies (types 3 and 34);
         ''' meal allowance and overtime by the name of the pay item; the other items of base-pay type (not the base-pay rubrics
@@ -39,7 +44,7 @@ Namespace Global.InovarServices.Pessoal
         Private Function MapaRemuneracoes(idEscola As Integer, ano As Integer, mes As Integer, docente As String) As List(Of DALDTOsPESSOAL.DTOMapaDGAEPQuadro31)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT p.PK_Pessoal, IFNULL(p.Numproc, 0) AS Numproc, IFNULL(p.Nome, '') AS Nome, IFNULL(c.Categoria, IF(p.Docente = 'S', 'Docente', 'Não Docente')) AS Categoria, " &
-                "IFNULL(SUM((SELECT SUM(IF(r.TipoAbono = 1 AND r.CodigoInterno IN ('D10', 'D20', 'ND10', 'ND20'), a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Base, " &
+                "IFNULL(SUM(" & SQLBasePaga("v") & "), 0) AS Base, " &
                 "SUM(IFNULL(v.HorarioSemanal, 0)) AS Horas, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.TipoAbono IN (3, 34), a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS SFN, " &
                 "IFNULL(SUM((SELECT SUM(IF(r.Designacao LIKE '%efei%', a.Valor, 0)) FROM VencimentosAbonos a JOIN TabelaRubrica r ON r.Pk_TabelaRubrica = a.FK_Abono WHERE a.FK_Vencimento = v.PK_Vencimento)), 0) AS Refeicao, " &
