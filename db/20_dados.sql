@@ -9,6 +9,11 @@ INSERT IGNORE INTO VencimentosAnosCivis (AnoCivil, AnoActivo, AnoLectivo, AnoLec
 -- Regional directorates: 6 and 7 are the islands the program tells apart (Variaveis.CarregaDadosEscola).
 INSERT IGNORE INTO Dre (Pk_Dre, Dre) VALUES (1, 'Norte'), (2, 'Centro'), (3, 'Lisboa e Vale do Tejo'),
   (4, 'Alentejo'), (5, 'Algarve'), (6, 'Açores'), (7, 'Madeira');
+-- The kinds of management body and administrative services the school picks in Diversos » Escola: the post of the body's head is
+-- printed as the signer's "Cargo" (PE085, PE086, PE013, PE015), its feminine in brackets or after a slash (Utils.GetNomeOrgaoGestaoMas_Fem).
+INSERT IGNORE INTO Orgao (Pk_Orgao, Nome_Orgao) VALUES (1, 'Diretor(a)'), (2, 'Presidente da Comissão Administrativa Provisória'),
+  (3, 'Presidente do Conselho Executivo'), (4, 'Presidente do Conselho Administrativo'), (5, 'Diretor Pedagógico/Diretora Pedagógica');
+INSERT IGNORE INTO Sae (Pk_Sae, Nome_Sae) VALUES (1, 'Chefe dos Serviços de Administração Escolar'), (2, 'Coordenador(a) Técnico(a)');
 
 USE Utilizadores;
 INSERT IGNORE INTO Aplicacao (PK_Aplicacao, Nome) VALUES (1, 'GESTPESSOALACORES');

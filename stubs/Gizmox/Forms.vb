@@ -4082,6 +4082,19 @@ Namespace Global.Gizmox.WebGUI.Forms
             End Set
         End Property
 
+        ''' <summary>A combo left with nothing chosen (an empty one, or one opened and closed) sends WebGUI no value, so its bindings keep
+        ''' their data. Mono's would write "no value" into it and, where the data can't take that (a number: Diversos » Escola's "Tipo"),
+        ''' keep the focus in the combo, the program then taking no other click or key.</summary>
+        Protected Overrides Sub OnValidating(e As System.ComponentModel.CancelEventArgs)
+            Dim kept = If(SelectedIndex < 0, DataBindings.Cast(Of SWF.Binding)().Where(Function(b) b.DataSourceUpdateMode = SWF.DataSourceUpdateMode.OnValidation).ToList(), New List(Of SWF.Binding))
+            kept.ForEach(Sub(b) b.DataSourceUpdateMode = SWF.DataSourceUpdateMode.Never)
+            Try
+                MyBase.OnValidating(e)
+            Finally
+                kept.ForEach(Sub(b) b.DataSourceUpdateMode = SWF.DataSourceUpdateMode.OnValidation)
+            End Try
+        End Sub
+
         Protected Overrides Function CreateControlsInstance() As SWF.Control.ControlCollection
             Return New Global.Gizmox.WebGUI.Forms.Control.ControlCollection(Me)
         End Function
@@ -4712,6 +4725,23 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         Public Sub New()
             RowTemplate = New DataGridViewRow()
+            AddHandler HorizontalScrollBar.Scroll, AddressOf ScrollColumns
+        End Sub
+
+        Private Shared ReadOnly _firstColumn As Reflection.FieldInfo = GetType(SWF.DataGridView).GetField("first_col_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+        ''' <summary>The horizontal scroll bar shows the columns from the first that starts at or past its place, so that at its end the last
+        ''' column is in view (Mono showed from the column its place falls in: where the columns ran past the grid by less than the first
+        ''' column's width, the bar moved none, and React FSE03's last columns could not be reached).</summary>
+        Private Sub ScrollColumns(sender As Object, e As SWF.ScrollEventArgs)
+            Dim start = 0
+            For Each column In Columns.Cast(Of SWF.DataGridViewColumn)().Where(Function(c) c.Visible)
+                If start >= e.NewValue Then
+                    If CInt(_firstColumn.GetValue(Me)) <> column.Index Then _firstColumn.SetValue(Me, column.Index) : Invalidate()
+                    Return
+                End If
+                start += column.Width
+            Next
         End Sub
 
         Protected Overrides Function CreateRowsInstance() As SWF.DataGridViewRowCollection
@@ -5855,12 +5885,31 @@ Namespace Global.Gizmox.WebGUI.Forms
         Sub ForceApply()
         Sub UnregisterClientAction()
 
-        ''' <summary>The controls a control holds.</summary>
+        ''' <summary>The controls a control holds. A hidden anchored one keeps its margins to the control as it is resized, as in WebGUI
+        ''' (Mono lays out only the shown ones, then takes a hidden one's old bounds for its margins: React's tabs, hidden until an axis is
+        ''' picked, came back 1000 px wide on a page of about 1590 px).</summary>
         Class ControlCollection
             Inherits SWF.Control.ControlCollection
 
+            Private Shared ReadOnly _right As Reflection.FieldInfo = GetType(SWF.Control).GetField("dist_right", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Private Shared ReadOnly _bottom As Reflection.FieldInfo = GetType(SWF.Control).GetField("dist_bottom", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
             Public Sub New(owner As SWF.Control)
                 MyBase.New(owner)
+                AddHandler owner.Layout, AddressOf LayoutHidden
+            End Sub
+
+            Private Sub LayoutHidden(sender As Object, e As SWF.LayoutEventArgs)
+                If TypeOf Owner Is SWF.FlowLayoutPanel OrElse TypeOf Owner Is SWF.TableLayoutPanel Then Return
+                Dim area = Owner.DisplayRectangle
+                For Each c In Me.Cast(Of SWF.Control)().Where(Function(x) Not Visibility.Own(x) AndAlso x.Dock = SWF.DockStyle.None).ToList()
+                    Dim right = If((c.Anchor And SWF.AnchorStyles.Right) = 0, c.Right, area.Right - CInt(_right.GetValue(c)))
+                    Dim bottom = If((c.Anchor And SWF.AnchorStyles.Bottom) = 0, c.Bottom, area.Bottom - CInt(_bottom.GetValue(c)))
+                    Dim left = If((c.Anchor And SWF.AnchorStyles.Left) = 0, right - c.Width, c.Left)
+                    Dim top = If((c.Anchor And SWF.AnchorStyles.Top) = 0, bottom - c.Height, c.Top)
+                    Dim bounds As New System.Drawing.Rectangle(left, top, Math.Max(0, right - left), Math.Max(0, bottom - top))
+                    If bounds <> c.Bounds Then c.Bounds = bounds
+                Next
             End Sub
         End Class
     End Interface

@@ -512,4 +512,34 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
+    ''' <summary>Issue 46, item 2: Exportação Dados » React: the tabs, hidden until an axis is picked while the page grew to the window, take the
+    ''' page's width when shown, FSE03's grid lies whole within them (its last columns were past their edge), and its scroll bar taken to
+    ''' its end shows its last column.</summary>
+    <Fact>
+    Public Sub MenuReact_SeparadoresMostradosComALarguraDaPagina()
+        Sessao()
+        Dim eixo = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO ReactEixo (FK_Escola, Descricao) VALUES (@e, 'Eixo Largura'); SELECT LAST_INSERT_ID()", SQL.Parameter("e", UserHelper.IDDaEscola)).Rows(0)(0))
+        Try
+            Using janela As New Form With {.Size = New Drawing.Size(1600, 700)}
+                Dim react As New MenuReact With {.Dock = DockStyle.Fill}
+                janela.Controls.Add(react)
+                janela.Show()
+                react.PopulateForm()
+                CType(react.Controls.Find("cmbEixo", True).Single(), ComboBox).SelectedValue = eixo
+                Dim separadores = CType(react.Controls.Find("TabP", True).Single(), SWF.TabControl)
+                separadores.SelectedTab = separadores.TabPages.Cast(Of SWF.TabPage)().Single(Function(t) t.Text = "Vencimentos")
+                Dim grelha = CType(react.Controls.Find("MenuFSE031", True).Single().Controls.Find("DGPessoal", True).Single(), SWF.DataGridView)
+                Assert.Equal(separadores.Parent.ClientSize.Width, separadores.Width)
+                Assert.True(separadores.RectangleToScreen(separadores.ClientRectangle).Contains(grelha.RectangleToScreen(grelha.ClientRectangle)))
+                Dim barra = CType(GetType(SWF.DataGridView).GetProperty("HorizontalScrollBar", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(grelha), SWF.ScrollBar)
+                barra.Value = barra.Maximum - barra.LargeChange + 1
+                GetType(SWF.ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(barra, {New SWF.ScrollEventArgs(SWF.ScrollEventType.Last, barra.Value)})
+                Dim ultima = grelha.Columns("dgtCmbTipoPagamento")
+                Assert.True(grelha.ClientRectangle.Contains(grelha.GetColumnDisplayRectangle(ultima.Index, False)))
+            End Using
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ReactEixo WHERE PK_ReactEixo = @e", SQL.Parameter("e", eixo))
+        End Try
+    End Sub
+
 End Class

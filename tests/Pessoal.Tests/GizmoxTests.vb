@@ -382,4 +382,36 @@ Public Class GizmoxTests
             Sub() Assert.True(janela.Enabled))
     End Sub
 
+    ''' <summary>Issue 46, item 3: Diversos » Escola, a click on a combo of the school's record with nothing to choose ("Tipo Contrato") leaves
+    ''' the program taking clicks (the next puts the focus in another box), and the management body's "Tipo" offers the shipped kinds: the
+    ''' one picked is saved.</summary>
+    <Fact>
+    Public Sub DadosEscola_CliqueNumaComboVaziaNaoPrendeOPrograma()
+        Entrar()
+        InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "DELETE FROM Escola WHERE PK_Escola = 946; INSERT INTO Escola (PK_Escola, NomeEscola, NomeEscolaImpressao, Nc) VALUES (946, 'Escola 946', 'Escola 946', '501442600')")
+        UserHelper.IDDaEscola = 946
+        Dim ecra As New DadosEscola With {.Dock = DockStyle.Fill}
+        Dim janela As New Form With {.Size = New Drawing.Size(1000, 700)}
+        janela.Controls.Add(ecra)
+        Dim caixa = Function(nome As String) ecra.Controls.Find(nome, True).Single()
+        Try
+            NoPrograma(janela,
+                Sub()
+                    ecra.PopulateForm()
+                    Carrega(caixa("cmbTipoContratoSREF"))
+                End Sub,
+                Sub() Carrega(caixa("txtNomeOrgaoGestao")),
+                Sub()
+                    Assert.True(caixa("txtNomeOrgaoGestao").Focused)
+                    Dim tipo = CType(caixa("cmbTipoOrgaoGestao"), ComboBox)
+                    tipo.SelectedIndex = tipo.FindStringExact("Diretor(a)")
+                    CType(caixa("btnGuardar"), Button).PerformClick()
+                    Assert.Equal("Diretor(a)", InovarMais.Core.SQL.Q(InovarMais.Core.SQL.BdItem.Pessoal, "SELECT o.Nome_Orgao FROM Escola e JOIN Orgao o ON o.Pk_Orgao = e.Codigo_Orgao WHERE e.PK_Escola = 946").Rows(0)(0))
+                End Sub)
+        Finally
+            UserHelper.IDDaEscola = 1
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "DELETE FROM Escola WHERE PK_Escola = 946")
+        End Try
+    End Sub
+
 End Class
