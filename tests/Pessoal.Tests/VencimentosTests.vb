@@ -558,19 +558,21 @@ Public Class VencimentosTests
         EditorDaRubrica(Of JIndemnizacaoPorCessacaoFuncoes)(95209, 19, "txtRescisaoTotal", 500, "D460", 2500 - 275)
     End Sub
 
-    ''' <summary>The termination editor's taxable total ("Total Tributável") of a compensation of 1000: the IRS line falls on the base and 400 of it, and the saved salary's editor opens on 400 again.</summary>
+    ''' <summary>The termination editor's taxable total ("Total Tributável") of a compensation of 1000: the IRS line and the supplementary IRS (2 %) fall on the base and 400 of it, and the saved salary's editor opens on 400 again.</summary>
     <Fact>
     Public Sub Editor_CessacaoTotalTributavelParaIRS()
         Const P As Integer = 95234
         Entra(P)
-        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto) VALUES (@p, 5)", SQL.Parameter("p", P))
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Descontos WHERE PK_Desconto = 9592; INSERT INTO Descontos (PK_Desconto, Desconto, Descricao, TipoDesconto, ValorDescontar, Tipo) VALUES (9592, 'IRSS', 'IRS Suplementar', '555', 0, 555);" &
+              "INSERT INTO PessoalDescontos (IDFuncionario, FK_Desconto, Tipo_ValorPercentagem, Valor_Percentagem) VALUES (@p, 5, NULL, NULL), (@p, 9592, 'P', 2)", SQL.Parameter("p", P))
         Dim tv = AbreVencimento(P)
         Dim j = AcrescentaEAbre(Of JIndemnizacaoPorCessacaoFuncoes)(tv, 19)
         Campo(j, "txtRescisaoTotal").Text = "1000"
         Campo(j, "txtRescisaoTotalIRS").Text = "400"
         Clica(Campo(j, "CmdGravar"))
         CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
-        Assert.Equal(2400.0, CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT d.Incidencia FROM VencimentosDescontos d JOIN Vencimentos v ON v.PK_Vencimento = d.FK_Vencimento WHERE v.FK_Pessoal = @p AND d.FK_Desconto = 5", SQL.Parameter("p", P)).Rows(0)(0)))
+        Dim linhas = SQL.Q(SQL.BdItem.Pessoal, "SELECT d.FK_Desconto, d.Incidencia, d.Valor FROM VencimentosDescontos d JOIN Vencimentos v ON v.PK_Vencimento = d.FK_Vencimento WHERE v.FK_Pessoal = @p AND d.FK_Desconto IN (5, 9592) ORDER BY d.FK_Desconto", SQL.Parameter("p", P))
+        Assert.Equal({2400.0, 2400.0, 48.0}, {CDbl(linhas.Rows(0)("Incidencia")), CDbl(linhas.Rows(1)("Incidencia")), CDbl(linhas.Rows(1)("Valor"))})
         Assert.Equal("400", Campo(AbreLinha(Of JIndemnizacaoPorCessacaoFuncoes)(AbreVencimento(P), 23), "txtRescisaoTotalIRS").Text)
     End Sub
 
@@ -769,6 +771,37 @@ Public Class VencimentosTests
         Clica(Campo(lpa, "chkInativo"))
         Assert.Contains(P, pessoas(lpa, "DGListaPessoal"))
         mv.FindForm().Close()
+    End Sub
+
+    ''' <summary>PE032 (salary record) from the report bar: its chooser with Inativos ticked lists who left on 30-06-2026 and has a saved salary in the year (it listed no one).</summary>
+    <Fact>
+    Public Sub PE32_InativosListaQuemSaiu()
+        Const P As Integer = 95238
+        Dim escola = Entra(P)
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Data_CessacaoFuncao = '2026-06-30' WHERE PK_Pessoal = @p", SQL.Parameter("p", P))
+        Call New VencimentosService().GravaVencimento(New VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False), escola, 2026, 3, 111, 190, "admin", "")
+        Clica(Campo(New PE32, "cmdReport"))
+        Dim escolha = System.Windows.Forms.Application.OpenForms.OfType(Of EscolherFuncionariosAno)().Last()
+        Clica(Campo(escolha, "chkInativos"))
+        Assert.Contains(P, CType(Campo(escolha, "DGListaProfessores"), System.Windows.Forms.DataGridView).Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal))
+        escolha.Close()
+    End Sub
+
+    ''' <summary>A salary saved with 15 days worked in the base editor (base 1000 of 2000): reopened, the parental-leave editor's ✓ with no change keeps the base line at 1000 (it put back the whole month).</summary>
+    <Fact>
+    Public Sub Editor_ParentalidadeMantemBaseDoVencimentoGravado()
+        Const P As Integer = 95239
+        Entra(P)
+        Dim tv = AbreVencimento(P)
+        Dim jb = AbreLinha(Of JVencimentoBase)(tv, 1)
+        Campo(jb, "txtNumDiasTrabalho").Text = "15"
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Campo(jb, "txtNumDiasTrabalho"), {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        Clica(Campo(jb, "CmdGravar"))
+        CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
+        tv = AbreVencimento(P)
+        Clica(Campo(AcrescentaEAbre(Of JParentalidade)(tv, 40), "CmdGravar"))
+        Dim g = CType(Campo(tv, "DGAbonos"), System.Windows.Forms.DataGridView)
+        Assert.Equal(1000.0, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOVencimentoAbono)).Single(Function(a) a.FK_Abono = 1).Valor_Abono)
     End Sub
 
     ''' <summary>The cash-handling editor (JAbonoFalhas): 15 days at the year's 4 EUR a day give 60, whatever Tabelas Gerais' IRS-exempt percentage (it capped them at it).</summary>

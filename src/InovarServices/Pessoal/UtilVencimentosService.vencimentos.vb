@@ -227,12 +227,13 @@ Namespace Global.InovarServices.Pessoal
                          SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano), SQL.Parameter("mes", Mes)).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
         End Function
 
-        ''' <summary>The staff with a saved salary in the year, as staff-list lines by process number.</summary>
+        ''' <summary>The staff with a saved salary in the year, as staff-list lines by process number, active or not as the salary list has them.</summary>
         Public Function DaListaFuncionariosComVencimentoProcessado(IDEscola As Integer, Ano As Integer) As List(Of DALDTOs.DTOListaPessoal)
+            Dim ativos = New PessoalService().DaListaPessoal_Vencimentos(True, 0, Nothing, Ano, 0).Select(Function(l) l.PK_Pessoal).ToList()
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT DISTINCT p.PK_Pessoal, p.Numproc, p.Nome, p.Docente FROM Pessoal p JOIN Vencimentos v ON v.FK_Pessoal = p.PK_Pessoal " &
                          "WHERE v.FK_Escola = @escola AND v.Ano = @ano ORDER BY p.Numproc, p.Nome", SQL.Parameter("escola", IDEscola), SQL.Parameter("ano", Ano)).Rows.Cast(Of DataRow)() _
                 .Select(Function(r) New DALDTOs.DTOListaPessoal With {.PK_Pessoal = CInt(r(0)), .NumProcesso = VencimentosService.Inteiro(r(1)), .Nome = VencimentosService.Texto(r(2)),
-                                                                       .Docente = If(VencimentosService.EDocente(r(3)), "S", "N"), ._FuncionarioAtivo = True}).ToList()
+                                                                       .Docente = If(VencimentosService.EDocente(r(3)), "S", "N"), ._FuncionarioAtivo = ativos.Contains(CInt(r(0)))}).ToList()
         End Function
 
         ''' <summary>The staff whose service at the school starts after the month (their first service-time record begins later).</summary>

@@ -227,6 +227,13 @@ Namespace Global.InovarServices.Pessoal
             Return Abonos.Where(Function(a) a.Tipo_Abono <> VencimentoDTO.TipoAbono.Subsidio_Refeicao).Sum(Function(a) a.Valor_Abono)
         End Function
 
+        ''' <summary>The pay IRS and the supplementary IRS fall on: every allowance except the meal allowance, the termination compensation at the taxable total its editor gives, when one is given.</summary>
+        Private Shared Function IncidenciaIRS(Abonos As List(Of DTOVencimentoAbono), Cessacao As DTOVencCessacaoFuncoes) As Double
+            Dim rescisao = Abonos.Where(Function(a) a.Codigo_Abono = "D460" OrElse a.Codigo_Abono = "ND660").Sum(Function(a) a.Valor_Abono)
+            If rescisao <> 0 AndAlso Cessacao IsNot Nothing AndAlso Cessacao.Rescisao_TotalIRS <> 0 Then rescisao -= Cessacao.Rescisao_TotalIRS Else rescisao = 0
+            Return IncidenciaTotal(Abonos) - rescisao
+        End Function
+
         Private Function PorTaxa(Tipo As Integer, FKDesconto As Integer, Incidencia As Double) As DTOVencimentoDesconto
             Dim d = If(FKDesconto > 0, DaDesconto(FKDesconto), DaDescontoPorTipo(Tipo))
             If d Is Nothing Then d = New DTOVencimentoDesconto With {.Tipo_Desconto = Tipo}
@@ -300,9 +307,7 @@ Namespace Global.InovarServices.Pessoal
                                             RetroDetalhes As List(Of DTOVencimentoDescontoIRSRetroDetail), SubRefeicao As DTOVencSubsidioRefeicao,
                                             OutrosRendimentos As Double, Venc As DTOVencimento) As DTOVencimentoDesconto
             Dim d = If(DaDescontoPorTipo(TipoDescontoIRS), New DTOVencimentoDesconto With {.Tipo_Desconto = TipoDescontoIRS})
-            Dim rescisao = Abonos.Where(Function(a) a.Codigo_Abono = "D460" OrElse a.Codigo_Abono = "ND660").Sum(Function(a) a.Valor_Abono)
-            If rescisao <> 0 AndAlso Cessacao IsNot Nothing AndAlso Cessacao.Rescisao_TotalIRS <> 0 Then rescisao -= Cessacao.Rescisao_TotalIRS Else rescisao = 0
-            Dim tributavel = UtilService.Arredonda(IncidenciaTotal(Abonos) - rescisao + OutrosRendimentos, 2)
+            Dim tributavel = UtilService.Arredonda(IncidenciaIRS(Abonos, Cessacao) + OutrosRendimentos, 2)
             Dim p = SQL.Q(SQL.BdItem.Pessoal, "SELECT TotalDependentes, TitularesIRS, Isento_IRS FROM Pessoal WHERE PK_Pessoal = @pk", SQL.Parameter("pk", FK_Pessoal))
             Dim dependentes = If(p.Rows.Count = 1, Inteiro(p.Rows(0)("TotalDependentes")), 0)
             Dim titulares = If(p.Rows.Count = 1, Inteiro(p.Rows(0)("TitularesIRS")), 0)
@@ -323,7 +328,7 @@ Namespace Global.InovarServices.Pessoal
                                                        Detalhes As List(Of DTOVencimentoDescIRSRetroSuplDetail), EscolaMultiMoeda As Boolean, Recalculo As Boolean) As DTOVencimentoDesconto
             Dim d = If(DaDescontoPorTipo(TipoDescontoIRSSuplementar), New DTOVencimentoDesconto With {.Tipo_Desconto = TipoDescontoIRSSuplementar})
             Dim taxa = New UtilVencimentosService().DaValorDoDescontoFuncionario(FK_Pessoal, d.FK_Desconto, Ano, Mes)
-            d._ValorIncidenciaDesconto = UtilService.Arredonda(IncidenciaTotal(Venc.Vencimentos_Abonos), 2)
+            d._ValorIncidenciaDesconto = UtilService.Arredonda(IncidenciaIRS(Venc.Vencimentos_Abonos, Venc.Vencimento_CessacaoFunc), 2)
             d.Valor_Desconto = UtilService.Arredonda(d._ValorIncidenciaDesconto * taxa / 100, 2)
             d.DTO_DescIRSSuplementar = New DTOVencimentoDescIRSSuplementar With {.Valor_Desconto = d.Valor_Desconto, ._LDTOIRSRetroDetail = If(Detalhes, New List(Of DTOVencimentoDescIRSRetroSuplDetail))}
             Return d
@@ -573,9 +578,9 @@ Namespace Global.InovarServices.Pessoal
                 If n.Tipo_Desconto = TipoDescontoIRS Then n.DTO_DescIRS = New DTOVencimentoDescontoIRS With {.Tributavel = n._ValorIncidenciaDesconto, .Taxa = n.TaxaIRS_Vencimento,
                     .Valor_Desconto = n.Valor_Desconto, .Dependentes = Inteiro(r("TotalDependentes"))}
             Next
-            ' What the editors open on, from the saved lines: the base pay to process, the meal days at
+            ' What the editors open on, from the saved lines: the base pay and the base to process (the base line, as the days worked and absences behind it are not saved), the meal days at
             ' the year's value per day, the bonus, supplement and overtime as fixed values.
-            v.Vencimento_RubricaPrincipal.Vencimento_Base = df.Vencimento_Horario
+            v.Vencimento_RubricaPrincipal.Vencimento_Base = Soma(v, 1, False)
             v.Vencimento_RubricaPrincipal.Valor_Processar = Soma(v, 1, False)
             Dim valorDia = New UtilVencimentosService().DaValorSubsidoRefeicao(Inteiro(r("FK_Escola")), df.Ano_Vencimento, df.Mes_Vencimento, 0, False)
             With v.Vencimento_SubRefeicao
