@@ -134,8 +134,10 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
                 txtDataReposicionamento.Visible = False
                 cmbEscReposDefin.Visible = False
 
-                ' Hidden, the group box is emptied: the save reads it for every kind, and it held the last teacher's group.
-                CmbCodigoGrupo.SelectedItem = Nothing
+                ' Hidden, the group box is emptied: the save reads it for every kind, and it held the last teacher's group. Twice: on
+                ' a bound list the first clear moves to the first item.
+                CmbCodigoGrupo.SelectedIndex = -1
+                CmbCodigoGrupo.SelectedIndex = -1
                 CmbCodigoGrupo.Visible = False
                 lblCodigoGrupo.Visible = False
                 btGrupoMusicaDanca.Visible = False

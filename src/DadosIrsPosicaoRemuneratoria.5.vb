@@ -297,10 +297,11 @@ End Sub
     Return t
   End Function
 
+  ''' <summary>Names the members before the list, so that the item a new list first selects already gives its key to the handlers (CmbSituacao's).</summary>
   Private Shared Sub Liga(Combo As ComboBox, Tabela As DataTable)
-    Combo.DataSource = Tabela.DefaultView
     Combo.DisplayMember = "Descricao"
     Combo.ValueMember = "ID"
+    Combo.DataSource = Tabela.DefaultView
     Combo.SelectedItem = Nothing
   End Sub
 
@@ -337,6 +338,7 @@ End Sub
   ''' <summary>The school of the staff member's placement ("id#MISI code").</summary>
   Private Sub CarregaComboProvimentoEscola()
     cmbQZPNovo.Visible = False
+    CmbProvimento.Width = 157
     Liga(CmbProvimento, sEscola.DaListaEscolasAgrupamentosMISI("#"))
   End Sub
 
@@ -350,6 +352,8 @@ End Sub
       t.Rows.Add(zona.PK_QZP & "#" & zona.CodQZP, "(" & zona._NumeroQZP & ") " & zona.QZP)
       novo.Rows.Add(zona.PK_QZP, "(" & zona._NumeroQZP & ") " & zona.QZP)
     Next
+    Liga(CmbProvimento, t)
+    CmbProvimento.Width = cmbQZPNovo.Left - CmbProvimento.Left - 4
     Liga(cmbQZPNovo, novo)
     cmbQZPNovo.Visible = True
   End Sub
@@ -357,6 +361,7 @@ End Sub
   ''' <summary>Non-teaching staff on the mainland are placed in a district ("id#id").</summary>
   Private Sub CarregaComboProvimentoDistritos()
     cmbQZPNovo.Visible = False
+    CmbProvimento.Width = 157
     Dim t = TabelaIDDescricao()
     For Each d In ServicoComboBox.DaListaDistritos()
       t.Rows.Add(d.PK_Distrito & "#" & d.PK_Distrito, d.Distrito)

@@ -841,7 +841,8 @@ Public Class PessoalTelasTests
 
     ''' <summary>Issue 27: after Gravar the staff list, filled again, has as its current row the person whose record is shown: a new
     ''' record saved while another person's row was current (the list kept that row's place). Issue 42: that new non-teaching record,
-    ''' made after a teacher's, is saved without the teacher's group (the hidden group box kept it).</summary>
+    ''' made after a teacher's, is saved without the teacher's group (the hidden group box kept it). Issue 47: so is that record
+    ''' opened again right after the teacher's (one clear of the bound group box chose its first group).</summary>
     <Fact>
     Public Sub MenuPessoal_GravarPoeNaListaAPessoaDaFicha()
         Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
@@ -861,9 +862,61 @@ Public Class PessoalTelasTests
             Assert.Equal(id, CType(grelha.CurrentRow.Tag, DTOListaPessoal).PK_Pessoal)
             Assert.Equal({grelha.CurrentRow.Index}, grelha.SelectedRows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) r.Index))
             Assert.Equal(0, New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncSitProfissional.FK_CodigoGrupo)
+            Dim processo = CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc)
+            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(outra, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Procura(menu, processo)
+            Gravar(menu)
+            Assert.Equal(0, New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncSitProfissional.FK_CodigoGrupo)
             menu.FindForm().Close()
         Finally
             Apaga(id, outra)
+        End Try
+    End Sub
+
+    ''' <summary>Issue 47: a QZP teacher's Provimento row shows the zones beside the new zone ("Novo QZP", which the 157 px zone box,
+    ''' left empty, covered), and the record is saved with both and, opened again with them, saved a second time.</summary>
+    <Fact>
+    Public Sub MenuPessoal_ProfessorQZPGravadoDuasVezes()
+        Dim id = NovaFicha("Teste QZP " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Vinculo = 2, FK_CategoriaProfissional = 2, FK_Situacao = 1, FK_CodigoGrupo = 5 WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalEscaloes (IDFuncionario, DataAlteracao, FK_Escalao, Escalao, Anos, Indice, Vencimento, Posicao_Remuneratoria) VALUES (@id, '2020-09-01', 1, '1', 4, 167, 1837, '1')", SQL.Parameter("id", id))
+        Try
+            Dim menu = AbreMenuPessoal()
+            Dim processo = CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc)
+            Procura(menu, processo)
+            Dim provimento = Controlo(Of ComboBox)(Separador(menu, "Profissional"), "CmbProvimento")
+            Dim novo = Controlo(Of ComboBox)(Separador(menu, "Profissional"), "cmbQZPNovo")
+            Assert.True(provimento.Visible AndAlso novo.Visible AndAlso provimento.Right < novo.Left)
+            provimento.SelectedValue = "3#03"
+            novo.SelectedValue = 4
+            Gravar(menu)
+            Procura(menu, processo)
+            Assert.Equal("3#03|4", provimento.SelectedValue & "|" & novo.SelectedValue)
+            Gravar(menu)
+
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+            Dim sit = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncSitProfissional
+            Assert.Equal("3|03|4", sit.FK_Provimento & "|" & sit.CodigoProvimento_ME & "|" & sit._FKQZPNovo)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalEscaloes WHERE IDFuncionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>Issue 47: the first record opened after sign-in, with no situation, shows no "Escola onde Exerce" (the Situação
+    ''' handler hides it for every situation but 3) and is saved without asking for that school.</summary>
+    <Fact>
+    Public Sub MenuPessoal_PrimeiraFichaSemSituacaoGravaSemEscola()
+        Dim id = NovaFicha("Teste Situacao " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET FK_CategoriaProfissional = 20 WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
+        Try
+            Dim menu = AbreMenuPessoal()
+            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Assert.False(Controlo(Of ComboBox)(Separador(menu, "Profissional"), "CmbEscolaOndeLecciona").Visible)
+            Gravar(menu)
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+        Finally
+            Apaga(id)
         End Try
     End Sub
 
