@@ -363,5 +363,97 @@ Public Class ReportsTests
         Assert.Matches("10[-/]07[-/]2025", Texto)
     End Sub
 
+    ''' <summary>
+    ''' An absence of hours counts no day, as in PE010: a non-teaching member's 3-hour and whole-day unjustified absences (of a type that
+    ''' discounts seniority) count one day in PE045, PE048, PE094, PE099 and PE077.
+    ''' </summary>
+    <Fact>
+    Public Sub FaltaDeHoras_NaoContaComoDia()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6), Letra = "H" & Marca.Substring(0, 3)
+        Dim pk = Ficha("Rosa " & Marca, "N", "Data_EntradaFuncaoPublica = '2020-01-01'")
+        Dim Tipo = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Faltas (Letra, Descr) VALUES (@l, @d); SELECT LAST_INSERT_ID()", SQL.Parameter("l", Letra), SQL.Parameter("d", "Injustificada " & Marca)).Rows(0)(0))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO Faltas_Desconta_TempoServico (Fk_Falta, AntigTotal) VALUES (@t, 1); INSERT INTO PessoalTempoServico (IDFuncionario, Ano, DataInicio, DataFim) VALUES (@pk, 2026, '2026-01-01', '2026-12-31'); " &
+              "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Horas) VALUES (@pk, @t, '2026-06-09', 3), (@pk, @t, '2026-06-10', 0)", SQL.Parameter("pk", pk), SQL.Parameter("t", Tipo))
+
+        Dim Dlg = Botao(pk, "PE0451", "PE045.pdf")
+        Campo(Of WinForms.ComboBox)(Dlg, "CmbAno").SelectedItem = 2026
+        Campo(Of WinForms.ComboBox)(Dlg, "CmbMes").SelectedValue = 6
+        Clica(Dlg, "BtImprimir")
+        Assert.Matches("Rosa" & Marca & "1[.,]0", Pdf("PE045.pdf"))
+
+        Dlg = Botao(pk, "PE0481", "PE048.pdf")
+        Campo(Of WinForms.DateTimePicker)(Dlg, "dtpDataInicio").Value = New Date(2026, 6, 9)
+        Campo(Of WinForms.DateTimePicker)(Dlg, "dtpDataFim").Value = New Date(2026, 6, 10)
+        Clica(Dlg, "BtImprimir")
+        Assert.Matches("09-06-2026" & Letra & "-Injustificada" & Marca & "03[.,]000[.,]0", Pdf("PE048.pdf"))
+
+        Clica(Botao(pk, "PE0941", "RegistoBiografico.pdf"), "BtImprimir")
+        Dim Texto = Pdf("RegistoBiografico.pdf")
+        Assert.Matches("Dias" & Letra & "Injustificada" & Marca & "1[.,]0", Texto)
+        Assert.Matches("09-06-2026" & Letra & "Injustificada" & Marca & "0[.,]0", Texto)
+
+        Clica(Botao(pk, "PE0991", "TempoServico.pdf"), "BtImprimir")
+        Assert.Matches("Sim00(0[.,]0){2}1[.,]00[.,]0", Pdf("TempoServico.pdf"))
+
+        Dlg = Botao(pk, "PE0771", "ListaAntiguidadeDocentes.pdf")
+        Campo(Of WinForms.RadioButton)(Dlg, "RbNaoDocentes").Checked = True
+        Dim Lista = Campo(Of WinForms.CheckedListBox)(Dlg, "LstPessoal")
+        Lista.SetItemChecked(Enumerable.Range(0, Lista.Items.Count).Single(Function(i) CInt(CType(Lista.Items(i), DataRowView)("ID")) = pk), True)
+        Clica(Dlg, "BtImprimir")
+        ' 2020-01-01 to 2026-12-31 is 2557 days, less the whole day.
+        Assert.Matches("Rosa" & Marca & "25561[.,]0", Pdf("ListaAntiguidadeDocentes.pdf"))
+    End Sub
+
+    ''' <summary>
+    ''' The step reports date a pay position by the date typed in the positions' grid (DataAlteracao): a teacher at step 4 since 01-09-2022
+    ''' and step 5 since 01-03-2026, the others undated, is in PE015 of 2026 at step 5, in PE017 at step 5 with its date, and PE094 dates both.
+    ''' </summary>
+    <Fact>
+    Public Sub Escaloes_DatadosPelaDataDeAlteracao()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Tera " & Marca, "S", "Escalao = '5', Indice = 235")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalEscaloes (IDFuncionario, Escalao, Indice, DataAlteracao) VALUES (@pk, '4', 218, '2022-09-01'), (@pk, '5', 235, '2026-03-01'), (@pk, '6', 245, NULL); " &
+              "INSERT INTO Vencimentos (FK_Escola, FK_Pessoal, Ano, Mes, FonteFinanciamento, Actividade, VencimentoBase, TotalAbonos, TotalDescontos, TotalReceber, DataCriacao) VALUES (1, @pk, 2026, 7, 111, 1, 0, 0, 0, 0, NOW())",
+              SQL.Parameter("pk", pk))
+
+        Botao(pk, "PE0151", "PE015.pdf")
+        Assert.Contains("Tera" & Marca & "01-03-2026523501-03-2026", Pdf("PE015.pdf"))
+
+        Dim Dlg = Botao(pk, "PE0171", "PE017.pdf")
+        Campo(Of WinForms.ComboBox)(Dlg, "CmbAno").SelectedItem = 2026
+        Campo(Of WinForms.ComboBox)(Dlg, "CmbMes").SelectedValue = 7
+        Clica(Dlg, "BtImprimir")
+        Assert.Contains("Tera" & Marca & "01-03-20265", Pdf("PE017.pdf"))
+
+        Clica(Botao(pk, "PE0941", "RegistoBiografico.pdf"), "BtImprimir")
+        Assert.Contains("421801-09-2022523501-03-2026", Pdf("RegistoBiografico.pdf"))
+    End Sub
+
+    ''' <summary>PE092: the hour reductions of the session's school year ("2026/2027") list a post the Cargos dialog saved for "2026/27".</summary>
+    <Fact>
+    Public Sub PE092_ReducoesDoAnoLetivo_CargoGravadoComoNoCurriculo()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Lia " & Marca, "S")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalCargos (IDFuncionario, FK_Cargo, Nome_Cargo, Ano_Lectivo, Ano_Civil, Data_Inicio, Data_Termo, Num_Horas, Reducao_CL) " &
+              "VALUES (@pk, 5, 'Diretor de turma', '2026/27', 2026, '2026-09-01', '2027-08-31', 2, 2)", SQL.Parameter("pk", pk))
+
+        Botao(pk, "PE0921", "PE092.pdf")
+
+        Assert.Contains("Lia" & Marca & "Diretordeturma22", Pdf("PE092.pdf"))
+    End Sub
+
+    ''' <summary>PE085 of a teacher: the days granted by the school year that ends in the civil year (2025/26 for 2026).</summary>
+    <Fact>
+    Public Sub PE085_Docente_FeriasDoAnoEscolarQueAcabaNoAno()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Ficha("Ana " & Marca, "S")
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServico (IDFuncionario, Ano, AnoDescricao, DataInicio, DataFim, Ferias_Concedidas, Ferias_Acumuladas) " &
+              "VALUES (@pk, 2025, '2025/26', '2025-09-01', '2026-08-31', 22, 0)", SQL.Parameter("pk", pk))
+
+        Clica(Botao(pk, "PE0851", "PE085.pdf"), "BtImprimir")
+
+        Assert.Contains("Ferias:22", Pdf("PE085.pdf"))
+    End Sub
+
 #End Region
 End Class

@@ -57,9 +57,9 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>PE015: the teachers' career progressions of a civil year (steps they moved to in it): date of the step, step and index, date the pay takes effect; by name.</summary>
         Public Function ImprimeMapaPE015(AnoCivil As Integer) As DataTable
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, CAST(IFNULL(p.Numproc, '') AS CHAR) AS Processo, IFNULL(p.Nome, '') AS Nome, " &
-                         "DATE_FORMAT(e.DataMudanca, '%d-%m-%Y') AS DataProgressao, IFNULL(e.Escalao, '') AS Escalao, CAST(IFNULL(e.Indice, '') AS CHAR) AS Indice, " &
+                         "DATE_FORMAT(e.DataAlteracao, '%d-%m-%Y') AS DataProgressao, IFNULL(e.Escalao, '') AS Escalao, CAST(IFNULL(e.Indice, '') AS CHAR) AS Indice, " &
                          "IFNULL(DATE_FORMAT(e.DataAlteracao, '%d-%m-%Y'), DATE_FORMAT(e.DataMudanca, '%d-%m-%Y')) AS DataRemuneracao " &
-                         "FROM PessoalEscaloes e JOIN Pessoal p ON p.PK_Pessoal = e.IDFuncionario WHERE p.Docente = 'S' AND YEAR(e.DataMudanca) = @a ORDER BY p.Nome, e.DataMudanca",
+                         "FROM PessoalEscaloes e JOIN Pessoal p ON p.PK_Pessoal = e.IDFuncionario WHERE p.Docente = 'S' AND YEAR(e.DataAlteracao) = @a ORDER BY p.Nome, e.DataAlteracao",
                          SQL.Parameter("a", AnoCivil))
         End Function
 

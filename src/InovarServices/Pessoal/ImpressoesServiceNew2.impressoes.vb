@@ -14,13 +14,13 @@ Namespace Global.InovarServices.Pessoal
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, CAST(IFNULL(p.Numproc, '') AS CHAR) AS Processo, IFNULL(p.Nome, '') AS Nome, " &
                            Data("(SELECT MAX(h._DataEfetivacao) FROM PessoalHabilitacoes h WHERE h.IDFuncionario = p.PK_Pessoal)") & " AS Efetivacao, " &
                            Data("p.Data_EntradaFuncaoPublica") & " AS DataFPublica, " & Data("p._DataIngressoCarreira") & " AS DataIngresso, " &
-                           Data("e.DataMudanca") & " AS DataEscalao, IFNULL(e.Escalao, IFNULL(p.Escalao, '')) AS Escalao, " &
-                           "CAST((SELECT IFNULL(SUM(f.Horas), 0) FROM RegBioAccaoFormacao f WHERE f.IDFuncionario = p.PK_Pessoal AND (e.DataMudanca IS NULL OR f._DataTermo >= e.DataMudanca)) AS CHAR) AS HorasFormacao, " &
-                           "EXISTS (SELECT 1 FROM PessoalAvaliacaoDesempenho a WHERE a.IDFuncionario = p.PK_Pessoal AND (e.DataMudanca IS NULL OR a._DataAvaliacao >= e.DataMudanca)) AS Avaliacao, " &
-                           "EXISTS (SELECT 1 FROM PessoalAulasObservadas o WHERE o.IDFuncionario = p.PK_Pessoal AND (e.DataMudanca IS NULL OR o._DataObservacao >= e.DataMudanca)) AS AulasOBS, " &
+                           Data("e.DataAlteracao") & " AS DataEscalao, IFNULL(e.Escalao, IFNULL(p.Escalao, '')) AS Escalao, " &
+                           "CAST((SELECT IFNULL(SUM(f.Horas), 0) FROM RegBioAccaoFormacao f WHERE f.IDFuncionario = p.PK_Pessoal AND (e.DataAlteracao IS NULL OR f._DataTermo >= e.DataAlteracao)) AS CHAR) AS HorasFormacao, " &
+                           "EXISTS (SELECT 1 FROM PessoalAvaliacaoDesempenho a WHERE a.IDFuncionario = p.PK_Pessoal AND (e.DataAlteracao IS NULL OR a._DataAvaliacao >= e.DataAlteracao)) AS Avaliacao, " &
+                           "EXISTS (SELECT 1 FROM PessoalAulasObservadas o WHERE o.IDFuncionario = p.PK_Pessoal AND (e.DataAlteracao IS NULL OR o._DataObservacao >= e.DataAlteracao)) AS AulasOBS, " &
                            "CAST(IFNULL(p._NumDias1P, '') AS CHAR) AS TS1P, CAST(IFNULL(p._NumDias2P, '') AS CHAR) AS TS2P, CAST(IFNULL(p._NumDiasTrans, '') AS CHAR) AS TS1Trans, " &
                            "CAST(IFNULL(p._NumDiasArt74, '') AS CHAR) AS TSArt74, " & Data("p._DataProximaProgressao") & " AS ProximaProgressao " &
-                           "FROM Pessoal p LEFT JOIN PessoalEscaloes e ON e.PK_PessoalEscaloes = (SELECT x.PK_PessoalEscaloes FROM PessoalEscaloes x WHERE x.IDFuncionario = p.PK_Pessoal ORDER BY x.DataMudanca DESC LIMIT 1) " &
+                           "FROM Pessoal p LEFT JOIN PessoalEscaloes e ON e.PK_PessoalEscaloes = (SELECT x.PK_PessoalEscaloes FROM PessoalEscaloes x WHERE x.IDFuncionario = p.PK_Pessoal ORDER BY x.DataAlteracao DESC LIMIT 1) " &
                            "WHERE p.Docente = 'S' AND EXISTS (SELECT 1 FROM Vencimentos v WHERE v.FK_Pessoal = p.PK_Pessoal AND v.Ano = @a AND v.Mes = @m) ORDER BY p.Nome",
                            SQL.Parameter("a", Ano), SQL.Parameter("m", Mes))
             If Progresso IsNot Nothing Then
