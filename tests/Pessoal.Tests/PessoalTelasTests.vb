@@ -742,6 +742,35 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>
+    ''' A non-teaching member's new service period of 2026 (JTempoServico) with a whole-day and a 3-hour unjustified absence: the
+    ''' absence is listed as 1 day and 3 hours and one holiday day is lost (an absence of hours counts no day, as in PE010).
+    ''' </summary>
+    <Fact>
+    Public Sub JTempoServico_FaltaDeHorasNaoContaComoDia()
+        AbreMenuPessoal()
+        Dim id = NovaFicha("Teste Horas " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        Dim sF As New FaltasService
+        sF.GravaFaltasNormal(0, id, "09-06-2026", 0, 65, False, 0, "", "", False, 3, "", "", 0, 1, False, "", "", "servicos", False)
+        sF.GravaFaltasNormal(0, id, "10-06-2026", 0, 65, False, 0, "", "", False, 0, "", "", 0, 1, False, "", "", "servicos", False)
+        Try
+            Dim j As New JTempoServico With {.NovoRegisto = True, ._FK_Funcionario = id, .Docente = False}
+            j.PopulateForm(False)
+            j.Show()
+            Controlo(Of ComboBox)(j, "CmbAnoLectivo").SelectedValue = 2026
+            Controlo(Of System.Windows.Forms.Control)(j, "txtDataTermo").Text = "31-12-2026"
+            Controlo(Of TextBox)(j, "txtHorarioCompleto").Text = "35"
+            Controlo(Of TextBox)(j, "txtHorario111").Text = "35"
+            Controlo(Of CheckBox)(j, "ckbNestaEscola").Checked = True
+            Dim linha = Assert.Single(Controlo(Of DataGridView)(j, "DGFaltas").Rows.Cast(Of DataGridViewRow)())
+            Assert.Equal("1|3", linha.Cells(1).Value & "|" & linha.Cells(2).Value)
+            Assert.Equal("1", Controlo(Of TextBox)(j, "txtFeriasFaltas").Text)
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM FaltasFuncionario WHERE Id_Funcionario = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A staff member's data-update request opened from the record's "Atualização de Dados" tab by the services: it offers its
     ''' fields to accept; accepted, the record shows the new address and the request is handled.
     ''' </summary>
