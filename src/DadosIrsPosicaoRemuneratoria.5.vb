@@ -338,6 +338,7 @@ End Sub
   ''' <summary>The school of the staff member's placement ("id#MISI code").</summary>
   Private Sub CarregaComboProvimentoEscola()
     cmbQZPNovo.Visible = False
+    cmbQZPNovo.DataSource = Nothing
     CmbProvimento.Width = 157
     Liga(CmbProvimento, sEscola.DaListaEscolasAgrupamentosMISI("#"))
   End Sub
@@ -361,6 +362,7 @@ End Sub
   ''' <summary>Non-teaching staff on the mainland are placed in a district ("id#id").</summary>
   Private Sub CarregaComboProvimentoDistritos()
     cmbQZPNovo.Visible = False
+    cmbQZPNovo.DataSource = Nothing
     CmbProvimento.Width = 157
     Dim t = TabelaIDDescricao()
     For Each d In ServicoComboBox.DaListaDistritos()

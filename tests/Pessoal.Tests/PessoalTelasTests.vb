@@ -919,7 +919,8 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>Issue 47: a QZP teacher's Provimento row shows the zones beside the new zone ("Novo QZP", which the 157 px zone box,
-    ''' left empty, covered), and the record is saved with both and, opened again with them, saved a second time.</summary>
+    ''' left empty, covered), and the record is saved with both and, opened again with them, saved a second time; switched to
+    ''' Professor do Quadro, it is saved without the hidden Novo QZP.</summary>
     <Fact>
     Public Sub MenuPessoal_ProfessorQZPGravadoDuasVezes()
         Dim id = NovaFicha("Teste QZP " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
@@ -942,6 +943,10 @@ Public Class PessoalTelasTests
             Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
             Dim sit = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncSitProfissional
             Assert.Equal("3|03|4", sit.FK_Provimento & "|" & sit.CodigoProvimento_ME & "|" & sit._FKQZPNovo)
+            Controlo(Of ComboBox)(Separador(menu, "Profissional"), "CmbCategoriaProfissional").SelectedValue = 1
+            Gravar(menu)
+            sit = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncSitProfissional
+            Assert.Equal("1|0", sit.FK_CategoriaProfissional & "|" & sit._FKQZPNovo)
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalEscaloes WHERE IDFuncionario = @id", SQL.Parameter("id", id))
             Apaga(id)
