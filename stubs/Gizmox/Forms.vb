@@ -4732,11 +4732,14 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         ''' <summary>The horizontal scroll bar shows the columns from the first that starts at or past its place, so that at its end the last
         ''' column is in view (Mono showed from the column its place falls in: where the columns ran past the grid by less than the first
-        ''' column's width, the bar moved none, and React FSE03's last columns could not be reached).</summary>
+        ''' column's width, the bar moved none, and React FSE03's last columns could not be reached), and no further than the first whose
+        ''' rest fits beside the row headers (Mono's range counts these: Pessoal's staff list then showed "D" alone, "Nome" scrolled out).</summary>
         Private Sub ScrollColumns(sender As Object, e As SWF.ScrollEventArgs)
             Dim start = 0
+            Dim total = Columns.Cast(Of SWF.DataGridViewColumn)().Where(Function(c) c.Visible).Sum(Function(c) c.Width)
+            Dim room = ClientSize.Width - If(RowHeadersVisible, RowHeadersWidth, 0) - If(VerticalScrollBar.Visible, VerticalScrollBar.Width, 0)
             For Each column In Columns.Cast(Of SWF.DataGridViewColumn)().Where(Function(c) c.Visible)
-                If start >= e.NewValue Then
+                If start >= e.NewValue OrElse total - start <= room Then
                     If CInt(_firstColumn.GetValue(Me)) <> column.Index Then _firstColumn.SetValue(Me, column.Index) : Invalidate()
                     Return
                 End If
@@ -5887,7 +5890,9 @@ Namespace Global.Gizmox.WebGUI.Forms
 
         ''' <summary>The controls a control holds. A hidden anchored one keeps its margins to the control as it is resized, as in WebGUI
         ''' (Mono lays out only the shown ones, then takes a hidden one's old bounds for its margins: React's tabs, hidden until an axis is
-        ''' picked, came back 1000 px wide on a page of about 1590 px).</summary>
+        ''' picked, came back 1000 px wide on a page of about 1590 px). It is placed as Mono places a shown one, its margins kept also where
+        ''' a parent too small for them leaves it 0 px (setting its bounds took new margins from it: the record's documents list, built in
+        ''' a page of 44 x 0 px, then ran past the bottom of its tab).</summary>
         Class ControlCollection
             Inherits SWF.Control.ControlCollection
 
@@ -5908,7 +5913,12 @@ Namespace Global.Gizmox.WebGUI.Forms
                     Dim left = If((c.Anchor And SWF.AnchorStyles.Left) = 0, right - c.Width, c.Left)
                     Dim top = If((c.Anchor And SWF.AnchorStyles.Top) = 0, bottom - c.Height, c.Top)
                     Dim bounds As New System.Drawing.Rectangle(left, top, Math.Max(0, right - left), Math.Max(0, bottom - top))
-                    If bounds <> c.Bounds Then c.Bounds = bounds
+                    If bounds <> c.Bounds Then
+                        Dim margins = {_right.GetValue(c), _bottom.GetValue(c)}
+                        c.Bounds = bounds
+                        _right.SetValue(c, margins(0))
+                        _bottom.SetValue(c, margins(1))
+                    End If
                 Next
             End Sub
         End Class

@@ -542,4 +542,46 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>A grid's horizontal scroll bar taken to its end shows the columns from the first whose rest fits, no further: the staff
+    ''' list of Pessoal, whose bar (Mono's range counts the row headers) went past its columns, showed "D" alone beside an empty space,
+    ''' "Nome" scrolled out though it fits.</summary>
+    <Fact>
+    Public Sub MenuPessoal_BarraDaListaNoFimMostraAsUltimasColunas()
+        Dim menu = PessoalTelasTests.AbreMenuPessoal()
+        Try
+            Dim grelha = PessoalTelasTests.Controlo(Of DataGridView)(menu, "DGListaProfessores")
+            SWF.Application.DoEvents()
+            Dim barra = CType(GetType(SWF.DataGridView).GetProperty("HorizontalScrollBar", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(grelha), SWF.ScrollBar)
+            barra.Value = barra.Maximum - barra.LargeChange + 1
+            GetType(SWF.ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(barra, {New SWF.ScrollEventArgs(SWF.ScrollEventType.Last, barra.Value)})
+            Dim nome = grelha.Columns("Nome")
+            Assert.Equal(nome.Width, grelha.GetColumnDisplayRectangle(nome.Index, False).Width)
+            Assert.True(grelha.ClientRectangle.Contains(grelha.GetColumnDisplayRectangle(grelha.Columns("Docente").Index, False)))
+        Finally
+            menu.FindForm().Close()
+            PessoalTelasTests.Apaga()
+        End Try
+    End Sub
+
+    ''' <summary>A hidden anchored control keeps its margins also through a parent too small to hold them: the record's Documentos tab,
+    ''' whose documents list (hidden until a category is picked) passed through a page of 44 x 0 px as the record was built, shows within
+    ''' the tab (it ran 77 px past the tab's bottom, the last documents and the end of its scroll bar out of reach).</summary>
+    <Fact>
+    Public Sub MenuPessoal_DocumentosDaCategoriaDentroDoSeparador()
+        Dim id = PessoalTelasTests.NovaFicha("Teste Documentos " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "")
+        Try
+            Dim menu = PessoalTelasTests.AbreMenuPessoal()
+            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim separador = PessoalTelasTests.Separador(menu, "Documentos")
+            Dim categorias = PessoalTelasTests.Controlo(Of ComboBox)(separador, "cmbCategorias")
+            categorias.SelectedIndex = categorias.FindStringExact("Circulares")
+            Dim lista = PessoalTelasTests.Controlo(Of ListaDocumentos)(separador, "Documentos")
+            Assert.True(lista.Visible)
+            Assert.True(lista.Parent.ClientRectangle.Contains(lista.Bounds), lista.Bounds.ToString() & " in " & lista.Parent.ClientRectangle.ToString())
+            menu.FindForm().Close()
+        Finally
+            PessoalTelasTests.Apaga(id)
+        End Try
+    End Sub
+
 End Class
