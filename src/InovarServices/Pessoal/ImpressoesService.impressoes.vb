@@ -85,7 +85,7 @@ Namespace Global.InovarServices.Pessoal
                            "DATEDIFF(@d, p.Data_EntradaFuncaoPublica) + 1 AS DiasFuncaoPublica, DATEDIFF(@d, p.DataEntradaEscola) + 1 AS DiasEscola, 0.0 AS FaltasDescontadas " &
                            "FROM Pessoal p LEFT JOIN CodigosGrupo g ON g.PK_CodigoGrupo = p.FK_CodigoGrupo WHERE p.PK_Pessoal IN (" & pks & ")" &
                            If(ValidarDataEntradaEscola, " AND p.DataEntradaEscola <= @d", ""), SQL.Parameter("d", Data.Date))
-            Dim faltas = SQL.Q(SQL.BdItem.Pessoal, "SELECT f.Id_Funcionario, YEAR(f.Data_Falta) AS Ano, IFNULL(d.AntigTotal, 0) AS Total, SUM(IF(IFNULL(f.Tempo, 0) = 0 AND IFNULL(f.Horas, 0) = 0, IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1), 0)) AS Dias " &
+            Dim faltas = SQL.Q(SQL.BdItem.Pessoal, "SELECT f.Id_Funcionario, YEAR(f.Data_Falta) AS Ano, IFNULL(d.AntigTotal, 0) AS Total, SUM(" & DiasDaFalta("f") & ") AS Dias " &
                              "FROM FaltasFuncionario f JOIN Faltas_Desconta_TempoServico d ON d.Fk_Falta = f.Id_Falta WHERE f.Id_Funcionario IN (" & pks & ") AND f.Data_Falta <= @d " &
                              "AND (d.AntigTotal = 1 OR d.Antig30Mais = 1) GROUP BY f.Id_Funcionario, YEAR(f.Data_Falta), IFNULL(d.AntigTotal, 0)", SQL.Parameter("d", Data.Date))
             For Each r As DataRow In dt.Rows
@@ -114,7 +114,7 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         Private Function MapaFaltasMes(Docente As String, Ano As Integer, Mes As Integer, Ferias As List(Of DALDTOs.DTOFaltas), Faltas As List(Of DALDTOs.DTOFaltas), FKEscola As Integer, ComNumero As Boolean, ColunaNumero As String) As DataTable
-            Dim registos = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal, p.Nome, IFNULL(p." & ColunaNumero & ", '') AS Numero, f.Id_Falta, SUM(IF(IFNULL(f.Tempo, 0) = 0 AND IFNULL(f.Horas, 0) = 0, IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1), 0)) AS Dias " &
+            Dim registos = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal, p.Nome, IFNULL(p." & ColunaNumero & ", '') AS Numero, f.Id_Falta, SUM(" & DiasDaFalta("f") & ") AS Dias " &
                                  "FROM FaltasFuncionario f JOIN Pessoal p ON p.PK_Pessoal = f.Id_Funcionario WHERE p.Docente = @d AND YEAR(f.Data_Falta) = @a AND MONTH(f.Data_Falta) = @m " &
                                  "AND (@e = 0 OR p.FK_EscolaLecciona = @e) AND NOT (f.DataDeferido IS NOT NULL AND IFNULL(f.Deferido, 0) = 0 AND IFNULL(f.RectificarRegistoFalta, 0) = 0) " &
                                  "GROUP BY p.PK_Pessoal, p.Nome, Numero, f.Id_Falta ORDER BY p.Nome",
@@ -163,6 +163,12 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>PE037: the CGA deductions of a month of the chosen staff, as PE035.</summary>
         Public Function ImprimirMapa037(IDEscola As Integer, Ano As Integer, Mes As Integer, ListaPKPessoal As List(Of Integer)) As DataTable
             Return RelacaoDescontos("CGA", IDEscola, Ano, Mes, 0, If(ListaPKPessoal, New List(Of Integer)))
+        End Function
+
+        ''' <summary>The SQL of the days an absence record (aliased Falta, of FaltasFuncionario) counts: a day, or half of one, only where
+        ''' it has no tempos and no hours (as PE010 counts them).</summary>
+        Friend Shared Function DiasDaFalta(Falta As String) As String
+            Return "IF(IFNULL(" & Falta & ".Tempo, 0) = 0 AND IFNULL(" & Falta & ".Horas, 0) = 0, IF(IFNULL(" & Falta & ".MeioDia, 0) = 1, 0.5, 1), 0)"
         End Function
 
         ''' <summary>The month's deductions of one kind (Descontos.Desconto) on the salaries saved, by name; LPK limits them to those staff.</summary>
@@ -231,7 +237,7 @@ Namespace Global.InovarServices.Pessoal
             Dim pks = If(LPK Is Nothing OrElse LPK.Count = 0, "0", String.Join(",", LPK.Select(Function(pk) CInt(pk))))
             Dim Tipo = "CASE WHEN t.Descr LIKE '%Injustificad%' THEN 'Injust' WHEN t.Descr LIKE '%Doen%' OR t.Descr LIKE '%Consulta%' OR t.Descr LIKE '%Tratamento%' THEN 'Doenca' " &
                        "WHEN t.Descr LIKE '%Assist%' THEN 'AssistFam' WHEN IFNULL(v.Rc_Vencimento, 0) = 1 OR IFNULL(v.Rss_Vencimento, 0) = 1 THEN 'PerdaVenc' ELSE '' END"
-            Dim SomaFaltas = Function(k As String) "(SELECT IFNULL(SUM(IF(IFNULL(f.Tempo, 0) = 0 AND IFNULL(f.Horas, 0) = 0, IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1), 0)), 0) FROM FaltasFuncionario f JOIN Faltas t ON t.Pk_Falta = f.Id_Falta " &
+            Dim SomaFaltas = Function(k As String) "(SELECT IFNULL(SUM(" & DiasDaFalta("f") & "), 0) FROM FaltasFuncionario f JOIN Faltas t ON t.Pk_Falta = f.Id_Falta " &
                                                    "LEFT JOIN Faltas_Desconta_Vencimento v ON v.Fk_Falta = t.Pk_Falta WHERE f.Id_Funcionario = p.PK_Pessoal " &
                                                    "AND DATE(f.Data_Falta) BETWEEN DATE(ts.DataInicio) AND DATE(IFNULL(ts.DataFim, NOW())) AND " & Tipo & " = '" & k & "') AS " & k
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, p.Nome, p.Numproc AS Processo, IFNULL(NULLIF(ts.AnoDescricao, ''), ts.Ano) AS Ano, IFNULL(ts.Escola, '') AS Escola, " &
@@ -259,8 +265,8 @@ Namespace Global.InovarServices.Pessoal
                 SQL.Q(SQL.BdItem.Pessoal, "SELECT Escalao, Indice, DATE_FORMAT(DataAlteracao, '%d-%m-%Y') AS Data FROM PessoalEscaloes WHERE IDFuncionario IN (" & pks & ") ORDER BY DataAlteracao"),
                 SQL.Q(SQL.BdItem.Pessoal, "SELECT Nome_Cargo AS Cargo, Ano_Lectivo AS AnoLetivo, DATE_FORMAT(Data_Inicio, '%d-%m-%Y') AS Inicio, DATE_FORMAT(Data_Termo, '%d-%m-%Y') AS Termo, Num_Horas AS Horas " &
                       "FROM PessoalCargos WHERE IDFuncionario IN (" & pks & ") AND (Ano_Civil = @a OR YEAR(Data_Inicio) = @a OR YEAR(Data_Termo) = @a) ORDER BY Data_Inicio", Ano()),
-                SQL.Q(SQL.BdItem.Pessoal, "SELECT DATE_FORMAT(f.Data_Falta, '%d-%m-%Y') AS Data, t.Letra AS Codigo, t.Descr AS Falta, IF(IFNULL(f.Tempo, 0) = 0 AND IFNULL(f.Horas, 0) = 0, IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1), 0) AS Dias " & Faltas & "ORDER BY f.Data_Falta", Ano()),
-                SQL.Q(SQL.BdItem.Pessoal, "SELECT t.Letra AS Codigo, t.Descr AS Falta, SUM(IF(IFNULL(f.Tempo, 0) = 0 AND IFNULL(f.Horas, 0) = 0, IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1), 0)) AS Dias " & Faltas & "GROUP BY t.Letra, t.Descr ORDER BY t.Letra", Ano()),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT DATE_FORMAT(f.Data_Falta, '%d-%m-%Y') AS Data, t.Letra AS Codigo, t.Descr AS Falta, " & DiasDaFalta("f") & " AS Dias " & Faltas & "ORDER BY f.Data_Falta", Ano()),
+                SQL.Q(SQL.BdItem.Pessoal, "SELECT t.Letra AS Codigo, t.Descr AS Falta, SUM(" & DiasDaFalta("f") & ") AS Dias " & Faltas & "GROUP BY t.Letra, t.Descr ORDER BY t.Letra", Ano()),
                 SQL.Q(SQL.BdItem.Pessoal, "SELECT IFNULL(GROUP_CONCAT(IF(t.Descr LIKE '%sem vencimento%', NULL, CONCAT(t.Descr, ': ', d.Dias, ' dias')) SEPARATOR '; '), '') AS Lic6Texto, " &
                       "IFNULL(GROUP_CONCAT(IF(t.Descr LIKE '%sem vencimento%', CONCAT(t.Descr, ': ', d.Dias, ' dias'), NULL) SEPARATOR '; '), '') AS Lic7Texto " &
                       "FROM (SELECT f.Id_Falta, SUM(IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1)) AS Dias FROM FaltasFuncionario f WHERE f.Id_Funcionario IN (" & pks & ") AND YEAR(f.Data_Falta) = @a GROUP BY f.Id_Falta) d " &
@@ -366,7 +372,7 @@ Namespace Global.InovarServices.Pessoal
         ''' <summary>PE048: the unjustified absences between two dates (of one staff member, or of all with 0): date, person, type, periods or hours; refused ones left out; by name and date.</summary>
         Public Function ImprimirMapa048(DataInicio As Date, DataFim As Date, FKPessoal As Integer) As DataTable
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT p.PK_Pessoal AS FKPessoal, CAST(IFNULL(p.Numproc, '') AS CHAR) AS Processo, p.Nome, DATE_FORMAT(f.Data_Falta, '%d-%m-%Y') AS Data, " &
-                         "CONCAT(IFNULL(t.Letra, ''), ' - ', IFNULL(t.Descr, '')) AS Falta, IFNULL(f.Tempo, 0) AS Tempos, IFNULL(f.Horas, 0) AS Horas, IF(IFNULL(f.Tempo, 0) = 0 AND IFNULL(f.Horas, 0) = 0, IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1), 0) AS Dias " &
+                         "CONCAT(IFNULL(t.Letra, ''), ' - ', IFNULL(t.Descr, '')) AS Falta, IFNULL(f.Tempo, 0) AS Tempos, IFNULL(f.Horas, 0) AS Horas, " & DiasDaFalta("f") & " AS Dias " &
                          "FROM FaltasFuncionario f JOIN Pessoal p ON p.PK_Pessoal = f.Id_Funcionario JOIN Faltas t ON t.Pk_Falta = f.Id_Falta " &
                          "WHERE t.Descr LIKE '%Injustificad%' AND DATE(f.Data_Falta) BETWEEN @i AND @f AND (@p = 0 OR f.Id_Funcionario = @p) " &
                          "AND NOT (f.DataDeferido IS NOT NULL AND IFNULL(f.Deferido, 0) = 0 AND IFNULL(f.RectificarRegistoFalta, 0) = 0) ORDER BY p.Nome, f.Data_Falta",

@@ -46,7 +46,7 @@ Namespace Global.InovarServices.Pessoal
         ''' </summary>
         Public Function CalculaFaltasADescontar(FK_Funcionario As Integer, Ano As Integer, de As Date, ate As Date, Docente As Boolean, PK_PessoalTempoServico As Integer) As List(Of DTOListaFaltasDescontaTempoServico)
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
-                "SELECT ff.Id_Falta, COALESCE(MAX(f.Descr), '') AS Descr, SUM(IF(COALESCE(ff.Tempo, 0) = 0 AND COALESCE(ff.Horas, 0) = 0, IF(COALESCE(ff.MeioDia, 0), 0.5, 1), 0)) AS Dias, SUM(COALESCE(ff.Tempo, 0) + COALESCE(ff.Horas, 0)) AS Tempos, " &
+                "SELECT ff.Id_Falta, COALESCE(MAX(f.Descr), '') AS Descr, SUM(" & ImpressoesService.DiasDaFalta("ff") & ") AS Dias, SUM(COALESCE(ff.Tempo, 0) + COALESCE(ff.Horas, 0)) AS Tempos, " &
                 "COALESCE(MAX(d.AntigTotal), 0) AS AT, COALESCE(MAX(d.Antig30Mais), 0) AS A30, COALESCE(MAX(d.ProgTotal), 0) AS PT, COALESCE(MAX(d.Prog30Mais), 0) AS P30, " &
                 "COALESCE(MAX(d.ConcTotal), 0) AS CT, COALESCE(MAX(d.Conc30Mais), 0) AS C30, COALESCE(MAX(d.AposentTotal), 0) AS APT " &
                 "FROM FaltasFuncionario ff LEFT JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta LEFT JOIN Faltas_Desconta_TempoServico d ON d.Fk_Falta = ff.Id_Falta " &
@@ -90,7 +90,7 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         Private Shared Function ContaFaltas(FK_Funcionario As Integer, de As Date, ate As Date, Filtro As String) As Integer
-            Return CInt(Math.Ceiling(CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(SUM(IF(COALESCE(ff.Tempo, 0) = 0 AND COALESCE(ff.Horas, 0) = 0, IF(COALESCE(ff.MeioDia, 0), 0.5, 1), 0)), 0) FROM FaltasFuncionario ff " &
+            Return CInt(Math.Ceiling(CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT COALESCE(SUM(" & ImpressoesService.DiasDaFalta("ff") & "), 0) FROM FaltasFuncionario ff " &
                 "WHERE ff.Id_Funcionario = @f AND ff.Data_Falta >= @de AND ff.Data_Falta < @ate AND " & Filtro,
                 SQL.Parameter("f", FK_Funcionario), SQL.Parameter("de", de.Date), SQL.Parameter("ate", ate.Date.AddDays(1))).Rows(0)(0))))
         End Function
