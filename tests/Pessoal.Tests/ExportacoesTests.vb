@@ -328,7 +328,7 @@ Public Class ExportacoesTests
         Assert.DoesNotContain(linhas, Function(l) l.Contains("TesteSioe Luis"))
     End Sub
 
-    ''' <summary>MenuFSE03 on an axis: the month's line of the assigned staff member comes from the month's pay, the entity's SS rate and the month's React hours; once saved it goes into the Excel of the chosen months, with the account chosen in the grid as its code (issue 41, item 4).</summary>
+    ''' <summary>MenuFSE03 on an axis: the month's line of the assigned staff member comes from the month's pay, the entity's SS rate and the month's React hours; once saved it goes into the Excel of the chosen months, with the account chosen in the grid as its code (issue 41, item 4) and the member's React hours (issue 52, item 2).</summary>
     <Fact>
     Public Sub React_FSE03DoMesGravadoEExportado()
         EscolaDeTeste()
@@ -378,6 +378,8 @@ Public Class ExportacoesTests
         Assert.Equal({"Março/2026", "165000", CStr(SQL.Q(SQL.BdItem.Pessoal, "SELECT NomeEscola FROM Escola WHERE PK_Escola = 1").Rows(0)(0)), "256789012", "TesteReact Ana"}, l.Take(5))
         Assert.Contains("247.6", l)
         Assert.Contains("6421", l)
+        ' Credito Horario Atribuido and Horas Dadas CH: the hours and March's hours, as the Horas screen shows them.
+        Assert.Equal({"100", "20"}, l.Skip(16).Take(2))
     End Sub
 
     ''' <summary>JControloAcessosSIGE (municipal portal): the staff member's accesses of the period, as the school's access control (the stand-in the setting names) received them from the readers, fill the grid; one outside the period does not.</summary>

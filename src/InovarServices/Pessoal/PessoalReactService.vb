@@ -43,21 +43,19 @@ Namespace Global.InovarServices.Pessoal
                             .PK_Pessoal = CInt(r(0)), .NumProcesso = CInt(If(IsDBNull(r(1)), 0, r(1))), .Nome = Txt(r(2)), .Docente = Txt(r(3))}).ToList
         End Function
 
-        ''' <summary>The staff assigned to the axis in the school year; with ComHoras, their hours too.</summary>
-        Public Function GetPessoalReact(AnoLetivo As Integer, FKEixo As Integer, ComHoras As Boolean) As List(Of DTOPessoalReact)
+        ''' <summary>The staff assigned to the axis in the school year with their hours; with ComDatas (the Horas screen, which locks the months by them), their dates in the year too.</summary>
+        Public Function GetPessoalReact(AnoLetivo As Integer, FKEixo As Integer, ComDatas As Boolean) As List(Of DTOPessoalReact)
             Dim fim As New Date(AnoLetivo + 1, 8, 31)
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT r.*, p.Numproc, p.Nome, p.Docente, p.Data_CessacaoFuncao FROM PessoalReact r JOIN Pessoal p ON p.PK_Pessoal = r.FK_Pessoal " &
                 "WHERE r.AnoLetivo = @a AND r.FK_ReactEixo = @e ORDER BY p.Nome", SQL.Parameter("a", AnoLetivo), SQL.Parameter("e", FKEixo)).Rows.Cast(Of DataRow).Select(
                 Function(r)
                     Dim d As New DTOPessoalReact With {._PKPessoalReact = CInt(r("PK_PessoalReact")), ._FKPessoal = CInt(r("FK_Pessoal")), ._Processo = CInt(If(IsDBNull(r("Numproc")), 0, r("Numproc"))),
                         ._Nome = Txt(r("Nome")), ._Docente = Txt(r("Docente"))}
-                    If Not IsDBNull(r("Data_CessacaoFuncao")) AndAlso CDate(r("Data_CessacaoFuncao")) <= fim Then d._DataFimRB = CDate(r("Data_CessacaoFuncao"))
-                    If ComHoras Then
-                        d._TotalHoras = Num(r("TotalHoras"))
-                        For Each m In Meses
-                            GetType(DTOPessoalReact).GetProperty("_" & m).SetValue(d, Num(r(m)))
-                        Next
-                    End If
+                    If ComDatas AndAlso Not IsDBNull(r("Data_CessacaoFuncao")) AndAlso CDate(r("Data_CessacaoFuncao")) <= fim Then d._DataFimRB = CDate(r("Data_CessacaoFuncao"))
+                    d._TotalHoras = Num(r("TotalHoras"))
+                    For Each m In Meses
+                        GetType(DTOPessoalReact).GetProperty("_" & m).SetValue(d, Num(r(m)))
+                    Next
                     Return d
                 End Function).ToList
         End Function
