@@ -42,8 +42,8 @@ Partial Public Class MenuEmails
     ''' filled.
     ''' </summary>
     Public Sub PopulateForm()
-        Inicio = True
         If needRefresh Then
+            Inicio = True
             Cursor = Cursors.WaitCursor
 
             ' The send loop and the validation read these cached fields, not UserHelper.

@@ -427,4 +427,27 @@ Public Class InicioTests
             FechaTudo()
         End Try
     End Sub
+
+    ''' <summary>Diversos » Emails shown, left for another tab and shown again: the D and ND boxes still filter the staff list.</summary>
+    <Fact>
+    Public Sub MenuEmails_FiltrosAoVoltarAoSeparador()
+        ComFuncionario("Nuno Filtro", "N", "", "", Sub(pk)
+            Dim inicial = AbreInicial()
+            Clica(Campo(Of Cabecalho)(inicial, "C").MenuProfessor, "lblDiversos")
+            Dim diversos = DirectCast(EmFrente(inicial), MenuDiversos)
+            Dim separadores = Campo(Of Gizmox.WebGUI.Forms.TabControl)(diversos, "TabGestao")
+            Dim emails = Campo(Of Gizmox.WebGUI.Forms.TabPage)(diversos, "tabEmails")
+            separadores.SelectedItem = emails
+            separadores.SelectedItem = Campo(Of Gizmox.WebGUI.Forms.TabPage)(diversos, "tabEscola")
+            separadores.SelectedItem = emails
+            Dim m = Campo(Of MenuEmails)(diversos, "MenuEmails1")
+            Dim grelha = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGPessoal")
+            Dim listado = Function() grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Any(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk)
+            Assert.True(listado())
+            Clica(m, "chkPD")
+            Assert.False(listado())
+            Clica(m, "chkPND")
+            Assert.True(listado())
+                                                        End Sub)
+    End Sub
 End Class
