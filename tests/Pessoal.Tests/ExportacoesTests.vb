@@ -248,7 +248,7 @@ Public Class ExportacoesTests
         End Try
     End Sub
 
-    ''' <summary>MenuIGEFE's send: the month's files (staff, and absences of the month before) go to the IGEFE stand-in with the GesEdu sign-in typed; the log keeps IGEFE's answer and which files carried the staff member.</summary>
+    ''' <summary>MenuIGEFE's send: the month's files (staff, and absences of the month before, one of tempos as no day) go to the IGEFE stand-in with the GesEdu sign-in typed; the log keeps IGEFE's answer and which files carried the staff member.</summary>
     <Fact>
     Public Sub IGEFE_FicheirosDoMesEnviados()
         Dim igefe As New ServidorIGEFE(ConfigurationManager.AppSettings("IGEFEUrl"))
@@ -260,7 +260,7 @@ Public Class ExportacoesTests
                            "DELETE ff FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario WHERE p.Nome LIKE 'TesteIgefe %'",
                            "DELETE FROM Pessoal WHERE Nome LIKE 'TesteIgefe %'",
                            "INSERT INTO Pessoal (Numproc, Nome, Docente, NumContribuinte, NumeroSS_DescontaCGA, IBAN) VALUES (9301, 'TesteIgefe Rui', 'S', '234567890', '12345678901', 'PT50000700000000000000033')",
-                           "INSERT INTO FaltasFuncionario (Id_Funcionario, Data_Falta, Horas) SELECT PK_Pessoal, '2026-02-10', 0 FROM Pessoal WHERE Nome = 'TesteIgefe Rui'"}
+                           "INSERT INTO FaltasFuncionario (Id_Funcionario, Data_Falta, Horas, Tempo) SELECT PK_Pessoal, d, 0, t FROM Pessoal, (SELECT '2026-02-10' AS d, 0 AS t UNION SELECT '2026-02-11', 3) x WHERE Nome = 'TesteIgefe Rui'"}
                 SQL.X(SQL.BdItem.Pessoal, s)
             Next
             FechaTudo()
@@ -286,6 +286,7 @@ Public Class ExportacoesTests
                 Dim Le = Function(n As String) New StreamReader(z.GetInputStream(z.GetEntry(n))).ReadToEnd()
                 Assert.Contains("234567890;9301;TesteIgefe Rui;S;", Le("Pessoal.txt"))
                 Assert.Contains("234567890;2026-02-10;", Le("Assiduidade.txt"))
+                Assert.Contains("234567890;2026-02-11;;0;0", Le("Assiduidade.txt"))
             End Using
             Dim log = SQL.Q(SQL.BdItem.Pessoal, "SELECT l.EnvioSucesso, l.RelatorioEnvio, g.FichPessoal, g.FichFaltas, g.FichCessacao FROM ExportacaoIGEFELOG l JOIN ExportacaoIGEFE x ON x.PK_ExportacaoIGEFE = l.FK_ExportacaoIGEFE " &
                             "JOIN ExportacaoIGEFELOGPessoal g ON g.FK_ExportacaoIGEFELOG = l.PK_ExportacaoIGEFELOG WHERE x.FK_Escola = 9650 AND g.Nome = 'TesteIgefe Rui'").Rows(0)

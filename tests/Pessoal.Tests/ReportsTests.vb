@@ -455,5 +455,39 @@ Public Class ReportsTests
         Assert.Contains("Ferias:22", Pdf("PE085.pdf"))
     End Sub
 
+    ''' <summary>
+    ''' An absence of hours or tempos is no day in the holiday and licence reports, as in the others: a non-teaching member with two days of F56,
+    ''' a 3-hour F56 and a 3-tempo F52 has taken 2 days in PE085 and 2,0 in PE086, and a licence of a day and one of 3 hours is 1 day in PE094;
+    ''' a teacher with a summer F56 day, a 3-hour F56 and a 3-tempo F52 has 1 day in PE088.
+    ''' </summary>
+    <Fact>
+    Public Sub FeriasELicencasDeHorasOuTempos_NaoContamComoDia()
+        Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim Ema = Ficha("Ema " & Marca, "N", "FK_CategoriaProfissional = 21")
+        Dim Lia = Ficha("Lia " & Marca, "S", "FK_CodigoGrupo = 6")
+        Dim Licenca = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Faltas (Letra, Descr) VALUES (@l, @d); SELECT LAST_INSERT_ID()", SQL.Parameter("l", "L" & Marca.Substring(0, 3)), SQL.Parameter("d", "Licença " & Marca)).Rows(0)(0))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Horas, Tempo) VALUES (@e, 56, '2026-02-02', 0, 0), (@e, 56, '2026-02-03', 0, 0), " &
+              "(@e, 56, '2026-02-04', 3, 0), (@e, 52, '2026-02-05', 0, 3), (@e, @l, '2026-03-02', 0, 0), (@e, @l, '2026-03-03', 3, 0), (@p, 56, '2026-07-21', 0, 0), (@p, 56, '2026-07-22', 3, 0), (@p, 52, '2026-07-23', 0, 3)",
+              SQL.Parameter("e", Ema), SQL.Parameter("p", Lia), SQL.Parameter("l", Licenca))
+
+        Clica(Botao(Ema, "PE0851", "PE085.pdf"), "BtImprimir")
+        Assert.Contains("FeriasJaGozadas:2Nome:Ema" & Marca, Pdf("PE085.pdf"))
+
+        Dim Dlg = Botao(Ema, "PE0861", "PE086.pdf")
+        Campo(Of WinForms.ComboBox)(Dlg, "CmbCategoriaProfissional").SelectedValue = 21
+        Clica(Dlg, "btImprimir")
+        Dim Texto = Pdf("PE086.pdf")
+        Assert.Matches("F56(1[.,]0.*){2}F560[.,]0.*F520[.,]0", Texto)
+        Assert.Matches("Ema" & Marca & "2[.,]0", Texto)
+
+        Clica(Botao(Ema, "PE0941", "RegistoBiografico.pdf"), "BtImprimir")
+        Assert.Matches("Licenca1:Licença" & Marca & ":1[.,]0dias", Pdf("RegistoBiografico.pdf"))
+
+        Dlg = Botao(Lia, "PE0881", "PE088.pdf")
+        Campo(Of WinForms.ComboBox)(Dlg, "cmbGrupo").SelectedValue = 6
+        Clica(Dlg, "btImprimir")
+        Assert.Matches("Lia" & Marca & "\d*21-0722-0723-071[.,]0", Pdf("PE088.pdf"))
+    End Sub
+
 #End Region
 End Class

@@ -46,7 +46,7 @@ Namespace Global.InovarServices.LocalServiceAgent
                 End Function).ToList)))
             End If
             If Assiduidade Then
-                Dim f = SQL.Q(SQL.BdItem.Pessoal, "SELECT ff.Id_Funcionario, p.NumContribuinte, ff.Data_Falta, fa.Letra, IF(COALESCE(ff.MeioDia, 0) = 1, 0.5, IF(COALESCE(ff.Horas, 0) > 0, 0, 1)) AS Dias, COALESCE(ff.Horas, 0) AS Horas " &
+                Dim f = SQL.Q(SQL.BdItem.Pessoal, "SELECT ff.Id_Funcionario, p.NumContribuinte, ff.Data_Falta, fa.Letra, " & Global.InovarServices.Pessoal.ImpressoesService.DiasDaFalta("ff") & " AS Dias, COALESCE(ff.Horas, 0) AS Horas " &
                     "FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario LEFT JOIN Faltas fa ON fa.Pk_Falta = ff.Id_Falta " &
                     "WHERE ff.Id_Funcionario IN (" & pks & ") AND DATE(ff.Data_Falta) BETWEEN @d1 AND @d2 ORDER BY p.Nome, ff.Data_Falta", SQL.Parameter("d1", DataIni.Date), SQL.Parameter("d2", DataFim.Date))
                 ficheiros.Add(Tuple.Create("Assiduidade.txt", Ficheiro("NIF;Data;CodigoFalta;Dias;Horas", f.Rows.Cast(Of DataRow).Select(Function(r)

@@ -20,7 +20,7 @@ Namespace Global.InovarServices.Pessoal
             Dim periodo = If(DataInicio.Year > 1900, " AND DATE(ff.Data_Falta) BETWEEN @d1 AND @d2", "")
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT p.Numproc AS Processo, p.Nome, IF(p.Docente = 'S', 'Docente', 'Não Docente') AS Categoria, DATE(ff.Data_Falta) AS Data, f.Letra AS Tipo, " &
-                "IF(COALESCE(ff.MeioDia, 0) = 1, 0.5, 1) AS Dias FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario " &
+                DiasDaFalta("ff") & " AS Dias FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario " &
                 "JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta WHERE f.Letra IN (" & letras & ") AND YEAR(ff.Data_Falta) = @ano " &
                 "AND (@cat = 0 OR p.FK_CategoriaProfissional = @cat) AND (@escola = 0 OR p.FK_EscolaLecciona = @escola)" & If(SoListaPK, "", " AND p.Docente = 'N'") & filtroPK & periodo & " ORDER BY p.Nome, ff.Data_Falta",
                 SQL.Parameter("ano", AnoCivil), SQL.Parameter("cat", IDCategoria), SQL.Parameter("escola", PKEscolaImpressao), SQL.Parameter("d1", DataInicio.Date), SQL.Parameter("d2", DataFim.Date))

@@ -269,7 +269,7 @@ Namespace Global.InovarServices.Pessoal
                 SQL.Q(SQL.BdItem.Pessoal, "SELECT t.Letra AS Codigo, t.Descr AS Falta, SUM(" & DiasDaFalta("f") & ") AS Dias " & Faltas & "GROUP BY t.Letra, t.Descr ORDER BY t.Letra", Ano()),
                 SQL.Q(SQL.BdItem.Pessoal, "SELECT IFNULL(GROUP_CONCAT(IF(t.Descr LIKE '%sem vencimento%', NULL, CONCAT(t.Descr, ': ', d.Dias, ' dias')) SEPARATOR '; '), '') AS Lic6Texto, " &
                       "IFNULL(GROUP_CONCAT(IF(t.Descr LIKE '%sem vencimento%', CONCAT(t.Descr, ': ', d.Dias, ' dias'), NULL) SEPARATOR '; '), '') AS Lic7Texto " &
-                      "FROM (SELECT f.Id_Falta, SUM(IF(IFNULL(f.MeioDia, 0) = 1, 0.5, 1)) AS Dias FROM FaltasFuncionario f WHERE f.Id_Funcionario IN (" & pks & ") AND YEAR(f.Data_Falta) = @a GROUP BY f.Id_Falta) d " &
+                      "FROM (SELECT f.Id_Falta, SUM(" & DiasDaFalta("f") & ") AS Dias FROM FaltasFuncionario f WHERE f.Id_Funcionario IN (" & pks & ") AND YEAR(f.Data_Falta) = @a GROUP BY f.Id_Falta) d " &
                       "JOIN Faltas t ON t.Pk_Falta = d.Id_Falta WHERE t.Descr LIKE 'Licen%'", Ano()),
                 SQL.Q(SQL.BdItem.Pessoal, "SELECT IFNULL(NULLIF(AnoDescricao, ''), Ano) AS Ano, Escola, DATE_FORMAT(DataInicio, '%d-%m-%Y') AS Inicio, DATE_FORMAT(DataFim, '%d-%m-%Y') AS Fim, " &
                       "IFNULL(Antiguidade, 0) AS Antig, IFNULL(Aposentacao, 0) AS Aposent, IFNULL(Progressao, 0) AS Prog, IFNULL(ConcursoAntes, 0) AS ConcAntes, IFNULL(ConcursoDepois, 0) AS ConcDepois " &

@@ -18,7 +18,7 @@ Namespace Global.InovarServices.Pessoal
                 Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT p.Docente = 'S' AS Docente, p.Nome, COALESCE(c.Categoria, IF(p.Docente = 'S', 'Docente', 'Não Docente')) AS Categoria, " &
                                "p.Numproc AS Processo, CAST(COALESCE((SELECT COALESCE(t.Ferias_Concedidas, 0) + COALESCE(t.Ferias_Acumuladas, 0) FROM PessoalTempoServico t " &
                                "WHERE t.IDFuncionario = p.PK_Pessoal AND IF(p.Docente = 'S', t.Ano + 1, t.Ano) = @ano ORDER BY t.DataInicio DESC LIMIT 1), 0) AS SIGNED) AS FeriasGozar, " &
-                               "CAST((SELECT COALESCE(SUM(IF(COALESCE(ff.MeioDia, 0) = 1, 0.5, 1)), 0) FROM FaltasFuncionario ff JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta " &
+                               "CAST((SELECT COALESCE(SUM(" & DiasDaFalta("ff") & "), 0) FROM FaltasFuncionario ff JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta " &
                                "WHERE ff.Id_Funcionario = p.PK_Pessoal AND f.Letra IN (" & letras & ") AND YEAR(ff.Data_Falta) = @ano AND DATE(ff.Data_Falta) <= CURDATE()) AS SIGNED) AS FeriasJaGozadas, " &
                                "CAST((SELECT COALESCE(SUM(ff.Tempo), 0) FROM FaltasFuncionario ff JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta " &
                                "WHERE ff.Id_Funcionario = p.PK_Pessoal AND f.Letra IN (" & letras & ") AND YEAR(ff.Data_Falta) = @ano) AS SIGNED) AS FeriasGozarTempos, " &

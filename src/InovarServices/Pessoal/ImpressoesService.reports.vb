@@ -14,7 +14,7 @@ Namespace Global.InovarServices.Pessoal
                 "SELECT p.PK_Pessoal AS FKPessoal, p.Numproc AS Processo, p.Nome, IFNULL(g.CodGrupo, '') AS Grupo, IFNULL(c.Categoria, '') AS Categoria, DATE(x.Data_Falta) AS Data, " &
                 "IFNULL(x.Letra, '') AS Tipo, IFNULL(x.Dias, 0) AS Dias FROM Pessoal p LEFT JOIN CodigosGrupo g ON g.PK_CodigoGrupo = p.FK_CodigoGrupo " &
                 "LEFT JOIN CategoriasProfissionais c ON c.PK_Categoria = p.FK_CategoriaProfissional " &
-                "LEFT JOIN (SELECT ff.Id_Funcionario, ff.Data_Falta, f.Letra, IF(IFNULL(ff.MeioDia, 0) = 1, 0.5, 1) AS Dias FROM FaltasFuncionario ff JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta " &
+                "LEFT JOIN (SELECT ff.Id_Funcionario, ff.Data_Falta, f.Letra, " & DiasDaFalta("ff") & " AS Dias FROM FaltasFuncionario ff JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta " &
                 "WHERE f.Letra IN ('" & String.Join("','", LetrasFerias) & "') AND YEAR(ff.Data_Falta) = @ano) x ON x.Id_Funcionario = p.PK_Pessoal " &
                 "WHERE p.Docente = @doc AND (p.Data_CessacaoFuncao IS NULL OR YEAR(p.Data_CessacaoFuncao) >= @ano) AND (@escola = 0 OR p.FK_EscolaLecciona = @escola) " &
                 "AND (@grupo = 0 OR p.FK_CodigoGrupo = @grupo) AND (@cat = 0 OR p.FK_CategoriaProfissional = @cat)" & If(SoComFerias, " AND x.Id_Funcionario IS NOT NULL", "") &
@@ -37,7 +37,7 @@ Namespace Global.InovarServices.Pessoal
                 Dim NoMapa = p.Where(Function(r) Not IsDBNull(r("Data")) AndAlso LDias.Contains(CDate(r("Data")).ToString("dd-MM-yyyy"))).ToList
                 If SoDocentesComFaltas AndAlso NoMapa.Count = 0 Then Continue For
                 Mapa.Rows.Add(p.First()("Processo").ToString, p.First()("Nome").ToString, p.First()("Grupo").ToString,
-                              String.Join(" ", NoMapa.Select(Function(r) CDate(r("Data")).ToString("dd-MM") & If(CDec(r("Dias")) < 1, "(½)", ""))), NoMapa.Sum(Function(r) CDec(r("Dias"))))
+                              String.Join(" ", NoMapa.Select(Function(r) CDate(r("Data")).ToString("dd-MM") & If(CDec(r("Dias")) = 0.5D, "(½)", ""))), NoMapa.Sum(Function(r) CDec(r("Dias"))))
             Next
             Return Mapa
         End Function
