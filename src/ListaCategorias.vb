@@ -21,9 +21,13 @@ Public Class ListaCategorias
 
 
     Private Sub AddCategoriaPrivada()
+        Dim anterior As Integer = Me.cmbCategorias.SelectedIndex
         Me.cmbCategorias.SelectedValue = "Documentos Pessoais"
         If Me.cmbCategorias.SelectedItem Is Nothing Then
             Me.cmbCategorias.Items.Add(New System.Web.UI.WebControls.ListItem("Documentos Pessoais", "Documentos Pessoais"))
+        ElseIf Me.cmbCategorias.SelectedIndex = anterior Then
+            ' Already chosen, the selection doesn't change and raises nothing: the new staff member's documents are shown here.
+            RaiseEvent CategoriaPrivadaClicked(Me._NifFuncionario)
         End If
     End Sub
 

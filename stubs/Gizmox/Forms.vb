@@ -4067,12 +4067,17 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
         ''' <summary>Selects the item whose key is the value, which is first turned into the keys' type, as WebGUI matches it (a Decimal
-        ''' for Integer keys, an Integer for text keys; Mono compares the value as given and selects nothing).</summary>
+        ''' for Integer keys, an Integer for text keys; Mono compares the value as given and selects nothing). A list of items added one
+        ''' by one is matched on each item's value (a ListItem's Value), where Mono ignores the value; none matching selects nothing.</summary>
         Public Shadows Property SelectedValue As Object
             Get
                 Return MyBase.SelectedValue
             End Get
             Set(value As Object)
+                If DataSource Is Nothing AndAlso value IsNot Nothing Then
+                    SelectedIndex = Items.Cast(Of Object)().ToList().FindIndex(Function(i) value.Equals(If(TryCast(i, System.Web.UI.WebControls.ListItem)?.Value, FilterItemOnProperty(i, ValueMember))))
+                    Return
+                End If
                 Dim chave = If(DataManager Is Nothing OrElse value Is Nothing, Nothing, DataManager.GetItemProperties().Find(ValueMember, True))
                 Try
                     If chave IsNot Nothing AndAlso TypeOf value Is IConvertible Then value = Convert.ChangeType(value, chave.PropertyType, Globalization.CultureInfo.InvariantCulture)

@@ -483,4 +483,34 @@ Public Class GizmoxTests
         End Try
     End Sub
 
+    ''' <summary>Issue 51, item 2: the staff record's Documentos tab follows the record chosen in the staff list. A NIF handed on selects
+    ''' "Documentos Pessoais" in the unbound list of categories (a value the stand-in passed to Mono, which ignores it on unbound lists)
+    ''' and lists that person's documents; already selected, switching back lists the other person's again (it kept the first NIF's).</summary>
+    <Fact>
+    Public Sub MenuPessoal_DocumentosPessoaisSeguemAFichaEscolhida()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim nifs = {"2" & Math.Abs(Guid.NewGuid().GetHashCode()).ToString("D8").Substring(0, 8), "2" & Math.Abs(Guid.NewGuid().GetHashCode()).ToString("D8").Substring(0, 8)}
+        Dim ids = nifs.Select(Function(n) PessoalTelasTests.NovaFicha("Teste Docs " & marca & " " & n, "S", n)).ToArray()
+        Dim repo As New DocumentosPrivadosRepository
+        Dim docs = nifs.Select(Function(n) repo.Save(New DocumentoPrivado With {.Titulo = "Contrato " & n, .Emissor = "Escola", .DataSubmissao = Today.AddDays(-1), .Url = "", .NifDestinatario = CInt(n)})).ToList()
+        Try
+            Dim menu = PessoalTelasTests.AbreMenuPessoal()
+            PessoalTelasTests.Procura(menu, nifs(0))
+            Dim separador = PessoalTelasTests.Separador(menu, "Documentos")
+            Dim categorias = PessoalTelasTests.Controlo(Of ComboBox)(separador, "cmbCategorias")
+            Dim lista = PessoalTelasTests.Controlo(Of ListaDocumentos)(separador, "Documentos")
+            categorias.SelectedIndex = categorias.FindStringExact("Circulares")
+            For Each n In {nifs(1), nifs(0)}
+                PessoalTelasTests.Procura(menu, n)
+                Assert.Equal("Documentos Pessoais", categorias.Text)
+                Assert.Equal("Documentos do funcionário " & n, PessoalTelasTests.Controlo(Of Control)(lista, "GroupBox1").Text)
+                Assert.Equal({"Contrato " & n}, PessoalTelasTests.Controlo(Of Control)(lista, "FlowPanelDocumentos").Controls.Cast(Of Control)().Select(Function(d) d.Controls(0).Text.Split(ChrW(13))(0)))
+            Next
+            menu.FindForm().Close()
+        Finally
+            docs.ForEach(Sub(d) repo.Delete(d))
+            PessoalTelasTests.Apaga(ids)
+        End Try
+    End Sub
+
 End Class
