@@ -415,7 +415,10 @@ INSERT IGNORE INTO `Me_Acesso` (`Pk_Me_Acesso`, `VinculoContinente`, `VinculoIlh
   (4, 'Contrato a termo resolutivo', 'Contrato a termo resolutivo', 'CTRT', 0, 1, 4, 'Contrato a termo resolutivo', 0),
   (5, 'Contrato por tempo indeterminado', 'Contrato por tempo indeterminado', 'CTI', 0, 1, 5, 'Contrato de trabalho em funções públicas por tempo indeterminado', 1);
 
--- The pay tables (JEscaloes): the steps of each professional category; -10 is the teaching career.
+-- The pay tables (JEscaloes): the steps of each professional category; -10 is the teaching career. The non-teaching
+-- categories (20-23) have pay positions on the non-teaching levels of TabelaIndices (Indice is the level, 1 to 20;
+-- they move by evaluation, not years): Assistente Operacional 1-8 on levels 1-8, Assistente Técnico 1-9 on levels 5
+-- and 7-14, Técnico Superior and Técnico Especializado 1-3 on levels 11, 15 and 19.
 ALTER TABLE `Escaloes`
   ADD COLUMN IF NOT EXISTS `FK_CategoriaProfissional` INT NULL,
   ADD COLUMN IF NOT EXISTS `Escalao` VARCHAR(50) NULL,
@@ -424,6 +427,11 @@ ALTER TABLE `Escaloes`
 INSERT IGNORE INTO `Escaloes` (`Pk_Escalao`, `FK_CategoriaProfissional`, `Escalao`, `Indice`, `Anos`) VALUES
   (1, -10, '1', 167, 4), (2, -10, '2', 188, 4), (3, -10, '3', 205, 4), (4, -10, '4', 218, 4), (5, -10, '5', 235, 2),
   (6, -10, '6', 245, 4), (7, -10, '7', 272, 4), (8, -10, '8', 299, 4), (9, -10, '9', 340, 4), (10, -10, '10', 370, 0);
+INSERT IGNORE INTO `Escaloes` (`Pk_Escalao`, `FK_CategoriaProfissional`, `Escalao`, `Indice`) VALUES
+  (11, 20, '1', 1), (12, 20, '2', 2), (13, 20, '3', 3), (14, 20, '4', 4), (15, 20, '5', 5), (16, 20, '6', 6), (17, 20, '7', 7), (18, 20, '8', 8),
+  (19, 21, '1', 5), (20, 21, '2', 7), (21, 21, '3', 8), (22, 21, '4', 9), (23, 21, '5', 10), (24, 21, '6', 11), (25, 21, '7', 12),
+  (26, 21, '8', 13), (27, 21, '9', 14),
+  (28, 22, '1', 11), (29, 22, '2', 15), (30, 22, '3', 19), (31, 23, '1', 11), (32, 23, '2', 15), (33, 23, '3', 19);
 
 -- The professional categories; Funcao marks the ones the code looks up by role; QZP the teachers of a
 -- pedagogical-zone board; Estagiario the trainee teachers.

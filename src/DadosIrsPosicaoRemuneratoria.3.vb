@@ -401,7 +401,8 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
                         AddHandler frm_MudaIndice.EscalaoEditado, AddressOf VerificaAlteracaoIndiceManual
                         frm_MudaIndice.Escaloes = Escalao
                         ' Docentes whose category is not _FkCategoriaDocenteNivel2 pass -10 to the
-                        ' editor. All other cases pass _IdCategoriaProf.
+                        ' editor. All other cases pass _IdCategoriaProf, the category chosen.
+                        _IdCategoriaProf = CInt(CmbCategoriaProfissional.SelectedValue)
                         ID_Categoria = If(Me._ValorDocente AndAlso Me._IdCategoriaProf <> _FkCategoriaDocenteNivel2, -10, _IdCategoriaProf)
                         frm_MudaIndice._ID_Categoria = ID_Categoria
 

@@ -818,4 +818,68 @@ Public Class VencimentosTests
         j.Close()
     End Sub
 
+    ''' <summary>
+    ''' A new Assistente Operacional with a permanent bond (CTI), made in Pessoal » Novo: the Profissional tab's pay-position grid
+    ''' lists the category's positions on the non-teaching levels (it was empty, and the record stayed at level 0); position 3 is
+    ''' dated and saved; reopened, its Índice cell offers the category's positions (JEscaloes listed none) and position 4 is taken;
+    ''' saved, Vencimentos » Abonos gives the salary level 4's base (TabelaIndices: 975).
+    ''' </summary>
+    <Fact>
+    Public Sub NaoDocenteCTI_PosicaoDaGrelhaDaABaseDoVencimento()
+        Dim id = 0
+        Dim DuploCliqueNa = Sub(g As System.Windows.Forms.DataGridView, Coluna As Integer, Linha As System.Windows.Forms.DataGridViewRow)
+                                g.CurrentCell = Linha.Cells(Coluna)
+                                GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New System.Windows.Forms.DataGridViewCellEventArgs(Coluna, Linha.Index)})
+                            End Sub
+        Try
+            Dim menu = PessoalTelasTests.AbreMenuPessoal()
+            AddHandler menu.PessoalSeleccionadoChanged, Sub(i) id = i
+            PessoalTelasTests.Menu_Botao(menu, "Novo").PerformClick()
+            Dim nome = "Teste Posicao " & Guid.NewGuid().ToString("N").Substring(0, 8)
+            PessoalTelasTests.PreencheIdentificacao(menu, nome)
+            PessoalTelasTests.PreencheSituacao(menu)
+            Dim profissional = PessoalTelasTests.Separador(menu, "Profissional")
+            CType(Campo(profissional, "cmbVinculo"), System.Windows.Forms.ComboBox).SelectedValue = 5
+            CType(Campo(profissional, "CmbCategoriaProfissional"), System.Windows.Forms.ComboBox).SelectedValue = 20
+            Dim posicoes = CType(Campo(profissional, "DGTabelaRemuneratoria"), System.Windows.Forms.DataGridView)
+            Dim linha = posicoes.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "3")
+            DuploCliqueNa(posicoes, 5, linha)
+            Dim data = System.Windows.Forms.Application.OpenForms.OfType(Of JInsereData)().Last()
+            Campo(data, "txtData").Text = "01-09-2025"
+            CType(Campo(data, "cmdOK"), System.Windows.Forms.Button).PerformClick()
+            Assert.Equal("3|940", linha.Cells(3).Value & "|" & linha.Cells(4).Value)
+            PessoalTelasTests.Gravar(menu)
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+
+            PessoalTelasTests.Procura(menu, nome)
+            posicoes = CType(Campo(PessoalTelasTests.Separador(menu, "Profissional"), "DGTabelaRemuneratoria"), System.Windows.Forms.DataGridView)
+            linha = posicoes.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CStr(r.Cells(5).Value) <> "__-__-____")
+            Assert.Equal("3|01-09-2025", linha.Cells(1).Value & "|" & linha.Cells(5).Value)
+            DuploCliqueNa(posicoes, 3, linha)
+            Dim escaloes = System.Windows.Forms.Application.OpenForms.OfType(Of JEscaloes)().Last()
+            Dim tabela = escaloes.Controls.OfType(Of System.Windows.Forms.DataGridView)().Single()
+            Assert.Equal({"1", "2", "3", "4", "5", "6", "7", "8"}, tabela.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+            tabela.CurrentCell = tabela.Rows(3).Cells(0)
+            escaloes.Controls.OfType(Of System.Windows.Forms.Button)().Single(Function(b) b.Text = "Gravar").PerformClick()
+            Assert.Equal("4|975|01-09-2025", linha.Cells(3).Value & "|" & linha.Cells(4).Value & "|" & linha.Cells(5).Value)
+            PessoalTelasTests.Gravar(menu)
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+
+            ' The working hours come from the Registo Biográfico, which Vencimentos asks for.
+            SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalTempoServico (IDFuncionario, DataInicio, Horario_Completo, Horario_FF111) VALUES (@p, '2025-09-01', 35, 35)", SQL.Parameter("p", id))
+            Call New UtilVencimentosService().GravaMesActivoVencimento(UserHelper.IDDaEscola, 2026, 3)
+            UserHelper.VencimentosAnoActivo = 2026 : UserHelper.VencimentosMesActivo = 3
+            Dim mv = AbreMenu("tabAbonos")
+            Dim lista = CType(Campo(Campo(mv, "ListaPessoalAbonos1"), "DGListaPessoal"), System.Windows.Forms.DataGridView)
+            Dim pessoa = lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal = id)
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(lista, {New System.Windows.Forms.DataGridViewCellEventArgs(1, pessoa.Index)})
+            Dim tv = Campo(mv, "TabVencimento1")
+            Assert.Equal("4|" & Utils.FormatarTexto2CasaDecimais(975), Campo(tv, "txtIndice").Text & "|" & Campo(tv, "txtVencimentoBase").Text)
+            mv.FindForm().Close()
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalEscaloes WHERE IDFuncionario = @p; DELETE FROM PessoalTempoServico WHERE IDFuncionario = @p", SQL.Parameter("p", id))
+            PessoalTelasTests.Apaga(id)
+        End Try
+    End Sub
+
 End Class
