@@ -4815,12 +4815,17 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent CellContentClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
 
-        ''' <summary>Comes with the edited value already in the cell, as in WebGUI (Mono raises it before it writes the value).</summary>
+        ''' <summary>The value a handler gave the cell it validated, kept from the typed value Mono writes over it next.</summary>
+        Private _kept As KeyValuePair(Of SWF.DataGridViewCell, Object)
+
+        ''' <summary>Comes with the edited value already in the cell, as in WebGUI (Mono raises it before it writes the value), and a value a
+        ''' handler gives that cell is the cell's value (Mono wrote the typed text back over it: FSE03's dates stayed as typed).</summary>
         Protected Overrides Sub OnCellValidated(e As SWF.DataGridViewCellEventArgs)
-            Dim cell = MyBase.CurrentCell
-            If cell IsNot Nothing AndAlso cell.IsInEditMode Then cell.Value = cell.ParseFormattedValue(cell.EditedFormattedValue, cell.InheritedStyle, Nothing, Nothing)
+            Dim cell = MyBase.CurrentCell, typed As Object = Nothing
+            If cell IsNot Nothing AndAlso cell.IsInEditMode Then typed = cell.ParseFormattedValue(cell.EditedFormattedValue, cell.InheritedStyle, Nothing, Nothing) : cell.Value = typed
             MyBase.OnCellValidated(e)
             RaiseEvent CellValidated(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+            If cell IsNot Nothing AndAlso cell.IsInEditMode AndAlso Not Equals(cell.Value, typed) Then _kept = New KeyValuePair(Of SWF.DataGridViewCell, Object)(cell, cell.Value)
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As SWF.DataGridViewCellEventArgs)
@@ -4829,6 +4834,9 @@ Namespace Global.Gizmox.WebGUI.Forms
         End Sub
 
         Protected Overrides Sub OnCellValueChanged(e As SWF.DataGridViewCellEventArgs)
+            Dim kept = _kept
+            _kept = Nothing
+            If kept.Key IsNot Nothing AndAlso kept.Key.ColumnIndex = e.ColumnIndex AndAlso kept.Key.RowIndex = e.RowIndex Then kept.Key.Value = kept.Value : Return
             MyBase.OnCellValueChanged(e)
             RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub

@@ -542,6 +542,38 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 51, item 1: Exportações » React » FSE03: a date typed without dashes in "Data Pagam." is in the grid and saved as
+    ''' the screen's handler writes it, dd-MM-yyyy (Mono wrote the typed text back over the value a grid's handler gives the cell it validates).</summary>
+    <Fact>
+    Public Sub MenuFSE03_DataEscritaSemTracosGravadaComTracos()
+        Sessao()
+        Dim ano = CInt(Left(UserHelper.AnoLectivoTexto, 4))
+        Dim pk = FaltasTests.NovaPessoa(97903, True)
+        Dim eixo = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO ReactEixo (FK_Escola, Descricao) VALUES (@e, 'Eixo Datas'); SELECT LAST_INSERT_ID()", SQL.Parameter("e", UserHelper.IDDaEscola)).Rows(0)(0))
+        Try
+            Call New InovarServices.Pessoal.PessoalReactService().SavePessoalReact_Afeto(ano, eixo, New List(Of Integer) From {pk}, "teste")
+            Using janela As New Form With {.Size = New Drawing.Size(1400, 700)}
+                Dim fse As New MenuFSE03 With {.Dock = DockStyle.Fill}
+                janela.Controls.Add(fse)
+                janela.Show()
+                fse.PopulateForm(eixo, "Eixo Datas")
+                CType(fse.Controls.Find("cmbAnoMes", True).Single(), ComboBox).SelectedValue = ano + 1 & "##3"
+                Dim grelha = CType(fse.Controls.Find("DGPessoal", True).Single(), SWF.DataGridView)
+                Dim linha = grelha.Rows.Cast(Of SWF.DataGridViewRow)().Single()
+                grelha.CurrentCell = linha.Cells("dgtDataPagamento")
+                grelha.BeginEdit(True)
+                Escreve(grelha.EditingControl, "30112026")
+                grelha.CurrentCell = linha.Cells(0)
+                Assert.Equal("30-11-2026", linha.Cells("dgtDataPagamento").Value)
+                fse.Controls.Find("btnGravar", True).OfType(Of SWF.Button)().Single().PerformClick()
+            End Using
+            Assert.Equal("30-11-2026", SQL.Q(SQL.BdItem.Pessoal, "SELECT DataComprovPagamento FROM PessoalReactFSE03 WHERE FK_ReactEixo = @e", SQL.Parameter("e", eixo)).Rows(0)(0))
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalReactFSE03 WHERE FK_ReactEixo = @e; DELETE FROM PessoalReact WHERE FK_ReactEixo = @e; DELETE FROM ReactEixo WHERE PK_ReactEixo = @e; DELETE FROM Pessoal WHERE PK_Pessoal = @p",
+                  SQL.Parameter("e", eixo), SQL.Parameter("p", pk))
+        End Try
+    End Sub
+
     ''' <summary>A grid's horizontal scroll bar taken to its end shows the columns from the first whose rest fits, no further: the staff
     ''' list of Pessoal, whose bar (Mono's range counts the row headers) went past its columns, showed "D" alone beside an empty space,
     ''' "Nome" scrolled out though it fits.</summary>
