@@ -5634,6 +5634,12 @@ Namespace Global.Gizmox.WebGUI.Forms
             Inherits SWF.DataGridViewTextBoxCell
             Implements DataGridViewCell
 
+            ''' <summary>The text typed is the value of a cell of no set type, as in WebGUI (Mono read it as the type of the value the cell
+            ''' held: "2.5" in a number cell was refused, the edit box stayed open and the screen's CellValidated never ran).</summary>
+            Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As SWF.DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+                Return If(ValueType Is GetType(Object) AndAlso TypeOf formattedValue Is String, formattedValue, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+            End Function
+
             Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
                 Get
                     Return Value
