@@ -4846,6 +4846,14 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
 
+        ''' <summary>Escape leaves an edit with the keys on the grid, as Enter and Tab do (Mono dropped the edit box that held them, and the
+        ''' keys typed after a single click on a cell were lost until a double-click).</summary>
+        Protected Overrides Function ProcessDataGridViewKey(e As SWF.KeyEventArgs) As Boolean
+            Dim editing = IsCurrentCellInEditMode
+            ProcessDataGridViewKey = MyBase.ProcessDataGridViewKey(e)
+            If editing AndAlso e.KeyCode = SWF.Keys.Escape AndAlso Not IsCurrentCellInEditMode Then Focus()
+        End Function
+
         Protected Overrides Sub OnCellBeginEdit(e As SWF.DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
             Dim args As New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex) With {.Cancel = e.Cancel}

@@ -651,4 +651,36 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>Diversos » Exportação Dados » REACT » Distribuição de Horas: Escape leaves an edit with the keys on the grid, so that a click on a cell and typing
+    ''' start an edit (Mono dropped the edit box that held the keys: the keys typed next were lost until a double-click).</summary>
+    <Fact>
+    Public Sub MenuHorasReact_EscapeDeixaAsTeclasNaGrelha()
+        Sessao()
+        Dim pk = FaltasTests.NovaPessoa(97905, True)
+        Dim ano = CInt(Left(UserHelper.AnoLectivoTexto, 4))
+        Dim servico As New InovarServices.Pessoal.PessoalReactService
+        servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer) From {pk}, "teste")
+        Try
+            Using janela As New Form With {.Size = New Drawing.Size(1400, 700)}
+                Dim horas As New MenuHorasReact With {.Dock = DockStyle.Fill}
+                janela.Controls.Add(horas)
+                janela.Show()
+                horas.PopulateForm(1)
+                Dim grelha = CType(horas.Controls.Find("DGPessoal", True).Single(), SWF.DataGridView)
+                Dim linha = grelha.Rows.Cast(Of SWF.DataGridViewRow)().Single(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOPessoalReact)._FKPessoal = pk)
+                grelha.CurrentCell = linha.Cells("dgtSetembro")
+                grelha.BeginEdit(True)
+                Dim caixa = grelha.EditingControl
+                caixa.Focus()
+                Escreve(caixa, "7")
+                caixa.PreProcessMessage(SWF.Message.Create(caixa.Handle, &H100, New IntPtr(SWF.Keys.Escape), IntPtr.Zero))
+                Assert.False(grelha.IsCurrentCellInEditMode)
+                Assert.True(grelha.Focused)
+            End Using
+        Finally
+            servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer), "teste")
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", pk))
+        End Try
+    End Sub
+
 End Class
