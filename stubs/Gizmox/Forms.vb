@@ -4846,6 +4846,14 @@ Namespace Global.Gizmox.WebGUI.Forms
             RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
         End Sub
 
+        ''' <summary>Escape leaves an edit with the keys on the grid, as Enter and Tab do (Mono dropped the edit box that held them, and the
+        ''' keys typed after a single click on a cell were lost until a double-click).</summary>
+        Protected Overrides Function ProcessDataGridViewKey(e As SWF.KeyEventArgs) As Boolean
+            Dim editing = IsCurrentCellInEditMode
+            ProcessDataGridViewKey = MyBase.ProcessDataGridViewKey(e)
+            If editing AndAlso e.KeyCode = SWF.Keys.Escape AndAlso Not IsCurrentCellInEditMode Then Focus()
+        End Function
+
         Protected Overrides Sub OnCellBeginEdit(e As SWF.DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
             Dim args As New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex) With {.Cancel = e.Cancel}
@@ -5633,6 +5641,12 @@ Namespace Global.Gizmox.WebGUI.Forms
         Private Class TextBoxCell
             Inherits SWF.DataGridViewTextBoxCell
             Implements DataGridViewCell
+
+            ''' <summary>The text typed is the value of a cell of no set type, as in WebGUI (Mono read it as the type of the value the cell
+            ''' held: "2.5" in a number cell was refused, the edit box stayed open and the screen's CellValidated never ran).</summary>
+            Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As SWF.DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+                Return If(ValueType Is GetType(Object) AndAlso TypeOf formattedValue Is String, formattedValue, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+            End Function
 
             Private Property Cell_Value As Object Implements Global.Gizmox.WebGUI.Forms.DataGridViewCell.Value
                 Get
