@@ -65,7 +65,7 @@ Namespace Global.ServidoresLocais
                 SyncLock Recebidos
                     Recebidos.Add(p)
                     Directory.CreateDirectory(_pasta)
-                    File.WriteAllText(Path.Combine(_pasta, Recebidos.Count.ToString("0000") & "_" & p.Metodo & ".txt"), p.Caminho & vbLf & vbLf & p.Texto)
+                    File.WriteAllBytes(Path.Combine(_pasta, Recebidos.Count.ToString("0000") & "_" & p.Metodo & ".txt"), Encoding.UTF8.GetBytes(p.Caminho & vbLf & vbLf).Concat(p.Corpo).ToArray())
                 End SyncLock
                 r = Responde(p)
             Catch ex As Exception
