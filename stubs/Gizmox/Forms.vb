@@ -813,9 +813,16 @@ Namespace Global.Gizmox.WebGUI.Forms
         Public Property AllowDrag As Boolean
         Public Property CustomTemplate As String = "" Implements Control.CustomTemplate
 
-        ''' <summary>Shows its radio buttons and check boxes whole (TextFit).</summary>
+        ''' <summary>Shows its radio buttons and check boxes whole (TextFit). A column that neither wraps nor scrolls holds its controls
+        ''' one under the other with no space between, as the screens that use it are designed (a teacher's Profissional tab: Mono's
+        ''' margins ran its five sections 12 px past the panel, which cut the last, the Cessação row, to a sliver).</summary>
         Protected Overrides Sub OnLayout(e As SWF.LayoutEventArgs)
             TextFit.Fit(Me)
+            If Not WrapContents AndAlso Not AutoScroll AndAlso Not AutoSize AndAlso FlowDirection = SWF.FlowDirection.TopDown Then
+                For Each c As SWF.Control In Controls
+                    If c.Margin.Vertical > 0 Then c.Margin = New SWF.Padding(c.Margin.Left, 0, c.Margin.Right, 0)
+                Next
+            End If
             MyBase.OnLayout(e)
         End Sub
 

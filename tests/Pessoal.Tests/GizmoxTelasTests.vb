@@ -683,4 +683,32 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>A flow column that neither wraps nor scrolls holds its controls with no space between them, as designed: a teacher's
+    ''' Profissional tab, scrolled to its end, shows the Cessação row whole (five sections with Mono's margins ran 12 px past the
+    ''' panel, which cut the row to a sliver under the status bar).</summary>
+    <Fact>
+    Public Sub MenuPessoal_CessacaoDoDocenteVisivelNoFimDoSeparador()
+        Dim id = PessoalTelasTests.NovaFicha("Teste Cessacao " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "")
+        Try
+            Dim menu = PessoalTelasTests.AbreMenuPessoal()
+            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim pagina = PessoalTelasTests.Separador(menu, "Profissional").Controls.OfType(Of TabDadosProfissionais)().Single()
+            pagina.AutoScrollPosition = New Drawing.Point(0, pagina.DisplayRectangle.Height)
+            SWF.Application.DoEvents()
+            For Each nome In {"cmbCessacao", "txtDataCessecao", "txtObservacoesCessacao"}
+                Dim caixa = pagina.Controls.Find(nome, True).Single()
+                Dim visivel = caixa.RectangleToScreen(caixa.ClientRectangle)
+                Dim c = caixa.Parent
+                Do While c IsNot pagina.Parent
+                    visivel.Intersect(c.RectangleToScreen(c.ClientRectangle))
+                    c = c.Parent
+                Loop
+                Assert.Equal(caixa.RectangleToScreen(caixa.ClientRectangle), visivel)
+            Next
+            menu.FindForm().Close()
+        Finally
+            PessoalTelasTests.Apaga(id)
+        End Try
+    End Sub
+
 End Class
