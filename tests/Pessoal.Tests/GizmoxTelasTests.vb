@@ -618,9 +618,10 @@ Public Class GizmoxTelasTests
 
     ''' <summary>Diversos » Exportação Dados » REACT » Distribuição de Horas: hours typed with a decimal point leave the cell and reach the screen's
     ''' CellValidated, which writes them with a comma and fills the months (Mono read the text as the cell's former Double, refused
-    ''' "2.5" and kept the edit box open, the handler never run).</summary>
+    ''' "2.5" and kept the edit box open, the handler never run); Escape leaves an edit with the keys on the grid, so that a click on a
+    ''' cell and typing start an edit (Mono dropped the edit box that held the keys: the keys typed next were lost until a double-click).</summary>
     <Fact>
-    Public Sub MenuHorasReact_HorasComPontoDecimalSaemDaCelula()
+    Public Sub MenuHorasReact_PontoDecimalEEscapeNaGrelha()
         Sessao()
         Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("pt-PT")
@@ -643,31 +644,6 @@ Public Class GizmoxTelasTests
                 Assert.False(linha.Cells("dgtHorasReact").IsInEditMode)
                 Assert.Equal("2,5", linha.Cells("dgtHorasReact").Value)
                 Assert.Equal(10.0, CDbl(linha.Cells("dgtAgosto").Value))
-            End Using
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = cultura
-            servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer), "teste")
-            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", pk))
-        End Try
-    End Sub
-
-    ''' <summary>Diversos » Exportação Dados » REACT » Distribuição de Horas: Escape leaves an edit with the keys on the grid, so that a click on a cell and typing
-    ''' start an edit (Mono dropped the edit box that held the keys: the keys typed next were lost until a double-click).</summary>
-    <Fact>
-    Public Sub MenuHorasReact_EscapeDeixaAsTeclasNaGrelha()
-        Sessao()
-        Dim pk = FaltasTests.NovaPessoa(97905, True)
-        Dim ano = CInt(Left(UserHelper.AnoLectivoTexto, 4))
-        Dim servico As New InovarServices.Pessoal.PessoalReactService
-        servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer) From {pk}, "teste")
-        Try
-            Using janela As New Form With {.Size = New Drawing.Size(1400, 700)}
-                Dim horas As New MenuHorasReact With {.Dock = DockStyle.Fill}
-                janela.Controls.Add(horas)
-                janela.Show()
-                horas.PopulateForm(1)
-                Dim grelha = CType(horas.Controls.Find("DGPessoal", True).Single(), SWF.DataGridView)
-                Dim linha = grelha.Rows.Cast(Of SWF.DataGridViewRow)().Single(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOPessoalReact)._FKPessoal = pk)
                 grelha.CurrentCell = linha.Cells("dgtSetembro")
                 grelha.BeginEdit(True)
                 Dim caixa = grelha.EditingControl
@@ -678,6 +654,7 @@ Public Class GizmoxTelasTests
                 Assert.True(grelha.Focused)
             End Using
         Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
             servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer), "teste")
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", pk))
         End Try
