@@ -65,8 +65,7 @@ Public Class GizmoxTelasTests
               "INSERT INTO PessoalEscaloes (IDFuncionario, FK_Escalao, Escalao, Indice, DataAlteracao) SELECT @id, Pk_Escalao, Escalao, Indice, " &
               "IF(Escalao = '1', '2020-09-01', NULL) FROM Escaloes WHERE FK_CategoriaProfissional = -10", SQL.Parameter("id", id))
         Try
-            Dim menu = PessoalTelasTests.AbreMenuPessoal()
-            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim menu = PessoalTelasTests.AbreFicha(id)
             PessoalTelasTests.PreencheSituacao(menu)
             PessoalTelasTests.Separador(menu, "Currículo")
             PessoalTelasTests.Gravar(menu)
@@ -370,8 +369,7 @@ Public Class GizmoxTelasTests
     Public Sub BarraImpressoesIdentificacao_BotoesMostramOCodigoInteiro()
         Dim id = PessoalTelasTests.NovaFicha("Teste Barra " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "")
         Try
-            Dim menu = PessoalTelasTests.AbreMenuPessoal()
-            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim menu = PessoalTelasTests.AbreFicha(id)
             Dim barra = menu.Controls.OfType(Of SplitContainer)().Single().Panel2.Controls.OfType(Of BarraImpressoesIdentificacao)().Single().Controls.OfType(Of FlowLayoutPanel)().Single()
             Dim relatorios = barra.Controls.Cast(Of SWF.Control)().Where(Function(r) r.Visible).ToList()
             Assert.All(relatorios, Sub(r) Assert.DoesNotContain(relatorios, Function(o) o IsNot r AndAlso o.Bounds.IntersectsWith(r.Bounds)))
@@ -602,8 +600,7 @@ Public Class GizmoxTelasTests
     Public Sub MenuPessoal_DocumentosDaCategoriaDentroDoSeparador()
         Dim id = PessoalTelasTests.NovaFicha("Teste Documentos " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "")
         Try
-            Dim menu = PessoalTelasTests.AbreMenuPessoal()
-            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim menu = PessoalTelasTests.AbreFicha(id)
             Dim separador = PessoalTelasTests.Separador(menu, "Documentos")
             Dim categorias = PessoalTelasTests.Controlo(Of ComboBox)(separador, "cmbCategorias")
             categorias.SelectedIndex = categorias.FindStringExact("Circulares")
@@ -667,8 +664,7 @@ Public Class GizmoxTelasTests
     Public Sub MenuPessoal_CessacaoDoDocenteVisivelNoFimDoSeparador()
         Dim id = PessoalTelasTests.NovaFicha("Teste Cessacao " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", "")
         Try
-            Dim menu = PessoalTelasTests.AbreMenuPessoal()
-            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim menu = PessoalTelasTests.AbreFicha(id)
             Dim pagina = PessoalTelasTests.Separador(menu, "Profissional").Controls.OfType(Of TabDadosProfissionais)().Single()
             pagina.AutoScrollPosition = New Drawing.Point(0, pagina.DisplayRectangle.Height)
             SWF.Application.DoEvents()

@@ -115,8 +115,7 @@ Public Class PessoalTelasTests
         Dim id = NovaFicha("Teste Acumulado " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Vinculo = 3 WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
         Try
-            Dim menu = AbreMenuPessoal()
-            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim menu = AbreFicha(id)
             Dim tempo = Separador(menu, "Registo Biográfico").Controls.OfType(Of TabTempoServico)().Single()
             InicioTests.Campo(Of MenuItem)(tempo, "mnItemEntreDatas").PerformClick()
             Dim datas = Dialogo(Of EscolherEntreDatas)()
@@ -190,6 +189,13 @@ Public Class PessoalTelasTests
         Dim soma = Enumerable.Range(0, 8).Sum(Function(i) CInt(CStr(corpo(i))) * (9 - i))
         Dim resto = soma Mod 11
         Return corpo & If(resto < 2, 0, 11 - resto)
+    End Function
+
+    ''' <summary>The staff menu opened after sign-in with the record of this key found through its search box (by process number).</summary>
+    Friend Shared Function AbreFicha(Id As Integer) As MenuPessoal
+        Dim menu = AbreMenuPessoal()
+        Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(Id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+        Return menu
     End Function
 
     ''' <summary>Types in MenuPessoal's search box and clicks its "?" button.</summary>
@@ -906,8 +912,7 @@ Public Class PessoalTelasTests
         Dim id = NovaFicha("Teste Ligado " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Fk_TabelaUtilizadores = 990047 WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
         Try
-            Dim menu = AbreMenuPessoal()
-            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim menu = AbreFicha(id)
             PreencheSituacao(menu)
             Gravar(menu)
             Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
@@ -960,8 +965,7 @@ Public Class PessoalTelasTests
         Dim id = NovaFicha("Teste Situacao " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET FK_CategoriaProfissional = 20 WHERE PK_Pessoal = @id", SQL.Parameter("id", id))
         Try
-            Dim menu = AbreMenuPessoal()
-            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim menu = AbreFicha(id)
             Assert.False(Controlo(Of ComboBox)(Separador(menu, "Profissional"), "CmbEscolaOndeLecciona").Visible)
             Gravar(menu)
             Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
