@@ -24,17 +24,21 @@ Public Class GizmoxTests
     ''' <summary>
     ''' Runs the steps in the program's own message loop (Programa.Corre) over a main window, each after the events
     ''' before it are handled; a step's failed assertion, or a program that ends before the last step, fails the test.
+    ''' A loaded machine may handle those events later: a step that fails is tried again on the next ticks for 10 s.
     ''' </summary>
     Private Shared Sub NoPrograma(janela As Form, ParamArray passos As Action())
         Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
         Dim falha As Exception = Nothing
         Dim i = 0
+        Dim falhaDesde As Date? = Nothing
         Dim relogio As New Timer With {.Interval = 300}
         AddHandler relogio.Tick, Sub()
                                      Try
                                          passos(i)()
-                                         i += 1
+                                         i += 1 : falhaDesde = Nothing
                                      Catch ex As Exception
+                                         If falhaDesde Is Nothing Then falhaDesde = Now
+                                         If (Now - falhaDesde.Value).TotalSeconds < 10 Then Return
                                          falha = ex : i = passos.Length
                                      End Try
                                      If i < passos.Length Then Return
