@@ -883,8 +883,7 @@ Public Class PessoalTelasTests
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET FK_CodigoGrupo = 5 WHERE PK_Pessoal = @id", SQL.Parameter("id", outra))
         Dim id = 0
         Try
-            Dim menu = AbreMenuPessoal()
-            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(outra, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Dim menu = AbreFicha(outra)
             AddHandler menu.PessoalSeleccionadoChanged, Sub(i) id = i
             Menu_Botao(menu, "Novo").PerformClick()
             PreencheIdentificacao(menu, "ZZZ Lista " & marca)
