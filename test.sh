@@ -8,10 +8,10 @@ export MONO_IOMAP=all
 # font or delegate is freed natively): a native crash ends the process at once (no-gdb-backtrace, where Mono's crash
 # dumper hung), and a run so aborted is run once more on freshly loaded databases. A failing test fails at once.
 export MONO_DEBUG=no-gdb-backtrace
+dotnet build src/Pessoal.vbproj -nologo -v q
 saida=$(mktemp)
 for vez in 1 2; do
   bash db/load.sh
-  dotnet build src/Pessoal.vbproj -nologo -v q
   estado=0
   xvfb-run -a dotnet test tests/Pessoal.Tests/Pessoal.Tests.vbproj -nologo 2>&1 | tee "$saida" || estado=$?
   if [ "$estado" -eq 0 ] || ! grep -q "Test host process crashed" "$saida"; then break; fi
