@@ -465,7 +465,7 @@ Public Class ExportacoesTests
         End Using
     End Sub
 
-    ''' <summary>The LORRIRIA absences file (MenuFuncionariosMunicipios): each absence goes with the code the link table gives its type, the Social Security one for staff with an 11-digit SS number and the CGA one for the others.</summary>
+    ''' <summary>The LORRIRIA absences file (MenuFuncionariosMunicipios): each absence goes with the code the link table gives its type, the Social Security one for staff with an 11-digit SS number and the CGA one for the others; an absence of tempos counts no day.</summary>
     <Fact>
     Public Sub LORRIRIA_FaltasComCodigoSSouCGA()
         Sessao("Escola LORRIRIA")
@@ -476,6 +476,7 @@ Public Class ExportacoesTests
                            "DELETE FROM Pessoal WHERE Nome LIKE 'TesteLor %'",
                            "INSERT INTO Pessoal (Numproc, Nome, Docente, NumeroFuncionarioMunicipio, NumeroSS_DescontaCGA) VALUES (9801, 'TesteLor SS', 'N', '901', '12345678901'), (9802, 'TesteLor CGA', 'S', '902', '7654321')",
                            "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Horas) SELECT PK_Pessoal, 56, '2026-03-10', 0 FROM Pessoal WHERE Nome LIKE 'TesteLor %'",
+                           "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Tempo, Horas) SELECT PK_Pessoal, 52, '2026-03-11', 2, 0 FROM Pessoal WHERE Nome = 'TesteLor CGA'",
                            "REPLACE INTO LigacaoFaltasLORRIRIA (FK_Falta, CodigoSS, CodigoCGA) VALUES (56, 'SS-FER', 'CGA-FER')"}
                 SQL.X(SQL.BdItem.Pessoal, s)
             Next
@@ -494,7 +495,7 @@ Public Class ExportacoesTests
                 Chama(ecra, "btListagemFaltasLORRIRIA_Click")
                 Chama(Assert.Single(Abertos(Of MyYesOrNoMessageBox)()), "btSim_Click")
             End Using
-            Assert.Equal({"901;10-03-2026;SS-FER;1;0", "902;10-03-2026;CGA-FER;1;0"}, File.ReadAllText(txt).Split({vbCrLf}, StringSplitOptions.None).OrderBy(Function(l) l))
+            Assert.Equal({"901;10-03-2026;SS-FER;1;0", "902;10-03-2026;CGA-FER;1;0", "902;11-03-2026;F52;0;0"}, File.ReadAllText(txt).Split({vbCrLf}, StringSplitOptions.None).OrderBy(Function(l) l))
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = cultura
             FechaTudo()

@@ -84,7 +84,7 @@ Namespace Global.InovarServices.Pessoal
             Dim pks = LFunc.Select(Function(f) f.PK_Pessoal).ToList
             Dim dt = SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT ff.PK_FaltaFuncionario, p.NumeroFuncionarioMunicipio, p.NumeroSS_DescontaCGA, DATE(ff.Data_Falta) AS Data, f.Letra, l.CodigoSS, l.CodigoCGA, " &
-                "IF(COALESCE(ff.MeioDia, 0) = 1, 0.5, IF(COALESCE(ff.Horas, 0) > 0, 0, 1)) AS Dias, COALESCE(ff.Horas, 0) AS Horas " &
+                ImpressoesService.DiasDaFalta("ff") & " AS Dias, COALESCE(ff.Horas, 0) AS Horas " &
                 "FROM FaltasFuncionario ff JOIN Pessoal p ON p.PK_Pessoal = ff.Id_Funcionario LEFT JOIN Faltas f ON f.Pk_Falta = ff.Id_Falta " &
                 "LEFT JOIN LigacaoFaltasLORRIRIA l ON l.FK_Falta = ff.Id_Falta " &
                 "WHERE ff.Id_Funcionario IN (" & If(pks.Count = 0, "0", String.Join(",", pks)) & ") AND DATE(ff.Data_Falta) BETWEEN @d1 AND @d2 ORDER BY p.Nome, ff.Data_Falta",
