@@ -113,7 +113,7 @@ Public Class Ficheiros2Tests
         Assert.False(File.Exists(xml))
     End Sub
 
-    ''' <summary>A line double-clicked in MenuBanco opens JVencBanco; its Gravar saves the new IBAN on the month's file and on the staff member, and the grid shows it.</summary>
+    ''' <summary>A line double-clicked in MenuBanco opens JVencBanco; its Gravar saves the new NIB and IBAN (another bank's) on the month's file and on the staff member, and the grid shows the line under its new bank.</summary>
     <Fact>
     Public Sub Banco_LinhaEditadaNoJVencBanco()
         Dim mb = Abre()
@@ -122,14 +122,16 @@ Public Class Ficheiros2Tests
         grelha.CurrentCell = linha.Cells(0)
         GetType(MenuBanco).GetMethod("DGBancos_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mb, {grelha, New Gizmox.WebGUI.Forms.DataGridViewCellEventArgs(0, linha.Index)})
         Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JVencBanco)().Last()
-        j.Controls.Find("txtIban", True).Single().Text = "PT50003500000000000000777"
+        j.Controls.Find("txtNIB", True).Single().Text = "003600000000000000777"
+        j.Controls.Find("txtIban", True).Single().Text = "PT50003600000000000000777"
         CType(j.Controls.Find("BtGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
 
         Dim ana = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOLinhaFicheiroBanco)).Single(Function(l) l.FK_Pessoal = 95301)
-        Assert.Equal("PT50003500000000000000777", ana._IBANFuncionario)
+        Assert.Equal({"PT50003600000000000000777", "0036", "Caixa Económica Montepio Geral"}, {ana._IBANFuncionario, ana.Codigo_Banco, ana.Nome_Banco})
         Dim f = New BancosService().DaFicheiroBanco(UserHelper.IDDaEscola, Ano, Mes, True, Nothing, "admin")
-        Assert.Equal("PT50003500000000000000777", f.Lista_Vencimentos.Single(Function(l) l.FK_Pessoal = 95301)._IBANFuncionario)
+        Dim gravada = f.Lista_Vencimentos.Single(Function(l) l.FK_Pessoal = 95301)
+        Assert.Equal({"PT50003600000000000000777", "0036"}, {gravada._IBANFuncionario, gravada.Codigo_Banco})
         Assert.Equal(2, f.Lista_Vencimentos.Count)
-        Assert.Equal("PT50003500000000000000777", SQL.Q(SQL.BdItem.Pessoal, "SELECT IBAN FROM Pessoal WHERE PK_Pessoal = 95301").Rows(0)(0))
+        Assert.Equal("PT50003600000000000000777", SQL.Q(SQL.BdItem.Pessoal, "SELECT IBAN FROM Pessoal WHERE PK_Pessoal = 95301").Rows(0)(0))
     End Sub
 End Class

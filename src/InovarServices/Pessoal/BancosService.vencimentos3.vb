@@ -22,8 +22,7 @@ Namespace Global.InovarServices.Pessoal
                 If Not Linhas.TryGetValue(CInt(r(0)), L) Then
                     L = New DTOLinhaFicheiroBanco With {.FK_Pessoal = CInt(r(0)), .Numero_Processo = VencimentosService.Inteiro(r(1)), .Nome_Funcionario = VencimentosService.Texto(r(2)),
                         .NIB_Funcionario = VencimentosService.Texto(r(3)), ._IBANFuncionario = VencimentosService.Texto(r(4)), ._BICSWIFTFuncionario = VencimentosService.Texto(r(5))}
-                    L.Codigo_Banco = If(Len(Trim(L.NIB_Funcionario)) > 4, Mid(Trim(L.NIB_Funcionario), 1, 4), Mid(Trim(L._IBANFuncionario), 5, 4))
-                    L.Nome_Banco = If(ListaBancos IsNot Nothing AndAlso ListaBancos.ContainsKey(L.Codigo_Banco), ListaBancos(L.Codigo_Banco), "BANCO NÃO IDENTIFICADO (" & L.Codigo_Banco & ")")
+                    IdentificaBanco(L, ListaBancos)
                     Linhas.Add(L.FK_Pessoal, L)
                 End If
                 Dim ff = CStr(r(6)), ab = VencimentosService.Numero(r(7)), de = VencimentosService.Numero(r(8)), re = VencimentosService.Numero(r(9))
@@ -40,6 +39,12 @@ Namespace Global.InovarServices.Pessoal
             Next
             Return Linhas.Values.ToList()
         End Function
+
+        ''' <summary>The line's bank from its NIB (else its IBAN): the code, and its name in ListaBancos.</summary>
+        Private Shared Sub IdentificaBanco(L As DTOLinhaFicheiroBanco, ListaBancos As Dictionary(Of String, String))
+            L.Codigo_Banco = If(Len(Trim(L.NIB_Funcionario)) > 4, Mid(Trim(L.NIB_Funcionario), 1, 4), Mid(Trim(L._IBANFuncionario), 5, 4))
+            L.Nome_Banco = If(ListaBancos IsNot Nothing AndAlso ListaBancos.ContainsKey(L.Codigo_Banco), ListaBancos(L.Codigo_Banco), "BANCO NÃO IDENTIFICADO (" & L.Codigo_Banco & ")")
+        End Sub
 
         Public Function DaUltimoMesGravadoFicheiroBanco(IDEscola As Integer, Ano As Integer) As Integer
             Return VencimentosService.Inteiro(SQL.Q(SQL.BdItem.Pessoal, "SELECT MAX(Mes_Ficheiro) FROM FicheiroBanco WHERE FK_Escola = @e AND Ano_Ficheiro = @a", SQL.Parameter("e", IDEscola), SQL.Parameter("a", Ano)).Rows(0)(0))
@@ -72,8 +77,9 @@ Namespace Global.InovarServices.Pessoal
                                 "VALUES (@e, @a, @m, @r, @n, @i, @s, @d, NOW(), @u); SELECT LAST_INSERT_ID();", ps).Rows(0)(0))
         End Function
 
-        ''' <summary>Saves a line (a new one when its key is 0); returns its key.</summary>
+        ''' <summary>Saves a line (a new one when its key is 0) under the bank of its NIB (else its IBAN); returns its key.</summary>
         Public Function GravaLinhaFicheiroBanco(PK_Ficheiro As Integer, L As DTOLinhaFicheiroBanco, Manual As Boolean, NomeUtilizador As String, LogUtilizador As String) As Integer
+            IdentificaBanco(L, DaListaBancos())
             Dim cols = GetType(DTOLinhaFicheiroBanco).GetProperties().Select(Function(p) p.Name).Where(Function(n) n <> "PK_LinhaFicheiro" AndAlso Not n.EndsWith("_Atual")).ToList()
             Dim ps As New List(Of MySqlConnector.MySqlParameter) From {SQL.Parameter("pk", L.PK_LinhaFicheiro), SQL.Parameter("f", PK_Ficheiro), SQL.Parameter("u", NomeUtilizador)}
             ps.AddRange(cols.Select(Function(c) SQL.Parameter("p" & c, CallByName(L, c, CallType.Get))))
