@@ -74,7 +74,12 @@ Namespace Global.WebHost
                     Escreve(ctx, r.Estado, r.TipoConteudo, r.Corpo)
                 End If
             Catch ex As Exception
-                Escreve(ctx, 500, "text/plain; charset=utf-8", Encoding.UTF8.GetBytes(ex.ToString()))
+                Try
+                    Escreve(ctx, 500, "text/plain; charset=utf-8", Encoding.UTF8.GetBytes(ex.ToString()))
+                Catch
+                    ' The client went away (or the reply was half sent): this request ends here, the others go on.
+                    ctx.Response.Abort()
+                End Try
             End Try
         End Sub
 

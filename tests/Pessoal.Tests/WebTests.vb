@@ -179,6 +179,38 @@ Public Class WebTests
     End Sub
 
     ''' <summary>
+    ''' Clients that drop their connection (a reset) before the reply end their own requests only: `Pessoal.exe --web`, in a process
+    ''' of its own (this test host outlives an exception that leaves a thread, the program does not), goes on answering.
+    ''' </summary>
+    <Fact>
+    Public Sub ClienteQueDesliga_ServidorContinuaAResponder()
+        Dim pasta = AppDomain.CurrentDomain.BaseDirectory
+        Dim config = Path.Combine(pasta, "Pessoal.exe.config"), original = File.ReadAllText(config)
+        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim porta = DirectCast(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        File.WriteAllText(config, Text.RegularExpressions.Regex.Replace(original, "(key=""PortaWeb"" value="")\d+", "${1}" & porta))
+        Dim web = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(pasta, "Pessoal.exe") & """ --web") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Dim url = web.StandardOutput.ReadLine() & "webservice.asmx?wsdl"   ' the address, written once it serves
+            Assert.Contains("ExportaPrimavera", New WebClient().DownloadString(url))
+            For i = 1 To 3
+                Using c As New Sockets.TcpClient("127.0.0.1", porta)
+                    c.LingerState = New Sockets.LingerOption(True, 0)
+                    Dim b = Encoding.ASCII.GetBytes("GET /webservice.asmx?wsdl HTTP/1.1" & vbCrLf & "Host: 127.0.0.1" & vbCrLf & vbCrLf)
+                    c.GetStream().Write(b, 0, b.Length)
+                End Using
+            Next
+            Threading.Thread.Sleep(2000)
+            Assert.Contains("ExportaPrimavera", New WebClient().DownloadString(url))
+        Finally
+            If Not web.HasExited Then web.Kill()
+            File.WriteAllText(config, original)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' SOAP ExportaPrimavera for a month with a salary the program saved: the month's lines are that salary's
     ''' allowances (A) and deductions (D), with the worker's name and tax number, the rubric's code and its value.
     ''' </summary>
