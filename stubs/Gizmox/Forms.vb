@@ -4833,10 +4833,16 @@ Namespace Global.Gizmox.WebGUI.Forms
         ''' <summary>Comes with the edited value already in the cell, as in WebGUI (Mono raises it before it writes the value), and a value a
         ''' handler gives that cell is the cell's value (Mono wrote the typed text back over it: FSE03's dates stayed as typed).</summary>
         Protected Overrides Sub OnCellValidated(e As SWF.DataGridViewCellEventArgs)
-            Dim cell = MyBase.CurrentCell, typed As Object = Nothing
-            If cell IsNot Nothing AndAlso cell.IsInEditMode Then typed = cell.ParseFormattedValue(cell.EditedFormattedValue, cell.InheritedStyle, Nothing, Nothing) : cell.Value = typed
+            Dim cell = MyBase.CurrentCell, typed As Object = Nothing, former As Object = Nothing
+            If cell IsNot Nothing AndAlso cell.IsInEditMode Then former = cell.Value : typed = cell.ParseFormattedValue(cell.EditedFormattedValue, cell.InheritedStyle, Nothing, Nothing) : cell.Value = typed
             MyBase.OnCellValidated(e)
-            RaiseEvent CellValidated(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+            Try
+                RaiseEvent CellValidated(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+            Catch ex As Exception
+                ' The cell keeps the value it had, the one the totals count (the edit ends on the error: OnDataError).
+                If cell IsNot Nothing AndAlso cell.IsInEditMode Then cell.Value = former
+                _handlerError = ex : Throw
+            End Try
             If cell IsNot Nothing AndAlso cell.IsInEditMode AndAlso Not Equals(cell.Value, typed) Then _kept = New KeyValuePair(Of SWF.DataGridViewCell, Object)(cell, cell.Value)
         End Sub
 
@@ -4850,7 +4856,21 @@ Namespace Global.Gizmox.WebGUI.Forms
             _kept = Nothing
             If kept.Key IsNot Nothing AndAlso kept.Key.ColumnIndex = e.ColumnIndex AndAlso kept.Key.RowIndex = e.RowIndex Then kept.Key.Value = kept.Value : Return
             MyBase.OnCellValueChanged(e)
-            RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+            Try
+                RaiseEvent CellValueChanged(Me, New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+            Catch ex As Exception
+                _handlerError = ex : Throw
+            End Try
+        End Sub
+
+        ''' <summary>The error the program's handler raised last. Raised inside Mono's commit of an edit (CellValidated, CellValueChanged), it
+        ''' reaches the program's error message as any handler's error does, and the edit ends, as WebGUI's had ended when the handler ran
+        ''' (Mono made it a DataError that nothing handled: the edit box stayed open without a word, the typed text stayed in the cell with
+        ''' the totals not counting it). Thrown on, it would end the program: Mono's message loop does not guard its handling of Enter.</summary>
+        Private _handlerError As Exception
+
+        Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As SWF.DataGridViewDataErrorEventArgs)
+            If e.Exception Is _handlerError Then CancelEdit() : SWF.Application.OnThreadException(e.Exception) Else MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
         End Sub
 
         ''' <summary>Escape leaves an edit with the keys on the grid, as Enter and Tab do (Mono dropped the edit box that held them, and the

@@ -657,6 +657,43 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 55, item 4: letters typed in a month of Distribuição de Horas, then Enter, show the program's error message (the
+    ''' screen's CellValidated throws on them), and the edit ends with the month holding the hours the totals count (Mono's commit made
+    ''' the error a DataError that nothing handled: the edit box stayed open without a word, and the typed text stayed in the cell).</summary>
+    <Fact>
+    Public Sub MenuHorasReact_LetrasNumMesMostramOErro()
+        Sessao()
+        Dim pk = FaltasTests.NovaPessoa(97905, True)
+        Dim ano = CInt(Left(UserHelper.AnoLectivoTexto, 4))
+        Dim servico As New InovarServices.Pessoal.PessoalReactService
+        servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer) From {pk}, "teste")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE PessoalReact SET Setembro = 240 WHERE FK_Pessoal = @p", SQL.Parameter("p", pk))
+        Dim horas As New MenuHorasReact With {.Dock = DockStyle.Fill}
+        Dim janela As New Form With {.Size = New Drawing.Size(1400, 700)}
+        janela.Controls.Add(horas)
+        Dim grelha = CType(horas.Controls.Find("DGPessoal", True).Single(), SWF.DataGridView)
+        Dim setembro As SWF.DataGridViewCell = Nothing
+        Try
+            GizmoxTests.NoPrograma(janela,
+                Sub()
+                    horas.PopulateForm(1)
+                    setembro = grelha.Rows.Cast(Of SWF.DataGridViewRow)().Single(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOPessoalReact)._FKPessoal = pk).Cells("dgtSetembro")
+                    grelha.CurrentCell = setembro
+                    grelha.BeginEdit(True)
+                    Escreve(grelha.EditingControl, "abc")
+                    GizmoxTests.Carrega(grelha.EditingControl, SWF.Keys.Enter)
+                End Sub,
+                Sub()
+                    Assert.Single(SWF.Application.OpenForms.OfType(Of MyOKMessageBox)().Where(Function(m) m.TituloMensagem = "Erro"))
+                    Assert.False(grelha.IsCurrentCellInEditMode)
+                    Assert.Equal(240.0, CDbl(setembro.Value))
+                End Sub)
+        Finally
+            servico.SavePessoalReact_Afeto(ano, 1, New List(Of Integer), "teste")
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE PK_Pessoal = @p", SQL.Parameter("p", pk))
+        End Try
+    End Sub
+
     ''' <summary>A flow column that neither wraps nor scrolls holds its controls with no space between them, as designed: a teacher's
     ''' Profissional tab, scrolled to its end, shows the Cessação row whole (five sections with Mono's margins ran 12 px past the
     ''' panel, which cut the row to a sliver under the status bar).</summary>

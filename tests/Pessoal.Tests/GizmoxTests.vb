@@ -13,7 +13,7 @@ Public Class GizmoxTests
     End Sub
 
     ''' <summary>The user's input to the control, queued as the display queues it: a click (left button pressed and released), a double click or a key.</summary>
-    Private Shared Sub Carrega(c As Control, Optional tecla As Keys = Keys.None, Optional duplo As Boolean = False)
+    Friend Shared Sub Carrega(c As Control, Optional tecla As Keys = Keys.None, Optional duplo As Boolean = False)
         Dim msg = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
         Dim poe = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
         For Each m In If(tecla <> Keys.None, {&H100}, If(duplo, {&H201, &H202, &H203, &H202}, {&H201, &H202}))
@@ -26,7 +26,7 @@ Public Class GizmoxTests
     ''' before it are handled; a step's failed assertion, or a program that ends before the last step, fails the test.
     ''' A loaded machine may handle those events later: a step that fails is tried again on the next ticks for 10 s.
     ''' </summary>
-    Private Shared Sub NoPrograma(janela As Form, ParamArray passos As Action())
+    Friend Shared Sub NoPrograma(janela As Form, ParamArray passos As Action())
         Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
         Dim falha As Exception = Nothing
         Dim i = 0
