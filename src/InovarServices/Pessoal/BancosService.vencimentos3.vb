@@ -77,9 +77,10 @@ Namespace Global.InovarServices.Pessoal
                                 "VALUES (@e, @a, @m, @r, @n, @i, @s, @d, NOW(), @u); SELECT LAST_INSERT_ID();", ps).Rows(0)(0))
         End Function
 
-        ''' <summary>Saves a line (a new one when its key is 0) under the bank of its NIB (else its IBAN); returns its key.</summary>
+        ''' <summary>Saves a line (a new one when its key is 0); a line edited by hand (Manual) goes under the bank of its NIB (else its IBAN), as a
+        ''' built line already is; returns its key.</summary>
         Public Function GravaLinhaFicheiroBanco(PK_Ficheiro As Integer, L As DTOLinhaFicheiroBanco, Manual As Boolean, NomeUtilizador As String, LogUtilizador As String) As Integer
-            IdentificaBanco(L, DaListaBancos())
+            If Manual Then IdentificaBanco(L, DaListaBancos())
             Dim cols = GetType(DTOLinhaFicheiroBanco).GetProperties().Select(Function(p) p.Name).Where(Function(n) n <> "PK_LinhaFicheiro" AndAlso Not n.EndsWith("_Atual")).ToList()
             Dim ps As New List(Of MySqlConnector.MySqlParameter) From {SQL.Parameter("pk", L.PK_LinhaFicheiro), SQL.Parameter("f", PK_Ficheiro), SQL.Parameter("u", NomeUtilizador)}
             ps.AddRange(cols.Select(Function(c) SQL.Parameter("p" & c, CallByName(L, c, CallType.Get))))
