@@ -3041,7 +3041,11 @@ Namespace Global.Gizmox.WebGUI.Forms
                 _visible = value
                 If Not value Then _tabs = TryCast(Parent, TabControl)
                 If _tabs Is Nothing Then Return
+                Dim mostrada = _tabs.SelectedTab
                 If value Then _tabs.TabPages.Insert(_tabs.Pages.TakeWhile(Function(p) p IsNot Me).Count(Function(p) _tabs.TabPages.Contains(p)), Me) Else _tabs.TabPages.Remove(Me)
+                ' Mono's strip keeps the selected number: the page on show is marked again, or, where it went, the page marked is shown.
+                If mostrada Is Nothing Then Return
+                If mostrada IsNot Me Then _tabs.SelectedTab = mostrada Else If _tabs.SelectedTab IsNot Nothing Then CType(_tabs.SelectedTab, SWF.Control).Visible = True
             End Set
         End Property
         Public Shadows Sub Show()

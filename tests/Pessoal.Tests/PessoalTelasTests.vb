@@ -872,6 +872,34 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>Issue 58: a switch from a teacher's record to a non-teaching one, which shows the Horário page, leaves the page
+    ''' the user was on marked and alone on show, and each tab chosen next shows its own page.</summary>
+    <Fact>
+    Public Sub TabsPessoal_TrocaDeFichaMantemOSeparadorMostrado()
+        Dim docente = NovaFicha("Teste Docente " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        Dim naoDocente = NovaFicha("Teste Nao Docente " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        Try
+            Dim menu = AbreFicha(docente)
+            Dim tabs = Ficha(menu).Controls.OfType(Of TabControl)().Single()
+            Dim mostrados = Function() tabs.TabPages.Cast(Of System.Windows.Forms.Control)().Where(Function(p) p.Visible).Select(Function(p) p.Text)
+            Separador(menu, "Progressão na Carreira")
+            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(naoDocente, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Assert.Contains("Horário", tabs.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text))
+            Assert.Equal("Progressão na Carreira", tabs.SelectedTab.Text)
+            Assert.Equal({"Progressão na Carreira"}, mostrados())
+            For Each titulo In {"Validador", "Transferência"}
+                Separador(menu, titulo)
+                Assert.Equal({titulo}, mostrados())
+            Next
+            Separador(menu, "Horário")
+            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(docente, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            Assert.Equal({tabs.SelectedTab.Text}, mostrados())
+            menu.FindForm().Close()
+        Finally
+            Apaga(docente, naoDocente)
+        End Try
+    End Sub
+
     ''' <summary>Issue 27: after Gravar the staff list, filled again, has as its current row the person whose record is shown: a new
     ''' record saved while another person's row was current (the list kept that row's place). Issue 42: that new non-teaching record,
     ''' made after a teacher's, is saved without the teacher's group (the hidden group box kept it). Issue 47: so is that record
