@@ -49,7 +49,7 @@ Public Class GizmoxTelasTests
             Assert.DoesNotContain("Abonos", Separadores(ficha))
             Assert.DoesNotContain("Horário", Separadores(ficha))
 
-            PessoalTelasTests.Procura(menu, CStr(New InovarServices.Pessoal.PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            PessoalTelasTests.ProcuraFicha(menu, id)
             Assert.Equal({"Identificação", "Profissional", "Fiscal", "Currículo", "Registo Biográfico", "Faltas", "Abonos"}, Separadores(ficha).Take(7))
             menu.FindForm().Close()
         Finally

@@ -194,9 +194,14 @@ Public Class PessoalTelasTests
     ''' <summary>The staff menu opened after sign-in with the record of this key found through its search box (by process number).</summary>
     Friend Shared Function AbreFicha(Id As Integer) As MenuPessoal
         Dim menu = AbreMenuPessoal()
-        Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(Id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+        ProcuraFicha(menu, Id)
         Return menu
     End Function
+
+    ''' <summary>Opens in MenuPessoal the record of this key, found through its search box (by process number).</summary>
+    Friend Shared Sub ProcuraFicha(Menu As MenuPessoal, Id As Integer)
+        Procura(Menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(Id, 2026).DTO_DadosFuncIdentificacao.NumProc))
+    End Sub
 
     ''' <summary>Types in MenuPessoal's search box and clicks its "?" button.</summary>
     Friend Shared Sub Procura(Menu As MenuPessoal, Texto As String)
@@ -883,7 +888,7 @@ Public Class PessoalTelasTests
             Dim tabs = Ficha(menu).Controls.OfType(Of TabControl)().Single()
             Dim mostrados = Function() tabs.TabPages.Cast(Of System.Windows.Forms.Control)().Where(Function(p) p.Visible).Select(Function(p) p.Text)
             Separador(menu, "Progressão na Carreira")
-            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(naoDocente, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            ProcuraFicha(menu, naoDocente)
             Assert.Contains("Horário", tabs.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text))
             Assert.Equal("Progressão na Carreira", tabs.SelectedTab.Text)
             Assert.Equal({"Progressão na Carreira"}, mostrados())
@@ -892,7 +897,7 @@ Public Class PessoalTelasTests
                 Assert.Equal({titulo}, mostrados())
             Next
             Separador(menu, "Horário")
-            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(docente, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            ProcuraFicha(menu, docente)
             Assert.Equal({tabs.SelectedTab.Text}, mostrados())
             menu.FindForm().Close()
         Finally
@@ -923,7 +928,7 @@ Public Class PessoalTelasTests
             Assert.Equal({grelha.CurrentRow.Index}, grelha.SelectedRows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) r.Index))
             Assert.Equal(0, New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncSitProfissional.FK_CodigoGrupo)
             Dim processo = CStr(New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc)
-            Procura(menu, CStr(New PessoalService().LeDadosFuncionarioIdentificacao(outra, 2026).DTO_DadosFuncIdentificacao.NumProc))
+            ProcuraFicha(menu, outra)
             Procura(menu, processo)
             Gravar(menu)
             Assert.Equal(0, New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncSitProfissional.FK_CodigoGrupo)
