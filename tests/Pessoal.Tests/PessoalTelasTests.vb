@@ -320,12 +320,11 @@ Public Class PessoalTelasTests
     Public Sub TabCurriculo_CargoFormacaoEAvaliacaoGravados()
         Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim id = NovaFicha("Teste Curriculo " & marca, "N", NIFValido())
-        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
         Try
             Dim menu = AbreMenuPessoal()
             SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PermissoesExtraUtilizador (Fk_Pessoal, Fk_Utilizador, AcessoAvaliacaoDesempenho) VALUES (-7, @u, 1)",
                   SQL.Parameter("u", UserHelper.TipoIDUtilizadorProgramaPKUtilizador))
-            Procura(menu, CStr(processo))
+            ProcuraFicha(menu, id)
             Dim curriculo = Separador(menu, "Currículo")
 
             Controlo(Of Button)(curriculo, "CmdAdicionarCargo").PerformClick()
@@ -383,10 +382,8 @@ Public Class PessoalTelasTests
     <Fact>
     Public Sub TabDadosProfissionais_HabilitacaoAcademicaGravada()
         Dim id = NovaFicha("Teste Habilitacao " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
-        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
         Try
-            Dim menu = AbreMenuPessoal()
-            Procura(menu, CStr(processo))
+            Dim menu = AbreFicha(id)
             Dim profissional = Separador(menu, "Profissional")
             Habilitacoes(profissional).Controls.OfType(Of Button)().First().PerformClick()
             Dim j = Dialogo(Of JHabilitacaoAcademica)()
@@ -788,15 +785,13 @@ Public Class PessoalTelasTests
     <Fact>
     Public Sub AtualizacaoDados_PedidoAceiteNaFicha()
         Dim id = NovaFicha("Teste Pedido " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
-        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
         Dim nada = New Date(1900, 1, 1)
         Dim s As New AtualizacaoDadosService
         s.SavePedidoAtualizacaoDados(0, id, New List(Of AtualizacaoDadosService.DtoAtualizaDadosDetail) From {
             New AtualizacaoDadosService.DtoAtualizaDadosDetail(0, "Morada", "Pessoal", "MORADA", AtualizacaoDadosService.TipodeCampoBD.String_, id,
                                                                "Rua A", False, 0, 0, nada, "Rua Nova", False, 0, 0, nada, False)}, "", Nothing, Nothing, "teste", "", False, Nothing)
         Try
-            Dim menu = AbreMenuPessoal()
-            Procura(menu, CStr(processo))
+            Dim menu = AbreFicha(id)
             Dim pedidos = Controlo(Of DataGridView)(Separador(menu, "Atualização de Dados"), "DGSubmissoes")
             Dim ver = pedidos.Columns("dgtImagemVerPedido").Index
             pedidos.CurrentCell = pedidos.Rows(0).Cells(ver)
@@ -865,11 +860,9 @@ Public Class PessoalTelasTests
     Public Sub MultiMoeda_FichaAbre()
         Dim nome = "Teste Moeda " & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim id = NovaFicha(nome, "S", NIFValido())
-        Dim processo = New PessoalService().LeDadosFuncionarioIdentificacao(id, 2026).DTO_DadosFuncIdentificacao.NumProc
         SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET MultiMoeda = 1")
         Try
-            Dim menu = AbreMenuPessoal()
-            Procura(menu, CStr(processo))
+            Dim menu = AbreFicha(id)
             Assert.Equal(nome, Controlo(Of TextBox)(Separador(menu, "Identificação"), "txtNome").Text)
         Finally
             SQL.X(SQL.BdItem.Pessoal, "UPDATE Config SET MultiMoeda = NULL")
