@@ -10,8 +10,13 @@ Public Class BasicAuthHelper
         Dim encoding = System.Text.Encoding.GetEncoding("iso-8859-1")
         Dim key = authorization.Replace("Basic ", "")
 
-        Dim roleNames = encoding.GetString(Convert.FromBase64String(key))
-        Dim lKeys = roleNames.Split(":"c)
+        Dim roleNames As String
+        Try
+            roleNames = encoding.GetString(Convert.FromBase64String(key))
+        Catch ex As System.FormatException
+            Return Nothing
+        End Try
+        Dim lKeys = roleNames.Split(New Char() {":"c}, 2)
 
         If lKeys.Length < 2 Then
             Return Nothing
