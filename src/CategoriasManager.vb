@@ -51,9 +51,8 @@ Public Class CategoriasManager
 
     Private Sub RecursiveLoadNodeExcludingChildrenOf(ByRef combo As ComboBox, leafs As IList(Of Categoria), parent As Categoria)
         For Each c In leafs
-            ' Skips parent's direct children and, because recursion stops there, their whole
-            ' subtrees. When parent.Id is 0, every root is skipped.
-            If c.IdSuperCategory = parent.Id Then Continue For
+            ' Skips parent itself and, because recursion stops there, its whole subtree.
+            If c.Id = parent.Id Then Continue For
 
             ' Value is the Id as text, unlike the first item, whose value is the label.
             combo.Items.Add(New ListItem(GetFullCatName(c), c.Id.ToString()))
@@ -118,7 +117,12 @@ Public Class CategoriasManager
     End Function
 
     Public Function IsCategoryDescendantOf(cat1 As Categoria, cat2 As Categoria) As Boolean
-        ' True whenever cat2's name occurs anywhere in cat1's path, including cat1's own name.
-        Return GetFullCatName(cat1).Contains(cat2.Designacao)
+        ' True when cat2 is a proper ancestor of cat1, following the parent links.
+        Dim cur As Categoria = cat1
+        While cur.IdSuperCategory <> 0
+            If cur.IdSuperCategory = cat2.Id Then Return True
+            cur = hashPkToCategoria(cur.IdSuperCategory)
+        End While
+        Return False
     End Function
 End Class
