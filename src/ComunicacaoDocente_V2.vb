@@ -160,7 +160,7 @@ Public Class ComunicacaoDocente_V2
                 Return
             End If
 
-            If CInt(txtNumeroDias.Text) <= 0 And txtNumeroTempos.Text = "0" Then
+            If CInt(txtNumeroDias.Text) <= 0 And (txtNumeroTempos.Text = "0" Or Trim(txtNumeroTempos.Text) = "") Then
                 Utils.MostraMessageBox("Validação de Campos", "Número de dias inválido.")
                 Return
             End If
@@ -261,11 +261,11 @@ Public Class ComunicacaoDocente_V2
                 sFaltas.SaveAnexoJustificacaoFalta_Comunicacao(_DtoAnexoJustificacao, _PKComunicacaoFalta, logIP)
             End If
 
-            ' Only the start date is sent in the email, even for multi-day absences. No email is
-            ' sent when the manager address is blank.
+            ' Every day of the absence is sent in the email. No email is sent when the manager
+            ' address is blank.
             If Trim(_EmailPessoalGestor) <> "" Then
                 sComunicacao.EnviaEmailComunicacaoFaltas(_PKPessoal _
-                                        , (From d In {dtpDataInicioFalta.Value.Date}).ToList _
+                                        , datas _
                                         , _EmailPessoalGestor, UserHelper.EscolaNomeEscolaImpressao, UserHelper.EmailSMTP, UserHelper.EmailLoginSMTP _
                                         , UserHelper.EmailPasswSMTP, UserHelper.EmailPortaSMTP, UserHelper.EmailSSL, UserHelper.EscolaEmailEscola _
                                         , logIP, UserHelper.EmailNomeAmigavel _
