@@ -298,6 +298,8 @@ Public Class CtrConfHorasExtra
         _serv.SaveConfiguracoes(UserHelper.IDDaEscola, UserHelper.AnoCivilAtivoNaSessao, l, UserHelper.LogUtilizadorIP)
         ' The set is emptied after the call, so the next save sends only rows edited from then on.
         _hashAlteradosFkPessoal.Clear()
+        dirtyWarning.SetOriginalWarningControlTemplate()
+        dirtyWarning.SetWarningsToEnableTo(False)
     End Sub
 
 
