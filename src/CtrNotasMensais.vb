@@ -344,9 +344,10 @@ Public Class CtrNotasMensais
         Dim info As DTONotasMensais = TryCast(row.Tag, DTONotasMensais)
 
         If Not info Is Nothing Then
-            ' Only the grid row is removed. _lstDados still holds the note until the next
-            ' CarregaDados, so the export still lists it.
+            ' The grid row and the loaded note are both removed, so later filters and the export
+            ' no longer list it.
             If _servNotas.DeleteNotaMensal(info.PK_NotasMensais) Then
+                _lstDados.Remove(info)
                 DGLista.Rows.Remove(row)
             Else
                 Utils.MostraMessageBox("Erro", "Erro ao eliminar registo")
