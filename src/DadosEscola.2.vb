@@ -25,6 +25,8 @@ Partial Public Class DadosEscola
 
     Public Delegate Sub AlterouDREEventHandler()
 
+    Private larguraNumeroClienteAjustada As Boolean = False
+
 #End Region
 
     ''' <summary>
@@ -126,11 +128,14 @@ Partial Public Class DadosEscola
             btEscolasClassifOrg.Visible = True
 
             'Define a nova largura do textBox2:
+            If Not larguraNumeroClienteAjustada Then
+                larguraNumeroClienteAjustada = True
             With txtNumeroCliente
                 ' Narrows the client number box to leave room for the extra button. For
                 ' example, width 300, button width 80 and left margin 3 give 217.
                 .Width = .Width - (btEscolasClassifOrg.Width + btEscolasClassifOrg.Margin.Left)
             End With
+            End If
         End If
 
         DefineAcesso()
@@ -153,11 +158,11 @@ Partial Public Class DadosEscola
         ' Reset to the sentinel whenever the municipality list is replaced. The next
         ' municipality selection then always reloads the parishes, even if its ID equals the
         ' one handled before.
-        cmbConcelho.Tag = -1000
-        cmbConcelho.DataSource = tabela.DefaultView
         cmbConcelho.DisplayMember = "Descricao"
         cmbConcelho.ValueMember = "ID"
-        cmbConcelho.SelectedItem = -1
+        cmbConcelho.DataSource = tabela.DefaultView
+        cmbConcelho.SelectedIndex = -1
+        cmbConcelho.Tag = -1000
     End Sub
 
     ''' <summary>
@@ -175,7 +180,7 @@ Partial Public Class DadosEscola
         cmbFreguesiaEscola.DataSource = tabela.DefaultView
         cmbFreguesiaEscola.DisplayMember = "Descricao"
         cmbFreguesiaEscola.ValueMember = "ID"
-        cmbFreguesiaEscola.SelectedItem = -1
+        cmbFreguesiaEscola.SelectedIndex = -1
     End Sub
 
     ''' <summary>
