@@ -36,8 +36,8 @@ Partial Public Class DadosHorario
         txtHorasCQEP.Validator = PositiveInteger()
         txtHorasPIEF.Validator = PositiveInteger()
 
-        ' For non-teaching staff the hour boxes are not written, so they keep whatever text they
-        ' already held. The schedule note below is loaded in both cases.
+        ' For non-teaching staff the hour boxes are cleared, so no text from a previous record
+        ' remains. The schedule note below is loaded in both cases.
         If(Docente) Then
             TxtApoioPre.Text = dto.ApoioPre
             TxtApoio1Ciclo.Text = dto.Apoio1Ciclo
@@ -69,6 +69,29 @@ Partial Public Class DadosHorario
             txtHorasVocacional.Text = dto._HorasVocacional
             txtHorasCQEP.Text = dto._HorasCQEP
             txtHorasPIEF.Text = dto._HorasPIEF
+        Else
+            TxtApoioPre.Text = ""
+            TxtApoio1Ciclo.Text = ""
+            TxtApoio2Ciclo.Text = ""
+            TxtApoio3Ciclo.Text = ""
+            TxtApoioEnsinoSecundario.Text = ""
+            TxtApoioTotal.Text = ""
+            TxtHorasLectivasPre.Text = ""
+            TxtHorasLectivas1Ciclo.Text = ""
+            TxtHorasLectivas2Ciclo.Text = ""
+            TxtHorasLectivas3Ciclo.Text = ""
+            TxtHorasLectivasEnsinoSecundario.Text = ""
+            TxtHorasLectivasTotal.Text = ""
+            TxtHorasNaoLectivas.Text = ""
+            txtHorarioDoCiclo.Text = ""
+            txtHorasAEC.Text = ""
+            txtHorasCoadjuvacao.Text = ""
+            txtHorasCEF.Text = ""
+            txtHorasEFA.Text = ""
+            txtHorasProfissional.Text = ""
+            txtHorasVocacional.Text = ""
+            txtHorasCQEP.Text = ""
+            txtHorasPIEF.Text = ""
         End If
 
         txtObservacoes.Text = dto._ObservacaoDoHorario
