@@ -294,7 +294,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
                 End If
 
             Catch ex As Exception
-
+                MyMsg.W(ex.Message)
             End Try
         End If
     End Sub
