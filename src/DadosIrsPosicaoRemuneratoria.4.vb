@@ -34,7 +34,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
             If _ValorDocente AndAlso _PK_Funcionario Then
 
                 If cmbQZPNovo.Visible AndAlso cmbVinculo.SelectedItem IsNot Nothing AndAlso cmbQZPNovo.SelectedItem Is Nothing Then
-                    _MsgBox.ConteudoMensagem = "Novo QZP inválido." & Chr(13) & Chr(10)
+                    _MsgBox.ConteudoMensagem += "Novo QZP inválido." & Chr(13) & Chr(10)
                     houveErro = True
                 End If
 
@@ -89,8 +89,8 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
                 ano = dgvr.Tag
                 ' Every grid row's Tag must hold a DTOEscaloesPessoal, or reading DataAlteracao
                 ' fails. A trimmed date of 8 or more characters, e.g. "1-1-2020", counts as
-                ' present.
-                If Trim(ano.DataAlteracao).Length >= 8 Then
+                ' present, unless it is the blank mask "__-__-____".
+                If Trim(ano.DataAlteracao).Length >= 8 AndAlso ano.DataAlteracao <> "__-__-____" Then
                     existeDataAlt = True
                     Exit For
                 End If
