@@ -199,14 +199,16 @@ End Sub
         Else
             Dim datAlteracaotxt As Date = UtilService.CDateMinha(Escalao.DataAlteracao)
             Dim ExistemAlteracoes As Integer = 0
+            Dim MaiorDataAlteracao As Date = datAlteracaotxt
 
             For Each r As DataGridViewRow In Me.DGTabelaRemuneratoria.Rows
                 Dim EscalaoTemp As DTOEscaloesPessoal = DirectCast(r.Tag, DTOEscaloesPessoal)
                 If Not EscalaoTemp.DataAlteracao = "" Then
                     If Dates.IsDate(EscalaoTemp.DataAlteracao) Then
-                        ' The last matching row in grid order overwrites earlier ones.
-                        If UtilService.CDateMinha(EscalaoTemp.DataAlteracao).Date >= datAlteracaotxt Then
+                        ' The latest date wins; on equal dates, the later row in grid order.
+                        If UtilService.CDateMinha(EscalaoTemp.DataAlteracao).Date >= MaiorDataAlteracao Then
                             ExistemAlteracoes = EscalaoTemp.FK_Escalao
+                            MaiorDataAlteracao = UtilService.CDateMinha(EscalaoTemp.DataAlteracao).Date
                         End If
                     End If
                 End If
