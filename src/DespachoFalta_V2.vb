@@ -141,6 +141,7 @@ Public Class DespachoFalta_V2
             _Dtocomunicacao.Despacho_Falta = "A"
         End If
         If rdbRectificar.Checked Then
+            _Dtocomunicacao.Despacho_Falta = "R"
             _Dtocomunicacao.Autorizacao_Falta = "P"
         End If
         If rdbIndeferido.Checked Then
