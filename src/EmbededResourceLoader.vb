@@ -28,7 +28,7 @@ Friend Class EmbededResourceLoader
                 Return ""
             End If
 
-            Using textReader As New StreamReader(stream, Encoding.UTF7)
+            Using textReader As New StreamReader(stream, Encoding.UTF8)
                 Return textReader.ReadToEnd()
             End Using
         End Using
