@@ -88,10 +88,14 @@ Public Class EscolherCatProfissional
         End If
 
 
+        Dim PKEscola As Integer = CInt(Me.CmbEscola.SelectedValue)
+        Dim IDCategoria As Integer = CInt(Me.CmbCategoriaProfissional.SelectedValue)
+        Dim ImpWord As Boolean = Me.chkWord.Checked
+
         Me.Dispose()
         Me.Close()
 
-        RaiseEvent PodeImprimir(CInt(Me.CmbEscola.SelectedValue), CInt(Me.CmbCategoriaProfissional.SelectedValue), NomeCategoria, Me.chkWord.Checked)
+        RaiseEvent PodeImprimir(PKEscola, IDCategoria, NomeCategoria, ImpWord)
     End Sub
 
     Public Event PodeImprimir(ByVal PKEscola As Integer, ByVal IDCategoria As Integer, ByVal NomeCategoria As String, ByVal ImpWord As Boolean)
