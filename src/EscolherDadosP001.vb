@@ -87,9 +87,9 @@ Public Class EscolherDadosP001
                 Exit Sub
             End If
 
+            RaiseEvent PodeImprimir(CmbEscola.SelectedValue, CmbEscola.GetItemText(CmbEscola.SelectedItem), DownloadContentType.PDF, ".pdf")
             Dispose()
             Close()
-            RaiseEvent PodeImprimir(CmbEscola.SelectedValue, CmbEscola.GetItemText(CmbEscola.SelectedItem), DownloadContentType.PDF, ".pdf")
 
         End If
     End Sub
@@ -104,9 +104,9 @@ Public Class EscolherDadosP001
                 Exit Sub
             End If
 
+            RaiseEvent PodeImprimir(CmbEscola.SelectedValue, CmbEscola.GetItemText(CmbEscola.SelectedItem), DownloadContentType.DOC, ".doc")
             Dispose()
             Close()
-            RaiseEvent PodeImprimir(CmbEscola.SelectedValue, CmbEscola.GetItemText(CmbEscola.SelectedItem), DownloadContentType.DOC, ".doc")
         End If
     End Sub
 
@@ -120,9 +120,9 @@ Public Class EscolherDadosP001
                 Exit Sub
             End If
 
+            RaiseEvent PodeImprimir(CmbEscola.SelectedValue, CmbEscola.GetItemText(CmbEscola.SelectedItem), DownloadContentType.XLS, ".xls")
             Dispose()
             Close()
-            RaiseEvent PodeImprimir(CmbEscola.SelectedValue, CmbEscola.GetItemText(CmbEscola.SelectedItem), DownloadContentType.XLS, ".xls")
         End If
     End Sub
 
