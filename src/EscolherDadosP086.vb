@@ -94,11 +94,11 @@ Public Class EscolherDadosP086
         ' display text.
         If CInt(CmbEscola.SelectedValue) <> 0 Then NomeEscola = CmbEscola.GetItemText(CmbEscola.SelectedItem)
 
-        MyBase.Dispose()
-        MyBase.Close()
-
         RaiseEvent PodeImprimir(CInt(CmbEscola.SelectedValue), NomeEscola, CInt(CmbCategoriaProfissional.SelectedValue), NomeCategoria, _
                              chkWord.Checked, chkAssinatura.Checked, chkExcelComFaltas.Checked, chkExcelTodos.Checked, chkPedidoFerias.Checked)
+
+        MyBase.Dispose()
+        MyBase.Close()
     End Sub
 
     ''' <summary>
