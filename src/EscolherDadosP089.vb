@@ -31,9 +31,9 @@ Public Class EscolherDadosP089
     Public Event PodeImprimir(ByVal ComNomeRubrica As Boolean, ByVal ImpFolhaEntidade As Boolean)
 
     Private Sub BtImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtImprimir.Click
-        Dispose()
-        Close()
         RaiseEvent PodeImprimir(chkComNomeRubrica.Checked, chkImpFolhasEntidade.Checked)
+        Close()
+        Dispose()
     End Sub
 
 
