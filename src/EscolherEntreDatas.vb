@@ -18,11 +18,11 @@ Public Class EscolherEntreDatas
             Return
         End If
 
-        Dispose()
-        Close()
-
         ' Time of day is dropped, so handlers receive midnight dates.
         RaiseEvent PodeImprimir(dtpDataInicio.Value.Date, dtpDataFim.Value.Date)
+
+        Dispose()
+        Close()
     End Sub
 
     Public Event PodeImprimir(ByVal DataInicio As Date, ByVal DataFim As Date)
