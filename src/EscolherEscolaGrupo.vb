@@ -97,10 +97,10 @@ Public Class EscolherEscolaGrupo
                 NomeEscola = CmbEscola.GetItemText(CmbEscola.SelectedItem)
             End If
 
-            Me.Dispose()
-            Me.Close()
-
             RaiseEvent PodeImprimir(CInt(CmbEscola.SelectedValue), NomeEscola, CInt(cmbGrupo.SelectedValue), NomeGrupo, chkWord.Checked, chkExcel.Checked, chkAssinatura.Checked, chkSoComFaltas.Checked, chkPedidoFerias.Checked)
+
+            Me.Close()
+            Me.Dispose()
         End If
     End Sub
 
