@@ -195,10 +195,10 @@ Public Class EscolherFuncionariosAno
             Exit Sub
         End If
 
-        Dispose()
-        Close()
         ' Raised only once a year is chosen and at least one employee is ticked.
         RaiseEvent PodeImprimir(L, cmbAno.SelectedValue, chkWord.Checked, chkDividirA3A4.Checked, chkRetencaoGlobal.Checked, UserHelper.AnoLetivoAtivoNaSessao, chkPorAnoLetivo.Checked)
+        Close()
+        Dispose()
 
     End Sub
 
