@@ -37,7 +37,7 @@ Public Class FeriasHelper
         ElseIf horas = 0 AndAlso minutos > 0 Then
             partes.Add(minutos & " minutos")
         ElseIf horas > 0 AndAlso minutos > 0 Then
-            partes.Add(horas & If(horas = 1, " hora", " horas") & " e meia")
+            partes.Add(horas & If(horas = 1, " hora", " horas") & If(minutos = 30, " e meia", " e " & minutos & " minutos"))
         End If
 
         ' Reached when both the day count and the remainder are zero, e.g. 0 minutes.
