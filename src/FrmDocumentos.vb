@@ -65,7 +65,7 @@ Public Class FrmDocumentos
             End If
 
             Me.Documentos.FlowPanelDocumentos.Controls.Clear()
-            Me.Documentos.SearchBy = txtSearch.Text
+            Me.Documentos.SearchBy = searchBy
 
             Me.Documentos.Visible = True
 
