@@ -84,7 +84,7 @@ Public Class GestorDocumentos
     End Sub
 
     Private Function GetUploadedFileUrl(ByVal docId As Integer) As String
-        If (FilePickerForNewDocument.DialogResult <> Gizmox.WebGUI.Forms.DialogResult.OK) Then
+        If (FilePickerForNewDocument.DialogResult <> Gizmox.WebGUI.Forms.DialogResult.OK) OrElse String.IsNullOrEmpty(txtFicheiro.Text) Then
             Return ""
         End If
         ' Example: Id 42 and file "a.pdf" give "DocumentRepository/42_a.pdf", returned as
