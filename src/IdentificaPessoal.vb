@@ -226,6 +226,7 @@ Public Class IdentificaPessoal
                 ' stored 200 wide, a 150-pixel one stays 150.
                 Dim tam As Integer = 200
                 If x.Width < tam Then tam = x.Width
+                x.Dispose()
                 Dim arrContent As Byte() = InovarMais.Core.Extensions.Images.ResizeAs(stream, Imaging.ImageFormat.Jpeg, tam, 0)
                 retValue = sImagem.GravaFotoPessoal(IDImagem, IDPessoal, arrContent, LogUtilizadorIP)
             End Using
