@@ -183,8 +183,8 @@ Public Class Inicial
             Exit Sub
         End If
 
-        ' ValidarAtivarMFA returns True on every path shown, so InicialFinishLoad always runs from
-        ' here.
+        ' ValidarAtivarMFA returns False when MFA setup is forced; InicialFinishLoad then runs only
+        ' when that setup completes.
         If ValidarAtivarMFA() Then
             InicialFinishLoad()
         End If
@@ -275,13 +275,14 @@ Public Class Inicial
             Dim pref2 As New FirstLogOn
 
             ' Skips the automatic dashboard when the user opted out or it was already shown today.
-            ' This path leaves early, so VerificarDecisaoMfaPerfis does not run.
+            ' This path leaves early, after running VerificarDecisaoMfaPerfis.
             If pref.GetNaoMostrarAoEntrar() = True Or pref2.GetLastDate = Now.Date Then
                 If UserHelper.TipoUtilizadorProgramaInovar = False And UserHelper.TipoUtilizadorProgramaAdministrador = False Then
                     _barraCabecalho.DashboardVisible = False
                 End If
 
                 MostraErrosNaActualizacao()
+                VerificarDecisaoMfaPerfis()
                 Exit Sub
             End If
             CriaDashboard(pref)
@@ -381,6 +382,7 @@ Public Class Inicial
 
         If MFA_forceEnabled Then
             ShowAtivarMfa(membershipUser)
+            Return False
         End If
 
         Return True
@@ -422,7 +424,7 @@ Public Class Inicial
             dialogMFA.ShowDialog()
 
         Catch ex As System.Exception
-            Utils.MostraMessageBox($"Erro ao abrir gestão de MFA: {ex.Message}", "Erro")
+            Utils.MostraMessageBox("Erro", $"Erro ao abrir gestão de MFA: {ex.Message}")
         End Try
     End Sub
 
@@ -565,8 +567,8 @@ Public Class Inicial
                     End If
                 Else
                     Dim newUser_Control As MenuPessoal = ShowInFront(Of MenuPessoal)(anoLectivo, AnoCivil, IsNew)
-                    AddHandler newUser_Control.PessoalSeleccionadoChanged, AddressOf HandlePessoalSelecionadoChanged
                     If IsNew Then
+                        AddHandler newUser_Control.PessoalSeleccionadoChanged, AddressOf HandlePessoalSelecionadoChanged
                         newUser_Control.PopulateForm()
 
 
@@ -574,11 +576,11 @@ Public Class Inicial
                 End If
             Case BarraMenu.MenuItem.Vencimentos
                 Dim newUser_Control As MenuVencimentos = ShowInFront(Of MenuVencimentos)(anoLectivo, AnoCivil, IsNew)
-                AddHandler newUser_Control.PessoalSeleccionadoChanged, AddressOf HandlePessoalSelecionadoChanged
-                AddHandler newUser_Control.EscondeFotoPessoal, AddressOf HandlePessoalEscondeDadosFuncionario
-                AddHandler newUser_Control.AlterouAnoMesAtivo, AddressOf ClearWindow
 
                 If IsNew Then
+                    AddHandler newUser_Control.PessoalSeleccionadoChanged, AddressOf HandlePessoalSelecionadoChanged
+                    AddHandler newUser_Control.EscondeFotoPessoal, AddressOf HandlePessoalEscondeDadosFuncionario
+                    AddHandler newUser_Control.AlterouAnoMesAtivo, AddressOf ClearWindow
                     newUser_Control.PopulateForm()
                 End If
 
@@ -595,11 +597,11 @@ Public Class Inicial
                 Dim newUser_Control As MenuDiversos = ShowInFront(Of MenuDiversos)(anoLectivo, AnoCivil, IsNew)
 
                 HandlePessoalEscondeDadosFuncionario()
-                AddHandler newUser_Control.DadosEscola1.AlterouDRE, AddressOf ClearWindow
-                AddHandler newUser_Control.PessoalSeleccionadoChanged, AddressOf HandlePessoalSelecionadoChanged
-                AddHandler newUser_Control.MenuConfiguracoes1.GravouDados, AddressOf ClearWindow
 
                 If IsNew Then
+                    AddHandler newUser_Control.DadosEscola1.AlterouDRE, AddressOf ClearWindow
+                    AddHandler newUser_Control.PessoalSeleccionadoChanged, AddressOf HandlePessoalSelecionadoChanged
+                    AddHandler newUser_Control.MenuConfiguracoes1.GravouDados, AddressOf ClearWindow
                     newUser_Control.PopulateForm()
                 End If
 
@@ -756,6 +758,7 @@ Public Class Inicial
 
     Private Sub Warning(txt As String)
         ' A notification that arrives while another is showing is dropped, not queued.
+        If lblWarning Is Nothing Then Exit Sub
         If lblWarning.Visible = False Then
             lblWarning.Text = txt
             ' 247 is half of the label's 494 width, which centres it on the form. For example,
@@ -907,7 +910,9 @@ Public Class Inicial
         End If
 
         If dash Is Nothing Then
-            CriaDashboard(New DashBoardPref)
+            Dim pref As New DashBoardPref
+            CriaDashboard(pref)
+            If dash Is Nothing OrElse (pref.GetNaoMostrarAoEntrar() = False And dash.NaoTemREgistos = False) Then Exit Sub
         End If
         dash.ShowDialog()
     End Sub
