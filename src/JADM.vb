@@ -403,23 +403,27 @@ Partial Public Class JADM
         Gravar()
 
     End Sub
+    Private Function ValorCampo(ByVal Texto As String) As Double
+        If Trim(Texto) = "" Then Return 0
+        Return CDbl(Texto)
+    End Function
     ''' <summary>
     ''' FonteFinanciamento lists the codes of the sources with a nonzero discount, in the order 111,
     ''' 123, 242, joined by "/". A source with zero discount is left out.
     ''' </summary>
     Private Sub Gravar()
         Dim FonteFinanciamento As String = ""
-        If CDbl(Me.txtDesconto111.Text) <> 0 Then
+        If ValorCampo(Me.txtDesconto111.Text) <> 0 Then
             FonteFinanciamento = InovarServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
         End If
-        If CDbl(Me.txtDesconto123.Text) <> 0 Then
+        If ValorCampo(Me.txtDesconto123.Text) <> 0 Then
             If Trim(FonteFinanciamento) = "" Then
                 FonteFinanciamento = InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
             Else
                 FonteFinanciamento += "/" & InovarServices.GLOBAL_.FFService.GetFF_123(AnoVencimento, MesVencimento, "")
             End If
         End If
-        If CDbl(Me.txtDesconto242.Text) <> 0 Then
+        If ValorCampo(Me.txtDesconto242.Text) <> 0 Then
             If Trim(FonteFinanciamento) = "" Then
                 FonteFinanciamento = InovarServices.Pessoal.UtilVencimentosService.GetFF242(AnoVencimento)
             Else
@@ -479,14 +483,14 @@ Partial Public Class JADM
         _linhaFicheiro._DataTransferencia = DataTransferencia
         _linhaFicheiro._FonteFinanciamento = FonteFinanciamento
 
-        _linhaFicheiro._Remun111Valor = CDbl(Me.txtRemuneracao111.Text)
-        _linhaFicheiro._Desconto111Valor = CDbl(Me.txtDesconto111.Text)
-        _linhaFicheiro._Remun123Valor = CDbl(Me.txtRemuneracao123.Text)
-        _linhaFicheiro._Desconto123Valor = CDbl(Me.txtDesconto123.Text)
-        _linhaFicheiro._Remun242Valor = CDbl(Me.txtRemuneracao242.Text)
-        _linhaFicheiro._Desconto242Valor = CDbl(Me.txtDesconto242.Text)
-        _linhaFicheiro._RemuneracaoFinal = CDbl(Me.txtRemuneracao.Text)
-        _linhaFicheiro._DescontoFinal = CDbl(Me.txtDesconto.Text)
+        _linhaFicheiro._Remun111Valor = ValorCampo(Me.txtRemuneracao111.Text)
+        _linhaFicheiro._Desconto111Valor = ValorCampo(Me.txtDesconto111.Text)
+        _linhaFicheiro._Remun123Valor = ValorCampo(Me.txtRemuneracao123.Text)
+        _linhaFicheiro._Desconto123Valor = ValorCampo(Me.txtDesconto123.Text)
+        _linhaFicheiro._Remun242Valor = ValorCampo(Me.txtRemuneracao242.Text)
+        _linhaFicheiro._Desconto242Valor = ValorCampo(Me.txtDesconto242.Text)
+        _linhaFicheiro._RemuneracaoFinal = ValorCampo(Me.txtRemuneracao.Text)
+        _linhaFicheiro._DescontoFinal = ValorCampo(Me.txtDesconto.Text)
         ' Marks the line as edited through this form.
         _linhaFicheiro._AlteracaoManual = True
 
