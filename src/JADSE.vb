@@ -527,6 +527,10 @@ Partial Public Class JADSE
 
     Private Sub Gravar()
         Dim FF As String = ""
+        ' An empty value box counts as 0.
+        For Each C As Control In New Control() {txtRemuneracao111, txtDesconto111, txtContribuicao111, txtRemuneracao123, txtDesconto123, txtContribuicao123, txtRemuneracao242, txtDesconto242, txtContribuicao242, txtRemuneracao, txtDesconto, txtContribuicao, txtRemuneracao111Entidade, txtRemuneracao123Entidade, txtRemuneracao242Entidade, txtRemuneracaoEntidade}
+            If Trim(C.Text) = "" Then C.Text = "0"
+        Next
         ' Lists the funding-source codes whose deduction is non-zero, joined by "/". Example:
         ' deductions on 111 and 242 only give the 111 code, then "/", then the 242 code.
         If CDbl(txtDesconto111.Text) <> 0 Then FF = InovarServices.GLOBAL_.FFService.GetFF_111(AnoVencimento, "")
