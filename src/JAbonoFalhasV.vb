@@ -14,9 +14,12 @@ Public Class JAbonoFalhasV
     Private Sub CmdGravar_Click(sender As System.Object, e As System.EventArgs) Handles CmdGravar.Click
         Me.Close()
         Me.Dispose()
-        ' Text converts implicitly to Double on raise; empty or non-numeric text throws
-        ' InvalidCastException.
-        RaiseEvent AlterouDados(txtDias.Text)
+        ' Text is parsed to Double before raising; empty or non-numeric text
+        ' raises no event.
+        Dim totalDias As Double
+        If Double.TryParse(txtDias.Text, totalDias) Then
+            RaiseEvent AlterouDados(totalDias)
+        End If
     End Sub
 
 End Class
