@@ -89,16 +89,26 @@ Public Class JAbonosGenericos
 
         ' Text that is not numeric, including empty text, leaves the stored value unchanged, so
         ' the previous amount is sent back.
-        If IsNumeric(txtValor.Text) Then
-            DTOVenc._ValorFixo = txtValor.Text
-        End If
+        If DTOVenc IsNot Nothing Then
+            If IsNumeric(txtValor.Text) Then
+                DTOVenc._ValorFixo = txtValor.Text
+            End If
 
-        If IsNumeric(txtValorR.Text) Then
-            DTOVenc._ValorFixoR = txtValorR.Text
-        End If
+            If IsNumeric(txtValorR.Text) Then
+                DTOVenc._ValorFixoR = txtValorR.Text
+            End If
 
-        ValorAbono = DTOVenc._ValorFixo
-        ValorRetroactivo = DTOVenc._ValorFixoR
+            ValorAbono = DTOVenc._ValorFixo
+            ValorRetroactivo = DTOVenc._ValorFixoR
+        Else
+            If IsNumeric(txtValor.Text) Then
+                ValorAbono = CDbl(txtValor.Text)
+            End If
+
+            If IsNumeric(txtValorR.Text) Then
+                ValorRetroactivo = CDbl(txtValorR.Text)
+            End If
+        End If
         ' Only a strictly positive retroactive amount sets the flag; 0 or a negative value counts
         ' as no retroactive.
         TemRetroactivo = ValorRetroactivo > 0
