@@ -76,15 +76,27 @@ Public Class JAddSaidaTrabalhador
         ' IsNumeric is checked first so that CInt is not given letters.
         If Trim(txtProcesso.Text) = "" OrElse Not IsNumeric(txtProcesso.Text) Then Exit Sub
 
+        Dim processo As Integer
+        Try
+            processo = CInt(txtProcesso.Text)
+        Catch ex As OverflowException
+            _idPessoal = 0
+            Me.txtNome.Text = ""
+            MostraMessageBox("Erro", "Processo inválido")
+            Exit Sub
+        End Try
+
         Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
 
-        Dim dto As DALDTOs.DTODadosFuncIdentificacao = _sPessoal.GetDadosIdentificacaoPessoal(CInt(txtProcesso.Text))
+        Dim dto As DALDTOs.DTODadosFuncIdentificacao = _sPessoal.GetDadosIdentificacaoPessoal(processo)
 
         If dto.PK_Pessoal <> 0 Then
             _idPessoal = dto.PK_Pessoal
             Me.txtNome.Text = dto.Nome
             Me.txtDataSaida.Focus()
         Else
+            _idPessoal = 0
+            Me.txtNome.Text = ""
             MostraMessageBox("Erro", "Processo inválido")
         End If
 
