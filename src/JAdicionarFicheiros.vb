@@ -279,6 +279,8 @@ Dim repo As New DocumentosPrivadosRepository()
 
             Catch ex As Exception
 
+                MostraMessageBox("Documentos", "Erro ao anexar o Documento")
+
             End Try
 
             Exit Sub
@@ -303,7 +305,7 @@ Dim repo As New DocumentosPrivadosRepository()
         'Exit if no file
         If FilePickerForNewDocument.DialogResult <> DialogResult.OK Then Return ""
 
-        Dim relativePath As String = "DocumentRepository/" & docId & "_" & txtFicheiro.Text
+        Dim relativePath As String = "DocumentRepository/" & docId & "_" & System.IO.Path.GetFileName(FilePickerForNewDocument.File.PostedFileName)
         Dim physicalPath As String = GetPhysicalWebPath(Me) & relativePath
 
         'Save the file
