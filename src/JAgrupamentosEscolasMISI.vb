@@ -71,7 +71,7 @@ Public Class JAgrupamentosEscolasMISI
         Me.cmbDistrito.ValueMember = "ID"
 
         Me.cmbDistrito.DataSource = dt.DefaultView
-        Me.cmbDistrito.SelectedItem = -1
+        Me.cmbDistrito.SelectedItem = Nothing
     End Sub
 
     Private Sub CarregaComboConcelhos(ByVal IDDistrito As Int32)
@@ -136,7 +136,7 @@ Public Class JAgrupamentosEscolasMISI
         ' Cleared first so a short or non-numeric code leaves no values from an earlier lookup.
         Me.txtNomeEscola.Text = ""
         Me.chkSedeEscola.Checked = False
-        Me.txtCodAgrp.Text = ""
+        Me.txtAgrupID.Text = ""
         Me.cmbDistrito.SelectedItem = Nothing
 
         If Trim(txtCodEscola.Text).Length <> 6 Then
