@@ -423,6 +423,8 @@ Public Class JAjustarTotaisMudaFF
         Next
 
         'Faz validações
+        ValorRemover = Math.Round(ValorRemover, 2)
+        ValorAjustar = Math.Round(ValorAjustar, 2)
         If ValorRemover <> Diferenca OrElse ValorAjustar <> Diferenca Then
             Me.Cursor = Cursors.Default
             Utils.MostraMessageBox("Validação de Dados", "Total a remover / ajustar não é igual à diferença.")
