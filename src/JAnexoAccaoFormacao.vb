@@ -78,11 +78,12 @@ Public Class JAnexoAccaoFormacao
                 Warning("Não é possivel adicionar ficheiros vazios.", "Anexos Acção Formação")
                 Exit Sub
             End If
+            Dim anexoAnterior() As Byte = _NovoAnexo
             SaveFileToDTO(0, caminhoFicheiro, filenameWhithOutPath, filenameWhithOutPath)
-            txtNovoAnexo.Text = filenameWhithOutPath
+            If Not _NovoAnexo Is anexoAnterior Then txtNovoAnexo.Text = filenameWhithOutPath
 
         Catch ex As Exception
-
+            Warning("Erro ao anexar o documento.", "Anexos Acção Formação")
         End Try
 
     End Sub
@@ -111,8 +112,9 @@ Public Class JAnexoAccaoFormacao
             fs.Close()
 
             ' Assigned only after the whole file is read, so a failed read keeps the previous
-            ' bytes.
+            ' bytes and description.
             _NovoAnexo = data
+            _DescricaoNovoAnexo = Descricao
 
         Catch ex As Exception
             Warning("Erro ao guardar o documento.", "Anexos Acção Formação")
