@@ -32,7 +32,8 @@ Public Class JAuxilioFolhasQUALATIARubrica
       Dim DGVenciomento As DTOFolhaVencDescrRubricas = CType(DGRow.Tag, DTOFolhaVencDescrRubricas)
       ' A row's identity comes only from its Tag DTO, not from the grid; the amount is taken from
       ' the Valor cell.
-      sAuxilios.SaveFolhaQUALATIAValores(DGVenciomento.PK_FolhaVencDescrRubricas, _Ano, _Mes, _FF, _Ativ, _FKRubrica, _Rubrica, CDbl(DGRow.Cells(dgtValor.Name).Value))
+      Dim ValorCelula As Object = DGRow.Cells(dgtValor.Name).Value
+      sAuxilios.SaveFolhaQUALATIAValores(DGVenciomento.PK_FolhaVencDescrRubricas, _Ano, _Mes, _FF, _Ativ, _FKRubrica, _Rubrica, If(String.IsNullOrWhiteSpace(Convert.ToString(ValorCelula)), 0.0, CDbl(ValorCelula)))
     Next
 
     dirtyWarning.SetWarningsToEnableTo(True)
@@ -94,6 +95,7 @@ Public Class JAuxilioFolhasQUALATIARubrica
   End Sub
 
   Private Sub ApagaRegisto()
+    If DGRubricasPorFolha.CurrentRow Is Nothing Then Exit Sub
     Cursor = Cursors.WaitCursor
 
     ' Acts on the current row, which must exist and carry a Tag.
