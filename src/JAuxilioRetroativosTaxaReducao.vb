@@ -162,7 +162,7 @@ Public Class JAuxilioRetroativosTaxaReducao 'Inherits from FormBase
     Private Sub DGAbonos_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGAbonos.CellDoubleClick
 
         ' Double-click selects an employee only in the general listing.
-        If _ListagemGeral = True Then
+        If _ListagemGeral = True AndAlso e.RowIndex >= 0 Then
             Dim dto As DTOPessoalAuxiliosVencimentoSet2014 = CType(DGAbonos.Rows(e.RowIndex), DataGridViewRow).Tag
 
             MyBase.Close()
