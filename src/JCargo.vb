@@ -215,9 +215,9 @@ Public Class JCargo
             Dim AnoLectivoTxt As String = CmbAnoLectivo.GetItemText(CmbAnoLectivo.SelectedItem)
             Dim AnoLectivoID As Object = CmbAnoLectivo.SelectedValue
             Dim CargoId As Object = CmbCargo.SelectedValue
-            ' The name is taken from the character after ")" in the "(code) description" label.
+            ' The name is taken from the character after ") " in the "(code) description" label.
             Dim CargoNome As String = Mid(CmbCargo.GetItemText(CmbCargo.SelectedItem), _
-                                          InStr(CmbCargo.GetItemText(CmbCargo.SelectedItem), ") ", CompareMethod.Text) + 1, _
+                                          InStr(CmbCargo.GetItemText(CmbCargo.SelectedItem), ") ", CompareMethod.Text) + 2, _
                                           Len(CmbCargo.GetItemText(CmbCargo.SelectedItem)))
             Dim DataInicio As String = txtDataInicio.Text
             Dim DataTermo As String = txtDataTermo.Text
