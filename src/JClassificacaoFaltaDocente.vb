@@ -238,7 +238,7 @@ Public Class JClassificacaoFaltaDocente
             Return
         End If
 
-        If cmbTipoFalta.SelectedItem Is Nothing Then
+        If cmbTipoFalta.SelectedItem Is Nothing OrElse CInt(cmbTipoFalta.SelectedValue) = 0 Then
             Utils.MostraMessageBox("Validação de Campos", "Não indicou a Falta.")
             Return
         End If
@@ -351,7 +351,7 @@ Public Class JClassificacaoFaltaDocente
             ' The value sent is the text after the first "»"; for example "F12  »  Desc" gives
             ' "Desc".
             Dim separar As String() = Split(cmbTipoFalta.GetItemText(cmbTipoFalta.SelectedItem), "»")
-            RaiseEvent ActualizouDados(idFaltaFuncionario, Trim(separar(1)))
+            RaiseEvent ActualizouDados(idFaltaFuncionario, If(separar.Length > 1, Trim(separar(1)), ""))
         ElseIf idComunicacaoFalta <> 0 Then
             RaiseEvent GravouDadosComunicacao()
         End If
