@@ -103,7 +103,14 @@ Public Class JColocarCodigoCGA00
     Private Sub Ok()
         ' RecalculaIRS runs in the background, then PreencheGrid rebuilds the grid from whatever
         ' _LdtoVencimentos holds afterwards.
-        StartAsyncTask(New Action(AddressOf RecalculaIRS), New Action(AddressOf PreencheGrid), 6000, "", Nothing)
+        StartAsyncTask(New Action(AddressOf RecalculaIRS), New Action(AddressOf FimRecalculaIRS), 6000, "", Nothing)
+    End Sub
+
+    Private Sub FimRecalculaIRS()
+        PreencheGrid()
+        If _ErroBarraProgresso <> "" Then
+            Utils.MostraMessageBox("Erro", "Não foi possível alterar os vencimentos assinalados.")
+        End If
     End Sub
 
     Private Sub RecalculaIRS()
