@@ -65,6 +65,11 @@ Public Class JColocarCodigoCGA25
         Inicio = False
         Cursor = Cursors.Default
 
+        If _ErroBarraProgresso <> "" Then
+            MostraMessageBox("Erro", _ErroBarraProgresso)
+            _ErroBarraProgresso = ""
+        End If
+
 
     End Sub
 
