@@ -121,14 +121,15 @@ Partial Public Class JComunicacaoDocente
         If SeDataValida = True Then
 
             '---- VALIDAÇÕES ANTES DE GRAVAR
-            If Trim(txtNumeroDias.Text) = "" Then
+            Dim NumeroDiasValidado As Integer
+            If Not Integer.TryParse(Trim(txtNumeroDias.Text), NumeroDiasValidado) Then
                 MostraMessageBox("Validação de Campos", "Número de dias inválido.")
                 Exit Sub
             End If
 
-            ' The request is rejected only when the day count is zero or less and no period is
-            ' ticked. A count that is not numeric reaches CInt here.
-            If CInt(txtNumeroDias.Text) <= 0 And (chkT1.Checked = False And chkT2.Checked = False And chkT3.Checked = False And chkT4.Checked = False And chkT5.Checked = False And chkT6.Checked = False And chkT7.Checked = False) Then
+            ' The request is rejected only when the day count is zero or less and neither a period
+            ' nor the second-absence option is ticked. A count that is not numeric was rejected above.
+            If CInt(txtNumeroDias.Text) <= 0 And (chkT1.Checked = False And chkT2.Checked = False And chkT3.Checked = False And chkT4.Checked = False And chkT5.Checked = False And chkT6.Checked = False And chkT7.Checked = False And ckbSegundaFaltaDia.Checked = False) Then
                 MostraMessageBox("Validação de Campos", "Número de Dias/Tempos inválido.")
                 Exit Sub
 
@@ -228,11 +229,11 @@ Partial Public Class JComunicacaoDocente
 
             ServicoFaltas.GravaComunicacaoFaltas(Me.PK_Pessoal, DatasDaFalta, NumeroTempos, TemposComunicacao, ckbSegundaFaltaDia.Checked, txtDescricaoMotivo.Text, 0, False, Estado, UserHelper.LogUtilizadorIP)
 
-            ' An email is sent only when a recipient list is configured. It carries only the start
-            ' date, not every date in DatasDaFalta.
+            ' An email is sent only when a recipient list is configured. It carries every date in
+            ' DatasDaFalta.
             If Trim(UserHelper.EmailsParaComunicacaoFaltas) <> "" Then
                 '--- Envio email para comunciação de falta
-                ServicoFaltas.EnviaEmailComunicacaoFaltas(Me.PK_Pessoal, {dtpDataInicioFalta.Value.Date}.ToList, UserHelper.EmailsParaComunicacaoFaltas, UserHelper.EscolaNomeEscolaImpressao, UserHelper.EmailSMTP, UserHelper.EmailLoginSMTP, UserHelper.EmailPasswSMTP, UserHelper.EmailPortaSMTP, UserHelper.EmailSSL, UserHelper.EscolaEmailEscola, UserHelper.LogUtilizadorIP, UserHelper.EmailNomeAmigavel, False, False, "", False, UserHelper.EmailResponderPara)
+                ServicoFaltas.EnviaEmailComunicacaoFaltas(Me.PK_Pessoal, DatasDaFalta, UserHelper.EmailsParaComunicacaoFaltas, UserHelper.EscolaNomeEscolaImpressao, UserHelper.EmailSMTP, UserHelper.EmailLoginSMTP, UserHelper.EmailPasswSMTP, UserHelper.EmailPortaSMTP, UserHelper.EmailSSL, UserHelper.EscolaEmailEscola, UserHelper.LogUtilizadorIP, UserHelper.EmailNomeAmigavel, False, False, "", False, UserHelper.EmailResponderPara)
             End If
 
             'Termina PROGRESSBAR
