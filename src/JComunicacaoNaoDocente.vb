@@ -201,8 +201,8 @@ Public Class JComunicacaoNaoDocente
             ServicoFaltas.GravaComunicacaoFaltas(PK_Pessoal, DiasAverificar, 0, ComunicacaoFaltasTempos, False, txtObservacoes.Text, NHoras, ckbMeioDia.Checked, TipoAprovacao, UserHelper.LogUtilizadorIP)
 
             If Trim(UserHelper.EmailsParaComunicacaoFaltas) <> "" Then
-                ' The email lists only the start date, even when several days were saved.
-                ServicoFaltas.EnviaEmailComunicacaoFaltas(PK_Pessoal, New List(Of Date) From {dtpDataInicioFalta.Value.Date}, UserHelper.EmailsParaComunicacaoFaltas, UserHelper.EscolaNomeEscolaImpressao, UserHelper.EmailSMTP, UserHelper.EmailLoginSMTP, UserHelper.EmailPasswSMTP, UserHelper.EmailPortaSMTP, UserHelper.EmailSSL, UserHelper.EscolaEmailEscola, UserHelper.LogUtilizadorIP, UserHelper.EmailNomeAmigavel, False, False, "", False, UserHelper.EmailResponderPara)
+                ' The email lists every day that was saved.
+                ServicoFaltas.EnviaEmailComunicacaoFaltas(PK_Pessoal, DiasAverificar, UserHelper.EmailsParaComunicacaoFaltas, UserHelper.EscolaNomeEscolaImpressao, UserHelper.EmailSMTP, UserHelper.EmailLoginSMTP, UserHelper.EmailPasswSMTP, UserHelper.EmailPortaSMTP, UserHelper.EmailSSL, UserHelper.EscolaEmailEscola, UserHelper.LogUtilizadorIP, UserHelper.EmailNomeAmigavel, False, False, "", False, UserHelper.EmailResponderPara)
             End If
 
             Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
