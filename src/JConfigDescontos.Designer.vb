@@ -314,7 +314,7 @@ Partial Class JConfigDescontos
         '
         Me.dgtLimite.AutoSizeMode = Gizmox.WebGUI.Forms.DataGridViewAutoSizeColumnMode.None
         DataGridViewCellStyle27.Alignment = Gizmox.WebGUI.Forms.DataGridViewContentAlignment.MiddleCenter
-        DataGridViewCellStyle27.Format = "dd-MM-aaaa"
+        DataGridViewCellStyle27.Format = "dd-MM-yyyy"
         DataGridViewCellStyle27.FormatProvider = New System.Globalization.CultureInfo("pt-PT")
         DataGridViewCellStyle27.NullValue = Nothing
         Me.dgtLimite.DefaultCellStyle = DataGridViewCellStyle27
