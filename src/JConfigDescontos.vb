@@ -397,7 +397,6 @@ Public Class JConfigDescontos
 
     Private Sub btExcel_Click(sender As Object, e As EventArgs) Handles btExcel.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim file As String = My.Computer.FileSystem.GetTempFileName()
 
         Dim DT = New DataTable
         Dim EscolaIsMultiMoeda As Boolean = UserHelper.EscolaMultiMoeda
@@ -471,9 +470,9 @@ Public Class JConfigDescontos
 
             Dim TipoDesconto = sDesc.DaDadosDesconto(desc)
 
-            ' Builds one candidate per FK_Pessoal from the first row whose discount differs from
-            ' the selected one, with key 0 so FillLista shows it as a new record.
-            For Each Linha In ListaTodos.Where(Function(x) x.FK_Desconto <> desc)
+            ' Builds one candidate per FK_Pessoal that lacks the selected discount, from that
+            ' person's first row, with key 0 so FillLista shows it as a new record.
+            For Each Linha In ListaTodos.Where(Function(x) desc <> 0 AndAlso Not ListaTodos.Any(Function(y) y.FK_Pessoal = x.FK_Pessoal AndAlso y.FK_Desconto = desc))
 
                 If Not Lista.Contains(Linha.FK_Pessoal) Then
 
@@ -506,7 +505,7 @@ Public Class JConfigDescontos
 
         If chkSemDesc.Checked Then
             Dim Lista As New List(Of Integer)
-            For Each Linha In ListaTodos.Where(Function(x) x.FK_Desconto <> desc)
+            For Each Linha In ListaTodos.Where(Function(x) Not ListaTodos.Any(Function(y) y.FK_Pessoal = x.FK_Pessoal AndAlso y.FK_Desconto = desc))
 
                 If Not Lista.Contains(Linha.FK_Pessoal) Then
 
