@@ -77,6 +77,9 @@ Public Class JConfigHorasFFRegistoBio
                     mRegisto._FF111Horas = _Horas111
                     mRegisto._FF123Horas = _Horas123
                     mRegisto._FF242Horas = _Horas242
+                    mRegisto._FF111VencBase = CalculaValorVenc(mRegisto._Indice, _Horas111, mRegisto._HorarioCompleto, mRegisto._VencimentoBase)
+                    mRegisto._FF123VencBase = CalculaValorVenc(mRegisto._Indice, _Horas123, mRegisto._HorarioCompleto, mRegisto._VencimentoBase)
+                    mRegisto._FF242VencBase = CalculaValorVenc(mRegisto._Indice, _Horas242, mRegisto._HorarioCompleto, mRegisto._VencimentoBase)
                     ListaParaGravar.Add(mRegisto)
                 End If
             End If
@@ -95,9 +98,10 @@ Public Class JConfigHorasFFRegistoBio
                 strErro += ListaErros(contaerro) & vbCrLf
             Next
             OpenPopupErrosProgressBar(strErro, "ERROS")
+        Else
+            _FezAlteracoes = False
+            BtGravar.BackColor = Color.White
         End If
-        _FezAlteracoes = False
-        BtGravar.BackColor = Color.White
     End Sub
 
     Private Sub FillLista(ByVal Lista As List(Of DALDTOsPESSOAL.DTORegistoBiograficoHorasFF))
