@@ -225,6 +225,8 @@ Public Class JConfigSubRefMultiMoeda
     Private Sub DGListaProfessores_CellEndEdit(ByVal sender As System.Object, ByVal e As Gizmox.WebGUI.Forms.DataGridViewCellEventArgs) Handles DGListaProfessores.CellEndEdit
         Dim ValorDefault As Double = 0
 
+        _FezAlteracoes = True
+
         ' The default counts as 0 when the box is empty or not numeric. A row ticked that way will
         ' be rejected on save.
         If Trim(txtValorSubRefDefault.Text) <> "" Then
@@ -275,9 +277,6 @@ Public Class JConfigSubRefMultiMoeda
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim _Ficheiro As String
-        _Ficheiro = My.Computer.FileSystem.GetTempFileName
-
         Dim DT As New DataTable
 
         DT.Columns.Add("Processo", GetType(String))
@@ -325,6 +324,7 @@ Public Class JConfigSubRefMultiMoeda
 
             ' Every shown row is set, and ticked rows lose their own amount to the default.
             Item.Cells(dgtCkRecebeMT.Name).Value = chkTodos.Checked
+            _FezAlteracoes = True
 
             If CBool(Item.Cells(dgtCkRecebeMT.Name).Value) Then
                 Item.Cells(dgtValorMT.Name).Value = ValorDefault
@@ -366,7 +366,10 @@ Public Class JConfigSubRefMultiMoeda
         For Each pItem As DataGridViewRow In DGListaProfessores.Rows
 
             ' The raw text is stored. It is parsed only on save, and only ticked rows change.
-            If CBool(pItem.Cells(dgtCkRecebeMT.Name).Value) Then pItem.Cells(dgtValorMT.Name).Value = txtValorSubRefDefault.Text
+            If CBool(pItem.Cells(dgtCkRecebeMT.Name).Value) Then
+                pItem.Cells(dgtValorMT.Name).Value = txtValorSubRefDefault.Text
+                _FezAlteracoes = True
+            End If
 
         Next
 
