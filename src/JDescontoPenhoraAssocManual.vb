@@ -116,14 +116,11 @@ Public Class JDescontoPenhoraAssocManual
 
         'verificar se a data do vencimento é igual ou superior a data de inicio de penhora (ano+mes)
         Dim ano As Integer = CInt(CmbAno.SelectedValue)
-        _dtoPenhoraManual._AnoVencimento = ano
-        _dtoPenhoraManual._AnoVencimentoTexto = CStr(ano)
 
         ' A year of -1 ("Acumulado") stores month -1 and the texts "N/A"/"Acumulado", whatever the
         ' month combo shows. A positive year with month -1 is an accumulated total for that year.
         If ano > 0 Then
             Dim mes As Integer = CInt(cmbMes.SelectedValue)
-            _dtoPenhoraManual._MesVencimento = mes
 
             If mes > 0 Then
                 'mes valido, verificar se data vencimento é inferior a data de inicio
@@ -139,12 +136,17 @@ Public Class JDescontoPenhoraAssocManual
                 End If
             End If
 
+            _dtoPenhoraManual._AnoVencimento = ano
+            _dtoPenhoraManual._AnoVencimentoTexto = CStr(ano)
+            _dtoPenhoraManual._MesVencimento = mes
+
             If mes > 0 Then
                 _dtoPenhoraManual._MesVencimentoTexto = Utils.DaNomeMes(mes, False)
             Else
                 _dtoPenhoraManual._MesVencimentoTexto = "Acumulado"
             End If
         Else
+            _dtoPenhoraManual._AnoVencimento = ano
             _dtoPenhoraManual._AnoVencimentoTexto = "N/A"
             _dtoPenhoraManual._MesVencimento = -1
             _dtoPenhoraManual._MesVencimentoTexto = "Acumulado"
