@@ -89,7 +89,7 @@ Public Class JDescontoSimples_ComIncid
         '*************************************MULTI MOEDA*********************************************************
         If UserHelper.EscolaMultiMoeda Then
             Dim vms As New InovarServices.Pessoal.VencimentoMultiMoedaService
-            If vms.CheckDescontoFuncionarioMultiM(Me._PKPessoal, Me.DTODescontoSimples.FK_Desconto) = True Then
+            If vms.CheckDescontoFuncionarioMultiM(Me._PKPessoal, Me.DTODescontoSimples.FK_Desconto) = True AndAlso IsNumeric(txtValor.Text) Then
                 ' The rate depends on the school and on the year and month passed to PopulateForm.
                 Dim dTaxaMultiMoeda As Double = vms.GetTaxaCambioMultiMoeda(UserHelper.IDDaEscola, _Ano, _Mes)
                 ' Converts the typed text, not the two-decimal value stored above, and rounds to
