@@ -81,7 +81,7 @@ Public Class JDescontoSimples_ComIncidEntid
         'muda valor desconto para multimoeda
         If UserHelper.EscolaMultiMoeda Then
             Dim _Multm As InovarServices.Pessoal.VencimentoMultiMoedaService = New InovarServices.Pessoal.VencimentoMultiMoedaService
-            If _Multm.CheckDescontoFuncionarioMultiM(_PKPessoal, DTODescontoSimples.FK_Desconto) Then
+            If IsNumeric(txtValor.Text) AndAlso _Multm.CheckDescontoFuncionarioMultiM(_PKPessoal, DTODescontoSimples.FK_Desconto) Then
                 Dim TaxaCambio As Double = _Multm.GetTaxaCambioMultiMoeda(UserHelper.IDDaEscola, _Ano, _Mes)
                 ' Converts the typed text, not the value rounded above, and stores it rounded with
                 ' 0 digits.
