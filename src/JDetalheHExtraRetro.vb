@@ -103,6 +103,9 @@ Public Class JDetalheHExtraRetro
             AddHandler txt.TextChanged, Sub() CalculaRetroativos()
             AddHandler txt.EnterKeyDown, Sub() CalculaRetroativos()
         Next
+        For Each txt As TextBoxComVirgula In New TextBoxComVirgula() {txtRetroD, txtRetroN, txtRetroDR, txtRetroNR}
+            AddHandler txt.TextChanged, Sub() AtualizaTotal()
+        Next
 
         ' Locking only makes the boxes read-only and hides the save button; the recalculation
         ' handlers stay attached.
@@ -205,27 +208,27 @@ Public Class JDetalheHExtraRetro
     ''' back through DadosAlterados.
     ''' </summary>
     Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
-        ' A box whose text is not numeric, including an empty one, leaves the matching dto field
-        ' with its previous value rather than setting it to zero.
-        If IsNumeric(txtH1LD.Text) Then _dto._Horas1DL = CDbl(txtH1LD.Text)
-        If IsNumeric(txtH1NLD.Text) Then _dto._Horas1DNL = CDbl(txtH1NLD.Text)
-        If IsNumeric(txtH2LD.Text) Then _dto._Horas2DL = CDbl(txtH2LD.Text)
-        If IsNumeric(txtH2NLD.Text) Then _dto._Horas2DNL = CDbl(txtH2NLD.Text)
+        ' An hour box whose text is not numeric, including an empty one, sets the matching dto field
+        ' to zero, as the recalculation does; a back-pay box with such text leaves its previous value.
+        _dto._Horas1DL = If(IsNumeric(txtH1LD.Text), CDbl(txtH1LD.Text), 0)
+        _dto._Horas1DNL = If(IsNumeric(txtH1NLD.Text), CDbl(txtH1NLD.Text), 0)
+        _dto._Horas2DL = If(IsNumeric(txtH2LD.Text), CDbl(txtH2LD.Text), 0)
+        _dto._Horas2DNL = If(IsNumeric(txtH2NLD.Text), CDbl(txtH2NLD.Text), 0)
 
-        If IsNumeric(txtH1LN.Text) Then _dto._Horas1NL = CDbl(txtH1LN.Text)
-        If IsNumeric(txtH1NLN.Text) Then _dto._Horas1NNL = CDbl(txtH1NLN.Text)
-        If IsNumeric(txtH2LN.Text) Then _dto._Horas2NL = CDbl(txtH2LN.Text)
-        If IsNumeric(txtH2NLN.Text) Then _dto._Horas2NNL = CDbl(txtH2NLN.Text)
+        _dto._Horas1NL = If(IsNumeric(txtH1LN.Text), CDbl(txtH1LN.Text), 0)
+        _dto._Horas1NNL = If(IsNumeric(txtH1NLN.Text), CDbl(txtH1NLN.Text), 0)
+        _dto._Horas2NL = If(IsNumeric(txtH2LN.Text), CDbl(txtH2LN.Text), 0)
+        _dto._Horas2NNL = If(IsNumeric(txtH2NLN.Text), CDbl(txtH2NLN.Text), 0)
 
-        If IsNumeric(txtH1LDR.Text) Then _dto._Horas1DLR = CDbl(txtH1LDR.Text)
-        If IsNumeric(txtH1NLDR.Text) Then _dto._Horas1DNLR = CDbl(txtH1NLDR.Text)
-        If IsNumeric(txtH2LDR.Text) Then _dto._Horas2DLR = CDbl(txtH2LDR.Text)
-        If IsNumeric(txtH2NLDR.Text) Then _dto._Horas2DNLR = CDbl(txtH2NLDR.Text)
+        _dto._Horas1DLR = If(IsNumeric(txtH1LDR.Text), CDbl(txtH1LDR.Text), 0)
+        _dto._Horas1DNLR = If(IsNumeric(txtH1NLDR.Text), CDbl(txtH1NLDR.Text), 0)
+        _dto._Horas2DLR = If(IsNumeric(txtH2LDR.Text), CDbl(txtH2LDR.Text), 0)
+        _dto._Horas2DNLR = If(IsNumeric(txtH2NLDR.Text), CDbl(txtH2NLDR.Text), 0)
 
-        If IsNumeric(txtH1LNR.Text) Then _dto._Horas1NLR = CDbl(txtH1LNR.Text)
-        If IsNumeric(txtH1NLNR.Text) Then _dto._Horas1NNLR = CDbl(txtH1NLNR.Text)
-        If IsNumeric(txtH2LNR.Text) Then _dto._Horas2NLR = CDbl(txtH2LNR.Text)
-        If IsNumeric(txtH2NLNR.Text) Then _dto._Horas2NNLR = CDbl(txtH2NLNR.Text)
+        _dto._Horas1NLR = If(IsNumeric(txtH1LNR.Text), CDbl(txtH1LNR.Text), 0)
+        _dto._Horas1NNLR = If(IsNumeric(txtH1NLNR.Text), CDbl(txtH1NLNR.Text), 0)
+        _dto._Horas2NLR = If(IsNumeric(txtH2LNR.Text), CDbl(txtH2LNR.Text), 0)
+        _dto._Horas2NNLR = If(IsNumeric(txtH2NLNR.Text), CDbl(txtH2NLNR.Text), 0)
 
         If IsNumeric(txtRetroD.Text) Then _dto._RetroativoDiurnas = CDbl(txtRetroD.Text)
         If IsNumeric(txtRetroN.Text) Then _dto._RetroativoNoturnas = CDbl(txtRetroN.Text)
