@@ -12,11 +12,12 @@ Public Class JDiasSubRef
     End Sub
 
     Private Sub CmdGravar_Click(sender As System.Object, e As System.EventArgs) Handles CmdGravar.Click
+        ' Text is converted to Double before closing; empty or non-numeric text keeps the form open.
+        Dim totalDias As Double
+        If Not Double.TryParse(txtDias.Text, totalDias) Then Return
         Me.Close()
         Me.Dispose()
-        ' Text converts implicitly to Double on raise; empty or non-numeric text throws
-        ' InvalidCastException.
-        RaiseEvent AlterouDados(txtDias.Text)
+        RaiseEvent AlterouDados(totalDias)
     End Sub
 
 End Class
