@@ -102,6 +102,7 @@ Partial Public Class JEditarCargoEscola
 
             If ListaProfsExistemCargo.Count > 0 Then
                 Utils.OpenPopupErrosProgressBar("Não é possivel alterar a descrição do cargo porque existem docentes com o mesmo:" & vbNewLine & vbNewLine & String.Join(vbNewLine, ListaProfsExistemCargo), "DOCENTES COM O CARGO ASSOCIADO")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
 
@@ -110,13 +111,16 @@ Partial Public Class JEditarCargoEscola
         Dim CodigoAExportar As String = "0"
         Dim DescricaoCargo As String = "Não exportar"
 
-        ' With no selection, the code "0" and "Não exportar" are saved, the same values as the
-        ' list's first row.
+        ' With no selection, a non-manual position keeps its stored code and description; otherwise
+        ' the code "0" and "Não exportar" are saved, the same values as the list's first row.
         If Not Me.CmbCargo.SelectedItem Is Nothing Then
             CodigoAExportar = Me.CmbCargo.SelectedValue
             ' Strips the "(code) " prefix added when the list was filled, so only the plain
             ' description is stored; for example "(12) Director" becomes "Director".
             DescricaoCargo = Replace(CmbCargo.GetItemText(Me.CmbCargo.SelectedItem), "(" & CodigoAExportar & ") ", "")
+        ElseIf _DtoCargo._RegistoManual = False Then
+            CodigoAExportar = _DtoCargo.CodCargo
+            DescricaoCargo = _DtoCargo.CargoSituacao
         End If
 
         _DtoCargo._DescricaoEscola = txtDescricao.Text
