@@ -106,9 +106,8 @@ Public Class JEditarConfHorasExtras
         Me._info.Fk_Pessoal = dadosPessoal.PK_Pessoal
         Me._info.Processo = CInt(Me.txtProcesso.Text)
         Me._info.Mes = CInt(Me.cmbMes.SelectedValue)
-        ' The saved name is whatever the box shows. That is filled on opening or by pressing Enter
-        ' in the process box, not by this click.
-        Me._info.Nome = Me.txtNome.Text
+        ' The saved name is the one looked up for the number in the process box on this click.
+        Me._info.Nome = dadosPessoal.Nome
 
         ' A box that is left blank or is not numeric keeps the value loaded into _info and is not
         ' saved as zero.
