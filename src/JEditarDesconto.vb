@@ -167,12 +167,14 @@ Public Class JEditarDesconto
         End If
 
 
-        ' Resolves the postal code again from all three fields. If nothing matches, the ID from
-        ' loading or the last lookup is kept.
+        ' Resolves the postal code again from all three fields. If nothing matches, no postal
+        ' code is saved.
         Dim Result As List(Of String) = ServicoUtil.ValidaCodigoPostal(Me.TxtCP4.Text, Me.TxtCP3.Text, Me.TxtCPLocalidade.Text)
 
         If Result.Count > 0 Then
             IDCodigoPostal = Result(0)
+        Else
+            IDCodigoPostal = 0
         End If
 
         Me.Cursor = Cursors.WaitCursor
