@@ -140,6 +140,7 @@ Public Class JEditarFaltaVencimento
         ' Other users keep the loaded dias-úteis value.
         If UserHelper.TipoUtilizadorProgramaInovar_Base AndAlso chkDiasUteis.Visible Then
             _Detalhe._FaltaDiasUteis = chkDiasUteis.Checked
+            GravaFaltasDiasUteis = True
         End If
 
         ServicoFalta.GravaFaltaDescontaVencimento(_Detalhe, UserHelper.LogUtilizadorIP, GravaFaltasDiasUteis)
