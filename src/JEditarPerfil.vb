@@ -310,6 +310,7 @@ Public Class JEditarPerfil
 
             If cUser.UserName <> Trim(Me.txtLogin.Text) Then
                 [ME].ChangeLogin(cUser.UserName, NewLogin)
+                cUser = Membership.GetUser(NewLogin)
             End If
 
             If txtNome.Visible Then
@@ -370,7 +371,7 @@ Public Class JEditarPerfil
 
         ' A case-insensitive name change raises MudouNomeUtilizador instead of GravouDados.
         ' Exactly one of the two is raised.
-        If UCase(Me.Nome_Utilizador) <> UCase(Me.txtNome.Text) Then
+        If Me.txtNome.Visible AndAlso UCase(Me.Nome_Utilizador) <> UCase(Me.txtNome.Text) Then
             RaiseEvent MudouNomeUtilizador()
         Else
             RaiseEvent GravouDados()
@@ -465,7 +466,7 @@ Public Class JEditarPerfil
             mfaGui.ShowDialog()
 
         Catch ex As Exception
-            Utils.MostraMessageBox($"Erro ao abrir gestão de MFA: {ex.Message}", "Erro")
+            Utils.MostraMessageBox("Erro", $"Erro ao abrir gestão de MFA: {ex.Message}")
 
         End Try
     End Sub
