@@ -90,6 +90,9 @@ Public Class JEditarTabelaSubFamiliar
             Mais12Meses = CDbl(txtMais12Meses.Text)
         End If
 
+        If _Detalhe Is Nothing Then
+            _Detalhe = New DTOTabelaSubsidioFamiliar
+        End If
         _Detalhe.Limite_Inferior = LimiteInferior
         _Detalhe.Limite_Superior = LimiteSuperior
 
