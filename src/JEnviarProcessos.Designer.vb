@@ -107,7 +107,7 @@ Partial Class JEnviarProcessos
         Me.txtPesquisarProcesso.BorderStyle = Gizmox.WebGUI.Forms.BorderStyle.FixedSingle
         Me.txtPesquisarProcesso.ForeColor = System.Drawing.Color.DimGray
         Me.txtPesquisarProcesso.Location = New System.Drawing.Point(6, 7)
-        Me.txtPesquisarProcesso.MaxLength = 7
+        Me.txtPesquisarProcesso.MaxLength = 32767
         Me.txtPesquisarProcesso.Name = "txtPesquisarProcesso"
         Me.txtPesquisarProcesso.Size = New System.Drawing.Size(195, 20)
         Me.txtPesquisarProcesso.TabIndex = 1
