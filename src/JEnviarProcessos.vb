@@ -229,7 +229,7 @@ Public Class JEnviarProcessos
         _ListaPessoalEnviar.Clear()
         _LResultEnvio.Clear()
         ' The temporary folder lives under the web physical path and is created on first use.
-        _CaminhoFicheiroTMP = Utils.GetPhysicalWebPath(Me) & "FICHEIROS_MISI"
+        _CaminhoFicheiroTMP = Utils.GetPhysicalWebPath(Me) & "FICHEIROS_MISI\" & Guid.NewGuid().ToString("N")
 
         If Not My.Computer.FileSystem.DirectoryExists(_CaminhoFicheiroTMP) Then
             My.Computer.FileSystem.CreateDirectory(_CaminhoFicheiroTMP)
@@ -326,6 +326,12 @@ Public Class JEnviarProcessos
             End Try
 
         Next
+
+        ' This send's own folder is removed once every archive is read.
+        Try
+            Directory.Delete(_CaminhoFicheiroTMP, True)
+        Catch ex As Exception
+        End Try
 
         ' The list is assigned once at the end, so Exportou sees the complete result.
         _LResultEnvio = LResultsTemp
