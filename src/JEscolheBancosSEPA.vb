@@ -39,6 +39,7 @@ Public Class JEscolheBancosSEPA
 
         ' With nothing ticked, the form stays open.
         If lista.Count = 0 Then
+            Cursor = Cursors.Default
             MyMsg.W("Não indicou nenhum banco.")
             Exit Sub
         End If
