@@ -171,9 +171,9 @@ Public Class JEscolherDadosP010
 
         Dim _FKFalta As Integer = 0
         If cmbFalta.SelectedItem IsNot Nothing Then _FKFalta = cmbFalta.SelectedValue
-        Dispose()
-        Close()
         RaiseEvent PodeImprimir(_lista, dtpDataInicio.Value.Date, dtpDataFim.Value.Date, _FKFalta, chkSemFaltas.Checked, chkPorDescontarVencimento.Checked, chkNumeroMunicipio.Checked)
+        Close()
+        Dispose()
     End Sub
     Private Sub chkTodos_CheckedChanged(sender As Object, e As EventArgs) Handles chkTodos.CheckedChanged
         If Inicio Then Exit Sub
