@@ -36,7 +36,7 @@ Public Class JEscolherEscola
         Me.CmbDistrito.DataSource = Tabela.DefaultView
         Me.CmbDistrito.DisplayMember = "Descricao"
         Me.CmbDistrito.ValueMember = "ID"
-        Me.CmbDistrito.SelectedItem = -1
+        Me.CmbDistrito.SelectedIndex = -1
 
     End Sub
 
@@ -64,7 +64,7 @@ Public Class JEscolherEscola
         Me.cmbConcelho.DataSource = Tabela.DefaultView
         Me.cmbConcelho.DisplayMember = "Descricao"
         Me.cmbConcelho.ValueMember = "ID"
-        Me.cmbConcelho.SelectedItem = -1
+        Me.cmbConcelho.SelectedIndex = -1
         Inicio = False
 
     End Sub
