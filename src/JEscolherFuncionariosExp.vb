@@ -138,7 +138,7 @@ Public Class JEscolherFuncionariosExp
         If _AbrirParaExportacao Then
             ' Dictionary.Add throws if two ticked rows share a PK_Pessoal.
             _ListaPKs.Clear()
-            Me._CaminhoFicheiroTMP = Utils.GetPhysicalWebPath(Me) & "FICHEIROS_MISI"
+            Me._CaminhoFicheiroTMP = Utils.GetPhysicalWebPath(Me) & "FICHEIROS_MISI\" & System.Guid.NewGuid().ToString("N")
             If Not My.Computer.FileSystem.DirectoryExists(_CaminhoFicheiroTMP) Then
                 My.Computer.FileSystem.CreateDirectory(_CaminhoFicheiroTMP)
             End If
@@ -205,6 +205,7 @@ Public Class JEscolherFuncionariosExp
                 Me.SendFile(Me._CaminhoFicheiroTMP & "\ExpInov.zip", "ExpInov.zip", DownloadContentType._Application)
                 Try
                     System.IO.File.Delete(Me._CaminhoFicheiroTMP & "\ExpInov.zip")
+                    System.IO.Directory.Delete(Me._CaminhoFicheiroTMP)
                 Catch ex As Exception
                 End Try
             Else
