@@ -272,7 +272,7 @@ Public Class JExportaSige3
 
         If IsNumeric(Me.TxtNumeroProcesso.Text) Then
             'se procura for numerica procura por numero de processo, NIF ou numero de doc. de identificação (BI, Passaporte)
-            Dim Prc = CInt(Me.TxtNumeroProcesso.Text)
+            Dim Prc = CLng(Me.TxtNumeroProcesso.Text)
             For Each r As DataGridViewRow In Me.DGListaProfessores.Rows
                 Dim Prof As DTOListaPessoal = DirectCast(r.Tag, DTOListaPessoal)
                 ' A match on process number or NIF selects the first such row and ends the search
