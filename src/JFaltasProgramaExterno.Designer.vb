@@ -372,6 +372,7 @@ Partial Class JFaltasProgramaExterno
         Me.dgtDataFalta.DefaultCellStyle = DataGridViewCellStyle8
         Me.dgtDataFalta.HeaderText = "Data"
         Me.dgtDataFalta.Name = "dgtDataFalta"
+        Me.dgtDataFalta.ReadOnly = True
         Me.dgtDataFalta.Width = 70
         '
         'dgtDiaDaSemana
