@@ -115,7 +115,7 @@ Public Class JFicheiroDGT
     If UserHelper.EscolaPortuguesaAngola Then
       ' For schools flagged EscolaPortuguesaAngola, this routes to the SEPA handler instead of
       ' writing the DGT file. PopulateForm hides btSepa for them.
-      btSepa.PerformClick()
+      btSepa_Click(btSepa, System.EventArgs.Empty)
 
     Else
 
@@ -194,7 +194,7 @@ Public Class JFicheiroDGT
       lAcesso = LPerfis_Krg.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
       ' Only the create permission decides whether BtGravar shows. Program users skip this check
       ' and always keep it. Other users need a profile entry matching Grupo and NomeDescritivo.
-      BtGravar.Visible = lAcesso.PCriar
+      BtGravar.Visible = lAcesso IsNot Nothing AndAlso lAcesso.PCriar
     End If
 
   End Sub
