@@ -192,7 +192,7 @@ Public Class JFolhaVencimentosGuia
         ' ====================================================================================
         ' 1. Folha de Vencimentos
         ' ====================================================================================
-        If _folhaVencimentosDescr IsNot Nothing Then
+        If _folhaVencimentosDescr IsNot Nothing AndAlso _folhaVencimentosDescr.FolhaVencDescr_Rubricas IsNot Nothing AndAlso _folhaVencimentosDescr.FolhaVencDescr_Rubricas.Any() Then
             ' Row 0 is always the payroll row and row 1 the deduction slip row, in the order
             ' FillDG adds them. The combo key must hold at least three '#'-separated parts: the
             ' rubrica id, then the activity and its code.
@@ -261,7 +261,7 @@ Public Class JFolhaVencimentosGuia
         ' ====================================================================================
         ' 2. Guia
         ' ====================================================================================
-        If _guia IsNot Nothing Then
+        If _guia IsNot Nothing AndAlso DG.Rows.Count > 1 Then
             Dim fk_FF = GetFF()
             Dim fk_Escola = UserHelper.IDDaEscola
             ' Only the key "D" goes to the D column; any other choice goes to ND. FillDG
