@@ -563,6 +563,7 @@ Public Class JHabilitacaoAcademica
 
 
         Catch ex As Exception
+            Warning("Erro ao guardar o documento.")
         End Try
     End Sub
 
@@ -624,6 +625,7 @@ Public Class JHabilitacaoAcademica
         Catch ex As Exception
             Warning("Erro ao guardar o documento.")
         Finally
+            If fs IsNot Nothing Then fs.Close()
             fs = Nothing
             fileinfo = Nothing
             data = Nothing
