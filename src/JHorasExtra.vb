@@ -79,9 +79,9 @@ Public Class JHorasExtra
     End Sub
     Private Sub DGCGA_CellClick(sender As System.Object, e As Gizmox.WebGUI.Forms.DataGridViewCellEventArgs) Handles DGDias.CellClick
         If e.RowIndex = -1 Then Exit Sub
-        NovoRegisto = False
         If Not DGDias.CurrentRow Is Nothing Then
             If DGDias.Columns(e.ColumnIndex).Name = dgtApagar.Name Then
+                NovoRegisto = False
                 PADados.Visible = False
                 Dim dialogo As New MyYesOrNoMessageBox
                 dialogo.TituloMensagem = "Apagar"
