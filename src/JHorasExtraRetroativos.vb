@@ -327,6 +327,7 @@ Public Class JHorasExtraRetroativos
 
         cmbAno.Tag = CInt(cmbAno.SelectedValue)
         DGMeses.Clear()
+        _Ldto = New List(Of DTOHExtraRetroativoMes)
         ' Inicio stays True while the month combo is cleared and refilled, so the month handler
         ' ignores those changes. The grid is cleared until a month is chosen.
         Inicio = True
