@@ -112,18 +112,18 @@ Public Class JIGEFEPessoalExportar
         Dim ListaResultados As New List(Of InovarServices.DALDTOs.DTOProcuraPessoal)
         If IsNumeric(TxtNumeroProcesso.Text) Then
             'Procura por número de processo
-            Dim eProcesso As Integer = TxtNumeroProcesso.Text
+            Dim eProcesso As String = Trim(TxtNumeroProcesso.Text)
             For Each Row As Gizmox.WebGUI.Forms.DataGridViewRow In DGListaProfessores.Rows
                 Dim eLinha As InovarServices.DALDTOs.DTOListaPessoal = Row.Tag
                 ' An exact process number or NIF match selects that row at once and skips the
                 ' results list.
-                If (eLinha.NumProcesso = eProcesso) OrElse (eLinha.NIF_Funcionario = CStr(eProcesso)) Then
+                If (eLinha.NumProcesso = CDbl(eProcesso)) OrElse (eLinha.NIF_Funcionario = eProcesso) Then
                     'Só deve existir um elemento com esse numero de processo
                     Result = True
                     DGListaProfessores.MoveRowAndSelect(Row.Index, 0)
                     Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
                     Exit Sub
-                ElseIf eLinha.Campo_Extra.Contains(CStr(eProcesso)) Then
+                ElseIf eLinha.Campo_Extra.Contains(eProcesso) Then
                     Result = True
                     ListaResultados.Add(New InovarServices.DALDTOs.DTOProcuraPessoal(eLinha.PK_Pessoal,
                                                                                      eLinha.NumProcesso,
