@@ -29,7 +29,8 @@ Public Class JIGEFEValidPessoalDetails
                 For Each _Docente As DTOIGEFEValidacaoPessoa In _linha._Docentes
                     Dim strRecup As String = ""
                     For Each _Recuperacao As DTOIGEFEValidacaoPessoaRecup In _Docente._Recuperacao
-                        strRecup = "Ano: " & _Recuperacao._Ano & " - " & _Recuperacao._DescricaoCodEstado
+                        If strRecup <> "" AndAlso Not strRecup.EndsWith(vbCrLf) Then strRecup &= vbCrLf
+                        strRecup = strRecup & "Ano: " & _Recuperacao._Ano & " - " & _Recuperacao._DescricaoCodEstado
                         For Each _Motivo As DTOIGEFEValidacaoPessoaMotivo In _Recuperacao._Motivos
                             strRecup = strRecup & vbCrLf & "Motivo: " & _Motivo._Motivo & vbCrLf & "Valor Sugerido: " & _Motivo._ValorSugerido & vbCrLf & "Obs: " & _Motivo._ObservacaoMotivo & vbCrLf & "---------------------------------" & vbCrLf
                         Next
