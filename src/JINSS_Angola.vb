@@ -174,8 +174,8 @@ Public Class JINSS_Angola
         _linhaFicheiro._NumeroINSS = txtINSS.Text
         _linhaFicheiro._CategoriaProfissional = txtCategoria.Text
         _linhaFicheiro._ValorRemuneracao = Remuneracao
-        _linhaFicheiro._ValorComissaoBonus = Desconto
-        _linhaFicheiro._ValorSubFerias = Entidade
+        _linhaFicheiro._ValorDescontoFuncionario = Desconto
+        _linhaFicheiro._ValorDescontoEntidade = Entidade
 
 
         Dim PK As Integer = sINSS.GravaLinhaFicheiroINSS(_pkFicheiroINSS, _linhaFicheiro, True, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)), UserHelper.LogUtilizadorIP)
@@ -213,7 +213,7 @@ Public Class JINSS_Angola
             ' Program-type users skip this; others see the save button only with create or edit
             ' rights on the menu entry named by Grupo and NomeDescritivo.
             Dim perm As InovarServices.DALDTOs.configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
-            BtGravar.Visible = (perm.PCriar OrElse perm.PEditar)
+            BtGravar.Visible = (perm IsNot Nothing AndAlso (perm.PCriar OrElse perm.PEditar))
         End If
     End Sub
 
