@@ -192,6 +192,17 @@ Public Class JIndemnizacaoPorCessacaoFuncoes
     ''' </summary>
     Private Sub CmdGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdGravar.Click
 
+        ' This check runs before the record is updated. When it fails, the record keeps its
+        ' previous figures and the form stays open.
+        Dim dblRescisaoTotalIRS As Double = Me.DTOVencCessacao.Rescisao_TotalIRS
+        Dim dblRescisaoTotal As Double = Me.DTOVencCessacao.Rescisao_Total
+        If IsNumeric(txtRescisaoTotalIRS.Text) Then dblRescisaoTotalIRS = txtRescisaoTotalIRS.Text
+        If IsNumeric(txtRescisaoTotal.Text) Then dblRescisaoTotal = txtRescisaoTotal.Text
+        If dblRescisaoTotalIRS <> 0 And dblRescisaoTotal = 0 Then
+            Utils.MostraMessageBox("Validação", "Valor da Rescisão Inválido, não pode ser zero")
+            Exit Sub
+        End If
+
         If IsNumeric(txtNumDiasFerias.Text) Then
             Me.DTOVencCessacao.Num_DiasFerias = txtNumDiasFerias.Text
         End If
@@ -255,13 +266,6 @@ Public Class JIndemnizacaoPorCessacaoFuncoes
         End If
         If IsNumeric(txtRescisaoTotalIRS.Text) Then
             Me.DTOVencCessacao.Rescisao_TotalIRS = txtRescisaoTotalIRS.Text
-        End If
-
-        ' This check runs after the record has been updated. When it fails, the caller's record
-        ' already holds the new figures and the form stays open.
-        If Me.DTOVencCessacao.Rescisao_TotalIRS <> 0 And Me.DTOVencCessacao.Rescisao_Total = 0 Then
-            Utils.MostraMessageBox("Validação", "Valor da Rescisão Inválido, não pode ser zero")
-            Exit Sub
         End If
 
         ' Handlers of AlterouDados run after the form is closed and disposed, so they can only
@@ -377,7 +381,7 @@ Public Class JIndemnizacaoPorCessacaoFuncoes
         If Not UsarFormulaApos2013 Then
             intMesesContrato = Math.Floor(intNumDiasContrato / 30)
 
-            If intNumDiasContrato > 30 Then
+            If intNumDiasContrato >= 30 Then
                 intDiasContrato = intNumDiasContrato Mod 30
             Else
                 intDiasContrato = intNumDiasContrato
