@@ -135,7 +135,7 @@ Public Class JLigacaoDocenteProfessor
 
         '2. Preenche funcionários
         _TLigacao = sPessoal.GetLigacaoInovarPessoalInovarAlunos_Docentes()
-        PreencheFuncionarios(_TLigacao.Item1, True)
+        PreencheFuncionarios(_TLigacao.Item1, CStr(btSoSincronizados.Tag) <> "T")
 
         Me.Cursor = Cursors.Default
 
