@@ -65,6 +65,7 @@ Public Class JNumMunicipio
         ' Nothing is saved unless Yes is clicked; Grava reads txtNumero.Text again at that point.
         AddHandler Msg.BotaoSimClicked, AddressOf Grava
 
+        Cursor = Cursors.Default
         Msg.ShowDialog()
 
     End Sub
