@@ -137,7 +137,7 @@ Public Class JParentalidade
 
     Private Sub PreencheGridMeses()
         DGValorPorMes.Clear()
-        DTOParentMesesInicial.Clear()
+        If Inicio Then DTOParentMesesInicial.Clear()
 
         For Each DTO As InovarServices.DALDTOs.DTOParentalidadeMeses In DTOVencParent.Parentalidade_Meses
             DGValorPorMes.Rows.Add(DTO.Nome_Mes, DTO.Valor_Mes)
@@ -145,7 +145,7 @@ Public Class JParentalidade
 
             ' Stores a separate copy, so later edits to the row's tagged DTO do not reach the
             ' restore list.
-            DTOParentMesesInicial.Add(New InovarServices.DALDTOs.DTOParentalidadeMeses(DTO.PK_ParentalidadeMes, DTO.FK_VencimentoParentalidade, DTO.Numero_Mes, DTO.Nome_Mes, DTO.FK_VencimentoMes, DTO.Valor_Mes))
+            If Inicio Then DTOParentMesesInicial.Add(New InovarServices.DALDTOs.DTOParentalidadeMeses(DTO.PK_ParentalidadeMes, DTO.FK_VencimentoParentalidade, DTO.Numero_Mes, DTO.Nome_Mes, DTO.FK_VencimentoMes, DTO.Valor_Mes))
         Next
     End Sub
 
@@ -451,7 +451,7 @@ Public Class JParentalidade
     ''' the copies taken when the grids were filled, so those edits are dropped.
     ''' </summary>
     Private Sub JParentalidade_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        If Not _GravouDados Then
+        If Not _GravouDados AndAlso Not DTOVencParent Is Nothing Then
             DTOVencParent.Parentalidade_Dias = DTOParentDiasInicial
             DTOVencParent.Parentalidade_Meses = DTOParentMesesInicial
         End If
