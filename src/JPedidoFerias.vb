@@ -76,8 +76,8 @@ Public Class JPedidoFerias
             dgtCmbTipoFalta.Width = 195
         End If
 
-        ' Uses the civil year for teachers as well as for other staff.
-        Me._ListaPedidosRecusados = New AutorizarAprovarValidarService().GetListaPedidosFeriasRecusados(Me._AnoCivil, Me._FKPessoal)
+        ' Uses the school year for teachers and the civil year for other staff.
+        Me._ListaPedidosRecusados = New AutorizarAprovarValidarService().GetListaPedidosFeriasRecusados(If(Me._Docente, Me._AnoLetivo, Me._AnoCivil), Me._FKPessoal, Me._Docente)
         btPedidosRejeitados.Visible = Me._ListaPedidosRecusados.Count > 0
 
         dirtyWarning.SetWarningsToEnableTo(True)

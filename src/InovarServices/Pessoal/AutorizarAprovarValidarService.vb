@@ -40,11 +40,11 @@ Namespace Global.InovarServices.Pessoal
             Return lista
         End Function
 
-        ''' <summary>The person's holiday request days in the calendar year that were refused.</summary>
-        Public Function GetListaPedidosFeriasRecusados(AnoCivil As Integer, PKPessoal As Integer) As List(Of DtoPedidoFeriasRecusado)
+        ''' <summary>The person's holiday request days in the calendar year (for a teacher, the school year from September) that were refused.</summary>
+        Public Function GetListaPedidosFeriasRecusados(AnoCivil As Integer, PKPessoal As Integer, Optional Docente As Boolean = False) As List(Of DtoPedidoFeriasRecusado)
             Return SQL.Q(SQL.BdItem.Pessoal, "SELECT c.PK_ComunicacaoFalta, c.DiaFalta, f.Letra, f.Descr, c.ObservacoesAutorizacao FROM ComunicacaoFalta c JOIN Faltas f ON f.Pk_Falta = c.Fk_Falta " &
-                         "WHERE c.Fk_Funcionario = @p AND YEAR(c.DiaFalta) = @a AND c.Autorizacao = 'N' AND FIND_IN_SET(f.Letra, @l) > 0 ORDER BY c.DiaFalta",
-                         SQL.Parameter("@p", PKPessoal), SQL.Parameter("@a", AnoCivil), SQL.Parameter("@l", String.Join(",", TiposFerias))).Rows.Cast(Of DataRow).Select(
+                         "WHERE c.Fk_Funcionario = @p AND YEAR(IF(@d = 1, DATE_SUB(c.DiaFalta, INTERVAL 8 MONTH), c.DiaFalta)) = @a AND c.Autorizacao = 'N' AND FIND_IN_SET(f.Letra, @l) > 0 ORDER BY c.DiaFalta",
+                         SQL.Parameter("@p", PKPessoal), SQL.Parameter("@a", AnoCivil), SQL.Parameter("@d", Docente), SQL.Parameter("@l", String.Join(",", TiposFerias))).Rows.Cast(Of DataRow).Select(
                 Function(r) New DtoPedidoFeriasRecusado With {._PKComunicacaoFalta = CInt(r(0)), ._DiaFalta = CDate(r(1)), ._TipoFalta = FaltasService.Txt(r, "Letra") & " - " & FaltasService.Txt(r, "Descr"),
                                                               ._Observacoes = FaltasService.Txt(r, "ObservacoesAutorizacao")}).ToList
         End Function
