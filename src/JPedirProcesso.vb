@@ -228,7 +228,7 @@ Public Class JPedirProcesso
 
         Dim result As New Generic.List(Of String)
 
-        If PBar IsNot Nothing Then PBar.SetMinMaxProgressBar(1, 1)
+        If PBar IsNot Nothing Then PBar.SetMinMaxProgressBar(1, 3)
         If PBar IsNot Nothing Then PBar.ReportProgress(2, "", "A abrir ligação")
 
         If PBar IsNot Nothing Then PBar.ReportProgress(3, "", "A enviar pedido " & _PedirProcesso.NIF)
