@@ -17,6 +17,7 @@ Public Class JPesquisarEscola : Inherits FormBase
     Private _ErroBarraProgresso As String = ""
     Dim PBar As TaskBarEx.FrmProgressBar
     Private Sub AbreProgress()
+        _ErroBarraProgresso = ""
         PBar = New TaskBarEx.FrmProgressBar("Pesquisa_Escolas" & UserHelper.LogUtilizadorIP, True)
         PBar.SetTitle("Persquisa de Escolas")
         'Chama metodo final
