@@ -144,10 +144,10 @@ Public Class JPlanoAplicacaoVerbasRubrica
 
     Private Sub DefineAcesso()
         If UserHelper.TipoUtilizadorProgramaInovar = False Then
-            ' Find returns Nothing when no entry matches, and reading PEditar then throws.
+            ' Find returns Nothing when no entry matches, and the save button is then hidden.
             Dim Acesso As DALDTOs.configuracaodeAcesso = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
 
-            Me.BtGravar.Visible = (Acesso.PEditar OrElse Acesso.PEditar)
+            Me.BtGravar.Visible = (Acesso IsNot Nothing AndAlso (Acesso.PEditar OrElse Acesso.PEditar))
         End If
     End Sub
 
