@@ -190,6 +190,7 @@ Partial Class JPrimaveraAngola
         '
         Me.dgtDescMT.AutoSizeMode = Gizmox.WebGUI.Forms.DataGridViewAutoSizeColumnMode.None
         DataGridViewCellStyle9.Alignment = Gizmox.WebGUI.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle9.Format = "N2"
         DataGridViewCellStyle9.FormatProvider = New System.Globalization.CultureInfo("pt-PT")
         Me.dgtDescMT.DefaultCellStyle = DataGridViewCellStyle9
         Me.dgtDescMT.HeaderText = "Desccontos"
