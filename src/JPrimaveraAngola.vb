@@ -70,12 +70,12 @@ Public Partial Class JPrimaveraAngola
         Next
 
         Me.lblTotalAbonosMT.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalAbonosMT, 2))
-        Me.lblTotalDescontosMT.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalDescontosMT, 0))
-        Me.lblTotalReceberMT.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalReceberMT, 0))
+        Me.lblTotalDescontosMT.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalDescontosMT, 2))
+        Me.lblTotalReceberMT.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalReceberMT, 2))
 
         Me.lblTotalAbonosEuro.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalAbonosEUR, 2))
-        Me.lblTotalDescontosEuro.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalDescontosEUR, 0))
-        Me.lblTotalReceberEuro.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalReceberEUR, 0))
+        Me.lblTotalDescontosEuro.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalDescontosEUR, 2))
+        Me.lblTotalReceberEuro.Text = Utils.FormatarTexto2CasaDecimais(Math.Round(vTotalReceberEUR, 2))
 
 
         ' Sorting comes after the totals, so the totals do not depend on row order. The Excel
