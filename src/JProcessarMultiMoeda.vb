@@ -216,6 +216,7 @@ Public Class JProcessarMultiMoeda : Inherits InovarMais.Core.Web.FormBase
             dtpDataCambio.Enabled = False
             BtGravar.Enabled = False
             btProcessar.Enabled = False
+            btApagarRegisto.Enabled = False
             DGVencimentos.ReadOnly = True
         End If
         ' The accounting export is offered only once the month has a stored header, meaning its
@@ -649,10 +650,11 @@ Public Class JProcessarMultiMoeda : Inherits InovarMais.Core.Web.FormBase
         Dim objDTO As InovarServices.DALDTOsPESSOAL.DTOMultiMoedaLinha = DGVencimentos.CurrentRow.Tag
         sVenc.DeleteLinhaVencimentoMultiMoeda(objDTO._PKMultiMoedaVecimentoLinha, UserHelper.LogUtilizadorIP)
 
+        _TemDiferencasVencimento = False
+
         _Dto = sVenc.GetVencimentoMultiMoeda(UserHelper.IDDaEscola, _Ano, _Mes, True, UserHelper.EscolaMultiMoedaSiglaMoeda, UserHelper.EscolaMultiMoedaDescricaoMoeda, UserHelper.EscolaPortuguesaSaoTomePrincipe)
         FillLista(_Dto._LinhasVencimento)
 
-        _TemDiferencasVencimento = False
         btDiferencaVenc.Visible = _TemDiferencasVencimento
 
         Me.Cursor = Cursors.Default
