@@ -12,7 +12,8 @@ Public Class JProcurarGuias
 
     Private Sub txtProcurar_EnterKeyDown(objSender As Object, objArgs As KeyEventArgs) Handles txtProcurar.EnterKeyDown
 
-        If Trim(txtProcurar.Text) = "" OrElse Not IsNumeric(txtProcurar.Text) Then
+        If Trim(txtProcurar.Text) = "" OrElse Not IsNumeric(txtProcurar.Text) _
+            OrElse CDbl(txtProcurar.Text) >= Integer.MaxValue + 0.5 OrElse CDbl(txtProcurar.Text) < Integer.MinValue - 0.5 Then
             Utils.MostraMessageBox("Aviso", "Número inválido")
             Return
         End If
