@@ -83,7 +83,7 @@ Public Class JProfessorEstagiario
             Exit Sub
         End If
 
-        If Not (IsNumeric(txtEstagioNIFOrientdor.Text)) Then
+        If Not (IsNumeric(txtEstagioNIFOrientdor.Text)) OrElse txtEstagioNIFOrientdor.Text Like "*[!0-9]*" Then
             MyMsg.W("NIF inválido.")
             Exit Sub
         End If
