@@ -122,7 +122,6 @@ Public Class JProgCarrVencDez19
             If CBool(row.Cells(dgtApagarVencimento.Name).Value) Then
                 DTOVenc = CType(row.Tag, ProgressaoCarreiraService.DTOProgCarrVencDez)
                 _LPKVencimentosApagar.Add(Tuple.Create(DTOVenc._FKVencimento, DTOVenc._Processo, DTOVenc._Nome))
-                _LdtoVencimentos.Remove(DTOVenc)
             End If
         Next
 
@@ -143,6 +142,7 @@ Public Class JProgCarrVencDez19
     Private PBar As FrmProgressBar
     Private Sub AbreProgApagaVencimentos()
         _ErroBarraProgresso = ""
+        _LdtoVencimentos.RemoveAll(Function(d) _LPKVencimentosApagar.Any(Function(t) t.Item1 = d._FKVencimento))
 
         PBar = New FrmProgressBar("Apaga_Venc_" + _UtilizadorLOG, True) 'true = mostrar details button
         PBar.SetTitle("Apagar Vencimentos")
@@ -226,7 +226,6 @@ Public Class JProgCarrVencDez19
             If CBool(row.Cells(dgtchkCorrigir.Name).Value) Then
                 DTOVenc = CType(row.Tag, ProgressaoCarreiraService.DTOProgCarrVencDez)
                 _LPKVencimentosCorrigir.Add(DTOVenc)
-                _LdtoVencimentos.Remove(DTOVenc)
             End If
         Next
 
@@ -245,6 +244,7 @@ Public Class JProgCarrVencDez19
 
     Private Sub AbreProgCorrigeVencimentos()
         _ErroBarraProgresso = ""
+        _LdtoVencimentos.RemoveAll(Function(d) _LPKVencimentosCorrigir.Contains(d))
 
         PBar = New FrmProgressBar("Corrige_Venc_" + _UtilizadorLOG, True) 'true = mostrar details button
         PBar.SetTitle("Corrigir Vencimentos")
