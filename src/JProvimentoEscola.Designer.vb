@@ -107,7 +107,7 @@
         Me.btProvimentoDefault.ForeColor = System.Drawing.Color.FromArgb(CType(CType(36, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(181, Byte), Integer))
         Me.btProvimentoDefault.Location = New System.Drawing.Point(505, 6)
         Me.btProvimentoDefault.Name = "btProvimentoDefault"
-        Me.btProvimentoDefault.Size = New System.Drawing.Size(23, 0)
+        Me.btProvimentoDefault.Size = New System.Drawing.Size(23, 23)
         Me.btProvimentoDefault.TabIndex = 0
         Me.btProvimentoDefault.Text = "P"
         Me.ToolTip1.SetToolTip(Me.btProvimentoDefault, "Colocar provimento por defeito")
@@ -121,7 +121,7 @@
         Me.btEscolaDefault.ForeColor = System.Drawing.Color.FromArgb(CType(CType(36, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(181, Byte), Integer))
         Me.btEscolaDefault.Location = New System.Drawing.Point(766, 5)
         Me.btEscolaDefault.Name = "btEscolaDefault"
-        Me.btEscolaDefault.Size = New System.Drawing.Size(23, 0)
+        Me.btEscolaDefault.Size = New System.Drawing.Size(23, 23)
         Me.btEscolaDefault.TabIndex = 0
         Me.btEscolaDefault.Text = "E"
         Me.ToolTip1.SetToolTip(Me.btEscolaDefault, "Colocar escola por defeito")
