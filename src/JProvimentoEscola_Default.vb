@@ -66,7 +66,7 @@ Public Class JProvimentoEscola_Default
         CmbDefault.DataSource = dt.DefaultView
         CmbDefault.DisplayMember = "Descricao"
         CmbDefault.ValueMember = "ID"
-        CmbDefault.SelectedItem = -1
+        CmbDefault.SelectedIndex = -1
     End Sub
 
     Private Sub FillEscola()
@@ -86,7 +86,7 @@ Public Class JProvimentoEscola_Default
         CmbDefault.DataSource = dt.DefaultView
         CmbDefault.DisplayMember = "Descricao"
         CmbDefault.ValueMember = "ID"
-        CmbDefault.SelectedItem = -1
+        CmbDefault.SelectedIndex = -1
     End Sub
 
 #End Region
