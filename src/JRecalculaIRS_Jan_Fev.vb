@@ -82,7 +82,7 @@ Public Class JRecalculaIRS_Jan_Fev
     Private Sub chkTodos_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkTodos.CheckedChanged
         If Inicio = False Then
             For Each row As Gizmox.WebGUI.Forms.DataGridViewRow In DGAbonos.Rows
-                row.Cells(dgtchkProcessar.Name).Value = chkTodos.Checked()
+                If row.Cells(dgtchkProcessar.Name).ReadOnly = False Then row.Cells(dgtchkProcessar.Name).Value = chkTodos.Checked()
             Next
         End If
 
@@ -102,9 +102,6 @@ Public Class JRecalculaIRS_Jan_Fev
                 If _LPKPessoal.Contains(dto.PK_Pessoal) = False Then
                     _LPKPessoal.Add(dto.PK_Pessoal)
                 End If
-                ' Ticked rows are dropped from the source list here, so the PreencheGrid run by
-                ' TerminouGravacao no longer lists them.
-                _LdtoVencimentos.Remove(dto)
             End If
         Next
 
@@ -133,6 +130,7 @@ Public Class JRecalculaIRS_Jan_Fev
         Catch ex As System.Exception
             '————————————————————————————————————————————————————————————————————————————— erro do servidor
             _ErroBarraProgresso = ex.ToString
+            Utils.MostraMessageBox("Erro", ex.Message)
         End Try
     End Sub
     Private Sub RecalculaIRS()
@@ -148,6 +146,9 @@ Public Class JRecalculaIRS_Jan_Fev
         ' list reaches the service; _LPKVencimentos is not passed.
         sAux.Recalcula_IRS_JaneiroParaFevereiro(_IDEscola, _AnoV, 1, 2,
                                                 _LPKPessoal, _UtilizadorLOG, _ProgressReporter, _NIFEscola)
+        ' Ticked rows are dropped from the source list once the recalculation has run, so the
+        ' PreencheGrid run by TerminouGravacao no longer lists them.
+        _LdtoVencimentos.RemoveAll(Function(x) _LPKVencimentos.Contains(x.PK_Vencimento))
     End Sub
     Private Sub TerminouGravacao()
         PreencheGrid()
