@@ -101,11 +101,11 @@ Public Class JRecalculaTempoServFerias
     Private Sub PreencheGrid()
         DGTempoServico.Clear()
 
-        ' While an earlier run's error text is set, the grid stays empty and only the error popup
-        ' shows; AbreProgress is the only place that clears it.
+        ' An earlier run's error text is shown once in the error popup and then cleared; the grid
+        ' is still rebuilt so rows can be ticked again.
         If Trim(_ErroBarraProgresso) <> "" Then
             Utils.OpenPopupErrosProgressBar(_ErroBarraProgresso, "ERROS")
-            Exit Sub
+            _ErroBarraProgresso = ""
         End If
 
         Me.Cursor = Cursors.WaitCursor
