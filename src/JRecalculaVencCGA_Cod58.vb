@@ -82,9 +82,7 @@ Public Class JRecalculaVencCGA_Cod58
             If CBool(dr.Cells(Me.dgtchkProcessar.Name).Value) Then
                 Dim LinhaV = CType(dr.Tag, DTOLinhaFicheiroCGA)
                 _LdtoVencimentosParaGravar.Add(LinhaV)
-                ' This happens before the confirmation, so the lines leave the list even if the
-                ' answer is No; the grid still shows them until PreencheGrid runs.
-                _LdtoVencimentos.Remove(LinhaV)  ' Se nao assinalar não é recalculaod
+                ' The lines leave _LdtoVencimentos only after they are saved.
             End If
         Next
         If _LdtoVencimentosParaGravar.Count = 0 Then
@@ -100,7 +98,14 @@ Public Class JRecalculaVencCGA_Cod58
         ' PreencheGrid runs when the task ends, so the grid refills with only the lines that were
         ' not marked.
         StartAsyncTask(AddressOf RecalculaCGA,
-                      AddressOf PreencheGrid, 6000, "", Nothing)
+                      AddressOf AposRecalculo, 6000, "", Nothing)
+    End Sub
+
+    Private Sub AposRecalculo()
+        If _ErroBarraProgresso <> "" Then
+            Utils.MostraMessageBox("Atualizar CGA", _ErroBarraProgresso)
+        End If
+        PreencheGrid()
     End Sub
 
     Private Sub RecalculaCGA()
@@ -109,6 +114,9 @@ Public Class JRecalculaVencCGA_Cod58
             Dim MesString As String = String.Concat("Auxilio Recalculo CGA_58  ", UCase(DaNomeMes(_MesV, False)), " ", CStr(_AnoV))
             ' The checkbox state at this moment decides whether payroll documents are regenerated.
             sAux.UpdateVencimentosCGA_Cod58_Decimais(_LdtoVencimentosParaGravar, _AnoV, _MesV, _UtilizadorLOG, chkOpcaoRecalcular.Checked, _TratarDiasHorarioIncompleto, Nothing)
+            For Each LinhaV As DTOLinhaFicheiroCGA In _LdtoVencimentosParaGravar
+                _LdtoVencimentos.Remove(LinhaV)  ' Se nao assinalar não é recalculaod
+            Next
         Catch ex As Exception
             _ErroBarraProgresso = ex.ToString
         Finally
