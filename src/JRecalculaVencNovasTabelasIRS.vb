@@ -72,9 +72,6 @@ Public Class JRecalculaVencNovasTabelasIRS
                 If Not _LPKPessoal.Contains(dto.PK_Pessoal) Then
                     _LPKPessoal.Add(dto.PK_Pessoal)
                 End If
-                ' Ticked entries leave the list so the refill after the task shows only rows not
-                ' yet processed.
-                _LdtoVencimentos.Remove(dto)
             End If
         Next
         If _LPKVencimentos.Count = 0 Then
@@ -90,8 +87,19 @@ Public Class JRecalculaVencNovasTabelasIRS
     End Sub
 
     Private Sub Ok()
-        ' PreencheGrid runs when the task completes and rebuilds the grid from the reduced list.
-        StartAsyncTask(AddressOf RecalculaIRS, AddressOf PreencheGrid, 6000, "", Nothing)
+        ' FimRecalculaIRS runs when the task completes and rebuilds the grid.
+        StartAsyncTask(AddressOf RecalculaIRS, AddressOf FimRecalculaIRS, 6000, "", Nothing)
+    End Sub
+
+    Private Sub FimRecalculaIRS()
+        ' Processed entries leave the list only when the task succeeded, so the refill shows
+        ' only rows not yet processed.
+        If _ErroBarraProgresso = "" Then
+            _LdtoVencimentos.RemoveAll(Function(x) _LPKVencimentos.Contains(x.PK_Vencimento))
+        Else
+            Utils.MostraMessageBox("Erro", "Não foi possível recalcular o IRS dos vencimentos assinalados")
+        End If
+        PreencheGrid()
     End Sub
 
     Private Sub RecalculaIRS()
