@@ -126,7 +126,7 @@ Public Class JRecalculaVencimentos
                     linha.Cells(dgtchkProcessar.Name).ToolTipText = "O vencimento de " & Utils.DaNomeMes(_MesEfeito, False) & " ainda não está processado (não será possivel corrigir)"
                 Else
                     'se a diferença for negativa ou nula nesse mes, pinta de amarelo
-                    If ValorDifJaneiro <= 0 OrElse ValorDifFevereiro <= 0 OrElse ValorDifMarco <= 0 Then
+                    If ValorDifJaneiro <= 0 OrElse (_MesEfeito <> 2 AndAlso ValorDifFevereiro <= 0) OrElse (_MesEfeito <> 2 AndAlso _MesEfeito <> 3 AndAlso ValorDifMarco <= 0) Then
                         linha.DefaultCellStyle.BackColor = Color.Yellow
                         linha.Cells(dgtchkProcessar.Name).ToolTipText = "Vencimentos com diferenças nulas ou negativas não serão considerados"
                     End If
@@ -163,9 +163,6 @@ Public Class JRecalculaVencimentos
             If CBool(dgLinha.Cells(dgtchkProcessar.Name).Value) Then
                 Dim dtoVenc = CType(dgLinha.Tag, DTORecalculoVencimento)
                 _LVencimentosCorrigir.Add(dtoVenc)
-                ' After saving, PreencheGrid rebuilds from _LdtoVencimentos, so ticked rows drop
-                ' out of the list.
-                _LdtoVencimentos.Remove(dtoVenc)  'remove os que foram assinalados - no fim, os que ficaram na LdtoVencimentos são os que não foram selecionados
             End If
         Next
 
@@ -210,11 +207,19 @@ Public Class JRecalculaVencimentos
         ProgressLog.OnSetMinMax = Sub(x, y) PBar.SetMinMaxProgressBar(x, y)
 
 
-        sAux.UpdateVencimentos_DL10B2020(_LVencimentosCorrigir, 2021, 2, _UtilizadorLOG, ProgressLog)
+        sAux.UpdateVencimentos_DL10B2020(_LVencimentosCorrigir, _AnoV, _MesEfeito, _UtilizadorLOG, ProgressLog)
+        ' After saving, PreencheGrid rebuilds from _LdtoVencimentos, so ticked rows drop
+        ' out of the list.
+        For Each dtoVenc In _LVencimentosCorrigir
+            _LdtoVencimentos.Remove(dtoVenc)  'remove os que foram assinalados - no fim, os que ficaram na LdtoVencimentos são os que não foram selecionados
+        Next
 
     End Sub
 
     Private Sub TerminouGravacao()
+        If Trim(_ErroBarraProgresso) <> "" Then
+            Utils.OpenPopupErrosProgressBar(_ErroBarraProgresso, "ERROS")
+        End If
         PreencheGrid
     End Sub
 
