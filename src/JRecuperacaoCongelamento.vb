@@ -198,7 +198,7 @@ Public Class JRecuperacaoCongelamento
         '--------------------------------------------------
         'EDITAR 
         '--------------------------------------------------
-        If DGListaProfessores.CurrentRow Is Nothing Then Exit Sub
+        If DGListaProfessores.CurrentRow Is Nothing OrElse e.RowIndex < 0 Then Exit Sub
         ' Double-clicking the tick column does not open the detail, so ticking a row never opens
         ' it.
         If e.ColumnIndex <> dgtAtualizar.Index Then
