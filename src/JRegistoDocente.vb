@@ -380,7 +380,7 @@ Public Class JRegistoDocente
             ' More than one day saves a date range. Zero or one day saves a single record, which
             ' covers tempos and second absences of the day. Forcing 1 keeps the end-date
             ' calculation from getting 0.
-            If CInt(txtNumeroDias.Text) > 1 Then
+            If IsNumeric(txtNumeroDias.Text) AndAlso CInt(txtNumeroDias.Text) > 1 Then
                 MarcouUmdia = False
                 NumerodeDias = CInt(txtNumeroDias.Text)
             Else
@@ -398,6 +398,7 @@ Public Class JRegistoDocente
                 ' holidays.
                 If ServicoFaltas.FaltaDeDiasUteis(IDFalta) = True Then
                     If dtpDataInicioFalta.Value.DayOfWeek = DayOfWeek.Sunday Or dtpDataInicioFalta.Value.DayOfWeek = DayOfWeek.Saturday Or ServicoFaltas.VerificaDataEFeriado(Utils.CDateMinha(dataFalta)) Then
+                        Me.Cursor = Cursors.Default
                         Utils.MostraMessageBox("Validação de Dados", "Não pode marcar esta Falta neste dia.")
                         Exit Sub
                     End If
@@ -410,6 +411,7 @@ Public Class JRegistoDocente
                     ResultadoVerificacao = ServicoFaltas.VerificaPodeGravarFaltaNoDia(PK_Pessoal, Utils.CDateMinha(dataFalta), True, CInt(txtNumeroTempos.Text), ckbSegundaFaltaDia.Checked, 0, False)
                     ' Result 4 is the one reported as an absence already existing on that day.
                     If ResultadoVerificacao = 4 Then
+                        Me.Cursor = Cursors.Default
                         Utils.MostraMessageBox("Validação de Dados", "Já existe uma falta neste dia.")
                         Exit Sub
                     End If
@@ -418,6 +420,7 @@ Public Class JRegistoDocente
                 ' A non-zero count of existing absences in the range means an overlap and blocks
                 ' the save.
                 If ServicoFaltas.VerificaJaExistemFaltasMarcadas(PK_Pessoal, Utils.CDateMinha(dataFalta), DataFimMarcacaoFaltas.Date).Count Then
+                    Me.Cursor = Cursors.Default
                     Utils.MostraMessageBox("Validação de Dados", "Já existem faltas entre " & dataFalta & " e " & DataFimMarcacaoFaltas & ".")
                     Exit Sub
                 End If
