@@ -421,7 +421,7 @@ Public Class JRegistoNaoDocente
         Dim NumDias As Integer = 0
         ' Zero days (hours or half day) and one day both take the single-day path with NumDias
         ' forced to 1; only more than one day goes through GravaFaltasEntraDatas.
-        If CInt(Me.txtNumeroDias.Text) > 1 Then
+        If IsNumeric(Me.txtNumeroDias.Text) AndAlso CInt(Me.txtNumeroDias.Text) > 1 Then
             FaltasNormal = False
             NumDias = Me.txtNumeroDias.Text
         Else
@@ -447,6 +447,7 @@ Public Class JRegistoNaoDocente
                 If ServicoFaltas.FaltaDeDiasUteis(IDFalta) Then
 
                     If (Me.dtpDataInicioFalta.Value.DayOfWeek = DayOfWeek.Sunday) Or (Me.dtpDataInicioFalta.Value.DayOfWeek = DayOfWeek.Saturday) Or (ServicoFaltas.VerificaDataEFeriado(CDateMinha(DataFalta)) = True) Then
+                        Me.Cursor = Cursors.Default
                         MostraMessageBox("Validação de Dados", "Não pode marcar esta Falta neste dia.")
                         Return
                     End If
@@ -458,6 +459,7 @@ Public Class JRegistoNaoDocente
             If (idFaltaFuncionario = 0) Then
                 Dim VerificaPodeGravarNoDia = ServicoFaltas.VerificaPodeGravarFaltaNoDia(Me.PK_Pessoal, CDateMinha(DataFalta), False, 0, False, Horas, Me.ckbMeioDia.Checked)
                 If VerificaPodeGravarNoDia = 4 Then
+                    Me.Cursor = Cursors.Default
                     MostraMessageBox("Validação de Dados", "Já existe uma falta neste dia.")
                     Return
                 End If
@@ -467,6 +469,7 @@ Public Class JRegistoNaoDocente
             Dim LDatasMarcadas As List(Of Date) = ServicoFaltas.VerificaJaExistemFaltasMarcadas(Me.PK_Pessoal, CDateMinha(DataFalta), DFalta.Date)
 
             If LDatasMarcadas.Count <> 0 Then
+                Me.Cursor = Cursors.Default
                 MostraMessageBox("Validação de Dados", "Já existem faltas entre " & DataFalta & " e " & DFalta & ".")
                 Return
             End If
