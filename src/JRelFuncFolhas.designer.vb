@@ -157,7 +157,7 @@ Partial Class JRelFuncFolhas
         Me.DGFuncionarios.RowsDefaultCellStyle = DataGridViewCellStyle4
         Me.DGFuncionarios.RowTemplate.DefaultCellStyle.FormatProvider = New System.Globalization.CultureInfo("pt-PT")
         Me.DGFuncionarios.ScrollBars = Gizmox.WebGUI.Forms.ScrollBars.Vertical
-        Me.DGFuncionarios.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullColumnSelect
+        Me.DGFuncionarios.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGFuncionarios.Size = New System.Drawing.Size(531, 282)
         Me.DGFuncionarios.TabIndex = 0
         Me.DGFuncionarios.UseInternalPaging = False
