@@ -288,6 +288,8 @@ Public Class JRelFuncFolhas
     End Sub
 
     Private Sub CriouNovoRegisto()
+        cmbAtividade.Tag = 0
+        cmbAtividade.SelectedValue = 0
         PreencheTabela(0)
     End Sub
 
@@ -309,7 +311,7 @@ Public Class JRelFuncFolhas
         Me.Cursor = Cursors.WaitCursor
         sFNew.DeleteFolhaVencDescrRubrVencimentosExtra(PKRegisto, UserHelper.LogUtilizadorIP)
         ' The grid reloads unfiltered after a delete.
-        PreencheTabela(0)
+        CriouNovoRegisto()
 
         Me.Cursor = Cursors.Default
     End Sub
