@@ -591,6 +591,7 @@ Public Class JRetroactivosVencimentosBase
 
             ' The IRS is rounded to whole units. For example, (1000 + 200) * 0.1 gives 120.
             ValorIRSMes = InovarServices.GLOBAL_.UtilService.Arredonda((DTOVencRetro.Vencimento_Mes + RetroactivoMes) * TaxaIRS_, 0)
+            IRS_Diferenca_Mes_atualizado = ValorIRSMes - DTOVencRetro.IRS_Descontado
         End If
 
 
