@@ -237,7 +237,7 @@ Partial Class JSegurosSindicatos
         Me.DGSegurosSindicatos.RowsDefaultCellStyle = DataGridViewCellStyle8
         Me.DGSegurosSindicatos.RowTemplate.DefaultCellStyle.FormatProvider = New System.Globalization.CultureInfo("pt-PT")
         Me.DGSegurosSindicatos.ScrollBars = Gizmox.WebGUI.Forms.ScrollBars.Vertical
-        Me.DGSegurosSindicatos.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullColumnSelect
+        Me.DGSegurosSindicatos.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGSegurosSindicatos.Size = New System.Drawing.Size(410, 182)
         Me.DGSegurosSindicatos.TabIndex = 0
         Me.DGSegurosSindicatos.UseInternalPaging = False
