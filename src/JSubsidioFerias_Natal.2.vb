@@ -97,9 +97,9 @@ Partial Public Class JSubsidioFerias_Natal
                 End If
                 txtTaxaReducaoNatal.Text = taxa
                 txtSubBaseNatal2.Text = subbase
-            ' A hand-typed rate is applied to base plus other income, not to the base alone.
+            ' A hand-typed rate is applied to the base alone, as in the VB path.
             Case "T" 'Vem da taxa (alterada a mão)
-                subbase = sUtilVenc.AplicaTaxaAValor(vencbase + orendimentos, taxa)
+                subbase = sUtilVenc.AplicaTaxaAValor(vencbase, taxa)
                 txtSubBaseNatal2.Text = subbase
         End Select
 
