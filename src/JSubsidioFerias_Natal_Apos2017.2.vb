@@ -81,7 +81,7 @@ Partial Public Class JSubsidioFerias_Natal_Apos2017
                 txtSubBaseNatal2.Text = SubBase
 
             Case "T" 'Taxa de Reducao Calculada
-                SubBase = sUtilVenc.AplicaTaxaAValor(VenBase + OutrosRendimentos, TaxReducao)
+                SubBase = sUtilVenc.AplicaTaxaAValor(VenBase, TaxReducao)
                 txtSubBaseNatal2.Text = SubBase
 
         End Select
