@@ -218,6 +218,13 @@ Partial Public Class JSubsidioFerias_Natal_Apos2017
 
     ' Fim valores referidos acima
 
+    ' With no DTO there is nothing to return, so the form just closes without raising events.
+    If DTO_VencSFN Is Nothing Then
+      Me.Close()
+      Me.Dispose()
+      Exit Sub
+    End If
+
     If IsNumeric(txtOutrosRendimentosFerias.Text) Then DTO_VencSFN.OutrosRendimentos_Ferias = txtOutrosRendimentosFerias.Text
     ' Each field is copied only when its text is numeric. Empty or non-numeric text leaves the DTO
     ' value loaded earlier unchanged. The text is converted implicitly to the DTO property's type.
