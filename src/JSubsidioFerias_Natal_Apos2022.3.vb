@@ -163,6 +163,8 @@ Partial Public Class JSubsidioFerias_Natal_Apos2022
         Dim obrigFeriasNatalRecupera As Double = 0
         Dim facFeriasNatalRecupera As Double = 0
 
+        If DTO_VencSFN Is Nothing Then Exit Sub
+
         ' Ferias
         If IsNumeric(txtOutrosRendimentosFerias.Text) Then DTO_VencSFN.OutrosRendimentos_Ferias = txtOutrosRendimentosFerias.Text
         If IsNumeric(txtNumDuodecimos_F.Text) Then DTO_VencSFN.Duodecimos_F = txtNumDuodecimos_F.Text
