@@ -60,7 +60,7 @@ Partial Class JSubsidioFerias_Natal_AposSet2015
                 Me.txtTaxaReducaoNatal.Text = PercentualTaxaReducaoNatal
                 Me.txtSubBaseNatal2.Text = ValorSubBaseNatal
             Case "T" 'Foi alterado um valor da Taxa então...
-                ValorSubBaseNatal = sUtilVenc.AplicaTaxaAValor(ValorVencBase + ValorNatalOutrosNatal, PercentualTaxaReducaoNatal)
+                ValorSubBaseNatal = sUtilVenc.AplicaTaxaAValor(ValorVencBase, PercentualTaxaReducaoNatal)
                 Me.txtSubBaseNatal2.Text = ValorSubBaseNatal
             ' Any other Tipo leaves the rate and sub-base fields untouched and only refreshes the
             ' twelfth from the current sub-base.
