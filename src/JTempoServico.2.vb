@@ -140,6 +140,8 @@ Partial Public Class JTempoServico
 
             Case INFO_Falta.Antig_Total
                 Me.txtDiasDescontar.Text = Dias
+            Case Else
+                Me.txtDiasDescontar.Text = "0"
         End Select
 
 
