@@ -118,9 +118,9 @@ Partial Public Class JTempoServico
         Dim NovoHorario111 As Double = VerificaCamposTextoNormal(txtHorario111.Text, True)
         Dim NovoHorario242 As Double = VerificaCamposTextoNormal(txtHorario242.Text, True)
         Dim NovoHorario123 As Double = VerificaCamposTextoNormal(txtHorario123.Text, True)
-        ' Held as Integer, so a fractional full schedule is rounded before the comparison, while
-        ' the three partial schedules stay Double.
-        Dim NovoHorarioCompleto As Integer = VerificaCamposTextoNormal(txtHorarioCompleto.Text, True)
+        ' Held as Double, like the three partial schedules, so fractional values are compared
+        ' as entered.
+        Dim NovoHorarioCompleto As Double = VerificaCamposTextoNormal(txtHorarioCompleto.Text, True)
         ' This check runs even when earlier errors were found. All messages are shown together
         ' below.
         If (NovoHorario111 + NovoHorario123 + NovoHorario242) > NovoHorarioCompleto Then
@@ -342,6 +342,12 @@ Partial Public Class JTempoServico
         Dim NomeFalta As String = ""
 
         'Verificar se está preenchido
+
+        If (Trim(txtDiasFalta.Text) <> "" And Not IsNumeric(txtDiasFalta.Text)) Or (Trim(txtTemposFalta.Text) <> "" And Not IsNumeric(txtTemposFalta.Text)) Or _
+           (Trim(txtDiasDescontar.Text) <> "" And Not IsNumeric(txtDiasDescontar.Text)) Or (Trim(txtTemposDescontar.Text) <> "" And Not IsNumeric(txtTemposDescontar.Text)) Then
+            MostraMessageBox("Gravar Faltas", "Os dias e tempos têm que ser numéricos.")
+            Exit Sub
+        End If
 
         If Trim(txtDiasFalta.Text) <> "" Then
             Dia = txtDiasFalta.Text
