@@ -137,8 +137,8 @@ Public Class JTrabalhoNoct
 
     Private Sub CalculaValorTotalHorario()
         Me.Cursor = Cursors.WaitCursor
-        ' Integer, so decimal hours typed in are rounded to a whole number before the calculation.
-        Dim Horas As Integer = 0
+        ' Double, so decimal hours typed in are kept as entered in the calculation.
+        Dim Horas As Double = 0
         Dim HorasCompleto As Integer = 0
         Dim valorHoras As Double = 0
 
