@@ -87,9 +87,9 @@ Public Class JTrabalhoNoturno
 
     Private Sub DGCGA_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGDias.CellClick
         If e.RowIndex = -1 Then Exit Sub
-        NovoRegisto = False
         If DGDias.CurrentRow Is Nothing Then Exit Sub
         If Me.DGDias.Columns(e.ColumnIndex).Name <> dgtApagar.Name Then Exit Sub
+        NovoRegisto = False
         PADados.Visible = False
         Dim FormMsg As New MyYesOrNoMessageBox With {
             .TituloMensagem = "Apagar",
