@@ -303,6 +303,7 @@ Public Class JValidarPedidoAusencia
             txtAnexo.Text = _DTOAnexoJustificacao._NomeAnexo
             chkAceitarAnexo.Visible = True
         Else
+            txtAnexo.Text = ""
             chkAceitarAnexo.Visible = False
         End If
 
@@ -632,8 +633,8 @@ Public Class JValidarPedidoAusencia
     End Sub
 
     Private Sub JEditarPedido_FormClosing(sender As Object, e As Gizmox.WebGUI.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' The flag is set only by CmdGravar_Click, so authorising or refusing through the other
-        ' dialog alone does not raise ValidouAusencias.
+        ' The flag is set by CmdGravar_Click and after authorising or refusing through the other
+        ' dialog, so either raises ValidouAusencias.
         If _AlterouInformacao Then
             RaiseEvent ValidouAusencias()
         End If
@@ -748,8 +749,7 @@ Public Class JValidarPedidoAusencia
 
         Dim J As New JAutorizarNaoAutorizarAusencia
 
-        ' After that dialog saves, the list is redrawn from _LDtoComunicacao as it stands, without
-        ' fetching it again.
+        ' After that dialog saves, the list is fetched again and redrawn.
         AddHandler J.GravouDados, AddressOf FillComunicacoes_2
 
         Dim Dto As InovarServices.Pessoal.ComunicacaoFaltaService.DTOGrupoComunicacaoFalta = CType(Me.DGPedidos.CurrentRow.Tag, InovarServices.Pessoal.ComunicacaoFaltaService.DTOGrupoComunicacaoFalta)
@@ -761,6 +761,9 @@ Public Class JValidarPedidoAusencia
     End Sub
 
     Private Sub FillComunicacoes_2()
+        _AlterouInformacao = True
+        pnlDetalhe.Visible = False
+        _LDtoComunicacao = sComun.GetComunicacaoFaltaPorGrupo(_FKPessoal, _DataInicio, _DataFim, chkApenasPorTratar.Checked)
         FillComunicacoes(True)
     End Sub
 
