@@ -114,9 +114,6 @@ Public Class JValidarVencDL26B
             If CBool(r.Cells(dgtchkProcessar.Name).Value) = True Then
                 Dim Vencimento As DTORecalculoVencimento = CType(r.Tag, DTORecalculoVencimento)
                 _LVencimentosCorrigir.Add(Vencimento)
-                ' Ticked salaries are removed from the source list here, so the grid rebuilt by
-                ' TerminouGravacao no longer shows them.
-                _LdtoVencimentos.Remove(Vencimento)
             End If
         Next
 
@@ -189,6 +186,11 @@ Public Class JValidarVencDL26B
                 ' The decree's year and month are passed as fixed values here, not the form's Ano
                 ' and MesEfeito.
                 sAux.UpdateVencimentos_ValVencDL22B(_LVencimentosCorrigir, 2023, 5, _UtilizadorLOG, Aviso, True, False, True, True, True, False, True, Progress)
+                ' Saved salaries are removed from the source list, so the grid rebuilt by
+                ' TerminouGravacao no longer shows them.
+                For Each Vencimento As DTORecalculoVencimento In _LVencimentosCorrigir
+                    _LdtoVencimentos.Remove(Vencimento)
+                Next
 
         End Select
 
@@ -196,6 +198,9 @@ Public Class JValidarVencDL26B
 
     Private Sub TerminouGravacao()
 
+        If Trim(_ErroBarraProgresso) <> "" Then
+            Utils.OpenPopupErrosProgressBar(_ErroBarraProgresso, "ERROS")
+        End If
         PreencheGrid()
 
     End Sub
