@@ -91,9 +91,8 @@ Public Class JVencBancoMultiMoeda
             Exit Sub
         End If
 
-        ' Dots are removed before counting, and the box allows 25 characters, so only a dot-free
-        ' 25-character IBAN gets past this check.
-        If Len(Trim(Replace(txtIban.Text, ".", ""))) < 25 Then
+        ' Dots are removed before counting; a euro IBAN needs 25 characters, a pound IBAN 22.
+        If Len(Trim(Replace(txtIban.Text, ".", ""))) < If(Me._Moeda = "EURO", 25, 22) Then
             Utils.MostraMessageBox("Validação de Campos", "IBAN inválido")
             Exit Sub
         End If
