@@ -243,6 +243,7 @@ Public Class JVencBaseRetroAlpPosRemun
         _DescontaSS = DescontaSS
         _ValorFixoJaAplicado = ValorFixoJaAplicado
         _Docente = Docente
+        _BloqueiJanela = JanelaBloqueada
 
         _ImagemGridApagar = MyResources.GetIcon(MyResourcesIcons.delete)
 
