@@ -295,7 +295,7 @@ Public Class JVencBaseTipoFalta_FJ
         txtValorAlteracoesAssistFamiliar_DL14D.Validator = PositiveAndNegativeDecimal_V2()
         txtValorAlteracoes.Validator = PositiveAndNegativeDecimal_V2()
 
-        txtDiasParentalidadeParcia.Validator = PositiveAndNegativeDecimal_V2()
+        txtDiasParentalidadeParcia.Validator = PositiveInteger()
         txtValorParentalidadeParcial.Validator = PositiveAndNegativeDecimal_V2()
         txtValorAlteracoesParentParcial.Validator = PositiveAndNegativeDecimal_V2()
 
