@@ -21,6 +21,7 @@ Public Class ListaDocumentos
     End Property
 
     Private Sub PopulateMyself(ByVal category As Categoria)
+        Me.FlowPanelDocumentos.Controls.Clear()
         Dim docs As IList(Of Documento) = New DocumentosRepository().LoadAllFrom(category)
         For Each doc As Documento In docs
             Me.AddDocToPanel(doc)
@@ -29,6 +30,7 @@ Public Class ListaDocumentos
     End Sub
 
     Private Sub PopulateMyself(ByVal Search As String)
+        Me.FlowPanelDocumentos.Controls.Clear()
         Dim docs As IList(Of Documento) = SearchDocumentos.FindPublicos(Search)
 
         For Each doc As Documento In docs
@@ -71,12 +73,13 @@ Public Class SearchDocumentos
                 Return _Searchers
             End If
 
-            _Searchers = New List(Of IDocumentoSearcher)
-            _Searchers.Add(New SearchDocumentoByTitulo())
-            _Searchers.Add(New SearchDocumentoByNumero())
-            _Searchers.Add(New SearchDocumentoByEmissor())
-            _Searchers.Add(New SearchDocumentoByUrl())
-            Return _Searchers
+            Dim lst As IList(Of IDocumentoSearcher) = New List(Of IDocumentoSearcher)
+            lst.Add(New SearchDocumentoByTitulo())
+            lst.Add(New SearchDocumentoByNumero())
+            lst.Add(New SearchDocumentoByEmissor())
+            lst.Add(New SearchDocumentoByUrl())
+            _Searchers = lst
+            Return lst
         End Get
     End Property
 
