@@ -538,7 +538,7 @@ Partial Class MenuADSE
         Me.DGListaFicheirosADSE.RowsDefaultCellStyle = DataGridViewCellStyle3
         Me.DGListaFicheirosADSE.RowTemplate.DefaultCellStyle.FormatProvider = New System.Globalization.CultureInfo("pt-PT")
         Me.DGListaFicheirosADSE.ScrollBars = Gizmox.WebGUI.Forms.ScrollBars.Vertical
-        Me.DGListaFicheirosADSE.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullColumnSelect
+        Me.DGListaFicheirosADSE.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGListaFicheirosADSE.Size = New System.Drawing.Size(976, 201)
         Me.DGListaFicheirosADSE.TabIndex = 0
         Me.DGListaFicheirosADSE.UseInternalPaging = False
