@@ -28,39 +28,40 @@ Partial Public Class MenuAuxilios
                 ' An empty posted name ends the whole import, including any files after this one.
                 ' The Finally block still signals that the task has finished.
                 If ficheiro = "" Then Exit Sub
-                Dim extension As String = (New System.IO.FileInfo(ficheiro)).Name
-                ' This accepts any name that contains ".ZIP" anywhere, in any case, not only at
-                ' the end. A rejected file sets the message but does not stop the loop, so later
+                Dim extension As String = (New System.IO.FileInfo(ficheiro)).Extension
+                ' This accepts only a name whose extension is ".ZIP", in any case. A rejected file
+                ' sets the message but does not stop the loop, so later
                 ' files are still imported.
-                If InStr(UCase(extension), ".ZIP", CompareMethod.Text) = 0 Then
+                If UCase(extension) <> ".ZIP" Then
                     _ErroImportarDocumentos = "Ficheiro incompativel, o ficheiro tem de ser ZIP"
                 Else
                     ' PostedFileName is used only for the name check. FileName is the path that is
                     ' actually opened from disk.
                     Dim sFileName As String = uploadedFile.FileName
+                    Dim fileStream As System.IO.FileStream = Nothing
+                    Dim zipStream As ZipFile = Nothing
                     Try
-                        Dim fileStream = System.IO.File.OpenRead(sFileName)
-                        Dim zipStream As New ZipFile(fileStream)
+                        fileStream = System.IO.File.OpenRead(sFileName)
+                        zipStream = New ZipFile(fileStream)
                         For Each zEntry As ZipEntry In zipStream
                             If zEntry.IsDirectory Then
                             Else
                                 Dim partesNome() As String = Split(zEntry.Name, ".")
                                 Dim extensao As String = ""
-                                ' The extension is always the second dot-separated part, not the
-                                ' last one. "123.pdf" gives ".pdf", but "123.scan.pdf" gives
-                                ' ".scan". A name with no dot gets no extension.
+                                ' The extension is always the last dot-separated part. "123.pdf"
+                                ' gives ".pdf", and "123.scan.pdf" also gives
+                                ' ".pdf". A name with no dot gets no extension.
                                 If UBound(partesNome) > 0 Then
-                                    extensao = "." & partesNome(1)
+                                    extensao = "." & partesNome(UBound(partesNome))
                                 End If
                                 'descodifica OS DOCENTES
                                 'get pk Docente
                                 Dim IDProc As String = System.Text.RegularExpressions.Regex.Replace(zEntry.Name, "[^\d]", "")
-                                ' A name with no digits gives "", which fails IsNumeric, so the
-                                ' entry is skipped. A digit run too long for Integer makes CInt
-                                ' throw. The inner Catch then stops reading the rest of this
-                                ' archive.
-                                If IsNumeric(IDProc) Then
-                                    Dim ProcNr As Integer = CInt(IDProc)
+                                ' A name with no digits gives "", which fails TryParse, so the
+                                ' entry is skipped. A digit run too long for Integer also fails
+                                ' TryParse, so that entry is skipped as well.
+                                Dim ProcNr As Integer
+                                If Integer.TryParse(IDProc, ProcNr) Then
                                     Dim pkDocExt As Integer = sPessoal.GetPKPessoalPeloProcesso(ProcNr)
                                     ' A result of 0 means no staff record matches the process
                                     ' number. The entry is skipped without any message.
@@ -100,10 +101,12 @@ Partial Public Class MenuAuxilios
                                 End If
                             End If
                         Next
-                        fileStream.Dispose() : zipStream.TryDispose()
                     Catch zzz As Exception
                         _ErroImportarDocumentos = zzz.Message
                         _ErroBarraProgresso = zzz.ToString
+                    Finally
+                        If fileStream IsNot Nothing Then fileStream.Dispose()
+                        If zipStream IsNot Nothing Then zipStream.TryDispose()
                     End Try
                 End If
             Next
