@@ -122,6 +122,7 @@ Partial Public Class MenuAuxilios
     Private Sub btFeriasConcedidasRetif_Click(sender As Object, e As EventArgs) Handles btFeriasConcedidasRetif.Click
 
         Me.Cursor = Cursors.WaitCursor
+        Try
 
         _LdtoRetifFeriaTempos.Clear()
 
@@ -137,6 +138,9 @@ Partial Public Class MenuAuxilios
             MyMsg.W("Não existem registos para verificar." & vbNewLine & _
                     "Só são analisados registos que ainda não tenham data de termo (no registo biográfico) e que ainda não tenham sido sujeitos a correção atravês do auxílio.")
         End If
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
     Private Sub AbreProgressFeriasRetifTempos()
