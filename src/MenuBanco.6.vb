@@ -267,7 +267,7 @@ Partial Public Class MenuBanco
     Private Sub CreateFicheiroEscSecDaldarix(ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DataMillenium As Date, ByVal DataOutros As Date)
         ' A line counts as Millennium only when both the IBAN prefix and the BIC prefix match.
         Dim ListaIbansMilennium As List(Of DTOLinhaFicheiroBanco) = FichBanco.Lista_Vencimentos.Where(Function(x) x._IBANFuncionario.StartsWith("PT500033") AndAlso x._BICSWIFTFuncionario.StartsWith("BCOMPTPL")).ToList
-        Dim ListaIbansOutros As List(Of DTOLinhaFicheiroBanco) = FichBanco.Lista_Vencimentos.Where(Function(x) Not x._IBANFuncionario.StartsWith("PT500033") AndAlso Not x._BICSWIFTFuncionario.StartsWith("BCOMPTPL")).ToList
+        Dim ListaIbansOutros As List(Of DTOLinhaFicheiroBanco) = FichBanco.Lista_Vencimentos.Where(Function(x) Not (x._IBANFuncionario.StartsWith("PT500033") AndAlso x._BICSWIFTFuncionario.StartsWith("BCOMPTPL"))).ToList
         Dim DirTMP As String = Caminho & "\TMP_Ficheiros"
 
         Dim Caminhoc As String = GetPhysicalWebPath(Me) & "SEPA_Util\pain.001.001.03.xsd"
