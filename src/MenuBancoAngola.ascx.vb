@@ -395,6 +395,7 @@ Public Class MenuBancoAngola
             If Dir(CaminhoFich) <> "" Then Kill(CaminhoFich)
         Else
 
+            sBanco.SaveNumeroFicheiroDGT(UserHelper.IDDaEscola, AnoVencimento, MesVencimento, {NumeroFicheiroDGT}.ToList, UserHelper.LogUtilizadorIP)
             sBancoVenc.SaveRegistoGerouFicheiroBanco("Ficheiro SEPA", FichBanco, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Context)))
             SendFile(CaminhoFich, NomeFicheiro, DownloadContentType.Zip)
         End If
@@ -637,20 +638,22 @@ Public Class MenuBancoAngola
         VerificaExisteDirectoriaECria(Caminho)
         Me.Cursor = Cursors.Default
         Dim LFiltrada As List(Of DTOLinhaFicheiroBancoMultiMoeda) = (From x In FichBanco._ListaVencimentos Where x._Moeda = "EURO").ToList
-        ' A EURO total above 500000 takes the split path, which applies its own per-file limit.
-        ' Otherwise one SEPA file is written and its single DGT number is saved here.
-        If (From x In LFiltrada Select x._ValorReceber).Sum() > 500000 Then
+        ' A EURO total above the school's per-file limit takes the split path, which applies that
+        ' limit. Otherwise one SEPA file is written and its single DGT number is saved once valid.
+        If (From x In LFiltrada Select x._ValorReceber).Sum() > If(UserHelper.EscolaNIFEscola = "600021793", 240000, 500000) Then
             GeraFicheiroSEPA_Partido(Caminho, txtReferenciaEscola.Text, dtpDiaTransferencia.Value.Date, txtIban.Text, txtSwift.Text, CodigoDGT, NumeroFicheiro, UserHelper.EscolaNIFEscola, False, True, LFiltrada)
 
         Else
-            GeraFicheiroSEPA(cmbAno.SelectedValue, cmbMes.SelectedValue, Caminho, txtReferenciaEscola.Text, dtpDiaTransferencia.Value.Date, txtIban.Text, txtSwift.Text, CodigoDGT, NumeroFicheiro, UserHelper.EscolaNIFEscola, False)
-            Dim lNumeroFich As List(Of String) = {NumeroFicheiro}.ToList
-            sBanco.SaveNumeroFicheiroDGT(UserHelper.IDDaEscola, AnoVencimento, MesVencimento, lNumeroFich, UserHelper.LogUtilizadorIP)
+            GeraFicheiroSEPA(AnoVencimento, MesVencimento, Caminho, txtReferenciaEscola.Text, dtpDiaTransferencia.Value.Date, txtIban.Text, txtSwift.Text, CodigoDGT, NumeroFicheiro, UserHelper.EscolaNIFEscola, False)
         End If
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btFicheiroBIR_Click(sender As Object, e As EventArgs) Handles btFicheiroBIR.Click
+        If cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing OrElse FichBanco Is Nothing Then
+            MostraMessageBox("Validação", "Não é possível gerar o ficheiro.")
+            Exit Sub
+        End If
         Me.Cursor = Cursors.WaitCursor
         Dim MoedaBanco As String = "AKZ"
         ' The month is padded to two digits, so month 3 gives "03" and the file name "SAL " plus
