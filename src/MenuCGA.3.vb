@@ -372,6 +372,7 @@ Partial Class MenuCGA
         txtTotalContribuicao.Text = "0,00"
 
         txtDescontosFolhas111.Text = "0,00"
+        txtDescontosFolhas123.Text = "0,00"
         txtDescontoFolhas242.Text = "0,00"
 
         txtValorTotalDescontosFolhas.Text = "0,00"
