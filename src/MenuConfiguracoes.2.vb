@@ -168,9 +168,6 @@ Partial Public Class MenuConfiguracoes
 
         txtWebService.Text = WebServiceSIGE3
         txtPortalUnicard.Text = PortalUnicardSIGE
-        ' CheckEscolaSIGA reads chkEdubox and chkEduboxFaltas, which are only assigned further
-        ' down in this method. At this point it sees their values from before this load.
-        btPostoAcessoSige.Visible = EscolaNIFEscola = "600021777" OrElse CheckEscolaSIGA() OrElse Trim(txtPortalUnicard.Text) <> ""
 
         PreencheLogotipos()
 
@@ -191,6 +188,10 @@ Partial Public Class MenuConfiguracoes
         txtEduboxFaltasEndpoint.Text = UserHelper.Escola_EndPointFaltasSIGA
         txtEduboxFaltasLogin.Text = UserHelper.Escola_LoginFaltasSIGA
         txtEduboxFaltasPassw.Text = UserHelper.Escola_PasswFaltasSIGA
+
+        ' CheckEscolaSIGA reads chkEdubox and chkEduboxFaltas, so this runs after both are
+        ' assigned for this load.
+        btPostoAcessoSige.Visible = EscolaNIFEscola = "600021777" OrElse CheckEscolaSIGA() OrElse Trim(txtPortalUnicard.Text) <> ""
 
         chkConfigHorasEmailAniversario.Checked = EscolaAniversarioConfigHoraEnvio
         cmbHoraEnvioEmailsAniversario.SelectedValue = EscolaAniversarioHoraEnvio
@@ -260,12 +261,14 @@ Partial Public Class MenuConfiguracoes
 
         Me.Cursor = Cursors.WaitCursor
 
+        Dim fsImage As System.IO.FileStream = Nothing
+        Dim objImage As Image = Nothing
+
         Try
-            Dim fsImage As New System.IO.FileStream(strFilePath, _
+            fsImage = New System.IO.FileStream(strFilePath, _
                                                      System.IO.FileMode.Open, _
                                              System.IO.FileAccess.Read)
 
-            Dim objImage As Image
             objImage = Image.FromStream(fsImage)
 
             Dim maxWidth As Integer = 200
@@ -296,6 +299,8 @@ Partial Public Class MenuConfiguracoes
             ' logo cache and restores the cursor.
             Utils.MostraMessageBox("Logotipos", "Erro ao guardar o Logotipo na Base de Dados.")
         Finally
+            If objImage IsNot Nothing Then objImage.Dispose()
+            If fsImage IsNot Nothing Then fsImage.Close()
             PreencheLogotipos()
             Variaveis.CarregaLogotiposRelatorios(IDDaEscola)
             Me.Cursor = Cursors.Default
