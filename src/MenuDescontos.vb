@@ -217,6 +217,7 @@ Public Class MenuDescontos
             cmbMes.SelectedItem = Nothing
             cmbFF.SelectedItem = Nothing
             PreencheComboMeses(cmbAno.SelectedValue)
+            PreencheComboFonteFinanc()
 
             Inicio = False
         End If
