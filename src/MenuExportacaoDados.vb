@@ -43,6 +43,7 @@ Public Class MenuExportacaoDados
         ' PopulateTabs loads only that tab.
         HideShowTabs()
         PopulateTabs()
+        RemoveHandler MenuMisi1.PessoalSelecionadoChanged, AddressOf MudouSeleccaoFuncionario
         AddHandler MenuMisi1.PessoalSelecionadoChanged, AddressOf MudouSeleccaoFuncionario
 
         Inicio = False
@@ -116,7 +117,7 @@ Public Class MenuExportacaoDados
         ' This must stay after the block above, so that an LORRIRIA school that also sends absences to
         ' SIGA still sees the SIGA tab.
         If UserHelper.Escola_EnviaFaltasSIGA AndAlso Not UserHelper.TipoUtilizadorProgramaInovar Then
-            TabPMunicipioSIGA.Visible = True
+            TabPMunicipioSIGA.Visible = UserHelper.TipoUtilizadorProgramaAdministrador OrElse DaVisibilidadeTab("Diversos", "Exportação Dados » Municipio")
         End If
 
         ' This runs last, so it hides both tabs even for Inovar users or users whose profile
