@@ -283,7 +283,7 @@ Public Class MenuFSE03
             Select Case e.ColumnIndex
                 Case dgtNome.Index
                     Exit Sub
-                Case dgtVencimento.Index, dgtTaxaSSCGA.Index, dgtSubRefeicaoDia.Index, dgtSubRefeicaoNumDias.Index
+                Case dgtVencimento.Index, dgtTaxaSSCGA.Index, dgtSubRefeicaoDia.Index, dgtSubRefeicaoNumDias.Index, dgtHorasVencimento.Index, dgtHorasMensais.Index
                     If IsNumeric(dgR.Cells(dgtVencimento.Name).Value) Then
                         dgR.Cells(dgtVencimento.Name).Value = Utils.CDoublePontosParaVirgula(dgR.Cells(dgtVencimento.Name).Value)
                     End If
