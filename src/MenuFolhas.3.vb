@@ -394,7 +394,7 @@ Partial Public Class MenuFolhas
         DGDescricaoTipoDesconto.Clear()
 
         Dim FolhaVenc_Atual_Descricao As DTOFolhaVencimentosDescricao = Nothing
-        If FolhaVenc_Atual_Descricao IsNot Nothing Then
+        If FolhaVenc_Atual IsNot Nothing Then
             FolhaVenc_Atual_Descricao = FolhaVenc_Atual.FolhaVenc_Descricao.Find(Function(item As DTOFolhaVencimentosDescricao) item.Descricao_Folha = NomeFolha And item.FK_Vinculo = -1)
         End If
 
