@@ -16,6 +16,8 @@ Imports TaskBarEx
 Partial Public Class MenuFuncionariosMunicipios
     Inherits InovarMais.Core.Web.UserControlBase
 
+    Private _AnoExportacao As Integer
+
     Private Sub PreencheFuncionarios()
         'Funcionarios
         Cursor = Cursors.WaitCursor
@@ -92,6 +94,7 @@ Partial Public Class MenuFuncionariosMunicipios
         _ErroBarraProgresso = ""
         _NomeEscola = Replace(UserHelper.EscolaNomeEscolaImpressao, " ", "_")
         _PathRoot = GetPhysicalWebPathPastaTemporaria(Me, 0)
+        _AnoExportacao = UserHelper.AnoCivilAtivoNaSessao
 
         ' Files for this export are gathered in a per-school folder under the temporary path, and
         ' that folder becomes the zip.
@@ -110,7 +113,7 @@ Partial Public Class MenuFuncionariosMunicipios
             Dim DT As New DataTable
             Dim FileName As String = ""
             'Pessoal
-            DT = sMun.GetListaPessoal(Date.Now.Year, _LPK)
+            DT = sMun.GetListaPessoal(_AnoExportacao, _LPK)
             FileName = _PathRoot & "/" & _NomeEscola & "/Pessoal.xls"
             Using MS As New MemoryStream()
                 DT.ToExcelStream(MS)
@@ -230,8 +233,9 @@ Partial Public Class MenuFuncionariosMunicipios
         End If
 
         'PDF
-        Dim fileA As Stream = GeraImpressao(DT.Item(0))
-        System.IO.File.WriteAllBytes(PathRoot & "\" & _NomeEscola & "\MapaFerias.pdf", fileA.ToByteArray(8192))
+        Using fileA As Stream = GeraImpressao(DT.Item(0))
+            System.IO.File.WriteAllBytes(PathRoot & "\" & _NomeEscola & "\MapaFerias.pdf", fileA.ToByteArray(8192))
+        End Using
 
         'Folha de Calculo
         Dim FilePath As String = PathRoot & "\" & _NomeEscola & "\MapaFerias.xls"
@@ -468,6 +472,7 @@ Partial Public Class MenuFuncionariosMunicipios
         ' Cleared so that TerminouFicheiroMedidata never sends a file left over from an earlier
         ' run.
         _FicheiroExcelMedidata = Nothing
+        _AnoExportacao = UserHelper.AnoCivilAtivoNaSessao
         _NomeEscola = Replace(UserHelper.EscolaNomeEscolaImpressao, " ", "_")
 
         StartAsyncTask(AddressOf GeraFicheiroMedidata, AddressOf TerminouFicheiroMedidata, 300, "", Nothing)
@@ -476,9 +481,9 @@ Partial Public Class MenuFuncionariosMunicipios
 
     Private Sub GeraFicheiroMedidata()
         Try
-            ' The year passed here comes from the server clock, while the grid is filled using the
-            ' session's civil year.
-            Dim Listas As Tuple(Of DataTable, DataTable) = sMun.GetListaPessoalExportacao_Medidata(Date.Now.Year, _LPK)
+            ' The year passed here is the session's civil year, read before the task starts, the
+            ' same year used to fill the grid.
+            Dim Listas As Tuple(Of DataTable, DataTable) = sMun.GetListaPessoalExportacao_Medidata(_AnoExportacao, _LPK)
             CriaFicheiroExcelMedidata(Listas.Item1, Listas.Item2)
 
             sMun.UpdateFuncionaroExportarMunicipio(_DictExp, False, _LogUtilizadorIP)
