@@ -27,9 +27,9 @@ Partial Public Class MenuFuncionariosMunicipios
         L_LinhaCab1.Add(New ManageExcel.PretyXLS.Cell("Subscrição CGA", 3, 64, HorizontalAlignment.CENTER, 16))
         L_LinhaCab1.Add(New ManageExcel.PretyXLS.Cell("Subscrição SEG. SOCIAL", 3, 64, HorizontalAlignment.CENTER, 16))
         L_LinhaCab1.Add(New ManageExcel.PretyXLS.Cell("Subscrição ADSE", 3, 64, HorizontalAlignment.CENTER, 16))
-        L_LinhaCab1.Add(New ManageExcel.PretyXLS.Cell("VENCIMENTOS", 22, 64, HorizontalAlignment.CENTER, 16))
+        L_LinhaCab1.Add(New ManageExcel.PretyXLS.Cell("VENCIMENTOS", 18, 64, HorizontalAlignment.CENTER, 16))
         L_LinhaCab1.Add(New ManageExcel.PretyXLS.Cell("ANTIGUIDADE", 6, 64, HorizontalAlignment.CENTER, 16))
-        L_LinhaCab1.Add(New ManageExcel.PretyXLS.Cell("AGREGADO FAMILIAR", 8, 64, HorizontalAlignment.CENTER, 16))
+        L_LinhaCab1.Add(New ManageExcel.PretyXLS.Cell("AGREGADO FAMILIAR", 10, 64, HorizontalAlignment.CENTER, 16))
         Conteudo_FolhaExcel.Add(L_LinhaCab1.ToArray)
 
         ' Cabeçalho 2
