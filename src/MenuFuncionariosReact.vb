@@ -84,12 +84,20 @@ Public Class MenuFuncionariosReact
 
     Private Sub btnGravar_Click(sender As Object, e As EventArgs) Handles btnGravar.Click
         Dim lFuncsExp As New List(Of Integer)
+        Dim lVisiveis As New List(Of Integer)
         For Each f As DataGridViewRow In DGFuncionarios.Rows
             Dim pes As DTOListaPessoal = f.Tag
-            ' Only rows currently in the grid are read, so staff hidden by the docente filter are
-            ' left out of the saved list.
+            lVisiveis.Add(pes.PK_Pessoal)
+            ' Rows currently in the grid are read here; staff hidden by the docente filter keep
+            ' their stored assignment below.
             If f.Cells(dgtExpImp.Name).Value Then
                 lFuncsExp.Add(pes.PK_Pessoal)
+            End If
+        Next
+        For Each a In _LFuncAfeto
+            Dim fk As Integer = a._FKPessoal
+            If Not lVisiveis.Contains(fk) AndAlso Not lFuncsExp.Contains(fk) AndAlso _LFunc.Exists(Function(x) x.PK_Pessoal = fk) Then
+                lFuncsExp.Add(fk)
             End If
         Next
 
