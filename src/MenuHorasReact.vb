@@ -332,6 +332,7 @@ Public Class MenuHorasReact
             If r._DataInicioRB.Date >= New DateTime(_AnoLetivo + 1, 6, 1).Date Then BloquearMaio = True
             If r._DataInicioRB.Date >= New DateTime(_AnoLetivo + 1, 7, 1).Date Then BloquearJunho = True
             If r._DataInicioRB.Date >= New DateTime(_AnoLetivo + 1, 8, 1).Date Then BloquearJulho = True
+            If r._DataInicioRB.Date >= New DateTime(_AnoLetivo + 1, 9, 1).Date Then BloquearAgosto = True
         End If
 
         ' A month is locked by the end date when the end falls before that month's first day. For
