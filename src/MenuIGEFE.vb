@@ -321,6 +321,7 @@ Public Class MenuIGEFE
         Inicio = True
         cmbMes.SelectedValue = -1
         cmbMes.SelectedItem = Nothing
+        cmbMes.Tag = -1000
         Inicio = False
     End Sub
     Private Sub cmbMes_SelectedValueChanged(sender As Object, e As System.EventArgs) Handles cmbMes.SelectedValueChanged
