@@ -388,6 +388,7 @@ Public Class MenuIGEFESEPA
         Inicio = True
         cmbMes.SelectedValue = -1
         cmbMes.SelectedItem = Nothing
+        cmbMes.Tag = -1000
 
         Inicio = False
     End Sub
