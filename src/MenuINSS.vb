@@ -114,7 +114,7 @@ Public Class MenuINSS
 
             If NumeroProcesso = 0 OrElse L._NumeroProcesso = NumeroProcesso Then
 
-                If {"0", ""}.Contains(Trim(TipoEvento)) OrElse L._TipoEvento = TipoEvento Then
+                If Trim(TipoEvento) = "" OrElse L._TipoEvento = TipoEvento Then
 
                     DGFicheirosINSS.Rows.Add(L._NumeroINSS, L._NomeBeneficiario & If(L._RegistoManual, " (M)", ""), L._NumeroDias, L._ValorRemuneracao, L._ValorComissaoBonus,
                                              L._ValorSubFerias, If(L._TipoEvento = "0", "--", L._TipoEvento), L._DataEvento, " ")
@@ -593,6 +593,8 @@ Public Class MenuINSS
         Else
 
             GeraFicheiro()
+
+            Me.Cursor = Cursors.Default
 
         End If
 
