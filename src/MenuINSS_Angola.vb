@@ -675,6 +675,8 @@ Public Class MenuINSS_Angola
         'send file to client
         SendFile(CaminhoFich, NomeFich, DownloadContentType.TextPlain)
 
+        Me.Cursor = Cursors.Default
+
     End Sub
 
     Private Sub DefineAcesso()
@@ -697,6 +699,10 @@ Public Class MenuINSS_Angola
     End Sub
 
     Private Sub btExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btExcel.Click
+        If FichINSS Is Nothing OrElse cmbAno.SelectedItem Is Nothing OrElse cmbMes.SelectedItem Is Nothing Then
+            MostraMessageBox("Excel", "Não é possível exportar.")
+            Exit Sub
+        End If
         'cria tabela em memoria
         Me.Cursor = Cursors.WaitCursor
         'Criar tabela
