@@ -30,6 +30,7 @@ Public Class MenuMunicipioSIGA_V2
     'Exportação Funcionários
     Private _LPK As New List(Of Integer)
     Private _DictExp As New Dictionary(Of Integer, Integer)
+    Private _AnoCivilExp As Integer = 0
 
     'Faltas
     Private _DTFaltas As New DataTable
@@ -103,6 +104,7 @@ Public Class MenuMunicipioSIGA_V2
             _ErroBarraProgresso = ""
             _NomeEscola = Replace(UserHelper.EscolaNomeEscolaImpressao, " ", "_")
             _PathRoot = Utils.GetPhysicalWebPathPastaTemporaria(Me)
+            _AnoCivilExp = UserHelper.AnoCivilAtivoNaSessao
 
             ' Spaces in the school name were replaced with underscores above. This folder is what
             ' gets zipped and then emptied in TerminouMunicipios.
@@ -126,7 +128,7 @@ Public Class MenuMunicipioSIGA_V2
             Dim NomeFicheiro As String = ""
 
             'Pessoal
-            DataTableDados = sMun.GetListaPessoal(DateTime.Now.Year, _LPK)
+            DataTableDados = sMun.GetListaPessoal(_AnoCivilExp, _LPK)
             NomeFicheiro = _PathRoot & "\" & _NomeEscola & "\" & "Pessoal.xls"
 
             'Cria Ficheiro Excel
