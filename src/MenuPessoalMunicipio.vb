@@ -161,12 +161,12 @@ Partial Public Class MenuPessoalMunicipio
 		' 123 matches AB1234567.
 		If IsNumeric(TxtNumeroProcesso.Text) Then
 
-			Dim nProc As Integer = CType(TxtNumeroProcesso.Text, Integer)
+			Dim nProc As Long = CType(TxtNumeroProcesso.Text, Long)
 
 			For Each Row As DataGridViewRow In DGListaProfessores.Rows
 				Dim BE As DTOListaPessoal = CType(Row.Tag, DTOListaPessoal)
 
-				' The text has been converted to Integer, so leading zeros are dropped: "0123" is
+				' The text has been converted to Long, so leading zeros are dropped: "0123" is
 				' compared as "123".
 				If BE.NumProcesso = nProc OrElse BE.NIF_Funcionario = CStr(nProc) Then
 					encontrou = True
