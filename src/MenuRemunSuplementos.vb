@@ -98,12 +98,15 @@ Public Class MenuRemunSuplementos
         dirtyWarningSuplementos.SetOriginalWarningControlTemplate()
         _Ano = Ano
         _Mes = Mes
+        needRefreshSupl = True
+        needRefreshDesemp = True
         ' While Inicio is True the tab handler does nothing, so no lazy load runs in the middle of
         ' PopulateForm.
         Inicio = True
         txtCodigoSIOE.Text = sDGAEP.GetExpFinancasCodigoSIOE(UserHelper.IDDaEscola, _Ano, _Mes)
         FillRemuneracoes(Mes)
         Inicio = False
+        TabMinisterioFinancas_SelectedIndexChanged(TabMinisterioFinancas, EventArgs.Empty)
         dirtyWarningDesempenho.SetWarningsToEnableTo(False)
         dirtyWarningSuplementos.SetWarningsToEnableTo(False)
         Me.Cursor = Cursors.Default
@@ -115,7 +118,8 @@ Public Class MenuRemunSuplementos
         If Not Inicio Then
             Select Case TabMinisterioFinancas.SelectedItem.Name
                 Case TabPageSuplementos.Name
-                    ' Each tab loads once. After that, only its own save button reloads it.
+                    ' Each tab loads once per PopulateForm. After that, only its own save button
+                    ' reloads it.
                     If needRefreshSupl Then
                         FillSuplementos()
                         needRefreshSupl = False
@@ -258,13 +262,23 @@ Public Class MenuRemunSuplementos
                 Utils.MostraMessageBox("Validação", "Tipo de Montante inválido (Processo Nº " & ItemDTO._NumProcesso & ")")
                 Exit Sub
             End If
-            ' CInt and CDbl throw on non-numeric text, and a Nothing cell converts to 0. CInt
+            ' Non-numeric text stops the save with a message, and a Nothing cell converts to 0. CInt
             ' rounds half to even, so 2.5 becomes 2.
+            If Row.Cells(dgtFrequencia.Name).Value IsNot Nothing AndAlso Not IsNumeric(Row.Cells(dgtFrequencia.Name).Value) Then
+                Me.Cursor = Cursors.Default
+                Utils.MostraMessageBox("Validação", "Frequência inválida (Processo Nº " & ItemDTO._NumProcesso & ")")
+                Exit Sub
+            End If
             ItemDTO._Frequencia = CInt(Row.Cells(dgtFrequencia.Name).Value)
             ItemDTO._DesignacaoSuplemento = CStr(Row.Cells(dgtSuplemento.Name).Value)
             If Trim(ItemDTO._DesignacaoSuplemento) = "" Then
                 Me.Cursor = Cursors.Default
                 Utils.MostraMessageBox("Validação", "Designação do Suplemento inválido (Processo Nº " & ItemDTO._NumProcesso & ")")
+                Exit Sub
+            End If
+            If Row.Cells(dgtMontante.Name).Value IsNot Nothing AndAlso Not IsNumeric(Row.Cells(dgtMontante.Name).Value) Then
+                Me.Cursor = Cursors.Default
+                Utils.MostraMessageBox("Validação", "Montante inválido (Processo Nº " & ItemDTO._NumProcesso & ")")
                 Exit Sub
             End If
             ItemDTO._Montante = CDbl(Row.Cells(dgtMontante.Name).Value)
