@@ -266,6 +266,12 @@ Public Class MenuSIOE
 
     Private Sub BtEnviar_Click(sender As System.Object, e As System.EventArgs) Handles BtEnviar.Click
 
+        Dim msgErros = GetErros(False)
+        If Trim(msgErros) <> "" Then
+            MostraMessageBox("SIOE", msgErros)
+            Exit Sub
+        End If
+
         Dim ano As Integer = cmbAno.SelectedValue
         Dim mes As Integer = cmbMes.SelectedValue
 
