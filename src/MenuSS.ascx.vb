@@ -181,7 +181,7 @@ Partial Class MenuSS
             'E NAO SE FOR PARA FAZER PAGAMENTO
             If Not ServicoFolhas.CheckFolhasVencimentosSSJaTemPagamento(UserHelper.IDDaEscola, ano, Mes) Then
                 txtDiferenca.BorderColor = Drawing.Color.Red
-                btCorrigirDiferenca.Visible = False
+                btCorrigirDiferenca.Visible = (Not BloquearJanela) AndAlso confp.PEditar
             End If
         Else
             txtDiferenca.BorderColor = Drawing.Color.DarkGray
