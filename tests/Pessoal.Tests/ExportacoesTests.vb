@@ -805,4 +805,35 @@ Public Class ExportacoesTests
         Next
         FechaTudo()
     End Sub
+
+    ''' <summary>React » Funcionários: with the non-teaching filter on, Gravar keeps the axis' assigned teacher that the filter hides, and the ticked non-teacher stays too.</summary>
+    <Fact>
+    Public Sub React_FuncionariosFiltroGuardaOsAfetosEscondidos()
+        Sessao("Escola React")
+        UserHelper.AnoLectivoTexto = "2025/2026"
+        Const eixo As Integer = 99061
+        For Each s In {"DELETE FROM PessoalReact WHERE FK_ReactEixo = 99061", "DELETE FROM Pessoal WHERE Nome LIKE 'TesteAfeto %'",
+                       "INSERT INTO Pessoal (Numproc, Nome, Docente) VALUES (9611, 'TesteAfeto Doc', 'S'), (9612, 'TesteAfeto Nao', 'N')"}
+            SQL.X(SQL.BdItem.Pessoal, s)
+        Next
+        Dim pks = SQL.Q(SQL.BdItem.Pessoal, "SELECT PK_Pessoal FROM Pessoal WHERE Nome LIKE 'TesteAfeto %' ORDER BY Nome").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList
+        Dim servico As New InovarServices.Pessoal.PessoalReactService
+        servico.SavePessoalReact_Afeto(2025, eixo, pks, "teste")
+        Try
+            Using janela As New Gizmox.WebGUI.Forms.Form With {.Size = New Drawing.Size(1000, 600)}, ecra As New MenuFuncionariosReact With {.Dock = Gizmox.WebGUI.Forms.DockStyle.Fill}
+                janela.Controls.Add(ecra)
+                janela.Show()
+                ecra.PopulateForm(eixo)
+                Membro(Of Gizmox.WebGUI.Forms.CheckBox)(ecra, "chkPND").Checked = True
+                Chama(ecra, "chkPND_Click")
+                Assert.DoesNotContain(Membro(Of Gizmox.WebGUI.Forms.DataGridView)(ecra, "DGFuncionarios").Rows.Cast(Of Gizmox.WebGUI.Forms.DataGridViewRow), Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pks(0))
+                Chama(ecra, "btnGravar_Click")
+            End Using
+            Assert.Equal(pks, servico.GetPessoalReact(2025, eixo, False).Select(Function(d) d._FKPessoal).OrderBy(Function(x) x).ToList)
+        Finally
+            FechaTudo()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PessoalReact WHERE FK_ReactEixo = 99061")
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteAfeto %'")
+        End Try
+    End Sub
 End Class
