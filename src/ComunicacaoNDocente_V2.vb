@@ -253,7 +253,7 @@ Public Class ComunicacaoNDocente_V2
             End If
 
             If Trim(_EmailPessoalGestor) <> "" Then
-                sF.EnviaEmailComunicacaoFaltas(_PKPessoal, New DateTime() {dtpDataInicioFalta.Value.Date}.ToList(), _EmailPessoalGestor, UserHelper.EscolaNomeEscolaImpressao, UserHelper.EmailSMTP, UserHelper.EmailLoginSMTP, UserHelper.EmailPasswSMTP, UserHelper.EmailPortaSMTP, UserHelper.EmailSSL, UserHelper.EscolaEmailEscola, strUtilizadorLog, UserHelper.EmailNomeAmigavel, False, False, "", _ApenasJustificacaoDeFalta, UserHelper.EmailResponderPara)
+                sF.EnviaEmailComunicacaoFaltas(_PKPessoal, Datas, _EmailPessoalGestor, UserHelper.EscolaNomeEscolaImpressao, UserHelper.EmailSMTP, UserHelper.EmailLoginSMTP, UserHelper.EmailPasswSMTP, UserHelper.EmailPortaSMTP, UserHelper.EmailSSL, UserHelper.EscolaEmailEscola, strUtilizadorLog, UserHelper.EmailNomeAmigavel, False, False, "", _ApenasJustificacaoDeFalta, UserHelper.EmailResponderPara)
             End If
 
             If _ApenasJustificacaoDeFalta AndAlso _FKRegistoFaltaFuncionario > 0 Then
