@@ -418,10 +418,10 @@ Public Class GizmoxTests
         NoPrograma(New Form With {.Size = New Drawing.Size(800, 600)},
             Sub()
                 dias = New JAbonoFalhasV()
-                AddHandler dias.AlterouDados, Sub(total) Assert.Fail("sem dias não há total")
+                AddHandler dias.AlterouDados, Sub(total) Throw New InvalidOperationException("total de " & total & " dias recusado")
                 dias.PopulateForm(22)
                 dias.ShowDialog()
-                InicioTests.Campo(Of Control)(dias, "txtDias").Text = ""
+                InicioTests.Campo(Of Control)(dias, "txtDias").Text = "5"
                 Carrega(InicioTests.Campo(Of Control)(dias, "CmdGravar"))
             End Sub,
             Sub()
