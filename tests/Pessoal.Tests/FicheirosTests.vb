@@ -346,4 +346,18 @@ Public Class FicheirosTests
         End Using
     End Sub
 
+    ''' <summary>JADSE's Gravar with an amount box left empty saves the line with that amount as 0.</summary>
+    <Fact>
+    Public Sub ADSE_NovaLinhaComValorVazio()
+        Dim escola = Prepara()
+        Dim ma As New MenuADSE
+        ma.PopulateForm()
+        Dim j = NovaLinha(Of JADSE)(ma, "btNovoFicheiroADSE", "9202")
+        j.Controls.Find("txtMesReporte", True).Single().Text = "04"
+        j.Controls.Find("txtRemuneracao123", True).Single().Text = ""
+        Clica(j, "BtGravar")
+        Dim l = New ADSEService().DaFicheiroADSE(escola, Ano, Mes, False, "admin", False).FicheiroADSE_Valores.Single(Function(x) x.AnoMes_Reporte = Ano & "04")
+        Assert.Equal(0.0, l.Remun123_Valor)
+    End Sub
+
 End Class
