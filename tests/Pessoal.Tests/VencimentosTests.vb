@@ -882,4 +882,16 @@ Public Class VencimentosTests
         End Try
     End Sub
 
+    ''' <summary>JDetalheHExtraRetro: an hour box cleared (zero hours) before Gravar gives back the month with those hours and their back pay both at 0.</summary>
+    <Fact>
+    Public Sub DetalheHExtraRetro_HorasApagadasFicamAZero()
+        Dim j As New JDetalheHExtraRetro
+        Dim devolvido As DTOHExtraRetroativoMes = Nothing
+        AddHandler j.DadosAlterados, Sub(d) devolvido = d
+        j.PopulateForm(New DTOHExtraRetroativoMes With {._Horas1DL = 4}, 10, 8, 1.25, 1.5, 1.5, 1.75, 1.25, 1.5, 1.5, 1.75, False)
+        Campo(j, "txtH1LD").Text = ""
+        Clica(Campo(j, "btnGravar"))
+        Assert.Equal((0.0, 0.0), (devolvido._Horas1DL, devolvido._RetroativoDiurnas))
+    End Sub
+
 End Class
