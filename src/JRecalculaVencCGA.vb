@@ -56,8 +56,7 @@ Public Class JRecalculaVencCGA
                               FormatarTexto2CasaDecimais(DTORecV._ListaMeses(0)._ValorRecalculado),
                               FormatarTexto2CasaDecimais(DTORecV._ListaMeses(0)._ValorDiferenca), True)
 
-            ' The Tag holds the DTO so btnGravar_Click can get back its _FKVencimentoParaCorrigir
-            ' and remove it from the list.
+            ' The Tag holds the DTO so btnGravar_Click can get back its _FKVencimentoParaCorrigir.
             DGAbonos.LastRow.Tag = DTORecV
             TotalDiferenca = TotalDiferenca + DTORecV._ListaMeses(0)._ValorDiferenca
         Next
@@ -91,9 +90,6 @@ Public Class JRecalculaVencCGA
                 Dim DTORecV As InovarServices.DALDTOsPESSOAL.DTORecalculoVencimento =
                 DirectCast(LinhaDG.Tag, InovarServices.DALDTOsPESSOAL.DTORecalculoVencimento)
                 _LpksVencimentosParaGravar.Add(DTORecV._FKVencimentoParaCorrigir)
-                ' Selected DTOs leave the list before confirmation, so the refill after the run
-                ' shows only rows that were not sent for update.
-                _LdtoVencimentos.Remove(DTORecV)
             End If
         Next
         If _LpksVencimentosParaGravar.Count = 0 Then
@@ -144,6 +140,9 @@ Public Class JRecalculaVencCGA
         }
 
         sAux.Recalcula_CGA(_IDEscola, 2023, 5, progressReporter, True, _LpksVencimentosParaGravar, Descricao, "Aux.CGA_052023_V2", "")
+        ' Updated rows leave the list only after the run, so the refill shows only rows that were
+        ' not sent for update.
+        _LdtoVencimentos.RemoveAll(Function(x) _LpksVencimentosParaGravar.Contains(x._FKVencimentoParaCorrigir))
 
     End Sub
 
