@@ -894,4 +894,22 @@ Public Class VencimentosTests
         Assert.Equal((0.0, 0.0), (devolvido._Horas1DL, devolvido._RetroativoDiurnas))
     End Sub
 
+    ''' <summary>The termination editor refuses a taxable total ("Total Tributável") of 400 with no termination total; closed then, the salary saved keeps no taxable termination total.</summary>
+    <Fact>
+    Public Sub Editor_CessacaoRecusadaNaoFicaNoVencimento()
+        Const P As Integer = 95247
+        Entra(P)
+        Dim tv = AbreVencimento(P)
+        Dim j = AcrescentaEAbre(Of JIndemnizacaoPorCessacaoFuncoes)(tv, 19)
+        Campo(j, "txtRescisaoTotal").Text = "0"
+        Campo(j, "txtRescisaoTotalIRS").Text = "400"
+        Clica(Campo(j, "CmdGravar"))
+        j.Close()
+        For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList()
+            m.Close()
+        Next
+        CType(Campo(tv, "btnGravar"), System.Windows.Forms.Button).PerformClick()
+        Assert.Equal(0.0, CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT IFNULL(RescisaoTotalIRS, 0) FROM Vencimentos WHERE FK_Pessoal = @p", SQL.Parameter("p", P)).Rows(0)(0)))
+    End Sub
+
 End Class
