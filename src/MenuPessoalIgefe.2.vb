@@ -142,7 +142,7 @@ Partial Public Class MenuPessoalIgefe
         ' at once and the search stops. Other rows whose Campo_Extra contains the number are
         ' collected and shown as identification-document matches.
         If IsNumeric(TxtNumeroProcesso.Text) Then 'é pesquisa por número de processo ou por doc. identificação 
-            Dim Numero As Integer = CType(TxtNumeroProcesso.Text, Integer)
+            Dim Numero As Long = CType(TxtNumeroProcesso.Text, Long)
             For Each row As DataGridViewRow In DGListaProfessores.Rows
                 Dim dtoPessoal As DTOListaPessoal = DirectCast(row.Tag, DTOListaPessoal)
                 If dtoPessoal.NumProcesso = Numero OrElse dtoPessoal.NIF_Funcionario = CStr(Numero) Then
