@@ -212,10 +212,9 @@ Public Class ListaPessoalAbonos
         Cursor = Cursors.WaitCursor
         Dim encontrado As Boolean = False
         Dim FiltroPessoal As List(Of InovarServices.DALDTOs.DTOProcuraPessoal) = New List(Of InovarServices.DALDTOs.DTOProcuraPessoal)
-        ' Leading zeros are lost in the Integer conversion, so "0123" compares as "123". Numeric
-        ' text beyond Integer range makes the conversion throw.
+        ' Leading zeros are lost in the number conversion, so "0123" compares as "123".
         If IsNumeric(TxtNumeroProcesso.Text) Then
-            Dim processo As Integer = CType(TxtNumeroProcesso.Text, Integer)
+            Dim processo As Long = CType(TxtNumeroProcesso.Text, Long)
             ' Only rows now in the grid are searched, so the NP filter narrows the search too.
             For Each row As Gizmox.WebGUI.Forms.DataGridViewRow In Me.DGListaPessoal.Rows
                 Dim det As InovarServices.DALDTOs.DTOListaPessoal = CType(row.Tag, InovarServices.DALDTOs.DTOListaPessoal)
