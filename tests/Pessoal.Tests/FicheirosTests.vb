@@ -360,4 +360,22 @@ Public Class FicheirosTests
         Assert.Equal(0.0, l.Remun123_Valor)
     End Sub
 
+    ''' <summary>JINSS_Angola's Gravar: the worker's and the employer's discounts typed in are saved as the line's discounts, which the form and MenuINSS_Angola read.</summary>
+    <Fact>
+    Public Sub INSSAngola_GravarGuardaOsDescontos()
+        Dim escola = Prepara()
+        Dim linha = New INSSService().DaFicheiroINSS(escola, Ano, Mes, False, "admin", True)._FicheiroINSSValores.Single()
+        Using j As New JINSS_Angola
+            j.PopulateForm(linha, linha._PKFicheiroINSS)
+            j.Show()
+            j.Controls.Find("txtCategoria", True).Single().Text = "Professor"
+            j.Controls.Find("txtDesconto", True).Single().Text = "61"
+            j.Controls.Find("txtEntidade", True).Single().Text = "82"
+            Clica(j, "BtGravar")
+        End Using
+        Dim gravada = New INSSService().DaFicheiroINSS(escola, Ano, Mes, False, "admin", True)._FicheiroINSSValores.Single()
+        Assert.Equal(61.0, gravada._ValorDescontoFuncionario)
+        Assert.Equal(82.0, gravada._ValorDescontoEntidade)
+    End Sub
+
 End Class
