@@ -802,4 +802,24 @@ Public Class FaltasTests
         End Try
     End Sub
 
+    ''' <summary>JEditarFaltaVencimento: a base-type user's change of the working-days box is saved with the deductions.</summary>
+    <Fact>
+    Public Sub FaltaVencimento_GravaDiasUteis()
+        Sessao()
+        UserHelper.TipoUtilizadorProgramaInovar_Base = True
+        Dim f65 = sF.DaIDFaltaPelaLetra("F65")
+        Dim original = sF.DaListaFaltasDescontaVencimento(1).Single(Function(d) d.FK_Falta = f65)
+        Try
+            Using j As New JEditarFaltaVencimento With {.Detalhe = sF.DaListaFaltasDescontaVencimento(1).Single(Function(d) d.FK_Falta = f65)}
+                j.PopulateForm()
+                j.Show()
+                Controlo(Of System.Windows.Forms.CheckBox)(j, "chkDiasUteis").Checked = Not original._FaltaDiasUteis
+                Controlo(Of System.Windows.Forms.Button)(j, "CmdGravar").PerformClick()
+            End Using
+            Assert.Equal(Not original._FaltaDiasUteis, sF.FaltaDeDiasUteis(f65))
+        Finally
+            sF.GravaFaltaDescontaVencimento(original, "admin", True)
+        End Try
+    End Sub
+
 End Class
