@@ -104,7 +104,7 @@ Public Class TabProgCarreira
     ''' example, "jo sil" matches "João Silva". Empty words from double spaces match any name.
     ''' </summary>
     Private Function CheckFiltroPesquisa(NumProcesso As Int32, Nome As String) As Boolean
-        Dim iNumProcurar As Int32
+        Dim iNumProcurar As Long
         If IsNumeric(TxtNumeroProcesso.Text) Then
             iNumProcurar = TxtNumeroProcesso.Text
             If NumProcesso = iNumProcurar Then
