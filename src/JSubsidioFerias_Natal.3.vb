@@ -186,6 +186,8 @@ Partial Public Class JSubsidioFerias_Natal
         Dim tmpAlteracoesObrigatoriasAnosAnteriores As Double = 0
         Dim tmpAlteracoesFacultativasAnosAnteriores As Double = 0
 
+        If DTO_VencSFN Is Nothing Then Exit Sub
+
         If IsNumeric(txtOutrosRendimentosFerias.Text) Then
             DTO_VencSFN.OutrosRendimentos_Ferias = CDbl(txtOutrosRendimentosFerias.Text)
         End If
