@@ -197,6 +197,7 @@ Partial Public Class JSubsidioFerias_Natal_Apos2018
         Dim ValorAlterado_RNatal As Double = 0
         Dim ValorAlterado_RFacultativas As Double = 0
 
+        If DTO_VencSFN Is Nothing Then Exit Sub
 
         ' Each property is overwritten only when its text passes IsNumeric. Empty or non-numeric
         ' text leaves the DTO's previous value untouched. The string-to-number conversion is VB's
