@@ -190,6 +190,8 @@ Partial Public Class JSubsidioFerias_Natal_AposSet2015
         Dim altObrigatorias_AAnterior As Double = 0.0
         Dim altFacultativas_AAnterior As Double = 0.0
 
+        If DTO_VencSFN Is Nothing Then Exit Sub
+
         ' Each field is copied only when its text is numeric. A blank or invalid box leaves the
         ' DTO value it had, so it is not set to zero.
         If IsNumeric(txtOutrosRendimentosFerias.Text) Then
