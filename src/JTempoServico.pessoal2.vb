@@ -452,12 +452,11 @@ Partial Public Class JTempoServico
 
         End Select
 
-        ' Unlike CalculaTempoServico, which treats blank schedule boxes as 0, these conversions
-        ' need all four boxes to hold numbers.
-        Dim HorarioCompleto As Integer = CInt(txtHorarioCompleto.Text)
-        Dim Horario111 As Integer = CInt(txtHorario111.Text)
-        Dim Horario123 As Integer = CInt(txtHorario123.Text)
-        Dim Horario242 As Integer = CInt(txtHorario242.Text)
+        ' As in CalculaTempoServico, a blank schedule box counts as 0.
+        Dim HorarioCompleto As Integer = If(Trim(txtHorarioCompleto.Text) <> "", CInt(txtHorarioCompleto.Text), 0)
+        Dim Horario111 As Integer = If(Trim(txtHorario111.Text) <> "", CInt(txtHorario111.Text), 0)
+        Dim Horario123 As Integer = If(Trim(txtHorario123.Text) <> "", CInt(txtHorario123.Text), 0)
+        Dim Horario242 As Integer = If(Trim(txtHorario242.Text) <> "", CInt(txtHorario242.Text), 0)
 
         Dim TotHorarioIncompleto As Integer = Horario111 + Horario123 + Horario242
 
@@ -512,7 +511,7 @@ Partial Public Class JTempoServico
     ''' </summary>
     Private Sub JTempoServico_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         dirtyWarning.SetWarningControl(btGravarFalta)
-        dirtyWarning.SetControlsToHandlerWhenDirty(cmbTipoFalta, txtDiasFalta, txtDiasDescontar, txtTemposFalta)
+        dirtyWarning.SetControlsToHandlerWhenDirty(cmbTipoFalta, txtDiasFalta, txtDiasDescontar, txtTemposFalta, txtTemposDescontar)
     End Sub
 
     ''' <summary>
