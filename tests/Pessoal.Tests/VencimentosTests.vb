@@ -912,4 +912,19 @@ Public Class VencimentosTests
         Assert.Equal(0.0, CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT IFNULL(RescisaoTotalIRS, 0) FROM Vencimentos WHERE FK_Pessoal = @p", SQL.Parameter("p", P)).Rows(0)(0)))
     End Sub
 
+    ''' <summary>JTrabalhoNoct: 2.5 night hours (22-hour week, base 2000) give the allowance of 2.5 hours, not of hours rounded to a whole number, and the line keeps it.</summary>
+    <Fact>
+    Public Sub Editor_TrabalhoNoturnoHorasComFracao()
+        Const P As Integer = 95247
+        Entra(P)
+        Dim tv = AbreVencimento(P)
+        Dim j = AcrescentaEAbre(Of JTrabalhoNoct)(tv, 32)
+        Campo(j, "txtHoras").Text = CStr(2.5)
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Campo(j, "txtHoras"), {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        Dim valor = Math.Round(2000 * 12 / (52 * 22.0) * 0.25 * 2.5, 2)
+        Clica(Campo(j, "CmdGravar"))
+        Dim g = CType(tv.Controls.Find("DGAbonos", True).Single(), System.Windows.Forms.DataGridView)
+        Assert.Equal(valor, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOVencimentoAbono)).Single(Function(a) a.Codigo_Abono = "D320").Valor_Abono)
+    End Sub
+
 End Class
