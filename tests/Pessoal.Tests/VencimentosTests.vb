@@ -927,4 +927,17 @@ Public Class VencimentosTests
         Assert.Equal(valor, g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOVencimentoAbono)).Single(Function(a) a.Codigo_Abono = "D320").Valor_Abono)
     End Sub
 
+    ''' <summary>JRetroactivosVencimentosBase on a 2022 month (IRS by the person's rate): Gravar keeps as IRS difference the month's new IRS less the IRS already withheld.</summary>
+    <Fact>
+    Public Sub Retroactivo_DiferencaIRSAntesDeJunho2023()
+        Const P As Integer = 95248
+        Entra(P)
+        Dim retro As New DTOVencBaseRetroactivo With {.Mes_Retroactivo = 3, .Vencimento_Mes = 2000, .IRS_Descontado = 100, .Sinal_Positivo = True, .Valor_Fixo = 500}
+        Dim j As New JRetroactivosVencimentosBase With {.DTOVencRetro = retro, .PKPessoal = P, .AnoVenc = 2022, .PDocente = True}
+        j.PopulateForm(Nothing, 3, 3, False, True, New DTOVencimento)
+        Clica(Campo(j, "CmdGravar"))
+        Dim irs = InovarServices.GLOBAL_.UtilService.Arredonda(2500 * New UtilVencimentosService().DaTaxaIRSFuncionario(P, False, 2022, 2500), 0)
+        Assert.Equal(irs - 100, retro.IRS_Diferenca)
+    End Sub
+
 End Class
