@@ -999,4 +999,15 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>A non-teaching record loaded into the timetable after a teacher's is saved without the teacher's hours.</summary>
+    <Fact>
+    Public Sub DadosHorario_NaoDocenteDepoisDeDocenteGravaSemHoras()
+        Dim ecra As New DadosHorario
+        ecra.PopulateForm(New DTODadosFuncActivProfissional With {.Horas1Ciclo = 20, .ApoioPre = 2}, True)
+        ecra.PopulateForm(New DTODadosFuncActivProfissional, False)
+        Dim novo = ecra.SaveDadosHorario()
+        Assert.Equal(0.0, novo.Horas1Ciclo)
+        Assert.Equal(0.0, novo.ApoioPre)
+    End Sub
+
 End Class
