@@ -13,4 +13,10 @@ Public Class FeriasHelperTests
         Assert.Equal("falta", FeriasHelper.GetVerboFaltar(500))
         Assert.Equal("faltam", FeriasHelper.GetVerboFaltar(840))
     End Sub
+
+    <Fact>
+    Public Sub FormataDiasHoras_HorasEMinutosQueNaoSaoMeia()
+        Assert.Equal("1 hora e 15 minutos", FeriasHelper.FormataDiasHoras(75))
+        Assert.Equal("2 dias e 2 horas e meia", FeriasHelper.FormataDiasHoras(990))
+    End Sub
 End Class
