@@ -278,7 +278,7 @@ Partial Public Class TabAtualizacaoDados : Inherits UserControlWithAnoLectivo : 
         Me.CmbConcelho.DataSource = dtConcelho.DefaultView
         Me.CmbConcelho.DisplayMember = "Descricao"
         Me.CmbConcelho.ValueMember = "ID"
-        Me.CmbConcelho.SelectedItem = -1
+        Me.CmbConcelho.SelectedIndex = -1
     End Sub
 
     ''' <summary>
@@ -300,7 +300,7 @@ Partial Public Class TabAtualizacaoDados : Inherits UserControlWithAnoLectivo : 
         Me.CmbFreguesia.DataSource = dtFreguesia.DefaultView
         Me.CmbFreguesia.DisplayMember = "Descricao"
         Me.CmbFreguesia.ValueMember = "ID"
-        Me.CmbFreguesia.SelectedItem = -1
+        Me.CmbFreguesia.SelectedIndex = -1
 
     End Sub
 

@@ -423,7 +423,7 @@ Partial Public Class TabDadosPessoais : Inherits UserControlWithAnoLectivo : Imp
         Me.CmbConcelho.DataSource = Lista.DefaultView
         Me.CmbConcelho.DisplayMember = "Descricao"
         Me.CmbConcelho.ValueMember = "ID"
-        Me.CmbConcelho.SelectedItem = -1
+        Me.CmbConcelho.SelectedIndex = -1
     End Sub
 
     ''' <summary>
@@ -447,7 +447,7 @@ Partial Public Class TabDadosPessoais : Inherits UserControlWithAnoLectivo : Imp
         Me.CmbFreguesia.DataSource = Lista.DefaultView
         Me.CmbFreguesia.DisplayMember = "Descricao"
         Me.CmbFreguesia.ValueMember = "ID"
-        Me.CmbFreguesia.SelectedItem = -1
+        Me.CmbFreguesia.SelectedIndex = -1
     End Sub
 
 #Region "Eventos"

@@ -201,7 +201,7 @@ Partial Public Class ctrAtualizacaoDados
             Me.CmbConcelho.DataSource = dtConcelho.DefaultView
             Me.CmbConcelho.DisplayMember = "Descricao"
             Me.CmbConcelho.ValueMember = "ID"
-            Me.CmbConcelho.SelectedItem = -1
+            Me.CmbConcelho.SelectedIndex = -1
         End If
     End Sub
 
@@ -221,7 +221,7 @@ Partial Public Class ctrAtualizacaoDados
             Me.CmbFreguesia.DataSource = dtFreguesia.DefaultView
             Me.CmbFreguesia.DisplayMember = "Descricao"
             Me.CmbFreguesia.ValueMember = "ID"
-            Me.CmbFreguesia.SelectedItem = -1
+            Me.CmbFreguesia.SelectedIndex = -1
         End If
     End Sub
 
