@@ -836,4 +836,24 @@ Public Class ExportacoesTests
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome LIKE 'TesteAfeto %'")
         End Try
     End Sub
+
+    ''' <summary>MenuSIOE's send with a year and a month chosen: the screen's key box is never filled (it is disabled), and the call goes to the service all the same.</summary>
+    <Fact>
+    Public Sub SIOE_EnviarComAnoEMesChegaAoServico()
+        EscolaDeTeste()
+        Dim s As New ServidorSIOE(ConfigurationManager.AppSettings("SIOEPublicServiceUrl"))
+        s.Start()
+        Try
+            Using ecra As New MenuSIOE
+                ecra.PopulateForm()
+                Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbAno").SelectedValue = 2026
+                Membro(Of Gizmox.WebGUI.Forms.ComboBox)(ecra, "cmbMes").SelectedValue = 3
+                Chama(ecra, "BtEnviar_Click")
+            End Using
+            Assert.Single(s.Recebidos)
+        Finally
+            s.Stop()
+            FechaTudo()
+        End Try
+    End Sub
 End Class
