@@ -241,13 +241,6 @@ Public Class JFolhaVencimentoRubrica
 
     End Sub
 
-    Private Function ValorActiv(ByVal Texto As String) As Double
-        If IsNumeric(Texto) Then
-            Return CDbl(Texto)
-        End If
-        Return 0.00
-    End Function
-
     Private Sub BtGravar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtGravar.Click
 
         If cmbRubrica.SelectedItem Is Nothing Then
@@ -270,21 +263,21 @@ Public Class JFolhaVencimentoRubrica
         FDescrRubrica.Rubrica_Retroactivo = R.Retroactivo
 
         ' As in CalculaTotal, empty or non-numeric activity boxes are saved as 0.
-        FDescrRubrica.Activ190_Valor = ValorActiv(txtActiv190.Text)
-        FDescrRubrica.Activ191_Valor = ValorActiv(txtActiv191.Text)
-        FDescrRubrica.Activ192_Valor = ValorActiv(txtActiv192.Text)
-        FDescrRubrica.Activ197_Valor = ValorActiv(txtActiv197.Text)
-        FDescrRubrica.Activ198_Valor = ValorActiv(txtActiv198.Text)
-        FDescrRubrica.Activ199_Valor = ValorActiv(txtActiv199.Text)
-        FDescrRubrica.Activ957_Valor = ValorActiv(txtActiv957.Text)
-        FDescrRubrica.Activ519_Valor = ValorActiv(txtActiv519.Text)
+        FDescrRubrica.Activ190_Valor = CDbl(Utils.VerificaCamposTextoNormal(txtActiv190.Text, True))
+        FDescrRubrica.Activ191_Valor = CDbl(Utils.VerificaCamposTextoNormal(txtActiv191.Text, True))
+        FDescrRubrica.Activ192_Valor = CDbl(Utils.VerificaCamposTextoNormal(txtActiv192.Text, True))
+        FDescrRubrica.Activ197_Valor = CDbl(Utils.VerificaCamposTextoNormal(txtActiv197.Text, True))
+        FDescrRubrica.Activ198_Valor = CDbl(Utils.VerificaCamposTextoNormal(txtActiv198.Text, True))
+        FDescrRubrica.Activ199_Valor = CDbl(Utils.VerificaCamposTextoNormal(txtActiv199.Text, True))
+        FDescrRubrica.Activ957_Valor = CDbl(Utils.VerificaCamposTextoNormal(txtActiv957.Text, True))
+        FDescrRubrica.Activ519_Valor = CDbl(Utils.VerificaCamposTextoNormal(txtActiv519.Text, True))
         FDescrRubrica.Valor_Total = CDbl(txtValorFolha.Text)
 
         ' Only a line with a nonzero idFolhaVenc is written to the database here. For any other
         ' line, IDRetorno stays 0 and the DTO travels only through GravouDados.
         If Not idFolhaVenc = 0 Then
 
-            IDRetorno = ServicoUtilVencFolhas.ActualizaRegistoFolhaVencimentosDescricaoRubrica(FDescricao.PK_FolhaVencDescricao, FDescrRubrica.PK_FolhaVencDescrRubricas, cmbRubrica.SelectedValue, R.ClassificacaoEconomica, ValorActiv(txtActiv190.Text), ValorActiv(txtActiv191.Text), ValorActiv(txtActiv192.Text), ValorActiv(txtActiv197.Text), ValorActiv(txtActiv198.Text), ValorActiv(txtActiv199.Text), ValorActiv(txtActiv957.Text), ValorActiv(txtActiv519.Text), Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)), UserHelper.LogUtilizadorIP)
+            IDRetorno = ServicoUtilVencFolhas.ActualizaRegistoFolhaVencimentosDescricaoRubrica(FDescricao.PK_FolhaVencDescricao, FDescrRubrica.PK_FolhaVencDescrRubricas, cmbRubrica.SelectedValue, R.ClassificacaoEconomica, FDescrRubrica.Activ190_Valor, FDescrRubrica.Activ191_Valor, FDescrRubrica.Activ192_Valor, FDescrRubrica.Activ197_Valor, FDescrRubrica.Activ198_Valor, FDescrRubrica.Activ199_Valor, FDescrRubrica.Activ957_Valor, FDescrRubrica.Activ519_Valor, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)), UserHelper.LogUtilizadorIP)
 
         End If
 
