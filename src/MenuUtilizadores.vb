@@ -218,7 +218,7 @@ DONTADD:
     End Sub
 
     Private Sub DGUtilizadores_CellDoubleClick(sender As Object, e As Gizmox.WebGUI.Forms.DataGridViewCellEventArgs) Handles DGUtilizadores.CellDoubleClick
-        If Not DGUtilizadores.CurrentRow Is Nothing Then
+        If e.RowIndex >= 0 AndAlso Not DGUtilizadores.CurrentRow Is Nothing Then
             ' User Selected
             Dim PKUtilizador As Integer = CType(DGUtilizadores.CurrentRow.Cells(0).Value, Integer)
             Dim login As String = CType(DGUtilizadores.CurrentRow.Cells(dgtLogin.Name).Value, String)
