@@ -122,6 +122,7 @@ Public Class MenuValidacaoPessoal
 
         End If
 
+        btMostrarTodosErros.Tag = "T"
         PreencheListaErros()
 
     End Sub
@@ -329,9 +330,9 @@ Public Class MenuValidacaoPessoal
         ' Values are copied into fields so the async validation works from one fixed set even if
         ' the session changes meanwhile.
         _IDEScola = UserHelper.IDDaEscola
-        ' The year is taken from the first four characters of the year text. CInt throws if they
-        ' are not digits, before the check below runs.
-        _AnoLetivo = CInt(Mid(UserHelper.AnoLectivoTexto, 1, 4))
+        ' The year is taken from the first four characters of the year text. If they are not
+        ' digits the year is left at 0 and the check below rejects it.
+        Integer.TryParse(Mid(UserHelper.AnoLectivoTexto, 1, 4), _AnoLetivo)
         _AnoLetTexto = UserHelper.AnoLectivoTexto
         _AnoCivil = UserHelper.AnoCivilPrograma
         _UtilizInovar = UserHelper.TipoUtilizadorProgramaInovar
@@ -421,6 +422,8 @@ Public Class MenuValidacaoPessoal
             Dim Perfil = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Me.Grupo AndAlso x.DescSubMenu = Me.NomeDescritivo)
 
             Dim Acesso = Perfil.AcessoTotal
+
+            btValidar.Enabled = Acesso
 
         End If
 
