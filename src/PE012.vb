@@ -188,9 +188,9 @@ Public Class PE012
 
         Dim horario As List(Of DALDTOs.DTOHorarioDocenteConjunto) = cc.CarregarHorarioFuncionario(pkPessoal, monday)
 
-        Dim tempos As List(Of Tempo) = ConstroiListaTempos(horario)
         Dim ccv As New InovarServices.GLOBAL_.UtilService
         horario.RemoveAll(Function(x) Not ccv.EHora(x.HoraInicio) OrElse Not ccv.EHora(x.HoraTermo))
+        Dim tempos As List(Of Tempo) = ConstroiListaTempos(horario)
         tempos.RemoveAll(Function(x) Not ccv.EHora(x.HoraInicio) OrElse Not ccv.EHora(x.HoraTermo))
 
         Using tabelaHorario As DataTable = ListarGrelhaComTempos(tempos)
