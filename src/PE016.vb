@@ -210,10 +210,11 @@ Public Class PE016
                         linha.Indice = DTO._EscalaoAtual
                         linha.Avaliacao = DTO._DescricaoAvaliacao
                         linha.Valor = DTO._AvaliacaoQuantitativa
-                        Dim _mobilizacao As String = "--"
+                        Dim _mobilizacao As String = ""
                         For Each DTOM In DTO._MobilizaEscalao
                             _mobilizacao = _mobilizacao & DTOM._EscalaoMobiliza & " (" & DTOM._DataEscalaoMobiliza.To_ddmmyyyy_ZeroPadded & "); "
                         Next
+                        If _mobilizacao = "" Then _mobilizacao = "--"
                         linha.Mobiliza = _mobilizacao
                         _dados.LstDados.Add(linha)
                     Next
