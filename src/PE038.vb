@@ -85,7 +85,8 @@ Public Class PE038
         'Apresenta o Relatório
         Dim DT As DataTable = controller.ImprimirMapa038(UserHelper.IDDaEscola, AnoSeleccionadoCGA, MesSeleccionadoCGA, FF)
 
-        Dim fileclient As IO.Stream = ImprimeMapa(AnoSeleccionadoCGA, NomeMesSeleccionadoCGA, DT)
+        Dim fileclient As IO.Stream = Nothing
+        If DT.Rows.Count <> 0 Then fileclient = ImprimeMapa(AnoSeleccionadoCGA, NomeMesSeleccionadoCGA, DT)
         If Not fileclient Is Nothing Then
             ' The file name is fixed, not taken from the button text.
             Me.SendFile(fileclient, "RelDescontosCGA.pdf", DownloadContentType.PDF)
