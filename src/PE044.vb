@@ -258,7 +258,7 @@ Public Class PE044
 
             rep.Subreports(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
             ' Formula text is wrapped in single quotes so Crystal reads it as a string literal.
-            rep.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+            rep.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao.Replace("'", "''") & "'"
 
             rep.Database.Tables(0).SetDataSource(DT)
 
@@ -268,10 +268,10 @@ Public Class PE044
             Dim strAnoCivel As String = CStr(_anoCivil)
             If _NomeEscolaExerce <> "" Then strAnoCivel &= " - " & _NomeEscolaExerce
 
-            rep.DataDefinition.FormulaFields("Ano").Text = "'" & strAnoCivel & "'"
+            rep.DataDefinition.FormulaFields("Ano").Text = "'" & strAnoCivel.Replace("'", "''") & "'"
             rep.DataDefinition.FormulaFields("Mes").Text = "'" & _MesTexto & "'"
 
-            rep.DataDefinition.FormulaFields("Legenda").Text = "'" & textoLegenda & "'"
+            rep.DataDefinition.FormulaFields("Legenda").Text = "'" & textoLegenda.Replace("'", "''") & "'"
 
 
             ' CStr of a Boolean gives True or False, which Crystal reads as a boolean literal.
