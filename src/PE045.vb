@@ -276,7 +276,7 @@ Public Class PE045
 
             _Report.Subreports.Item(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
             ' Formula text is wrapped in single quotes so Crystal reads it as a string literal.
-            _Report.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+            _Report.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(_EscolaNomeEscolaImpressao) & "'"
 
             _Report.Database.Tables(0).SetDataSource(DT)
             _Report.Subreports(2).Database.Tables(0).SetDataSource(LegendaFaltas)
@@ -287,9 +287,9 @@ Public Class PE045
                 AnoFrase = AnoFrase & " - " & _NomeEscolaExerce
             End If
 
-            _Report.DataDefinition.FormulaFields("Ano").Text = "'" & AnoFrase & "'"
+            _Report.DataDefinition.FormulaFields("Ano").Text = "'" & FazTexto(AnoFrase) & "'"
             _Report.DataDefinition.FormulaFields("Mes").Text = "'" & _MesTexto & "'"
-            _Report.DataDefinition.FormulaFields("Legenda").Text = "'" & LegendaTotal & "'"
+            _Report.DataDefinition.FormulaFields("Legenda").Text = "'" & FazTexto(LegendaTotal) & "'"
             ' Concatenating the Boolean with "" gives the formula text True or False.
             _Report.DataDefinition.FormulaFields("MostraSubReportLegenda").Text = _MostrasubReport & ""
 
@@ -310,7 +310,7 @@ Public Class PE045
             'DADOS DA ESCOLA
             _Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE045'"
 
-            _Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola & "'"
+            _Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
             _Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
             _Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
             _Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
