@@ -190,7 +190,7 @@ Public Class PE07
                     rpt.Subreports(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
                     ' The value is placed between single quotes, so it becomes a Crystal string
                     ' literal in the formula.
-                    rpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+                    rpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(_EscolaNomeEscolaImpressao) & "'"
 
                     ' preencher a grelha com os dados mensais
                     rpt.Database.Tables(0).SetDataSource(table)
@@ -202,10 +202,10 @@ Public Class PE07
                     ' preencher o rodapé com o nome do relatório, data e página
                     rpt.Subreports(2).Database.Tables(0).SetDataSource(tableFaltasAgrupadas)
                     rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE007" & "'"
-                    rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola & "'"
+                    rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
                     rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
                     rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-                    rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+                    rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
                     ' Exporta para Stream
                     Dim stream As System.IO.Stream = rpt.ExportToStream(ExportFormatType.PortableDocFormat)
