@@ -224,10 +224,11 @@ Partial Public Class PE074
         Using qrGenerator = New QRCoder.QRCodeGenerator()
             Using qrCodeData = qrGenerator.CreateQrCode(Codigo, QRCoder.QRCodeGenerator.ECCLevel.M, False, False)
                 Using qrCode = New QRCoder.QRCode(qrCodeData)
-                    Dim qrCodeImage As Bitmap = qrCode.GetGraphic(20)
-                    Using ms As New IO.MemoryStream
-                        qrCodeImage.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
-                        Return ms.ToArray
+                    Using qrCodeImage As Bitmap = qrCode.GetGraphic(20)
+                        Using ms As New IO.MemoryStream
+                            qrCodeImage.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+                            Return ms.ToArray
+                        End Using
                     End Using
                 End Using
             End Using
