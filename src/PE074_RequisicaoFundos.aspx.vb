@@ -148,10 +148,10 @@ Partial Public Class PE074
             Mapa.Database.Tables(0).SetDataSource(DT)
             Mapa.Database.Tables(1).SetDataSource(DTQRBarCode) 'imagem 1
 
-            ' Text values are wrapped in single quotes to form Crystal string literals. A single
-            ' quote inside the value would end the literal early.
-            Mapa.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-            Mapa.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+            ' Text values are wrapped in single quotes to form Crystal string literals; FazTexto
+            ' doubles a single quote inside the school's code and name.
+            Mapa.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+            Mapa.DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
             Mapa.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             Mapa.DataDefinition.FormulaFields("Mes").Text = "'" & Mes & "'"
 
