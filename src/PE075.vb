@@ -165,7 +165,7 @@ Partial Public Class PE075
             ' Formula values are set as Crystal string literals, so each is enclosed in single
             ' quotes.
             Relatorio.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Relatorio.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Relatorio.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
             Relatorio.Database.Tables(0).SetDataSource(DT)
             Relatorio.DataDefinition.FormulaFields("NomeEntidade").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
             Relatorio.DataDefinition.FormulaFields("CodigoSS").Text = "'" & UserHelper.EscolaCodigo_SS & "'"
@@ -192,7 +192,7 @@ Partial Public Class PE075
     Private Function GeraImpressaoResumo(ByVal DT As System.Data.DataTable, ByVal MesReferencia As String) As System.IO.Stream
         Using Relatorio As New PE076_RelacaoDadosEnviados_SS_Resumo
             Relatorio.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Relatorio.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Relatorio.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
             Relatorio.Database.Tables(0).SetDataSource(DT)
             Relatorio.DataDefinition.FormulaFields("NomeEntidade").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
             Relatorio.DataDefinition.FormulaFields("CodigoSS").Text = "'" & UserHelper.EscolaCodigo_SS & "'"
