@@ -72,9 +72,9 @@ Public Class PE077
             Return
         Else
             If ImpExcel Then
-                MyBase.SendFile(m,"ListaAntiguidadeDocentes.xls", InovarMais.Core.Shared.DownloadContentType.Excel)
+                MyBase.SendFile(m, If(PessoalDocente, "ListaAntiguidadeDocentes.xls", "ListaAntiguidadeNaoDocentes.xls"), InovarMais.Core.Shared.DownloadContentType.Excel)
             Else
-                MyBase.SendFile(m,"ListaAntiguidadeDocentes.pdf", InovarMais.Core.Shared.DownloadContentType.PDF)
+                MyBase.SendFile(m, If(PessoalDocente, "ListaAntiguidadeDocentes.pdf", "ListaAntiguidadeNaoDocentes.pdf"), InovarMais.Core.Shared.DownloadContentType.PDF)
             End If
         End If
 
