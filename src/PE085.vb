@@ -177,7 +177,11 @@ Public Class PE085
         Next
 
         If _LPDF.Count > 0 Then
-            Return Utils.JuntarVariosPDFsNumSo(Me, _LPDF)
+            Dim Resultado As Byte() = Utils.JuntarVariosPDFsNumSo(Me, _LPDF)
+            For Each Item As Stream In _LPDF
+                Item.Dispose()
+            Next
+            Return Resultado
         Else
             Return Nothing
         End If
@@ -328,6 +332,9 @@ Public Class PE085
         ' On a build error only the error popup appears and nothing is downloaded.
         If Trim(_ErroBarraProgresso) <> "" Then
             Utils.OpenPopupErrosProgressBar(_ErroBarraProgresso, "ERROS")
+            For Each Item As Stream In _LPDF
+                Item.Dispose()
+            Next
             Exit Sub
         End If
 
