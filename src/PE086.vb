@@ -193,7 +193,7 @@ Public Class PE086
     Private Function GeraImpressao(ByVal DT As DataTable, ByVal Resumo As Boolean) As System.IO.Stream
         If Resumo Then
 
-            Dim cr As CrystalDecisions.CrystalReports.Engine.ReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            Dim cr As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
             If _IncluirPedidosFerias Then
                 cr = New PE086_MapaFeriasNDResumo_V2
             Else
@@ -204,7 +204,7 @@ Public Class PE086
                 cr.Subreports(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
                 ' Each value is wrapped in single quotes so the formula becomes a Crystal string
                 ' literal.
-                cr.Subreports(0).DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+                cr.Subreports(0).DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & Pessoal.Utils.FazTexto(_EscolaNomeEscolaImpressao) & "'"
 
                 cr.Database.Tables(0).SetDataSource(DT) '-- Carrega tabelas do CR c. os DataTables correspondentes
                 cr.DataDefinition.FormulaFields.Item("TipoCategoria").Text = "'" & Pessoal.Utils.FazTexto(_NomeCategoria) & "'"
@@ -217,7 +217,7 @@ Public Class PE086
 
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("NomeMod").Text = "'PE086'"
                 ' Address and postal code are joined with " - " even when either one is empty.
-                cr.Subreports(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & _EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola & "'"
+                cr.Subreports(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & Pessoal.Utils.FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
@@ -233,7 +233,7 @@ Public Class PE086
         Else
             Using cr As New PE087_MapaFeriasND
                 cr.Subreports(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
-                cr.Subreports(0).DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+                cr.Subreports(0).DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & Pessoal.Utils.FazTexto(_EscolaNomeEscolaImpressao) & "'"
 
                 cr.Database.Tables(0).SetDataSource(DT) '-- Carrega tabelas do CR c. os DataTables correspondentes
                 cr.DataDefinition.FormulaFields.Item("TipoCategoria").Text = "'" & Pessoal.Utils.FazTexto(_NomeCategoria) & "'"
@@ -242,13 +242,13 @@ Public Class PE086
                 ' A Boolean concatenated with "" gives True or False without quotes, which Crystal
                 ' reads as a boolean literal.
                 cr.DataDefinition.FormulaFields.Item("MostraAssinatura").Text = _MostraAssinatura & ""
-                cr.DataDefinition.FormulaFields.Item("Cargo").Text = "'" & _Cargo & "'"
+                cr.DataDefinition.FormulaFields.Item("Cargo").Text = "'" & Pessoal.Utils.FazTexto(_Cargo) & "'"
                 cr.DataDefinition.FormulaFields.Item("NomeDetentorCargo").Text = "'" & Pessoal.Utils.FazTexto(_NomeDetentorCargo) & "'"
 
                 cr.DataDefinition.FormulaFields.Item("IncluiPedidoFerias").Text = _IncluirPedidosFerias & ""
 
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("NomeMod").Text = "'PE086'"
-                cr.Subreports(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & _EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola & "'"
+                cr.Subreports(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & Pessoal.Utils.FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
