@@ -200,7 +200,7 @@ Public Class PE088
             ' Subreport 0 takes the logos and printed school name. Subreport 1 takes the footer
             ' with the address and contacts.
             Report.Subreports(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(_EscolaNomeEscolaImpressao) & "'"
             Report.Database.Tables(0).SetDataSource(DT)
             Report.DataDefinition.FormulaFields("AnoLista").Text = "'" & _anoCivil & "'"
             Report.DataDefinition.FormulaFields("Escola").Text = "'" & Utils.FazTexto(_NomeEscola) & "'"
@@ -219,10 +219,10 @@ Public Class PE088
             Next
 
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE088'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola & "'"
-            Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-            Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-            Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(_EscolaTelefoneEscola) & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(_EscolaFaxEscola) & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
             If _ImpWord Then
                 ' The exported stream outlives the report disposed by Using. MostraResultados
