@@ -351,7 +351,7 @@ Partial Public Class PE099
             ' Subreport 0 takes logos and school name and subreport 1 the module code and school
             ' contacts; the indexes must match the report layout.
             RelDados.Subreports(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
-            RelDados.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+            RelDados.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(_EscolaNomeEscolaImpressao) & "'"
 
             RelDados.Database.Tables(0).SetDataSource(DT)
 
