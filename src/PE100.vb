@@ -73,6 +73,7 @@ Public Class PE100
         ' With no rows nothing is built or sent, only the message is shown.
         If DT.Rows.Count = 0 Then  'se não existirem registos
             Utils.MostraMessageBox("Impressões", "Não existem registos para Imprimir")
+            Me.Cursor = Cursors.Default
             Exit Sub
 
         Else  'se existir informação então quando existirem dados gera o Report (PDF) e Relatório no Formato A4 
