@@ -119,7 +119,8 @@ Public Class PE101
 
         Dim DT As DataTable = ImprimeService.ImprimirMapa101(UserHelper.IDDaEscola, Ano, Mês, FF, UserHelper.EscolaPortuguesaAngola, UserHelper.EscolaNIFEscola)
 
-        Dim CR As System.IO.Stream = ImprimeMapa(Ano, NomeMes, DT)
+        Dim CR As System.IO.Stream = Nothing
+        If DT IsNot Nothing AndAlso DT.Rows.Count > 0 Then CR = ImprimeMapa(Ano, NomeMes, DT)
 
         If CR Is Nothing = False Then
             Me.SendFile(CR, "RelDescontosADM.pdf", DownloadContentType.PDF)
