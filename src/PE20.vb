@@ -119,8 +119,8 @@ Public Class PE20
                 ' Rows with reason 'sem faltas' are left out. A reason is added when it differs
                 ' from the previous row's, with totals taken from every row of that reason; e.g.
                 ' rows A with 2 days, A with 3, B with 1 give A=5 and B=1.
-                For e = 0 To DV_Datos.Table.Select("Motivo <> 'sem faltas'").Length - 1
-                    Dim dr_Datos As DataRow = DV_Datos.Table.Select("Motivo <> 'sem faltas'")(e)
+                For e = 0 To DV_Datos.Table.Select("Motivo <> 'sem faltas'", DV_Datos.Sort).Length - 1
+                    Dim dr_Datos As DataRow = DV_Datos.Table.Select("Motivo <> 'sem faltas'", DV_Datos.Sort)(e)
                     If MotivoAnterior <> CStr(dr_Datos.Item("Motivo")) Then
                         Dim dias As Decimal = 0
                         Dim Diurnos As Integer = 0
