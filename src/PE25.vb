@@ -311,6 +311,7 @@ Public Class PE25
     End Sub
 
     Private Sub MostraResultados()
+        Me.Cursor = Cursors.Default
         ' An error takes precedence over any output.
         If Trim(Me._ErroBarraProgresso) <> "" Then
             OpenPopupErrosProgressBar(Me._ErroBarraProgresso, "ERROS")
@@ -388,7 +389,7 @@ Public Class PE25
             rpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Me._EscolaNomeEscolaImpressao & "'"
             ' para preencher a DataTable
             rpt.Database.Tables(0).SetDataSource(DT)
-            rpt.DataDefinition.FormulaFields("AsistenteTecnico").Text = "'" & Me._ConferidoPor & "'"
+            rpt.DataDefinition.FormulaFields("AsistenteTecnico").Text = "'" & Replace(Me._ConferidoPor, "'", "''") & "'"
             rpt.DataDefinition.FormulaFields("NIF").Text = "'" & Me._EscolaNIFEscola & "'"
             rpt.DataDefinition.FormulaFields("QuantiaPagar").Text = "'" & Quantia & "'"
             '
@@ -448,7 +449,7 @@ Public Class PE25
             ' para preencher a DataTable
             rpt.Database.Tables(0).SetDataSource(DT)
             ' atenção aos TOTAIS serem DOUBLES
-            rpt.DataDefinition.FormulaFields("AsistenteTecnico").Text = "'" & Me._ConferidoPor & "'"
+            rpt.DataDefinition.FormulaFields("AsistenteTecnico").Text = "'" & Replace(Me._ConferidoPor, "'", "''") & "'"
             rpt.DataDefinition.FormulaFields("NIF").Text = "'" & Me._EscolaNIFEscola & "'"
             rpt.DataDefinition.FormulaFields("QuantiaPagar").Text = "'" & Quantia & "'"
             '
