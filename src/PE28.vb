@@ -155,7 +155,7 @@ Public Class PE28
 
         Dim Ano = DaNomeMes(ReportingHelper.Reporting_IRSMensal_Mes, False) & " / " & ReportingHelper.Reporting_IRSMensal_AnoCivil
 
-        Dim rptIRsRel As New ReportDocument
+        Dim rptIRsRel As ReportDocument
 
         ' From 2013 onward the layout includes the supplementary-tax totals. The test at the
         ' supplementary-tax block must stay in step with this one.
