@@ -114,7 +114,7 @@ Public Class PE29
 
 
             rptIRsAnual.Subreports(0).Database.Tables(0).SetDataSource(LogotiposRelatoriosDataTable)
-            rptIRsAnual.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & EscolaNomeEscolaImpressao & "'"
+            rptIRsAnual.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & EscolaNomeEscolaImpressao.Replace("'", "''") & "'"
 
             rptIRsAnual.Database.Tables(0).SetDataSource(dtRelacaoAnualIRS)
             rptIRsAnual.DataDefinition.FormulaFields("Ano").Text = "'" & Ano1 & "'"
