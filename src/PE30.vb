@@ -285,7 +285,7 @@ Public Class PE30
         _Mes = Mes
         _MesTexto = MesTexto
         _IDEscola = IDEscola
-        _NomeImpressaoEscola = CodigoEscolaMISI & " - " & EscolaNomeEscolaImpressao
+        _NomeImpressaoEscola = Utils.FazTexto(CodigoEscolaMISI & " - " & EscolaNomeEscolaImpressao)
         _MoradaEscola = Utils.FazTexto(MoradaEscola)
         _CodPostalEscola = Utils.FazTexto(CodPostalEscola)
         _TelefoneEscola = TelefoneEscola
@@ -322,7 +322,7 @@ Public Class PE30
             If SFNSeparado Then
                 ListadeTabelas = Servico.ImprimirMapa030ComSeparacaoSFN(_IDEscola, _Ano, _Mes, PKPessoal, 0, _EscolaMultiMoeda, _MesTexto)
             ElseIf _ReciboVencimentoDetalhado Then
-                ListadeTabelas = ServicoNew.ImprimirMapa030_Detalhado(_IDEscola, _Ano, Mes, PKPessoal, _FonteFinanc, _EscolaMultiMoeda, _MesTexto)
+                ListadeTabelas = ServicoNew.ImprimirMapa030_Detalhado(_IDEscola, _Ano, Mes, PKPessoal, 0, _EscolaMultiMoeda, _MesTexto)
             Else
                 ListadeTabelas = Servico.ImprimirMapa030(_IDEscola, _Ano, _Mes, PKPessoal, 0, _EscolaMultiMoeda, _MesTexto)
             End If
@@ -642,10 +642,10 @@ Public Class PE30
         If Not Docente Then imprimirNiveloueIndice = "Nível"
 
         Dim data As New Relatorios.Pessoal.ReciboVencimento.Dados With {
-            .NomeEscola = _NomeImpressaoEscola,
+            .NomeEscola = Replace(_NomeImpressaoEscola, "''", "'"),
             .ImgCabecalho = _LogotipoEscola,
             .NIFEscola = "(NIF: " & _NifEscola & ")",
-            .MoradaEscola = _MoradaEscola & " - " & _CodPostalEscola,
+            .MoradaEscola = Replace(_MoradaEscola & " - " & _CodPostalEscola, "''", "'"),
             .AnoEconomico = _Ano,
             .Mes = mesF1,
             .NomeFunc = DT1.Rows(0)("Nome"),
