@@ -325,8 +325,8 @@ Public Class PE31
             CR.Database.Tables(0).SetDataSource(DTAno)
 
             CR.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
-            CR.DataDefinition.FormulaFields("NIF_EntidadePagadora").Text = "'" & _NIFEscola & "'"
-            CR.DataDefinition.FormulaFields("Nome_EntidadePagadora").Text = "'" & _NomeEscola & "'"
+            CR.DataDefinition.FormulaFields("NIF_EntidadePagadora").Text = "'" & Utils.FazTexto(_NIFEscola) & "'"
+            CR.DataDefinition.FormulaFields("Nome_EntidadePagadora").Text = "'" & Utils.FazTexto(_NomeEscola) & "'"
             ' CRLF pairs are flattened to spaces so a multi-line address prints on one line.
             CR.DataDefinition.FormulaFields("MoradaEntidadePagadora").Text = "'" & Utils.FazTexto(Replace(_MoradaEscola, vbCrLf, " ")) & " - " & Utils.FazTexto(_CodPostalEscola) & "'"
             CR.DataDefinition.FormulaFields("NIF_TitularRendimentos").Text = "'" & NIF & "'"
@@ -354,7 +354,7 @@ Public Class PE31
                     TemPensoes = DTAno.Rows(0)("TemPensoes")
                 End If
 
-                Dim Cat As String = DTAno.Rows(0)("Categoria")
+                Dim Cat As String = If(DTAno.Rows.Count > 0, CStr(DTAno.Rows(0)("Categoria")), "")
 
                 ' Crystal receives the text "True" or "False"; with no rows TemPensoes stays
                 ' False, so the value is "True".
