@@ -330,7 +330,7 @@ Public Class PE31a
             CRReport.Database.Tables(0).SetDataSource(DTAno)
             CRReport.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             CRReport.DataDefinition.FormulaFields("NIF_EntidadePagadora").Text = "'" & _NIFEscola & "'"
-            CRReport.DataDefinition.FormulaFields("Nome_EntidadePagadora").Text = "'" & _NomeEscola & "'"
+            CRReport.DataDefinition.FormulaFields("Nome_EntidadePagadora").Text = "'" & Utils.FazTexto(_NomeEscola) & "'"
             ' Line breaks become spaces so the address stays on one line.
             CRReport.DataDefinition.FormulaFields("MoradaEntidadePagadora").Text = "'" & Utils.FazTexto(Replace(_MoradaEscola, vbNewLine, " ")) & " - " & Utils.FazTexto(_CodPostalEscola) & "'"
             CRReport.DataDefinition.FormulaFields("NIF_TitularRendimentos").Text = "'" & NIF & "'"
@@ -357,7 +357,7 @@ Public Class PE31a
 
                 End If
 
-                Dim Categoria As String = CStr(DTAno.Rows(0).Item("Categoria"))
+                Dim Categoria As String = If(DTAno.Rows.Count > 0, CStr(DTAno.Rows(0).Item("Categoria")), "")
 
                 'Quando Existirem Pensões Não mostrar "Rendimentos - Tratamento Fiscal"
                 CRReport.DataDefinition.FormulaFields("EscondeRendimentosH").Text = CStr(Not TemPensoes) & ""
