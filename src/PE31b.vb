@@ -265,7 +265,7 @@ Public Class PE31b
             rpt.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
 
             rpt.DataDefinition.FormulaFields("NIF_EntidadePagadora").Text = "'" & _NIFEscola & "'"
-            rpt.DataDefinition.FormulaFields("Nome_EntidadePagadora").Text = "'" & _NomeEscola & "'"
+            rpt.DataDefinition.FormulaFields("Nome_EntidadePagadora").Text = "'" & Utils.FazTexto(_NomeEscola) & "'"
             ' Line breaks become spaces here so the address prints on one line.
             rpt.DataDefinition.FormulaFields("MoradaEntidadePagadora").Text = "'" & Utils.FazTexto(Replace(_MoradaEscola, vbCrLf, " ")) & " - " & Utils.FazTexto(_CodPostalEscola) & "'"
 
