@@ -279,7 +279,7 @@ Public Class PE31c
             p031.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
 
             p031.DataDefinition.FormulaFields("NIF_EntidadePagadora").Text = "'" & _NIFEscola & "'"
-            p031.DataDefinition.FormulaFields("Nome_EntidadePagadora").Text = "'" & _NomeEscola & "'"
+            p031.DataDefinition.FormulaFields("Nome_EntidadePagadora").Text = "'" & FazTexto(_NomeEscola) & "'"
             ' Line breaks become spaces so the address prints on one line. For example, "Rua A" +
             ' vbCrLf + "Lote 2" with "1000-001" gives 'Rua A Lote 2 - 1000-001'.
             p031.DataDefinition.FormulaFields("MoradaEntidadePagadora").Text = "'" & FazTexto(Replace(_MoradaEscola, vbCrLf, " ")) & " - " & FazTexto(_CodPostalEscola) & "'"
