@@ -178,7 +178,7 @@ Public Class PE32
 
             rd.DataDefinition.FormulaFields.Item("Processo").Text = "'" & Colaborador & "'"
             rd.DataDefinition.FormulaFields.Item("Nome").Text = "'" & Utils.FazTexto(Nome) & "'"
-            rd.DataDefinition.FormulaFields.Item("Categoria").Text = "'" & Categoria & "'"
+            rd.DataDefinition.FormulaFields.Item("Categoria").Text = "'" & Utils.FazTexto(Categoria) & "'"
 
             For i As Integer = 1 To 8
                 ' The allowance and deduction labels always come from the first row, so a table
