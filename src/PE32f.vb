@@ -56,9 +56,11 @@ Public Class PE32f
         _IDDaEscola = UserHelper.IDDaEscola
         _Ano = UserHelper.AnoCivilAtivoNaSessao
 
-        ' The selected staff key is wrapped in a one-item list because ImprimirMapa032 takes a
-        ' list of keys.
-        _ListaPKsPessoal = {ReportingHelper.Reporting_PK_Pessoal_ListaPessoal}.ToList
+        ' When a staff member is selected, the key is wrapped in a one-item list because
+        ' ImprimirMapa032 takes a list of keys.
+        Dim PKPessoal As Integer = ReportingHelper.Reporting_PK_Pessoal_ListaPessoal
+        _ListaPKsPessoal = New List(Of Integer)
+        If PKPessoal <> 0 Then _ListaPKsPessoal.Add(PKPessoal)
 
         _NomeImpressaoEscola = FazTexto(UserHelper.EscolaNomeEscolaImpressao)
         _MoradaEscola = FazTexto(UserHelper.EscolaMoradaEscola)
