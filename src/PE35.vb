@@ -65,7 +65,7 @@ Partial Public Class PE35
         DT = impressoesService.ImprimirMapa035(UserHelper.IDDaEscola, Ano, Mes, FF)
         Dim myStream As IO.Stream
 
-        myStream = ImprimeMapa(Ano, MesNome, DT)
+        If DT.Rows.Count <> 0 Then myStream = ImprimeMapa(Ano, MesNome, DT)
 
         If Not myStream Is Nothing Then
             SendFile(myStream, "RelDescontosADSE.pdf", DownloadContentType.Pdf)
