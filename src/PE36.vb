@@ -47,6 +47,7 @@ Public Class PE36
     ''' attachment.
     ''' </summary>
     Private _ListaParaEmail As New List(Of Tuple(Of DTOGuiaDescontoVencimento, String, String, String, String, Byte()))
+    Private _ImpWord As Boolean = False
 
     Public ReadOnly Property NomeExtensoRelatorio As String Implements IAmReportButton.NomeExtensoRelatorio
         Get
@@ -112,6 +113,7 @@ Public Class PE36
         Dim MapaTemp As IO.Stream
 
         _ListaParaEmail.Clear()
+        _ImpWord = ImpWord
 
         Dim MesGuia As String = DaNomeMes(MesImp, False)
 
@@ -143,7 +145,7 @@ Public Class PE36
             Corpo_EmailGuia += "para crédito do(a) " & DTODesc.Desconto & "."
             Corpo_EmailGuia += String.Concat("<br/><br/>Com os melhores cumprimentos,")
             Corpo_EmailGuia += String.Concat("<br/>", UserHelper.EscolaNomeEscolaImpressao)
-            ' This is a label, not a file name. The attachment itself is always "Guia.pdf".
+            ' This is a label, not a file name. The attachment itself is "Guia.pdf", or "Guia.doc" for Word output.
             Dim NomeAnexoPDF As String = String.Concat(" - Guia Nº ", DTOGuia.Numero_Guia, " (", DTOGuia.Descricao_Guia, ")")
 
             Dim Morada As String = DTODesc.Morada
@@ -629,9 +631,9 @@ Public Class PE36
                 End If
                 J += 1
 
-                ' The generated document is always the first attachment and is always named
-                ' "Guia.pdf". Extra attachments come from the guia's _ListaAnexosEmail.
-                Dim AnexosEmail = New List(Of DTOAnexoEmail)({New DTOAnexoEmail(0, 0, "Guia.pdf", tpl.Item6)})
+                ' The generated document is always the first attachment and is named
+                ' "Guia.pdf", or "Guia.doc" for Word output. Extra attachments come from the guia's _ListaAnexosEmail.
+                Dim AnexosEmail = New List(Of DTOAnexoEmail)({New DTOAnexoEmail(0, 0, If(_ImpWord, "Guia.doc", "Guia.pdf"), tpl.Item6)})
 
                 If tpl.Item1._ListaAnexosEmail IsNot Nothing Then
                     For Each tplAnexo In tpl.Item1._ListaAnexosEmail
@@ -790,7 +792,7 @@ Public Class PE36
             ' so the numeric formula reads, for example, 1234,5 as 1234.5. The value is left
             ' unquoted on purpose, unlike the text fields.
             Report.DataDefinition.FormulaFields("Importancia").Text = Replace(Importancia, ",", ".") & ""
-            Report.DataDefinition.FormulaFields("EntidadeDescontos").Text = "'" + NomeEntidade + "'"
+            Report.DataDefinition.FormulaFields("EntidadeDescontos").Text = "'" & FazTexto(NomeEntidade) & "'"
             Report.DataDefinition.FormulaFields("Quantia Entregue").Text = "'" & Quantia & "'"
             Report.DataDefinition.FormulaFields("Local").Text = "'" & UserHelper.EscolaLocalidadeImpressaoEscola & "'"
             Report.DataDefinition.FormulaFields("Data").Text = "'" & DataExtenso & "'"
@@ -878,7 +880,7 @@ Public Class PE36
             Report.DataDefinition.FormulaFields("Guia").Text = "'" & NumeroGuia & "'"
             Report.DataDefinition.FormulaFields("NumeroConta").Text = "'" & If(Trim(NumeroConta) = "", "                           ", NumeroConta) & "'"
             Report.DataDefinition.FormulaFields("Importancia").Text = Replace(ImportanciaT, ",", ".") & ""
-            Report.DataDefinition.FormulaFields("EntidadeDescontos").Text = "'" + NomeEntidade + "'"
+            Report.DataDefinition.FormulaFields("EntidadeDescontos").Text = "'" & FazTexto(NomeEntidade) & "'"
             Report.DataDefinition.FormulaFields("Quantia Entregue").Text = "'" & Quantia & "'"
             Report.DataDefinition.FormulaFields("Local").Text = "'" & UserHelper.EscolaLocalidadeImpressaoEscola & "'"
             Report.DataDefinition.FormulaFields("Data").Text = "'" & DataExtenso & "'"
