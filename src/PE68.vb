@@ -36,6 +36,7 @@ Public Class PE68
                 End Using
 
             Catch ex As Exception
+                Throw
             End Try
         End Using
 
