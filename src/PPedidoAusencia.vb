@@ -59,6 +59,7 @@ Public Class PPedidoAusencia
             Me.Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
             ' The file name comes from the button text, giving "PPedidoAusencia.pdf".
             Me.SendFile(Utils.JuntarVariosPDFsNumSo(Me, _ListaPDF), NomeReduzidoRelatorio + ".pdf", InovarMais.Core.Shared.DownloadContentType.Pdf)
+            _ListaPDF.Clear()
             Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
         Else
             Me.Cursor = Gizmox.WebGUI.Forms.Cursors.Default
@@ -102,7 +103,7 @@ Public Class PPedidoAusencia
             .Artigo = ArtigoFalta
             .Categoria = CategoriaProfisisonal
             .Data = DataServicos
-            .DataImpresso = "EEEEEEEEE"
+            .DataImpresso = Date.Now.ToShortDateString
 
             .DataPedido = DataPedido
 
