@@ -139,7 +139,11 @@ Public Class TabAbonosVencimentoExtra
 
         If Not UserHelper.TipoUtilizadorProgramaInovar Then
             If Not UserHelper.PortalMunicipio Then
-                UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Me.Grupo AndAlso x.DescSubMenu = Me.NomeDescritivo).AcessoTotal = True
+                If Not UserHelper.LPerfis_Acesso_.Exists(Function(x) x.DescMenuPai = Me.Grupo AndAlso x.DescSubMenu = Me.NomeDescritivo AndAlso x.AcessoTotal) Then
+                    txtObservacoes.ReadOnly = True
+                    DGAbonos.ReadOnly = True
+                    DGDescontos.ReadOnly = True
+                End If
             End If
         End If
     End Sub
