@@ -38,6 +38,7 @@ Partial Public Class TabAtualizacaoDados
         ' Must be set before FillSubmissoes and FillDGAccoesFormacao, which both read it to choose
         ' the employee.
         _IdFuncionario = IDFuncionario
+        Inicio = True
         FillSubmissoes()
         CarregaComboBoxes()
         'DadosPessoais
