@@ -156,15 +156,15 @@ Partial Public Class TabAtualizacaoDados
         Dim _RendimentoEscalao As Double = 0.0
         Dim _Escalao As String = ""
 
-        If TxtNumeroDependentes.Text <> "0" Then
+        If IsNumeric(TxtNumeroDependentes.Text) Then
             _NmrDependentes = CInt(TxtNumeroDependentes.Text)
         End If
 
-        If TxtNumeroDependentesDeficientes.Text <> "0" Then
+        If IsNumeric(TxtNumeroDependentesDeficientes.Text) Then
             _NmrDependentesDeficientes = CInt(TxtNumeroDependentesDeficientes.Text)
         End If
 
-        If TxtNumeroTitulares.Text <> "0" Then
+        If IsNumeric(TxtNumeroTitulares.Text) Then
             _NumeroTitulares = CInt(TxtNumeroTitulares.Text)
         End If
 
