@@ -321,7 +321,7 @@ Partial Class TabBalSocQ9
         Me.Label4.Font = New System.Drawing.Font("Tahoma", 6!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(36, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(181, Byte), Integer))
         Me.Label4.Location = New System.Drawing.Point(374, 6)
-        Me.Label4.Name = "Label3"
+        Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(50, 45)
         Me.Label4.TabIndex = 2
         Me.Label4.Text = "CONCL. S/SUC. PERÍODO EXP."
