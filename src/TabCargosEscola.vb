@@ -46,6 +46,7 @@ Public Class TabCargosEscola
     End Sub
 
     Private Sub DGTabelaCargos_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGTabelaCargos.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim DtoCargo As DTOCargosDocente
         DtoCargo = DGTabelaCargos.Rows(e.RowIndex).Tag
 
