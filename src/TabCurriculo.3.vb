@@ -132,7 +132,7 @@ Partial Public Class TabCurriculo
             SaveFileToDTO(0, strFilePath, strFileNome, strFileNome)
 
         Catch ex As Exception
-
+            MyMsg.W("Erro ao anexar o documento.")
         End Try
 
     End Sub
