@@ -139,7 +139,7 @@ Partial Public Class TabDadosPessoais
             'Validar se BI já existe
             IdsDoRelatorio = Me.ServicoPessoal.VerificaBIJaExiste(_IdFuncionario, _NumeroDocIdentificacao, _Docente, True)
             If IdsDoRelatorio.Count > 0 Then
-                MsgErro.ConteudoMensagem &= "Número de Identificação em uso:" & vbCrLf & String.Join(vbCrLf, IdsDoRelatorio)
+                MsgErro.ConteudoMensagem &= "Número de Identificação em uso:" & vbCrLf & String.Join(vbCrLf, IdsDoRelatorio) & vbCrLf
                 Erro = True
             End If
             ' Checksum validation runs only when EscolaMultiMoeda is off, and only for types 1 and
@@ -480,7 +480,7 @@ Partial Public Class TabDadosPessoais
             Permissao = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
 
             'Aplicar as permissões
-            If Permissao.AcessoTotal = False AndAlso Permissao.SoLeitura Then
+            If Permissao IsNot Nothing AndAlso Permissao.AcessoTotal = False AndAlso Permissao.SoLeitura Then
                 'Verificar apenas a leitura.
                 Me.Enabled = False
             End If
