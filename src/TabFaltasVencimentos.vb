@@ -137,8 +137,11 @@ Public Class TabFaltasVencimentos
     Private Sub DefineAcesso()
         ' Editing stays enabled only for program-type users or profiles with full access. Until
         ' PopulateForm runs, double-click editing is enabled for everyone.
-        If Not UserHelper.TipoUtilizadorProgramaInovar AndAlso Not UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo).AcessoTotal Then
-            RemoveHandler DGFaltasVencimentos.CellDoubleClick, AddressOf DGFaltasVencimentos_CellDoubleClick
+        If Not UserHelper.TipoUtilizadorProgramaInovar Then
+            Dim perfil = UserHelper.LPerfis_Acesso_.Find(Function(x) x.DescMenuPai = Grupo AndAlso x.DescSubMenu = NomeDescritivo)
+            If perfil Is Nothing OrElse Not perfil.AcessoTotal Then
+                RemoveHandler DGFaltasVencimentos.CellDoubleClick, AddressOf DGFaltasVencimentos_CellDoubleClick
+            End If
         End If
     End Sub
 End Class
