@@ -30,15 +30,15 @@ Partial Class TabFiscal
         Dim ValorSubreferencia_MT As Double = 0
 
         'Numero Dependentes
-        If Me.TxtNumeroDependentes.Text <> "0" Then
+        If IsNumeric(Me.TxtNumeroDependentes.Text) AndAlso Me.TxtNumeroDependentes.Text <> "0" Then
             NumeroDepententes = TxtNumeroDependentes.Text
         End If
         'Numero Dependentes Deficientes
-        If Me.TxtNumeroDependentesDeficientes.Text <> "0" Then
+        If IsNumeric(Me.TxtNumeroDependentesDeficientes.Text) AndAlso Me.TxtNumeroDependentesDeficientes.Text <> "0" Then
             NumeroDepententesDeficientes = TxtNumeroDependentesDeficientes.Text
         End If
         'Numero de Titulares
-        If Me.TxtNumeroTitulares.Text <> "0" Then
+        If IsNumeric(Me.TxtNumeroTitulares.Text) AndAlso Me.TxtNumeroTitulares.Text <> "0" Then
             NumeroTitulares = TxtNumeroTitulares.Text
         End If
         'Taxa IRS
@@ -77,8 +77,8 @@ Partial Class TabFiscal
         'Tem Subsidio de Segurança Social
         ReceberSS = chkSS.Checked
 
-        If Trim(Me.txtCGA.Text) <> "" Then CGA = Me.txtCGA.Text
-        If Trim(Me.txtSS.Text) <> "" Then SS = Me.txtSS.Text
+        If Trim(Me.txtCGA.Text) <> "" AndAlso IsNumeric(Me.txtCGA.Text) Then CGA = Me.txtCGA.Text
+        If Trim(Me.txtSS.Text) <> "" AndAlso IsNumeric(Me.txtSS.Text) Then SS = Me.txtSS.Text
         'Numero de Seguro Social
         NumeroSS = Trim(Me.txtNumeroSS.Text)
 
