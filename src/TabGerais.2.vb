@@ -331,6 +331,7 @@ Partial Public Class TabGerais
     Private Sub DGBonificacoesDeficiencia_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGBonificacoesDeficiencia.CellDoubleClick
         ' The DTO stored in Tag while the grid was filled is handed to the dialog, which edits
         ' that record.
+        If e.RowIndex < 0 Then Exit Sub
         Dim dto As DTOTabelaBonifDeficiencia = DGBonificacoesDeficiencia.Rows(e.RowIndex).Tag
         Dim j As New JEditarBonifDeficiencia With {.Detalhe = dto}
         ' A new dialog is created on every double-click, so this handler is attached only once per
@@ -370,6 +371,7 @@ Partial Public Class TabGerais
     End Sub
 
     Private Sub DGSubsidioFamiliar_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGSubsidioFamiliar.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim dto As DTOTabelaSubsidioFamiliar = DGSubsidioFamiliar.Rows(e.RowIndex).Tag
         Dim j As New JEditarTabelaSubFamiliar With {.Detalhe = dto}
         AddHandler j.GravouSubsidioFamiliar, AddressOf ActualizaLinhaSubsidioFamiliar
@@ -403,6 +405,7 @@ Partial Public Class TabGerais
         dtoSel.Limite_Inferior = dalSel.LimiteInferior
         dtoSel.Limite_Superior = dalSel.LimiteSuperior
         dtoSel.Ate12_Meses = dalSel.Ate12Meses
+        dtoSel._Entre12e36Meses = dalSel.Entre12e36Meses
         dtoSel.Maior12_Meses = dalSel.Maior12Meses
         ' The Tag object is passed to the dialog on the next double-click, so the refreshed limits
         ' and amounts must be copied into it first.
