@@ -219,9 +219,9 @@ Public Class TabProgCarreira
     Private Sub btNovo_Click(sender As Object, e As EventArgs) Handles btNovo.Click
         Dim lProcAtuais As New List(Of Int32)
 
-        ' FillDG rebuilds every row from _Ldto, so dates typed in the grid are first copied into
-        ' their DTOs. Otherwise adding people would throw those edits away. Only the rows now
-        ' shown are copied and passed on as people already listed.
+        ' FillDG rebuilds every row from _Ldto, so dates typed and ticks given in the grid are first
+        ' copied into their DTOs. Otherwise adding people would throw those edits away. Every listed
+        ' person, shown or hidden, is passed on as already listed.
         If DGProgressao.Rows.Count > 0 Then
             'for each linha na dG preencher a data de escalao atual caso esta tenha sido alterada
             For Each oRow As DataGridViewRow In DGProgressao.Rows
@@ -230,9 +230,12 @@ Public Class TabProgCarreira
                 If Trim(sDataEscalaoAtual) <> "" AndAlso IsDate(sDataEscalaoAtual) Then
                     sFunc._NovaDataEscalao = sDataEscalaoAtual
                 End If
-                lProcAtuais.Add(sFunc._FKPessoal)
+                sFunc._AtivoParaVencimento = oRow.Cells(dgtchkAtivoVencimento.Name).Value
             Next
         End If
+        For Each oFunc In _Ldto
+            lProcAtuais.Add(oFunc._FKPessoal)
+        Next
 
 
         Dim sPesq As New JEscolherFuncProgCarreira
@@ -264,8 +267,8 @@ Public Class TabProgCarreira
 
         Dim LerrosAntesGravar As New List(Of String)
 
-        ' Only rows now in the grid are collected. Rows hidden by the search or the active-only
-        ' filter are left out of LdtoGravar.
+        ' Rows now in the grid are collected, then the people hidden by the search or the
+        ' active-only filter, with the edits their DTOs keep.
         For Each item As DataGridViewRow In DGProgressao.Rows
             Dim sFunc As DTOPessoalProgressaoCarreira = item.Tag
             sDataEscalaoAtual = item.Cells(dgtDataEscalaoAtual.Name).Value
@@ -283,6 +286,14 @@ Public Class TabProgCarreira
                 LerrosAntesGravar.Add("Processo " + CStr(sFunc._NumProcesso) + " ativo para vencimento e sem data do novo escalão.")
             End If
             LdtoGravar.Add(sFunc)
+        Next
+        For Each sFunc In _Ldto
+            If Not LdtoGravar.Exists(Function(x) x._FKPessoal = sFunc._FKPessoal) Then
+                If sFunc._AtivoParaVencimento AndAlso Trim(sFunc._NovaDataEscalao) = "" Then
+                    LerrosAntesGravar.Add("Processo " + CStr(sFunc._NumProcesso) + " ativo para vencimento e sem data do novo escalão.")
+                End If
+                LdtoGravar.Add(sFunc)
+            End If
         Next
 
         ' One active row without a new step date blocks the whole save. Nothing is sent, and the
@@ -389,6 +400,7 @@ Public Class TabProgCarreira
 
         Me.Cursor = Cursors.WaitCursor
 
+        Try
         For Each linha As DataGridViewRow In DGProgressao.Rows
             sFunc = linha.Tag
             ' Numbers tested as Boolean, so only rows with a non-zero _PKRegisto and a non-zero
@@ -399,7 +411,6 @@ Public Class TabProgCarreira
                 End If
             End If
         Next
-        Try
             _ListaReprocessamento = sProg.SimulateRetroativosVencimento((New Int32() {1, 2}).ToList(), 2018, 1, lFuncs, _NIFEscola)
         Catch ex As Exception
             _ErroBarraProgresso = ex.ToString
@@ -469,11 +480,26 @@ Public Class TabProgCarreira
     End Sub
 
     Private Sub TxtNumeroProcesso_EnterKeyDown(objSender As Object, objArgs As KeyEventArgs) Handles TxtNumeroProcesso.EnterKeyDown
+        GuardaEdicoesGrelha()
         FillDG()
     End Sub
 
     Private Sub chkAtivos_CheckedChanged(sender As Object, e As EventArgs) Handles chkAtivos.CheckedChanged
+        GuardaEdicoesGrelha()
         FillDG()
+    End Sub
+
+    Private Sub GuardaEdicoesGrelha()
+        For Each oRow As DataGridViewRow In DGProgressao.Rows
+            Dim sFunc As DTOPessoalProgressaoCarreira = oRow.Tag
+            Dim sDataEscalaoAtual As String = oRow.Cells(dgtDataEscalaoAtual.Name).Value
+            If Trim(sDataEscalaoAtual) = "" Then
+                sFunc._NovaDataEscalao = ""
+            ElseIf IsDate(sDataEscalaoAtual) Then
+                sFunc._NovaDataEscalao = sDataEscalaoAtual
+            End If
+            sFunc._AtivoParaVencimento = oRow.Cells(dgtchkAtivoVencimento.Name).Value
+        Next
     End Sub
 
 End Class
