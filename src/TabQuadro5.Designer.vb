@@ -157,7 +157,7 @@ Partial Class TabQuadro5
         Panel1.Controls.Add(Me.txtLicencF)
         Panel1.Controls.Add(Me.txtLicencM)
         Panel1.Controls.Add(Label1)
-        Panel1.Dock = Gizmox.WebGUI.Forms.DockStyle.Right
+        Panel1.Dock = Gizmox.WebGUI.Forms.DockStyle.Bottom
         Panel1.Location = New System.Drawing.Point(0, 270)
         Panel1.Name = "Panel1"
         Panel1.Size = New System.Drawing.Size(946, 24)
