@@ -654,7 +654,7 @@ Public Class TabRegistoDocente
             ' columns changes what these lines overwrite.
             _row.Cells(3).Value = "--"
             _row.Cells(4).Value = "--"
-            _row.Cells(6).Value = "0"
+            _row.Cells(6).Value = "--"
             _row.Cells(7).Value = False
             _row.Cells(8).Value = "--"
             _row.Tag = DetalheDaFalta
