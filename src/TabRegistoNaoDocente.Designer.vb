@@ -223,7 +223,7 @@ Partial Class TabRegistoNaoDocente
         Me.DGListaFaltasNaoDocente.RowsDefaultCellStyle = DataGridViewCellStyle4
         Me.DGListaFaltasNaoDocente.RowTemplate.DefaultCellStyle.FormatProvider = New System.Globalization.CultureInfo("pt-PT")
         Me.DGListaFaltasNaoDocente.ScrollBars = Gizmox.WebGUI.Forms.ScrollBars.Vertical
-        Me.DGListaFaltasNaoDocente.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullColumnSelect
+        Me.DGListaFaltasNaoDocente.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGListaFaltasNaoDocente.Size = New System.Drawing.Size(778, 314)
         Me.DGListaFaltasNaoDocente.TabIndex = 0
         '
