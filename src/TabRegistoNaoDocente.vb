@@ -621,7 +621,7 @@ Public Class TabRegistoNaoDocente
             ' Indices follow the column order: 3 Falta, 4 Tipo, 6 H, 7 half day, 8 Despacho.
             LinhaGrid.Cells(3).Value = "--"
             LinhaGrid.Cells(4).Value = "--"
-            LinhaGrid.Cells(6).Value = "0"
+            LinhaGrid.Cells(6).Value = "--"
             LinhaGrid.Cells(7).Value = False
             LinhaGrid.Cells(8).Value = "--"
 
