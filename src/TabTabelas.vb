@@ -169,6 +169,6 @@ Public Class TabTabelas
         btApagarTipoDeFalta.Visible = Acesso.PApagar
         btNovoTipoDeFalta.Visible = Acesso.PCriar
 
-        If (Not Acesso.PCriar OrElse Acesso.PEditar) Then RemoveHandler DGListaDeFaltas.CellDoubleClick, AddressOf DGListaDeFaltas_CellDoubleClick
+        If (Not Acesso.PEditar) Then RemoveHandler DGListaDeFaltas.CellDoubleClick, AddressOf DGListaDeFaltas_CellDoubleClick
     End Sub
 End Class
