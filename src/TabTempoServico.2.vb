@@ -42,7 +42,7 @@ Partial Public Class TabTempoServico
         Me.CmbTS_Beneficia.SelectedItem = -1
 
         Dim DtCmbTS_Formacao As New System.Data.DataTable
-        DtCmbTS_Formacao.Columns.Add("ID", GetType(String))
+        DtCmbTS_Formacao.Columns.Add("ID", GetType(Integer))
         DtCmbTS_Formacao.Columns.Add("Descricao", GetType(String))
         DtCmbTS_Formacao.AcceptChanges()
 
@@ -57,7 +57,7 @@ Partial Public Class TabTempoServico
         Me.CmbTS_Formacao.SelectedItem = -1
 
         Dim DtCmbTS_Modulo As New System.Data.DataTable
-        DtCmbTS_Modulo.Columns.Add("ID", GetType(String))
+        DtCmbTS_Modulo.Columns.Add("ID", GetType(Integer))
         DtCmbTS_Modulo.Columns.Add("Descricao", GetType(String))
         DtCmbTS_Modulo.AcceptChanges()
 
