@@ -407,7 +407,7 @@ Partial Public Class TabTempoServico
                 DepoisSTR = TempoServico.ConcursoDepois
             Else
                 If TempoServico._DocenteAEC Then
-                    DepoisSTR = TempoServico.ConcursoDepois
+                    DepoisSTR = (TempoServico.ConcursoDepois + TempoServico.ConcursoAntes)
                 End If
             End If
 
