@@ -43,6 +43,10 @@ Public Class TabValidacaoDadosFuncDescontos
             dgtMesAtual.Visible = False
             ' The note column takes the room of both hidden value columns: 80 + 65 + 65 = 210.
             dgtDesconto.Width = 210
+        Else
+            dgtMesAnterior.Visible = True
+            dgtMesAtual.Visible = True
+            dgtDesconto.Width = 80
         End If
 
         'Ordenação Ascendente por Nome
