@@ -84,6 +84,7 @@ Public Class TabValidacaoDadosFuncGeral
 
             Case TipoErroValidacao.TotalFonteFinanciamentoDifApurado
 
+                If DGFuncionarios.CurrentRow Is Nothing Then Exit Sub
                 Dim DTOFuncionario As DTOValidadorDadosFunc = DGFuncionarios.CurrentRow.Tag
 
                 ' The funding source is read from Outras_Observacoes, which is the text shown
