@@ -36,7 +36,7 @@ Public Class TabValidacaoTempoServicoCodEscola
                 JPesquisarEscola.PopulateForm()
                 JPesquisarEscola.ShowDialog()
 
-            Else
+            ElseIf e.RowIndex >= 0 Then
 
                 Dim JFuncionariosTempoServ As New JFuncionariosTempoServ
                 Dim Validador As DTOValidadorPessoalDadosFunc = DGTempoServico.Rows(e.RowIndex).Tag
@@ -72,9 +72,11 @@ Public Class TabValidacaoTempoServicoCodEscola
             End If
             Dim dtoVal As DTOValidadorPessoalDadosFunc = row.Tag
             ' Keyed by employee name, so when two rows share a name only the first row's code is
-            ' sent, though both rows are still removed below.
+            ' sent; a later row with a different code is kept listed.
             If Not listaNomesCodigos.ContainsKey(dtoVal.Nome_Funcionario) Then
                 listaNomesCodigos.Add(dtoVal.Nome_Funcionario, CodigoEscola)
+            ElseIf listaNomesCodigos(dtoVal.Nome_Funcionario) <> CodigoEscola Then
+                Continue For
             End If
             listaRowFuncionarios.Add(row)
         Next
