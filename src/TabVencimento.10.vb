@@ -216,6 +216,8 @@ Partial Public Class TabVencimento
 
                 If TotalDoenca_Atual < 0 Then
                     ListaRubricasSemAjuste.Add(" » Doença")
+                    VencDoenca._DiasRetroativoAno = 0
+                    VencDoenca._TotalRetroativoAno = 0
                 Else
                     For Each row As DataGridViewRow In DGAbonos.Rows
                         Dim x As DTOVencimentoAbono = row.Tag
