@@ -356,11 +356,6 @@ Partial Public Class TabVencimento
     End Sub
 
     Private Sub VerificaBloqueiaDados()
-        If UserHelper.TipoUtilizadorProgramaInovar_Base Then
-            If UserHelper.TipoUtilizadorProgramaNome.ToUpper.Contains("JOANA.REIS@") OrElse UserHelper.TipoUtilizadorProgramaNome.ToUpper.Contains("RUI.PINTO@") Then
-                Exit Sub
-            End If
-        End If
         ' AnoMesBloqueado is reassigned from the service first, so a lock from the previous
         ' selection does not carry over. Later checks can only turn the lock on.
         If Not cmbAno.SelectedItem Is Nothing AndAlso Not cmbMes.SelectedItem Is Nothing Then
