@@ -142,7 +142,7 @@ Public Class UserNameCache
         query &= "FROM Aplicacao INNER JOIN PerfilDaAplicacao ON Aplicacao.PK_Aplicacao = PerfilDaAplicacao.FK_Aplicacao "
         query &= "WHERE ({ fn UCASE(Aplicacao.Nome) } = 'GESTPESSOALACORES') AND ({ fn UCASE(PerfilDaAplicacao.Nome) } = @Nome) "
         query &= "GROUP BY PK_PerfilDaAplicacao "
-        Dim dt As DataTable = SQL.Q(connectionUtilizadores, query, SQL.Parameter("Nome", Nome))
+        Dim dt As DataTable = SQL.Q(connectionUtilizadores, query, SQL.Parameter("Nome", UCase(Nome)))
         If dt.Rows.Count = 0 Then
             Dim idaplicacao As Integer
             query = "SELECT PK_Aplicacao "
