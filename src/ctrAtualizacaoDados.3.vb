@@ -295,8 +295,8 @@ Partial Public Class ctrAtualizacaoDados
 
 
     Private Sub DGAnexos_CellDoubleClick(sender As System.Object, e As Gizmox.WebGUI.Forms.DataGridViewCellEventArgs) Handles DGAnexos.CellDoubleClick, DGCamposAtualizar.CellDoubleClick
-        ' Skips the header row and an empty grid.
-        If Me.DGAnexos.Rows.Count = 0 OrElse e.RowIndex = -1 Then
+        ' Skips the header row and an empty grid. Only rows of the attachments grid open a document.
+        If sender IsNot Me.DGAnexos OrElse Me.DGAnexos.Rows.Count = 0 OrElse e.RowIndex = -1 Then
             Exit Sub
         End If
         Dim dtoAnexo As DTOAnexoFalta = DGAnexos.Rows(e.RowIndex).Tag
