@@ -92,13 +92,21 @@ Public Class frmAdicionarDocumento
         FilePickerForNewDocument.ShowDialog()
     End Sub
 
+    ' Files that the web server would run rather than serve from DocumentRepository.
+    Friend Shared ReadOnly ExtensoesBloqueadas As String() = {".aspx", ".asp", ".asa", ".ashx", ".asmx", ".ascx", ".axd", ".svc", ".soap", ".rem", ".xamlx", ".config", ".cshtml", ".vbhtml", ".master", ".cer", ".cdx", ".shtml", ".shtm", ".stm", ".wgx", ".php"}
+
     Private Function GetUploadedFileUrl(docId As Int32) As String
         If Not FilePickerForNewDocument.DialogResult = Gizmox.WebGUI.Forms.DialogResult.OK Then
             Return ""
         End If
 
         Dim upload = DirectCast(FilePickerForNewDocument.File, HttpPostedFileHandle)
-        Dim fname = "DocumentRepository/" & docId & "_" & Path.GetFileName(upload.PostedFileName)
+        Dim baseName = Path.GetFileName(upload.PostedFileName).TrimEnd("."c, " "c)
+        If Array.IndexOf(ExtensoesBloqueadas, Path.GetExtension(baseName).ToLowerInvariant()) >= 0 Then
+            MyMsg.W("Não pode anexar ficheiros deste tipo.")
+            Return ""
+        End If
+        Dim fname = "DocumentRepository/" & docId & "_" & baseName
         Dim phyPath = GetPhysicalWebPath(Me) & fname
 
         FilePickerForNewDocument.File.SaveAs(phyPath)
