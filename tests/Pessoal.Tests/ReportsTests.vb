@@ -191,7 +191,7 @@ Public Class ReportsTests
         Assert.DoesNotContain("01-10-2026", Texto)
     End Sub
 
-    ''' <summary>PE012: the weekly timetable of the non-teaching staff member picked, morning and afternoon slots as the grid's rows; one with no timetable gives the no-data message.</summary>
+    ''' <summary>PE012: the weekly timetable of the non-teaching staff member picked, morning and afternoon slots as the grid's rows (a day whose times are not times left out); one with no timetable gives the no-data message.</summary>
     <Fact>
     Public Sub PE012_HorarioNaoDocente()
         Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
@@ -199,6 +199,7 @@ Public Class ReportsTests
         Dim Servico As New InovarServices.Pessoal.PessoalServiceNew
         Servico.GravaHorarioPessoalNaoDocente(pk, 1, "08:30", "12:30", "13:30", "17:00")
         Servico.GravaHorarioPessoalNaoDocente(pk, 3, "09:00", "13:00", "", "")
+        Servico.GravaHorarioPessoalNaoDocente(pk, 5, "8h00", "12h00", "", "")
 
         Clica(Botao(pk, "PE0121", "PE012.pdf"), "BtImprimir")
 
@@ -208,6 +209,7 @@ Public Class ReportsTests
         Next
         Assert.DoesNotContain("1900", Texto)
         Assert.DoesNotContain("<p", Texto)
+        Assert.DoesNotContain("8h00", Texto)
 
         Dim SemHorario = Ficha("Eva " & Marca, "N")
         Clica(Botao(SemHorario, "PE0121", "PE012.pdf"), "BtImprimir")
