@@ -347,13 +347,14 @@ Public Class ReportsTests
         Assert.Contains("TipoResponsavel:Tesoureiro", Texto)
     End Sub
 
-    ''' <summary>PE016: the performance evaluations of the teacher picked (ticked in the chooser), school year, grade and mark.</summary>
+    ''' <summary>PE016: the performance evaluations of the teacher picked (ticked in the chooser), school year, grade, mark and the step it lets the teacher move to.</summary>
     <Fact>
     Public Sub PE016_AvaliacaoDesempenho_DoDocenteEscolhido()
         Dim Marca = Guid.NewGuid().ToString("N").Substring(0, 6)
         Dim pk = Ficha("Rita " & Marca, "S")
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO PessoalAvaliacaoDesempenho (IDFuncionario, _AnoLetivo, _CodAvaliacao, _Avaliacao, _AvaliacaoQuantitativa, _DataAvaliacao, _EscalaoAtual) " &
-              "VALUES (@pk, 2024, 1, @a, 8.7, '2025-07-10', '5')", SQL.Parameter("pk", pk), SQL.Parameter("a", "Muito Bom " & Marca))
+              "VALUES (@pk, 2024, 1, @a, 8.7, '2025-07-10', '5'); INSERT INTO PessoalAvalDesempenhoMobilizaEsc (Fk_PessoalAvalDesempenho, MobilizaEscalao, DataEscalaoMobiliza) " &
+              "VALUES (LAST_INSERT_ID(), 6, '2025-09-01')", SQL.Parameter("pk", pk), SQL.Parameter("a", "Muito Bom " & Marca))
 
         Clica(Botao(pk, "PE0161", "PE016.pdf"), "btImprimir")
 
@@ -362,6 +363,7 @@ Public Class ReportsTests
             Assert.Contains(Esperado, Texto)
         Next
         Assert.Matches("8[.,]7", Texto)
+        Assert.Matches("(?<!--)6\(01[-/]09[-/]2025\)", Texto)
         Assert.Matches("10[-/]07[-/]2025", Texto)
     End Sub
 
