@@ -476,4 +476,20 @@ Public Class Relatorios3Tests
         Assert.Contains("TotalEP:" & (1000 * CDbl(SQL.Q(SQL.BdItem.Pessoal, "SELECT TaxaEntidade FROM Descontos WHERE Tipo = 3 ORDER BY PK_Desconto LIMIT 1").Rows(0)(0)) / 100), texto)
     End Sub
 
+    ''' <summary>PE038 from the CGA tab for a month without CGA deductions: the no-data message, and no file.</summary>
+    <Fact>
+    Public Sub PE038_MesSemDescontosCGA_Avisa()
+        Entrar()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE FK_Escola = 1 AND Ano = 2036 AND Mes = 5")
+        ReportingHelper.Reporting_MenuCGA_AnoSeleccionado = 2036
+        ReportingHelper.Reporting_MenuCGA_MesSeleccionado = 5
+        Dim pdf = Ficheiro("RelDescontosCGA.pdf")
+
+        Clica(New PE038, "cmdReport")
+        Campo(Of Gizmox.WebGUI.Forms.RadioButton)(Escolha(Of EscolherFF)(), "rbtTodas").Checked = True
+
+        Assert.Equal("Não existem dados para Imprimir", Mensagem())
+        Assert.False(File.Exists(pdf))
+    End Sub
+
 End Class
