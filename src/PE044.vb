@@ -296,10 +296,10 @@ Public Class PE044
 
             rep.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE044'"
 
-            rep.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola & "'"
-            rep.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-            rep.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-            rep.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+            rep.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & (_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola).Replace("'", "''") & "'"
+            rep.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola.Replace("'", "''") & "'"
+            rep.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola.Replace("'", "''") & "'"
+            rep.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola.Replace("'", "''") & "'"
 
 
             ' Despite its name, _ListaPDFs holds Excel streams when _ImpExcel is set.

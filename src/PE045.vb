@@ -311,9 +311,9 @@ Public Class PE045
             _Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE045'"
 
             _Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
-            _Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-            _Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-            _Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+            _Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(_EscolaTelefoneEscola) & "'"
+            _Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(_EscolaFaxEscola) & "'"
+            _Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(_EscolaEmailEscola) & "'"
 
             ' Each page becomes one stream, in Excel or PDF according to the choice made in the
             ' dialog.

@@ -203,8 +203,8 @@ Public Class PE07
                     rpt.Subreports(2).Database.Tables(0).SetDataSource(tableFaltasAgrupadas)
                     rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE007" & "'"
                     rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
-                    rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-                    rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
+                    rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(_EscolaTelefoneEscola) & "'"
+                    rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(_EscolaFaxEscola) & "'"
                     rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
                     ' Exporta para Stream
