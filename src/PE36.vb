@@ -933,7 +933,7 @@ Public Class PE36
 
             Report.Database.Tables(0).SetDataSource(DT)
 
-            Report.DataDefinition.FormulaFields("Entidade").Text = "'" & NomeEntidade & "'"
+            Report.DataDefinition.FormulaFields("Entidade").Text = "'" & FazTexto(NomeEntidade) & "'"
             Report.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             ' The month name is upper-cased on listings but not on guias.
             Report.DataDefinition.FormulaFields("Mes").Text = "'" & UCase(Mes) & "'"
@@ -982,7 +982,7 @@ Public Class PE36
 
             Report.Database.Tables(0).SetDataSource(DT)
 
-            Report.DataDefinition.FormulaFields("Entidade").Text = "'" & NomeEntidade & "'"
+            Report.DataDefinition.FormulaFields("Entidade").Text = "'" & FazTexto(NomeEntidade) & "'"
             Report.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             Report.DataDefinition.FormulaFields("Mes").Text = "'" & UCase(Mes) & "'"
 
