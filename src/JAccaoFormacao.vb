@@ -414,7 +414,7 @@ Partial Public Class JAccaoFormacao
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
-        ' Any exception here is discarded, and the attachment field keeps its previous text.
+        ' An error here is shown to the user, and the attachment field keeps its previous text.
         Try
             ' guarda ficheiro no objecto do Form Principal
 
@@ -442,7 +442,7 @@ Partial Public Class JAccaoFormacao
             SaveFileToDTO(0, strFilePath, FileName, FileName)
             Me.txtAnexo.Text = FileName
         Catch ex As Exception
-
+            Warning("Erro ao anexar o documento.")
         End Try
 
     End Sub

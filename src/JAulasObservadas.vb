@@ -258,6 +258,7 @@ Public Class JAulasObservadas
                 txtAnexo.Text = strFileName
             End If
         Catch ex As Exception
+            Warning("Erro ao anexar o documento.")
         End Try
 
     End Sub

@@ -316,7 +316,7 @@ Partial Public Class TabAtualizacaoDados
             SaveFileToDTO(0, NomeDocumentoCaminho, NomeDocumentoSemCaminho, NomeDocumentoSemCaminho)
 
         Catch ex As Exception
-
+            MyMsg.W("Erro ao anexar o documento.")
         End Try
 
     End Sub
