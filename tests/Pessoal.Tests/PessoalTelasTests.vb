@@ -812,6 +812,27 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>
+    ''' The "Atualização de Dados" tab of a record opened after another's: it shows the family allowance bracket saved in the
+    ''' record, also where the pregnancy flag differs from the record shown before (the box, filled, recalculated it).
+    ''' </summary>
+    <Fact>
+    Public Sub AtualizacaoDados_OutraFichaMostraOEscalaoGravado()
+        Dim primeira = NovaFicha("Teste Escalao " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        Dim gravida = NovaFicha("Teste Gravidez " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Rendimento_Agregado = 1000, Rendimento_Escalao = 300, Escalao_Subsidio = 2, Situacao_Gravidez = 1 WHERE PK_Pessoal = @id",
+              SQL.Parameter("id", gravida))
+        Try
+            Dim menu = AbreFicha(primeira)
+            ProcuraFicha(menu, gravida)
+            Dim tab = Separador(menu, "Atualização de Dados")
+            Assert.Equal("300|2", Controlo(Of TextBox)(tab, "txtRendimento_Escalao").Text & "|" & Controlo(Of TextBox)(tab, "txtEscalao").Text)
+            menu.FindForm().Close()
+        Finally
+            Apaga(primeira, gravida)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The career progression tab (TabProgCarreira): a person added with Novo (JEscolherFuncProgCarreira) shows the date of the
     ''' record's current step; given a new index in the row's dialog (JProgCarreiraND) and saved with the new level's date, they are
     ''' saved with the new position's pay, listed again with that date and saved a second time without complaint; the others are not listed.
