@@ -832,6 +832,26 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>A staff member's data-update request submitted (Submeter pedido, Sim) with the number of dependants left blank: it is saved, the blank taken as 0.</summary>
+    <Fact>
+    Public Sub AtualizacaoDados_DependentesEmBrancoSubmete()
+        Dim id = NovaFicha("Teste Pedido " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
+        Try
+            Dim tab = Separador(AbreFicha(id), "Atualização de Dados")
+            Controlo(Of Button)(tab, "btEditarGravarDados").PerformClick()
+            Controlo(Of TextBox)(tab, "TxtNumeroDependentes").Text = ""
+            Controlo(Of TextBox)(tab, "TxtMorada").Text = "Rua Nova"
+            Controlo(Of Button)(tab, "btEditarGravarDados").PerformClick()
+            Dialogo(Of MyYesOrNoMessageBox)().AcceptButton.PerformClick()
+            Assert.Single(New AtualizacaoDadosService().GetPedidoAtualizacaoDados(0, id, New Date(1900, 1, 1)))
+            tab.FindForm().Close()
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE d FROM PedidosAtualizacaoDadosDetalhe d JOIN PedidosAtualizacaoDados p ON p.PK_PedidoAtualizacaoDados = d.FK_PedidoAtualizacaoDados WHERE p.FK_Pessoal = @id; " &
+                  "DELETE FROM PedidosAtualizacaoDados WHERE FK_Pessoal = @id", SQL.Parameter("id", id))
+            Apaga(id)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The career progression tab (TabProgCarreira): a person added with Novo (JEscolherFuncProgCarreira) shows the date of the
     ''' record's current step; given a new index in the row's dialog (JProgCarreiraND) and saved with the new level's date, they are
