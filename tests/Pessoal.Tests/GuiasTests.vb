@@ -62,6 +62,33 @@ Public Class GuiasTests
         End Using
     End Sub
 
+    ''' <summary>A union slip ticked for e-mail with "Word": the e-mail's attachment is the Word slip, named Guia.doc.</summary>
+    <Fact>
+    Public Sub PE36_GuiaWordPorEmail_AnexoDoc()
+        HttpContext.Current = Programa.CriaContexto()
+        Assert.True(New frmLogin().Entrar("admin@escola.example", "admin"))
+        Dim srv As New SmtpStandIn.ServidorSmtp(0)
+        UserHelper.EmailSMTP = "127.0.0.1" : UserHelper.EmailPortaSMTP = CStr(srv.Porta) : UserHelper.EmailSSL = False : UserHelper.EscolaEmailVencimentos = "vencimentos@escola.example"
+        Dim ano = 2034, mes = 1 + CInt(Rnd() * 11)
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM GuiasDescontoVencimento WHERE Ano = @a AND Mes = @m", SQL.Parameter("a", ano), SQL.Parameter("m", mes))
+        Dim desc = CInt(SQL.Q(SQL.BdItem.Pessoal, "INSERT INTO Descontos (Desconto, Descricao, Tipo, Email) VALUES ('SIND', 'Sindicato', 2, 'sindicato@escola.example'); SELECT LAST_INSERT_ID()").Rows(0)(0))
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO GuiasDescontoVencimento (Fk_Escola, Ano, Mes, FonteFinanciamento, FK_Desconto, NumeroGuia, Descricao, DataGuia, Valor, Utilizador) " &
+              "VALUES (1, @a, @m, 111, @d, 78, 'Quotas', NOW(), 12.34, 'AUTOMATICA')", SQL.Parameter("a", ano), SQL.Parameter("m", mes), SQL.Parameter("d", desc))
+        ReportingHelper.Reporting_MenuGuias_AnoSeleccionado = ano
+        ReportingHelper.Reporting_MenuGuias_MesSeleccionado = mes
+        Try
+            Clica(New PE36, "cmdReport")
+            Dim escolha = System.Windows.Forms.Application.OpenForms.OfType(Of EscolherGuiasDescontos)().Last()
+            Campo(Of Gizmox.WebGUI.Forms.DataGridView)(escolha, "DGDescricaoGuias").Rows(0).Cells(0 + Campo(Of Object)(escolha, "dgtEmail").Index).Value = True
+            Campo(Of Gizmox.WebGUI.Forms.CheckBox)(escolha, "chkWord").Checked = True
+            Clica(escolha, "btImprimir")
+            Assert.Contains("Guia.doc", srv.Mensagens.Single())
+        Finally
+            srv.Stop()
+            For Each m In System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().ToList() : m.Close() : Next
+        End Try
+    End Sub
+
     ''' <summary>Vencimentos » Guias as the signed-in administrator sees it on June 2033, with the culture the program's Sub Main sets (pt-PT dates).</summary>
     Private Shared Function AbreGuias() As MenuGuias
         HttpContext.Current = Programa.CriaContexto()
