@@ -896,6 +896,37 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' TabProgCarreira: a person added with Novo, given a new level's date and unticked for payroll, is hidden by the active-only
+    ''' filter with those edits kept, and Gravar saves them although the row is not shown.
+    ''' </summary>
+    <Fact>
+    Public Sub ProgressaoCarreira_FiltroGuardaEdicoesEGravaEscondidos()
+        Dim id = NovaFicha("Teste Escondido " & Guid.NewGuid().ToString("N").Substring(0, 8), "S", NIFValido())
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Indice = 205 WHERE PK_Pessoal = @a", SQL.Parameter("a", id))
+        Try
+            Dim menu = AbreFicha(id)
+            Dim tab = Separador(menu, "Progressão na Carreira")
+            Controlo(Of Button)(tab, "btNovo").PerformClick()
+            Dim escolha = Dialogo(Of JEscolherFuncProgCarreira)()
+            escolha.Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Tag) = id).Cells(0).Value = True
+            escolha.Controls.OfType(Of Button)().Single().PerformClick()
+            Dim grelha = Controlo(Of DataGridView)(tab, "DGProgressao")
+            Dim linha = Function() grelha.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CType(r.Tag, InovarServices.DALDTOsPESSOAL.DTOPessoalProgressaoCarreira)._FKPessoal = id).ToList()
+            Assert.Single(linha()).Cells("dgtDataEscalaoAtual").Value = "01-09-2026"
+            linha()(0).Cells("dgtchkAtivoVencimento").Value = False
+            Controlo(Of CheckBox)(tab, "chkAtivos").Checked = True
+            Assert.Empty(linha())
+            Controlo(Of Button)(tab, "btnGravar").PerformClick()
+            Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Select(Function(m) m.ConteudoMensagem))
+            Dim gravado = SQL.Q(SQL.BdItem.Pessoal, "SELECT AtivoParaVencimento, NovaDataEscalao FROM ProgressaoCarreira WHERE FK_Pessoal = @a", SQL.Parameter("a", id)).Rows(0)
+            Assert.Equal("False|01-09-2026", CBool(gravado(0)) & "|" & CDate(gravado(1)).ToString("dd-MM-yyyy"))
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM ProgressaoCarreira WHERE FK_Pessoal = @a", SQL.Parameter("a", id))
+            Apaga(id)
+        End Try
+    End Sub
+
     ''' <summary>At a multi-currency school (Config.MultiMoeda = 1) a record opened from MenuPessoal loads with its tabs.</summary>
     <Fact>
     Public Sub MultiMoeda_FichaAbre()
