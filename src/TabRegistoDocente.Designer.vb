@@ -223,7 +223,7 @@ Partial Class TabRegistoDocente
         Me.DGListaFaltasDocente.RowsDefaultCellStyle = DataGridViewCellStyle29
         Me.DGListaFaltasDocente.RowTemplate.DefaultCellStyle.FormatProvider = New System.Globalization.CultureInfo("pt-PT")
         Me.DGListaFaltasDocente.ScrollBars = Gizmox.WebGUI.Forms.ScrollBars.Vertical
-        Me.DGListaFaltasDocente.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullColumnSelect
+        Me.DGListaFaltasDocente.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGListaFaltasDocente.Size = New System.Drawing.Size(779, 314)
         Me.DGListaFaltasDocente.TabIndex = 0
         '

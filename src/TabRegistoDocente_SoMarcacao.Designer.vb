@@ -133,7 +133,7 @@ Partial Class TabRegistoDocente_SoMarcacao
         Me.DGListaFaltasDocente.RowsDefaultCellStyle = DataGridViewCellStyle4
         Me.DGListaFaltasDocente.RowTemplate.DefaultCellStyle.FormatProvider = New System.Globalization.CultureInfo("pt-PT")
         Me.DGListaFaltasDocente.ScrollBars = Gizmox.WebGUI.Forms.ScrollBars.Vertical
-        Me.DGListaFaltasDocente.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullColumnSelect
+        Me.DGListaFaltasDocente.SelectionMode = Gizmox.WebGUI.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGListaFaltasDocente.Size = New System.Drawing.Size(650, 289)
         Me.DGListaFaltasDocente.TabIndex = 0
         '
