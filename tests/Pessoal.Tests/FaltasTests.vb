@@ -321,6 +321,32 @@ Public Class FaltasTests
         janela.Close()
     End Sub
 
+    ''' <summary>TabRegistoNaoDocente: two absence records selected together are deleted together by Apagar ("Apagar Faltas selecionadas?").</summary>
+    <Fact>
+    Public Sub NaoDocente_ApagaFaltasSelecionadas()
+        Sessao()
+        Dim nd = NovaPessoa(91014, False)
+        For Each dia In {4, 5}
+            sF.GravaFaltasNormal(0, nd, New Date(UserHelper.AnoCivilPrograma, 3, dia).ToString("dd-MM-yyyy"), 0, sF.DaIDFaltaPelaLetra("F65"), False, 0, "", "", False, 0, "", "", 0, 1, False, "", "", "servicos", False)
+        Next
+        Dim menu As New MenuPessoal With {.Dock = DockStyle.Fill}
+        Dim ecra As New Form
+        ecra.Controls.Add(menu)
+        ecra.Show()
+        menu.PopulateForm()
+        Dim lista = Controlo(Of DataGridView)(menu, "DGListaProfessores")
+        Dispara(menu, "DGListaProfessores_CellClick", lista, New DataGridViewCellEventArgs(1, lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal = nd).Index))
+        Dim pagina = menu.Controls.Find("TabRegistoNaoDocente1", True).Single()
+        Dim grelha = Controlo(Of DataGridView)(pagina, "DGListaFaltasNaoDocente")
+        Assert.Equal(2, grelha.Rows.Count)
+        grelha.CurrentCell = grelha.Rows(0).Cells(3)
+        grelha.Rows(1).Selected = True
+        Clica(pagina, "btApagarFalta")
+        Janela("MyYesOrNoMessageBox").AcceptButton.PerformClick()
+        Assert.Equal(0, grelha.Rows.Count)
+        ecra.Close()
+    End Sub
+
     ''' <summary>A teacher's own record (MenuPessoalDND opens it through TabsPessoal): the absence page is the notices-only one, with the notice.</summary>
     <Fact>
     Public Sub FichaPropria_DocenteSoComunicacoes()
