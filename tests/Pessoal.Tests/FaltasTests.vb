@@ -778,6 +778,30 @@ Public Class FaltasTests
         End Try
     End Sub
 
+    ''' <summary>Diversos » Tabelas (TabTabelas) for a profile without full access: a double-click on a type opens it in JInserirFalta
+    ''' only when the profile may edit, whatever its right to create.</summary>
+    <Theory>
+    <InlineData(False, True)>
+    <InlineData(True, False)>
+    Public Sub TabelaTiposFalta_DuploCliqueSoQuemEdita(Criar As Boolean, Editar As Boolean)
+        Sessao()
+        UserHelper.LPerfis_Acesso_ = New List(Of configuracaodeAcesso) From {New configuracaodeAcesso(0, "Tabelas", 0, "Diversos", "Teste", Criar, Editar)}
+        Dim tab As New TabTabelas With {.Dock = DockStyle.Fill}
+        Dim ecra As New Form
+        ecra.Controls.Add(tab)
+        ecra.Show()
+        Try
+            tab.PopulateForm()
+            Dim abertas = System.Windows.Forms.Application.OpenForms.OfType(Of JInserirFalta)().Count
+            VencimentosTests.DuploClique(Controlo(Of DataGridView)(tab, "DGListaDeFaltas"), Controlo(Of DataGridView)(tab, "DGListaDeFaltas").Rows(0))
+            Assert.Equal(abertas + If(Editar, 1, 0), System.Windows.Forms.Application.OpenForms.OfType(Of JInserirFalta)().Count)
+        Finally
+            For Each j In System.Windows.Forms.Application.OpenForms.OfType(Of JInserirFalta)().ToList : j.Close() : Next
+            ecra.Close()
+            Pessoal.Vars.Variaveis.CarregamentoInfoAcessosPorPerfil()
+        End Try
+    End Sub
+
     ''' <summary>The "R" summary (JResumoFaltas, from ImprimirMapa007020 as PE020): a half-day absence counts half a day.</summary>
     <Fact>
     Public Sub Resumo_MeioDiaContaMeioDia()
