@@ -853,6 +853,43 @@ Public Class PessoalTelasTests
     End Sub
 
     ''' <summary>
+    ''' A data-update request with an attachment, opened by the services (JConsultaAtualizacaoDados): a double-click on a field
+    ''' to accept sends no file; one on the attachment sends it into the downloads folder.
+    ''' </summary>
+    <Fact>
+    Public Sub AtualizacaoDados_DuploCliqueSoNoAnexoAbreDocumento()
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim id = NovaFicha("Teste Anexo " & marca, "N", NIFValido())
+        Dim nada = New Date(1900, 1, 1)
+        Call New AtualizacaoDadosService().SavePedidoAtualizacaoDados(0, id, New List(Of AtualizacaoDadosService.DtoAtualizaDadosDetail) From {
+            New AtualizacaoDadosService.DtoAtualizaDadosDetail(0, "Morada", "Pessoal", "MORADA", AtualizacaoDadosService.TipodeCampoBD.String_, id,
+                                                               "Rua A", False, 0, 0, nada, "Rua Nova", False, 0, 0, nada, False)}, "",
+            New List(Of InovarServices.DALDTOsPESSOAL.DTOAnexoFalta) From {New InovarServices.DALDTOsPESSOAL.DTOAnexoFalta(0, "anexo_" & marca & ".txt", "Comprovativo", Text.Encoding.UTF8.GetBytes("morada"))},
+            Nothing, "teste", "", False, Nothing)
+        Dim pasta = If(System.Configuration.ConfigurationManager.AppSettings("PastaDownloads"), "downloads")
+        Dim ficheiro = IO.Path.Combine(If(IO.Path.IsPathRooted(pasta), pasta, IO.Path.Combine(Utils.GetPhysicalWebPath(), pasta)), "anexo_" & marca & ".txt")
+        Try
+            Dim menu = AbreFicha(id)
+            Dim pedidos = Controlo(Of DataGridView)(Separador(menu, "Atualização de Dados"), "DGSubmissoes")
+            Dim ver = pedidos.Columns("dgtImagemVerPedido").Index
+            pedidos.CurrentCell = pedidos.Rows(0).Cells(ver)
+            GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pedidos, {New System.Windows.Forms.DataGridViewCellEventArgs(ver, 0)})
+            Dim consulta = Dialogo(Of JConsultaAtualizacaoDados)()
+            VencimentosTests.DuploClique(Controlo(Of DataGridView)(consulta, "DGCamposAtualizar"), Controlo(Of DataGridView)(consulta, "DGCamposAtualizar").Rows(0))
+            Assert.False(IO.File.Exists(ficheiro))
+            VencimentosTests.DuploClique(Controlo(Of DataGridView)(consulta, "DGAnexos"), Controlo(Of DataGridView)(consulta, "DGAnexos").Rows(0))
+            Assert.Equal("morada", IO.File.ReadAllText(ficheiro))
+            consulta.Close()
+        Finally
+            SQL.X(SQL.BdItem.Pessoal, "DELETE d FROM PedidosAtualizacaoDadosDetalhe d JOIN PedidosAtualizacaoDados p ON p.PK_PedidoAtualizacaoDados = d.FK_PedidoAtualizacaoDados WHERE p.FK_Pessoal = @id",
+                  SQL.Parameter("id", id))
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM PedidosAtualizacaoDados WHERE FK_Pessoal = @id", SQL.Parameter("id", id))
+            IO.File.Delete(ficheiro)
+            Apaga(id)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The career progression tab (TabProgCarreira): a person added with Novo (JEscolherFuncProgCarreira) shows the date of the
     ''' record's current step; given a new index in the row's dialog (JProgCarreiraND) and saved with the new level's date, they are
     ''' saved with the new position's pay, listed again with that date and saved a second time without complaint; the others are not listed.
