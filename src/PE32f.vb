@@ -168,7 +168,7 @@ Public Class PE32f
             _Report.DataDefinition().FormulaFields("AnoCivil").Text = "'" & Ano & "'"
             _Report.DataDefinition().FormulaFields("Processo").Text = "'" & Processo & "'"
             _Report.DataDefinition().FormulaFields("Nome").Text = "'" & FazTexto(Nome) & "'"
-            _Report.DataDefinition().FormulaFields("Categoria").Text = "'" & Categoria & "'"
+            _Report.DataDefinition().FormulaFields("Categoria").Text = "'" & FazTexto(Categoria) & "'"
 
             ' Column captions come from the first row, so DT must hold at least one row or Rows(0)
             ' throws.
