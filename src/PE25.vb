@@ -73,10 +73,10 @@ Public Class PE25
         Me._LGrupoDocencia = LGrupoDocencia
         '
         Me._LogotiposRelatoriosDataTable = UserHelper.LogotiposRelatoriosDataTable
-        Me._EscolaNomeEscolaImpressao = UserHelper.EscolaNomeEscolaImpressao
+        Me._EscolaNomeEscolaImpressao = FazTexto(UserHelper.EscolaNomeEscolaImpressao)
         Me._EscolaNIFEscola = UserHelper.EscolaNIFEscola
-        Me._EscolaMoradaEscola = UserHelper.EscolaMoradaEscola
-        Me._EscolaCodigoPostalEscola = UserHelper.EscolaCodigoPostalEscola
+        Me._EscolaMoradaEscola = FazTexto(UserHelper.EscolaMoradaEscola)
+        Me._EscolaCodigoPostalEscola = FazTexto(UserHelper.EscolaCodigoPostalEscola)
         Me._EscolaTelefoneEscola = UserHelper.EscolaTelefoneEscola
         Me._EscolaFaxEscola = UserHelper.EscolaFaxEscola
         Me._EscolaEmailEscola = UserHelper.EscolaEmailEscola

@@ -170,7 +170,7 @@ Public Class PE28
         ' produced inside the block.
         Using rptIRsRel
             rptIRsRel.Subreports(0).Database.Tables(0).SetDataSource(LogotiposRelatoriosDataTable)
-            rptIRsRel.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & EscolaNomeEscolaImpressao & "'"
+            rptIRsRel.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(EscolaNomeEscolaImpressao) & "'"
             rptIRsRel.Database.Tables(0).SetDataSource(dt)
             rptIRsRel.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             rptIRsRel.DataDefinition.FormulaFields("Anual").Text = "'MENSAL'"
@@ -210,7 +210,7 @@ Public Class PE28
             End If
 
             rptIRsRel.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE028'"
-            rptIRsRel.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & EscolaMoradaEscola & " - " & EscolaCodigoPostalEscola & "'"
+            rptIRsRel.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(EscolaMoradaEscola) & " - " & FazTexto(EscolaCodigoPostalEscola) & "'"
             rptIRsRel.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & EscolaTelefoneEscola & "'"
             rptIRsRel.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & EscolaFaxEscola & "'"
             rptIRsRel.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & EscolaEmailEscola & "'"

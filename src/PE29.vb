@@ -144,7 +144,7 @@ Public Class PE29
             rptIRsAnual.DataDefinition.FormulaFields("T_TSIRSFinal").Text = "'" & FormatarTexto2CasaDecimais(InovarServices.GLOBAL_.UtilService.Arredonda(TSIRS, 2)) & "'"
 
             rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE029'"
-            rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & EscolaMoradaEscola & " - " & EscolaCodigoPostalEscola & "'"
+            rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(EscolaMoradaEscola) & " - " & FazTexto(EscolaCodigoPostalEscola) & "'"
             rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & EscolaTelefoneEscola & "'"
             rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & EscolaFaxEscola & "'"
             rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & EscolaEmailEscola & "'"

@@ -161,7 +161,7 @@ Public Class PE29a
             rptTemplate.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
             ' Subreport 0 takes logos and school name and subreport 1 the footer; both are
             ' addressed by position in the template.
-            rptTemplate.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            rptTemplate.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             With rptTemplate
                 .Database.Tables(0).SetDataSource(DT)
@@ -202,7 +202,7 @@ Public Class PE29a
 
 
                 .Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE029'"
-                .Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+                .Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola) & " - " & FazTexto(UserHelper.EscolaCodigoPostalEscola) & "'"
                 .Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
                 .Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
                 .Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

@@ -87,7 +87,7 @@ Partial Public Class PE35
 
         Using Report As New PE035_Relacao_Descontos_ADSE
             Report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Report.Database.Tables(0).SetDataSource(DT)
 
@@ -100,7 +100,7 @@ Partial Public Class PE35
             ' becomes "1234,57", then "1234.57".
             Report.DataDefinition.FormulaFields("TotalEP").Text = Replace(Math.Round(tot_EP, 2), ",", ".")
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE035'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaMoradaEscola) & " - " & Utils.FazTexto(UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
