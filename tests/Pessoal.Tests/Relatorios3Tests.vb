@@ -492,4 +492,20 @@ Public Class Relatorios3Tests
         Assert.False(File.Exists(pdf))
     End Sub
 
+    ''' <summary>PE035 for a month without ADSE deductions: the message, and no report sent.</summary>
+    <Fact>
+    Public Sub PE35_MesSemDescontos_AvisaSemFicheiro()
+        Entrar()
+        SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE FK_Escola = 1 AND Ano = 2041 AND Mes = 5")
+        ReportingHelper.Reporting_MenuADSE_AnoSeleccionado = 2041
+        ReportingHelper.Reporting_MenuADSE_MesSeleccionado = 5
+        Dim pdf = Ficheiro("RelDescontosADSE.pdf")
+
+        Clica(New PE35, "cmdReport")
+        Campo(Of Gizmox.WebGUI.Forms.RadioButton)(Escolha(Of EscolherFF)(), "rbtTodas").Checked = True
+
+        Assert.Equal("Não existem dados para Imprimir", Mensagem())
+        Assert.False(File.Exists(pdf))
+    End Sub
+
 End Class
