@@ -223,6 +223,15 @@ Public Class Relatorios3Tests
         Assert.Equal("As Folhas ainda não foram gravadas.", Mensagem())
     End Sub
 
+    ''' <summary>PE032f from the staff bar with no staff member chosen says so.</summary>
+    <Fact>
+    Public Sub PE32f_SemFuncionarioEscolhido_Avisa()
+        Entrar()
+        ReportingHelper.Reporting_PK_Pessoal_ListaPessoal = 0
+        Clica(New PE32f, "cmdReport")
+        Assert.Equal("Não indicou o Funcionário/Docente", Mensagem())
+    End Sub
+
     ''' <summary>PE025 from the sheet bar: cover with the rubric, the deductions and the net in words, the staff summary and the per-staff pages.</summary>
     <Fact>
     Public Sub PE25_FolhaVencimentos_RostoSinteseEPaginas()
