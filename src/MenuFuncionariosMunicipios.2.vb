@@ -275,7 +275,7 @@ Partial Public Class MenuFuncionariosMunicipios
             Report.Subreports.Item(0).Database.Tables.Item(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
             ' Formula values are passed as string literals, so each one is wrapped in single
             ' quotes. An empty field is passed as ''.
-            Report.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Report.Database.Tables.Item(0).SetDataSource(DT)
             Report.DataDefinition.FormulaFields("TipoCategoria").Text = "''"

@@ -99,13 +99,13 @@ Public Class PE01
 
         Using rptFile As New PE001_Relacao_Geral_Professores
             rptFile.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            rptFile.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            rptFile.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             rptFile.Database.Tables(0).SetDataSource(rptTable)
 
             rptFile.DataDefinition.FormulaFields("AnoLectivo").Text = "'" & UserHelper.AnoLectivoTexto & "'"
             ' School 0 leaves the title suffix empty; any other school adds " - " and its name.
-            rptFile.DataDefinition.FormulaFields("NomeEscola").Text = "'" & If(FKEscola = 0, "", " - " & NomeEscola) & "'"
+            rptFile.DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(If(FKEscola = 0, "", " - " & NomeEscola)) & "'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE001'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"

@@ -66,7 +66,7 @@ Public Class PE02
             rptMapa.Subreports.Item(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
             ' Subreport 0 takes the logos and school name, subreport 1 the footer; the indices
             ' follow the report's subreport order.
-            rptMapa.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            rptMapa.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             ' Dados
             rptMapa.Database.Tables(0).SetDataSource(DtDadosP002)

@@ -65,7 +65,7 @@ Public Class PE03
             rpt.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
             ' Formula values are wrapped in single quotes so Crystal reads them as string
             ' literals.
-            rpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            rpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
             rpt.Database.Tables(0).SetDataSource(dt)
             rpt.DataDefinition.FormulaFields("AnoLectivo").Text = "'" & UserHelper.AnoLectivoTexto & "'"
             rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE003" & "'"

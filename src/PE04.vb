@@ -67,7 +67,7 @@ Public Class PE04
             ' Subreport 0 takes the logos and school name, and subreport 1 the address and
             ' contacts. These indexes follow the report layout.
             rpt.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            rpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            rpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
             rpt.Database.Tables(0).SetDataSource(dt)
             rpt.DataDefinition.FormulaFields("AnoLectivo").Text = "'" & UserHelper.AnoLectivoTexto & "'"
             rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE004" & "'"

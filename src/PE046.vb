@@ -104,7 +104,7 @@ Public Class PE046
 
             Doc.Subreports(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
             ' Formula text is a Crystal string literal, so each value is wrapped in single quotes.
-            Doc.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+            Doc.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(_EscolaNomeEscolaImpressao) & "'"
 
             Doc.Database.Tables(0).SetDataSource(DT)
             Doc.DataDefinition.FormulaFields("Vinculo").Text = "'" & NomeVinculo & "'"

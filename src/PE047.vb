@@ -134,7 +134,7 @@ Public Class PE047
             ' The subreport indexes are the reverse of PE046. Here subreport 1 takes the logo and
             ' subreport 0 the contact fields.
             Doc.Subreports(1).Database.Tables(0).SetDataSource(_Logotipos)
-            Doc.Subreports(1).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _NomeImpressaoEscola & "'"
+            Doc.Subreports(1).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(_NomeImpressaoEscola) & "'"
 
             Doc.Database.Tables(0).SetDataSource(DT)
             ' The year goes into the report as quoted text, not as a number.

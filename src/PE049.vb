@@ -123,7 +123,7 @@ Public Class PE049
             ' Subreport 0 holds the logo and the school name; subreport 1 holds the contact
             ' footer. The indexes must follow the report layout.
             CType(RptMapa049, ReportDocument).Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            CType(RptMapa049, ReportDocument).Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            CType(RptMapa049, ReportDocument).Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             CType(RptMapa049, ReportDocument).Database.Tables(0).SetDataSource(dtAni)
 

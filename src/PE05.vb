@@ -79,7 +79,7 @@ Public Class PE05
 
         Using rptDoc As New PE005_Ficha_Biografica
             rptDoc.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            rptDoc.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            rptDoc.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
             rptDoc.Database.Tables(0).SetDataSource(dtHabilitacoes)
 
             With DTOFuncionario.DTO_DadosFuncIdentificacao

@@ -103,7 +103,7 @@ Public Class PE06
             rptDoc.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
             ' Formula text is a Crystal formula, so each value is wrapped in single quotes to make
             ' it a string literal.
-            rptDoc.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            rptDoc.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             ' These column names and types must match the table that subreport 2 expects.
             With dtAux

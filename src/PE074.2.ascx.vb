@@ -148,8 +148,8 @@ Partial Public Class PE074
 
             ' Formula text is parsed as a Crystal formula. Text values are wrapped in single
             ' quotes to make string literals, and numbers are passed bare.
-            rpt.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-            rpt.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+            rpt.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+            rpt.DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaNomeEscola) & "'"
             rpt.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             rpt.DataDefinition.FormulaFields("Mes").Text = "'" & Mes & "'"
             rpt.DataDefinition.FormulaFields("Programa").Text = "'" & ProgramaSTR & "'"
@@ -220,8 +220,8 @@ Partial Public Class PE074
                 rpt.Database.Tables(0).SetDataSource(DT2)
                 rpt.Database.Tables(1).SetDataSource(dtqr)
 
-                rpt.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-                rpt.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+                rpt.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+                rpt.DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaNomeEscola) & "'"
                 rpt.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
                 rpt.DataDefinition.FormulaFields("Programa").Text = "'" & ProgramaSTR & "'"
                 rpt.DataDefinition.FormulaFields("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"
@@ -304,8 +304,8 @@ Partial Public Class PE074
                     rpt.Database.Tables(0).SetDataSource(DT3)
                     rpt.Database.Tables(1).SetDataSource(dtqr)
 
-                    rpt.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-                    rpt.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+                    rpt.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+                    rpt.DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaNomeEscola) & "'"
                     rpt.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
                     rpt.DataDefinition.FormulaFields("Programa").Text = "'" & ProgramaSTR & "'"
                     rpt.DataDefinition.FormulaFields("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"
@@ -368,8 +368,8 @@ Partial Public Class PE074
             DT4.Rows.Add(Observacoes)
             DT4.AcceptChanges()
             rpt.Database.Tables(0).SetDataSource(DT4)
-            rpt.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-            rpt.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+            rpt.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+            rpt.DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaNomeEscola) & "'"
             rpt.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             rpt.DataDefinition.FormulaFields("Mes").Text = "'" & Mes & "'"
             rpt.DataDefinition.FormulaFields("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"

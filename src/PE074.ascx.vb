@@ -173,8 +173,8 @@ Partial Public Class PE074
             'QrCode
             r.Database.Tables(1).SetDataSource(DTQrCode)
 
-            r.DataDefinition.FormulaFields.Item("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-            r.DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+            r.DataDefinition.FormulaFields.Item("CodigoEscola").Text = "'" & FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+            r.DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
             r.DataDefinition.FormulaFields.Item("Ano").Text = "'" & Ano & "'"
             r.DataDefinition.FormulaFields.Item("Mes").Text = "'" & Mes & "'"
             r.DataDefinition.FormulaFields.Item("Programa").Text = "'" & Programa & "'"
@@ -268,8 +268,8 @@ Partial Public Class PE074
                 'QrCode
                 r1.Database.Tables(1).SetDataSource(DTQrCode)
 
-                r1.DataDefinition.FormulaFields.Item("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-                r1.DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+                r1.DataDefinition.FormulaFields.Item("CodigoEscola").Text = "'" & FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+                r1.DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
                 r1.DataDefinition.FormulaFields.Item("Ano").Text = "'" & Ano & "'"
                 r1.DataDefinition.FormulaFields.Item("Programa").Text = "'" & Programa & "'"
                 r1.DataDefinition.FormulaFields.Item("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"
@@ -381,8 +381,8 @@ Partial Public Class PE074
                     'QrCode
                     r2.Database.Tables(1).SetDataSource(DTQrCode)
 
-                    r2.DataDefinition.FormulaFields.Item("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-                    r2.DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+                    r2.DataDefinition.FormulaFields.Item("CodigoEscola").Text = "'" & FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+                    r2.DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
                     r2.DataDefinition.FormulaFields.Item("Ano").Text = "'" & Ano & "'"
                     r2.DataDefinition.FormulaFields.Item("Programa").Text = "'" & Programa & "'"
                     r2.DataDefinition.FormulaFields.Item("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"
@@ -465,8 +465,8 @@ Partial Public Class PE074
             T.AcceptChanges()
             r3.Database.Tables(0).SetDataSource(T)
 
-            r3.DataDefinition.FormulaFields.Item("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-            r3.DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+            r3.DataDefinition.FormulaFields.Item("CodigoEscola").Text = "'" & FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+            r3.DataDefinition.FormulaFields.Item("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
             r3.DataDefinition.FormulaFields.Item("Ano").Text = "'" & Ano & "'"
             r3.DataDefinition.FormulaFields.Item("Mes").Text = "'" & Mes & "'"
             r3.DataDefinition.FormulaFields.Item("NReq").Text = "'" & NumeroRequisicao & "/" & Ano & "'"

@@ -236,8 +236,8 @@ Partial Public Class PE074
             Using Mapa2 As New PE074_ModRF3_F2_2025
                 Mapa2.Database.Tables(0).SetDataSource(DT2)
                 Mapa2.Database.Tables(1).SetDataSource(DTQRBarCode) 'imagem 1
-                Mapa2.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-                Mapa2.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+                Mapa2.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+                Mapa2.DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
                 Mapa2.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
                 Mapa2.DataDefinition.FormulaFields("Programa").Text = "'" & Programa & "'"
 
@@ -329,8 +329,8 @@ Partial Public Class PE074
                     Mapa2.Database.Tables(0).SetDataSource(DT3)
                     Mapa2.Database.Tables(1).SetDataSource(DTQRBarCode) 'imagem 1
 
-                    Mapa2.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-                    Mapa2.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+                    Mapa2.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+                    Mapa2.DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
                     Mapa2.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
                     Mapa2.DataDefinition.FormulaFields("Programa").Text = "'" & Programa & "'"
 
@@ -395,8 +395,8 @@ Partial Public Class PE074
 
             RDMapa2Observacoes.Database.Tables(0).SetDataSource(dtMapa2)
 
-            RDMapa2Observacoes.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & UserHelper.EscolaCodigoEscolaMISI & "'"
-            RDMapa2Observacoes.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+            RDMapa2Observacoes.DataDefinition.FormulaFields("CodigoEscola").Text = "'" & FazTexto(UserHelper.EscolaCodigoEscolaMISI) & "'"
+            RDMapa2Observacoes.DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
             RDMapa2Observacoes.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             RDMapa2Observacoes.DataDefinition.FormulaFields("Mes").Text = "'" & Mes & "'"
             '''''NReq

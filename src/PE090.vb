@@ -151,7 +151,7 @@ Public Class PE090
             'Coloca logotipos
             Rpt.Subreports.Item(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
             'Para Colocarmos as fotos dinamicamente nos relatorios
-            Rpt.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Rpt.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Rpt.Database.Tables(0).SetDataSource(DT)
 

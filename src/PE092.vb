@@ -61,7 +61,7 @@ Public Class PE092
             'Coloca logotipos
             Rpt.Subreports.Item(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
             'Para Colocarmos as fotos dinamicamente nos relatorios
-            Rpt.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Rpt.Subreports.Item(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Rpt.Database.Tables(0).SetDataSource(DT)
             ' The quotes make the year a Crystal string literal.

@@ -235,7 +235,7 @@ Partial Public Class PE094
             ' changes which one receives the logos.
             rel094.Subreports(0).Database.Tables(0).SetDataSource(_LogotiposRelatoriosDataTable)
             'Nome Completo da Escola
-            rel094.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _EscolaNomeEscolaImpressao & "'"
+            rel094.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(_EscolaNomeEscolaImpressao) & "'"
             'Dados
             rel094.Database.Tables(0).SetDataSource(DT096Dados)
 

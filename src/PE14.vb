@@ -87,7 +87,7 @@ Public Class PE14
 
             Rel.Subreports(0).Database.Tables.Item(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
             Rel.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = _
-                        "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+                        "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Rel.Database.Tables(0).SetDataSource(DT)
 

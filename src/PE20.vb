@@ -142,7 +142,7 @@ Public Class PE20
 
                     Rel.Subreports(0).Database.Tables.Item(0).SetDataSource(_LogotiposRelatoriosDataTable)
                     Rel.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = _
-                        "'" & _EscolaNomeEscolaImpressao & "'"
+                        "'" & Utils.FazTexto(_EscolaNomeEscolaImpressao) & "'"
 
                     Rel.Database.Tables(0).SetDataSource(DT)
                     Rel.DataDefinition.FormulaFields("AnoLectivo").Text = "'" & _AnoCivilAtivoNaSessao & "'"

@@ -81,7 +81,7 @@ Public Class PE37
                     report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
                     ' Formula text is wrapped in single quotes so Crystal reads it as a string
                     ' literal, for example Ano 2024 becomes '2024'.
-                    report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+                    report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
                     report.Database.Tables(0).SetDataSource(SQLDataTable)
                     report.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"

@@ -73,7 +73,7 @@ Public Class PE42
                     ' Subreport 0 takes the logos and school name, and subreport 1 the module code
                     ' and contacts. Both are addressed by position.
                     report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-                    report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+                    report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
                     report.Database.Tables(0).SetDataSource(SQLDataTable)
                     ' Single quotes make Crystal treat the value as a string, for example Mes 3

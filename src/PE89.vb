@@ -229,7 +229,7 @@ Public Class PE89
             doc.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
 
             ' The single quotes make each value a Crystal string literal.
-            doc.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            doc.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
             '------------------------------------------------------------
 
             doc.Database.Tables(0).SetDataSource(DT)
