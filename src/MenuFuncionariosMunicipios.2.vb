@@ -283,7 +283,7 @@ Partial Public Class MenuFuncionariosMunicipios
             Report.DataDefinition.FormulaFields("Escola").Text = "''"
 
             Report.Subreports.Item(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE086'"
-            Report.Subreports.Item(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports.Item(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

@@ -579,7 +579,7 @@ Public Class MenuINSS_Angola
             report.DataDefinition.FormulaFields("Titulo").Text = "'RELATÓRIO DE ERROS NA GERAÇÃO DO FICHEIRO INSS'"
 
             report.Subreports(0).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE070" & "'"
-            report.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            report.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             report.Subreports(0).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             report.Subreports(0).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             report.Subreports(0).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

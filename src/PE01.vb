@@ -107,7 +107,7 @@ Public Class PE01
             ' School 0 leaves the title suffix empty; any other school adds " - " and its name.
             rptFile.DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(If(FKEscola = 0, "", " - " & NomeEscola)) & "'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE001'"
-            rptFile.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            rptFile.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

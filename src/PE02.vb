@@ -76,7 +76,7 @@ Public Class PE02
 
             ' Informações Rodapé
             rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE002" & "'"
-            rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

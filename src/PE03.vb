@@ -69,7 +69,7 @@ Public Class PE03
             rpt.Database.Tables(0).SetDataSource(dt)
             rpt.DataDefinition.FormulaFields("AnoLectivo").Text = "'" & UserHelper.AnoLectivoTexto & "'"
             rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE003" & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

@@ -113,7 +113,7 @@ Public Class PE046
             ' and school name.
             Doc.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE046'"
             ' A morada "A" and postal code "B" become 'A - B'.
-            Doc.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola & "'"
+            Doc.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
             Doc.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
             Doc.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
             Doc.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"

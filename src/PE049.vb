@@ -137,7 +137,7 @@ Public Class PE049
             End If
 
             CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE049" & "'"
-            CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

@@ -176,7 +176,7 @@ Partial Public Class PE075
             Relatorio.DataDefinition.FormulaFields("Ano").Text = "'" & Taxa & "'"
 
             Relatorio.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE075'"
-            Relatorio.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Relatorio.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Relatorio.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Relatorio.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Relatorio.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
@@ -201,7 +201,7 @@ Partial Public Class PE075
             Relatorio.DataDefinition.FormulaFields("MesReferencia").Text = "'" & MesReferencia & "'"
 
             Relatorio.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE076'"
-            Relatorio.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Relatorio.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Relatorio.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Relatorio.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Relatorio.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

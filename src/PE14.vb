@@ -93,8 +93,8 @@ Public Class PE14
 
             'dados do rodapé
             Rel.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE014" & "'"
-            Rel.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & _
-                             " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Rel.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & _
+                             " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Rel.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Rel.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Rel.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"

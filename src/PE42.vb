@@ -81,7 +81,7 @@ Public Class PE42
                     report.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
                     report.DataDefinition.FormulaFields("Mes").Text = "'" & UCase(DaNomeMes(Mes, False)) & "'"
                     report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE042'"
-                    report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+                    report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
                     report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
                     report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
                     report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
