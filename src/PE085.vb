@@ -245,7 +245,7 @@ Public Class PE085
                     Report.DataDefinition.FormulaFields("Dias_Ferias_A_Gozar").Text = "'" & CStr(DT.Rows.Item(0).Item("ListaFeriasPedidas")) & "'"
                 End If
 
-                Report.DataDefinition.FormulaFields("Cargo").Text = "'" & _Cargo & "'"
+                Report.DataDefinition.FormulaFields("Cargo").Text = "'" & Utils.FazTexto(_Cargo) & "'"
 
                 Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE085'"
                 Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola) & " - " & Utils.FazTexto(_EscolaCodigoPostalEscola) & "'"
@@ -310,7 +310,7 @@ Public Class PE085
                     Report.DataDefinition.FormulaFields("Dias_Ferias_A_Gozar").Text = "'" & CStr(DT.Rows.Item(0).Item("ListaFeriasPedidas")) & "'"
                 End If
 
-                Report.DataDefinition.FormulaFields("Cargo").Text = "'" & _Cargo & "'"
+                Report.DataDefinition.FormulaFields("Cargo").Text = "'" & Utils.FazTexto(_Cargo) & "'"
 
                 Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE085'"
                 Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola) & " - " & Utils.FazTexto(_EscolaCodigoPostalEscola) & "'"

@@ -207,7 +207,7 @@ Public Class PE088
             ' Concatenating a Boolean with "" yields True or False, which the formula reads as a
             ' Boolean literal. Text values are wrapped in single quotes instead.
             Report.DataDefinition.FormulaFields("MostraAssinatura").Text = _MostraAssinatura & ""
-            Report.DataDefinition.FormulaFields("Cargo").Text = "'" & _Cargo & "'"
+            Report.DataDefinition.FormulaFields("Cargo").Text = "'" & Utils.FazTexto(_Cargo) & "'"
             Report.DataDefinition.FormulaFields("NomeDetentorCargo").Text = "'" & Utils.FazTexto(_NomeDetentorCargo) & "'"
 
             Report.DataDefinition.FormulaFields("IncluiPedidoFerias").Text = _IncluirPedidosFerias & ""
