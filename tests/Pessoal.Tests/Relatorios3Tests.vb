@@ -517,4 +517,19 @@ Public Class Relatorios3Tests
         Assert.False(File.Exists(pdf))
     End Sub
 
+    ''' <summary>PE101 for a month without ADM deductions: the no-data message, and no empty file sent.</summary>
+    <Fact>
+    Public Sub PE101_DescontosADM_MesSemDescontosAvisa()
+        Entrar()
+        ReportingHelper.Reporting_MenuADM_AnoSeleccionado = 2041
+        ReportingHelper.Reporting_MenuADM_MesSeleccionado = 9
+        Dim pdf = Ficheiro("RelDescontosADM.pdf")
+
+        Clica(New PE101, "cmdReport")
+        Campo(Of Gizmox.WebGUI.Forms.RadioButton)(Escolha(Of EscolherFF)(), "rbtTodas").Checked = True
+
+        Assert.Equal("Não existem dados para Imprimir", Mensagem())
+        Assert.False(File.Exists(pdf))
+    End Sub
+
 End Class
