@@ -399,13 +399,13 @@ Public Class ReportsTests
         Clica(Botao(pk, "PE0991", "TempoServico.pdf"), "BtImprimir")
         Assert.Matches("Sim00(0[.,]0){2}1[.,]00[.,]0", Pdf("TempoServico.pdf"))
 
-        Dlg = Botao(pk, "PE0771", "ListaAntiguidadeDocentes.pdf")
+        Dlg = Botao(pk, "PE0771", "ListaAntiguidadeNaoDocentes.pdf")
         Campo(Of WinForms.RadioButton)(Dlg, "RbNaoDocentes").Checked = True
         Dim Lista = Campo(Of WinForms.CheckedListBox)(Dlg, "LstPessoal")
         Lista.SetItemChecked(Enumerable.Range(0, Lista.Items.Count).Single(Function(i) CInt(CType(Lista.Items(i), DataRowView)("ID")) = pk), True)
         Clica(Dlg, "BtImprimir")
         ' 2020-01-01 to 2026-12-31 is 2557 days, less the whole day.
-        Assert.Matches("Rosa" & Marca & "25561[.,]0", Pdf("ListaAntiguidadeDocentes.pdf"))
+        Assert.Matches("Rosa" & Marca & "25561[.,]0", Pdf("ListaAntiguidadeNaoDocentes.pdf"))
     End Sub
 
     ''' <summary>
