@@ -729,7 +729,7 @@ Public Class PE36
             ' footer with the model code and contacts. The indexes depend on the subreport order
             ' in each report definition.
             Report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             ' Formula text is Crystal formula syntax, so text values are wrapped in single quotes.
             Report.DataDefinition.FormulaFields("EntidadeDescontos").Text = "'" & FazTexto(NomeEntidade) & "'"
@@ -747,7 +747,7 @@ Public Class PE36
             Report.DataDefinition.FormulaFields("NomeDetentorCargo").Text = "'" & FazTexto(NomeDetentorCargo) & "'"
 
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE038'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
@@ -783,7 +783,7 @@ Public Class PE36
 
         Using Report As New PE039_Guia_Descontos
             Report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Report.DataDefinition.FormulaFields("Guia").Text = "'" & NumeroGuia & "'"
             ' A blank account is printed as a run of spaces instead of empty text.
@@ -811,7 +811,7 @@ Public Class PE36
             End If
 
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE039'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
@@ -875,7 +875,7 @@ Public Class PE36
 
         Using Report As New PE039_Guia_Descontos
             Report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Report.DataDefinition.FormulaFields("Guia").Text = "'" & NumeroGuia & "'"
             Report.DataDefinition.FormulaFields("NumeroConta").Text = "'" & If(Trim(NumeroConta) = "", "                           ", NumeroConta) & "'"
@@ -898,7 +898,7 @@ Public Class PE36
             End If
 
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE039'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
@@ -929,7 +929,7 @@ Public Class PE36
         ' Using on an existing variable still disposes that report at End Using.
         Using Report
             Report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Report.Database.Tables(0).SetDataSource(DT)
 
@@ -939,7 +939,7 @@ Public Class PE36
             Report.DataDefinition.FormulaFields("Mes").Text = "'" & UCase(Mes) & "'"
 
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE036'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
@@ -978,7 +978,7 @@ Public Class PE36
 
         Using Report As New PE036_Guia_Descontos_IRS
             Report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Report.Database.Tables(0).SetDataSource(DT)
 
@@ -1002,7 +1002,7 @@ Public Class PE36
             Report.DataDefinition.FormulaFields("NomeFF242").Text = "'FF " & FFService.GetFF_243(AnoImp, "") & "'"
 
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE036'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
@@ -1037,13 +1037,13 @@ Public Class PE36
 
         Using Report As New PE040_Descontos_CPME
             Report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Report.DataDefinition.FormulaFields("Guia").Text = "'" & NumeroGuia & "'"
             Report.DataDefinition.FormulaFields("CodigoServicoDepositante").Text = "'" & UserHelper.EscolaCodigoServicoCPME & "'"
             Report.DataDefinition.FormulaFields("NumConta").Text = "'" & NumeroConta & "'"
             Report.DataDefinition.FormulaFields("Banco").Text = "'" & Banco & "'"
-            Report.DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+            Report.DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
             Report.DataDefinition.FormulaFields("Quantia").Text = "'" & Quantia & "'"
             Report.DataDefinition.FormulaFields("Local").Text = "'" & UserHelper.EscolaLocalidadeImpressaoEscola & "'"
             Report.DataDefinition.FormulaFields("Data").Text = "'" & DataExtenso & "'"
@@ -1052,7 +1052,7 @@ Public Class PE36
             Report.DataDefinition.FormulaFields("Mes").Text = "'" & Mes & "'"
 
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE040'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
@@ -1074,16 +1074,16 @@ Public Class PE36
 
         Using Report As New PE041_ReceitaCaixaPrevidencia_MinisterioEducacao
             Report.Subreports(0).Database.Tables(0).SetDataSource(UserHelper.LogotiposRelatoriosDataTable)
-            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & UserHelper.EscolaNomeEscolaImpressao & "'"
+            Report.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(UserHelper.EscolaNomeEscolaImpressao) & "'"
 
             Report.Database.Tables(0).SetDataSource(DT)
             Report.DataDefinition.FormulaFields("Ano").Text = "'" & Ano & "'"
             Report.DataDefinition.FormulaFields("Mes").Text = "'" & Mes & "'"
-            Report.DataDefinition.FormulaFields("DesignacaoDepositante").Text = "'" & UserHelper.EscolaNomeEscola & "'"
+            Report.DataDefinition.FormulaFields("DesignacaoDepositante").Text = "'" & FazTexto(UserHelper.EscolaNomeEscola) & "'"
             Report.DataDefinition.FormulaFields("CodigoDepositante").Text = "'" & UserHelper.EscolaCodigoServicoCPME & "'"
 
             Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE041'"
-            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola & "'"
+            Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
             Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
