@@ -269,9 +269,9 @@ Public Class MenuBancoAngola
 
             crReport.Subreports(0).DataDefinition.FormulaFields("NomeMod").Text = "'PE073'"
             crReport.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
-            crReport.Subreports(0).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-            crReport.Subreports(0).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-            crReport.Subreports(0).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            crReport.Subreports(0).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+            crReport.Subreports(0).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(UserHelper.EscolaFaxEscola) & "'"
+            crReport.Subreports(0).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(UserHelper.EscolaEmailEscola) & "'"
 
             SendFile(crReport.ExportToStream(DownloadContentType.Pdf.ToCrystalFormat()), "ErrosFicheiroBanco.pdf", DownloadContentType.Pdf)
         End Using

@@ -284,9 +284,9 @@ Partial Public Class MenuFuncionariosMunicipios
 
             Report.Subreports.Item(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE086'"
             Report.Subreports.Item(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
-            Report.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-            Report.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-            Report.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            Report.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+            Report.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(UserHelper.EscolaFaxEscola) & "'"
+            Report.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(UserHelper.EscolaEmailEscola) & "'"
 
             ' The PDF is exported into a stream before the report is disposed, and that stream is
             ' what is returned.

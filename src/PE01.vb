@@ -108,9 +108,9 @@ Public Class PE01
             rptFile.DataDefinition.FormulaFields("NomeEscola").Text = "'" & FazTexto(If(FKEscola = 0, "", " - " & NomeEscola)) & "'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE001'"
             rptFile.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
-            rptFile.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-            rptFile.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-            rptFile.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            rptFile.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+            rptFile.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(UserHelper.EscolaFaxEscola) & "'"
+            rptFile.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(UserHelper.EscolaEmailEscola) & "'"
 
             Select Case Formato
                 Case InovarMais.Core.Shared.DownloadContentType.MicrosoftExcel

@@ -307,9 +307,9 @@ Public Class PE010
 
             Rpt.Subreports.Item(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE010'"
             Rpt.Subreports.Item(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola) & " - " & Utils.FazTexto(_EscolaCodigoPostalEscola) & "'"
-            Rpt.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-            Rpt.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-            Rpt.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+            Rpt.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(_EscolaTelefoneEscola) & "'"
+            Rpt.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(_EscolaFaxEscola) & "'"
+            Rpt.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
             Return Rpt.ExportToStream(ExportFormatType.PortableDocFormat)
         End Using

@@ -77,9 +77,9 @@ Public Class PE02
             ' Informações Rodapé
             rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE002" & "'"
             rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
-            rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-            rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-            rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+            rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(UserHelper.EscolaFaxEscola) & "'"
+            rptMapa.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(UserHelper.EscolaEmailEscola) & "'"
 
             ' Carregar Relatório
             Me.SendFile(rptMapa.ExportToStream(DownloadContentType.Pdf.ToCrystalFormat), Me.NomeReduzidoRelatorio & ".pdf", DownloadContentType.Pdf)

@@ -114,9 +114,9 @@ Public Class PE046
             Doc.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE046'"
             ' A morada "A" and postal code "B" become 'A - B'.
             Doc.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
-            Doc.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-            Doc.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-            Doc.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+            Doc.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(_EscolaTelefoneEscola) & "'"
+            Doc.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(_EscolaFaxEscola) & "'"
+            Doc.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(_EscolaEmailEscola) & "'"
 
             Dim pdfStream = Doc.ExportToStream(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat)
             If (pdfStream IsNot Nothing) Then

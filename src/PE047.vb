@@ -144,9 +144,9 @@ Public Class PE047
 
             Doc.Subreports(0).DataDefinition.FormulaFields("NomeMod").Text = "'PE047'"
             Doc.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(_MoradaEscola & " - " & _CodPostalEscola) & "'"
-            Doc.Subreports(0).DataDefinition.FormulaFields("TelEscola").Text = "'" & _TelefoneEscola & "'"
-            Doc.Subreports(0).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _FaxEscola & "'"
-            Doc.Subreports(0).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EmailEscola & "'"
+            Doc.Subreports(0).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(_TelefoneEscola) & "'"
+            Doc.Subreports(0).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(_FaxEscola) & "'"
+            Doc.Subreports(0).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(_EmailEscola) & "'"
 
             MyStream = Doc.ExportToStream(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat)
         End Using

@@ -138,9 +138,9 @@ Public Class PE049
 
             CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE049" & "'"
             CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
-            CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-            CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-            CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+            CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(UserHelper.EscolaFaxEscola) & "'"
+            CType(RptMapa049, ReportDocument).Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(UserHelper.EscolaEmailEscola) & "'"
 
             If ImpExcel Then
                 ' The file is named PE049.xls or PE049.pdf, with no month in the name.

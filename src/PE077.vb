@@ -119,9 +119,9 @@ Public Class PE077
             MyReport.DataDefinition.FormulaFields("Data").Text = "'" & DataAntiguidade.ToShortDateString & "'"
             MyReport.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE077'"
             MyReport.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(EscolaMoradaEscola) & " - " & Utils.FazTexto(EscolaCodigoPostalEscola) & "'"
-            MyReport.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & EscolaTelefoneEscola & "'"
-            MyReport.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & EscolaFaxEscola & "'"
-            MyReport.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & EscolaEmailEscola & "'"
+            MyReport.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(EscolaTelefoneEscola) & "'"
+            MyReport.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(EscolaFaxEscola) & "'"
+            MyReport.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(EscolaEmailEscola) & "'"
             ' The export happens inside the Using block, before the report is disposed.
             Retorno = MyReport.ExportToStream(If(ImpExcel, ExportFormatType.Excel, ExportFormatType.PortableDocFormat))
         End Using
@@ -155,9 +155,9 @@ Public Class PE077
             MyReport.DataDefinition.FormulaFields("Data").Text = "'" & CStr(DataAntiguidade) & "'"
             MyReport.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE077'"
             MyReport.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(EscolaMoradaEscola) & " - " & Utils.FazTexto(EscolaCodigoPostalEscola) & "'"
-            MyReport.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & EscolaTelefoneEscola & "'"
-            MyReport.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & EscolaFaxEscola & "'"
-            MyReport.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & EscolaEmailEscola & "'"
+            MyReport.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(EscolaTelefoneEscola) & "'"
+            MyReport.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(EscolaFaxEscola) & "'"
+            MyReport.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(EscolaEmailEscola) & "'"
             Retorno = MyReport.ExportToStream(If(ImpExcel, ExportFormatType.Excel, ExportFormatType.PortableDocFormat))
         End Using
 

@@ -218,9 +218,9 @@ Public Class PE086
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("NomeMod").Text = "'PE086'"
                 ' Address and postal code are joined with " - " even when either one is empty.
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & Pessoal.Utils.FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
-                cr.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-                cr.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-                cr.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+                cr.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & Utils.FazTexto(_EscolaTelefoneEscola) & "'"
+                cr.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & Utils.FazTexto(_EscolaFaxEscola) & "'"
+                cr.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
                 If _ImpWord Then
                     Return cr.ExportToStream(ExportFormatType.WordForWindows)
@@ -249,9 +249,9 @@ Public Class PE086
 
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("NomeMod").Text = "'PE086'"
                 cr.Subreports(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & Pessoal.Utils.FazTexto(_EscolaMoradaEscola & " - " & _EscolaCodigoPostalEscola) & "'"
-                cr.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-                cr.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-                cr.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+                cr.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & Utils.FazTexto(_EscolaTelefoneEscola) & "'"
+                cr.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & Utils.FazTexto(_EscolaFaxEscola) & "'"
+                cr.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
 
                 If _ImpWord Then

@@ -80,9 +80,9 @@ Public Class PE095
             rptDoc.DataDefinition.FormulaFields.Item("AnoLectivo").Text = "'" & UserHelper.AnoLectivoTexto & "'"
             rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("NomeMod").Text = "'PE095'"
             rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaMoradaEscola) & " - " & Utils.FazTexto(UserHelper.EscolaCodigoPostalEscola) & "'"
-            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaFaxEscola) & "'"
+            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaEmailEscola) & "'"
             ' Excel and Word are mapped to export types directly here. Every other format goes
             ' through ToCrystalFormat.
             Select Case formato

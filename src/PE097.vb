@@ -61,9 +61,9 @@ Public Class PE097
             rptDoc.Database.Tables(0).SetDataSource(DT)
             rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("NomeMod").Text = "'PE097'"
             rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaMoradaEscola) & " - " & Utils.FazTexto(UserHelper.EscolaCodigoPostalEscola) & "'"
-            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaFaxEscola) & "'"
+            rptDoc.Subreports(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & Utils.FazTexto(UserHelper.EscolaEmailEscola) & "'"
             ' Export and send both happen inside the Using block, before the report document is
             ' disposed.
             SendFile(rptDoc.ExportToStream(InovarServices.CrystalReportsExtensions.CrystalReportsExtensions.ToCrystalFormat(InovarMais.Core.Shared.DownloadContentType.Ficheiro_Adobe_Acrobat_pdf)), NomeReduzidoRelatorio & ".pdf", InovarMais.Core.Shared.DownloadContentType.Ficheiro_Adobe_Acrobat_pdf)

@@ -95,9 +95,9 @@ Public Class PE14
             Rel.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE014" & "'"
             Rel.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & _
                              " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
-            Rel.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-            Rel.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-            Rel.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+            Rel.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+            Rel.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(UserHelper.EscolaFaxEscola) & "'"
+            Rel.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(UserHelper.EscolaEmailEscola) & "'"
 
             Dim docstream As System.IO.Stream
             docstream = Rel.ExportToStream(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat)

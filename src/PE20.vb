@@ -159,9 +159,9 @@ Public Class PE20
                     Rel.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'" & "PE020" & "'"
                     Rel.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola &
                                      " - " & _EscolaCodigoPostalEscola) & "'"
-                    Rel.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-                    Rel.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-                    Rel.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+                    Rel.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(_EscolaTelefoneEscola) & "'"
+                    Rel.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(_EscolaFaxEscola) & "'"
+                    Rel.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
                     Dim docstream As System.IO.Stream
                     docstream = Rel.ExportToStream(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat)

@@ -404,9 +404,9 @@ Public Class PE25
             rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE025'" ' para imprimir o código do mapa
             '
             rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Me._EscolaMoradaEscola & " - " & Me._EscolaCodigoPostalEscola & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Me._EscolaTelefoneEscola & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Me._EscolaFaxEscola & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Me._EscolaEmailEscola & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(Me._EscolaTelefoneEscola) & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(Me._EscolaFaxEscola) & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(Me._EscolaEmailEscola) & "'"
             '
             If Me._ImpExcel = True Then
                 StreamPDF1 = rpt.ExportToStream(CrystalDecisions.Shared.ExportFormatType.Excel)
@@ -463,9 +463,9 @@ Public Class PE25
             rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE025'" ' para imprimir o código do mapa
             '
             rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Me._EscolaMoradaEscola & " - " & Me._EscolaCodigoPostalEscola & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Me._EscolaTelefoneEscola & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Me._EscolaFaxEscola & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Me._EscolaEmailEscola & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(Me._EscolaTelefoneEscola) & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(Me._EscolaFaxEscola) & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(Me._EscolaEmailEscola) & "'"
             '
             If Me._ImpExcel = True Then
                 StreamPDF1 = rpt.ExportToStream(CrystalDecisions.Shared.ExportFormatType.Excel)

@@ -211,9 +211,9 @@ Public Class PE28
 
             rptIRsRel.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE028'"
             rptIRsRel.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(EscolaMoradaEscola) & " - " & FazTexto(EscolaCodigoPostalEscola) & "'"
-            rptIRsRel.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & EscolaTelefoneEscola & "'"
-            rptIRsRel.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & EscolaFaxEscola & "'"
-            rptIRsRel.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & EscolaEmailEscola & "'"
+            rptIRsRel.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(EscolaTelefoneEscola) & "'"
+            rptIRsRel.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(EscolaFaxEscola) & "'"
+            rptIRsRel.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(EscolaEmailEscola) & "'"
 
 
             ' Excel is produced only when the dialog chose Excel. Every other choice exports PDF.

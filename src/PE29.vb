@@ -145,9 +145,9 @@ Public Class PE29
 
             rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE029'"
             rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(EscolaMoradaEscola) & " - " & FazTexto(EscolaCodigoPostalEscola) & "'"
-            rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & EscolaTelefoneEscola & "'"
-            rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & EscolaFaxEscola & "'"
-            rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & EscolaEmailEscola & "'"
+            rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(EscolaTelefoneEscola) & "'"
+            rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(EscolaFaxEscola) & "'"
+            rptIRsAnual.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(EscolaEmailEscola) & "'"
 
             ' Always PDF, because the click handler merges PDF streams.
             RelIRSAnual = rptIRsAnual.ExportToStream(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat)

@@ -376,9 +376,9 @@ Public Class PE31
 
             CR.Subreports.Item(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE031'"
             CR.Subreports.Item(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola) & " - " & Utils.FazTexto(_CodPostalEscola) & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _TelefoneEscola & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _FaxEscola & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EmailEscola & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(_TelefoneEscola) & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(_FaxEscola) & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(_EmailEscola) & "'"
 
             If _ImpWord Then
                 S = CR.ExportToStream(ExportFormatType.WordForWindows)

@@ -382,9 +382,9 @@ Public Class PE31a
 
             CRReport.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE031'"
             CRReport.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola) & " - " & Utils.FazTexto(_CodPostalEscola) & "'"
-            CRReport.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _TelefoneEscola & "'"
-            CRReport.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _FaxEscola & "'"
-            CRReport.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EmailEscola & "'"
+            CRReport.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(_TelefoneEscola) & "'"
+            CRReport.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(_FaxEscola) & "'"
+            CRReport.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(_EmailEscola) & "'"
 
             If _ImpWord Then
                 Ret = CRReport.ExportToStream(ExportFormatType.WordForWindows)

@@ -276,9 +276,9 @@ Public Class PE31b
             'rodape
             rpt.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE031b'"
             rpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola) & " - " & Utils.FazTexto(_CodPostalEscola) & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _TelefoneEscola & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _FaxEscola & "'"
-            rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EmailEscola & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(_TelefoneEscola) & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(_FaxEscola) & "'"
+            rpt.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(_EmailEscola) & "'"
 
             If _ImpWord Then
                 MemStream = rpt.ExportToStream(CrystalDecisions.Shared.ExportFormatType.WordForWindows)

@@ -293,9 +293,9 @@ Public Class PE31c
 
             p031.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(_MoradaEscola) & " - " & FazTexto(_CodPostalEscola) & "'"
 
-            p031.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & _TelefoneEscola & "'"
-            p031.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & _FaxEscola & "'"
-            p031.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & _EmailEscola & "'"
+            p031.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(_TelefoneEscola) & "'"
+            p031.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(_FaxEscola) & "'"
+            p031.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(_EmailEscola) & "'"
 
 
             If _ImpWord Then

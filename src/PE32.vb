@@ -194,9 +194,9 @@ Public Class PE32
 
             rd.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE032'"
             rd.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & MoradaEscola & " - " & CodPostalEscola & "'"
-            rd.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & TelefoneEscola & "'"
-            rd.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FaxEscola & "'"
-            rd.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & EmailEscola & "'"
+            rd.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & Utils.FazTexto(TelefoneEscola) & "'"
+            rd.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & Utils.FazTexto(FaxEscola) & "'"
+            rd.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & Utils.FazTexto(EmailEscola) & "'"
 
             ' The export happens before Dispose in Finally, so the returned stream must not depend
             ' on the report object.

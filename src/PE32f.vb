@@ -182,9 +182,9 @@ Public Class PE32f
 
             _Report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE032'"
             _Report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & MoradaEscola & " - " & CodPostalEscola & "'"
-            _Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & TelefoneEscola & "'"
-            _Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FaxEscola & "'"
-            _Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & EmailEscola & "'"
+            _Report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(TelefoneEscola) & "'"
+            _Report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(FaxEscola) & "'"
+            _Report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(EmailEscola) & "'"
 
             ' Exported before End Using, because the report object is disposed when the block
             ' ends.

@@ -350,9 +350,9 @@ Public Class PE33
             CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("NomeMod").Text = "'PE033'"
             'Campos Linguagem Escola
             CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola) & " - " & Utils.FazTexto(_EscolaCodigoPostalEscola) & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & Utils.FazTexto(_EscolaTelefoneEscola) & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & Utils.FazTexto(_EscolaFaxEscola) & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
             ' Export must happen before the report object is disposed at End Using.
             PDF = CR.ExportToStream(ExportFormatType.PortableDocFormat)
@@ -389,9 +389,9 @@ Public Class PE33
             CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("NomeMod").Text = "'PE033'"
             'Campos Linguagem Escola
             CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("MoradaEscola").Text = "'" & Utils.FazTexto(_EscolaMoradaEscola) & " - " & Utils.FazTexto(_EscolaCodigoPostalEscola) & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & _EscolaTelefoneEscola & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & _EscolaFaxEscola & "'"
-            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & _EscolaEmailEscola & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("TelEscola").Text = "'" & Utils.FazTexto(_EscolaTelefoneEscola) & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("FaxEscola").Text = "'" & Utils.FazTexto(_EscolaFaxEscola) & "'"
+            CR.Subreports.Item(1).DataDefinition.FormulaFields.Item("EmailEscola").Text = "'" & Utils.FazTexto(_EscolaEmailEscola) & "'"
 
             PDF = CR.ExportToStream(ExportFormatType.PortableDocFormat)
         End Using

@@ -82,9 +82,9 @@ Public Class PE42
                     report.DataDefinition.FormulaFields("Mes").Text = "'" & UCase(DaNomeMes(Mes, False)) & "'"
                     report.Subreports(1).DataDefinition.FormulaFields("NomeMod").Text = "'PE042'"
                     report.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & FazTexto(UserHelper.EscolaMoradaEscola & " - " & UserHelper.EscolaCodigoPostalEscola) & "'"
-                    report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & UserHelper.EscolaTelefoneEscola & "'"
-                    report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & UserHelper.EscolaFaxEscola & "'"
-                    report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & UserHelper.EscolaEmailEscola & "'"
+                    report.Subreports(1).DataDefinition.FormulaFields("TelEscola").Text = "'" & FazTexto(UserHelper.EscolaTelefoneEscola) & "'"
+                    report.Subreports(1).DataDefinition.FormulaFields("FaxEscola").Text = "'" & FazTexto(UserHelper.EscolaFaxEscola) & "'"
+                    report.Subreports(1).DataDefinition.FormulaFields("EmailEscola").Text = "'" & FazTexto(UserHelper.EscolaEmailEscola) & "'"
 
                     ' The export and send happen before the Using disposes the report.
                     SendFile(report.ExportToStream(InovarMais.Core.Shared.DownloadContentType.PDF.ToCrystalFormat), "RelatorioVencimProcessados.pdf", InovarMais.Core.Shared.DownloadContentType.PDF)
