@@ -115,9 +115,9 @@ Public Class PE30
     Private Sub VerificaImpressaoMapa(ByVal LFuncs As Dictionary(Of Integer, Boolean), ByVal FF As Integer, ByVal Ano As Integer, ByVal Mes As Integer, ByVal SFNSeparado As Boolean, ByVal ReciboVencimentoDetalhado As Boolean, ByVal ImprimirComFF As Boolean)
 
         ' School header data is read when printing starts, so it reflects the current school.
-        _NomeImpressaoEscola = Utils.FazTexto(UserHelper.EscolaCodigoEscolaMISI & " - " & UserHelper.EscolaNomeEscolaImpressao)
-        _MoradaEscola = Utils.FazTexto(UserHelper.EscolaMoradaEscola)
-        _CodPostalEscola = Utils.FazTexto(UserHelper.EscolaCodigoPostalEscola)
+        _NomeImpressaoEscola = UserHelper.EscolaCodigoEscolaMISI & " - " & UserHelper.EscolaNomeEscolaImpressao
+        _MoradaEscola = UserHelper.EscolaMoradaEscola
+        _CodPostalEscola = UserHelper.EscolaCodigoPostalEscola
         _TelefoneEscola = UserHelper.EscolaTelefoneEscola
         _FaxEscola = UserHelper.EscolaFaxEscola
         _EmailEscola = UserHelper.EscolaEmailEscola
@@ -285,9 +285,9 @@ Public Class PE30
         _Mes = Mes
         _MesTexto = MesTexto
         _IDEscola = IDEscola
-        _NomeImpressaoEscola = Utils.FazTexto(CodigoEscolaMISI & " - " & EscolaNomeEscolaImpressao)
-        _MoradaEscola = Utils.FazTexto(MoradaEscola)
-        _CodPostalEscola = Utils.FazTexto(CodPostalEscola)
+        _NomeImpressaoEscola = CodigoEscolaMISI & " - " & EscolaNomeEscolaImpressao
+        _MoradaEscola = MoradaEscola
+        _CodPostalEscola = CodPostalEscola
         _TelefoneEscola = TelefoneEscola
         _FaxEscola = FaxEscola
         _EmailEscola = EmailEscola
@@ -434,9 +434,9 @@ Public Class PE30
                 oRpt.Subreports(0).Database.Tables(0).SetDataSource(_Logotipos)
                 ' Each formula value is written as a Crystal string literal enclosed in single
                 ' quotes.
-                oRpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _NomeImpressaoEscola & "'"
+                oRpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(_NomeImpressaoEscola) & "'"
                 oRpt.Subreports(0).DataDefinition.FormulaFields("NIFEscola").Text = "'(NIF: " & _NifEscola & ")'"
-                oRpt.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _MoradaEscola & " - " & _CodPostalEscola & "'"
+                oRpt.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola & " - " & _CodPostalEscola) & "'"
 
                 oRpt.Database.Tables(0).SetDataSource(DT1)
                 oRpt.DataDefinition.FormulaFields("Ano").Text = "'" & _Ano & "'"
@@ -530,9 +530,9 @@ Public Class PE30
                 End If
 
                 oRpt.Subreports(1).Database.Tables(0).SetDataSource(_Logotipos)
-                oRpt.Subreports(1).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _NomeImpressaoEscola & "'"
+                oRpt.Subreports(1).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(_NomeImpressaoEscola) & "'"
                 oRpt.Subreports(1).DataDefinition.FormulaFields("NIFEscola").Text = "'(NIF: " & _NifEscola & ")'"
-                oRpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _MoradaEscola & " - " & _CodPostalEscola & "'"
+                oRpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola & " - " & _CodPostalEscola) & "'"
 
                 Miramemorias = oRpt.ExportToStream(ExportFormatType.PortableDocFormat)
 
@@ -575,9 +575,9 @@ Public Class PE30
 
             Using oRpt
                 oRpt.Subreports(0).Database.Tables(0).SetDataSource(_Logotipos)
-                oRpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _NomeImpressaoEscola & "'"
+                oRpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(_NomeImpressaoEscola) & "'"
                 oRpt.Subreports(0).DataDefinition.FormulaFields("NIFEscola").Text = "'(NIF: " & _NifEscola & ")'"
-                oRpt.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _MoradaEscola & " - " & _CodPostalEscola & "'"
+                oRpt.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola & " - " & _CodPostalEscola) & "'"
 
                 oRpt.Database.Tables(0).SetDataSource(DT1)
                 oRpt.DataDefinition.FormulaFields("Ano").Text = "'" & _Ano & "'"
@@ -612,9 +612,9 @@ Public Class PE30
                 oRpt.DataDefinition.FormulaFields("TxIRS").Text = "'" & CStr(DT1.Rows(0)("TxIRS")) & "'"
 
                 oRpt.Subreports(1).Database.Tables(0).SetDataSource(_Logotipos)
-                oRpt.Subreports(1).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _NomeImpressaoEscola & "'"
+                oRpt.Subreports(1).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(_NomeImpressaoEscola) & "'"
                 oRpt.Subreports(1).DataDefinition.FormulaFields("NIFEscola").Text = "'(NIF: " & _NifEscola & ")'"
-                oRpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _MoradaEscola & " - " & _CodPostalEscola & "'"
+                oRpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola & " - " & _CodPostalEscola) & "'"
 
                 Miramemorias = oRpt.ExportToStream(ExportFormatType.PortableDocFormat)
 
@@ -642,10 +642,10 @@ Public Class PE30
         If Not Docente Then imprimirNiveloueIndice = "Nível"
 
         Dim data As New Relatorios.Pessoal.ReciboVencimento.Dados With {
-            .NomeEscola = Replace(_NomeImpressaoEscola, "''", "'"),
+            .NomeEscola = _NomeImpressaoEscola,
             .ImgCabecalho = _LogotipoEscola,
             .NIFEscola = "(NIF: " & _NifEscola & ")",
-            .MoradaEscola = Replace(_MoradaEscola & " - " & _CodPostalEscola, "''", "'"),
+            .MoradaEscola = _MoradaEscola & " - " & _CodPostalEscola,
             .AnoEconomico = _Ano,
             .Mes = mesF1,
             .NomeFunc = DT1.Rows(0)("Nome"),
@@ -705,9 +705,9 @@ Public Class PE30
 
             Using oRpt
                 oRpt.Subreports(0).Database.Tables(0).SetDataSource(_Logotipos)
-                oRpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & _NomeImpressaoEscola & "'"
+                oRpt.Subreports(0).DataDefinition.FormulaFields("NomeEscola").Text = "'" & Utils.FazTexto(_NomeImpressaoEscola) & "'"
                 oRpt.Subreports(0).DataDefinition.FormulaFields("NIFEscola").Text = "'(NIF: " & _NifEscola & ")'"
-                oRpt.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & _MoradaEscola & " - " & _CodPostalEscola & "'"
+                oRpt.Subreports(0).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola & " - " & _CodPostalEscola) & "'"
 
                 oRpt.Database.Tables(0).SetDataSource(DT)
                 oRpt.DataDefinition.FormulaFields("Ano").Text = "'" & _Ano & "'"
