@@ -97,10 +97,7 @@ Public Class GestorDocumentos
         If Not Path.GetFullPath(TargetFileLocation).StartsWith(RepositoryFolder, StringComparison.OrdinalIgnoreCase) Then
             Return ""
         End If
-        If Array.IndexOf(frmAdicionarDocumento.ExtensoesBloqueadas, Path.GetExtension(TargetFileLocation.TrimEnd("."c, " "c)).ToLowerInvariant()) >= 0 Then
-            MyMsg.W("Não pode anexar ficheiros deste tipo.")
-            Return ""
-        End If
+        If frmAdicionarDocumento.FicheiroRecusado(TargetFileLocation) Then Return ""
         FilePickerForNewDocument.File.SaveAs(TargetFileLocation)
         Return "/" & TargetFileRelativeName
     End Function

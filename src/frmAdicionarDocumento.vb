@@ -93,7 +93,14 @@ Public Class frmAdicionarDocumento
     End Sub
 
     ' Files that the web server would run rather than serve from DocumentRepository.
-    Friend Shared ReadOnly ExtensoesBloqueadas As String() = {".aspx", ".asp", ".asa", ".ashx", ".asmx", ".ascx", ".axd", ".svc", ".soap", ".rem", ".xamlx", ".config", ".cshtml", ".vbhtml", ".master", ".cer", ".cdx", ".shtml", ".shtm", ".stm", ".wgx", ".php"}
+    Private Shared ReadOnly ExtensoesBloqueadas As String() = {".aspx", ".asp", ".asa", ".ashx", ".asmx", ".ascx", ".axd", ".svc", ".soap", ".rem", ".xamlx", ".config", ".cshtml", ".vbhtml", ".master", ".cer", ".cdx", ".shtml", ".shtm", ".stm", ".wgx", ".php"}
+
+    ' True, after telling the user, for a file of a type in ExtensoesBloqueadas (trailing dots and spaces ignored).
+    Friend Shared Function FicheiroRecusado(ByVal Nome As String) As Boolean
+        If Array.IndexOf(ExtensoesBloqueadas, Path.GetExtension(Nome.TrimEnd("."c, " "c)).ToLowerInvariant()) < 0 Then Return False
+        MyMsg.W("Não pode anexar ficheiros deste tipo.")
+        Return True
+    End Function
 
     Private Function GetUploadedFileUrl(docId As Int32) As String
         If Not FilePickerForNewDocument.DialogResult = Gizmox.WebGUI.Forms.DialogResult.OK Then
@@ -102,10 +109,7 @@ Public Class frmAdicionarDocumento
 
         Dim upload = DirectCast(FilePickerForNewDocument.File, HttpPostedFileHandle)
         Dim baseName = Path.GetFileName(upload.PostedFileName).TrimEnd("."c, " "c)
-        If Array.IndexOf(ExtensoesBloqueadas, Path.GetExtension(baseName).ToLowerInvariant()) >= 0 Then
-            MyMsg.W("Não pode anexar ficheiros deste tipo.")
-            Return ""
-        End If
+        If FicheiroRecusado(baseName) Then Return ""
         Dim fname = "DocumentRepository/" & docId & "_" & baseName
         Dim phyPath = GetPhysicalWebPath(Me) & fname
 
