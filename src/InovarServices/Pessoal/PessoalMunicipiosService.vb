@@ -1,6 +1,6 @@
 Namespace Global.InovarServices.Pessoal
 
-    ''' <summary>The municipality exports' service; the areas that call it add their members in PessoalMunicipiosService.&lt;area&gt;.vb.</summary>
+    ''' <summary>The municipality exports' service; its members are in the pieces PessoalMunicipiosService.*.vb.</summary>
     Partial Public Class PessoalMunicipiosService
     End Class
 
