@@ -1,4 +1,4 @@
-' The service-period dialog's date, school, schedule and absence handlers and its service-time calculation, as its IGEFE twin (JTempoServicoIgefe.3) does them.
+' The service-period dialog's date, school, schedule and absence handlers and its service-time calculation, as its IGEFE twin (JTempoServicoIgefe.Calculos) does them.
 Imports Gizmox.WebGUI.Forms
 Imports InovarServices.DALDTOs
 Imports InovarServices.GLOBAL_
