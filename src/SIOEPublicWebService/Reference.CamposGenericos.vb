@@ -2,7 +2,7 @@ Imports System.Runtime.Serialization
 
 Namespace SIOEPublicWebService
 
-    ' The public service's data contracts the other slices name but none holds.
+    ' The public service's data contracts that the proxy's other files name but none holds.
     <DataContract(Name:="SIOEServiceError", [Namespace]:="https://sioe.dgaep.gov.pt")>
     Public Class SIOEServiceError
         <DataMember()> Public Property Codigo As Integer
