@@ -4,7 +4,7 @@ Imports InovarMais.Core
 Imports InovarServices.Pessoal
 
 ''' <summary>Career progression and transfers between schools, against the MariaDB that ./test.sh loads.</summary>
-Public Class Pessoal3Tests
+Public Class TransferenciasProgressaoReciboTests
 
     ''' <summary>JEnviarProcessos' send: the record is zipped and posted to the other school (a listener on this machine); an unreachable school gives False and its error.</summary>
     <Fact>

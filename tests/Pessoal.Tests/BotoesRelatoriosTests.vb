@@ -8,7 +8,7 @@ Imports UglyToad.PdfPig
 
 ''' <summary>The report buttons of the staff bar (PE05) and of the payroll bar (BarraImpressoesVencimentos), from their button to the file in the downloads folder.</summary>
 <Collection("Sessao")>
-Public Class Relatorios3Tests
+Public Class BotoesRelatoriosTests
 
     ''' <summary>The message boxes open before the test (other tests' ones), which are not the report's.</summary>
     Private Shared Antigas As New List(Of MyOKMessageBox)

@@ -1,8 +1,8 @@
 Imports InovarMais.Core
 Imports InovarServices.GLOBAL_
 
-''' <summary>The staff record's second part: the services the professional tab's school chooser (JEscolherEscola) runs on, against the MariaDB that ./test.sh loads.</summary>
-Public Class Pessoal2Tests
+''' <summary>The staff record's school chooser of the professional tab (JEscolherEscola), the garnishment, the service time and the placement fix, against the MariaDB that ./test.sh loads.</summary>
+Public Class EscolasPenhorasTempoServicoTests
 
     Private Shared Function C(Ecra As System.Windows.Forms.Control, Nome As String) As System.Windows.Forms.Control
         Return Ecra.Controls.Find(Nome, True).Single()

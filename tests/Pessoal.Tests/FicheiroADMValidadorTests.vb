@@ -7,7 +7,7 @@ Imports InovarServices.DALDTOsPESSOAL
 Imports InovarServices.Pessoal
 
 ''' <summary>The Vencimentos menu's ADM and validator tabs (MenuADM, MenuValidacao).</summary>
-Public Class Ficheiros3Tests
+Public Class FicheiroADMValidadorTests
     Implements IDisposable
 
     Private Const Ano As Integer = 2096

@@ -7,7 +7,7 @@ Imports InovarServices.DALDTOs
 Imports InovarServices.Pessoal
 
 ''' <summary>The Vencimentos tabs of the bank transfers: the month's lines from the salaries the user saved and the files made from them.</summary>
-Public Class Ficheiros2Tests
+Public Class FicheiroBancoTests
     Implements IDisposable
 
     ' Before the June-2023 password of mainland schools.
