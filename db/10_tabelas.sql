@@ -1,5 +1,5 @@
 -- Tables the program's DAL classes (src/InovarDal) read and write, named as the files name them.
--- Area issues add their own columns with ALTER TABLE ... ADD COLUMN IF NOT EXISTS.
+-- The later files add their own columns with ALTER TABLE ... ADD COLUMN IF NOT EXISTS.
 USE Pessoal;
 
 CREATE TABLE IF NOT EXISTS `Escola` (

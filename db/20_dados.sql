@@ -1,4 +1,4 @@
--- Reference data a job needs to run at all: one school, its years, the profiles the code names
+-- Reference data the program needs to run at all: one school, its years, the profiles the code names
 -- and one administrator. Staff, salaries and absences are made through the screens.
 USE Pessoal;
 INSERT IGNORE INTO Escola (PK_Escola, NomeEscola, NomeEscolaImpressao, LocalidadeImpressao) VALUES (1, 'Escola', 'Escola', '');

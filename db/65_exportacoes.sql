@@ -1,5 +1,5 @@
 -- The exports (Diversos » Exportação Dados): what the municipality, IGEFE and SEPA exports read and log.
--- Columns of other parts' tables are added as those parts name them, so either file may come first.
+-- Columns of tables that other files create are added as those files name them, so either file may come first.
 USE Pessoal;
 
 ALTER TABLE `Pessoal`

@@ -1,4 +1,4 @@
--- Staff record, second part: the schools of other municipalities picked for a placement (JEscolherEscola).
+-- Staff record: the schools of other municipalities picked for a placement (JEscolherEscola).
 USE Pessoal;
 
 CREATE TABLE IF NOT EXISTS `OutrasEscolasEscolhidas` (
