@@ -1,6 +1,6 @@
 Namespace Global.InovarServices.Pessoal
 
-    ''' <summary>The payroll correction helpers; the areas that call them add their members in AuxiliosService.&lt;area&gt;.vb.</summary>
+    ''' <summary>The payroll correction helpers; its members are in the pieces AuxiliosService.*.vb.</summary>
     Partial Public Class AuxiliosService
     End Class
 
