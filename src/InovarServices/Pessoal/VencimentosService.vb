@@ -594,7 +594,7 @@ Namespace Global.InovarServices.Pessoal
             v.Vencimento_HorasExtra.Valor_Fixo = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, False)
             v.Vencimento_HorasExtra.Valor_FixoR = Soma(v, VencimentoDTO.TipoAbono.Horas_Extraordinarias, True)
             ' The holiday (type 3) and Christmas (34) subsidies of the month and of earlier years, and
-            ' the termination lines by the codes the termination editor gives them (TabVencimento.7), with the compensation's taxable total saved beside them.
+            ' the termination lines by the codes the termination editor gives them (TabVencimento.AlteracoesRubricas), with the compensation's taxable total saved beside them.
             With v.Vencimento_SFN
                 .Total_F = Soma(v, VencimentoDTO.TipoAbono.ColaboradorTerceiros, False) : .Total_RAntF = Soma(v, VencimentoDTO.TipoAbono.ColaboradorTerceiros, True)
                 .Total_N = Soma(v, VencimentoDTO.TipoAbono.Apoio_Exterior, False) : .Total_RAntN = Soma(v, VencimentoDTO.TipoAbono.Apoio_Exterior, True)
@@ -605,7 +605,7 @@ Namespace Global.InovarServices.Pessoal
                 .Total_Contrato = codigos({"D730", "ND800"}) : .Valor_RetroactivoR = codigos({"D840", "ND1000"})
                 .Rescisao_Total = codigos({"D460", "ND660"}) : .Rescisao_TotalIRS = Numero(r("RescisaoTotalIRS"))
             End With
-            ' The other editors of TabVencimento.5 on their type's lines, the month's in the value their Gravar gives
+            ' The other editors of TabVencimento.Abonos on their type's lines, the month's in the value their Gravar gives
             ' the line and the earlier years' apart (types 10 and 11 share one editor; the family allowance's
             ' and sick leave's breakdowns are not saved, so their totals stand as the additional amount and the pay recovered).
             For Each s In {(v.Vencimento_PremioDesemp, {9}), (v.Vencimento_OutrosAbonos, {10, 11}), (v.Vencimento_BolsaEstudo, {13}), (v.Vencimento_PrestFamiliares, {14}),
