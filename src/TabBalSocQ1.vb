@@ -19,8 +19,8 @@ Public Class TabBalSocQ1
     Private _LDTO As New List(Of DTOMapaDGAEPQuadro1)
 
     Public Sub PopulateForm(ByVal Ano As Integer, ByVal Mes As Integer, ByVal DataCessacaoReferencia As Date)
-        Dim eH, rH As Integer
-        Dim ex, ind, term, ter, tot, totf, oute, totg, totGeral As Integer
+        Dim nomeacaoM, nomeacaoF As Integer
+        Dim citM, citF, termoCertoM, termoCertoF, termoIncertoM, termoIncertoF, totalM, totalF, totGeral As Integer
 
         Cursor = Gizmox.WebGUI.Forms.Cursors.WaitCursor
 
@@ -31,31 +31,31 @@ Public Class TabBalSocQ1
 
         ' Totals are reset on every call, so calling PopulateForm again does not add to the
         ' previous figures.
-        eH = 0
-        rH = 0
+        nomeacaoM = 0
+        nomeacaoF = 0
         '----
-        ex = 0
-        ind = 0
-        term = 0
-        ter = 0
-        tot = 0
-        totf = 0
-        oute = 0
-        totg = 0
+        citM = 0
+        citF = 0
+        termoCertoM = 0
+        termoCertoF = 0
+        termoIncertoM = 0
+        termoIncertoF = 0
+        totalM = 0
+        totalF = 0
         totGeral = 0
 
         For Each l As DTOMapaDGAEPQuadro1 In _LDTO
-          eH += l.Nomeacao_M
-          rH += l.Nomeacao_F
+          nomeacaoM += l.Nomeacao_M
+          nomeacaoF += l.Nomeacao_F
 
-          ex += l.QuadroCit_M
-          ind += l.QuadroCit_F
-          term += l.TermoCerto_M
-          ter += l.TermoCerto_F
-          tot += l.TermoIncerto_M
-          totf += l.TermoIncerto_F
-          oute += l.Total_M
-          totg += l.Total_F
+          citM += l.QuadroCit_M
+          citF += l.QuadroCit_F
+          termoCertoM += l.TermoCerto_M
+          termoCertoF += l.TermoCerto_F
+          termoIncertoM += l.TermoIncerto_M
+          termoIncertoF += l.TermoIncerto_F
+          totalM += l.Total_M
+          totalF += l.Total_F
           totGeral += l.Total_Total
           '----
           DGPessoal.Rows.Add(New Object() {l.Nome_Categoria, l.Nomeacao_M, l.Nomeacao_F, l.QuadroCit_M, l.QuadroCit_F _
@@ -70,18 +70,18 @@ Public Class TabBalSocQ1
         ' affect them.
         DGPessoal.Sort(DGPessoal.Columns(dgtCargo.Name), System.ComponentModel.ListSortDirection.Ascending)
 
-        txtNomeacaoM.Text = eH
-        txtNomeacaoF.Text = rH
+        txtNomeacaoM.Text = nomeacaoM
+        txtNomeacaoF.Text = nomeacaoF
 
-        txtCitM.Text = ex
-        txtCitF.Text = ind
-        txtTermoCertoM.Text = term
-        txtTermoCertoF.Text = ter
-        txtTermoIncertoM.Text = tot
-        txtTermoIncertoF.Text = totf
+        txtCitM.Text = citM
+        txtCitF.Text = citF
+        txtTermoCertoM.Text = termoCertoM
+        txtTermoCertoF.Text = termoCertoF
+        txtTermoIncertoM.Text = termoIncertoM
+        txtTermoIncertoF.Text = termoIncertoF
 
-        txtTotalM.Text = oute
-        txtTotalF.Text = totg
+        txtTotalM.Text = totalM
+        txtTotalF.Text = totalF
         txtTotal.Text = totGeral
 
         Cursor = Gizmox.WebGUI.Forms.Cursors.Default
