@@ -192,12 +192,12 @@ Public Class PE31
             Dim S As Stream = Nothing
             Dim separador() As String = Split(Keys, "#")
 
-            Dim Noome As String = separador(1)
+            Dim NomeTitular As String = separador(1)
             Dim NIFTitular As String = separador(2)
             Dim Morada As String = separador(3)
 
             For Each Tabela As DataTable In Dic(Keys)
-                S = ImprimeP031(_Ano, Noome, NIFTitular, Morada, Tabela)
+                S = ImprimeP031(_Ano, NomeTitular, NIFTitular, Morada, Tabela)
                 If S IsNot Nothing Then _ListaPDF.Add(S)
             Next
         Next
@@ -252,14 +252,14 @@ Public Class PE31
                 ' The key is split on "#" and fields 1 to 3 are read; field 0 is ignored. A key
                 ' with fewer than four parts throws, and the exception lands in
                 ' _ErroBarraProgresso.
-                Dim NIF As String = separador(1)
-                Dim Noome As String = separador(2)
+                Dim NomeTitular As String = separador(1)
+                Dim NIFTitular As String = separador(2)
                 Dim Morada As String = separador(3)
-                If PBar IsNot Nothing Then PBar.ReportProgress(Passo, "", Noome & " - " & NIF & " (" & Passo & " de " & Dic.Keys.Count & ")")
+                If PBar IsNot Nothing Then PBar.ReportProgress(Passo, "", NIFTitular & " - " & NomeTitular & " (" & Passo & " de " & Dic.Keys.Count & ")")
                 Passo += 1
 
                 For Each Tabela As DataTable In Dic(Keys)
-                    S = ImprimeP031(_Ano, NIF, Noome, Morada, Tabela)
+                    S = ImprimeP031(_Ano, NomeTitular, NIFTitular, Morada, Tabela)
                     If S IsNot Nothing Then _ListaPDF.Add(S)
                 Next
             Next
