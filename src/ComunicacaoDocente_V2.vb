@@ -361,12 +361,12 @@ Public Class ComunicacaoDocente_V2
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
-        Dim FiledVariablePath = DirectCast(sender, Gizmox.WebGUI.Forms.OpenFileDialog)
-        Dim filePath As String = FiledVariablePath.FileName
-        Dim fSavedsFileName As String = System.IO.Path.GetFileName(DirectCast(FiledVariablePath.Files(0), Gizmox.WebGUI.Common.Resources.HttpPostedFileHandle).PostedFileName)
+        Dim dialogo = DirectCast(sender, Gizmox.WebGUI.Forms.OpenFileDialog)
+        Dim filePath As String = dialogo.FileName
+        Dim fSavedsFileName As String = System.IO.Path.GetFileName(DirectCast(dialogo.Files(0), Gizmox.WebGUI.Common.Resources.HttpPostedFileHandle).PostedFileName)
 
         ' The 2 MB limit is checked before the file is read.
-        If Utils.CheckFicheiroUltrapassaTamanhoMaximo(2, FiledVariablePath.Files(0).ContentLength) Then
+        If Utils.CheckFicheiroUltrapassaTamanhoMaximo(2, dialogo.Files(0).ContentLength) Then
             Utils.MostraMessageBox("Anexos", "O anexo não pode ter um tamanho superior a 2MB")
             Exit Sub
         End If

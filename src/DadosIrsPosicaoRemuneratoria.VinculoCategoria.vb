@@ -230,7 +230,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
         ' Handlers do nothing while Inicio is True or nothing is selected, so loading the combos
         ' does not trigger table reloads.
         If Not (Inicio Or CmbCategoriaProfissional.SelectedItem Is Nothing) Then
-            Dim CategoriaDocenteTempPomissao As Boolean = False
+            Dim CategoriaNova As Boolean = False
 
             Try
                 'Aqui discrimina se é do Quadro de infinito ou Quadro de Zona Pedagógico
@@ -267,15 +267,15 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
                     ' existing employee, only a non-docente whose category differs from the saved
                     ' one does. Docentes keep False.
                     If _PK_Funcionario = 0 Then
-                        CategoriaDocenteTempPomissao = True
+                        CategoriaNova = True
                     Else
                         ' aqui como ja existe o funcionario, vê se houve alteracao da categoria
                         If Not _ValorDocente AndAlso _DadosIRS.FK_CategoriaProfissional <> IDCategoria Then
-                            CategoriaDocenteTempPomissao = True
+                            CategoriaNova = True
                         End If
                     End If
 
-                    FillDGPosicaoRemuneratoria(IDCategoria, CategoriaDocenteTempPomissao)
+                    FillDGPosicaoRemuneratoria(IDCategoria, CategoriaNova)
                 End If
 
                 ' For Angola schools the flag is recomputed without the docente check, so a
@@ -283,14 +283,14 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
                 ' fill above.
                 If UserHelper.EscolaPortuguesaAngola Then
                     If _PK_Funcionario = 0 Then
-                        CategoriaDocenteTempPomissao = True
+                        CategoriaNova = True
                     Else
                         ' aqui como ja existe o funcionario, vê se houve alteracao da categoria
                         If _DadosIRS.FK_CategoriaProfissional <> IDCategoria Then
-                            CategoriaDocenteTempPomissao = True
+                            CategoriaNova = True
                         End If
                     End If
-                    FillDGPosicaoRemuneratoria_Angola(IDCategoria, CategoriaDocenteTempPomissao)
+                    FillDGPosicaoRemuneratoria_Angola(IDCategoria, CategoriaNova)
                 End If
 
             Catch ex As Exception
@@ -300,7 +300,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
     End Sub
 
     Private Sub cmbVinculo_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbVinculo.SelectedValueChanged
-        Dim CategoriaDocenteTempPomissao As Boolean
+        Dim CategoriaNova As Boolean
 
         If Not (Inicio Or cmbVinculo.SelectedItem Is Nothing) Then
 
@@ -338,15 +338,15 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
                     ' This uses the same rule as in the category handler: True for a new employee,
                     ' or for a non-docente whose saved category changed.
                     If _PK_Funcionario = 0 Then
-                        CategoriaDocenteTempPomissao = True
+                        CategoriaNova = True
                     Else
                         ' aqui como ja existe o funcionario, vê se houve alteracao da categoria
                         If Not _ValorDocente AndAlso _DadosIRS.FK_CategoriaProfissional <> IDCategoria Then
-                            CategoriaDocenteTempPomissao = True
+                            CategoriaNova = True
                         End If
 
                     End If
-                    FillDGPosicaoRemuneratoria(IDCategoria, CategoriaDocenteTempPomissao)
+                    FillDGPosicaoRemuneratoria(IDCategoria, CategoriaNova)
 
                     lblAnosEscalao.Visible = True
                     txtAnosPermanenciaEscalao.Visible = True

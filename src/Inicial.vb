@@ -200,10 +200,10 @@ Public Class Inicial
 
     Private Sub InicialFinishLoad()
         If (UserHelper.TipoUtilizadorProgramaAdministrador Or UserHelper.TipoUtilizadorProgramaServicos) Then
-            Dim roub As New InovarServices.Pessoal.IRSService
+            Dim servicoIRS As New InovarServices.Pessoal.IRSService
             ' True means the IRS tables for the programme's civil year have updates available; the
             ' flag only triggers the message below.
-            Dim foiactualizado As Boolean = roub.VerificaPrecisaActualizarTabelasIRS(UserHelper.AnoCivilPrograma)
+            Dim foiactualizado As Boolean = servicoIRS.VerificaPrecisaActualizarTabelasIRS(UserHelper.AnoCivilPrograma)
             If foiactualizado Then
                 Dim tempstr As String = "Existem atualizações das tabelas de IRS para o ano de " & UserHelper.AnoCivilPrograma
                 tempstr &= vbNewLine & vbNewLine & "Atualizar em : Diversos → Tabelas → IRS"

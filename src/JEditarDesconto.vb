@@ -250,13 +250,13 @@ Public Class JEditarDesconto
 
 #Region "Button Codigos Postais"
     Private Sub btProcurarLocalidade_Click(sender As Object, e As EventArgs) Handles btProcurarLocalidade.Click
-        Dim jopl As New JLocalidades
-        jopl.ValorCP4 = Me.TxtCP4.Text
-        jopl.ValorCP3 = Me.TxtCP3.Text
-        jopl.ValorLocalidade = Me.TxtCPLocalidade.Text
-        jopl.PopulateForm()
-        AddHandler jopl.EscolheuCodigoPostal, AddressOf InsereCodigoPostal
-        jopl.ShowDialog()
+        Dim jEscolherLocalidade As New JLocalidades
+        jEscolherLocalidade.ValorCP4 = Me.TxtCP4.Text
+        jEscolherLocalidade.ValorCP3 = Me.TxtCP3.Text
+        jEscolherLocalidade.ValorLocalidade = Me.TxtCPLocalidade.Text
+        jEscolherLocalidade.PopulateForm()
+        AddHandler jEscolherLocalidade.EscolheuCodigoPostal, AddressOf InsereCodigoPostal
+        jEscolherLocalidade.ShowDialog()
     End Sub
     Private Sub InsereCodigoPostal(ByVal ID As Integer, ByVal CP4 As Integer, ByVal CP3 As String, ByVal Localidade As String)
         Me.TxtCP4.Text = CP4

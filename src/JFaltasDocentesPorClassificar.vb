@@ -151,13 +151,13 @@ Public Class JFaltasDocentesPorClassificar
         dtDocentes.Rows.Add("0", "<" & "Todos" & ">")
 
 
-        Dim pests As New List(Of Integer)
+        Dim fkPessoalListados As New List(Of Integer)
         ' Sorted by name and kept distinct by FKPessoal. If one FKPessoal has several names, the
         ' first in name order is used.
         For Each doc As DTOFaltasPorClassificar In (From x As DTOFaltasPorClassificar In _LdtoFaltasClassificar Order By x._NomeFuncionario)
-            If Not pests.Contains(doc._FKPessoal) Then
+            If Not fkPessoalListados.Contains(doc._FKPessoal) Then
                 dtDocentes.Rows.Add(doc._FKPessoal, doc._NomeFuncionario)
-                pests.Add(doc._FKPessoal)
+                fkPessoalListados.Add(doc._FKPessoal)
             End If
         Next
 
@@ -381,16 +381,16 @@ Public Class JFaltasDocentesPorClassificar
         End If
 
         ' Ver se há registos assinalados
-        Dim trobou As Boolean = False
+        Dim encontrou As Boolean = False
         For Each dgRow As DataGridViewRow In DGListaFaltasDocente.Rows
             If CBool(dgRow.Cells(dgtApagar.Name).Value) Then
-                trobou = True
+                encontrou = True
                 Exit For
             End If
         Next
 
         ' Não há registos assinalados
-        If Not trobou Then
+        If Not encontrou Then
             Utils.MostraMessageBox("Validação", "Não indicou nenhum registo para apagar")
             Exit Sub
         End If

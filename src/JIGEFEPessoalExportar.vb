@@ -145,11 +145,11 @@ Public Class JIGEFEPessoalExportar
                 Dim eLinha As InovarServices.DALDTOs.DTOListaPessoal = Row.Tag
                 Dim nLinha As List(Of String) = Split(eLinha.Nome.StripAccents.ToUpper, " ").ToList
                 Dim Existe As Boolean = False
-                For Each eQuale As String In Quais
+                For Each palavra As String In Quais
                     ' Every typed word must equal or begin some word of the name: "ma silva" finds
                     ' "MARIA DA SILVA". Two spaces in a row produce an empty word, which
                     ' StartsWith matches on every name.
-                    If nLinha.Contains(eQuale) OrElse nLinha.Exists(Function(x) x.StartsWith(eQuale)) Then
+                    If nLinha.Contains(palavra) OrElse nLinha.Exists(Function(x) x.StartsWith(palavra)) Then
                         Existe = True
                     Else
                         Existe = False

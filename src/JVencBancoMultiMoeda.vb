@@ -122,9 +122,9 @@ Public Class JVencBancoMultiMoeda
         Me._linhaFicheiro._BICSWIFTFuncionario = Replace(Replace(txtSwift.Text, ",", ""), ".", "")
         Me._linhaFicheiro._ValorReceber = receber
 
-        Dim pkIinito As Integer = sBanco.SaveLinhaFicheiroBanco(Me._pkFicheiroBanco, Me._linhaFicheiro, True, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)), UserHelper.LogUtilizadorIP)
+        Dim pkLinha As Integer = sBanco.SaveLinhaFicheiroBanco(Me._pkFicheiroBanco, Me._linhaFicheiro, True, Utils.ConstroiNomeUtilizadorMexeuVencimentos(UserHelper.GetCallerIp(Me.Context)), UserHelper.LogUtilizadorIP)
         ' The new key is set before the event, so the caller receives the saved line with its key.
-        Me._linhaFicheiro._PKLinhaFicheiro = pkIinito
+        Me._linhaFicheiro._PKLinhaFicheiro = pkLinha
         Me.Close()
         Me.Dispose()
         RaiseEvent GravouDados(NovoRegisto, _linhaFicheiro)

@@ -515,10 +515,10 @@ Public Class JVencBaseRetroAlpPosRemun
     End Sub
 
     Private Sub btNovo_Click(sender As Object, e As EventArgs) Handles btNovo.Click
-        Dim JAddPeriodoLetracao As New JLinhaVencBaseRetroAltPos
-        AddHandler JAddPeriodoLetracao.CriouLinha, AddressOf CriouNovoRegisto
-        JAddPeriodoLetracao.PopulateForm(_AnoVencimento, _VencBase, _AnosAnteriores)
-        JAddPeriodoLetracao.ShowDialog()
+        Dim JAddPeriodoAlteracao As New JLinhaVencBaseRetroAltPos
+        AddHandler JAddPeriodoAlteracao.CriouLinha, AddressOf CriouNovoRegisto
+        JAddPeriodoAlteracao.PopulateForm(_AnoVencimento, _VencBase, _AnosAnteriores)
+        JAddPeriodoAlteracao.ShowDialog()
     End Sub
 
     Private Sub CriouNovoRegisto(ByVal dto As DTOVencBaseRetroativoAltPosRemun)

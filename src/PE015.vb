@@ -155,17 +155,17 @@ Public Class PE015
 
             ' Rows with an empty Nome are skipped, and the rest are sorted alphabetically by name.
             For Each dr As DataRow In dt.Select("Nome <> ''", "Nome ASC")
-                Dim lindados As New Relatorios.Pessoal.MapaProgressao.Dados.Linha
+                Dim linhaDados As New Relatorios.Pessoal.MapaProgressao.Dados.Linha
 
 
-                lindados.Processo = dr.Try(Of String)("Processo", "")
-                lindados.Nome = dr.Try(Of String)("Nome", "")
-                lindados.DataProgressao = dr.Try(Of String)("DataProgressao", "")
-                lindados.Escalao = dr.Try(Of String)("Escalao", "")
-                lindados.Indice = dr.Try(Of String)("Indice", "")
-                lindados.DataEfeitosRemuneratorios = dr.Try(Of String)("DataRemuneracao", "")
+                linhaDados.Processo = dr.Try(Of String)("Processo", "")
+                linhaDados.Nome = dr.Try(Of String)("Nome", "")
+                linhaDados.DataProgressao = dr.Try(Of String)("DataProgressao", "")
+                linhaDados.Escalao = dr.Try(Of String)("Escalao", "")
+                linhaDados.Indice = dr.Try(Of String)("Indice", "")
+                linhaDados.DataEfeitosRemuneratorios = dr.Try(Of String)("DataRemuneracao", "")
 
-                _lstDados.Add(lindados)
+                _lstDados.Add(linhaDados)
             Next
 
             dados.Linhas = _lstDados

@@ -213,12 +213,12 @@ Public Class PE017
 
             ' Passing moProgress lets the service move the progress bar through the callbacks set
             ' above.
-            Dim dongelar As DataTable = New InovarServices.Pessoal.ImpressoesServiceNew2().PrintPE017(_Ano, _Mes, moProgress)
+            Dim dtDocentesProcessados As DataTable = New InovarServices.Pessoal.ImpressoesServiceNew2().PrintPE017(_Ano, _Mes, moProgress)
 
             If _EmExcel Then
                 ' The spreadsheet path keeps the service table as returned, with its own column
                 ' names, and builds no report.
-                _DTExcel = dongelar
+                _DTExcel = dtDocentesProcessados
             Else
 
                 Dim dados As New Relatorios.Pessoal.ValidacaoTempoServico.Dados
@@ -236,7 +236,7 @@ Public Class PE017
 
                 ' Column names must match those returned by PrintPE017; Avaliacao and AulasOBS are
                 ' read as Boolean, the rest as text.
-                For Each oRow As DataRow In dongelar.Rows
+                For Each oRow As DataRow In dtDocentesProcessados.Rows
 
                     Dim linha As New Relatorios.Pessoal.ValidacaoTempoServico.Dados.Linha
                     linha.Processo = oRow.Try(Of String)("Processo", "")

@@ -71,7 +71,7 @@ Public Class PE29
     ''' </summary>
     Private Function ImprimeRelacaoAnual(Ano As Integer) As System.IO.Stream
 
-        Dim ImpresoesServiceXXX As New InovarServices.Pessoal.ImpressoesService()
+        Dim sImpressoes As New InovarServices.Pessoal.ImpressoesService()
 
         Dim dtRelacaoAnualIRS As DataTable
 
@@ -86,7 +86,7 @@ Public Class PE29
 
         ' The service table is bound to the report as it stands, so it must carry the columns PE28
         ' builds (Tributavel, IRS, SS, Sindicato, AnosAnteriores and the TaxaSuplementar pair).
-        dtRelacaoAnualIRS = ImpresoesServiceXXX.ImprimirMapaRelacaoAnualIRS(UserHelper.IDDaEscola, Ano)
+        dtRelacaoAnualIRS = sImpressoes.ImprimirMapaRelacaoAnualIRS(UserHelper.IDDaEscola, Ano)
 
         If dtRelacaoAnualIRS.Rows.Count = 0 Then Return Nothing
 

@@ -384,7 +384,7 @@ Public Class PE30
             Return Nothing
         End If
 
-        Dim Miramemorias As System.IO.Stream = Nothing
+        Dim PdfRecibo As System.IO.Stream = Nothing
 
         Dim ExisteRecibo2 As Boolean = DT2 IsNot Nothing
         Dim NomeF2 As String = ""
@@ -407,7 +407,7 @@ Public Class PE30
         ' An empty table yields Nothing. Only row 0 feeds the header fields, while all rows are
         ' bound as the report's data source.
         If DT1.Rows.Count = 0 Then
-            Return Miramemorias
+            Return PdfRecibo
         Else
 
             Dim mesF1 As String = DT1.Rows(0)("MesTexto")
@@ -534,11 +534,11 @@ Public Class PE30
                 oRpt.Subreports(1).DataDefinition.FormulaFields("NIFEscola").Text = "'(NIF: " & _NifEscola & ")'"
                 oRpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola & " - " & _CodPostalEscola) & "'"
 
-                Miramemorias = oRpt.ExportToStream(ExportFormatType.PortableDocFormat)
+                PdfRecibo = oRpt.ExportToStream(ExportFormatType.PortableDocFormat)
 
             End Using
         End If
-        Return Miramemorias
+        Return PdfRecibo
     End Function
 
     ''' <summary>
@@ -552,11 +552,11 @@ Public Class PE30
             Return Nothing
         End If
 
-        Dim Miramemorias As System.IO.Stream = Nothing
+        Dim PdfRecibo As System.IO.Stream = Nothing
         Dim imprimirIndiceOuNivel As String = ""
 
         If DT1.Rows.Count = 0 Then
-            Return Miramemorias
+            Return PdfRecibo
         Else
 
             Dim mesF1 As String = DT1.Rows(0)("MesTexto")
@@ -616,11 +616,11 @@ Public Class PE30
                 oRpt.Subreports(1).DataDefinition.FormulaFields("NIFEscola").Text = "'(NIF: " & _NifEscola & ")'"
                 oRpt.Subreports(1).DataDefinition.FormulaFields("MoradaEscola").Text = "'" & Utils.FazTexto(_MoradaEscola & " - " & _CodPostalEscola) & "'"
 
-                Miramemorias = oRpt.ExportToStream(ExportFormatType.PortableDocFormat)
+                PdfRecibo = oRpt.ExportToStream(ExportFormatType.PortableDocFormat)
 
             End Using
         End If
-        Return Miramemorias
+        Return PdfRecibo
     End Function
 
     ''' <summary>
@@ -691,10 +691,10 @@ Public Class PE30
     ''' </summary>
     Private Function ImprimeMapa_Angola(ByVal DT As DataTable) As IO.Stream
 
-        Dim Miramemorias As System.IO.Stream = Nothing
+        Dim PdfRecibo As System.IO.Stream = Nothing
 
         If DT.Rows.Count = 0 Then
-            Return Miramemorias
+            Return PdfRecibo
         Else
 
             Dim mesF As String = DT.Rows(0)("MesTexto")
@@ -725,12 +725,12 @@ Public Class PE30
 
                 oRpt.DataDefinition.FormulaFields("NIB").Text = "'" & Utils.FazTexto(DT.Rows(0)("NIB")) & "'"
 
-                Miramemorias = oRpt.ExportToStream(ExportFormatType.PortableDocFormat)
+                PdfRecibo = oRpt.ExportToStream(ExportFormatType.PortableDocFormat)
 
             End Using
         End If
 
-        Return Miramemorias
+        Return PdfRecibo
     End Function
 
 End Class

@@ -78,11 +78,11 @@ Public Class TabFaltasVencimentos
         If e.RowIndex < 0 Then Exit Sub
         Dim detalhesFalta As DTOFaltasDescontaVencimento = DGFaltasVencimentos.Rows.Item(e.RowIndex).Tag
 
-        Dim jane As New JEditarFaltaVencimento With {.Detalhe = detalhesFalta}
-        AddHandler jane.GravouFalta, AddressOf ActualizaLinhaFalta
+        Dim jEditarFalta As New JEditarFaltaVencimento With {.Detalhe = detalhesFalta}
+        AddHandler jEditarFalta.GravouFalta, AddressOf ActualizaLinhaFalta
 
-        jane.PopulateForm()
-        jane.ShowDialog()
+        jEditarFalta.PopulateForm()
+        jEditarFalta.ShowDialog()
     End Sub
 
     Private Sub ActualizaLinhaFalta()

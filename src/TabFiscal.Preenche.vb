@@ -364,7 +364,7 @@ Partial Public Class TabFiscal
         Dim _cbRendas As DataTable
 
         Dim _cbi12 As DataTable
-        Dim _cbcb As DataTable
+        Dim dtSimNao As DataTable
         _cb = New DataTable
 
         _cb.Columns.Add("ID", GetType(Integer))
@@ -442,18 +442,18 @@ Partial Public Class TabFiscal
         cmbAdicionalParcelaAbat.ValueMember = "ID"
         cmbAdicionalParcelaAbat.SelectedValue = 0
 
-        _cbcb = New DataTable
+        dtSimNao = New DataTable
 
-        _cbcb.Columns.Add("ID", GetType(Integer))
-        _cbcb.Columns.Add("Descricao", GetType(String))
+        dtSimNao.Columns.Add("ID", GetType(Integer))
+        dtSimNao.Columns.Add("Descricao", GetType(String))
 
-        _cbcb.AcceptChanges()
+        dtSimNao.AcceptChanges()
 
-        _cbcb.Rows.Add(1, "Sim")
-        _cbcb.Rows.Add(2, "Não")
-        _cbcb.AcceptChanges()
+        dtSimNao.Rows.Add(1, "Sim")
+        dtSimNao.Rows.Add(2, "Não")
+        dtSimNao.AcceptChanges()
 
-        cmbConjugueDef.DataSource = _cbcb.DefaultView
+        cmbConjugueDef.DataSource = dtSimNao.DefaultView
         cmbConjugueDef.DisplayMember = "Descricao"
         cmbConjugueDef.ValueMember = "ID"
         cmbConjugueDef.SelectedItem = -1

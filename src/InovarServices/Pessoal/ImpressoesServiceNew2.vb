@@ -71,8 +71,8 @@ Namespace Global.InovarServices.Pessoal
                     dt.Columns.Add(c, GetType(Decimal))
                 Next
                 For Each m In Meses
-                    Dim Doms = Vencs.Select("Ano = " & m.Year & " AND Mes = " & m.Month)
-                    If SoMesesComVencimento AndAlso Doms.Length = 0 Then Continue For
+                    Dim LinhasDoMes = Vencs.Select("Ano = " & m.Year & " AND Mes = " & m.Month)
+                    If SoMesesComVencimento AndAlso LinhasDoMes.Length = 0 Then Continue For
                     Dim Linha = dt.NewRow
                     Linha("Processo") = Pessoa("Processo") : Linha("Nome") = Pessoa("Nome") : Linha("Categoria") = Pessoa("Categoria")
                     Linha("Mes") = StrConv(m.ToString("MMMM", New Globalization.CultureInfo("pt-PT")), VbStrConv.ProperCase)
@@ -82,9 +82,9 @@ Namespace Global.InovarServices.Pessoal
                             Linha(par.Item2 & i) = par.Item1.Select("Ano = " & m.Year & " AND Mes = " & m.Month & " AND Nome = '" & Nomes(i - 1).Replace("'", "''") & "'").Sum(Function(r) CDec(r("Valor")))
                         Next
                     Next
-                    Linha("TotalAbonos") = Doms.Sum(Function(r) If(IsDBNull(r("TotalAbonos")), 0D, CDec(r("TotalAbonos"))))
-                    Linha("TotalDescontos") = Doms.Sum(Function(r) If(IsDBNull(r("TotalDescontos")), 0D, CDec(r("TotalDescontos"))))
-                    Linha("Liquido") = Doms.Sum(Function(r) If(IsDBNull(r("TotalReceber")), 0D, CDec(r("TotalReceber"))))
+                    Linha("TotalAbonos") = LinhasDoMes.Sum(Function(r) If(IsDBNull(r("TotalAbonos")), 0D, CDec(r("TotalAbonos"))))
+                    Linha("TotalDescontos") = LinhasDoMes.Sum(Function(r) If(IsDBNull(r("TotalDescontos")), 0D, CDec(r("TotalDescontos"))))
+                    Linha("Liquido") = LinhasDoMes.Sum(Function(r) If(IsDBNull(r("TotalReceber")), 0D, CDec(r("TotalReceber"))))
                     dt.Rows.Add(Linha)
                 Next
                 Tabelas.Add(dt)
