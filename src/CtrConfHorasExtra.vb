@@ -321,7 +321,7 @@ Public Class CtrConfHorasExtra
         Me.Cursor = Cursors.WaitCursor
 
         Dim anoAtual As Integer = UserHelper.AnoCivilAtivoNaSessao
-        Dim anoAtetior As Integer = UserHelper.AnoCivilAtivoNaSessao - 1
+        Dim anoAnterior As Integer = UserHelper.AnoCivilAtivoNaSessao - 1
 
         Dim dt As New System.Data.DataTable
         dt.Columns.Add("Processo", GetType(String))
@@ -330,18 +330,18 @@ Public Class CtrConfHorasExtra
         dt.Columns.Add(anoAtual & "_LET_Diurnas_2H", GetType(Double))
         dt.Columns.Add(anoAtual & "_LET_Nocturnas_1H", GetType(Double))
         dt.Columns.Add(anoAtual & "_LET_Nocturnas_2H", GetType(Double))
-        dt.Columns.Add(anoAtetior & "_LET:Diurnas_1H", GetType(Double))
-        dt.Columns.Add(anoAtetior & "_LET:Diurnas_2H", GetType(Double))
-        dt.Columns.Add(anoAtetior & "_LET:Nocturnas_1H", GetType(Double))
-        dt.Columns.Add(anoAtetior & "_LET:Nocturnas_2H", GetType(Double))
+        dt.Columns.Add(anoAnterior & "_LET:Diurnas_1H", GetType(Double))
+        dt.Columns.Add(anoAnterior & "_LET:Diurnas_2H", GetType(Double))
+        dt.Columns.Add(anoAnterior & "_LET:Nocturnas_1H", GetType(Double))
+        dt.Columns.Add(anoAnterior & "_LET:Nocturnas_2H", GetType(Double))
         dt.Columns.Add(anoAtual & "_NLET_Diurnas_1H", GetType(Double))
         dt.Columns.Add(anoAtual & "_NLET_Diurnas_2H", GetType(Double))
         dt.Columns.Add(anoAtual & "_NLET_Nocturnas_1H", GetType(Double))
         dt.Columns.Add(anoAtual & "_NLET_Nocturnas_2H", GetType(Double))
-        dt.Columns.Add(anoAtetior & "_NLET:Diurnas_1H", GetType(Double))
-        dt.Columns.Add(anoAtetior & "_NLET:Diurnas_2H", GetType(Double))
-        dt.Columns.Add(anoAtetior & "_NLET:Nocturnas_1H", GetType(Double))
-        dt.Columns.Add(anoAtetior & "_NLET:Nocturnas_2H", GetType(Double))
+        dt.Columns.Add(anoAnterior & "_NLET:Diurnas_1H", GetType(Double))
+        dt.Columns.Add(anoAnterior & "_NLET:Diurnas_2H", GetType(Double))
+        dt.Columns.Add(anoAnterior & "_NLET:Nocturnas_1H", GetType(Double))
+        dt.Columns.Add(anoAnterior & "_NLET:Nocturnas_2H", GetType(Double))
 
         dt.AcceptChanges()
 

@@ -208,7 +208,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
         Dim CodGr As Integer = 0
         ' Sit2 is the free-text description set through btSituacao, not the CmbSituacao value.
         Dim Sit2 As String = DadosIRS.Situacao
-        Dim EscoleaOndeLeccionaId As Integer = 0
+        Dim EscolaOndeLeccionaId As Integer = 0
         Dim DataEntEsc As String = ""
         Dim DataEntFP As String = ""
         Dim DataInicioCarreira As String = ""
@@ -250,7 +250,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
         If CmbEscolaOndeLecciona.SelectedItem IsNot Nothing Then
             ' School values have the form "id##code", as set in CmbSituacao_SelectedValueChanged.
             ' Only the part before "##" is kept as the id.
-            EscoleaOndeLeccionaId = CInt(Split(CmbEscolaOndeLecciona.SelectedValue, "##")(0))
+            EscolaOndeLeccionaId = CInt(Split(CmbEscolaOndeLecciona.SelectedValue, "##")(0))
             ' PresencaQZE depends on the display text, not on the id. It is True when the school
             ' name contains "AGRUPAMENTO DE ESCOLAS", in any case.
             PresencaQZE = InStr(UCase(CmbEscolaOndeLecciona.GetItemText(CmbEscolaOndeLecciona.SelectedItem)), "AGRUPAMENTO DE ESCOLAS", CompareMethod.Text) <> 0
@@ -418,7 +418,7 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
         End If
 
         ' CInt of an empty combo selection yields 0, so unselected reasons are sent as 0.
-        Return New InovarServices.DALDTOs.DTODadosFuncSitProfissional(CategoriaProfissionalID, IdProv, CodProv, CodGr, DadosIRS.CodigoGrupo_Musica, DadosIRS.CodigoGrupo_Danca, SIT, Sit2, EscoleaOndeLeccionaId, PresencaQZE, DataEntEsc, DataEntFP, VinculoFuncId, DadosIRS._VinculoEntidadeME, DataInicioVinc, DataFimVinc, Escalao, Indice, IntRemTran, IndiceRTran, VencIndice, DataPosTran, txtAcumulacao.Text, Subst, CStr(PessoalID), "", SubstInicio, SubstFim, AnosText, ChkProfessorTitular.Checked, QZP, DataInicioCarreira, DataProxMuda, chkDocContrAposAposent.Checked, If(InovarMais.Core.Extensions.Dates.IsDate(txtDataReposicionamento.Text), txtDataReposicionamento.Text, ""), EscalaoReposDefinitivo, InstituicaoEstagiario, _DadosIRS._ProfessorEstagiario, CInt(cmbMotivoAlteracaoEntidadeOrigem.SelectedValue), CInt(cmbMotivoEntradaEntidadeExercicioFuncoes.SelectedValue), CInt(cmbTipoMudancaSituacao.SelectedValue))
+        Return New InovarServices.DALDTOs.DTODadosFuncSitProfissional(CategoriaProfissionalID, IdProv, CodProv, CodGr, DadosIRS.CodigoGrupo_Musica, DadosIRS.CodigoGrupo_Danca, SIT, Sit2, EscolaOndeLeccionaId, PresencaQZE, DataEntEsc, DataEntFP, VinculoFuncId, DadosIRS._VinculoEntidadeME, DataInicioVinc, DataFimVinc, Escalao, Indice, IntRemTran, IndiceRTran, VencIndice, DataPosTran, txtAcumulacao.Text, Subst, CStr(PessoalID), "", SubstInicio, SubstFim, AnosText, ChkProfessorTitular.Checked, QZP, DataInicioCarreira, DataProxMuda, chkDocContrAposAposent.Checked, If(InovarMais.Core.Extensions.Dates.IsDate(txtDataReposicionamento.Text), txtDataReposicionamento.Text, ""), EscalaoReposDefinitivo, InstituicaoEstagiario, _DadosIRS._ProfessorEstagiario, CInt(cmbMotivoAlteracaoEntidadeOrigem.SelectedValue), CInt(cmbMotivoEntradaEntidadeExercicioFuncoes.SelectedValue), CInt(cmbTipoMudancaSituacao.SelectedValue))
     End Function
 
     ''' <summary>

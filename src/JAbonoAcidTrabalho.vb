@@ -64,7 +64,7 @@ Public Partial Class JAbonoAcidTrabalho
 
         Dim ValorSimples As Double = 0
         Dim TemValorR As Boolean = False
-        Dim ValorRetroacitivo As Double = 0
+        Dim ValorRetroativo As Double = 0
 
         ' Text that is not numeric leaves the value already in DTOVencSimples unchanged, so the
         ' event reports that value.
@@ -72,17 +72,17 @@ Public Partial Class JAbonoAcidTrabalho
         If IsNumeric(txtValorR.Text) Then DTOVencSimples._ValorFixoR = txtValorR.Text
 
         ValorSimples = DTOVencSimples._ValorFixo
-        ValorRetroacitivo = DTOVencSimples._ValorFixoR
+        ValorRetroativo = DTOVencSimples._ValorFixoR
         ' Only a positive retroactive amount sets TemRetroactivo; zero or a negative amount
         ' reports False.
-        TemValorR = (ValorRetroacitivo > 0)
+        TemValorR = (ValorRetroativo > 0)
 
         Me.Close()
         Me.Dispose()
 
         ' The values were copied to locals before Close and Dispose, so handlers get them after
         ' the window is gone. Both multi-currency arguments are always 0 here.
-        RaiseEvent AlterouDados(ValorSimples, TemValorR, ValorRetroacitivo, 0, 0)
+        RaiseEvent AlterouDados(ValorSimples, TemValorR, ValorRetroativo, 0, 0)
     End Sub
     Private Sub btFaltas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFaltas.Click
         Dim Faltas As New JFaltasAcidTrabalho

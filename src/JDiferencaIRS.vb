@@ -63,9 +63,9 @@ Partial Public Class JDiferencaIRS
         ByVal LDTO As List(Of DTOVencimentoDescontoIRSRetroDetail),
         ByVal VencDescIRS As DTOVencimentoDescontoIRS,
         ByVal PKPessoal As Integer, ByVal Docente As Boolean, ByVal FF As Integer,
-        ByVal Bloquedo As Boolean)
+        ByVal Bloqueado As Boolean)
 
-        ' With a null list nothing is stored or shown, and Bloquedo is ignored.
+        ' With a null list nothing is stored or shown, and Bloqueado is ignored.
         If LDTO IsNot Nothing Then
 
             _ldto = LDTO
@@ -74,7 +74,7 @@ Partial Public Class JDiferencaIRS
             _FF = FF
             _VencDescIRS = VencDescIRS
 
-            If Bloquedo Then
+            If Bloqueado Then
                 btRecalcular.Visible = False
                 DGIRS.ReadOnly = True
                 CmdGravar.Visible = False

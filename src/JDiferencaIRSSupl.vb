@@ -64,7 +64,7 @@ Public Class JDiferencaIRSSupl
     ''' If LDTO is Nothing the form is left empty and no other field is set. _ldto keeps the
     ''' caller's list, so later changes to its DTOs are seen by the caller.
     ''' </summary>
-    Public Sub PopulateForm(ByVal LDTO As List(Of DTOVencimentoDescIRSRetroSuplDetail), ByVal VencDescIRSS As DTOVencimentoDescIRSSuplementar, ByVal PKPessoal As Integer, ByVal Docente As Boolean, ByVal FF As Integer, ByVal Bloquedo As Boolean)
+    Public Sub PopulateForm(ByVal LDTO As List(Of DTOVencimentoDescIRSRetroSuplDetail), ByVal VencDescIRSS As DTOVencimentoDescIRSSuplementar, ByVal PKPessoal As Integer, ByVal Docente As Boolean, ByVal FF As Integer, ByVal Bloqueado As Boolean)
         If LDTO Is Nothing Then
             Exit Sub
         End If
@@ -74,7 +74,7 @@ Public Class JDiferencaIRSSupl
         _FF = FF
         _VencDescIRSS = VencDescIRSS
         ' A locked record can still be viewed, but it cannot be edited, recalculated or confirmed.
-        If Bloquedo Then
+        If Bloqueado Then
             btRecalcular.Visible = False
             DGIRS.ReadOnly = True
             CmdGravar.Visible = False

@@ -57,7 +57,7 @@ Public Class JEscolheBancosSEPA
         _DescrBancoEscola = DescrBancoEscola
 
         Dim Lista As New List(Of String)
-        Dim listaSemRepeititos As New List(Of DTOLinhaFicheiroBanco)
+        Dim listaSemRepetidos As New List(Of DTOLinhaFicheiroBanco)
 
 
         For Each dto In FichBanco
@@ -65,12 +65,12 @@ Public Class JEscolheBancosSEPA
             ' first line's Nome_Banco is the one shown.
             If Not Lista.Contains(dto.Codigo_Banco) Then
                 Dim test As String = Replace(Replace(Replace(Replace(Replace(Replace(Replace(dto.Nome_Banco.StripAccents.StripAccents.StripPonctuation, " ", "_"), ",", "_"), "-", ""), "[", ""), "]", ""), "(", ""), ")", "")
-                listaSemRepeititos.Add(dto)
+                listaSemRepetidos.Add(dto)
                 Lista.Add(dto.Codigo_Banco)
             End If
         Next
 
-        For Each Linha In From x In listaSemRepeititos Order By x.Nome_Banco
+        For Each Linha In From x In listaSemRepetidos Order By x.Nome_Banco
             ' The check cell starts as False, so an unticked row reads as False in BtOk_Click.
             DGBancos.Rows.Add(Linha.Nome_Banco, False)
             ' BtOk_Click reads the bank code from the DTO kept in Tag.

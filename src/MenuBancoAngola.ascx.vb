@@ -404,7 +404,7 @@ Public Class MenuBancoAngola
                                  ByVal SWIFTEscola As String, ByVal CodigoDGT As String, ByVal NumeroFicheiroDGT As String, ByVal NIFEscola As String, ByVal Urgente As Boolean, ByVal ApagaPastaTemporaria As Boolean,
                                          ByVal LdtoVencimentos As List(Of DTOLinhaFicheiroBancoMultiMoeda))
         Dim NumeroFicheiro As Integer = 1
-        Dim AcumuladorValrorMax As Double = 0
+        Dim AcumuladorValorMax As Double = 0
         Dim ValorAEnviar As Double = 0
 
         Dim CaminhoFichXsd As String = GetPhysicalWebPath(Me) & "SEPA_Util\" & "pain.001.001.03.xsd"
@@ -439,8 +439,8 @@ Public Class MenuBancoAngola
             ' Amounts are rounded to cents before summing, so the limit is checked against the
             ' values written to the file rather than unrounded doubles.
             ValorAEnviar = Math.Round(LBanco._ValorReceber, 2)
-            AcumuladorValrorMax += ValorAEnviar
-            If AcumuladorValrorMax <= ValormaximoTransf Then
+            AcumuladorValorMax += ValorAEnviar
+            If AcumuladorValorMax <= ValormaximoTransf Then
                 ldtoBancoParcial.Add(LBanco)
                 If Not LSepaXmls.ContainsKey(NumeroFicheiro) Then
                     ' Each batch is stored as a copy because ldtoBancoParcial is cleared and
@@ -451,7 +451,7 @@ Public Class MenuBancoAngola
                     LSepaXmls(NumeroFicheiro) = New List(Of DTOLinhaFicheiroBancoMultiMoeda)(ldtoBancoParcial)
                 End If
             Else
-                AcumuladorValrorMax = ValorAEnviar
+                AcumuladorValorMax = ValorAEnviar
                 NumeroFicheiro = NumeroFicheiro + 1
                 ldtoBancoParcial.Clear()
                 ldtoBancoParcial.Add(LBanco)

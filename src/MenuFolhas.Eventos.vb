@@ -344,11 +344,11 @@ Partial Public Class MenuFolhas
 
         ' Each number already used by the other sheets is gathered once and given to the edit
         ' form.
-        Dim nrsusados As New List(Of Integer)
+        Dim numerosUsados As New List(Of Integer)
         For Each y In FolhaVenc.FolhaVenc_Descricao
             If y.Equals(descr) = False Then
-                If nrsusados.Contains(y.Numero_Folha) = False Then
-                    nrsusados.Add(y.Numero_Folha)
+                If numerosUsados.Contains(y.Numero_Folha) = False Then
+                    numerosUsados.Add(y.Numero_Folha)
                 End If
             End If
         Next
@@ -356,7 +356,7 @@ Partial Public Class MenuFolhas
         Dim frm As New JFolhaVencimento With {
             .FDescricao = descr,
             .idFolhaVenc = FolhaVenc.PK_FolhaVencimentos,
-            .ListaNumerosUsados = nrsusados
+            .ListaNumerosUsados = numerosUsados
         }
 
         AddHandler frm.GravouDados, AddressOf GravouDadosFolhaDescricao
@@ -388,17 +388,17 @@ Partial Public Class MenuFolhas
         ' Numbering the rest is offered only when the new number is nonzero, differs from the old
         ' one, and some other sheet still has number 0.
         If F.Numero_Folha <> 0 And nrant <> F.Numero_Folha Then
-            Dim temmrestantes As Boolean = False
+            Dim temRestantes As Boolean = False
             For Each y In FolhaVenc.FolhaVenc_Descricao
                 If y.Equals(Dest) = False Then
                     If y.Numero_Folha = 0 Then
-                        temmrestantes = True
+                        temRestantes = True
                         Exit For
                     End If
                 End If
             Next
 
-            If temmrestantes Then
+            If temRestantes Then
                 Dim mymsg As New MyYesOrNoMessageBox With {
                                 .TituloMensagem = "Numeração Folhas",
                                 .ConteudoMensagem = "Colocar numeração nas restantes Folhas?"

@@ -93,16 +93,16 @@ Public Class RGPD_Helper
 
             Dim titularNIF = ""
             Dim titularBI = ""
-            Dim tituaresuccess = ""
+            Dim titularNome = ""
             If dic.ContainsKey(titularPk) Then
                 titularNIF = dic.Item(titularPk).Item(0)
                 titularBI = dic.Item(titularPk).Item(1).Replace(" ", "")
                 titularBI = If(titularBI.Length >= 12, titularBI.Substring(0, titularBI.Length - 4), titularBI)
                 ' The third item of the service result goes in as the first constructor
                 ' argument for the data subject.
-                tituaresuccess = dic.Item(titularPk).Item(2)
+                titularNome = dic.Item(titularPk).Item(2)
             End If
-            titulares.Add(New RGPD_LOG_Entidade(tituaresuccess, titularNIF, titularBI, "", "", "", titularPk, "", "", RGPD_Tipo_Titular.Titular_de_Dados))
+            titulares.Add(New RGPD_LOG_Entidade(titularNome, titularNIF, titularBI, "", "", "", titularPk, "", "", RGPD_Tipo_Titular.Titular_de_Dados))
 
         Next
         Return titulares

@@ -128,13 +128,13 @@ Partial Class TabFiscal
         End If
 
         Dim TipoVencimento As String = ""
-        Dim VenciemntoBasePT As Double = 0
+        Dim VencimentoBasePT As Double = 0
         If Me.cmbTipoVencimento.SelectedItem IsNot Nothing Then
 
             TipoVencimento = Me.cmbTipoVencimento.SelectedValue
 
         End If
-        If Trim(txtVencBasePT.Text) <> "" AndAlso IsNumeric(Me.txtVencBasePT.Text) Then VenciemntoBasePT = Me.txtVencBasePT.Text
+        If Trim(txtVencBasePT.Text) <> "" AndAlso IsNumeric(Me.txtVencBasePT.Text) Then VencimentoBasePT = Me.txtVencBasePT.Text
 
         ' The degree is read only when Deficiente is set, with 0 passed as the fallback. Otherwise
         ' it is 0 whatever the text box holds. A result of 0 is then treated as not filled in.
@@ -183,7 +183,7 @@ Partial Class TabFiscal
             AdicionalParcelaAbat,
             ConjugueDeficiente,
             TipoVencimento,
-            VenciemntoBasePT,
+            VencimentoBasePT,
             GrauIncapacidade,
             OrigemIRS)
 
@@ -300,15 +300,15 @@ Partial Class TabFiscal
     Private Sub CmdAdicionarDesconto_Click(sender As Object, e As System.EventArgs) Handles CmdAdicionarDesconto.Click
 
         ' Passes the FK_Desconto of every row currently in the grid, including unsaved ones.
-        Dim ListaCodeigosDescontjoa As New List(Of Integer)
+        Dim ListaCodigosDescontos As New List(Of Integer)
         For Each linha As Gizmox.WebGUI.Forms.DataGridViewRow In DGDescontos.Rows
             Dim tipoDesconto = DirectCast(linha.Tag, InovarServices.DALDTOs.DTOPessoalDescontos)
-            ListaCodeigosDescontjoa.Add(tipoDesconto.FK_Desconto)
+            ListaCodigosDescontos.Add(tipoDesconto.FK_Desconto)
         Next
 
         Dim DialogoDescontoVencimento As New JDescontoVencimento With {
                          .IDFuncionario = _IdFuncionario,
-                         ._ListaDescontos = ListaCodeigosDescontjoa,
+                         ._ListaDescontos = ListaCodigosDescontos,
                          .Novo = True
                         }
 

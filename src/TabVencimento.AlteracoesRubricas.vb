@@ -517,7 +517,7 @@ Partial Public Class TabVencimento
         ActualizaTotais(False)
     End Sub
 
-    Private Sub SFN_AltObrigatoriasFacultativasRApos2019(ByVal TotalObrigatoriasFeriasR As Double, ByVal TotalOgrigatoriasNatalR As Double)
+    Private Sub SFN_AltObrigatoriasFacultativasRApos2019(ByVal TotalObrigatoriasFeriasR As Double, ByVal TotalObrigatoriasNatalR As Double)
 
         Dim IDAbono As Integer = 0
         Dim IDAbonoFerias As Integer = 0
@@ -553,10 +553,10 @@ Partial Public Class TabVencimento
             ColocaRetiraAbono(False, IDAbonoFerias, TotalObrigatoriasFeriasR, True)
         End If
 
-        If TotalOgrigatoriasNatalR <> 0 Then
-            ColocaRetiraAbono(True, IDAbonoNatal, TotalOgrigatoriasNatalR, True)
+        If TotalObrigatoriasNatalR <> 0 Then
+            ColocaRetiraAbono(True, IDAbonoNatal, TotalObrigatoriasNatalR, True)
         Else
-            ColocaRetiraAbono(False, IDAbonoNatal, TotalOgrigatoriasNatalR, True)
+            ColocaRetiraAbono(False, IDAbonoNatal, TotalObrigatoriasNatalR, True)
         End If
 
 

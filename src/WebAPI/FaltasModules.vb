@@ -32,7 +32,7 @@ Namespace WebAPI
             ' The processing window covers 3 days, a subset of the 5-day window. The processing
             ' dates are passed first, ahead of startDate and endDate.
             Dim processStartDate As Date = DateAdd(DateInterval.Day, -3, Date.Now.Date).Date
-            Dim proccessEndDate As Date = Date.Now.Date
+            Dim processEndDate As Date = Date.Now.Date
 
             Dim res As New ApiResponses(Of NotificacoesDiretor)
             ' This default makes sure the error response still carries a non-Nothing Data object.
@@ -40,7 +40,7 @@ Namespace WebAPI
 
             Try
 
-                nots = s.GetNotificacoesDiretor(processStartDate, proccessEndDate, startDate, endDate)
+                nots = s.GetNotificacoesDiretor(processStartDate, processEndDate, startDate, endDate)
                 res = New ApiResponses(Of NotificacoesDiretor) With {
                     .OK = True,
                     .Message = String.Empty,
