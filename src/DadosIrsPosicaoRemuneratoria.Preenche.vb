@@ -13,20 +13,20 @@ Partial Public Class DadosIrsPosicaoRemuneratoria
     Public Property DadosIRS As InovarServices.DALDTOs.DTODadosFuncSitProfissional
 
     Private Sub CarregaComboEscReposDefin()
-        Dim dticas As New DataTable
-        dticas.Columns.Add("ID", GetType(String))
-        dticas.Columns.Add("Descricao", GetType(String))
-        dticas.AcceptChanges()
+        Dim dtEscaloes As New DataTable
+        dtEscaloes.Columns.Add("ID", GetType(String))
+        dtEscaloes.Columns.Add("Descricao", GetType(String))
+        dtEscaloes.AcceptChanges()
         ' The "0" row is the "--" entry; Item3 is shown in brackets after each description.
-        dticas.Rows.Add("0", "--")
+        dtEscaloes.Rows.Add("0", "--")
 
         For Each t In sTab.GetIndicesEscalao_AvalDesemp(0)
-            dticas.Rows.Add(t.Item1, t.Item2 & " (" & t.Item3 & ")")
+            dtEscaloes.Rows.Add(t.Item1, t.Item2 & " (" & t.Item3 & ")")
         Next
 
-        dticas.AcceptChanges()
+        dtEscaloes.AcceptChanges()
 
-        cmbEscReposDefin.DataSource = dticas.DefaultView
+        cmbEscReposDefin.DataSource = dtEscaloes.DefaultView
         cmbEscReposDefin.DisplayMember = "Descricao"
         cmbEscReposDefin.ValueMember = "ID"
 

@@ -503,7 +503,7 @@ Public Class Inicial
         ' application.
         SyncLock (_semaforo)
             Try
-                Dim rer As New InovarServices.Pessoal.AuxiliosService
+                Dim sAuxilios As New InovarServices.Pessoal.AuxiliosService
 
             Catch ex As Exception
 

@@ -289,13 +289,13 @@ Partial Public Class MenuFuncionariosMunicipios
 
         Dim lQueries As List(Of String) = sMunLorriria.GetFaltasParaMunicipio(ll, DataInicio, DataFim, AusEvsJust, chkAtualizaFaltasLORRIRIA.Checked)
 
-        Dim _solv As String = Replace(UserHelper.EscolaNomeEscolaImpressao, " ", "_")
+        Dim _EscolaSemEspacos As String = Replace(UserHelper.EscolaNomeEscolaImpressao, " ", "_")
 
         ' LORRIRIA always uses the two-date name and a .txt extension, prefixed with the school print
         ' name with spaces replaced by underscores. For example, "Escola Sede" gives
         ' Escola_Sede_Faltas_<start>_<end>.txt. It is still sent with the Csv content type.
         Dim _NomeFicS As String = "_Faltas_" & DataInicio.ToSqlDate & "_" & DataFim.ToSqlDate & ".txt"
-        Dim _NomeFic As String = _solv & _NomeFicS
+        Dim _NomeFic As String = _EscolaSemEspacos & _NomeFicS
 
         Using _ms As New MemoryStream
             Dim _w As New StreamWriter(_ms, System.Text.Encoding.Default)
