@@ -524,7 +524,7 @@ Partial Public Class TabVencimento
 
     ''' <summary>Retroactive overtime (JHorasExtraRetroativos) is paid only through the overtime allowance; without it the save asks first.</summary>
     Private Sub ValidaRetroativosHorasExtraEGrava()
-        If VencHorasExtra._LRetroativosMensais.Sum(Function(x) x._ValorRetroativo) <> 0 AndAlso Not VencAbonos.Exists(Function(x) x.Tipo_Abono = 5 AndAlso x.Valor_Abono <> 0) Then
+        If VencHorasExtra._LRetroativosMensais.Sum(Function(x) x._ValorRetroativo) <> 0 AndAlso Not VencAbonos.Exists(Function(x) x.Tipo_Abono = InovarServices.DALDTOs.VencimentoDTO.TipoAbono.Horas_Extraordinarias AndAlso x.Valor_Abono <> 0) Then
             Dim Notificacao As New MyYesOrNoMessageBox With {.TituloMensagem = "Gravar", .ConteudoMensagem = "Atenção! Os retroativos de horas extraordinárias não constam do vencimento." & vbNewLine & vbNewLine & "- Pretende continuar?"}
             AddHandler Notificacao.BotaoSimClicked, AddressOf GravaDados
             Notificacao.ShowDialog()
