@@ -12,7 +12,7 @@ Imports InovarMais.Core.Extensions
 Public Class JAulasObservadas
     Inherits InovarMais.Core.Web.FormBase
 
-    Public Event AualaAdicionada(ByVal Aval As DTOPessoalAvalDesempAulasObs, ByVal Editado As Boolean)
+    Public Event AulaAdicionada(ByVal Aval As DTOPessoalAvalDesempAulasObs, ByVal Editado As Boolean)
 
     Dim _Aval As DTOPessoalAvalDesempAulasObs = Nothing
     Dim _EditadoAntesGravado As Boolean = False
@@ -222,7 +222,7 @@ Public Class JAulasObservadas
 
         ' This is raised after Close and Dispose; handlers get the same DTO object and the edit
         ' flag passed in.
-        RaiseEvent AualaAdicionada(_Aval, _EditadoAntesGravado)
+        RaiseEvent AulaAdicionada(_Aval, _EditadoAntesGravado)
 
     End Sub
 

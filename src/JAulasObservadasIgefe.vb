@@ -17,7 +17,7 @@ Public Class JAulasObservadasIgefe
     Dim sImagens As New ImagensService()
     Dim sTab As New TabelasGeraisService
 
-    Public Event AualaAdicionada(ByVal Aval As DTOPessoalAvalDesempAulasObs,
+    Public Event AulaAdicionada(ByVal Aval As DTOPessoalAvalDesempAulasObs,
                     ByVal Editado As Boolean)
 
     Private Sub CarregaComboIndice()

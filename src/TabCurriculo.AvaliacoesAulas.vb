@@ -265,7 +265,7 @@ Partial Public Class TabCurriculo
 
     Private Sub AbreAula(a As DTOPessoalAvalDesempAulasObs, Editado As Boolean)
         Dim j As New JAulasObservadas
-        AddHandler j.AualaAdicionada, AddressOf RefreshAula
+        AddHandler j.AulaAdicionada, AddressOf RefreshAula
         j.PopulateForm(a, Editado, FKPessoal, _EscalaoAtualIGEFE, _Docente)
         j.ShowDialog()
     End Sub
