@@ -79,7 +79,7 @@ Public Class JEscolherDadosP010
             Case UserHelper.TipoUtilizadorProgramaProfessor, UserHelper.TipoUtilizadorProgramaAuxiliarNaoDocente
                 lista = ServicoPessoal.DaListaPessoalSoUmFuncionario(UserHelper.TipoIDUtilizadorProgramaPKPessoal)
 
-                'Ver sessão: 201711590324948 - docente só registará o próprio
+                'Docente só registará o próprio
             Case Not UserHelper.TipoUtilizadorProgramaAdministrador And Not UserHelper.TipoUtilizadorProgramaInovar 'Outro Tipo de utilizador administrativo
                 If UserHelper.EscolaUsaGestaoProcessos Then
                     If UserHelper.EscolaUsaGestaoProcessosVenc Then 'Logado como Vencimentos

@@ -30,8 +30,6 @@ Partial Public Class JSubsidioFerias_Natal
             ' The day count may be fractional, since it is read as a Double.
             If IsNumeric(Me.txtNumDias_F2.Text) Then vNumDias = CDbl(Me.txtNumDias_F2.Text)
             If IsNumeric(Me.txtSubBaseFerias2.Text) Then vBase = CDbl(Me.txtSubBaseFerias2.Text)
-            '17/07/2015 bug 4819 - dias subsídio férias sempre com 22 dias úteis
-            '19/10/2015 bug 8083 - dias subsídio férias 2014 com 22 dias úteis
             Dim numDiasUteis As Integer = 25
             ' From 2014 on, 22 working days are used instead of 25. Before 2014 the working-day
             ' count only feeds nrDiasFerias, which the pre-2014 formula never uses.

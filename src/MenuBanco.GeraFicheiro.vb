@@ -313,7 +313,7 @@ Partial Public Class MenuBanco
     Private Sub GeraFicheiroPorBancos(ByVal Caminho As String, ByVal ListaFF As List(Of Integer), ByVal DescrBancoEscola As String, ByVal DataRD As String, ByVal NIBEscola As String)
 
         Dim FicheiroCriado As New Text.StringBuilder
-        Dim NomeFicheiro As String = "AEV.DAT" '' 28.03.2022 Bug - geração errada quando escolhiado ficheiro por bancos
+        Dim NomeFicheiro As String = "AEV.DAT"
         Dim CaminhoBase As String = Caminho
 
 

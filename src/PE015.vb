@@ -90,8 +90,7 @@ Public Class PE015
         ' Cleared so that MostraResultados cannot resend the stream from a previous run. If it is
         ' still Nothing afterwards, no map was produced.
         _ListaPDF = Nothing
-        'Modificações para terminar bug de não aceitar session.
-        'https://goproject.gizmox.com/youtrack/issue/WG-8367
+        ' The progress task is named by the report code and the user's IP, so one user cannot start it twice at once.
         PBar = New TaskBarEx.FrmProgressBar("PE015_" & _LogUtilizadorIP, True)
 
         PBar.SetTitle("PE015")

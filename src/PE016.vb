@@ -102,8 +102,7 @@ Public Class PE016
             _DTImpExcel.AcceptChanges()
         End If
 
-        'Modificações para terminar bug de não aceitar session.
-        'https://goproject.gizmox.com/youtrack/issue/WG-8367
+        ' The progress task is named by the report code and the user's IP, so one user cannot start it twice at once.
         PBar = New TaskBarEx.FrmProgressBar("PE016_" & _LogUtilizadorIP, True)
 
         PBar.SetTitle("PE016")

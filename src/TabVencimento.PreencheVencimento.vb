@@ -374,7 +374,6 @@ Partial Public Class TabVencimento
         VencGeral = ServicoVencimento.DaVencimentoFuncionario(UserHelper.IDDaEscola, FK_Pessoal, Ano, Mes, FonteFinanc, Nothing, HorarioParaRecalculo, UserHelper.EscolaEscolaContinente, "PROCESSAMENTO NORMAL", _FKVencimentoJaGravado, UserHelper.LogUtilizadorIP, UserHelper.EscolaMultiMoeda, -1, UserHelper.EscolaPortuguesaAngola, Nothing, UserHelper.EscolaNIFEscola, UserHelper.EscolaPortuguesaCaboVerde)
 
         ' Caso não seja consultar Processados
-        ' 05 AGO 2020 Ticket #303 : So Verify if il already processed this in other school .. else there is no need to dig at all
         If VencGeral.Vencimentos_DadosFunc.PK_Vencimento = 0 Then
             ' Income from other schools is only looked up for a salary that is not yet saved
             ' (PK_Vencimento = 0), and it is only stored when there is a main rubric.
