@@ -329,7 +329,7 @@ Public Class ExportacoesTests
         Assert.DoesNotContain(linhas, Function(l) l.Contains("TesteSioe Luis"))
     End Sub
 
-    ''' <summary>MenuFSE03 on an axis: the month's line of the assigned staff member comes from the month's pay, the entity's SS rate and the month's React hours; once saved it goes into the Excel of the chosen months, with the account chosen in the grid as its code (issue 41, item 4) and the member's React hours (issue 52, item 2).</summary>
+    ''' <summary>MenuFSE03 on an axis: the month's line of the assigned staff member comes from the month's pay, the entity's SS rate and the month's React hours; once saved it goes into the Excel of the chosen months, with the account chosen in the grid as its code and the member's React hours.</summary>
     <Fact>
     Public Sub React_FSE03DoMesGravadoEExportado()
         EscolaDeTeste()

@@ -511,7 +511,7 @@ Public Class FaltasTests
     End Function
 
     ''' <summary>
-    ''' Issue 9 from the start: a teacher (or non-teaching staff member) signed in opens the own record (MenuPessoalDND)
+    ''' A teacher (or non-teaching staff member) signed in opens the own record (MenuPessoalDND)
     ''' and communicates an absence (JComunicacaoDocente / NaoDocente); one dated in the past or on a day already
     ''' communicated is refused with the code's message, and the notice's e-mail lands in the pickup folder. The executive
     ''' authorises it (JAutorizacao*), the services register it (JRegisto*), the executive rules on it (JDespacho*), each
@@ -690,7 +690,7 @@ Public Class FaltasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 41: JRegistoNaoDocente registers a notice of 3 hours with its 3 hours (the Horas box, keyed by Integers, was
+    ''' <summary>JRegistoNaoDocente registers a notice of 3 hours with its 3 hours (the Horas box, keyed by Integers, was
     ''' given the notice's Decimal and opened empty), and the record reopened for rectification shows them and is saved again.</summary>
     <Fact>
     Public Sub Registo_ComunicacaoDeHorasERetificacao()

@@ -226,7 +226,7 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 31, item 6: the documents search (FrmDocumentos) runs once the typed text is entered, not at each key.</summary>
+    ''' <summary>The documents search (FrmDocumentos) runs once the typed text is entered, not at each key.</summary>
     <Fact>
     Public Sub FrmDocumentos_PesquisaQuandoOTextoEntra()
         Sessao()
@@ -251,7 +251,7 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 27: a click on Vencimentos » Guias' grid leaves the scrolling tab where it is (the Ano/Mês/FF bar in view), as
+    ''' <summary>A click on Vencimentos » Guias' grid leaves the scrolling tab where it is (the Ano/Mês/FF bar in view), as
     ''' the browser does; the tab's scroll bar still scrolls it.</summary>
     <Fact>
     Public Sub MenuGuias_CliqueNaGrelhaNaoRolaOSeparador()
@@ -281,7 +281,7 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
-    ''' <summary>Issue 27: Vencimentos » ADSE » Gerar: JFicheiroADSE's funding-source options show their whole text (the 123 option its
+    ''' <summary>Vencimentos » ADSE » Gerar: JFicheiroADSE's funding-source options show their whole text (the 123 option its
     ''' number, the all-sources one its 242) in the wider font Mono draws, as the browser shows them.</summary>
     <Fact>
     Public Sub JFicheiroADSE_OpcoesMostramOTextoInteiro()
@@ -304,7 +304,7 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
-    ''' <summary>Issue 27: Vencimentos » Guias » Nova Guia: once the message of a refused Gravar is read, Escape closes JGuias (the
+    ''' <summary>Vencimentos » Guias » Nova Guia: once the message of a refused Gravar is read, Escape closes JGuias (the
     ''' keyboard is back on the dialog, as in the browser).</summary>
     <Fact>
     Public Sub JGuias_EscapeDepoisDeUmaMensagemFechaODialogo()
@@ -333,7 +333,7 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 35: "Autorizar todas as faltas" (640×420), centred on the small JAutorizacaoNaoDocente near the screen's corner,
+    ''' <summary>"Autorizar todas as faltas" (640×420), centred on the small JAutorizacaoNaoDocente near the screen's corner,
     ''' stays whole on the screen with its "Autorizo" choice.</summary>
     <Fact>
     Public Sub JAutorizarFaltasGenerico_CentradoNumDialogoPequenoFicaNoEcra()
@@ -363,7 +363,7 @@ Public Class GizmoxTelasTests
         Assert.Equal(texto(), mostrado)
     End Sub
 
-    ''' <summary>Issue 35, item 4: Pessoal, a person chosen: each report button of the bar (PE001, PE002, ...) shows its whole code in
+    ''' <summary>Pessoal, a person chosen: each report button of the bar (PE001, PE002, ...) shows its whole code in
     ''' Mono's wider font, and the bar's buttons stand side by side in its rows without covering one another.</summary>
     <Fact>
     Public Sub BarraImpressoesIdentificacao_BotoesMostramOCodigoInteiro()
@@ -382,7 +382,7 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 35, item 4: REGISTAR FALTA (JRegistoDocente): "Justificação da falta" shows its whole text, widened about its
+    ''' <summary>REGISTAR FALTA (JRegistoDocente): "Justificação da falta" shows its whole text, widened about its
     ''' centre between its neighbours, which it does not cover.</summary>
     <Fact>
     Public Sub JRegistoDocente_BotaoMostraOTextoInteiro()
@@ -395,7 +395,7 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
-    ''' <summary>Issue 41, item 3: widened check boxes and radio buttons stay inside their parent: EDITAR PERFIL's boxes with the check on
+    ''' <summary>Widened check boxes and radio buttons stay inside their parent: EDITAR PERFIL's boxes with the check on
     ''' the right (a new user, as Diversos » Utilizadores » "+" opens it), the Ligação dialog's "Selecionar todos os registos" and Diversos »
     ''' Escola's "Sexo" options in their rows, none over a shown neighbour (the Tesoureiro's "Masculino" hid "Feminino"); Diversos »
     ''' Auxílios' "Criar ficheiros de dados para os Municípios", between hidden buttons, reads whole.</summary>
@@ -450,7 +450,7 @@ Public Class GizmoxTelasTests
         Assert.Equal(escolhidos, SQL.Q(SQL.BdItem.Pessoal, "SELECT Fk_TabelaUtilizadores FROM Pessoal WHERE Nome LIKE 'TesteLig %' ORDER BY Nome").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray())
     End Sub
 
-    ''' <summary>Issue 35, item 8: AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente, JAutorizacaoNaoDocente) and DESPACHAR FALTA
+    ''' <summary>AUTORIZAR COMUNICAÇÃO (JAutorizacaoDocente, JAutorizacaoNaoDocente) and DESPACHAR FALTA
     ''' (JDespachoDocente): the 24 px options in their 18 px panels show whole within them, not cut to half their height (nor
     ''' Rectificar at the panel's end), and so does the non-teaching dialog's 23 px "Observações:" label.</summary>
     <Fact>
@@ -510,7 +510,7 @@ Public Class GizmoxTelasTests
         End Using
     End Sub
 
-    ''' <summary>Issue 46, item 2: Exportação Dados » React: the tabs, hidden until an axis is picked while the page grew to the window, take the
+    ''' <summary>Exportação Dados » React: the tabs, hidden until an axis is picked while the page grew to the window, take the
     ''' page's width when shown, FSE03's grid lies whole within them (its last columns were past their edge), and its scroll bar taken to
     ''' its end shows its last column.</summary>
     <Fact>
@@ -540,7 +540,7 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 51, item 1: Exportações » React » FSE03: a date typed without dashes in "Data Pagam." is in the grid and saved as
+    ''' <summary>Exportações » React » FSE03: a date typed without dashes in "Data Pagam." is in the grid and saved as
     ''' the screen's handler writes it, dd-MM-yyyy (Mono wrote the typed text back over the value a grid's handler gives the cell it validates).</summary>
     <Fact>
     Public Sub MenuFSE03_DataEscritaSemTracosGravadaComTracos()
@@ -657,7 +657,7 @@ Public Class GizmoxTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 55, item 4: letters typed in a month of Distribuição de Horas, then Enter, show the program's error message (the
+    ''' <summary>Letters typed in a month of Distribuição de Horas, then Enter, show the program's error message (the
     ''' screen's CellValidated throws on them), and the edit ends with the month holding the hours the totals count (Mono's commit made
     ''' the error a DataError that nothing handled: the edit box stayed open without a word, and the typed text stayed in the cell).</summary>
     <Fact>

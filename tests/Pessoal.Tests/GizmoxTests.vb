@@ -155,7 +155,7 @@ Public Class GizmoxTests
     End Sub
 
     ''' <summary>The news, which the code disposes as it shows them, stay until closed, also after an upload (the system's file
-    ''' dialog, a modal loop, which ends Mono's Application.MessageLoop; issue 35).</summary>
+    ''' dialog, a modal loop, which ends Mono's Application.MessageLoop).</summary>
     <Fact>
     Public Sub Noticias_AJanelaQueOCodigoDescartaAoMostrarFicaAteSeFechar()
         Dim pasta = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Noticias")
@@ -182,7 +182,7 @@ Public Class GizmoxTests
         End Try
     End Sub
 
-    ''' <summary>Issue 46: a news file (Inicial shows the news on entering) and a manual (the header's Ajuda) double-clicked in their lists
+    ''' <summary>A news file (Inicial shows the news on entering) and a manual (the header's Ajuda) double-clicked in their lists
     ''' land in the downloads folder as they are, with no error box ("Access denied": there is no program here to open them).</summary>
     <Fact>
     Public Sub NoticiasEAjuda_OFicheiroDuploClicadoVaiParaOsDownloads()
@@ -221,7 +221,7 @@ Public Class GizmoxTests
         End Try
     End Sub
 
-    ''' <summary>Issue 46: an error in a double-click (a news file gone from the folder once the list showed it, the pointer on the list
+    ''' <summary>An error in a double-click (a news file gone from the folder once the list showed it, the pointer on the list
     ''' as the user's is) is shown once and the list lets the mouse go, so the box's OK is the box's, and a later click on the list is a
     ''' click (Mono left the mouse with the list counting a double click: each OK, and each click, raised the error again).</summary>
     <Fact>
@@ -277,11 +277,11 @@ Public Class GizmoxTests
                 semErro()
                 Assert.Contains(nome.Replace(" ", ""), String.Join("", UglyToad.PdfPig.PdfDocument.Open(pdf).GetPages().Select(Function(p) p.Text)).Replace(" ", ""))
             End Sub,
-            Sub() escolhe(New PE33, "rbtTodas"), ' closes itself while the report's progress window handles events (issue 35)
+            Sub() escolhe(New PE33, "rbtTodas"), ' closes itself while the report's progress window handles events
             semErro)
     End Sub
 
-    ''' <summary>Issue 35: the "?" list of the staff report bar prints the report chosen (PE006) through its button, which the list
+    ''' <summary>The "?" list of the staff report bar prints the report chosen (PE006) through its button, which the list
     ''' clicks once it has closed itself, also when the list is sorted; a report's chooser so opened (PE001's) takes the keyboard, and Escape closes it.</summary>
     <Fact>
     Public Sub ListaRelatorios_ImprimeOEscolhido()
@@ -317,7 +317,7 @@ Public Class GizmoxTests
             Sub() Assert.True(Not escolha.Visible AndAlso janela.Enabled))
     End Sub
 
-    ''' <summary>Issue 35: Vencimentos » Abonos » Processamento automático, closed after a run: its closing handler refills the salary
+    ''' <summary>Vencimentos » Abonos » Processamento automático, closed after a run: its closing handler refills the salary
     ''' list in the user's session and the person open stays current.</summary>
     <Fact>
     Public Sub JVencimentoAutomatico_FechadoDepoisDeCorrerRepoeALista()
@@ -351,7 +351,7 @@ Public Class GizmoxTests
             End Sub)
     End Sub
 
-    ''' <summary>Issue 35: the header's Dashboard shows the dashboard that Inicial shows twice; Minimizar (or Escape) closes it, the main
+    ''' <summary>The header's Dashboard shows the dashboard that Inicial shows twice; Minimizar (or Escape) closes it, the main
     ''' window takes input again, and the Dashboard opens again on the same form.</summary>
     <Fact>
     Public Sub Dashboard_MinimizarDevolveAJanela()
@@ -382,7 +382,7 @@ Public Class GizmoxTests
             fechado, abre, aberto)
     End Sub
 
-    ''' <summary>Issue 41: IGEFE portal, a service period double-clicked opens read-only in JTempoServicoIgefe, which disables itself and
+    ''' <summary>IGEFE portal, a service period double-clicked opens read-only in JTempoServicoIgefe, which disables itself and
     ''' so leaves the keyboard on the disabled main window: Escape there closes it, and the main window takes input again.</summary>
     <Fact>
     Public Sub PortalIGEFE_TempoServicoSoDeLeituraFechaComEscape()
@@ -455,7 +455,7 @@ Public Class GizmoxTests
             Sub() Assert.True(janela.Enabled))
     End Sub
 
-    ''' <summary>Issue 46, item 3: Diversos » Escola, a click on a combo of the school's record with nothing to choose ("Tipo Contrato") leaves
+    ''' <summary>Diversos » Escola, a click on a combo of the school's record with nothing to choose ("Tipo Contrato") leaves
     ''' the program taking clicks (the next puts the focus in another box), and the management body's "Tipo" offers the shipped kinds: the
     ''' one picked is saved.</summary>
     <Fact>
@@ -487,7 +487,7 @@ Public Class GizmoxTests
         End Try
     End Sub
 
-    ''' <summary>Issue 51, item 2: the staff record's Documentos tab follows the record chosen in the staff list. A NIF handed on selects
+    ''' <summary>The staff record's Documentos tab follows the record chosen in the staff list. A NIF handed on selects
     ''' "Documentos Pessoais" in the unbound list of categories (a value the stand-in passed to Mono, which ignores it on unbound lists)
     ''' and lists that person's documents; already selected, switching back lists the other person's again (it kept the first NIF's).</summary>
     <Fact>

@@ -263,7 +263,7 @@ Public Class InicioTests
             Assert.False(j.Enabled)
             Assert.Equal("Escola de Origem", Campo(Of Gizmox.WebGUI.Forms.TextBox)(j, "TxtEscola").Text)
 
-            ' The evaluation opens with its year and grade, whose lists are keyed by text (issue 41).
+            ' The evaluation opens with its year and grade, whose lists are keyed by text.
             Dim avaliacoes = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(menu, "DGAvaliacao")
             avaliacoes.CurrentCell = avaliacoes.Rows(0).Cells(1)
             GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(avaliacoes, {New System.Windows.Forms.DataGridViewCellEventArgs(1, 0)})

@@ -108,7 +108,7 @@ Public Class PessoalTelasTests
     ''' <summary>
     ''' An accumulated service record between dates, made in a teacher's Registo Biográfico with "Registo entre datas"
     ''' (EscolherEntreDatas, JTempoAcumulado): the days start as the whole period; changed and saved, the record holds it as an
-    ''' accumulated one (year -1, "Acumulado") with the record's bond and its name, which the list shows (issue 47: both were blank).
+    ''' accumulated one (year -1, "Acumulado") with the record's bond and its name, which the list shows.
     ''' </summary>
     <Fact>
     Public Sub JTempoAcumulado_GravaRegistoEntreDatas()
@@ -979,7 +979,7 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 58: a switch from a teacher's record to a non-teaching one, which shows the Horário page, leaves the page
+    ''' <summary>A switch from a teacher's record to a non-teaching one, which shows the Horário page, leaves the page
     ''' the user was on marked and alone on show, and each tab chosen next shows its own page.</summary>
     <Fact>
     Public Sub TabsPessoal_TrocaDeFichaMantemOSeparadorMostrado()
@@ -1007,9 +1007,9 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 27: after Gravar the staff list, filled again, has as its current row the person whose record is shown: a new
-    ''' record saved while another person's row was current (the list kept that row's place). Issue 42: that new non-teaching record,
-    ''' made after a teacher's, is saved without the teacher's group (the hidden group box kept it). Issue 47: so is that record
+    ''' <summary>After Gravar the staff list, filled again, has as its current row the person whose record is shown: a new
+    ''' record saved while another person's row was current (the list kept that row's place). That new non-teaching record,
+    ''' made after a teacher's, is saved without the teacher's group (the hidden group box kept it). So is that record
     ''' opened again right after the teacher's (one clear of the bound group box chose its first group).</summary>
     <Fact>
     Public Sub MenuPessoal_GravarPoeNaListaAPessoaDaFicha()
@@ -1040,7 +1040,7 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 47 item 1: a record linked to its user (Fk_TabelaUtilizadores, which sign-in opens) keeps the link when Gravar saves it (it became 0).</summary>
+    ''' <summary>A record linked to its user (Fk_TabelaUtilizadores, which sign-in opens) keeps the link when Gravar saves it (it became 0).</summary>
     <Fact>
     Public Sub MenuPessoal_GravarMantemOUtilizadorLigado()
         Dim id = NovaFicha("Teste Ligado " & Guid.NewGuid().ToString("N").Substring(0, 8), "N", NIFValido())
@@ -1057,7 +1057,7 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 47: a QZP teacher's Provimento row shows the zones beside the new zone ("Novo QZP", which the 157 px zone box,
+    ''' <summary>A QZP teacher's Provimento row shows the zones beside the new zone ("Novo QZP", which the 157 px zone box,
     ''' left empty, covered), and the record is saved with both and, opened again with them, saved a second time; switched to
     ''' Professor do Quadro, it is saved without the hidden Novo QZP.</summary>
     <Fact>
@@ -1092,7 +1092,7 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
-    ''' <summary>Issue 47: the first record opened after sign-in, with no situation, shows no "Escola onde Exerce" (the Situação
+    ''' <summary>The first record opened after sign-in, with no situation, shows no "Escola onde Exerce" (the Situação
     ''' handler hides it for every situation but 3) and is saved without asking for that school.</summary>
     <Fact>
     Public Sub MenuPessoal_PrimeiraFichaSemSituacaoGravaSemEscola()

@@ -140,7 +140,7 @@ Public Class WebTests
         End Try
     End Sub
 
-    ''' <summary>Form1's page WebComponent/Filtros.aspx: the staff identification grid, text cells unwrapped, dates short and day first, in the program's culture (issue 46).</summary>
+    ''' <summary>Form1's page WebComponent/Filtros.aspx: the staff identification grid, text cells unwrapped, dates short and day first, in the program's culture.</summary>
     <Fact>
     Public Sub Filtros_MostraGrelhaDoPessoal()
         SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Pessoal WHERE Nome = 'Teste Web Filtros'")
