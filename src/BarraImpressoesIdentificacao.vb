@@ -52,7 +52,7 @@ Public Class BarraImpressoesIdentificacao
             PE0171.Visible = True
             If UserHelper.TipoIDUtilizadorProgramaPKUtilizador <> 0 Then
                 'apenas se é que existe um utilizador associado, poque se não a sub-rotina chamada abaixo rebenta :P
-                Dim dtoPermissoesExtraUtilizador As DTOPermissoesExtraUtilizador = New PessoalServiceNew().GetPermissosExtraUtilizador(UserHelper.TipoIDUtilizadorProgramaPKPessoal, UserHelper.TipoIDUtilizadorProgramaPKUtilizador)
+                Dim dtoPermissoesExtraUtilizador As DTOPermissoesExtraUtilizador = New PessoalServiceNew().GetPermissoesExtraUtilizador(UserHelper.TipoIDUtilizadorProgramaPKPessoal, UserHelper.TipoIDUtilizadorProgramaPKUtilizador)
                 ' When a user is linked, PE0161 follows the _AcessoAvaliacaoDesempenho extra
                 ' permission instead of being shown to everyone.
                 PE0161.Visible = dtoPermissoesExtraUtilizador._AcessoAvaliacaoDesempenho

@@ -405,7 +405,7 @@ Public Class JEditarPerfil
                 Me.chkIgnoraGestProc.Visible = True
 
                 Dim ps As PessoalServiceNew = New PessoalServiceNew
-                _DtoDadosExtra = ps.GetPermissosExtraUtilizador(_FKPEssoal, PK_Utilizador)
+                _DtoDadosExtra = ps.GetPermissoesExtraUtilizador(_FKPEssoal, PK_Utilizador)
                 chkIgnoraGestProc.Checked = _DtoDadosExtra._IgnoraGestaoProcessos
 
                 Me.chkAvaliacaoDesempenho.Visible = True
@@ -426,7 +426,7 @@ Public Class JEditarPerfil
                 Me.chkBotaoFListaPessoal.Visible = True
 
                 Dim s As PessoalServiceNew = New PessoalServiceNew
-                _DtoDadosExtra = s.GetPermissosExtraUtilizador(_FKPEssoal, PK_Utilizador)
+                _DtoDadosExtra = s.GetPermissoesExtraUtilizador(_FKPEssoal, PK_Utilizador)
                 chkApagaFaltaVencimento.Checked = _DtoDadosExtra._PodeApagarVencimentos
                 chkAtualizacaoDados.Checked = _DtoDadosExtra._PodeValidarPedidoAtualizDados
                 chkJustifFaltas.Checked = _DtoDadosExtra._PodeValidarJustifFaltas

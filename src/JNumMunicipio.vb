@@ -74,7 +74,7 @@ Public Class JNumMunicipio
         Cursor = Cursors.WaitCursor
 
         Dim m As New PessoalMunicipiosService
-        m.UpdateFuncionaroNumeroMunicipio(_FKPessoal, txtNumero.Text, UserHelper.LogUtilizadorIP)
+        m.UpdateFuncionarioNumeroMunicipio(_FKPessoal, txtNumero.Text, UserHelper.LogUtilizadorIP)
 
         Cursor = Cursors.Default
 

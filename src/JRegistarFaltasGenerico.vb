@@ -77,7 +77,7 @@ Public Class JRegistarFaltasGenerico
                 Continue For
             End If
             sF.GravaFaltasNormal(0, _PKPessoal, c.Dia_Falta, If(_Docente, c.Tempos_Falta, 0), idFalta, c.SegFalta_Dia, 0, "", "", c.Meio_Dia, c.Horas_Falta, "", c.Motivo_Falta,
-                                 id, sF.DaGrupoRegsitoFaltasPelaComunicacao(id), False, "", "", UserHelper.LogUtilizadorIP, False)
+                                 id, sF.DaGrupoRegistoFaltasPelaComunicacao(id), False, "", "", UserHelper.LogUtilizadorIP, False)
         Next
         Close()
         RaiseEvent GravouRegistoFaltas()

@@ -434,7 +434,7 @@ Public Class JRegistoDocente
                 ' Absences from a communication reuse its group so the records stay linked.
                 ' Otherwise a new group number one above the last is used.
                 If idComunicacaoFalta <> 0 Then
-                    NovoGrupoRegfaltas = ServicoFaltas.DaGrupoRegsitoFaltasPelaComunicacao(idComunicacaoFalta)
+                    NovoGrupoRegfaltas = ServicoFaltas.DaGrupoRegistoFaltasPelaComunicacao(idComunicacaoFalta)
                 Else
                     NovoGrupoRegfaltas = ServicoFaltas.DaUltimoGrupoRegistoFalta + 1
                 End If

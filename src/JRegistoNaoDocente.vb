@@ -481,7 +481,7 @@ Public Class JRegistoNaoDocente
             ' A record from a communication joins that communication's group; otherwise it opens a
             ' new group after the last one.
             If idComunicacaoFalta <> 0 Then
-                DiaGrupo = ServicoFaltas.DaGrupoRegsitoFaltasPelaComunicacao(idComunicacaoFalta)
+                DiaGrupo = ServicoFaltas.DaGrupoRegistoFaltasPelaComunicacao(idComunicacaoFalta)
             Else
                 DiaGrupo = ServicoFaltas.DaUltimoGrupoRegistoFalta + 1
             End If

@@ -149,7 +149,7 @@ Public Class MenuFuncionariosEVVOTOR
 
         Dim sPessoal As New PessoalMunicipiosService()
         ' This runs after the build whether or not Item1 reports errors.
-        sPessoal.UpdateFuncionaroExportarMunicipio(_DictExp, True, "")
+        sPessoal.UpdateFuncionarioExportarMunicipio(_DictExp, True, "")
 
     End Sub
 

@@ -127,7 +127,7 @@ Partial Public Class MenuFuncionariosMunicipios
             End Using
 
             'DESCENDENTES
-            DT = sMun.GetListaDescendesntes(_LPK)
+            DT = sMun.GetListaDescendentes(_LPK)
             FileName = _PathRoot & "/" & _NomeEscola & "/Pessoal_Descendentes.xls"
             Using MS As New MemoryStream
                 DT.ToExcelStream(MS)
@@ -150,7 +150,7 @@ Partial Public Class MenuFuncionariosMunicipios
 
             ' Export flags are updated only after all three files are written. If any step throws,
             ' the Catch skips this call.
-            sMun.UpdateFuncionaroExportarMunicipio(_DictExp, False, _LogUtilizadorIP)
+            sMun.UpdateFuncionarioExportarMunicipio(_DictExp, False, _LogUtilizadorIP)
 
         Catch ex As Exception
 
@@ -486,7 +486,7 @@ Partial Public Class MenuFuncionariosMunicipios
             Dim Listas As Tuple(Of DataTable, DataTable) = sMun.GetListaPessoalExportacao_Medidata(_AnoExportacao, _LPK)
             CriaFicheiroExcelMedidata(Listas.Item1, Listas.Item2)
 
-            sMun.UpdateFuncionaroExportarMunicipio(_DictExp, False, _LogUtilizadorIP)
+            sMun.UpdateFuncionarioExportarMunicipio(_DictExp, False, _LogUtilizadorIP)
 
         Catch ex As Exception
 

@@ -176,7 +176,7 @@ Partial Public Class MenuFuncionariosMunicipios
         _Result = New PessoalMunicipioEVVOTORService().BuildFicheirosExportacao(_Ano, _DictExp, _LogUtilizadorIP, reporter)
         ' Staff are flagged whenever BuildFicheirosExportacao returns, including when
         ' _Result.Item1 holds error text. They are not flagged if it throws.
-        sMun.UpdateFuncionaroExportarMunicipio(_DictExp, False, _LogUtilizadorIP)
+        sMun.UpdateFuncionarioExportarMunicipio(_DictExp, False, _LogUtilizadorIP)
     End Sub
     ''' <summary>
     ''' Checks run in this order: task exception, no result, service errors in Item1. Only after all
@@ -348,7 +348,7 @@ Partial Public Class MenuFuncionariosMunicipios
             Exit Sub
         End If
 
-        sMun.UpdateFuncionaroAbonadoEscola(ll, Abonado, UserHelper.LogUtilizadorIP)
+        sMun.UpdateFuncionarioAbonadoEscola(ll, Abonado, UserHelper.LogUtilizadorIP)
 
         Me.Cursor = Cursors.Default
 
@@ -443,7 +443,7 @@ Partial Public Class MenuFuncionariosMunicipios
     End Sub
     Private Sub AtualizaNumeroMunicipioMedidata()
         Me.Cursor = Cursors.WaitCursor
-        Dim lerros As List(Of String) = sMun.UpdateFuncionaroNumeroMunicipio(_LFinalParaAtualizarNumMunicip, UserHelper.LogUtilizadorIP)
+        Dim lerros As List(Of String) = sMun.UpdateFuncionarioNumeroMunicipio(_LFinalParaAtualizarNumMunicip, UserHelper.LogUtilizadorIP)
         ' The returned messages are always shown, even when the list is empty.
         Utils.OpenPopupErrosProgressBar(String.Join(vbNewLine, lerros), "RESULTADO DA OPERAÇÃO")
         ' The grid is reloaded so the imported numbers appear.

@@ -144,7 +144,7 @@ Public Class MenuMunicipioSIGA_V2
             End Using
 
             'Pessoal descendentes
-            DataTableDados = sMun.GetListaDescendesntes(_LPK)
+            DataTableDados = sMun.GetListaDescendentes(_LPK)
             NomeFicheiro = _PathRoot & "\" & _NomeEscola & "\" & "Pessoal_Descendentes.xls"
 
             'Cria Ficheiro Excel
@@ -170,7 +170,7 @@ Public Class MenuMunicipioSIGA_V2
             End Using
 
             'Actualiza Utilizadores que Exportam via Web
-            sMun.UpdateFuncionaroExportarMunicipio(_DictExp, True, _LogUtilizadorIP)
+            sMun.UpdateFuncionarioExportarMunicipio(_DictExp, True, _LogUtilizadorIP)
 
         Catch ex As Exception
             _ErroBarraProgresso = ex.ToString()

@@ -113,7 +113,7 @@ Partial Public Class TabCurriculo
 
         Dim servicoPessoalNew As New PessoalServiceNew()
         Dim permissaoExtra As DTOPermissoesExtraUtilizador =
-                servicoPessoalNew.GetPermissosExtraUtilizador(UserHelper.TipoIDUtilizadorProgramaPKPessoal, UserHelper.TipoIDUtilizadorProgramaPKUtilizador)
+                servicoPessoalNew.GetPermissoesExtraUtilizador(UserHelper.TipoIDUtilizadorProgramaPKPessoal, UserHelper.TipoIDUtilizadorProgramaPKUtilizador)
         ' In every other case, panel visibility follows only the extra-permission flag for the
         ' logged-in user.
         GBAvaliacao.Visible = permissaoExtra._AcessoAvaliacaoDesempenho

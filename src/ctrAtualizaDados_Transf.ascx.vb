@@ -275,7 +275,7 @@ Partial Public Class ctrAtualizaDados_Transf
             Me.DGAvaliacao.Visible = False
             Me.DGAulas.Visible = False
         Else
-            Dim PermissoesExtra As DTOPermissoesExtraUtilizador = New InovarServices.Pessoal.PessoalServiceNew().GetPermissosExtraUtilizador(UserHelper.TipoIDUtilizadorProgramaPKPessoal, UserHelper.TipoIDUtilizadorProgramaPKUtilizador)
+            Dim PermissoesExtra As DTOPermissoesExtraUtilizador = New InovarServices.Pessoal.PessoalServiceNew().GetPermissoesExtraUtilizador(UserHelper.TipoIDUtilizadorProgramaPKPessoal, UserHelper.TipoIDUtilizadorProgramaPKUtilizador)
             Me.DGAvaliacao.Visible = PermissoesExtra._AcessoAvaliacaoDesempenho
             Me.DGAulas.Visible = PermissoesExtra._AcessoAvaliacaoDesempenho
         End If

@@ -108,7 +108,7 @@ Namespace Vars
 
             CarregaLogotiposRelatorios(1)
 
-            CarregaVariveisVencimentos(1)
+            CarregaVariaveisVencimentos(1)
 
             CarregaDadosExtra()
 
@@ -277,7 +277,7 @@ Namespace Vars
 
         End Sub
 
-        Public Shared Sub CarregaVariveisVencimentos(IDEscola As Integer)
+        Public Shared Sub CarregaVariaveisVencimentos(IDEscola As Integer)
 
             Dim VencimentosServices As New UtilVencimentosService
 

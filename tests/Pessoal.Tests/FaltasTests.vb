@@ -76,7 +76,7 @@ Public Class FaltasTests
         Dim pk = NovaPessoa(91003, True)
         Dim id = sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {#2026-10-12#}, 3, Nothing, False, "Doença", 0, False, "A", "prof").Single
         Dim f1 = sF.DaIDFaltaPelaLetra("F1")
-        Dim grupo = sF.DaGrupoRegsitoFaltasPelaComunicacao(id)
+        Dim grupo = sF.DaGrupoRegistoFaltasPelaComunicacao(id)
         Assert.Equal(0, sF.VerificaPodeGravarFaltaNoDia(pk, #2026-10-12#, True, 3, False, 0, False))
         Dim ff = sF.GravaFaltasNormal(0, pk, "12-10-2026", 3, f1, False, 1, "123456", "12345", False, 0, "", "Doença", id, grupo, False, "001122", "Centro", "servicos", False)
 
@@ -89,7 +89,7 @@ Public Class FaltasTests
         Assert.Equal(1, sF.VerificaPodeGravarFaltaNoDia(pk, #2026-10-12#, True, 4, False, 0, False))
         Assert.Equal(4, sF.VerificaPodeGravarFaltaNoDia(pk, #2026-10-12#, True, 5, False, 0, False))
         Assert.Equal(4, sF.VerificaPodeGravarFaltaNoDia(pk, #2026-10-12#, True, 0, False, 0, False))
-        Assert.Equal(grupo, sF.DaGrupoRegsitoFaltasPelaComunicacao(id))
+        Assert.Equal(grupo, sF.DaGrupoRegistoFaltasPelaComunicacao(id))
     End Sub
 
     ''' <summary>JRegistoNaoDocente over several days: a working-day type skips the weekend and holidays; days already taken are reported.</summary>

@@ -122,13 +122,13 @@ Public Class ServicesTests
         Sessao()
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (9001, 2026, 9, 0), (9001, 2026, 10, 1)")
         Try
-            Variaveis.CarregaVariveisVencimentos(9001)
+            Variaveis.CarregaVariaveisVencimentos(9001)
             Assert.Equal(2026, UserHelper.VencimentosAnoActivo)
             Assert.Equal(10, UserHelper.VencimentosMesActivo)
         Finally
             SQL.X(SQL.BdItem.Pessoal, "DELETE FROM VencimentosMeses WHERE Fk_Escola = 9001")
         End Try
-        Variaveis.CarregaVariveisVencimentos(9001)
+        Variaveis.CarregaVariaveisVencimentos(9001)
         Assert.Equal(0, UserHelper.VencimentosMesActivo)
     End Sub
 

@@ -355,7 +355,7 @@ Namespace Global.InovarServices.Pessoal
         ''' The group for records made from a notice: the group other days of the same notice were
         ''' registered in, or a new one.
         ''' </summary>
-        Public Function DaGrupoRegsitoFaltasPelaComunicacao(idComunicacaoFalta As Integer) As Integer
+        Public Function DaGrupoRegistoFaltasPelaComunicacao(idComunicacaoFalta As Integer) As Integer
             Dim g = Um("SELECT MAX(f.Grupo) FROM FaltasFuncionario f JOIN ComunicacaoFalta c ON c.PK_ComunicacaoFalta = f.Fk_ComunicacaoFalta " &
                        "JOIN ComunicacaoFalta o ON o.PK_ComunicacaoFalta = @c WHERE c.Grupo = o.Grupo AND c.Fk_Funcionario = o.Fk_Funcionario", P("@c", idComunicacaoFalta))
             If g IsNot Nothing Then Return CInt(g)
@@ -399,7 +399,7 @@ Namespace Global.InovarServices.Pessoal
                                               NumConvencao As String, CedulaMedico As String, Registos As List(Of DTOFaltasFuncionario), DescontouVencimento As Boolean,
                                               DataDeferido As String, Motivo As String, idComunicacaoFalta As Integer, MeioDia As Boolean, LogUtilizadorIP As String,
                                               ComponenteLetiva As Boolean, CentroSaudeCodigo As String, CentroSaudeDescricao As String) As Integer
-            Dim grupo = If(idComunicacaoFalta <> 0, DaGrupoRegsitoFaltasPelaComunicacao(idComunicacaoFalta), DaUltimoGrupoRegistoFalta() + 1)
+            Dim grupo = If(idComunicacaoFalta <> 0, DaGrupoRegistoFaltasPelaComunicacao(idComunicacaoFalta), DaUltimoGrupoRegistoFalta() + 1)
             Dim uteis = FaltaDeDiasUteis(IDFalta)
             Dim primeiro = 0
             Dim d = DataInicio.Date
@@ -618,7 +618,7 @@ Namespace Global.InovarServices.Pessoal
                 X("UPDATE ComunicacaoFalta SET Fk_ClassificacaoFalta = @c, Fk_Falta = @f, Log = @log WHERE PK_ComunicacaoFalta = @pk",
                   P("@c", idClassificacao), P("@f", If(IDFalta = 0, Nothing, CObj(IDFalta))), P("@log", Left(LogUtilizadorIP, 255)), P("@pk", idComunicacaoFalta))
             End If
-            Dim grupo = If(idComunicacaoFalta <> 0, DaGrupoRegsitoFaltasPelaComunicacao(idComunicacaoFalta), DaUltimoGrupoRegistoFalta() + 1)
+            Dim grupo = If(idComunicacaoFalta <> 0, DaGrupoRegistoFaltasPelaComunicacao(idComunicacaoFalta), DaUltimoGrupoRegistoFalta() + 1)
             Dim id = GravaFaltasNormal(idFaltaFuncionario, FKPessoal, DataFalta.ToString("dd-MM-yyyy"), Tempos, IDFalta, False, IDConvencao, NumConvencao, CedulaMedico, False, 0, "",
                                        Motivo, idComunicacaoFalta, grupo, False, CentroSaudeCodigo, CentroSaudeDescricao, LogUtilizadorIP, False)
             X("UPDATE FaltasFuncionario SET Fk_ClassificacaoFalta = @c WHERE PK_FaltaFuncionario = @id", P("@c", idClassificacao), P("@id", id))

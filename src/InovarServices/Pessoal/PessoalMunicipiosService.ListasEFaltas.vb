@@ -38,7 +38,7 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>Pessoal_Descendentes.xls: the children of the chosen staff.</summary>
-        Public Function GetListaDescendesntes(LPK As List(Of Integer)) As DataTable
+        Public Function GetListaDescendentes(LPK As List(Of Integer)) As DataTable
             Return SQL.Q(SQL.BdItem.Pessoal,
                 "SELECT p.Numproc AS Processo, p.Nome AS Funcionario, d.Nome_Descendente, d.Sexo_Descendente, d.Data_Nascimento, d.Abono_Familia, d.Filho_Deficiente " &
                 "FROM PessoalDescendentes d JOIN Pessoal p ON p.PK_Pessoal = d.IDFuncionario WHERE p.PK_Pessoal IN (" & Lista(LPK) & ") ORDER BY p.Nome, d.Data_Nascimento")
@@ -55,7 +55,7 @@ Namespace Global.InovarServices.Pessoal
         ''' Keeps each listed person's "export" tick (value other than 0 = ticked). With SoMarcados only
         ''' the ticked ones are marked and the others are left as they were.
         ''' </summary>
-        Public Sub UpdateFuncionaroExportarMunicipio(Dict As Dictionary(Of Integer, Integer), SoMarcados As Boolean, Optional LogUtilizador As String = "")
+        Public Sub UpdateFuncionarioExportarMunicipio(Dict As Dictionary(Of Integer, Integer), SoMarcados As Boolean, Optional LogUtilizador As String = "")
             For Each kv In Dict
                 If SoMarcados AndAlso kv.Value = 0 Then Continue For
                 SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET ExportarParaMunicipio = @e WHERE PK_Pessoal = @pk",
@@ -63,16 +63,16 @@ Namespace Global.InovarServices.Pessoal
             Next
         End Sub
 
-        Public Sub UpdateFuncionaroAbonadoEscola(LPK As List(Of Integer), Abonado As Boolean, LogUtilizador As String)
+        Public Sub UpdateFuncionarioAbonadoEscola(LPK As List(Of Integer), Abonado As Boolean, LogUtilizador As String)
             SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET AbonadoPorEstaEscola = @a WHERE PK_Pessoal IN (" & Lista(LPK) & ")", SQL.Parameter("a", Abonado))
         End Sub
 
-        Public Sub UpdateFuncionaroNumeroMunicipio(FKPessoal As Integer, Numero As String, LogUtilizador As String)
+        Public Sub UpdateFuncionarioNumeroMunicipio(FKPessoal As Integer, Numero As String, LogUtilizador As String)
             SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET NumeroFuncionarioMunicipio = @n WHERE PK_Pessoal = @pk", SQL.Parameter("n", Numero), SQL.Parameter("pk", FKPessoal))
         End Sub
 
         ''' <summary>The Medidata import: each (SS number, mechanographic number, municipality number) sets the number of the staff member found by SS or mechanographic number; returns one line per entry.</summary>
-        Public Function UpdateFuncionaroNumeroMunicipio(Lista As List(Of Tuple(Of String, String, String)), LogUtilizador As String) As List(Of String)
+        Public Function UpdateFuncionarioNumeroMunicipio(Lista As List(Of Tuple(Of String, String, String)), LogUtilizador As String) As List(Of String)
             Dim res As New List(Of String)
             For Each t In Lista
                 Dim n = SQL.X(SQL.BdItem.Pessoal,

@@ -8,7 +8,7 @@ Namespace Global.InovarServices.Pessoal
             "PodeValidarPedidoTransfProc", "PodeValidarPedidoFaltas", "IgnoraGestaoProcessos", "AcessoAvaliacaoDesempenho", "PodeVerBotaoFNaListaPessoal"}
 
         ''' <summary>The extra rights of the user (and of their staff record, 0 when none); all off when none are saved.</summary>
-        Public Function GetPermissosExtraUtilizador(fkPessoal As Integer, pkUtilizador As Integer) As DALDTOsPESSOAL.DTOPermissoesExtraUtilizador
+        Public Function GetPermissoesExtraUtilizador(fkPessoal As Integer, pkUtilizador As Integer) As DALDTOsPESSOAL.DTOPermissoesExtraUtilizador
             Dim dto As New DALDTOsPESSOAL.DTOPermissoesExtraUtilizador
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT " & String.Join(", ", ColunasPermissoes) & " FROM PermissoesExtraUtilizador WHERE Fk_Utilizador = @u ORDER BY PK_PermissoesExtraUtilizador DESC LIMIT 1",
                            SQL.Parameter("u", pkUtilizador))
