@@ -118,7 +118,7 @@ Public Class ServicesTests
     End Sub
 
     <Fact>
-    Public Sub CarregaVariveisVencimentos_MesActivoDaEscola()
+    Public Sub CarregaVariaveisVencimentos_MesActivoDaEscola()
         Sessao()
         SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (9001, 2026, 9, 0), (9001, 2026, 10, 1)")
         Try
