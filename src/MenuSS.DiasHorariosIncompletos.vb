@@ -106,25 +106,25 @@ Partial Public Class MenuSS
         End If
 
         ' Any combo without a selection passes 0 to PreencheGridFicheiro.
-        Dim AnoCivil As Integer = 0
-        Dim IDFuncionario As Integer = 0, NomeFuncionario As String
+        Dim FF As Integer = 0
+        Dim IDFuncionario As Integer = 0, Natureza As String
 
-        Dim FF As Double = 0
-        NomeFuncionario = ""
+        Dim TaxaSS As Double = 0
+        Natureza = ""
 
         If cmbTaxa.SelectedItem IsNot Nothing Then
-            FF = CDbl(cmbTaxa.SelectedValue)
+            TaxaSS = CDbl(cmbTaxa.SelectedValue)
         End If
 
         If cmbFF.SelectedItem IsNot Nothing Then
-            AnoCivil = CInt(cmbFF.SelectedValue)
+            FF = CInt(cmbFF.SelectedValue)
         End If
 
         If cmbNome.SelectedItem IsNot Nothing Then
             IDFuncionario = CInt(cmbNome.SelectedValue)
         End If
 
-        PreencheGridFicheiro(FF, IDFuncionario, CStr(cmbMesRef.SelectedValue), NomeFuncionario, AnoCivil)
+        PreencheGridFicheiro(TaxaSS, IDFuncionario, CStr(cmbMesRef.SelectedValue), Natureza, FF)
 
     End Sub
 
