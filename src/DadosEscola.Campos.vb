@@ -24,7 +24,7 @@ Partial Public Class DadosEscola
 
             Dim dadosEscola As New List(Of String)
 
-            ' Only one region flag is set at a time (see SomeChanges), so at most one lookup runs.
+            ' Only one region flag is set at a time (see DefineRegiaoEscola), so at most one lookup runs.
             Select Case True
                 Case UserHelper.EscolaEscolaContinente
                     dadosEscola = sEscola.DaDadosEscolaPeloCodigo(txt1ParteCodigoMISI.Text)
@@ -66,20 +66,20 @@ Partial Public Class DadosEscola
         ' Value 6 selects the Azores and 7 Madeira; any other value is treated as the mainland.
         Select Case CInt(cmbDireccaoRegionalEducacao.SelectedValue)
             Case 6
-                Call SomeChanges(continente:=False, acores:=True, madeira:=False, readOnlyValue:=True)
+                Call DefineRegiaoEscola(continente:=False, acores:=True, madeira:=False, readOnlyValue:=True)
 
             Case 7
                 ' Only Madeira lets the user type the second code part; the other regions fill it
                 ' from the lookup.
-                Call SomeChanges(False, False, True, text:="Código da Escola :", readOnlyValue:=False)
+                Call DefineRegiaoEscola(False, False, True, text:="Código da Escola :", readOnlyValue:=False)
 
             Case Else
-                Call SomeChanges(True, False, False, text:="Código do Agrupamento/Escola (MISI) :", readOnlyValue:=True)
+                Call DefineRegiaoEscola(True, False, False, text:="Código do Agrupamento/Escola (MISI) :", readOnlyValue:=True)
 
         End Select
     End Sub
 
-    Private Sub SomeChanges(continente As Boolean, acores As Boolean, madeira As Boolean, readOnlyValue As Boolean, Optional text As String = "Código da Escola :")
+    Private Sub DefineRegiaoEscola(continente As Boolean, acores As Boolean, madeira As Boolean, readOnlyValue As Boolean, Optional text As String = "Código da Escola :")
         UserHelper.EscolaEscolaContinente = continente
         UserHelper.EscolaEscolaAcores = acores
         UserHelper.EscolaEscolaMadeira = madeira
