@@ -194,7 +194,7 @@ Public Class JProgCarreiraND
             If UserHelper.AnoCivilAtivoNaSessao >= 2022 Then
                 If _Docente Then
                     Dim s As InovarServices.Pessoal.TempoServicoService = New InovarServices.Pessoal.TempoServicoService
-                    If s.ChekPessoalMeiaJornada(_dto._FKPessoal, _AnoRB) Then 'Docente com meia jornada
+                    If s.CheckPessoalMeiaJornada(_dto._FKPessoal, _AnoRB) Then 'Docente com meia jornada
                         novovenc = New InovarServices.Pessoal.UtilVencimentosService().GetVencimentoBaseFuncionarioTabelaEscaloes(_dto._FKPessoal, Indice)
                     Else
                         '--- Funcionario docente tempo integral

@@ -85,7 +85,7 @@ Public Class JSubsidioRefeicao
                 SubRefeicaoDoAno = InovarServices.GLOBAL_.UtilService.Arredonda(ValorDiaMultiMoeda / 30, 2)
             End If
         Else
-            SubRefeicaoDoAno = ServicoUtilVenc.DaValorSubsidoRefeicao(UserHelper.IDDaEscola, _AnoVencimento, _MesVencimento, ValorDiaMultiMoeda, UserHelper.EscolaMultiMoeda)
+            SubRefeicaoDoAno = ServicoUtilVenc.DaValorSubsidioRefeicao(UserHelper.IDDaEscola, _AnoVencimento, _MesVencimento, ValorDiaMultiMoeda, UserHelper.EscolaMultiMoeda)
             SubRefeicaoDoAnoParaFaltas = SubRefeicaoDoAno
             ' Only for January and August 2017 is the absence rate fixed and different from the
             ' yearly rate; other months use the yearly rate.
@@ -109,7 +109,7 @@ Public Class JSubsidioRefeicao
 
         ' Earlier-year back pay always uses December of the previous year, whatever month is being
         ' paid.
-        SubRefeicaoAnoAnterior = ServicoUtilVenc.DaValorSubsidoRefeicao(UserHelper.IDDaEscola, _AnoVencimento - 1, 12, ValorDiaMultiMoeda, UserHelper.EscolaMultiMoeda)
+        SubRefeicaoAnoAnterior = ServicoUtilVenc.DaValorSubsidioRefeicao(UserHelper.IDDaEscola, _AnoVencimento - 1, 12, ValorDiaMultiMoeda, UserHelper.EscolaMultiMoeda)
 
         'Preencher os dados na janela
         If Not DTO_VencSubRef Is Nothing Then

@@ -447,7 +447,7 @@ Partial Public Class MenuRequisicaoFundos
         ' An unsaved requisition keeps the current icon.
         If Requisicao.PK_RequisicaoFundos <= 0 Then Return
 
-        If ServicoReqFundos.ChekRequisicaoFundosTemAnexo(Requisicao.PK_RequisicaoFundos) Then
+        If ServicoReqFundos.CheckRequisicaoFundosTemAnexo(Requisicao.PK_RequisicaoFundos) Then
             btFicheiro.BackgroundImage = MyResources.GetIcon(MyResourcesIcons.DocCheck1)
             ToolTip1.SetToolTip(btFicheiro, "Consultar/editar anexo da requisição de fundos")
         Else

@@ -316,7 +316,7 @@ Public Class PE36
 
                 If DTOGuia.Tipo_Desconto = 9 Then
                     Dim PService = New PenhorasService
-                    DTOPenhora = PService.GetDadosPEnhoraParaImprGuia(UserHelper.IDDaEscola,
+                    DTOPenhora = PService.GetDadosPenhoraParaImprGuia(UserHelper.IDDaEscola,
                                                                        AnoImp,
                                                                        MesImp,
                                                                        DTOGuia.Descricao_Guia,

@@ -239,7 +239,7 @@ Public Class VencimentosTests
         Assert.Equal(35.0, util.DaHorasHorario_HorasExtra(Ano + 5, False))
         Call New TabelasGeraisService().GravaDadosGeraisVencimentos(Escola + 1, Ano, New DTOTabelaDadosGeraisVenc With {.Subsidio_Refeicao = 6.15, .Indice100_Docentes = 1234.5, ._HorarioNaoDocente = 40}, "")
         Dim md As Double
-        Assert.Equal(6.15, util.DaValorSubsidoRefeicao(Escola + 1, Ano + 1, 1, md, False))
+        Assert.Equal(6.15, util.DaValorSubsidioRefeicao(Escola + 1, Ano + 1, 1, md, False))
         Assert.Equal(1234.5, util.DaIndice100Vencimentos(Ano, True))
         Assert.Equal(40.0, util.DaHorasHorario_HorasExtra(Ano, False))
         Assert.Equal(6.15, New TabelasGeraisService().DaValoresTabelaGeralVencimentos(Escola + 1, Ano).Subsidio_Refeicao)

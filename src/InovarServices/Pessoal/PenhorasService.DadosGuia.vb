@@ -6,7 +6,7 @@ Namespace Global.InovarServices.Pessoal
     Partial Public Class PenhorasService
 
         ''' <summary>The garnishment a deduction slip of type 9 pays (its PessoalDescontos row), for the slip's oficio and guia; Nothing when there is none.</summary>
-        Public Function GetDadosPEnhoraParaImprGuia(IDEscola As Integer, Ano As Integer, Mes As Integer, DescricaoGuia As String, ValorGuia As Double, FKPessoalDesconto As Integer) As DTOPessoalPenhora
+        Public Function GetDadosPenhoraParaImprGuia(IDEscola As Integer, Ano As Integer, Mes As Integer, DescricaoGuia As String, ValorGuia As Double, FKPessoalDesconto As Integer) As DTOPessoalPenhora
             Dim dt = SQL.Q(SQL.BdItem.Pessoal, "SELECT NumeroPenhora, NomeEntidade, MoradaEntidade, CP4, CP3, CPLocalidade, IBANEntidade, NIFEntidade FROM PessoalDescontos WHERE Pk_PessoalDescontos = @d",
                            SQL.Parameter("d", FKPessoalDesconto))
             If dt.Rows.Count = 0 Then Return Nothing

@@ -135,7 +135,7 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>True when the signed document is attached to the request.</summary>
-        Public Function ChekRequisicaoFundosTemAnexo(PK_RequisicaoFundos As Integer) As Boolean
+        Public Function CheckRequisicaoFundosTemAnexo(PK_RequisicaoFundos As Integer) As Boolean
             Return CInt(SQL.Q(SQL.BdItem.Pessoal, "SELECT COUNT(*) FROM RequisicaoFundos_Anexo WHERE FK_RequisicaoFundos = @q", SQL.Parameter("q", PK_RequisicaoFundos)).Rows(0)(0)) > 0
         End Function
 

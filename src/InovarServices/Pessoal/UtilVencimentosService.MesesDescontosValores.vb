@@ -283,7 +283,7 @@ Namespace Global.InovarServices.Pessoal
         End Function
 
         ''' <summary>The school's meal allowance per day in the year; a multi-currency school gets the same day value for its other currency.</summary>
-        Public Function DaValorSubsidoRefeicao(IDEscola As Integer, Ano As Integer, Mes As Integer, ByRef ValorDiaMultiMoeda As Double, EscolaMultiMoeda As Boolean) As Double
+        Public Function DaValorSubsidioRefeicao(IDEscola As Integer, Ano As Integer, Mes As Integer, ByRef ValorDiaMultiMoeda As Double, EscolaMultiMoeda As Boolean) As Double
             Dim v = ValorAno(IDEscola, Ano, "Subsidio_Refeicao")
             ValorDiaMultiMoeda = If(EscolaMultiMoeda, v, 0)
             Return v

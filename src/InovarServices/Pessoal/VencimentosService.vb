@@ -124,7 +124,7 @@ Namespace Global.InovarServices.Pessoal
             ' Meal allowance, paid with the FF 111 salary: the school's value per day (TabGerais) for
             ' each working day (Monday to Friday) of a calendar month; additional months have none.
             Dim refeicao = DaRubrica(VencimentoDTO.TipoAbono.Subsidio_Refeicao, docente)
-            Dim valorDia = New UtilVencimentosService().DaValorSubsidoRefeicao(IDEscola, Ano, Mes, 0, False)
+            Dim valorDia = New UtilVencimentosService().DaValorSubsidioRefeicao(IDEscola, Ano, Mes, 0, False)
             If refeicao IsNot Nothing AndAlso valorDia > 0 AndAlso Mes <= 12 AndAlso FonteFinanc = FFService.GetFF_111(Ano, "") Then
                 Dim dias = DiasUteis(Ano, Mes)
                 With v.Vencimento_SubRefeicao
@@ -582,7 +582,7 @@ Namespace Global.InovarServices.Pessoal
             ' the year's value per day, the bonus, supplement and overtime as fixed values.
             v.Vencimento_RubricaPrincipal.Vencimento_Base = Soma(v, 1, False)
             v.Vencimento_RubricaPrincipal.Valor_Processar = Soma(v, 1, False)
-            Dim valorDia = New UtilVencimentosService().DaValorSubsidoRefeicao(Inteiro(r("FK_Escola")), df.Ano_Vencimento, df.Mes_Vencimento, 0, False)
+            Dim valorDia = New UtilVencimentosService().DaValorSubsidioRefeicao(Inteiro(r("FK_Escola")), df.Ano_Vencimento, df.Mes_Vencimento, 0, False)
             With v.Vencimento_SubRefeicao
                 .ValorTotal_Dias = Soma(v, VencimentoDTO.TipoAbono.Subsidio_Refeicao, False)
                 .ValorDias_MenosFaltas = .ValorTotal_Dias
