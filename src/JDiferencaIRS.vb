@@ -166,9 +166,7 @@ Partial Public Class JDiferencaIRS
 
     Private Sub btRecalcular_Click(sender As Object, e As EventArgs) Handles btRecalcular.Click
 
-        ' Clearing the flag before the question means that answering No also forgets earlier
-        ' edits, so confirming afterwards just closes without saving.
-        AlterouDados = False
+        ' Answering No leaves AlterouDados as it is, so earlier edits are still saved on confirming.
 
         Dim Quest As New MyYesOrNoMessageBox
         Quest.TituloMensagem = "Recalcular"

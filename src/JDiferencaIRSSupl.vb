@@ -175,9 +175,7 @@ Public Class JDiferencaIRSSupl
         End If
     End Sub
     Private Sub btRecalcular_Click(sender As Object, e As EventArgs) Handles btRecalcular.Click
-        ' The flag is cleared before the question is asked. Recalcula sets it again only if the
-        ' user answers yes.
-        AlterouDados = False
+        ' Answering no leaves AlterouDados as it is, so earlier edits are still stored on confirming.
         Dim MNewDialog As New MyYesOrNoMessageBox()
         MNewDialog.TituloMensagem = "Recalcular"
         MNewDialog.ConteudoMensagem = "Recalcular Valores?"

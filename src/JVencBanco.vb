@@ -233,7 +233,7 @@ Public Class JVencBanco
        '-- FIM - total abonos --
    End Sub
 
-   Private Sub txtAbonos111_EnterKeyDown(objSender As Object, objArgs As KeyEventArgs) Handles txtAbonos111.EnterKeyDown, txtAbonos123.EnterKeyDown
+   Private Sub txtAbonos111_EnterKeyDown(objSender As Object, objArgs As KeyEventArgs) Handles txtAbonos111.EnterKeyDown
        CalculaTotais(FFService.GetFF_111(_AnoVencimento, ""))
    End Sub
    Private Sub txtAbonos123_EnterKeyDown(objSender As Object, objArgs As KeyEventArgs) Handles txtAbonos123.EnterKeyDown
@@ -408,7 +408,7 @@ Public Class JVencBanco
        RaiseEvent GravouDados(NovoRegisto, linhaFicheiro)
    End Sub
 
-   Private Sub txtDescontos111_EnterKeyDown(objSender As Object, objArgs As KeyEventArgs) Handles txtDescontos111.EnterKeyDown, txtDescontos123.EnterKeyDown
+   Private Sub txtDescontos111_EnterKeyDown(objSender As Object, objArgs As KeyEventArgs) Handles txtDescontos111.EnterKeyDown
        CalculaTotais(FFService.GetFF_111(_AnoVencimento, ""))
    End Sub
    Private Sub txtDescontos123_EnterKeyDown(objSender As Object, objArgs As KeyEventArgs) Handles txtDescontos123.EnterKeyDown

@@ -134,4 +134,26 @@ Public Class FicheiroBancoTests
         Assert.Equal(2, f.Lista_Vencimentos.Count)
         Assert.Equal("PT50003600000000000000777", SQL.Q(SQL.BdItem.Pessoal, "SELECT IBAN FROM Pessoal WHERE PK_Pessoal = 95301").Rows(0)(0))
     End Sub
+
+    ''' <summary>JVencBanco: Enter in the 123 Abonos and Descontos fields computes Receber 123 and keeps a Receber 111 typed by hand.</summary>
+    <Fact>
+    Public Sub Banco_Enter123MantemReceber111()
+        Dim mb = Abre()
+        Dim grelha = CType(mb.Controls.Find("DGBancos", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOLinhaFicheiroBanco).FK_Pessoal = 95301)
+        grelha.CurrentCell = linha.Cells(0)
+        GetType(MenuBanco).GetMethod("DGBancos_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mb, {grelha, New Gizmox.WebGUI.Forms.DataGridViewCellEventArgs(0, linha.Index)})
+        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JVencBanco)().Last()
+        Dim campo = Function(n As String) j.Controls.Find(n, True).Single()
+        Dim enter = Sub(n As String) GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(campo(n), {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+        campo("txtReceber111").Text = "999"
+        campo("txtAbonos123").Text = "300"
+        enter("txtAbonos123")
+        Assert.Equal(("999", 300.0), (campo("txtReceber111").Text, CDbl(campo("txtReceber123").Text)))
+        campo("txtDescontos123").Text = "50"
+        enter("txtDescontos123")
+        Assert.Equal(("999", 250.0), (campo("txtReceber111").Text, CDbl(campo("txtReceber123").Text)))
+        j.Dispose()
+    End Sub
+
 End Class

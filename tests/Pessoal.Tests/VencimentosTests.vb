@@ -940,4 +940,31 @@ Public Class VencimentosTests
         Assert.Equal(irs - 100, retro.IRS_Diferenca)
     End Sub
 
+    ''' <summary>JDiferencaIRS and JDiferencaIRSSupl: a month's IRS edited to 130, then Recalcular answered Não; confirming keeps 130 and reports the change.</summary>
+    <Fact>
+    Public Sub DiferencaIRS_EdicaoFicaAoRecusarRecalcular()
+        Dim mudou = 0
+        Dim det As New DTOVencimentoDescontoIRSRetroDetail With {._NomeMes = "Março", ._ValorIRSInicial = 100, ._ValorIRSFinal = 120}
+        Dim j As New JDiferencaIRS
+        AddHandler j.MudouValoresIRS, Sub() mudou += 1
+        j.PopulateForm(New List(Of DTOVencimentoDescontoIRSRetroDetail) From {det}, New DTOVencimentoDescontoIRS, 0, True, 111, False)
+        EditaRecusaRecalcularEGrava(j)
+        Dim supl As New DTOVencimentoDescIRSRetroSuplDetail With {._NomeMes = "Março", ._ValorIRSInicial = 100, ._ValorIRSFinal = 120}
+        Dim js As New JDiferencaIRSSupl
+        AddHandler js.MudouValoresIRS, Sub() mudou += 1
+        js.PopulateForm(New List(Of DTOVencimentoDescIRSRetroSuplDetail) From {supl}, New DTOVencimentoDescIRSSuplementar, 0, True, 111, False)
+        EditaRecusaRecalcularEGrava(js)
+        Assert.Equal((2, 130.0, 130.0), (mudou, det._ValorIRSFinal, supl._ValorIRSFinal))
+    End Sub
+
+    Private Shared Sub EditaRecusaRecalcularEGrava(j As System.Windows.Forms.Form)
+        Dim g = CType(Campo(j, "DGIRS"), System.Windows.Forms.DataGridView)
+        g.Rows(0).Cells("dgtIRSDescontar").Value = "130"
+        j.GetType().GetMethod("DGIRS_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(j, {g, New Gizmox.WebGUI.Forms.DataGridViewCellEventArgs(g.Columns("dgtIRSDescontar").Index, 0)})
+        Clica(Campo(j, "btRecalcular"))
+        Dim q = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
+        Clica(q.Controls.Cast(Of System.Windows.Forms.Control)().SelectMany(Function(c) c.Controls.OfType(Of System.Windows.Forms.Button)()).Single(Function(b) b.Text = "Não"))
+        Clica(Campo(j, "CmdGravar"))
+    End Sub
+
 End Class
