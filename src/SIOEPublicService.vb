@@ -24,7 +24,7 @@ Public Class SIOEPublicService
         ' Every failure becomes a text line in the returned list, and nothing is thrown to the
         ' caller. A null reply, or a failed reply with no errors, gives an empty list.
         Try
-            Response = client.ListAmbitos(DateTime.Now)
+            Response = client.ListAmbitos(Date.ParseExact(dataReferencia, "yyyy-MM-dd", Nothing))
 
             If Not Response Is Nothing AndAlso Response.Sucesso Then
                 For Each el In Response.Elementos

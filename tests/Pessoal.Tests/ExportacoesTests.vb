@@ -40,7 +40,7 @@ Public Class ExportacoesTests
         End While
     End Sub
 
-    ''' <summary>MenuSIOE's connection test: the public service's ListAmbitos goes to the stand-in at the setting's address, and its answer comes back as the list of messages.</summary>
+    ''' <summary>MenuSIOE's connection test: the public service's ListAmbitos goes to the stand-in at the setting's address, for the reference date asked, and its answer comes back as the list of messages.</summary>
     <Fact>
     Public Sub SIOE_ListAmbitosChegaAoServicoDaDefinicao()
         HttpContext.Current = Programa.CriaContexto()
@@ -51,7 +51,7 @@ Public Class ExportacoesTests
             Assert.Empty(msgs)
             Dim p = Assert.Single(s.Recebidos)
             Assert.Equal("""https://sioe.dgaep.gov.pt/SIOEPublicService/ListAmbitos""", p.Cabecalhos("SOAPAction"))
-            Assert.Contains("<dataPesquisa>" & Date.Now.ToString("yyyy-MM-dd"), p.Texto)
+            Assert.Contains("<dataPesquisa>2025-01-01", p.Texto)
         Finally
             s.Stop()
         End Try
