@@ -299,6 +299,7 @@ Partial Public Class MenuEmails
         OutputTable.Rows.Add("PE085", "Licença Para Férias")
         OutputTable.Rows.Add("PE085A", "Licença Para Férias - Com tempos/horas remanescentes ")
 
+        DGMapas.Clear()
         For Each row As System.Data.DataRow In OutputTable.Rows
             DGMapas.Rows.Add(row("CodigoMapa"), row("Designacao"), False)
         Next

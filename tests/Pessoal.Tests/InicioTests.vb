@@ -428,6 +428,20 @@ Public Class InicioTests
         End Try
     End Sub
 
+    ''' <summary>MenuEmails asked to refresh (_NeedRefresh) and filled again: the reports list holds each report once.</summary>
+    <Fact>
+    Public Sub MenuEmails_RefrescadoListaCadaRelatorioUmaVez()
+        Assert.True(Entrar("admin"))
+        Using m As New MenuEmails
+            m.PopulateForm()
+            Dim mapas = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(m, "DGMapas")
+            Dim linhas = mapas.Rows.Count
+            m._NeedRefresh = True
+            m.PopulateForm()
+            Assert.Equal(linhas, mapas.Rows.Count)
+        End Using
+    End Sub
+
     ''' <summary>Diversos » Emails shown, left for another tab and shown again: the D and ND boxes still filter the staff list.</summary>
     <Fact>
     Public Sub MenuEmails_FiltrosAoVoltarAoSeparador()
