@@ -12,7 +12,7 @@ Public Class JAnexarFicheiroReqF : Inherits InovarMais.Core.Web.FormBase
     Public Sub New()
         Me.Text = "Anexo da requisição de fundos"
         Me.Size = New System.Drawing.Size(300, 120)
-        Me.Controls.AddRange(New Gizmox.WebGUI.Forms.Control() {lbFicheiro, btAnexar, btAbrir, btApagar})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {lbFicheiro, btAnexar, btAbrir, btApagar})
     End Sub
 
     Public Sub PopulateForm(PK_RequisicaoFundos As Integer, Bloquear As Boolean)

@@ -8,7 +8,7 @@ Public Class JCriarEditarGuiaReceita : Inherits InovarMais.Core.Web.FormBase
 
     Public Sub New()
         Me.Size = New System.Drawing.Size(280, 80)
-        Me.Controls.AddRange(New Gizmox.WebGUI.Forms.Control() {txtNumero, btGravar})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {txtNumero, btGravar})
     End Sub
 
     Public Sub PopulateForm(Guia As InovarServices.DALDTOs.DTOGuiaReceita, Ano As Integer, Mes As Integer)

@@ -91,4 +91,16 @@ Public Class ReqFundosTests
         Assert.Equal(100.0, R.ReqFundos_Rubricas.Single().Saldo_Seguinte)
     End Sub
 
+    ''' <summary>The revenue note dialog opens on the tab's note; Gravar stores the number typed, and the tab opened again shows it.</summary>
+    <Fact>
+    Public Sub NotaReceita_GravadaPeloDialogo()
+        Prepara()
+        Dim m = Abre()
+        Dim d As New JCriarEditarGuiaReceita
+        d.PopulateForm(CType(GetType(MenuRequisicaoFundos).GetField("_guiaReceita", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(m), InovarServices.DALDTOs.DTOGuiaReceita), Ano, Mes)
+        d.Controls.OfType(Of System.Windows.Forms.TextBox)().Single().Text = "NR7"
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(d.Controls.OfType(Of System.Windows.Forms.Button)().Single(), {EventArgs.Empty})
+        Assert.Equal("NR7", Ctl(Of System.Windows.Forms.Control)(Abre(), "txtNumeroGuia").Text)
+    End Sub
+
 End Class
