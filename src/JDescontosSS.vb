@@ -455,7 +455,9 @@ Public Class JDescontosSS
 
     Private Sub ApagaRegisto()
 
-        ' Removes the grid row only. The total and the saved list both come from the grid rows.
+        ' Removes the row's line from DTODescSS too, so a grid rebuilt from it keeps the line out.
+        ' The total and the saved list come from the grid rows.
+        DTODescSS.Remove(DirectCast(DGSS.CurrentRow.Tag, InovarServices.DALDTOs.DTOVencimentoDescontoSS))
         Me.DGSS.Rows.Remove(DGSS.CurrentRow)
         Me.DGSS.Update()
 
@@ -479,10 +481,9 @@ Public Class JDescontosSS
         Dim RemuneracaoCalc As Double = 0.0
 
         If IsNumeric(txtTaxa.Text) Then
-            ' The rate is converted from percent and rounded to two decimals before multiplying,
-            ' so any precision beyond a whole percent is lost. For example, 11 becomes 0.11, and a
-            ' pay of 1500 gives 165.
-            taxa = InovarServices.GLOBAL_.UtilService.Arredonda(CDbl(txtTaxa.Text) / 100, 2)
+            ' The rate is converted from percent, keeping its decimals. For example, 11 becomes
+            ' 0.11, and a pay of 1500 gives 165.
+            taxa = CDbl(txtTaxa.Text) / 100
         End If
 
         If IsNumeric(txtRemuneracao.Text) Then

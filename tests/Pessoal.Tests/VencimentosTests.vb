@@ -419,6 +419,33 @@ Public Class VencimentosTests
         Assert.Equal(Utils.FormatarTexto2CasaDecimais(1890), tv.Controls.Find("txtTotalReceber", True).Single().Text)
     End Sub
 
+    ''' <summary>JDescontosSS: a deleted line stays out when a new line is then applied and saved, and a new line's fractional rate (23.75 %) applies in full to the pay.</summary>
+    <Fact>
+    Public Sub Editor_DescontoSSApagaLinhaENovaComTaxaDecimal()
+        Dim j As New JDescontosSS With {.AnoVenc = 2026, .MesVenc = 3, .DTODescSS = New List(Of DTOVencimentoDescontoSS) From {New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110)}}
+        Dim gravado As List(Of DTOVencimentoDescontoSS) = Nothing
+        AddHandler j.AlterouDados, Sub(l, v) gravado = l
+        j.Show()
+        j.PopulateForm()
+        Dim c = Function(n As String) j.Controls.Find(n, True).Single()
+        Dim chama = Sub(o As Object, m As String, a As Object) GetType(System.Windows.Forms.Control).GetMethod(m, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(o, {a})
+        Dim linhas = CType(c("DGSS"), System.Windows.Forms.DataGridView)
+        linhas.CurrentCell = linhas.Rows(0).Cells(8)
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(linhas, {New System.Windows.Forms.DataGridViewCellEventArgs(8, 0)})
+        Dim sim = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
+        sim.GetType().GetMethod("btSim_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(sim, {Nothing, EventArgs.Empty})
+        chama(c("btNovo"), "OnClick", EventArgs.Empty)
+        CType(c("cmbNatureza"), System.Windows.Forms.ComboBox).SelectedValue = "P"
+        c("txtTaxa").Text = (23.75).ToString()
+        c("txtRemuneracao").Text = "1000"
+        chama(c("txtRemuneracao"), "OnKeyDown", New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter))
+        Assert.Equal(237.5, CDbl(c("txtDesconto").Text))
+        For Each b In {"cmdActualizar", "CmdGravar"}
+            chama(c(b), "OnClick", EventArgs.Empty)
+        Next
+        Assert.Equal(237.5, Assert.Single(gravado).Valor_Desconto)
+    End Sub
+
     ''' <summary>TabVencimento: the IRS deduction opens its editor (JDescontosIRS_New from 2015); a rate typed there gives taxable pay x rate, and the salary's total follows.</summary>
     <Fact>
     Public Sub Editor_DescontoIRSPelaTaxa()
