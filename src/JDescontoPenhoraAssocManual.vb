@@ -125,10 +125,10 @@ Public Class JDescontoPenhoraAssocManual
             If mes > 0 Then
                 'mes valido, verificar se data vencimento é inferior a data de inicio
                 If _DataInicio.Date <> New Date(1900, 1, 1).Date Then
-                    ' The month is compared as its first day, so a start of 15 March 2023 rejects
-                    ' March 2023 (2023-03-01 is earlier) and accepts April 2023.
+                    ' The month is compared with the start's month, so a start of 15 March 2023
+                    ' accepts March 2023 and rejects February 2023.
                     Dim DataVencimento As Date = New Date(ano, mes, 1)
-                    If DataVencimento.Date < Me._DataInicio.Date Then
+                    If DataVencimento.Date < New Date(Me._DataInicio.Year, Me._DataInicio.Month, 1) Then
                         Utils.MostraMessageBox("Aviso", "O ano/mês de vencimento não pode ser inferior a data de início da penhora")
                         cmbMes.Focus()
                         Exit Sub

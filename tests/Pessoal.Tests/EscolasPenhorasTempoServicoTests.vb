@@ -70,6 +70,23 @@ Public Class EscolasPenhorasTempoServicoTests
         End Try
     End Sub
 
+    ''' <summary>JDescontoPenhoraAssocManual: a garnishment started on the 15th takes a manual amount for its own start month, not for the month before.</summary>
+    <Fact>
+    Public Sub PenhoraManual_AceitaMesDoInicio()
+        Dim ano = Date.Now.Year - 1
+        Dim j As New JDescontoPenhoraAssocManual
+        Dim guardado As InovarServices.DALDTOsPESSOAL.DTOPessoalPenhoraValoresDescontados = Nothing
+        AddHandler j.Gravou, Sub(d) guardado = d
+        j.Show()
+        j.PopulateForm(7, New Date(ano, 3, 15), New InovarServices.DALDTOsPESSOAL.DTOPessoalPenhoraValoresDescontados With {._AnoVencimento = ano, ._MesVencimento = 2, ._ValorVencimentoPenhora = 50})
+        DirectCast(C(j, "CmdGravar"), System.Windows.Forms.Button).PerformClick()
+        Assert.Null(guardado)
+        System.Windows.Forms.Application.OpenForms.OfType(Of MyOKMessageBox)().Last().Close()
+        CType(C(j, "cmbMes"), System.Windows.Forms.ComboBox).SelectedValue = 3
+        DirectCast(C(j, "CmdGravar"), System.Windows.Forms.Button).PerformClick()
+        Assert.Equal(3, guardado?._MesVencimento)
+    End Sub
+
     ''' <summary>
     ''' JTempoServico's calculation: elapsed days (in proportion on a partial schedule, less the freezes for progression), the
     ''' absences that discount (all days, or those beyond 30), and the calculated absences saved under the period and deleted again.
