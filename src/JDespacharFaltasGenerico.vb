@@ -104,8 +104,8 @@ Public Class JDespacharFaltasGenerico
         If DGListaFaltas.CurrentRow Is Nothing OrElse e.RowIndex < 0 OrElse e.ColumnIndex <> dgtInfo.Index Then Exit Sub
 
         Dim FaltaFunc As DTORegistoFaltasFuncionario = DirectCast(DGListaFaltas.CurrentRow.Tag, DTORegistoFaltasFuncionario)
-        ' Only "D" opens the teaching record; any other value opens the non-teaching one.
-        If FaltaFunc.Data_Deferido = "D" Then
+        ' Only a teacher's ("S") opens the teaching record; any other value opens the non-teaching one.
+        If FaltaFunc.Docente = "S" Then
             Dim O As New JFaltasCompletaDocente
             O.idComunicacaoFalta = FaltaFunc.FK_ComunicacaoFalta
             O.idFaltaFuncionario = FaltaFunc.PK_FaltaFuncionario

@@ -70,6 +70,40 @@ Public Class FaltasTests
         Assert.Contains("Autorizada", sF.GetLogFaltaFuncionario(id, 0))
     End Sub
 
+    ''' <summary>The Info cell of a teacher's line opens the teacher's window for that person: JAutorizarFaltasGlobal's notice
+    ''' (it opened JComunicacaoNaoDocente, for the person of the medical-convention key) and JDespacharFaltasGenerico's record
+    ''' (it opened JFaltasCompletaNaoDocente).</summary>
+    <Fact>
+    Public Sub InfoDaLinha_AbreOProfessorDaFalta()
+        Sessao()
+        Dim pk = NovaPessoa(91063, True)
+        Dim dia = New Date(CInt(Left(UserHelper.AnoLectivoTexto, 4)), 10, 7)
+        Dim id = sF.GravaComunicacaoFaltas(pk, New List(Of Date) From {dia}, 2, Nothing, False, "Formação", 0, False, "P", "prof").Single
+        SQL.X(SQL.BdItem.Pessoal, "INSERT INTO FaltasFuncionario (Id_Funcionario, Id_Falta, Data_Falta, Tempo) VALUES (@p, 1, @d, 2)", SQL.Parameter("@p", pk), SQL.Parameter("@d", dia))
+        Dim autorizar As New JAutorizarFaltasGlobal
+        autorizar.PopulateForm()
+        autorizar.Show()
+        Dim despachar As New JDespacharFaltasGenerico
+        despachar.PopulateForm()
+        despachar.Show()
+        Try
+            Dim g = Controlo(Of DataGridView)(autorizar, "DGListaFaltas")
+            Dim linha = g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, DTORegistoFaltasFuncionario).FK_ComunicacaoFalta = id)
+            g.CurrentCell = linha.Cells(0)
+            Dispara(autorizar, "DGListaFaltas_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("dgtInfo").Index, linha.Index))
+            Assert.Equal(pk, DirectCast(Janela("JComunicacaoDocente"), JComunicacaoDocente).PK_Pessoal)
+
+            g = Controlo(Of DataGridView)(despachar, "DGListaFaltas")
+            linha = g.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, DTORegistoFaltasFuncionario)._FKPessoal = pk)
+            g.CurrentCell = linha.Cells(0)
+            Dim abertas = System.Windows.Forms.Application.OpenForms.Count
+            Dispara(despachar, "DGListaFaltas_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("dgtInfo").Index, linha.Index))
+            Assert.Equal("JFaltasCompletaDocente", System.Windows.Forms.Application.OpenForms(abertas).GetType().Name)
+        Finally
+            For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(x) x.GetType().Name.StartsWith("J")).ToList : f.Close() : Next
+        End Try
+    End Sub
+
     ''' <summary>JRegistoDocente: an authorised notice is registered on its row; the day is then taken, except for periods that still fit.</summary>
     <Fact>
     Public Sub Registo_PelaComunicacao_DiaOcupado()

@@ -33,6 +33,8 @@ Namespace Global.InovarServices.DALDTOs
         Public Property _ClassificacaoFaltaSigla As String = ""
         Public Property _ClassificacaoFaltaDescricao As String = ""
         Public Property _TemJustificacaoFalta As Boolean
+        ''' <summary>The person's Docente: "S" teacher, "N" other staff (the lists to authorise and to rule on).</summary>
+        Public Property Docente As String = ""
     End Class
 
 End Namespace

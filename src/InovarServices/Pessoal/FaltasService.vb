@@ -99,6 +99,7 @@ Namespace Global.InovarServices.Pessoal
                 .Meio_Dia = If(Int(r, "PK_FaltaFuncionario") <> 0, Bool(r, "FMeioDia"), Bool(r, "MeioDia")),
                 .Motivo_Falta = If(Txt(r, "Observacoes") <> "", Txt(r, "Observacoes"), Txt(r, "Motivo")),
                 .InformServicos = Txt(r, "InformServicos"),
+                .Docente = Txt(r, "Docente"),
                 .Data_Deferido = DiaTxt(r, "DataDeferido"),
                 .Deferido = Bool(r, "Deferido"),
                 .Rectificar_RegistoFalta = Bool(r, "RectificarRegistoFalta"),
@@ -302,7 +303,7 @@ Namespace Global.InovarServices.Pessoal
 
         ''' <summary>The notices still waiting for authorisation between two dates.</summary>
         Public Function GetFaltasFuncionarioPorAutorizar(DataInicio As Date, DataFim As Date, AnoCivil As Integer) As List(Of DTORegistoFaltasFuncionario)
-            Return Q(SqlComunicacoes & "WHERE IFNULL(c.Autorizacao, 'P') = 'P' AND DATE(c.DiaFalta) BETWEEN @i AND @f ORDER BY c.DiaFalta",
+            Return Q(SqlComunicacoes.Replace("SELECT c.*", "SELECT c.*, IFNULL(p.Docente, 'N') AS Docente") & "LEFT JOIN Pessoal p ON p.PK_Pessoal = c.Fk_Funcionario WHERE IFNULL(c.Autorizacao, 'P') = 'P' AND DATE(c.DiaFalta) BETWEEN @i AND @f ORDER BY c.DiaFalta",
                      P("@i", DataInicio.Date), P("@f", DataFim.Date)).Rows.Cast(Of DataRow).Select(Function(r) Linha(r)).ToList
         End Function
 
@@ -554,7 +555,7 @@ Namespace Global.InovarServices.Pessoal
 #Region "Rulings and classification"
         ''' <summary>The records without a ruling between two dates, of teachers (Docente "S") or of the other staff ("N").</summary>
         Public Function GetFaltasFuncionarioPorDespachar(DataInicio As Date, DataFim As Date, Docente As String) As List(Of DTORegistoFaltasFuncionario)
-            Return Q(SqlRegistos.Replace("NULL AS PK_ComunicacaoFalta", "f.Fk_ComunicacaoFalta AS PK_ComunicacaoFalta") &
+            Return Q(SqlRegistos.Replace("NULL AS PK_ComunicacaoFalta", "f.Fk_ComunicacaoFalta AS PK_ComunicacaoFalta, IFNULL(p.Docente, 'N') AS Docente") &
                      "JOIN Pessoal p ON p.PK_Pessoal = f.Id_Funcionario WHERE f.DataDeferido IS NULL AND DATE(f.Data_Falta) BETWEEN @i AND @f AND IFNULL(p.Docente, 'N') = @d ORDER BY f.Data_Falta",
                      P("@i", DataInicio.Date), P("@f", DataFim.Date), P("@d", Docente)).Rows.Cast(Of DataRow).Select(Function(r) Linha(r)).ToList
         End Function
