@@ -174,6 +174,8 @@ Public Class ListaPessoalAbonos
             ListaRowsDaGrid.Add(Me.DGListaPessoal.LastRow)
 
         Next
+        ' A refill keeps NP's filter while it is ticked (inactive rows carry no red marker).
+        If Me.chkNaoProcessados.Checked AndAlso Not Me.chkInativo.Checked Then AplicaFiltroNaoProcessado()
         If Me.DGListaPessoal.Rows.Count = 1 Then
             Me.DGListaPessoal.CurrentCell = Me.DGListaPessoal.Rows(0).Cells(1)
             RaiseEvent PessoalSelecionadoChanged(CType(Me.DGListaPessoal.Rows(0).Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal)
@@ -340,8 +342,8 @@ Public Class ListaPessoalAbonos
 
     Private Sub chkTodosFunc_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNaoProcessados.CheckedChanged
         If Inicio Then Exit Sub
-        ' This filters the kept rows only, without asking the service again.
-        AplicaFiltroNaoProcessado()
+        ' Refetches, so a user who lists only their own staff gets the full list with NP ticked, then filters it.
+        FillDGListaPessoal()
     End Sub
 
     Private Sub DefineAcesso()

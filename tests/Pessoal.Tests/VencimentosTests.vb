@@ -780,6 +780,37 @@ Public Class VencimentosTests
         mv.FindForm().Close()
     End Sub
 
+    ''' <summary>Vencimentos » Abonos with NP ticked lists only the unprocessed: for a user who lists only their own staff
+    ''' (process management without salaries, not its responsible) NP fetches everyone's (it filtered their own list), and D
+    ''' keeps the filter (it refilled with every row).</summary>
+    <Fact>
+    Public Sub ListaAbonos_NPSoNaoProcessados()
+        Const P As Integer = 95263 ' processed
+        Const Q As Integer = 95264 ' not processed
+        Entra(Q)
+        Dim escola = Entra(P)
+        Call New VencimentosService().GravaVencimento(New VencimentosService().DaVencimentoFuncionario(escola, P, 2026, 3, 111, Nothing, -1, True, "", 0, "", False, -1, False, Nothing, "", False), escola, 2026, 3, 111, 190, "admin", "")
+        Dim mv = AbreMenu("tabAbonos")
+        Dim lpa = CType(Campo(mv, "ListaPessoalAbonos1"), ListaPessoalAbonos)
+        Dim pessoas = Function() CType(Campo(lpa, "DGListaPessoal"), System.Windows.Forms.DataGridView).Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CType(r.Tag, DTOListaPessoal).PK_Pessoal).ToList()
+        Try
+            UserHelper.TipoUtilizadorProgramaAdministrador = False : UserHelper.TipoUtilizadorProgramaInovar = False
+            UserHelper.EscolaUsaGestaoProcessos = True : UserHelper.EscolaUsaGestaoProcessosVenc = False
+            UserHelper.EscolaGestProcVencFKResponsavel = 0 : UserHelper.TipoIDUtilizadorProgramaPKPessoal = P
+            lpa.FillDGListaPessoal()
+            Assert.DoesNotContain(Q, pessoas())
+            CType(Campo(lpa, "chkNaoProcessados"), System.Windows.Forms.CheckBox).Checked = True
+            Assert.Contains(Q, pessoas())
+            Assert.DoesNotContain(P, pessoas())
+            Clica(Campo(lpa, "chkPD"))
+            Assert.Contains(Q, pessoas())
+            Assert.DoesNotContain(P, pessoas())
+        Finally
+            mv.FindForm().Close()
+            SQL.X(SQL.BdItem.Pessoal, "DELETE FROM Vencimentos WHERE FK_Pessoal = @p", SQL.Parameter("p", P))
+        End Try
+    End Sub
+
     ''' <summary>Vencimentos » Abonos: a person who left on 30-06-2026 is listed under Inactivo only, and Processamento automático does not offer them.</summary>
     <Fact>
     Public Sub ListaAbonos_InactivoSeparaQuemSaiu()
