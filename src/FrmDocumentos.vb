@@ -7,10 +7,11 @@ Public Class FrmDocumentos
 
 #Region "Propriedades"
     ''' <summary>
-    ''' Only forwarded to Categorias; this panel keeps no copy.
+    ''' Only forwarded to Categorias and Documentos; this panel keeps no copy.
     ''' </summary>
     Public WriteOnly Property NifFuncionario() As Integer
         Set(value As Integer)
+            Me.Documentos.NifFuncionario = value
             Me.Categorias.NifFuncionario = value
         End Set
     End Property

@@ -1,6 +1,13 @@
 Public Class ListaDocumentos
     Inherits InovarMais.Core.Web.UserControlBase
 
+    Private _NifFuncionario As Integer = 0
+
+    Public WriteOnly Property NifFuncionario() As Integer
+        Set(ByVal value As Integer)
+            _NifFuncionario = value
+        End Set
+    End Property
 
     Public WriteOnly Property CategoriaCorrente() As Categoria
         Set(ByVal value As Categoria)
@@ -36,7 +43,8 @@ Public Class ListaDocumentos
         For Each doc As Documento In docs
             Me.AddDocToPanel(doc)
         Next
-        Dim docsPrivados As IList(Of DocumentoPrivado) = SearchDocumentos.FindPrivados(Search)
+        ' Only the staff member's own documents dated up to now, as the personal category lists them (LoadAllFromPast).
+        Dim docsPrivados As IList(Of DocumentoPrivado) = SearchDocumentos.FindPrivados(Search).Where(Function(d) d.NifDestinatario = _NifFuncionario AndAlso d.DataSubmissao <= Now).ToList()
 
         For Each docPrivado As DocumentoPrivado In docsPrivados
             Me.AddDocToPanel(docPrivado)

@@ -489,7 +489,8 @@ Public Class GizmoxTests
 
     ''' <summary>The staff record's Documentos tab follows the record chosen in the staff list. A NIF handed on selects
     ''' "Documentos Pessoais" in the unbound list of categories (a value the stand-in passed to Mono, which ignores it on unbound lists)
-    ''' and lists that person's documents; already selected, switching back lists the other person's again (it kept the first NIF's).</summary>
+    ''' and lists that person's documents; already selected, switching back lists the other person's again (it kept the first NIF's).
+    ''' A search typed in the tab finds, of the personal documents, only that person's (it listed everyone's).</summary>
     <Fact>
     Public Sub MenuPessoal_DocumentosPessoaisSeguemAFichaEscolhida()
         Dim marca = Guid.NewGuid().ToString("N").Substring(0, 8)
@@ -510,6 +511,8 @@ Public Class GizmoxTests
                 Assert.Equal("Documentos do funcionário " & n, PessoalTelasTests.Controlo(Of Control)(lista, "GroupBox1").Text)
                 Assert.Equal({"Contrato " & n}, PessoalTelasTests.Controlo(Of Control)(lista, "FlowPanelDocumentos").Controls.Cast(Of Control)().Select(Function(d) d.Controls(0).Text.Split(ChrW(13))(0)))
             Next
+            PessoalTelasTests.Controlo(Of Control)(separador, "txtSearch").Text = "Contrato 2"
+            Assert.Equal({"Contrato " & nifs(0)}, PessoalTelasTests.Controlo(Of Control)(lista, "FlowPanelDocumentos").Controls.Cast(Of Control)().Select(Function(d) d.Controls(0).Text.Split(ChrW(13))(0)))
             menu.FindForm().Close()
         Finally
             docs.ForEach(Sub(d) repo.Delete(d))
