@@ -118,10 +118,11 @@ Public Class EscolherFuncionariosVenc
         For Each item As DALDTOs.DTOVencimentosDadosFunc In LVenc
             Dim PodeAdicionar As Boolean
 
-            ' Only the first true case runs, so the second case is reached only for administrator
-            ' or Inovar users.
+            ' Only the first true case runs: the first is for the other users who are neither
+            ' administrator nor Inovar, the second keeps teachers and non-teaching staff to their own rows.
             Select Case True
-                Case (Not UserHelper.TipoUtilizadorProgramaAdministrador And Not UserHelper.TipoUtilizadorProgramaInovar)
+                Case (Not UserHelper.TipoUtilizadorProgramaAdministrador And Not UserHelper.TipoUtilizadorProgramaInovar) AndAlso
+                     Not (UserHelper.TipoUtilizadorProgramaProfessor OrElse UserHelper.TipoUtilizadorProgramaAuxiliarNaoDocente)
                     If UserHelper.EscolaUsaGestaoProcessos Then
                         ' The empty Then keeps the row; every other combination skips it.
                         If (UserHelper.EscolaUsaGestaoProcessosVenc AndAlso item.FK_Vinculo = UserHelper.TipoIDUtilizadorProgramaPKPessoal) OrElse

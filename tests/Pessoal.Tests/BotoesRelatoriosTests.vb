@@ -215,6 +215,34 @@ Public Class BotoesRelatoriosTests
         Assert.Contains("Base" & marca, texto)
     End Sub
 
+    ''' <summary>PE030's chooser opened by a teacher, at a school without process management, lists the teacher's own payslip only.</summary>
+    <Fact>
+    Public Sub PE30_DocenteSoVeOProprioRecibo()
+        Entrar()
+        Dim servico As New InovarServices.Pessoal.UtilVencimentosService
+        If servico.DaAnoActivoVencimento(1) = 0 Then SQL.X(SQL.BdItem.Pessoal, "INSERT INTO VencimentosMeses (Fk_Escola, Ano, Mes, Activo) VALUES (1, 2026, 3, 1)")
+        Dim ano = servico.DaAnoActivoVencimento(1), mes = servico.DaMesActivoVencimento(1)
+        Dim marca = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim pk = Funcionario("Joana " & marca, "S"), r = Rubrica(marca)
+        Vencimento(pk, ano, mes, r, 1000)
+        Vencimento(Funcionario("Rui " & marca, "S"), ano, mes, r, 2000)
+        Dim login = "docente." & marca & "@escola.example"
+        Call New InovarServices.Pessoal.PessoalService().CreateUtilizador(login, "Segredo1!", login, New List(Of String) From {"Docente"}, login, "admin")
+        SQL.X(SQL.BdItem.Pessoal, "UPDATE Pessoal SET Fk_TabelaUtilizadores = @u WHERE PK_Pessoal = @p", SQL.Parameter("u", InovarServices.InovarMembership.GetPkUtilizador(login)), SQL.Parameter("p", pk))
+        HttpContext.Current = Programa.CriaContexto()
+        Assert.True(New frmLogin().Entrar(login, "Segredo1!"))
+        ReportingHelper.Reporting_PK_Pessoal_ListaPessoalVenc = pk
+        ReportingHelper.Reporting_Vencimento_AnoSeleccionado = ano
+        ReportingHelper.Reporting_Vencimento_MesSeleccionado = mes
+
+        Clica(New PE30, "cmdReport")
+
+        Dim dlg = Escolha(Of EscolherFuncionariosVenc)()
+        Dim lista = Campo(Of Gizmox.WebGUI.Forms.DataGridView)(dlg, "DGListaProfessores")
+        Assert.Equal({"Joana " & marca}, lista.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(l) CStr(l.Cells(1).Value)))
+        dlg.Close()
+    End Sub
+
     ''' <summary>PE025 before any sheet was shown answers as for a sheet not saved.</summary>
     <Fact>
     Public Sub PE25_SemFolhaEscolhida_Avisa()
