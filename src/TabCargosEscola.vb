@@ -94,6 +94,10 @@ Public Class TabCargosEscola
                 If Not Acesso.PCriar Then
                     btNovo.Enabled = False
                 End If
+
+                If Not Acesso.PApagar Then
+                    btApagar.Enabled = False
+                End If
             End If
         End If
         'Controle de Acesso

@@ -331,4 +331,18 @@ Public Class DiversosTests
         End Try
     End Sub
 
+    ''' <summary>Diversos » Tabelas, the school's posts (TabCargosEscola), for a profile that may create and edit but not delete: the delete button is off.</summary>
+    <Fact>
+    Public Sub TabelaCargos_SemDireitoDeApagarBotaoApagarDesligado()
+        Sessao()
+        UserHelper.LPerfis_Acesso_ = New List(Of InovarServices.DALDTOs.configuracaodeAcesso) From {New InovarServices.DALDTOs.configuracaodeAcesso(0, "Tabelas", 0, "Diversos", "Teste", True, True, False)}
+        Try
+            Dim tab As New TabCargosEscola
+            tab.PopulateForm()
+            Assert.False(tab.Controls.Find("btApagar", True).Single().Enabled)
+        Finally
+            Variaveis.CarregamentoInfoAcessosPorPerfil()
+        End Try
+    End Sub
+
 End Class
