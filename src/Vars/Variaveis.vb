@@ -360,9 +360,9 @@ Namespace Vars
         Public Shared Function ConnStringTruncaPreCicloUmComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaPreCicloUm") & "; Database=TruncaturaPreCicloUm; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaPreCicloUm") & "; Database=TruncaturaPreCicloUm; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=TruncaturaPreCicloUm; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=TruncaturaPreCicloUm; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             End If
 
         End Function
@@ -370,11 +370,11 @@ Namespace Vars
         Public Shared Function ConnStringTruncaturaComLogin(Optional Verificar As String = "") As String
 
             ' These ComLogin variants set Integrated Security=false and connect with the SQL login
-            ' in the string instead of the process identity.
+            ' of the UtilizadorTrunca and PasswordTrunca app settings instead of the process identity.
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncatura") & "; Database=Truncatura; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncatura") & "; Database=Truncatura; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=Truncatura; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=Truncatura; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             End If
 
         End Function
@@ -383,9 +383,9 @@ Namespace Vars
         Public Shared Function ConnStringTruncaIdentComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaIdent") & "; Database=TruncaturaIdent; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaIdent") & "; Database=TruncaturaIdent; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=TruncaturaIdent; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=TruncaturaIdent; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             End If
 
         End Function
@@ -393,9 +393,9 @@ Namespace Vars
         Public Shared Function ConnStringTruncaImagensComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaImagens") & "; Database=TruncaturaImagens; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaImagens") & "; Database=TruncaturaImagens; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=TruncaturaImagens; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=TruncaturaImagens; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             End If
 
         End Function
@@ -403,9 +403,9 @@ Namespace Vars
         Public Shared Function ConnStringTruncaMISIComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaMISI") & "; Database=TruncaturaMISI; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaMISI") & "; Database=TruncaturaMISI; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=TruncaturaMISI; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=TruncaturaMISI; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             End If
 
         End Function
@@ -413,9 +413,9 @@ Namespace Vars
         Public Shared Function ConnStringVencimentosComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorVencimentos") & "; Database=" & UserHelper.EscolaNomeBDGestRec & "; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorVencimentos") & "; Database=" & UserHelper.EscolaNomeBDGestRec & "; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=" & UserHelper.EscolaNomeBDGestRec & "; User ID=trunca; password=PASSWORD_PLACEHOLDER; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=" & UserHelper.EscolaNomeBDGestRec & "; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
             End If
 
         End Function
