@@ -357,12 +357,19 @@ Namespace Vars
         End Function
 
 
+        ''' <summary>The SQL login of the ComLogin connection strings, from the UtilizadorTrunca and PasswordTrunca app settings.</summary>
+        Private Shared ReadOnly Property LoginTrunca As String
+            Get
+                Return "User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca")
+            End Get
+        End Property
+
         Public Shared Function ConnStringTruncaPreCicloUmComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaPreCicloUm") & "; Database=TruncaturaPreCicloUm; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaPreCicloUm") & "; Database=TruncaturaPreCicloUm; " & LoginTrunca & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=TruncaturaPreCicloUm; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=TruncaturaPreCicloUm; " & LoginTrunca & "; Integrated Security=false;"
             End If
 
         End Function
@@ -372,9 +379,9 @@ Namespace Vars
             ' These ComLogin variants set Integrated Security=false and connect with the SQL login
             ' of the UtilizadorTrunca and PasswordTrunca app settings instead of the process identity.
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncatura") & "; Database=Truncatura; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncatura") & "; Database=Truncatura; " & LoginTrunca & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=Truncatura; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=Truncatura; " & LoginTrunca & "; Integrated Security=false;"
             End If
 
         End Function
@@ -383,9 +390,9 @@ Namespace Vars
         Public Shared Function ConnStringTruncaIdentComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaIdent") & "; Database=TruncaturaIdent; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaIdent") & "; Database=TruncaturaIdent; " & LoginTrunca & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=TruncaturaIdent; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=TruncaturaIdent; " & LoginTrunca & "; Integrated Security=false;"
             End If
 
         End Function
@@ -393,9 +400,9 @@ Namespace Vars
         Public Shared Function ConnStringTruncaImagensComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaImagens") & "; Database=TruncaturaImagens; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaImagens") & "; Database=TruncaturaImagens; " & LoginTrunca & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=TruncaturaImagens; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=TruncaturaImagens; " & LoginTrunca & "; Integrated Security=false;"
             End If
 
         End Function
@@ -403,9 +410,9 @@ Namespace Vars
         Public Shared Function ConnStringTruncaMISIComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaMISI") & "; Database=TruncaturaMISI; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorTruncaMISI") & "; Database=TruncaturaMISI; " & LoginTrunca & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=TruncaturaMISI; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=TruncaturaMISI; " & LoginTrunca & "; Integrated Security=false;"
             End If
 
         End Function
@@ -413,9 +420,9 @@ Namespace Vars
         Public Shared Function ConnStringVencimentosComLogin(Optional Verificar As String = "") As String
 
             If Verificar = "" Then
-                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorVencimentos") & "; Database=" & UserHelper.EscolaNomeBDGestRec & "; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & ConfigurationManager.AppSettings("ServidorVencimentos") & "; Database=" & UserHelper.EscolaNomeBDGestRec & "; " & LoginTrunca & "; Integrated Security=false;"
             Else
-                Return "Data Source=" & Verificar & "; Database=" & UserHelper.EscolaNomeBDGestRec & "; User ID=" & ConfigurationManager.AppSettings("UtilizadorTrunca") & "; password=" & ConfigurationManager.AppSettings("PasswordTrunca") & "; Integrated Security=false;"
+                Return "Data Source=" & Verificar & "; Database=" & UserHelper.EscolaNomeBDGestRec & "; " & LoginTrunca & "; Integrated Security=false;"
             End If
 
         End Function
