@@ -66,14 +66,14 @@ Public Class JAutorizarFaltasGlobal
         Me._LDtoFaltas = Me.sFaltas.GetFaltasFuncionarioPorAutorizar(ini, fim, UserHelper.AnoCivilAtivoNaSessao())
 
         For Each dtoFalta In Me._LDtoFaltas
-            Dim isLetraS As Boolean = (Trim(dtoFalta.Docente) = "S")
+            Dim isDocente As Boolean = (Trim(dtoFalta.Docente) = "S")
             Dim idFalta As Integer = dtoFalta.FK_Falta
             Dim nomeFalta As String = dtoFalta.NomeFalta
             Dim justificacaoWeb As Boolean = dtoFalta.JustificacaoWeb
             Dim tempos As String = "--"
 
             ' Teachers' ("S") rows show Tempos; other rows show Horas, then "1/2" for a half day, else "--".
-            If isLetraS Then
+            If isDocente Then
                 If dtoFalta.Tempos > 0 Then tempos = dtoFalta.Tempos
             ElseIf dtoFalta.Horas > 0 Then
                 tempos = dtoFalta.Horas
@@ -91,7 +91,7 @@ Public Class JAutorizarFaltasGlobal
             ultLinha.Tag = dtoFalta
 
             ' Only teachers' ("S") rows can have the lesson-plan box changed.
-            If Not isLetraS Then
+            If Not isDocente Then
                 ultLinha.Cells(Me.dgtChkPlanoAulas.Name).ReadOnly = True
             End If
         Next
@@ -155,10 +155,10 @@ Public Class JAutorizarFaltasGlobal
             If e.RowIndex >= 0 AndAlso e.ColumnIndex = Me.dgtInfo.Index Then
                 Dim dtoFalta As DALDTOs.DTORegistoFaltasFuncionario = DGListaFaltas.CurrentRow.Tag
 
-                Dim isLetraS As Boolean = Trim(dtoFalta.Docente) = "S"
+                Dim isDocente As Boolean = Trim(dtoFalta.Docente) = "S"
                 Dim idFuncionario As Integer = dtoFalta._FKPessoal
 
-                If isLetraS Then
+                If isDocente Then
                     Dim f As New JComunicacaoDocente With {.PK_ComunicacaoFalta = dtoFalta.FK_ComunicacaoFalta, .Ano_Lectivo = Me._AnoLetivo, .PK_Pessoal = idFuncionario}
 
                     f.PopulateForm(True)
