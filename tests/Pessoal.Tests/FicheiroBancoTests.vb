@@ -113,15 +113,21 @@ Public Class FicheiroBancoTests
         Assert.False(File.Exists(xml))
     End Sub
 
+    ''' <summary>The line of 95301 double-clicked in MenuBanco's grid: the JVencBanco it opens.</summary>
+    Private Shared Function AbreLinha(mb As MenuBanco) As JVencBanco
+        Dim grelha = CType(mb.Controls.Find("DGBancos", True).Single(), System.Windows.Forms.DataGridView)
+        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOLinhaFicheiroBanco).FK_Pessoal = 95301)
+        grelha.CurrentCell = linha.Cells(0)
+        GetType(MenuBanco).GetMethod("DGBancos_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mb, {grelha, New Gizmox.WebGUI.Forms.DataGridViewCellEventArgs(0, linha.Index)})
+        Return System.Windows.Forms.Application.OpenForms.OfType(Of JVencBanco)().Last()
+    End Function
+
     ''' <summary>A line double-clicked in MenuBanco opens JVencBanco; its Gravar saves the new NIB and IBAN (another bank's) on the month's file and on the staff member, and the grid shows the line under its new bank.</summary>
     <Fact>
     Public Sub Banco_LinhaEditadaNoJVencBanco()
         Dim mb = Abre()
         Dim grelha = CType(mb.Controls.Find("DGBancos", True).Single(), System.Windows.Forms.DataGridView)
-        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOLinhaFicheiroBanco).FK_Pessoal = 95301)
-        grelha.CurrentCell = linha.Cells(0)
-        GetType(MenuBanco).GetMethod("DGBancos_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mb, {grelha, New Gizmox.WebGUI.Forms.DataGridViewCellEventArgs(0, linha.Index)})
-        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JVencBanco)().Last()
+        Dim j = AbreLinha(mb)
         j.Controls.Find("txtNIB", True).Single().Text = "003600000000000000777"
         j.Controls.Find("txtIban", True).Single().Text = "PT50003600000000000000777"
         CType(j.Controls.Find("BtGravar", True).Single(), System.Windows.Forms.Button).PerformClick()
@@ -139,11 +145,7 @@ Public Class FicheiroBancoTests
     <Fact>
     Public Sub Banco_Enter123MantemReceber111()
         Dim mb = Abre()
-        Dim grelha = CType(mb.Controls.Find("DGBancos", True).Single(), System.Windows.Forms.DataGridView)
-        Dim linha = grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CType(r.Tag, DTOLinhaFicheiroBanco).FK_Pessoal = 95301)
-        grelha.CurrentCell = linha.Cells(0)
-        GetType(MenuBanco).GetMethod("DGBancos_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mb, {grelha, New Gizmox.WebGUI.Forms.DataGridViewCellEventArgs(0, linha.Index)})
-        Dim j = System.Windows.Forms.Application.OpenForms.OfType(Of JVencBanco)().Last()
+        Dim j = AbreLinha(mb)
         Dim campo = Function(n As String) j.Controls.Find(n, True).Single()
         Dim enter = Sub(n As String) GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(campo(n), {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
         campo("txtReceber111").Text = "999"

@@ -428,20 +428,19 @@ Public Class VencimentosTests
         j.Show()
         j.PopulateForm()
         Dim c = Function(n As String) j.Controls.Find(n, True).Single()
-        Dim chama = Sub(o As Object, m As String, a As Object) GetType(System.Windows.Forms.Control).GetMethod(m, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(o, {a})
         Dim linhas = CType(c("DGSS"), System.Windows.Forms.DataGridView)
         linhas.CurrentCell = linhas.Rows(0).Cells(8)
         GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(linhas, {New System.Windows.Forms.DataGridViewCellEventArgs(8, 0)})
         Dim sim = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
         sim.GetType().GetMethod("btSim_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(sim, {Nothing, EventArgs.Empty})
-        chama(c("btNovo"), "OnClick", EventArgs.Empty)
+        Clica(c("btNovo"))
         CType(c("cmbNatureza"), System.Windows.Forms.ComboBox).SelectedValue = "P"
         c("txtTaxa").Text = (23.75).ToString()
         c("txtRemuneracao").Text = "1000"
-        chama(c("txtRemuneracao"), "OnKeyDown", New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter))
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c("txtRemuneracao"), {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
         Assert.Equal(237.5, CDbl(c("txtDesconto").Text))
         For Each b In {"cmdActualizar", "CmdGravar"}
-            chama(c(b), "OnClick", EventArgs.Empty)
+            Clica(c(b))
         Next
         Assert.Equal(237.5, Assert.Single(gravado).Valor_Desconto)
     End Sub
