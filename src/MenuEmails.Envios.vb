@@ -571,7 +571,7 @@ Partial Public Class MenuEmails
                     Dim bEnviado As Boolean = If(sErr = "", True, False)
 
                     ' Only the date part is recorded, with no time of day.
-                    Dim infoEmais = New DTOEmailEnviado(0, _TipoUtilizadorProgramaNome, 0, ItemGrid.PK_Pessoal, 0, Date.Now.Date, _email, ItemGrid.E_Mail, txtEmailNormalAssunto.Text, txtEmailNormalTexto.Text, NomeDestinatario, bEnviado, sErr, lAnexosEmailNormal, 0)
+                    Dim infoEmais = New DTOEmailEnviado(0, _TipoUtilizadorProgramaNome, 0, ItemGrid.PK_Pessoal, 0, Date.Now.Date, _email, CStr(row.Cells(DGTEmail.Name).Value), txtEmailNormalAssunto.Text, txtEmailNormalTexto.Text, NomeDestinatario, bEnviado, sErr, lAnexosEmailNormal, 0)
 
                     If bEnviado = False Then
                         _LpksPessoalFalhouEmail.Add(ItemGrid.PK_Pessoal)

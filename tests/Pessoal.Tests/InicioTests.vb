@@ -312,7 +312,7 @@ Public Class InicioTests
         fim.Close()
     End Sub
 
-    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent; then the reports e-mail with the person's PDF of each ticked report.</summary>
+    ''' <summary>MenuEmails: a plain e-mail to a ticked person, with an attachment, reaches the SMTP server and is recorded as sent; then the reports e-mail with the person's PDF of each ticked report; then, with the institutional address setting on, a plain e-mail to and recorded with the institutional address.</summary>
     <Fact>
     Public Sub MenuEmails_EmailComAnexoChegaAoServidorSMTP()
         Dim srv As New SmtpStandIn.ServidorSmtp(0)
@@ -357,6 +357,17 @@ Public Class InicioTests
             Assert.Contains("vencimentos@escola.example", srv.Mensagens(1))
             Assert.Matches("PE085A_\d+\.pdf", srv.Mensagens(1))
             Assert.Matches("PE030_\d+\.pdf", srv.Mensagens(1))
+
+            ' With the institutional address setting on, the plain e-mail goes to the person's institutional address, and that is the address recorded.
+            InovarMais.Core.SQL.X(InovarMais.Core.SQL.BdItem.Pessoal, "UPDATE Pessoal SET _EmailInstitucional = 'rita.silva@agrupamento.example' WHERE PK_Pessoal = @p", InovarMais.Core.SQL.Parameter("p", pk))
+            UserHelper.UsarEmailInstitucionalComunicacoes = True
+            m._NeedRefresh = True
+            m.PopulateForm()
+            grelha.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Single(Function(r) CType(r.Tag, InovarServices.DALDTOs.DTOListaPessoal).PK_Pessoal = pk).Cells("dgtEnviar").Value = True
+            Campo(Of Gizmox.WebGUI.Forms.TextBox)(m, "txtEmailNormalAssunto").Text = "Reunião"
+            Envia(m, "btEnviarEmailNormal")
+            Assert.Contains("To: rita.silva@agrupamento.example", srv.Mensagens(2))
+            Assert.Equal("rita.silva@agrupamento.example", New InovarServices.Pessoal.PessoalService().DaListaEmailsEnviados(pk).First().Destinatario)
                                                                      End Sub)
         Finally
             srv.Stop()
