@@ -622,7 +622,7 @@ Partial Public Class JAccaoFormacao
         If Not Me._Accao Is Nothing Then
             If Not Me._Accao._ListaEscaloes Is Nothing Then
                 For Each Esc In Me._Accao._ListaEscaloes
-                    If CInt(Esc._Escalao) < Me._EscalaoIGEFEAtual Then
+                    If IsNumeric(Esc._Escalao) AndAlso CInt(Esc._Escalao) < Me._EscalaoIGEFEAtual Then
                         Bloqueia = True
                         Exit For
                     End If

@@ -378,6 +378,24 @@ Public Class PessoalTelasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A training action opened as TabCurriculo opens it, with the teacher's IGEFE step 3, whose steps hold an empty one (first, as
+    ''' the service reads them in step order): it loads; the empty step locks nothing, a step 2 beside it locks the fields.
+    ''' </summary>
+    <Fact>
+    Public Sub JAccaoFormacao_EscalaoVazioAbreEBloqueiaSoPeloNumerico()
+        System.Web.HttpContext.Current = Programa.CriaContexto()
+        Dim abre = Function(escaloes As String()) As JAccaoFormacao
+                       Dim j As New JAccaoFormacao With {.Docente = True, .Accao = New DTOPessoalAccaoFormacao(7, "2024/25", "Formação", 25, "", 1,
+                           New List(Of DTODocumentoPessoalAccaoFormacao), "Centro", "", "", "", False, False, 15, False,
+                           escaloes.Select(Function(e) New DTOPessoalAcaoFormHorasEscalao(1, e, 5)).ToList())}
+                       j.PopulateForm(3)
+                       Return j
+                   End Function
+        Assert.True(Controlo(Of TextBox)(abre({""}), "txtFormacao").Enabled)
+        Assert.False(Controlo(Of TextBox)(abre({"", "2"}), "txtFormacao").Enabled)
+    End Sub
+
     ''' <summary>The professional tab: an academic qualification added through JHabilitacaoAcademica is saved by btnGravar and shown on reopening.</summary>
     <Fact>
     Public Sub TabDadosProfissionais_HabilitacaoAcademicaGravada()
