@@ -23,6 +23,8 @@ Public Class JDescontosSS
     Dim sSS As New SegurancaSocialService
 
     Dim NovoRegisto As Boolean = False
+    ' The line opened by the double-click, which Actualizar edits.
+    Dim LinhaEditada As DataGridViewRow
 
     Dim NISS As String = ""
     Dim NomeFunc As String = ""
@@ -241,7 +243,7 @@ Public Class JDescontosSS
         ' Row index -1 is the header row.
         If e.RowIndex = -1 OrElse CType(sender, DataGridView).CurrentRow Is Nothing Then Exit Sub
 
-        If DGSS.Columns(e.ColumnIndex).Name = dgtApagar.Name Then
+        If DGSS.Columns(e.ColumnIndex).Name = dgtApagar.Name AndAlso Not JanelaBloqueada Then
 
             PADados.Visible = False
 
@@ -272,6 +274,7 @@ Public Class JDescontosSS
             Cursor = Cursors.WaitCursor
 
             Dim linha As DataGridViewRow = DGSS.Rows(e.RowIndex)
+            LinhaEditada = linha
 
             Dim TD As InovarServices.DALDTOs.DTOVencimentoDescontoSS = CType(linha.Tag, InovarServices.DALDTOs.DTOVencimentoDescontoSS)
 
@@ -382,7 +385,7 @@ Public Class JDescontosSS
         ' USA UM REGISTO PARA ACTUALIZAR
         If NovoRegisto = False Then
 
-            Dim CurrentRow As DataGridViewRow = DGSS.CurrentRow
+            Dim CurrentRow As DataGridViewRow = LinhaEditada
             Dim Dto As InovarServices.DALDTOs.DTOVencimentoDescontoSS = CType(CurrentRow.Tag, InovarServices.DALDTOs.DTOVencimentoDescontoSS)
             Dto.AnoMes_Referencia = Referencia
             ' Natureza

@@ -445,6 +445,37 @@ Public Class VencimentosTests
         Assert.Equal(237.5, Assert.Single(gravado).Valor_Desconto)
     End Sub
 
+    ''' <summary>JDescontosSS read-only (BloqueiaDados, a locked month): a click on a line's delete column asks nothing and the line stays.</summary>
+    <Fact>
+    Public Sub Editor_DescontoSSBloqueadoNaoApagaLinha()
+        Dim j As New JDescontosSS With {.AnoVenc = 2026, .MesVenc = 3, .DTODescSS = New List(Of DTOVencimentoDescontoSS) From {New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110)}}
+        j.Show()
+        j.PopulateForm()
+        j.BloqueiaDados()
+        Dim linhas = CType(Campo(j, "DGSS"), System.Windows.Forms.DataGridView)
+        Dim perguntas = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Count()
+        linhas.CurrentCell = linhas.Rows(0).Cells(8)
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(linhas, {New System.Windows.Forms.DataGridViewCellEventArgs(8, 0)})
+        Assert.Equal(perguntas, System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Count())
+        Assert.Equal(1, linhas.Rows.Count)
+    End Sub
+
+    ''' <summary>JDescontosSS: a line opened by double-click and edited is applied to that line, even when another line was clicked before Actualizar.</summary>
+    <Fact>
+    Public Sub Editor_DescontoSSActualizaALinhaAberta()
+        Dim j As New JDescontosSS With {.AnoVenc = 2026, .MesVenc = 3, .DTODescSS = New List(Of DTOVencimentoDescontoSS) From {
+            New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110), New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 0, "+", "R", 200, "+", 11, 22)}}
+        j.Show()
+        j.PopulateForm()
+        Dim linhas = CType(Campo(j, "DGSS"), System.Windows.Forms.DataGridView)
+        DuploClique(linhas, linhas.Rows(0))
+        Campo(j, "txtRemuneracao").Text = "1500"
+        linhas.CurrentCell = linhas.Rows(1).Cells(0)
+        Clica(Campo(j, "cmdActualizar"))
+        Assert.Equal(1500.0, CType(linhas.Rows(0).Tag, DTOVencimentoDescontoSS).Valor_Abono)
+        Assert.Equal(200.0, CType(linhas.Rows(1).Tag, DTOVencimentoDescontoSS).Valor_Abono)
+    End Sub
+
     ''' <summary>TabVencimento: the IRS deduction opens its editor (JDescontosIRS_New from 2015); a rate typed there gives taxable pay x rate, and the salary's total follows.</summary>
     <Fact>
     Public Sub Editor_DescontoIRSPelaTaxa()
