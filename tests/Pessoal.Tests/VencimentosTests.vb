@@ -422,15 +422,12 @@ Public Class VencimentosTests
     ''' <summary>JDescontosSS: a deleted line stays out when a new line is then applied and saved, and a new line's fractional rate (23.75 %) applies in full to the pay.</summary>
     <Fact>
     Public Sub Editor_DescontoSSApagaLinhaENovaComTaxaDecimal()
-        Dim j As New JDescontosSS With {.AnoVenc = 2026, .MesVenc = 3, .DTODescSS = New List(Of DTOVencimentoDescontoSS) From {New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110)}}
+        Dim j = AbreEditorSS(New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110))
         Dim gravado As List(Of DTOVencimentoDescontoSS) = Nothing
         AddHandler j.AlterouDados, Sub(l, v) gravado = l
-        j.Show()
-        j.PopulateForm()
-        Dim c = Function(n As String) j.Controls.Find(n, True).Single()
+        Dim c = Function(n As String) Campo(j, n)
         Dim linhas = CType(c("DGSS"), System.Windows.Forms.DataGridView)
-        linhas.CurrentCell = linhas.Rows(0).Cells(8)
-        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(linhas, {New System.Windows.Forms.DataGridViewCellEventArgs(8, 0)})
+        ClicaApagar(linhas)
         Dim sim = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Last()
         sim.GetType().GetMethod("btSim_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(sim, {Nothing, EventArgs.Empty})
         Clica(c("btNovo"))
@@ -448,14 +445,11 @@ Public Class VencimentosTests
     ''' <summary>JDescontosSS read-only (BloqueiaDados, a locked month): a click on a line's delete column asks nothing and the line stays.</summary>
     <Fact>
     Public Sub Editor_DescontoSSBloqueadoNaoApagaLinha()
-        Dim j As New JDescontosSS With {.AnoVenc = 2026, .MesVenc = 3, .DTODescSS = New List(Of DTOVencimentoDescontoSS) From {New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110)}}
-        j.Show()
-        j.PopulateForm()
+        Dim j = AbreEditorSS(New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110))
         j.BloqueiaDados()
         Dim linhas = CType(Campo(j, "DGSS"), System.Windows.Forms.DataGridView)
         Dim perguntas = System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Count()
-        linhas.CurrentCell = linhas.Rows(0).Cells(8)
-        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(linhas, {New System.Windows.Forms.DataGridViewCellEventArgs(8, 0)})
+        ClicaApagar(linhas)
         Assert.Equal(perguntas, System.Windows.Forms.Application.OpenForms.OfType(Of MyYesOrNoMessageBox)().Count())
         Assert.Equal(1, linhas.Rows.Count)
     End Sub
@@ -463,10 +457,7 @@ Public Class VencimentosTests
     ''' <summary>JDescontosSS: a line opened by double-click and edited is applied to that line, even when another line was clicked before Actualizar.</summary>
     <Fact>
     Public Sub Editor_DescontoSSActualizaALinhaAberta()
-        Dim j As New JDescontosSS With {.AnoVenc = 2026, .MesVenc = 3, .DTODescSS = New List(Of DTOVencimentoDescontoSS) From {
-            New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110), New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 0, "+", "R", 200, "+", 11, 22)}}
-        j.Show()
-        j.PopulateForm()
+        Dim j = AbreEditorSS(New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110), New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 0, "+", "R", 200, "+", 11, 22))
         Dim linhas = CType(Campo(j, "DGSS"), System.Windows.Forms.DataGridView)
         DuploClique(linhas, linhas.Rows(0))
         Campo(j, "txtRemuneracao").Text = "1500"
@@ -556,6 +547,20 @@ Public Class VencimentosTests
     Private Shared Function Campo(c As System.Windows.Forms.Control, Nome As String) As System.Windows.Forms.Control
         Return c.Controls.Find(Nome, True).Single()
     End Function
+
+    ''' <summary>JDescontosSS of a March 2026 salary, shown and filled with these SS lines.</summary>
+    Private Shared Function AbreEditorSS(ParamArray Linhas As DTOVencimentoDescontoSS()) As JDescontosSS
+        Dim j As New JDescontosSS With {.AnoVenc = 2026, .MesVenc = 3, .DTODescSS = Linhas.ToList()}
+        j.Show()
+        j.PopulateForm()
+        Return j
+    End Function
+
+    ''' <summary>A click on the first line's delete column (8) of JDescontosSS's grid.</summary>
+    Private Shared Sub ClicaApagar(linhas As System.Windows.Forms.DataGridView)
+        linhas.CurrentCell = linhas.Rows(0).Cells(8)
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(linhas, {New System.Windows.Forms.DataGridViewCellEventArgs(8, 0)})
+    End Sub
 
     ''' <summary>TabVencimento's Vínculo box names the person's bond (Me_Acesso 1, mainland school) on the computed salary and, after Gravar, on the saved one reopened.</summary>
     <Fact>
