@@ -465,6 +465,7 @@ Public Class VencimentosTests
         Clica(Campo(j, "cmdActualizar"))
         Assert.Equal(1500.0, CType(linhas.Rows(0).Tag, DTOVencimentoDescontoSS).Valor_Abono)
         Assert.Equal(200.0, CType(linhas.Rows(1).Tag, DTOVencimentoDescontoSS).Valor_Abono)
+        j.Dispose()
     End Sub
 
     ''' <summary>TabVencimento: the IRS deduction opens its editor (JDescontosIRS_New from 2015); a rate typed there gives taxable pay x rate, and the salary's total follows.</summary>
