@@ -457,15 +457,15 @@ Public Class VencimentosTests
     ''' <summary>JDescontosSS: a line opened by double-click and edited is applied to that line, even when another line was clicked before Actualizar.</summary>
     <Fact>
     Public Sub Editor_DescontoSSActualizaALinhaAberta()
-        Dim j = AbreEditorSS(New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110), New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 0, "+", "R", 200, "+", 11, 22))
-        Dim linhas = CType(Campo(j, "DGSS"), System.Windows.Forms.DataGridView)
-        DuploClique(linhas, linhas.Rows(0))
-        Campo(j, "txtRemuneracao").Text = "1500"
-        linhas.CurrentCell = linhas.Rows(1).Cells(0)
-        Clica(Campo(j, "cmdActualizar"))
-        Assert.Equal(1500.0, CType(linhas.Rows(0).Tag, DTOVencimentoDescontoSS).Valor_Abono)
-        Assert.Equal(200.0, CType(linhas.Rows(1).Tag, DTOVencimentoDescontoSS).Valor_Abono)
-        j.Dispose()
+        Using j = AbreEditorSS(New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 30, "+", "P", 1000, "+", 11, 110), New DTOVencimentoDescontoSS(0, 0, "202603", "1", "", "", 0, "+", "R", 200, "+", 11, 22))
+            Dim linhas = CType(Campo(j, "DGSS"), System.Windows.Forms.DataGridView)
+            DuploClique(linhas, linhas.Rows(0))
+            Campo(j, "txtRemuneracao").Text = "1500"
+            linhas.CurrentCell = linhas.Rows(1).Cells(0)
+            Clica(Campo(j, "cmdActualizar"))
+            Assert.Equal(1500.0, CType(linhas.Rows(0).Tag, DTOVencimentoDescontoSS).Valor_Abono)
+            Assert.Equal(200.0, CType(linhas.Rows(1).Tag, DTOVencimentoDescontoSS).Valor_Abono)
+        End Using
     End Sub
 
     ''' <summary>TabVencimento: the IRS deduction opens its editor (JDescontosIRS_New from 2015); a rate typed there gives taxable pay x rate, and the salary's total follows.</summary>
